@@ -1,0 +1,307 @@
+Option Strict Off
+Option Explicit On
+
+Partial Public Class ΑΑΔΕ_πινακεςDataSet
+    Inherits Global.System.Data.DataSet
+    
+    Partial Public Class ΑΑΔΕΚατηγορίαΠαρακρατούμενωνΦόρωνDataTable
+        Inherits Global.System.Data.TypedTableBase(Of ΑΑΔΕΚατηγορίαΠαρακρατούμενωνΦόρωνRow)
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Shared Function [GetTypedTableSchema](ByVal xs As Global.System.Xml.Schema.XmlSchemaSet) As Global.System.Xml.Schema.XmlSchemaComplexType
+            Dim type As Global.System.Xml.Schema.XmlSchemaComplexType = New Global.System.Xml.Schema.XmlSchemaComplexType()
+            Dim sequence As Global.System.Xml.Schema.XmlSchemaSequence = New Global.System.Xml.Schema.XmlSchemaSequence()
+            Dim ds As ΑΑΔΕ_πινακεςDataSet = New ΑΑΔΕ_πινακεςDataSet()
+            Dim any1 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
+            any1.Namespace = "http://www.w3.org/2001/XMLSchema"
+            any1.MinOccurs = New Decimal(0)
+            any1.MaxOccurs = Decimal.MaxValue
+            any1.ProcessContents = Global.System.Xml.Schema.XmlSchemaContentProcessing.Lax
+            sequence.Items.Add(any1)
+            Dim any2 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
+            any2.Namespace = "urn:schemas-microsoft-com:xml-diffgram-v1"
+            any2.MinOccurs = New Decimal(1)
+            any2.ProcessContents = Global.System.Xml.Schema.XmlSchemaContentProcessing.Lax
+            sequence.Items.Add(any2)
+            Dim attribute1 As Global.System.Xml.Schema.XmlSchemaAttribute = New Global.System.Xml.Schema.XmlSchemaAttribute()
+            attribute1.Name = "namespace"
+            attribute1.FixedValue = ds.Namespace
+            type.Attributes.Add(attribute1)
+            Dim attribute2 As Global.System.Xml.Schema.XmlSchemaAttribute = New Global.System.Xml.Schema.XmlSchemaAttribute()
+            attribute2.Name = "tableTypeName"
+            attribute2.FixedValue = "ΑΑΔΕΚατηγορίαΠαρακρατούμενωνΦόρωνDataTable"
+            type.Attributes.Add(attribute2)
+            type.Particle = sequence
+            Dim dsSchema As Global.System.Xml.Schema.XmlSchema = ds.GetSchemaSerializable
+            If xs.Contains(dsSchema.TargetNamespace) Then
+                Dim s1 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream()
+                Dim s2 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream()
+                Try 
+                    Dim schema As Global.System.Xml.Schema.XmlSchema = Nothing
+                    dsSchema.Write(s1)
+                    Dim schemas As Global.System.Collections.IEnumerator = xs.Schemas(dsSchema.TargetNamespace).GetEnumerator
+                    Do While schemas.MoveNext
+                        schema = CType(schemas.Current,Global.System.Xml.Schema.XmlSchema)
+                        s2.SetLength(0)
+                        schema.Write(s2)
+                        If (s1.Length = s2.Length) Then
+                            s1.Position = 0
+                            s2.Position = 0
+                            
+                            Do While ((s1.Position <> s1.Length)  _
+                                        AndAlso (s1.ReadByte = s2.ReadByte))
+                                
+                                
+                            Loop
+                            If (s1.Position = s1.Length) Then
+                                Return type
+                            End If
+                        End If
+                        
+                    Loop
+                Finally
+                    If (Not (s1) Is Nothing) Then
+                        s1.Close
+                    End If
+                    If (Not (s2) Is Nothing) Then
+                        s2.Close
+                    End If
+                End Try
+            End If
+            xs.Add(dsSchema)
+            Return type
+        End Function
+    End Class
+    
+    '''<summary>
+    '''Represents the strongly named DataTable class.
+    '''</summary>
+    <Global.System.Serializable(),  _
+     Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
+    Partial Public Class ΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουDataTable
+        Inherits Global.System.Data.TypedTableBase(Of ΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRow)
+        
+        Private columnid As Global.System.Data.DataColumn
+        
+        Private columnΚωδικός As Global.System.Data.DataColumn
+        
+        Private columnΠεριπτώσειςΠοσοστώνΧαρτοσήμων As Global.System.Data.DataColumn
+        
+        Private columnΠοσοστόΧαρτ As Global.System.Data.DataColumn
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub New()
+            MyBase.New
+            Me.TableName = "ΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμου"
+            Me.BeginInit
+            Me.InitClass
+            Me.EndInit
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal table As Global.System.Data.DataTable)
+            MyBase.New
+            Me.TableName = table.TableName
+            If (table.CaseSensitive <> table.DataSet.CaseSensitive) Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If (table.Locale.ToString <> table.DataSet.Locale.ToString) Then
+                Me.Locale = table.Locale
+            End If
+            If (table.Namespace <> table.DataSet.Namespace) Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+            Me.InitVars
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property idColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnid
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ΚωδικόςColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnΚωδικός
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ΠεριπτώσειςΠοσοστώνΧαρτοσήμωνColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnΠεριπτώσειςΠοσοστώνΧαρτοσήμων
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ΠοσοστόΧαρτColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnΠοσοστόΧαρτ
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Browsable(false)>  _
+        Public ReadOnly Property Count() As Integer
+            Get
+                Return Me.Rows.Count
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Default ReadOnly Property Item(ByVal index As Integer) As ΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRow
+            Get
+                Return CType(Me.Rows(index),ΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRow)
+            End Get
+        End Property
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event ΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRowChanging As ΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRowChangeEventHandler
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event ΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRowChanged As ΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRowChangeEventHandler
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event ΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRowDeleting As ΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRowChangeEventHandler
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event ΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRowDeleted As ΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRowChangeEventHandler
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overloads Sub AddΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRow(ByVal row As ΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRow)
+            Me.Rows.Add(row)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overloads Function AddΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRow(ByVal id As System.Guid, ByVal Κωδικός As String, ByVal ΠεριπτώσειςΠοσοστώνΧαρτοσήμων As String, ByVal ΠοσοστόΧαρτ As String) As ΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRow
+            Dim rowΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRow As ΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRow = CType(Me.NewRow,ΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRow)
+            Dim columnValuesArray() As Object = New Object() {id, Κωδικός, ΠεριπτώσειςΠοσοστώνΧαρτοσήμων, ΠοσοστόΧαρτ}
+            rowΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRow.ItemArray = columnValuesArray
+            Me.Rows.Add(rowΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRow)
+            Return rowΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRow
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function FindByid(ByVal id As System.Guid) As ΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRow
+            Return CType(Me.Rows.Find(New Object() {id}),ΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRow)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overrides Function Clone() As Global.System.Data.DataTable
+            Dim cln As ΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουDataTable = CType(MyBase.Clone,ΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουDataTable)
+            cln.InitVars
+            Return cln
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+            Return New ΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουDataTable()
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub InitVars()
+            Me.columnid = MyBase.Columns("id")
+            Me.columnΚωδικός = MyBase.Columns("Κωδικός")
+            Me.columnΠεριπτώσειςΠοσοστώνΧαρτοσήμων = MyBase.Columns("ΠεριπτώσειςΠοσοστώνΧαρτοσήμων")
+            Me.columnΠοσοστόΧαρτ = MyBase.Columns("ΠοσοστόΧαρτ")
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Private Sub InitClass()
+            Me.columnid = New Global.System.Data.DataColumn("id", GetType(System.Guid), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnid)
+            Me.columnΚωδικός = New Global.System.Data.DataColumn("Κωδικός", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnΚωδικός)
+            Me.columnΠεριπτώσειςΠοσοστώνΧαρτοσήμων = New Global.System.Data.DataColumn("ΠεριπτώσειςΠοσοστώνΧαρτοσήμων", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnΠεριπτώσειςΠοσοστώνΧαρτοσήμων)
+            Me.columnΠοσοστόΧαρτ = New Global.System.Data.DataColumn("ΠοσοστόΧαρτ", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnΠοσοστόΧαρτ)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnid}, true))
+            Me.columnid.AllowDBNull = false
+            Me.columnid.Unique = true
+            Me.columnΚωδικός.MaxLength = 2147483647
+            Me.columnΠεριπτώσειςΠοσοστώνΧαρτοσήμων.MaxLength = 2147483647
+            Me.columnΠοσοστόΧαρτ.MaxLength = 2147483647
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function NewΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRow() As ΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRow
+            Return CType(Me.NewRow,ΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRow)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New ΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRow(builder)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(ΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRow)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanged(e)
+            RaiseEvent ΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRowChanged(Me, New ΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRowChangeEvent(CType(e.Row,ΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRow), e.Action))
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanging(e)
+            RaiseEvent ΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRowChanging(Me, New ΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRowChangeEvent(CType(e.Row,ΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRow), e.Action))
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleted(e)
+            RaiseEvent ΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRowDeleted(Me, New ΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRowChangeEvent(CType(e.Row,ΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRow), e.Action))
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleting(e)
+            RaiseEvent ΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRowDeleting(Me, New ΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRowChangeEvent(CType(e.Row,ΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRow), e.Action))
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub RemoveΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRow(ByVal row As ΑΑΔΕΚατηγορίαΣυντελεστήΧαρτοσήμουRow)
+            Me.Rows.Remove(row)
+        End Sub
+        
+    End Class
+    
+End Class

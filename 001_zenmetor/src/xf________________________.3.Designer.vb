@@ -1,0 +1,56 @@
+Partial Class xf_ΛισταΠαραστατικωνΔιαβιβ
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents ΑΑΔΕΚωδικόςΤύπουΧαρακτηρισμούΕσόδωνΕξόδωνTableAdapter As ΑΑΔΕ_πινακεςDataSetTableAdapters.ΑΑΔΕΚωδικόςΤύπουΧαρακτηρισμούΕσόδωνΕξόδωνTableAdapter
+    Friend WithEvents colεντολή As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents POSTXMLToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ResponseXMLToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GridControl1 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents ΑΑΔΕΠαραστατικώνΧαρακτηρισμοίBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents colid As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colLastUpdate1 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colΠαραστατικόGUID As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colειδώνΛογιστικήΟμάδαGUID As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colκατηγορίαΦορολογίαςGUID As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colμοντέλοςΣύνδεσηςGUID As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colΑΑΔΕΚωδικόςΕίδουςΠαραστατικού_κωδικος As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colΑΑΔΕΚωδικόςΧαρακτηρισμούΕσόδωνΕξόδων_κωδικος As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colΑΑΔΕΤύποςΧαρακτηρισμούΕσόδωνΕξόδωνGUID As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ΑΑΔΕ_ΠαραστατικώνΧαρακτηρισμοίTableAdapter As ΛισταΠαραστατικώνDataSetTableAdapters.ΑΑΔΕ_ΠαραστατικώνΧαρακτηρισμοίTableAdapter
+    Friend WithEvents RepositoryItemLookUpEditΕιδωνΛογιστικηΟμαδα As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents RepositoryItemLookUpEditΚατηγοριαΦΠΑ As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents RepositoryItemLookUpEditΜοντελοΣυνδεσης As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents GETRequestTarnsmitedDocsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ΑκυρωτικόToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ΑποστολήΑκύρωσηςToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents POSTCancelXMLToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ResponseCancelXMLToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents colΕίναιΑκυρωμένο As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colcancellationMark As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colgetXML As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ελεγχοςΓιαΕλλειψειςSimpleButton As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents colmyDATAcancellationDate As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colmyDATACancellationMARK As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colmyDATALastMARK As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents CopyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MARKToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UIDToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ΕλεγχοςΑκυρωμένωνToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SimpleButton1 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents colΑιτιολογία As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents διπλαMARKSimpleButton As DevExpress.XtraEditors.SimpleButton
+    Private WithEvents SplashScreenManager2 As DevExpress.XtraSplashScreen.SplashScreenManager
+    Friend WithEvents διαγραφηSimpleButton As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents ΑλλαγήΜΑΡΚToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents colΕπάγγελμα As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents συγκρισηΜεInvoiceReportSimpleButton As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents DateEdit2 As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents SimpleButton3 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents colΑΦΜ As DevExpress.XtraGrid.Columns.GridColumn
+End Class

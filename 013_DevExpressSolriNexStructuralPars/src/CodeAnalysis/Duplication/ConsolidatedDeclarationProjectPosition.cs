@@ -1,0 +1,12 @@
+namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication {
+	/// <summary>
+	/// The project that receives the merged declaration.
+	/// </summary>
+	public enum ConsolidatedDeclarationProjectPosition {
+		NewProject,
+		CurrentProject,
+		ExistingProject,
+		ReferencedProject,
+		UnreferencedProject,
+	}
+}

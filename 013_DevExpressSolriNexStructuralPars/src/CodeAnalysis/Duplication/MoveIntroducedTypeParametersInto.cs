@@ -1,0 +1,6 @@
+namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication {
+	public enum MoveIntroducedTypeParametersInto {
+		TypeDeclaration,
+		MethodDeclaration
+	}
+}

@@ -1,0 +1,11 @@
+namespace DevExpress.SolriNex.StructuralParser
+{
+    /// <summary>
+    /// The two icon sets an implementation can choose between.
+    /// </summary>
+    public enum IconsSet
+    {
+        Color,
+        Metropolis
+    }
+}

@@ -1,0 +1,5 @@
+using DevExpress.ZenmeRix.Controls.Utils.Drawing;
+using DevExpress.ZenmeRix.Controls.Utils.Design;
+
+namespace DevExpress.ZenmeRix.Controls.Utils {
+}

@@ -1,0 +1,13 @@
+namespace DevExpress.XtraReports.Service.Native.EditActionInvokers {
+    using DevExpress.XtraReports.Design;
+    using DevExpress.XtraReports.ServiceModel.DataContracts;
+    using DevExpress.XtraReports.UI;
+
+    internal class DeletvalteVelActionInvoker : EditActionBaseInvoker {
+        protected override void ControlInvoke(XRControl control, EditActionBase editAction) {
+            if(control != null && !control.IsDisposed) {
+                ControlDisposer.ProcessControl(control);
+            }
+        }
+    }
+}
