@@ -1,0 +1,33 @@
+#!/usr/bin/env bash
+# Builds the solution, starts the stand-in servers the tests need, and runs every test assembly
+# (tests/*/) under mono in Xvfb. Its last line is "N passed, N failed".
+set -u
+cd "$(dirname "$0")/.."
+export MONO_IOMAP=all
+if ! dotnet build Enterprise.slnx -nologo -v q -clp:ErrorsOnly; then
+  echo "0 passed, 1 failed"; exit 1
+fi
+. scripts/services.sh
+packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')
+runner="$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
+passed=0; failed=0
+for proj in tests/*/*.csproj tests/*/*.vbproj; do
+  [ -f "$proj" ] || continue
+  name=$(basename "${proj%.*}")
+  dll="$(dirname "$proj")/bin/Debug/net48/$name.dll"
+  out=$(mktemp)
+  timeout 1200 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" "$dll" -noappdomain -parallel none 2>&1 | tee "$out"
+  line=$(grep -E "^ +$name +Total: " "$out" | tail -1)
+  if [ -z "$line" ]; then
+    echo "$name: no summary (the run broke off)"; failed=$((failed + 1))
+  else
+    total=$(sed -E 's/.*Total: ([0-9]+).*/\1/' <<<"$line")
+    errs=$(sed -E 's/.*Errors: ([0-9]+).*/\1/' <<<"$line")
+    fails=$(sed -E 's/.*Failed: ([0-9]+).*/\1/' <<<"$line")
+    skips=$(sed -E 's/.*Skipped: ([0-9]+).*/\1/' <<<"$line")
+    passed=$((passed + total - fails - skips)); failed=$((failed + fails + errs))
+  fi
+  rm -f "$out"
+done
+echo "$passed passed, $failed failed"
+[ "$failed" -eq 0 ]
