@@ -48,8 +48,8 @@ namespace DevExpress.ZenmeRix.Controls.XtraSpellChecker {
 		}
 		public char[] LoadAlphabetFromStream(Stream stream) {
 			char[] alphabetChars = null;
-			if(CanOpenFile(AlphabetPath)) {
-				using(StreamReader reader = new StreamReader(AlphabetPath, Encoding)) {
+			if(stream != null) {
+				using(StreamReader reader = new StreamReader(stream, Encoding)) {
 					alphabetChars = reader.ReadToEnd().ToCharArray();
 				}
 			}
@@ -125,7 +125,7 @@ namespace DevExpress.ZenmeRix.Controls.XtraSpellChecker {
 			if(!CaseSensitive) {
 				ConvertToLower();
 			} else
-				Clear();
+				Load();
 			base.OnCaseSensitiveChanged();
 		}
 	}
