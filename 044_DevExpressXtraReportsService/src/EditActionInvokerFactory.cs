@@ -14,7 +14,7 @@ namespace DevExpress.XtraReports.Service {
 		/// Read on every call, so Create resolves from whatever container is current at that
 		/// moment.
 		/// </summary>
-		static IServiceProvider ServiceProvider { get { return ServiceContainer.DefaultContainer.Current; } }
+		static IServiceProvider ServiceProvider { get { return Xpf.Printing.Service.Native.ServiceContainer.DefaultContainer.Current; } }
 		/// <summary>
 		/// Runs once, on first use of the factory. ReportService.StaticInitialize is called before
 		/// any registration.

@@ -53,8 +53,9 @@ namespace DevExpress.XtraReports.LightSwitch {
 			return (T)propertyDef.Value;
 		}
 		internal static T GetProperty_<T>(this IEnumerable<IProperty> properties, string propertyName) {
-			// The obj argument is always null here, so the selector is called with null.
-			var propertyDef = DetailObjectHelper.GetPropertyDef<IEntityDetails>(null, x => x.Properties, propertyName);
+			var propertyDef = properties.FirstOrDefault(p => p.Name == propertyName);
+			if(propertyDef == null)
+				throw new ArgumentException("Cannot find propertyName " + propertyName);
 			return (T)propertyDef.Value;
 		}
 	}
