@@ -1,0 +1,89 @@
+// Stand-in of the add-in's product paths and settings: each value is read from the registry under RegistryRoot,
+// the user's value (HKCU) before the machine's (HKLM); on Mono these are Mono's registry files.
+using System;
+using System.IO;
+using Microsoft.Win32;
+
+namespace DevExpress.SolriNex.Common {
+	public sealed class ZenmeRixPaths {
+		const string STR_RegistryRoot = @"SOFTWARE\Developer Express\SolriNex for VS";
+		const string STR_DefaultScheme = "Default";
+		static ZenmeRixPaths _Instance;
+		static IDXInfoProvider _DXInfoProvider;
+
+		ZenmeRixPaths() { }
+
+		public static ZenmeRixPaths GetInstance() {
+			if (_Instance == null)
+				_Instance = new ZenmeRixPaths();
+			return _Instance;
+		}
+		public static void SetDXInfoProvider(IDXInfoProvider provider) {
+			_DXInfoProvider = provider;
+		}
+
+		object ReadValue(string name) {
+			using (RegistryKey key = Registry.CurrentUser.OpenSubKey(RegistryRoot)) {
+				object value = key == null ? null : key.GetValue(name);
+				if (value != null)
+					return value;
+			}
+			using (RegistryKey key = Registry.LocalMachine.OpenSubKey(RegistryRoot))
+				return key == null ? null : key.GetValue(name);
+		}
+		bool ReadFlag(string name) {
+			object value = ReadValue(name);
+			return value is int && (int)value != 0;
+		}
+
+		public string RegistryRoot { get { return STR_RegistryRoot; } }
+		public bool LoadManually { get { return ReadFlag("LoadManually"); } }
+		public bool IsFullProductsInstalled() {
+			return ReadFlag("FullProductsInstalled");
+		}
+		/// <summary>
+		/// The UI contexts (GUID strings) whose activation loads the add-in: a multi-string value.
+		/// </summary>
+		public string[] GetAutoLoadContexts() {
+			return ReadValue("AutoLoadContexts") as string[];
+		}
+		/// <summary>
+		/// The install folder of a product: the provider's folder, where the product's files lie side by side.
+		/// </summary>
+		public string GetInstallPath(string productName) {
+			IDXInfoProvider provider = _DXInfoProvider ?? new DXInfoProvider();
+			return provider.InstallPath;
+		}
+		public string PlugInsPath {
+			get { return ReadValue("PlugInsPath") as string ?? Path.Combine(GetInstallPath("ZenmeRix"), "PlugIns"); }
+		}
+		/// <summary>
+		/// The user's settings folder; each option scheme is a folder in it.
+		/// </summary>
+		public string SettingsPath {
+			get {
+				return ReadValue("SettingsPath") as string ??
+					Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "SolriNex", "Settings");
+			}
+		}
+		/// <summary>
+		/// The option scheme in use, stored for the user.
+		/// </summary>
+		public string OptionsSchemeName {
+			get { return ReadValue("OptionsSchemeName") as string; }
+			set {
+				using (RegistryKey key = Registry.CurrentUser.CreateSubKey(RegistryRoot))
+					key.SetValue("OptionsSchemeName", value ?? string.Empty);
+			}
+		}
+		/// <summary>
+		/// The folder of the option scheme in use.
+		/// </summary>
+		public string OptionsPath {
+			get {
+				string scheme = OptionsSchemeName;
+				return Path.Combine(SettingsPath, string.IsNullOrEmpty(scheme) ? STR_DefaultScheme : scheme);
+			}
+		}
+	}
+}

@@ -1,0 +1,30 @@
+// Stand-in of the add-in's Win32 helpers: window handles and HRESULT values.
+using System;
+
+namespace DevExpress.SolriNex.Win32 {
+	public struct HWND {
+		readonly IntPtr _Handle;
+		public HWND(IntPtr handle) {
+			_Handle = handle;
+		}
+		public HWND(int handle) : this(new IntPtr(handle)) { }
+		public IntPtr Handle { get { return _Handle; } }
+	}
+}
+
+namespace DevExpress.ZenmeRix.Win32 {
+	public static class HResult {
+		public const int S_OK = 0;
+		public const int E_NOTIMPL = unchecked((int)0x80004001);
+		public const int E_FAIL = unchecked((int)0x80004005);
+		public const int E_UNEXPECTED = unchecked((int)0x8000FFFF);
+		public const int E_INVALIDARG = unchecked((int)0x80070057);
+
+		public static bool Succeeded(int hr) {
+			return hr >= 0;
+		}
+		public static bool Failed(int hr) {
+			return hr < 0;
+		}
+	}
+}
