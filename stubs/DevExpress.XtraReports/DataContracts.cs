@@ -177,9 +177,13 @@ namespace DevExpress.XtraReports.ServiceModel.DataContracts {
 		}
 	}
 
-	[DataContract]
+	/// <summary>Derived actions are known to the serializer through the known-type provider.</summary>
+	[DataContract, KnownType("GetKnownTypes")]
 	public abstract class EditActionBase {
 		[DataMember] public string ControlName { get; set; }
+		static IEnumerable<Type> GetKnownTypes() {
+			return DevExpress.Xpf.Printing.ServiceKnownTypeProvider.GetKnownTypes(null).Where(t => typeof(EditActionBase).IsAssignableFrom(t));
+		}
 	}
 	[DataContract] public class ExecuteCommandAction : EditActionBase { [DataMember] public string[] ControlNames { get; set; } }
 	[DataContract] public class AlignBottomCommandAction : ExecuteCommandAction { }
