@@ -55,7 +55,7 @@ namespace DevExpress.Xpf.Printing.Service {
 	}
 
 	/// <summary>The service class of export operations; each operation stamps the response version header.</summary>
-	[ServiceBehavior(InstanceContextMode = InstanceContextMode.PerCall, ConcurrencyMode = ConcurrencyMode.Multiple, IncludeExceptionDetailInFaults = true)]
+	[ServiceBehavior(InstanceContextMode = InstanceContextMode.PerCall, ConcurrencyMode = ConcurrencyMode.Multiple)]
 	public class ExportService : IExportService {
 		readonly IIntermediateExportService intermediateExportService;
 		readonly IDALService dalService;
