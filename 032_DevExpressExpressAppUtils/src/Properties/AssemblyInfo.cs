@@ -1,0 +1,4 @@
+using System.Reflection;
+using DevExpress.ExpressApp.Utils;
+
+[assembly: AssemblyFileVersion(Consts.FileVersion)]
