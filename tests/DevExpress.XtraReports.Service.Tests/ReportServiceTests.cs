@@ -169,6 +169,13 @@ namespace DevExpress.XtraReports.Service.Tests {
             DataSourceInformation dataSet = sources.First(s => s.Specifics == DevExpress.Data.Browsing.Design.TypeSpecifics.ListSource);
             Assert.Equal(new[] { "Amount", "Customer" }, client.GetItemPropertiesForFieldList(dataSet.Id, "Orders").Select(p => p.Name));
             Assert.Equal("OrdersData", client.GetDataSourceDisplayNameForFieldList(dataSet.Id, null));
+            // A field dropped from the list becomes a label bound to it.
+            string markup = client.InvokeReportEditing(page.ReportSessionId, new EditActionBase[] {
+                new DropFieldAction { ControlName = "", ParentName = "Detail", Left = 480, Top = 0,
+                    FieldInfo = new FieldInfo { Specifics = DevExpress.Data.Browsing.Design.TypeSpecifics.String, Binding = new XRBindingProxy { DataSource = dataSet.Id, DataMember = "Orders.Customer" } } }
+            });
+            Assert.Contains("Tag=\"XRLabel:xrLabel1\" Canvas.Left=\"480\"", markup);
+            Assert.Contains("Binding=\"" + dataSet.Id.Value + "|Orders.Customer\"", markup);
             client.ClearReport(page.ReportSessionId);
         }
 
