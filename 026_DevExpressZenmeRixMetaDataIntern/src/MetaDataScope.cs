@@ -374,8 +374,8 @@ namespace DevExpress.ZenmeRix.MetaData.Internal {
 				}
 				// The table array is rebuilt on every load from the row counts in the table
 				// stream, one MetaDataTable per table index.
-				TableRowsInfo mii = _MetaData.TableStream.MetaDataInfo;
-				int count = mii.Count;
+				TableRowsInfo mii = _MetaData != null ? _MetaData.TableStream.MetaDataInfo : null;
+				int count = mii != null ? mii.Count : 0;
 				m_Tables = new MetaDataTable[count];
 				for (int i = 0; i < count; i++) {
 					TableInfo tableInfo = mii[i];
@@ -532,6 +532,8 @@ namespace DevExpress.ZenmeRix.MetaData.Internal {
 					}
 					if (assembly != null) {
 						type = assembly.GetType(typeName) as TypeInfo;
+						if (type != null)
+							return type;
 					}
 				}
 			}

@@ -4,12 +4,10 @@ using System.Text;
 using System.Collections;
 using System.Reflection;
 
+using DevExpress.ZenmeRix.MetaData.Internal;
 using DevExpress.ZenmeRix.MetaData.Interop;
 using DevExpress.ZenmeRix.MetaData.Internal.Info;
-using DevExpress.ZenmeRix.MetaData.Internal.States;
 using DevExpress.ZenmeRix.MetaData.Internal.Rows;
-using DevExpress.ZenmeRix.MetaData.Internal.Reflection;
-using DevExpress.ZenmeRix.MetaData.Internal.Reflection.CustomAttributes;
 
 namespace DevExpress.ZenmeRix.MetaData.Internal.Info
 {
