@@ -12,11 +12,12 @@ using DevExpress.ZenmeRix.MetaData.Signatures;
 
 namespace DevExpress.ZenmeRix.MetaData {
 	/// <summary>
-	/// Opens metadata scopes and keeps the open ones, one a file. A scope opened here is a full
-	/// one: private and internal members and method bodies are read, whatever else the options ask.
+	/// Opens metadata scopes and keeps the open ones, one a file and set of options. Method bodies
+	/// are always readable (they are read on first use); a scope opened with LoadPDB, as the
+	/// decompiler opens them, is a full one with private and internal members too.
 	/// </summary>
 	public static class ScopeManager {
-		const ScopeOptions FullScope = ScopeOptions.LoadPrivateElements | ScopeOptions.LoadInternalElements | ScopeOptions.LoadMethodBodies;
+		const ScopeOptions FullScope = ScopeOptions.LoadPrivateElements | ScopeOptions.LoadInternalElements;
 		static readonly object _Lock = new object();
 		static readonly Dictionary<string, MetaDataScope> _Scopes = new Dictionary<string, MetaDataScope>(StringComparer.OrdinalIgnoreCase);
 		static readonly List<MetaDataScope> _LoadedScopes = new List<MetaDataScope>();
@@ -25,12 +26,16 @@ namespace DevExpress.ZenmeRix.MetaData {
 			if (string.IsNullOrEmpty(path) || !File.Exists(path))
 				return null;
 			string fullPath = Path.GetFullPath(path);
+			options |= ScopeOptions.LoadMethodBodies;
+			if ((options & ScopeOptions.LoadPDB) == ScopeOptions.LoadPDB)
+				options |= FullScope;
+			string key = GetKey(fullPath, options);
 			lock (_Lock) {
 				MetaDataScope scope;
-				if (_Scopes.TryGetValue(fullPath, out scope))
+				if (_Scopes.TryGetValue(key, out scope))
 					return scope;
-				scope = new MetaDataScope(fullPath, resolver, options | FullScope);
-				_Scopes[fullPath] = scope;
+				scope = new MetaDataScope(fullPath, resolver, options);
+				_Scopes[key] = scope;
 				return scope;
 			}
 		}
@@ -53,17 +58,32 @@ namespace DevExpress.ZenmeRix.MetaData {
 				}
 			}
 		}
+		static string GetKey(string path, ScopeOptions options) {
+			return path + "|" + (int)(options & ~(ScopeOptions.LoadPDB | ScopeOptions.ProcessCsz));
+		}
+		static string GetKey(MetaDataScope scope) {
+			ScopeOptions options = ScopeOptions.LoadMethodBodies;
+			if (scope.IsAssemblyReferencesLoaded)
+				options |= ScopeOptions.LoadAssemblyReferences;
+			if (scope.LoadInternalMembers)
+				options |= ScopeOptions.LoadInternalElements;
+			if (scope.LoadPrivateMembers)
+				options |= ScopeOptions.LoadPrivateElements;
+			if (scope.SkipInstructionArgumentsParsing)
+				options |= ScopeOptions.SkipInstructionArgumentsParsing;
+			return GetKey(scope.Location, options);
+		}
 		internal static void OnScopeOpened(MetaDataScope scope) {
 			lock (_Lock) {
 				if (!string.IsNullOrEmpty(scope.Location))
-					_Scopes[scope.Location] = scope;
+					_Scopes[GetKey(scope)] = scope;
 			}
 		}
 		internal static void OnScopeClosed(MetaDataScope scope) {
 			lock (_Lock) {
 				MetaDataScope open;
-				if (!string.IsNullOrEmpty(scope.Location) && _Scopes.TryGetValue(scope.Location, out open) && open == scope)
-					_Scopes.Remove(scope.Location);
+				if (!string.IsNullOrEmpty(scope.Location) && _Scopes.TryGetValue(GetKey(scope), out open) && open == scope)
+					_Scopes.Remove(GetKey(scope));
 				_LoadedScopes.Remove(scope);
 			}
 		}

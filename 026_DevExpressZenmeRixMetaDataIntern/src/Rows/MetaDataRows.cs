@@ -3,6 +3,7 @@ using System.Collections.Generic;
 using System.Reflection.Metadata;
 using System.Reflection.PortableExecutable;
 using DevExpress.ZenmeRix.AssemblyParser;
+using DevExpress.ZenmeRix.MetaData.Internal.Signatures;
 using DevExpress.ZenmeRix.MetaData.Internal.Familys;
 using DevExpress.ZenmeRix.MetaData.Internal;
 using DevExpress.ZenmeRix.MetaData.Interop;
@@ -274,6 +275,42 @@ namespace DevExpress.ZenmeRix.MetaData.Internal.Rows {
 			m_Parent = MetaDataToken.TokenFromCodedToken(info.Parent, MdToken.HasCustomAttributeBits);
 			m_Type = MetaDataToken.TokenFromCodedToken(info.Type, MdToken.CustomAttributeTypeBits);
 			m_Blob = GetBlobHeapItem(info.Value);
+			RegisterFriendOrXmlNamespace();
+		}
+		/// <summary>
+		/// InternalsVisibleTo and XmlnsDefinition attributes, recognised by their MemberRef
+		/// constructor when the scope loads, give the scope its friend assemblies and XAML
+		/// namespaces.
+		/// </summary>
+		void RegisterFriendOrXmlNamespace() {
+			if (MetaDataToken.TypeFromToken(m_Type) != MdToken.tkMemberRef || m_Blob == null || m_Blob.Length < 2)
+				return;
+			uint rid = MetaDataToken.RidFromToken(m_Type);
+			bool friend = Scope.IsInternalVisibileToAttribute(rid);
+			if (!friend && !Scope.IsXmlnsDefinitionAttribute(rid))
+				return;
+			MetaDataMemberRefRow constructor = Scope.FindRowByToken(m_Type) as MetaDataMemberRefRow;
+			if (constructor == null || constructor.Blob == null || constructor.Blob.Length == 0)
+				return;
+			CustomAttributeArgument[] arguments;
+			try {
+				SignatureParser parser = SignatureParser.New(constructor.Blob);
+				MethodSig signature = parser.ReadMethodSig(this);
+				SignatureParser.Release(parser);
+				parser = SignatureParser.New(m_Blob);
+				arguments = parser.ReadCustomAttributeArguments(signature);
+				SignatureParser.Release(parser);
+			} catch (InvalidOperationException) {
+				return;
+			}
+			if (arguments == null || arguments.Length == 0 || arguments[0] == null)
+				return;
+			if (friend) {
+				string name = arguments[0].Value as string;
+				if (name != null)
+					Scope.AddFriendAssemblyName(name.Split(',')[0].Trim());
+			} else if (arguments.Length > 1 && arguments[1] != null)
+				Scope.AddXmlNamespace(arguments[0].Value as string, arguments[1].Value as string, null);
 		}
 		public uint Parent { get { return m_Parent; } }
 		/// <summary>
