@@ -7,7 +7,7 @@ using System.ComponentModel;
 namespace DevExpress.ZenmeRix.Controls.XtraVerticalGrid {
 	[
 	ToolboxItem(false)]
-	public class VGridVertScrollBar : VScrollBar, IScrollStyleChangeListener {
+	public class VGridVertScrollBar : DevExpress.ZenmeRix.Controls.XtraEditors.VScrollBar, IScrollStyleChangeListener {
 		internal VGridVertScrollBar() {
 			this.BackColor = SystemColors.ScrollBar;
 		}
@@ -36,7 +36,7 @@ namespace DevExpress.ZenmeRix.Controls.XtraVerticalGrid {
 	}
 	[
 	ToolboxItem(false)]
-	public class VGridHorzScrollBar : HScrollBar, IScrollStyleChangeListener {
+	public class VGridHorzScrollBar : DevExpress.ZenmeRix.Controls.XtraEditors.HScrollBar, IScrollStyleChangeListener {
 		internal VGridHorzScrollBar() {
 			this.BackColor = SystemColors.ScrollBar;
 		}

@@ -43,21 +43,16 @@ namespace DevExpress.ZenmeRix.Controls.Utils.Controls {
 	}
 	public class BaseOptions {
 		int lockUpdate;
-		bool changedWhileLocked;
 		protected event BaseOptionChangedEventHandler ChangedCore;
 		public virtual void Assign(BaseOptions options) { }
 		public virtual void BeginUpdate() { lockUpdate++; }
+		// Closing the outermost update reports one change for all that happened inside it.
 		public virtual void EndUpdate() {
-			if(--lockUpdate != 0 || !changedWhileLocked) return;
-			changedWhileLocked = false;
-			OnChanged(new BaseOptionChangedEventArgs());
+			if(--lockUpdate == 0) OnChanged(new BaseOptionChangedEventArgs());
 		}
 		public bool IsLockUpdate { get { return lockUpdate != 0; } }
 		protected virtual void OnChanged(BaseOptionChangedEventArgs e) {
-			if(IsLockUpdate) {
-				changedWhileLocked = true;
-				return;
-			}
+			if(IsLockUpdate) return;
 			if(ChangedCore != null) ChangedCore(this, e);
 		}
 	}

@@ -6,6 +6,7 @@ using DevExpress.ZenmeRix.Controls.XtraEditors.ViewInfo;
 using DevExpress.ZenmeRix.Controls.XtraEditors.Drawing;
 using DevExpress.ZenmeRix.Controls.XtraEditors.Controls;
 using DevExpress.ZenmeRix.Controls.XtraEditors.Repository;
+using DevExpress.ZenmeRix.Controls.XtraEditors;
 namespace DevExpress.ZenmeRix.Controls.XtraVerticalGrid.Editors {
 	internal class PGRepositoryItemComboBox : RepositoryItemImageComboBox, IAutoEditor {
 		const string editorName = "PGComboBoxEdit";
