@@ -104,13 +104,13 @@ namespace DevExpress.ZenmeRix.Decompiler {
 			return false;
 		}
 		/// <summary>
-		/// Once a BeginTry label is seen, the flag is cleared and stays cleared for the rest of the
+		/// Once a Try label is seen, the flag is cleared and stays cleared for the rest of the
 		/// scan. That way the EndTry or EndBlock closing that nested try does not cut the range
 		/// short.
 		/// </summary>
 		static bool UpdateCheckEndNodesFlag(bool checkEndNodes, LanguageElement node) {
 			ExceptionBlockLabel label = node as ExceptionBlockLabel;
-			if(label != null && label.ExceptionBlockInfo.Type == ExceptionBlockType.BeginTry)
+			if(label != null && label.ExceptionBlockInfo.Type == ExceptionBlockType.Try)
 				return false;
 			return checkEndNodes;
 		}
@@ -718,9 +718,9 @@ namespace DevExpress.ZenmeRix.Decompiler {
 							lastIfElement = nodes[end];
 						}
 						ExceptionBlockLabel endTryLabel = lastIfElement as ExceptionBlockLabel;
-						// A BeginTry label that was consumed as the last node is copied back, so
+						// A Try label that was consumed as the last node is copied back, so
 						// the try that follows still has its start marker.
-						if(endTryLabel != null && endTryLabel.ExceptionBlockInfo.Type == ExceptionBlockType.BeginTry && !result.Contains(lastIfElement))
+						if(endTryLabel != null && endTryLabel.ExceptionBlockInfo.Type == ExceptionBlockType.Try && !result.Contains(lastIfElement))
 							result.Add(lastIfElement.Clone());
 					}
 					// Skips the consumed nodes. Taking the maximum keeps the loop from moving

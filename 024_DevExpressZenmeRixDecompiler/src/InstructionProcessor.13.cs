@@ -3,9 +3,9 @@ namespace DevExpress.ZenmeRix.Decompiler {
     using System.Collections.Generic;
     using DevExpress.SolriNex.StructuralParser;
     using DevExpress.ZenmeRix.MetaData;
-    using InstructionInfoList = System.Collections.Generic.List<InstructionInfo>;
     using System.Collections;
     using System.Diagnostics;
+    using Switch = DevExpress.SolriNex.StructuralParser.Switch;
     using System.Reflection;
 
     public partial class InstructionProcessor {

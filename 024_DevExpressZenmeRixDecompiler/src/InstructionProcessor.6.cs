@@ -13,18 +13,6 @@ namespace DevExpress.ZenmeRix.Decompiler
 {
 	public partial class InstructionProcessor
 	{
-		const string STR_Mscorlib = "mscorlib";
-
-		private IMetaDataScope _Scope;
-		private DeclarationCache _Cache;
-
-		private List<string> _Labels;
-		private Dictionary<Instruction, LabelInfo> _InstructionLabels;
-		private Dictionary<Instruction, string> _BranchLabels;
-		private List<Instruction> _UnhandledInstructions;
-		
-		private Stack<Expression> _DataFlowStack;
-		
 		private void ProcessInstruction(Instruction instruction)
 		{
 			// Exception-block markers for this instruction are emitted before its branch label, so

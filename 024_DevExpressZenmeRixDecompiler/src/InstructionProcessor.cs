@@ -312,8 +312,7 @@ namespace DevExpress.ZenmeRix.Decompiler {
                 case InstructionType.Ldloc_3:
                 case InstructionType.Stloc_3: return 3;
                 case InstructionType.Ldloc_S:
-                // The short form is read as a signed byte, so its index range is limited here.
-                case InstructionType.Stloc_S: return (sbyte)instruction.Argument;
+                case InstructionType.Stloc_S: return (byte)instruction.Argument;
                 default: return -1;
             }
         }

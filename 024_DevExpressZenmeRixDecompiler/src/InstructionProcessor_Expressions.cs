@@ -4,7 +4,6 @@ using System.Diagnostics.CodeAnalysis;
 using DevExpress.SolriNex.StructuralParser;
 using DevExpress.ZenmeRix.MetaData;
 using DevExpress.SolriNex.StructuralParser.CSharp;
-using MetadataBase = DevExpress.ZenmeRix.MetaData.MetadataBase;
 
 namespace DevExpress.ZenmeRix.Decompiler {
     public partial class InstructionProcessor {

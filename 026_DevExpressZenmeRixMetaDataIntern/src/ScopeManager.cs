@@ -314,6 +314,13 @@ namespace DevExpress.ZenmeRix.AssemblyResolver {
 				if (best != null)
 					return best;
 			}
+			// Mono keeps the core library beside the runtime, not in its GAC.
+			string runtimeFile = FindAssemblyInFolder(RuntimeDirectory, name.Name);
+			if (!string.IsNullOrEmpty(runtimeFile)) {
+				AssemblyName found = AssemblyName.GetAssemblyName(runtimeFile);
+				if ((name.Version == null || found.Version == name.Version) && (token == null || token == Token(found)))
+					return runtimeFile;
+			}
 			return string.Empty;
 		}
 		/// <summary>
