@@ -1,0 +1,15 @@
+// Compact-element collections of this part that its files name and nobody declares.
+using System.Collections;
+using System.Collections.Generic;
+
+namespace DevExpress.SolriNex.StructuralParser {
+	public class LiteProjectElementCollection : List<IProjectElement>, IProjectElementCollection {
+		public void AddRange(ICollection projects) {
+			foreach (object project in projects)
+				Add((IProjectElement)project);
+		}
+	}
+	public static class EmptyLiteElements {
+		public static readonly IProjectElementCollection EmptyIProjectElementCollection = new LiteProjectElementCollection();
+	}
+}

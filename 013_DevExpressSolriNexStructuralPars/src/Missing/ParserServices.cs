@@ -1,0 +1,44 @@
+// Missing own part: the structural parser's service registry that its files call (ParserServices.X).
+using System;
+
+namespace DevExpress.SolriNex.StructuralParser {
+	public static class ParserServices {
+		static ISourceTreeResolver _SourceTreeResolver;
+		static ILanguageService _LanguageService;
+
+		static ParserServices() {
+			ResolvingCacheFactory.Create = () => new ResolvingCache();
+		}
+
+		/// <summary>The resolver the tree's elements use.</summary>
+		public static ISourceTreeResolver SourceTreeResolver {
+			get { return _SourceTreeResolver; }
+			set {
+				_SourceTreeResolver = value;
+				ParserServicesLink.Resolver = value;
+			}
+		}
+		public static ILanguageService LanguageService {
+			get {
+				if (_LanguageService == null)
+					_LanguageService = new LanguageService();
+				return _LanguageService;
+			}
+			set { _LanguageService = value; }
+		}
+		public static bool HasLanguageService { get { return LanguageService != null; } }
+		public static ISourceModelService SourceModelService { get; set; }
+		public static bool HasSourceModelService { get { return SourceModelService != null; } }
+		public static IStringService StringService { get; set; }
+		public static IDocumentServices DocumentServices { get; set; }
+		public static bool HasDocumentServices { get { return DocumentServices != null; } }
+		public static IVSSettingsService VSSettingsService { get; set; }
+		/// <summary>The language of the active file (CSharp unless set).</summary>
+		public static string ActiveLanguage { get; set; } = StructuralParser.LanguageService.CSharp;
+		public static bool IsInVisualBasic { get { return ActiveLanguage == StructuralParser.LanguageService.Basic; } }
+		public static bool IsInJavaScript { get { return ActiveLanguage == StructuralParser.LanguageService.JavaScript; } }
+		public static bool IsCaseSensitiveLanguage { get { return !IsInVisualBasic; } }
+		public static bool SupportsPartialClasses { get { return true; } }
+		public static bool SupportsPrototypesAndImplementations { get { return false; } }
+	}
+}

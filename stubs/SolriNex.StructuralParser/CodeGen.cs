@@ -1,0 +1,424 @@
+// Stand-in for the add-in's code generator: writes the element tree back out as C# (or Visual Basic declarations).
+using System;
+using System.Collections.Generic;
+using System.Text;
+
+namespace DevExpress.SolriNex.StructuralParser {
+	public class CodeGen {
+		readonly bool _Basic;
+		readonly StringBuilder _Code = new StringBuilder();
+		int _Indent;
+
+		public CodeGen() : this(false) { }
+		public CodeGen(bool basic) { _Basic = basic; }
+
+		public string Generate(LanguageElement element) {
+			_Code.Length = 0;
+			_Indent = 0;
+			if (element is Expression)
+				_Code.Append(Expr(element as Expression));
+			else
+				Write(element);
+			return _Code.ToString();
+		}
+
+		void Line(string text) {
+			_Code.Append('\t', _Indent).Append(text).Append(Environment.NewLine);
+		}
+		void Block(LanguageElement owner) {
+			Line("{");
+			_Indent++;
+			foreach (LanguageElement node in owner.Nodes)
+				Write(node);
+			_Indent--;
+			Line("}");
+		}
+		static string Visibility(AccessSpecifiedElement element) {
+			switch (element.Visibility) {
+				case MemberVisibility.Public: return "public ";
+				case MemberVisibility.Protected: return "protected ";
+				case MemberVisibility.Internal: return "internal ";
+				case MemberVisibility.ProtectedInternal: return "protected internal ";
+				case MemberVisibility.Private: return "private ";
+			}
+			return string.Empty;
+		}
+		static string Modifiers(AccessSpecifiedElement element) {
+			StringBuilder result = new StringBuilder(Visibility(element));
+			if (element.IsStatic) result.Append("static ");
+			if (element.IsConst) result.Append("const ");
+			if (element.IsAbstract && !(element.Parent is Interface)) result.Append("abstract ");
+			if (element.IsVirtual) result.Append("virtual ");
+			if (element.IsOverride) result.Append("override ");
+			if (element.IsSealed) result.Append("sealed ");
+			if (element.IsReadOnly) result.Append("readonly ");
+			if (element.IsAsynchronous) result.Append("async ");
+			if (element.IsPartial) result.Append("partial ");
+			return result.ToString();
+		}
+		string TypeName(TypeReferenceExpression type) {
+			return type == null ? (_Basic ? "Object" : "void") : type.FullName;
+		}
+		string Parameters(IEnumerable<Param> parameters) {
+			List<string> result = new List<string>();
+			foreach (Param parameter in parameters) {
+				string prefix = parameter.IsExtensionParam ? "this " : string.Empty;
+				switch (parameter.Direction) {
+					case ArgumentDirection.Ref: prefix += "ref "; break;
+					case ArgumentDirection.Out: prefix += "out "; break;
+					case ArgumentDirection.ParamArray: prefix += "params "; break;
+				}
+				string text = _Basic ? parameter.Name + " As " + TypeName(parameter.MemberTypeReference) :
+					prefix + (parameter.MemberTypeReference == null ? string.Empty : TypeName(parameter.MemberTypeReference) + " ") + parameter.Name;
+				if (parameter.Expression != null)
+					text += " = " + Expr(parameter.Expression);
+				result.Add(text);
+			}
+			return string.Join(", ", result);
+		}
+		static string TypeParameters(List<TypeParameter> typeParameters) {
+			if (typeParameters.Count == 0) return string.Empty;
+			List<string> names = new List<string>();
+			foreach (TypeParameter typeParameter in typeParameters)
+				names.Add(typeParameter.Name);
+			return "<" + string.Join(", ", names) + ">";
+		}
+
+		void Write(LanguageElement element) {
+			if (element == null) return;
+			switch (element) {
+				case SourceFile file:
+					foreach (LanguageElement node in file.Nodes)
+						Write(node);
+					return;
+				case Namespace ns:
+					Line("namespace " + ns.Name);
+					Block(ns);
+					return;
+				case TypeParameter _:
+					return;
+				case DelegateDefinition del:
+					Line(Modifiers(del) + "delegate " + TypeName(del.MemberTypeReference) + " " + del.Name + "(" + Parameters(del.Parameters) + ");");
+					return;
+				case TypeDeclaration type: {
+					string keyword = type is Struct ? "struct" : type is Interface ? "interface" : type is Enumeration ? "enum" : "class";
+					List<string> ancestors = new List<string>();
+					if (type.PrimaryAncestorType != null) ancestors.Add(type.PrimaryAncestorType.FullName);
+					foreach (TypeReferenceExpression ancestor in type.SecondaryAncestorTypes) ancestors.Add(ancestor.FullName);
+					Line(Modifiers(type) + keyword + " " + type.Name + TypeParameters(type.TypeParameters) + (ancestors.Count > 0 ? " : " + string.Join(", ", ancestors) : string.Empty));
+					if (type is Enumeration) {
+						Line("{");
+						_Indent++;
+						foreach (LanguageElement node in type.Nodes)
+							Line(node.Name + (((BaseVariable)node).Expression != null ? " = " + Expr(((BaseVariable)node).Expression) : string.Empty) + ",");
+						_Indent--;
+						Line("}");
+					} else
+						Block(type);
+					return;
+				}
+				case Method method: {
+					if (method.Parent is Property || method.Parent is Event) {
+						if (method.NodeCount == 0 && ((Member)method.Parent).IsAbstract)
+							Line(method.Name + ";");
+						else {
+							Line(method.Name);
+							Block(method);
+						}
+						return;
+					}
+					string returnType = method.IsConstructor || method.IsDestructor ? string.Empty : TypeName(method.MemberTypeReference) + " ";
+					string header = Modifiers(method) + returnType + method.Name + TypeParameters(method.TypeParameters) + "(" + Parameters(method.Parameters) + ")";
+					MethodCallExpression initializer = method.DetailNodeCount > 0 ? method.DetailNodes[0] as MethodCallExpression : null;
+					if (initializer != null && initializer.ElementType == LanguageElementType.ConstructorInitializer)
+						header += " : " + initializer.Name + "(" + Arguments(initializer.Arguments) + ")";
+					if (method.IsAbstract || method.IsExtern || method.Parent is Interface)
+						Line(header + ";");
+					else {
+						Line(header);
+						Block(method);
+					}
+					return;
+				}
+				case Property property: {
+					string name = property.IsIndexed ? "this[" + Parameters(property.Parameters) + "]" : property.Name;
+					Line(Modifiers(property) + TypeName(property.MemberTypeReference) + " " + name);
+					if (property.IsAutoImplemented) {
+						List<string> accessors = new List<string>();
+						foreach (LanguageElement node in property.Nodes) accessors.Add(node.Name + ";");
+						Line("{ " + string.Join(" ", accessors) + " }");
+					} else
+						Block(property);
+					return;
+				}
+				case Event evt:
+					if (evt.NodeCount == 0)
+						Line(Modifiers(evt) + "event " + TypeName(evt.MemberTypeReference) + " " + evt.Name + ";");
+					else {
+						Line(Modifiers(evt) + "event " + TypeName(evt.MemberTypeReference) + " " + evt.Name);
+						Block(evt);
+					}
+					return;
+				case BaseVariable variable: {
+					string type = variable.IsImplicitlyTyped || variable.MemberTypeReference == null ? "var" : TypeName(variable.MemberTypeReference);
+					string modifiers = variable.Parent is TypeDeclaration ? Modifiers(variable) : (variable.IsConst ? "const " : string.Empty);
+					if (variable.ElementType == LanguageElementType.Event)
+						modifiers += "event ";
+					Line(modifiers + type + " " + variable.Name + (variable.Expression != null ? " = " + Expr(variable.Expression) : string.Empty) + ";");
+					return;
+				}
+				case SnippetCodeElement snippet:
+					_Code.Append(snippet.Code);
+					return;
+				case Assignment assignment:
+					Line(Expr(assignment.LeftSide) + " " + AssignmentOperator(assignment.AssignmentOperator) + " " + Expr(assignment.RightSide) + ";");
+					return;
+				case Statement statement:
+					WriteStatement(statement);
+					return;
+				case Expression expression:
+					Line(Expr(expression) + ";");
+					return;
+			}
+			foreach (LanguageElement node in element.Nodes)
+				Write(node);
+		}
+
+		Expression Detail(LanguageElement element, int index) {
+			return index < element.DetailNodeCount ? element.DetailNodes[index] as Expression : null;
+		}
+		void Embedded(Statement statement) {
+			Line("{");
+			_Indent++;
+			foreach (LanguageElement node in statement.Nodes)
+				if (!(node.ElementType == LanguageElementType.ElseStatement || node.ElementType == LanguageElementType.IfElseIfStatement || node.ElementType == LanguageElementType.CatchStatement || (node.Name == "finally" && statement.ElementType == LanguageElementType.TryStatement)))
+					Write(node);
+			_Indent--;
+			Line("}");
+		}
+		void WriteStatement(Statement statement) {
+			switch (statement.ElementType) {
+				case LanguageElementType.IfStatement:
+				case LanguageElementType.IfElseStatement:
+					Line("if (" + Expr(Detail(statement, 0)) + ")");
+					Embedded(statement);
+					foreach (LanguageElement node in statement.Nodes)
+						if (node.ElementType == LanguageElementType.ElseStatement || node.ElementType == LanguageElementType.IfElseIfStatement) {
+							Line("else");
+							Embedded((Statement)node);
+						}
+					return;
+				case LanguageElementType.While:
+					Line("while (" + Expr(Detail(statement, 0)) + ")");
+					Embedded(statement);
+					return;
+				case LanguageElementType.DoStatement:
+					Line("do");
+					Embedded(statement);
+					Line("while (" + Expr(Detail(statement, 0)) + ");");
+					return;
+				case LanguageElementType.ForEachStatement: {
+					Variable variable = statement.DetailNodes[0] as Variable;
+					string type = variable.IsImplicitlyTyped || variable.MemberTypeReference == null ? "var" : TypeName(variable.MemberTypeReference);
+					Line("foreach (" + type + " " + variable.Name + " in " + Expr(Detail(statement, 1)) + ")");
+					Embedded(statement);
+					return;
+				}
+				case LanguageElementType.ForStatement: {
+					List<string> parts = new List<string>();
+					foreach (LanguageElement detail in statement.DetailNodes) {
+						Variable variable = detail as Variable;
+						parts.Add(variable != null ? (variable.IsImplicitlyTyped || variable.MemberTypeReference == null ? "var" : TypeName(variable.MemberTypeReference)) + " " + variable.Name +
+							(variable.Expression != null ? " = " + Expr(variable.Expression) : string.Empty) : Expr(detail as Expression));
+					}
+					while (parts.Count < 3) parts.Add(string.Empty);
+					Line("for (" + parts[0] + "; " + parts[1] + "; " + string.Join(", ", parts.GetRange(2, parts.Count - 2)) + ")");
+					Embedded(statement);
+					return;
+				}
+				case LanguageElementType.ReturnStatement:
+					Line(statement.DetailNodeCount > 0 ? "return " + Expr(Detail(statement, 0)) + ";" : "return;");
+					return;
+				case LanguageElementType.ThrowStatement:
+					Line(statement.DetailNodeCount > 0 ? "throw " + Expr(Detail(statement, 0)) + ";" : "throw;");
+					return;
+				case LanguageElementType.Break: Line("break;"); return;
+				case LanguageElementType.Continue: Line("continue;"); return;
+				case LanguageElementType.Yield: Line("yield return " + Expr(Detail(statement, 0)) + ";"); return;
+				case LanguageElementType.YieldBreak: Line("yield break;"); return;
+				case LanguageElementType.ExpressionStatement: Line(Expr(Detail(statement, 0)) + ";"); return;
+				case LanguageElementType.Lock:
+					Line("lock (" + Expr(Detail(statement, 0)) + ")");
+					Embedded(statement);
+					return;
+				case LanguageElementType.Using: {
+					Variable variable = statement.DetailNodeCount > 0 ? statement.DetailNodes[0] as Variable : null;
+					Line("using (" + (variable != null ? "var " + variable.Name + " = " + Expr(variable.Expression) : Expr(Detail(statement, 0))) + ")");
+					Embedded(statement);
+					return;
+				}
+				case LanguageElementType.Switch:
+					Line("switch (" + Expr(Detail(statement, 0)) + ")");
+					Line("{");
+					foreach (Statement section in statement.Nodes) {
+						foreach (LanguageElement clause in section.DetailNodes)
+							Line(clause.DetailNodeCount > 0 ? "case " + Expr(Detail(clause, 0)) + ":" : "default:");
+						_Indent++;
+						foreach (LanguageElement node in section.Nodes)
+							Write(node);
+						_Indent--;
+					}
+					Line("}");
+					return;
+				case LanguageElementType.TryStatement:
+					Line("try");
+					Embedded(statement);
+					foreach (LanguageElement node in statement.Nodes) {
+						if (node.ElementType == LanguageElementType.CatchStatement) {
+							LanguageElement clause = node.DetailNodeCount > 0 ? (LanguageElement)node.DetailNodes[0] : null;
+							Line(clause == null ? "catch" : "catch (" + Expr(Detail(clause, 0)) + (string.IsNullOrEmpty(clause.Name) ? string.Empty : " " + clause.Name) + ")");
+							Embedded((Statement)node);
+						} else if (node.Name == "finally") {
+							Line("finally");
+							Embedded((Statement)node);
+						}
+					}
+					return;
+				case LanguageElementType.Block:
+				case LanguageElementType.CheckedStatement:
+				case LanguageElementType.UncheckedStatement:
+				case LanguageElementType.UnsafeStatement:
+					if (statement.ElementType != LanguageElementType.Block)
+						Line(statement.ElementType == LanguageElementType.CheckedStatement ? "checked" : statement.ElementType == LanguageElementType.UncheckedStatement ? "unchecked" : "unsafe");
+					Embedded(statement);
+					return;
+			}
+			Line(statement.Name);
+		}
+
+		static string AssignmentOperator(AssignmentOperatorType type) {
+			switch (type) {
+				case AssignmentOperatorType.PlusEquals: return "+=";
+				case AssignmentOperatorType.MinusEquals: return "-=";
+				case AssignmentOperatorType.StarEquals: return "*=";
+				case AssignmentOperatorType.SlashEquals: return "/=";
+				case AssignmentOperatorType.PercentEquals: return "%=";
+				case AssignmentOperatorType.BitwiseAndEquals: return "&=";
+				case AssignmentOperatorType.BitwiseOrEquals: return "|=";
+				case AssignmentOperatorType.XorEquals: return "^=";
+				case AssignmentOperatorType.ShiftLeftEquals: return "<<=";
+				case AssignmentOperatorType.ShiftRightEquals: return ">>=";
+				case AssignmentOperatorType.CoalesceEquals: return "??=";
+			}
+			return "=";
+		}
+		static string BinaryOperator(BinaryOperatorExpression binary) {
+			RelationalOperation relational = binary as RelationalOperation;
+			if (relational != null) {
+				switch (relational.RelationalOperator) {
+					case RelationalOperator.EqualityCheck: case RelationalOperator.IdentityEquality: return "==";
+					case RelationalOperator.InequalityCheck: case RelationalOperator.IdentityInequality: return "!=";
+					case RelationalOperator.LessThan: return "<";
+					case RelationalOperator.LessOrEqual: return "<=";
+					case RelationalOperator.GreaterThan: return ">";
+					case RelationalOperator.GreaterOrEqual: return ">=";
+				}
+			}
+			switch (binary.BinaryOperator) {
+				case BinaryOperatorType.Add: case BinaryOperatorType.Concatenation: return "+";
+				case BinaryOperatorType.Subtract: return "-";
+				case BinaryOperatorType.Multiply: return "*";
+				case BinaryOperatorType.Divide: case BinaryOperatorType.IntegerDivision: return "/";
+				case BinaryOperatorType.Modulus: return "%";
+				case BinaryOperatorType.ShiftLeft: return "<<";
+				case BinaryOperatorType.ShiftRight: return ">>";
+				case BinaryOperatorType.BitwiseAnd: return "&";
+				case BinaryOperatorType.BitwiseOr: return "|";
+				case BinaryOperatorType.ExclusiveOr: return "^";
+				case BinaryOperatorType.BooleanAnd: case BinaryOperatorType.LogicalAnd: return "&&";
+				case BinaryOperatorType.BooleanOr: case BinaryOperatorType.LogicalOr: return "||";
+				case BinaryOperatorType.Equality: return "==";
+				case BinaryOperatorType.Inequality: return "!=";
+				case BinaryOperatorType.LessThan: return "<";
+				case BinaryOperatorType.LessOrEqual: return "<=";
+				case BinaryOperatorType.Greater: return ">";
+				case BinaryOperatorType.GreaterOrEqual: return ">=";
+				case BinaryOperatorType.Coalescing: return "??";
+			}
+			return binary.Name;
+		}
+		string Arguments(IEnumerable<Expression> arguments) {
+			List<string> result = new List<string>();
+			foreach (Expression argument in arguments)
+				result.Add(Expr(argument));
+			return string.Join(", ", result);
+		}
+		string TypeArguments(ReferenceExpressionBase reference) {
+			if (!reference.IsGeneric) return string.Empty;
+			List<string> result = new List<string>();
+			foreach (TypeReferenceExpression argument in reference.TypeArguments)
+				result.Add(argument.FullName);
+			return "<" + string.Join(", ", result) + ">";
+		}
+
+		public string Expr(Expression expression) {
+			if (expression == null) return string.Empty;
+			switch (expression) {
+				case TypeReferenceExpression type: return type.FullName;
+				case PrimitiveExpression primitive: return primitive.Name;
+				case ReferenceExpressionBase reference:
+					return (reference.Qualifier != null ? Expr(reference.Qualifier) + "." : string.Empty) + reference.Name + TypeArguments(reference);
+				case ObjectCreationExpression creation:
+					return "new " + Expr(creation.Qualifier) + "(" + Arguments(creation.Arguments) + ")";
+				case MethodCallExpression call:
+					return Expr(call.Qualifier) + "(" + Arguments(call.Arguments) + ")";
+				case BinaryOperatorExpression binary:
+					return Expr(binary.LeftSide) + " " + BinaryOperator(binary) + " " + Expr(binary.RightSide);
+				case AssignmentExpression assignment:
+					return Expr(assignment.LeftSide) + " " + AssignmentOperator(assignment.AssignmentOperator) + " " + Expr(assignment.RightSide);
+				case UnaryOperatorExpression unary:
+					return unary.ElementType == LanguageElementType.PostfixUnaryOperatorExpression ? Expr(unary.Expression) + unary.Name : unary.Name + Expr(unary.Expression);
+				case ParenthesizedExpression parenthesized:
+					return "(" + Expr(parenthesized.Expression) + ")";
+				case ThisReferenceExpression _: return _Basic ? "Me" : "this";
+				case BaseReferenceExpression _: return _Basic ? "MyBase" : "base";
+			}
+			switch (expression.ElementType) {
+				case LanguageElementType.ConditionalExpression:
+					return Expr(Detail(expression, 0)) + " ? " + Expr(Detail(expression, 1)) + " : " + Expr(Detail(expression, 2));
+				case LanguageElementType.IndexerExpression: {
+					List<Expression> indexes = new List<Expression>();
+					for (int i = 1; i < expression.DetailNodeCount; i++) indexes.Add(Detail(expression, i));
+					return Expr(Detail(expression, 0)) + "[" + Arguments(indexes) + "]";
+				}
+				case LanguageElementType.CastExpression: return "(" + Expr(Detail(expression, 0)) + ")" + Expr(Detail(expression, 1));
+				case LanguageElementType.TypeOfExpression:
+					return expression.Name == "typeof" ? "typeof(" + Expr(Detail(expression, 0)) + ")" : Expr(Detail(expression, 0)) + " " + expression.Name + " " + Expr(Detail(expression, 1));
+				case LanguageElementType.AwaitExpression: return "await " + Expr(Detail(expression, 0));
+				case LanguageElementType.MethodArgument: return expression.Name + " " + Expr(Detail(expression, 0));
+				case LanguageElementType.ArrayInitializationListExpression: {
+					List<Expression> items = new List<Expression>();
+					foreach (LanguageElement item in expression.DetailNodes) items.Add(item as Expression);
+					return "{ " + Arguments(items) + " }";
+				}
+				case LanguageElementType.ArrayCreateExpression: {
+					TypeReferenceExpression type = Detail(expression, 0) as TypeReferenceExpression;
+					Expression initializer = type != null ? Detail(expression, 1) : Detail(expression, 0);
+					return "new " + (type != null ? type.FullName : "[]") + (initializer != null ? " " + Expr(initializer) : string.Empty);
+				}
+				case LanguageElementType.LambdaExpression:
+				case LanguageElementType.AnonymousMethodExpression: {
+					List<string> parameters = new List<string>();
+					foreach (LanguageElement parameter in expression.DetailNodes) parameters.Add(parameter.Name);
+					if (expression.NodeCount == 1 && expression.Nodes[0] is Expression)
+						return "(" + string.Join(", ", parameters) + ") => " + Expr((Expression)expression.Nodes[0]);
+					CodeGen body = new CodeGen(_Basic);
+					StringBuilder text = new StringBuilder();
+					foreach (LanguageElement node in expression.Nodes) text.Append(body.Generate(node));
+					return "(" + string.Join(", ", parameters) + ") => {" + Environment.NewLine + text + "}";
+				}
+			}
+			return expression.Name;
+		}
+	}
+}

@@ -1,0 +1,354 @@
+// Stand-in for the add-in's declaration elements: namespaces, types, members, variables and parameters.
+using System;
+using System.Collections;
+using System.Collections.Generic;
+
+namespace DevExpress.SolriNex.StructuralParser {
+	public class Namespace : CodeElement, INamespaceElement {
+		public Namespace() : base(LanguageElementType.Namespace, string.Empty) { }
+		public Namespace(string name) : base(LanguageElementType.Namespace, name) { }
+		public override string FullName {
+			get {
+				Namespace parent = ParentNamespace;
+				return parent == null ? Name : parent.FullName + "." + Name;
+			}
+		}
+		public IEnumerable<TypeDeclaration> Types {
+			get {
+				foreach (object node in Nodes)
+					if (node is TypeDeclaration)
+						yield return (TypeDeclaration)node;
+			}
+		}
+		INamespaceElementCollection INamespaceElement.Namespaces { get { return new ElementCollection<INamespaceElement>(Nodes.ToArray(typeof(Namespace)) as IList ?? ChildrenOf<Namespace>()); } }
+		ITypeElementCollection INamespaceElement.Types { get { return new ElementCollection<ITypeElement>(ChildrenOf<TypeDeclaration>()); } }
+		internal ArrayList ChildrenOf<T>() {
+			ArrayList result = new ArrayList();
+			foreach (object node in Nodes)
+				if (node is T)
+					result.Add(node);
+			return result;
+		}
+	}
+
+	public class TypeDeclaration : AccessSpecifiedElement, ITypeElement {
+		public TypeDeclaration() : base(LanguageElementType.TypeDeclaration, string.Empty) { }
+		public TypeDeclaration(string name) : base(LanguageElementType.TypeDeclaration, name) { }
+		public TypeDeclaration(LanguageElementType elementType, string name) : base(elementType, name) { }
+		public override string FullName {
+			get {
+				TypeDeclaration parentType = ParentType;
+				if (parentType != null)
+					return parentType.FullName + "." + Name;
+				Namespace parentNamespace = ParentNamespace;
+				return parentNamespace == null ? Name : parentNamespace.FullName + "." + Name;
+			}
+		}
+		public TypeReferenceExpression PrimaryAncestorType { get; set; }
+		public void SetPrimaryAncestor(TypeReferenceExpression ancestor) { PrimaryAncestorType = ancestor; }
+		public List<TypeReferenceExpression> SecondaryAncestorTypes { get; } = new List<TypeReferenceExpression>();
+		public void AddSecondaryAncestor(TypeReferenceExpression ancestor) {
+			if (ancestor == null) return;
+			ancestor.Parent = this;
+			SecondaryAncestorTypes.Add(ancestor);
+		}
+		public List<TypeParameter> TypeParameters { get; } = new List<TypeParameter>();
+		public void AddTypeParameter(TypeParameter typeParameter) {
+			if (typeParameter == null) return;
+			typeParameter.Parent = this;
+			TypeParameters.Add(typeParameter);
+		}
+		public bool IsGeneric { get { return TypeParameters.Count > 0; } }
+		public IEnumerable<Member> Members {
+			get {
+				foreach (object node in Nodes)
+					if (node is Member && !(node is TypeDeclaration))
+						yield return (Member)node;
+			}
+		}
+		public void AddMember(LanguageElement member) { AddNode(member); }
+		public bool IsClass { get { return ElementType == LanguageElementType.Class; } }
+		public bool IsStructure { get { return ElementType == LanguageElementType.Struct; } }
+		public bool IsInterface { get { return ElementType == LanguageElementType.Interface; } }
+		public bool IsEnum { get { return ElementType == LanguageElementType.EnumDeclaration; } }
+		public bool IsDelegate { get { return ElementType == LanguageElementType.Delegate; } }
+		public bool IsTypeParameter { get { return false; } }
+		/// <summary>The declarations of the ancestors that the resolver finds.</summary>
+		public ITypeElement[] GetBaseTypes() { return GetBaseTypes(null); }
+		public ITypeElement[] GetBaseTypes(ISourceTreeResolver resolver) {
+			List<ITypeElement> result = new List<ITypeElement>();
+			if (resolver == null)
+				return result.ToArray();
+			List<TypeReferenceExpression> ancestors = new List<TypeReferenceExpression>();
+			if (PrimaryAncestorType != null)
+				ancestors.Add(PrimaryAncestorType);
+			ancestors.AddRange(SecondaryAncestorTypes);
+			foreach (TypeReferenceExpression ancestor in ancestors) {
+				ITypeElement type = resolver.ResolveType(ancestor) as ITypeElement;
+				if (type != null)
+					result.Add(type);
+			}
+			return result.ToArray();
+		}
+		public bool DescendsFrom(string fullTypeName) {
+			foreach (ITypeElement type in GetBaseTypes(ParserServicesLink.Resolver))
+				if (type.FullName == fullTypeName || type.DescendsFrom(fullTypeName))
+					return true;
+			return false;
+		}
+		public bool DescendsFrom(ITypeElement type) { return type != null && DescendsFrom(type.FullName); }
+		public override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
+			base.CloneDataFrom(source, options);
+			TypeDeclaration type = source as TypeDeclaration;
+			if (type == null) return;
+			if (type.PrimaryAncestorType != null)
+				PrimaryAncestorType = (TypeReferenceExpression)type.PrimaryAncestorType.Clone(options);
+			foreach (TypeReferenceExpression ancestor in type.SecondaryAncestorTypes)
+				AddSecondaryAncestor((TypeReferenceExpression)ancestor.Clone(options));
+			foreach (TypeParameter typeParameter in type.TypeParameters)
+				AddTypeParameter((TypeParameter)typeParameter.Clone(options));
+		}
+		ITypeReferenceExpression ITypeElement.PrimaryAncestorType { get { return PrimaryAncestorType; } }
+		ITypeReferenceExpressionCollection ITypeElement.SecondaryAncestorTypes { get { return new ElementCollection<ITypeReferenceExpression>(SecondaryAncestorTypes); } }
+		IMemberElementCollection ITypeElement.Members { get { return new ElementCollection<IMemberElement>(new List<Member>(Members)); } }
+		ITypeElementCollection ITypeElement.NestedTypes { get { return new ElementCollection<ITypeElement>(new List<TypeDeclaration>(NestedTypes)); } }
+		public IEnumerable<TypeDeclaration> NestedTypes {
+			get {
+				foreach (object node in Nodes)
+					if (node is TypeDeclaration)
+						yield return (TypeDeclaration)node;
+			}
+		}
+		ITypeParameterCollection IGenericElement.TypeParameters { get { return new ElementCollection<ITypeParameter>(TypeParameters); } }
+		IGenericElement IGenericElement.GenericTemplate { get { return null; } }
+	}
+	public class Class : TypeDeclaration, IClassElement {
+		public Class() : base(LanguageElementType.Class, string.Empty) { }
+		public Class(string name) : base(LanguageElementType.Class, name) { }
+	}
+	public class Struct : TypeDeclaration, IStructElement {
+		public Struct() : base(LanguageElementType.Struct, string.Empty) { }
+		public Struct(string name) : base(LanguageElementType.Struct, name) { }
+	}
+	public class Interface : TypeDeclaration, IInterfaceElement {
+		public Interface() : base(LanguageElementType.Interface, string.Empty) { }
+		public Interface(string name) : base(LanguageElementType.Interface, name) { }
+	}
+	public class Enumeration : TypeDeclaration, IEnumerationElement {
+		public Enumeration() : base(LanguageElementType.EnumDeclaration, string.Empty) { }
+		public Enumeration(string name) : base(LanguageElementType.EnumDeclaration, name) { }
+	}
+	public class DelegateDefinition : TypeDeclaration, IDelegateElement {
+		public DelegateDefinition() : base(LanguageElementType.Delegate, string.Empty) { }
+		public DelegateDefinition(string name) : base(LanguageElementType.Delegate, name) { }
+		public List<Param> Parameters { get; } = new List<Param>();
+		IParameterElementCollection IWithParameters.Parameters { get { return new ElementCollection<IParameterElement>(Parameters); } }
+	}
+
+	public class TypeParameter : TypeDeclaration, ITypeParameter {
+		public TypeParameter() : base(LanguageElementType.TypeParameter, string.Empty) { }
+		public TypeParameter(string name) : base(LanguageElementType.TypeParameter, name) { }
+		public TypeParameterDirection Direction { get; set; }
+		public List<TypeParameterConstraint> Constraints { get; } = new List<TypeParameterConstraint>();
+		public void AddConstraint(TypeParameterConstraint constraint) {
+			if (constraint == null) return;
+			constraint.Parent = this;
+			Constraints.Add(constraint);
+		}
+		public override string FullName { get { return Name; } }
+		ITypeParameterConstraintCollection ITypeParameter.Constraints { get { return new ElementCollection<ITypeParameterConstraint>(Constraints); } }
+	}
+	public class TypeParameterConstraint : CodeElement, ITypeParameterConstraint {
+		public TypeParameterConstraint() { }
+		public TypeParameterConstraint(LanguageElementType elementType, string name) : base(elementType, name) { }
+	}
+	public class NamedTypeParameterConstraint : TypeParameterConstraint, INamedTypeParameterConstraint {
+		public NamedTypeParameterConstraint() : base(LanguageElementType.NamedTypeParameterConstraint, string.Empty) { }
+		public NamedTypeParameterConstraint(TypeReferenceExpression type) : base(LanguageElementType.NamedTypeParameterConstraint, type == null ? string.Empty : type.Name) {
+			TypeReference = type;
+			if (type != null) AddDetailNode(type);
+		}
+		public TypeReferenceExpression TypeReference { get; set; }
+		ITypeReferenceExpression INamedTypeParameterConstraint.TypeReference { get { return TypeReference; } }
+	}
+
+	public class Method : Member, IMethodElement {
+		public Method() : base(LanguageElementType.Method, string.Empty) { }
+		public Method(string name) : base(LanguageElementType.Method, name) { }
+		public Method(string memberType, string name) : base(LanguageElementType.Method, name) { MemberType = memberType; }
+		public MethodTypeEnum MethodType { get; set; }
+		public bool IsConstructor { get { return MethodType == MethodTypeEnum.Constructor; } }
+		public bool IsDestructor { get { return MethodType == MethodTypeEnum.Destructor; } }
+		public bool IsClassOperator { get { return MethodType == MethodTypeEnum.Operator; } }
+		public bool IsExtensionMethod { get { return Parameters.Count > 0 && Parameters[0].IsExtensionParam; } }
+		public bool HasYieldStatements {
+			get {
+				foreach (LanguageElement element in AllDescendants())
+					if (element.ElementType == LanguageElementType.Yield || element.ElementType == LanguageElementType.YieldBreak)
+						return true;
+				return false;
+			}
+		}
+		public List<Param> Parameters { get; } = new List<Param>();
+		public int ParameterCount { get { return Parameters.Count; } }
+		public void AddParameter(Param parameter) {
+			if (parameter == null) return;
+			parameter.Parent = this;
+			Parameters.Add(parameter);
+		}
+		public void InsertParameter(int index, Param parameter) {
+			if (parameter == null) return;
+			parameter.Parent = this;
+			Parameters.Insert(index, parameter);
+		}
+		public void AddParameters(IEnumerable<Param> parameters) {
+			foreach (Param parameter in parameters)
+				AddParameter(parameter);
+		}
+		public void RemoveParameter(Param parameter) { Parameters.Remove(parameter); }
+		public void RemoveParameters() { Parameters.Clear(); }
+		public List<TypeParameter> TypeParameters { get; } = new List<TypeParameter>();
+		public void AddTypeParameter(TypeParameter typeParameter) {
+			if (typeParameter == null) return;
+			typeParameter.Parent = this;
+			TypeParameters.Add(typeParameter);
+		}
+		public bool IsGeneric { get { return TypeParameters.Count > 0; } }
+		public TypeReferenceExpression ReturnType { get { return MemberTypeReference; } }
+		public override string Signature {
+			get {
+				List<string> types = new List<string>();
+				foreach (Param parameter in Parameters)
+					types.Add(parameter.MemberType);
+				return Name + "(" + string.Join(",", types) + ")";
+			}
+		}
+		public override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
+			base.CloneDataFrom(source, options);
+			Method method = source as Method;
+			if (method == null) return;
+			MethodType = method.MethodType;
+			foreach (Param parameter in method.Parameters)
+				AddParameter((Param)parameter.Clone(options));
+			foreach (TypeParameter typeParameter in method.TypeParameters)
+				AddTypeParameter((TypeParameter)typeParameter.Clone(options));
+		}
+		IParameterElementCollection IWithParameters.Parameters { get { return new ElementCollection<IParameterElement>(Parameters); } }
+		ITypeParameterCollection IGenericElement.TypeParameters { get { return new ElementCollection<ITypeParameter>(TypeParameters); } }
+		IGenericElement IGenericElement.GenericTemplate { get { return null; } }
+		ITypeReferenceExpression IMethodElement.ReturnType { get { return ReturnType; } }
+	}
+
+	public class Property : Member, IPropertyElement {
+		public Property() : base(LanguageElementType.Property, string.Empty) { }
+		public Property(string name) : base(LanguageElementType.Property, name) { }
+		public List<Param> Parameters { get; } = new List<Param>();
+		public bool IsIndexed { get { return Parameters.Count > 0; } }
+		public bool IsAutoImplemented { get; set; }
+		public Method Getter { get; set; }
+		public Method Setter { get; set; }
+		public override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
+			base.CloneDataFrom(source, options);
+			Property property = source as Property;
+			if (property == null) return;
+			IsAutoImplemented = property.IsAutoImplemented;
+			foreach (Param parameter in property.Parameters) {
+				Param clone = (Param)parameter.Clone(options);
+				clone.Parent = this;
+				Parameters.Add(clone);
+			}
+			foreach (LanguageElement node in Nodes) {
+				if (node.Name == "get") Getter = node as Method;
+				else if (node.Name == "set") Setter = node as Method;
+			}
+		}
+		IParameterElementCollection IWithParameters.Parameters { get { return new ElementCollection<IParameterElement>(Parameters); } }
+		IMethodElement IPropertyElement.Getter { get { return Getter; } }
+		IMethodElement IPropertyElement.Setter { get { return Setter; } }
+	}
+
+	public class Event : Member, IEventElement {
+		public Event() : base(LanguageElementType.Event, string.Empty) { }
+		public Event(string name) : base(LanguageElementType.Event, name) { }
+		public Method AddMethod { get; set; }
+		public Method RemoveMethod { get; set; }
+		IMethodElement IEventElement.AddMethod { get { return AddMethod; } }
+		IMethodElement IEventElement.RemoveMethod { get { return RemoveMethod; } }
+	}
+
+	public class BaseVariable : Member, IBaseVariable {
+		public BaseVariable() : base(LanguageElementType.Variable, string.Empty) { }
+		public BaseVariable(LanguageElementType elementType, string name) : base(elementType, name) { }
+		public bool IsImplicitlyTyped { get; set; }
+		public bool IsLocal { get { return Parent != null && !(Parent is TypeDeclaration); } }
+		/// <summary>The initial value, if any.</summary>
+		public Expression Expression { get; set; }
+		public void SetExpression(Expression expression) {
+			Expression = expression;
+			if (expression != null) expression.Parent = this;
+		}
+		public TypeReferenceExpression Type { get { return MemberTypeReference; } }
+		public override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
+			base.CloneDataFrom(source, options);
+			BaseVariable variable = source as BaseVariable;
+			if (variable == null) return;
+			IsImplicitlyTyped = variable.IsImplicitlyTyped;
+			if (variable.Expression != null)
+				SetExpression((Expression)variable.Expression.Clone(options));
+		}
+		IExpression IBaseVariable.Expression { get { return Expression; } }
+		ITypeReferenceExpression IHasType.Type { get { return MemberTypeReference; } }
+	}
+	public class Variable : BaseVariable, ILocalDeclaration, IVariableDeclarationStatement {
+		public Variable() : base(LanguageElementType.Variable, string.Empty) { }
+		public Variable(string name) : base(LanguageElementType.Variable, name) { }
+		public Variable(string type, string name) : base(LanguageElementType.Variable, name) { MemberType = type; }
+		protected Variable(LanguageElementType elementType, string name) : base(elementType, name) { }
+	}
+	public class InitializedVariable : Variable {
+		public InitializedVariable() : base(LanguageElementType.InitializedVariable, string.Empty) { }
+		public InitializedVariable(string name) : base(LanguageElementType.InitializedVariable, name) { }
+		public InitializedVariable(string type, string name) : base(LanguageElementType.InitializedVariable, name) { MemberType = type; }
+	}
+	/// <summary>A field of a type.</summary>
+	public class Field : BaseVariable, IFieldElement {
+		public Field() : base(LanguageElementType.Field, string.Empty) { }
+		public Field(string name) : base(LanguageElementType.Field, name) { }
+	}
+	public class Param : BaseVariable, IParameterElement, ILocalDeclaration {
+		public Param() : base(LanguageElementType.Param, string.Empty) { }
+		public Param(string name) : base(LanguageElementType.Param, name) { }
+		public Param(string type, string name) : base(LanguageElementType.Param, name) { MemberType = type; }
+		public ArgumentDirection Direction { get; set; }
+		public bool IsParamArray { get { return Direction == ArgumentDirection.ParamArray; } }
+		public bool IsOptional { get { return DefaultValue != null; } }
+		public bool IsExtensionParam { get; set; }
+		public Expression DefaultValue { get { return Expression; } }
+		public override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
+			base.CloneDataFrom(source, options);
+			Param parameter = source as Param;
+			if (parameter == null) return;
+			Direction = parameter.Direction;
+			IsExtensionParam = parameter.IsExtensionParam;
+		}
+		IExpression IParameterElement.DefaultValue { get { return DefaultValue; } }
+	}
+
+	public class Attribute : CodeElement, IAttributeElement {
+		public Attribute() : base(LanguageElementType.Attribute, string.Empty) { }
+		public Attribute(string name) : base(LanguageElementType.Attribute, name) { }
+		public AttributeTargetType TargetType { get; set; }
+		public IEnumerable<Expression> Arguments {
+			get {
+				foreach (object node in DetailNodes)
+					if (node is Expression)
+						yield return (Expression)node;
+			}
+		}
+		ITypeReferenceExpression IAttributeElement.Type { get { return new TypeReferenceExpression(Name); } }
+		IExpressionCollection IWithArguments.Args { get { return new ElementCollection<IExpression>(new List<Expression>(Arguments)); } }
+	}
+	public class AttributeSection : CodeElement, IAttributeSectionElement {
+		public AttributeSection() : base(LanguageElementType.Attribute, string.Empty) { }
+	}
+}

@@ -1,0 +1,335 @@
+// Stand-in for the add-in's statement and expression elements.
+using System;
+using System.Collections;
+using System.Collections.Generic;
+
+namespace DevExpress.SolriNex.StructuralParser {
+	/// <summary>A statement; its kind tells which (if, for, return, ...). Its body is in Nodes, its expressions in DetailNodes.</summary>
+	public class Statement : CodeElement, IStatement {
+		public Statement() : base(LanguageElementType.Statement, string.Empty) { }
+		public Statement(LanguageElementType elementType) : base(elementType, string.Empty) { }
+		public Statement(LanguageElementType elementType, string name) : base(elementType, name) { }
+		public bool HasDelimitedBlock { get; set; }
+	}
+	public class Assignment : Statement, IAssignmentStatement {
+		public Assignment() : base(LanguageElementType.AssignmentStatement) { }
+		public Assignment(Expression leftSide, Expression rightSide) : this() {
+			LeftSide = leftSide;
+			RightSide = rightSide;
+		}
+		public AssignmentOperatorType AssignmentOperator { get; set; } = AssignmentOperatorType.Assign;
+		public Expression LeftSide {
+			get { return DetailNodeCount > 0 ? (Expression)DetailNodes[0] : null; }
+			set { SetDetail(0, value); }
+		}
+		public Expression RightSide {
+			get { return DetailNodeCount > 1 ? (Expression)DetailNodes[1] : null; }
+			set { SetDetail(1, value); }
+		}
+		void SetDetail(int index, Expression value) {
+			while (DetailNodeCount <= index)
+				DetailNodes.Add(new Expression(LanguageElementType.EmptyArgumentExpression));
+			DetailNodes[index] = value ?? new Expression(LanguageElementType.EmptyArgumentExpression);
+		}
+		public override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
+			base.CloneDataFrom(source, options);
+			Assignment assignment = source as Assignment;
+			if (assignment != null) AssignmentOperator = assignment.AssignmentOperator;
+		}
+		IExpression IAssignmentStatement.LeftSide { get { return LeftSide; } }
+		IExpression IAssignmentStatement.RightSide { get { return RightSide; } }
+	}
+
+	/// <summary>An expression; its operands are in DetailNodes.</summary>
+	public class Expression : LanguageElement, IExpression {
+		public Expression() : base(LanguageElementType.SimpleExpression, string.Empty) { }
+		public Expression(LanguageElementType elementType) : base(elementType, string.Empty) { }
+		public Expression(LanguageElementType elementType, string name) : base(elementType, name) { }
+		public new Expression Clone() { return (Expression)Clone(new ElementCloneOptions()); }
+		IExpression IExpression.Clone() { return Clone(); }
+		public bool IsIdenticalTo(IExpression expression) { return base.IsIdenticalTo(expression); }
+		protected Expression Operand(int index) {
+			return index < DetailNodeCount ? DetailNodes[index] as Expression : null;
+		}
+		protected void SetOperand(int index, Expression value) {
+			while (DetailNodeCount <= index)
+				DetailNodes.Add(new Expression(LanguageElementType.EmptyArgumentExpression));
+			DetailNodes[index] = value ?? new Expression(LanguageElementType.EmptyArgumentExpression);
+		}
+	}
+	public class ExpressionCollection : List<Expression>, IExpressionCollection {
+		public ExpressionCollection() { }
+		public ExpressionCollection(IEnumerable<Expression> expressions) : base(expressions) { }
+		public bool Contains(LanguageElement element) { return Contains(element as Expression); }
+		IExpression IExpressionCollection.this[int index] { get { return this[index]; } }
+	}
+
+	public class ReferenceExpressionBase : Expression, IReferenceExpression {
+		public ReferenceExpressionBase(LanguageElementType elementType, string name) : base(elementType, name) { }
+		/// <summary>What the name is qualified by (a.b: a), or null.</summary>
+		public Expression Qualifier {
+			get { return DetailNodeCount > 0 ? DetailNodes[0] as Expression : null; }
+			set {
+				if (DetailNodeCount > 0) DetailNodes.RemoveAt(0);
+				if (value != null) DetailNodes.Insert(0, value);
+			}
+		}
+		public override string FullName {
+			get { return Qualifier == null ? Name : Qualifier.FullName + "." + Name; }
+		}
+		public List<TypeReferenceExpression> TypeArguments { get; } = new List<TypeReferenceExpression>();
+		public bool IsGeneric { get { return TypeArguments.Count > 0; } }
+		public void AddTypeArgument(TypeReferenceExpression argument) {
+			if (argument == null) return;
+			argument.Parent = this;
+			TypeArguments.Add(argument);
+		}
+		public override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
+			base.CloneDataFrom(source, options);
+			ReferenceExpressionBase reference = source as ReferenceExpressionBase;
+			if (reference == null) return;
+			foreach (TypeReferenceExpression argument in reference.TypeArguments)
+				AddTypeArgument((TypeReferenceExpression)argument.Clone(options));
+		}
+		IExpression IReferenceExpression.Source { get { return Qualifier; } }
+	}
+	public class ElementReferenceExpression : ReferenceExpressionBase, IElementReferenceExpression, IGenericExpression {
+		public ElementReferenceExpression() : base(LanguageElementType.ElementReferenceExpression, string.Empty) { }
+		public ElementReferenceExpression(string name) : base(LanguageElementType.ElementReferenceExpression, name) { }
+		public ElementReferenceExpression(string name, SourceRange range) : this(name) { SetRange(range); }
+		protected ElementReferenceExpression(LanguageElementType elementType, string name) : base(elementType, name) { }
+		ITypeReferenceExpressionCollection IGenericExpression.TypeArguments { get { return new ElementCollection<ITypeReferenceExpression>(TypeArguments); } }
+	}
+	public class QualifiedElementReference : ElementReferenceExpression, IQualifiedElementReferenceExpression {
+		public QualifiedElementReference() : base(LanguageElementType.ElementReferenceExpression, string.Empty) { }
+		public QualifiedElementReference(Expression qualifier, string name) : base(LanguageElementType.ElementReferenceExpression, name) { Qualifier = qualifier; }
+	}
+	public class MethodReferenceExpression : ReferenceExpressionBase, IMethodReferenceExpression {
+		public MethodReferenceExpression() : base(LanguageElementType.MethodReferenceExpression, string.Empty) { }
+		public MethodReferenceExpression(string name) : base(LanguageElementType.MethodReferenceExpression, name) { }
+		public MethodReferenceExpression(string name, SourceRange range) : this(name) { SetRange(range); }
+		public MethodReferenceExpression(Expression qualifier, string name) : this(name) { Qualifier = qualifier; }
+		public MethodReferenceExpression(Expression qualifier, string name, SourceRange range) : this(qualifier, name) { SetRange(range); }
+	}
+	public class PropertyReferenceExpression : ReferenceExpressionBase {
+		public PropertyReferenceExpression() : base(LanguageElementType.PropertyReferenceExpression, string.Empty) { }
+		public PropertyReferenceExpression(string name) : base(LanguageElementType.PropertyReferenceExpression, name) { }
+	}
+	public class TypeReferenceExpression : ReferenceExpressionBase, ITypeReferenceExpression {
+		public TypeReferenceExpression() : base(LanguageElementType.TypeReferenceExpression, string.Empty) { }
+		public TypeReferenceExpression(string name) : base(LanguageElementType.TypeReferenceExpression, name ?? string.Empty) { }
+		public TypeReferenceExpression(string name, SourceRange range) : this(name) { SetRange(range); }
+		public TypeReferenceExpression(string name, SourceRange range, TypeReferenceExpression qualifier) : this(name, range) { Qualifier = qualifier; }
+		/// <summary>An array of baseType with the given rank.</summary>
+		public TypeReferenceExpression(TypeReferenceExpression baseType, int rank) : this(baseType == null ? string.Empty : baseType.Name) {
+			TypeReferenceType = TypeReferenceType.Array;
+			Rank = rank;
+			BaseType = baseType;
+		}
+		public TypeReferenceExpression(TypeReferenceExpression baseType, TypeReferenceType type) : this(baseType == null ? string.Empty : baseType.Name) {
+			TypeReferenceType = type;
+			BaseType = baseType;
+		}
+		public TypeReferenceType TypeReferenceType { get; set; } = TypeReferenceType.Normal;
+		public int Rank { get; set; }
+		public bool IsDynamic { get; set; }
+		public bool IsArrayType { get { return TypeReferenceType == TypeReferenceType.Array; } }
+		public bool IsPointer { get { return TypeReferenceType == TypeReferenceType.Pointer; } }
+		public bool IsNullable { get { return TypeReferenceType == TypeReferenceType.Nullable; } }
+		public TypeReferenceExpression BaseType { get; set; }
+		public override string FullName {
+			get {
+				string name;
+				if (BaseType != null && TypeReferenceType != TypeReferenceType.Normal)
+					name = BaseType.FullName;
+				else
+					name = Qualifier == null ? Name : Qualifier.FullName + "." + Name;
+				if (IsGeneric) {
+					List<string> arguments = new List<string>();
+					foreach (TypeReferenceExpression argument in TypeArguments)
+						arguments.Add(argument.FullName);
+					name += "<" + string.Join(",", arguments) + ">";
+				}
+				if (IsArrayType) name += "[" + new string(',', Math.Max(0, Rank - 1)) + "]";
+				if (IsPointer) name += "*";
+				if (IsNullable) name += "?";
+				return name;
+			}
+		}
+		public override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
+			base.CloneDataFrom(source, options);
+			TypeReferenceExpression type = source as TypeReferenceExpression;
+			if (type == null) return;
+			TypeReferenceType = type.TypeReferenceType;
+			Rank = type.Rank;
+			IsDynamic = type.IsDynamic;
+			if (type.BaseType != null) BaseType = (TypeReferenceExpression)type.BaseType.Clone(options);
+		}
+		ITypeReferenceExpressionCollection ITypeReferenceExpression.TypeArguments { get { return new ElementCollection<ITypeReferenceExpression>(TypeArguments); } }
+		ITypeReferenceExpression ITypeReferenceExpression.BaseType { get { return BaseType; } }
+	}
+
+	public class MethodCallExpression : Expression, IWithArguments {
+		public MethodCallExpression() : base(LanguageElementType.MethodCallExpression) { }
+		public MethodCallExpression(Expression qualifier) : this() { Qualifier = qualifier; }
+		/// <summary>The called reference (first detail node); the arguments follow it.</summary>
+		public Expression Qualifier {
+			get { return Operand(0); }
+			set { SetOperand(0, value); }
+		}
+		public ExpressionCollection Arguments {
+			get {
+				ExpressionCollection result = new ExpressionCollection();
+				for (int i = 1; i < DetailNodeCount; i++)
+					result.Add((Expression)DetailNodes[i]);
+				return result;
+			}
+		}
+		public void AddArgument(Expression argument) {
+			if (DetailNodeCount == 0) SetOperand(0, null);
+			DetailNodes.Add(argument);
+		}
+		IExpressionCollection IWithArguments.Args { get { return Arguments; } }
+	}
+	public class ObjectCreationExpression : MethodCallExpression {
+		public ObjectCreationExpression() { SetElementType(LanguageElementType.NewExpression); }
+		public ObjectCreationExpression(TypeReferenceExpression type) : this() { Qualifier = type; }
+	}
+
+	public class PrimitiveExpression : Expression, IPrimitiveExpression {
+		public PrimitiveExpression() : base(LanguageElementType.PrimitiveExpression) { }
+		public PrimitiveExpression(string text) : base(LanguageElementType.PrimitiveExpression, text) { }
+		public PrimitiveType PrimitiveType { get; set; }
+		public object PrimitiveValue { get; set; }
+		public bool IsVerbatimString { get; set; }
+		public override bool IsIdenticalTo(IElement element) {
+			PrimitiveExpression other = element as PrimitiveExpression;
+			return other != null && other.PrimitiveType == PrimitiveType && Equals(other.PrimitiveValue, PrimitiveValue);
+		}
+		public override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
+			base.CloneDataFrom(source, options);
+			PrimitiveExpression primitive = source as PrimitiveExpression;
+			if (primitive == null) return;
+			PrimitiveType = primitive.PrimitiveType;
+			PrimitiveValue = primitive.PrimitiveValue;
+			IsVerbatimString = primitive.IsVerbatimString;
+		}
+	}
+
+	public class BinaryOperatorExpression : Expression, IBinaryOperatorExpression {
+		public BinaryOperatorExpression() : base(LanguageElementType.BinaryOperatorExpression) { }
+		public BinaryOperatorExpression(Expression leftSide, BinaryOperatorType binaryOperator, Expression rightSide) : this() {
+			LeftSide = leftSide;
+			BinaryOperator = binaryOperator;
+			RightSide = rightSide;
+		}
+		protected BinaryOperatorExpression(LanguageElementType elementType) : base(elementType) { }
+		public BinaryOperatorType BinaryOperator { get; set; }
+		public Expression LeftSide {
+			get { return Operand(0); }
+			set { SetOperand(0, value); }
+		}
+		public Expression RightSide {
+			get { return Operand(1); }
+			set { SetOperand(1, value); }
+		}
+		public override bool IsIdenticalTo(IElement element) {
+			BinaryOperatorExpression other = element as BinaryOperatorExpression;
+			return other != null && other.BinaryOperator == BinaryOperator && base.IsIdenticalTo(element);
+		}
+		public override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
+			base.CloneDataFrom(source, options);
+			BinaryOperatorExpression binary = source as BinaryOperatorExpression;
+			if (binary != null) BinaryOperator = binary.BinaryOperator;
+		}
+		IExpression IBinaryOperatorExpression.LeftSide { get { return LeftSide; } }
+		IExpression IBinaryOperatorExpression.RightSide { get { return RightSide; } }
+	}
+	public class LogicalOperation : BinaryOperatorExpression, ILogicalOperationExpression {
+		public LogicalOperation() : base(LanguageElementType.LogicalOperation) { }
+		public LogicalOperation(Expression leftSide, BinaryOperatorType binaryOperator, Expression rightSide) : this() {
+			LeftSide = leftSide;
+			BinaryOperator = binaryOperator;
+			RightSide = rightSide;
+		}
+	}
+	public class RelationalOperation : BinaryOperatorExpression, IRelationalOperationExpression {
+		public RelationalOperation() : base(LanguageElementType.BinaryOperatorExpression) { }
+		public RelationalOperation(Expression leftSide, RelationalOperator relationalOperator, Expression rightSide) : this() {
+			LeftSide = leftSide;
+			RelationalOperator = relationalOperator;
+			RightSide = rightSide;
+		}
+		public RelationalOperator RelationalOperator { get; set; }
+		public override bool IsIdenticalTo(IElement element) {
+			RelationalOperation other = element as RelationalOperation;
+			return other != null && other.RelationalOperator == RelationalOperator && base.IsIdenticalTo(element);
+		}
+		public override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
+			base.CloneDataFrom(source, options);
+			RelationalOperation relational = source as RelationalOperation;
+			if (relational != null) RelationalOperator = relational.RelationalOperator;
+		}
+	}
+	public class UnaryOperatorExpression : Expression, IUnaryOperatorExpression {
+		public UnaryOperatorExpression() : base(LanguageElementType.UnaryOperatorExpression) { }
+		public UnaryOperatorExpression(LanguageElementType elementType, UnaryOperatorType unaryOperator, Expression expression) : base(elementType) {
+			UnaryOperator = unaryOperator;
+			Expression = expression;
+		}
+		public UnaryOperatorType UnaryOperator { get; set; }
+		public Expression Expression {
+			get { return Operand(0); }
+			set { SetOperand(0, value); }
+		}
+		public override bool IsIdenticalTo(IElement element) {
+			UnaryOperatorExpression other = element as UnaryOperatorExpression;
+			return other != null && other.UnaryOperator == UnaryOperator && base.IsIdenticalTo(element);
+		}
+		public override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
+			base.CloneDataFrom(source, options);
+			UnaryOperatorExpression unary = source as UnaryOperatorExpression;
+			if (unary != null) UnaryOperator = unary.UnaryOperator;
+		}
+		IExpression IUnaryOperatorExpression.Expression { get { return Expression; } }
+	}
+	public class AssignmentExpression : Expression, IAssignmentExpression {
+		public AssignmentExpression() : base(LanguageElementType.AssignmentExpression) { }
+		public AssignmentExpression(Expression leftSide, AssignmentOperatorType assignmentOperator, Expression rightSide) : this() {
+			LeftSide = leftSide;
+			AssignmentOperator = assignmentOperator;
+			RightSide = rightSide;
+		}
+		public AssignmentOperatorType AssignmentOperator { get; set; } = AssignmentOperatorType.Assign;
+		public Expression LeftSide {
+			get { return Operand(0); }
+			set { SetOperand(0, value); }
+		}
+		public Expression RightSide {
+			get { return Operand(1); }
+			set { SetOperand(1, value); }
+		}
+		public override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
+			base.CloneDataFrom(source, options);
+			AssignmentExpression assignment = source as AssignmentExpression;
+			if (assignment != null) AssignmentOperator = assignment.AssignmentOperator;
+		}
+		IExpression IAssignmentExpression.LeftSide { get { return LeftSide; } }
+		IExpression IAssignmentExpression.RightSide { get { return RightSide; } }
+	}
+	public class ParenthesizedExpression : Expression, IParenthesizedExpression {
+		public ParenthesizedExpression() : base(LanguageElementType.ParenthesizedExpression) { }
+		public ParenthesizedExpression(Expression expression) : this() { Expression = expression; }
+		public Expression Expression {
+			get { return Operand(0); }
+			set { SetOperand(0, value); }
+		}
+		IExpression IParenthesizedExpression.Expression { get { return Expression; } }
+	}
+	public class ThisReferenceExpression : Expression, IThisReferenceExpression {
+		public ThisReferenceExpression() : base(LanguageElementType.ThisReferenceExpression, "this") { }
+	}
+	public class BaseReferenceExpression : Expression {
+		public BaseReferenceExpression() : base(LanguageElementType.BaseReferenceExpression, "base") { }
+	}
+}

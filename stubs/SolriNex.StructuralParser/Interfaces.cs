@@ -1,0 +1,337 @@
+// Stand-in for the add-in element model's interfaces (IElement and its kin), with only the members its callers use.
+using System;
+using System.Collections;
+using System.Collections.Generic;
+
+namespace DevExpress.SolriNex.StructuralParser {
+	public interface IElement {
+		string Name { get; }
+		string FullName { get; }
+		LanguageElementType ElementType { get; }
+		IElement Parent { get; }
+		IElementCollection Children { get; }
+		IElementCollection AllChildren { get; }
+		IElementCollection CodeChildren { get; }
+		IElementCollection DetailNodes { get; }
+		IElementCollection Nodes { get; }
+		ISourceFile FirstFile { get; }
+		IProjectElement Project { get; }
+		ISolutionElement Solution { get; }
+		SourceRange FirstRange { get; }
+		SourceRange FirstNameRange { get; }
+		SourceRange[] Ranges { get; }
+		SourceRange[] NameRanges { get; }
+		IElement ParentMethodOrPropertyOrEvent { get; }
+		ITypeElement ParentType { get; }
+		INamespaceElement ParentNamespace { get; }
+		IMethodElement ParentMethod { get; }
+		bool IsDetailNode { get; }
+		IElement GetParent(LanguageElementType type);
+		IElement GetParent(params LanguageElementType[] types);
+		bool IsParentedBy(IElement element);
+		bool IsIdenticalTo(IElement element);
+		LanguageElement ToLanguageElement();
+		IElement GetDeclaration();
+		IElement GetDeclaration(ISourceTreeResolver resolver);
+		IElement Resolve(ISourceTreeResolver resolver);
+		void Accept(IElementVisitor visitor);
+	}
+
+	/// <summary>A list of elements.</summary>
+	public class IElementCollection : List<IElement> {
+		public IElementCollection() { }
+		public IElementCollection(IEnumerable<IElement> elements) : base(elements) { }
+		public IElementCollection(IEnumerable elements) {
+			if (elements != null)
+				foreach (object element in elements)
+					Add((IElement)element);
+		}
+	}
+	public interface IElementVisitor {
+		void Visit(IElement element);
+	}
+	public interface IElementFilter {
+		bool Apply(IElement element);
+		bool SkipChildren(IElement element);
+	}
+
+	public interface IExpression : IElement {
+		IExpression Clone();
+		bool IsIdenticalTo(IExpression expression);
+	}
+	public interface IStatement : IElement { }
+	public interface IHasType : IElement {
+		ITypeReferenceExpression Type { get; }
+	}
+	public interface IHasAttributes : IElement {
+		IAttributeElementCollection Attributes { get; }
+	}
+	public interface IWithParameters : IElement {
+		IParameterElementCollection Parameters { get; }
+	}
+	public interface IWithArguments : IElement {
+		IExpressionCollection Args { get; }
+	}
+	public interface IWithSource : IElement {
+		IExpression Source { get; }
+	}
+	public interface IGenericElement : IElement {
+		bool IsGeneric { get; }
+		ITypeParameterCollection TypeParameters { get; }
+		IGenericElement GenericTemplate { get; }
+	}
+	public interface IMemberElement : IElement, IHasAttributes {
+		MemberVisibility Visibility { get; }
+		bool IsStatic { get; }
+		bool IsAbstract { get; }
+		bool IsVirtual { get; }
+		bool IsOverride { get; }
+		bool IsSealed { get; }
+		bool IsNew { get; }
+		bool IsExtern { get; }
+		bool IsReadOnly { get; }
+		bool IsPartial { get; }
+		ITypeReferenceExpression MemberTypeReference { get; }
+		string MemberType { get; }
+		string Signature { get; }
+	}
+	public interface ITypeElement : IMemberElement, IGenericElement {
+		ITypeReferenceExpression PrimaryAncestorType { get; }
+		ITypeReferenceExpressionCollection SecondaryAncestorTypes { get; }
+		IMemberElementCollection Members { get; }
+		ITypeElementCollection NestedTypes { get; }
+		bool IsClass { get; }
+		bool IsStructure { get; }
+		bool IsInterface { get; }
+		bool IsEnum { get; }
+		bool IsDelegate { get; }
+		bool IsTypeParameter { get; }
+		ITypeElement[] GetBaseTypes();
+		ITypeElement[] GetBaseTypes(ISourceTreeResolver resolver);
+		bool DescendsFrom(string fullTypeName);
+		bool DescendsFrom(ITypeElement type);
+	}
+	public interface IClassElement : ITypeElement { }
+	public interface IStructElement : ITypeElement { }
+	public interface IInterfaceElement : ITypeElement { }
+	public interface IEnumElement : ITypeElement { }
+	public interface IEnumerationElement : IEnumElement { }
+	public interface IModuleElement : ITypeElement { }
+	public interface IUnionElement : IClassElement { }
+	public interface IRefClassElement : IClassElement { }
+	public interface IValueClassElement : IClassElement { }
+	public interface IRefStructElement : IStructElement { }
+	public interface IValueStructElement : IStructElement { }
+	public interface IAnonymousTypeElement : IClassElement { }
+	public interface IDelegateElement : ITypeElement, IWithParameters { }
+	public interface ITypeParameter : ITypeElement {
+		TypeParameterDirection Direction { get; }
+		ITypeParameterConstraintCollection Constraints { get; }
+	}
+	public interface ITypeParameterConstraint : IElement { }
+	public interface IClassTypeParameterConstraint : ITypeParameterConstraint { }
+	public interface IStructTypeParameterConstraint : ITypeParameterConstraint { }
+	public interface INewTypeParameterConstraint : ITypeParameterConstraint { }
+	public interface INamedTypeParameterConstraint : ITypeParameterConstraint {
+		ITypeReferenceExpression TypeReference { get; }
+	}
+	public interface IMethodElement : IMemberElement, IWithParameters, IGenericElement {
+		bool IsConstructor { get; }
+		bool IsDestructor { get; }
+		bool IsClassOperator { get; }
+		bool IsExtensionMethod { get; }
+		bool IsAsynchronous { get; }
+		bool HasYieldStatements { get; }
+		ITypeReferenceExpression ReturnType { get; }
+	}
+	public interface IMethodPrototypeElement : IMethodElement { }
+	public interface IPropertyElement : IMemberElement, IWithParameters {
+		bool IsIndexed { get; }
+		bool IsAutoImplemented { get; }
+		IMethodElement Getter { get; }
+		IMethodElement Setter { get; }
+	}
+	public interface IEventElement : IMemberElement {
+		IMethodElement AddMethod { get; }
+		IMethodElement RemoveMethod { get; }
+	}
+	public interface IBaseVariable : IMemberElement, IHasType {
+		bool IsConst { get; }
+		bool IsImplicitlyTyped { get; }
+		IExpression Expression { get; }
+	}
+	public interface IFieldElement : IBaseVariable { }
+	public interface ILocalDeclaration : IElement { }
+	public interface IParameterElement : IBaseVariable {
+		ArgumentDirection Direction { get; }
+		bool IsParamArray { get; }
+		bool IsOptional { get; }
+		IExpression DefaultValue { get; }
+	}
+	public interface IExtensionMethodParam : IParameterElement { }
+	public interface INamespaceElement : IElement {
+		INamespaceElementCollection Namespaces { get; }
+		ITypeElementCollection Types { get; }
+	}
+	public interface IExternAlias : IElement { }
+	public interface IAttributeElement : IWithArguments {
+		ITypeReferenceExpression Type { get; }
+		AttributeTargetType TargetType { get; }
+	}
+	public interface IArrayNameModifier : IElement {
+		int Rank { get; }
+	}
+
+	// expressions
+	public interface IReferenceExpression : IExpression {
+		IExpression Source { get; }
+	}
+	public interface IElementReferenceExpression : IReferenceExpression { }
+	public interface IQualifiedElementReferenceExpression : IElementReferenceExpression { }
+	public interface IMethodReferenceExpression : IReferenceExpression { }
+	public interface ITypeReferenceExpression : IReferenceExpression {
+		TypeReferenceType TypeReferenceType { get; }
+		ITypeReferenceExpressionCollection TypeArguments { get; }
+		bool IsGeneric { get; }
+		bool IsArrayType { get; }
+		int Rank { get; }
+		ITypeReferenceExpression BaseType { get; }
+	}
+	public interface IGenericExpression : IExpression {
+		ITypeReferenceExpressionCollection TypeArguments { get; }
+	}
+	public interface IPrimitiveExpression : IExpression {
+		PrimitiveType PrimitiveType { get; }
+		object PrimitiveValue { get; }
+		bool IsVerbatimString { get; }
+	}
+	public interface IBinaryOperatorExpression : IExpression {
+		IExpression LeftSide { get; }
+		IExpression RightSide { get; }
+		BinaryOperatorType BinaryOperator { get; }
+	}
+	public interface ILogicalOperationExpression : IBinaryOperatorExpression { }
+	public interface IRelationalOperationExpression : IBinaryOperatorExpression {
+		RelationalOperator RelationalOperator { get; }
+	}
+	public interface IUnaryOperatorExpression : IExpression {
+		IExpression Expression { get; }
+		UnaryOperatorType UnaryOperator { get; }
+	}
+	public interface IAssignmentExpression : IExpression {
+		IExpression LeftSide { get; }
+		IExpression RightSide { get; }
+		AssignmentOperatorType AssignmentOperator { get; }
+	}
+	public interface IParenthesizedExpression : IExpression {
+		IExpression Expression { get; }
+	}
+	public interface IThisReferenceExpression : IExpression { }
+	public interface IMyClassExpression : IThisReferenceExpression { }
+	public interface IAwaitExpression : IExpression {
+		IExpression Expression { get; }
+	}
+	public interface IEmptyArgumentExpression : IExpression { }
+	public interface IArgumentDirectionExpression : IExpression {
+		ArgumentDirection Direction { get; }
+		IExpression Expression { get; }
+	}
+	public interface IQueryableCollectionReferenceExpression : IExpression { }
+	public interface IQueryExpression : IExpression { }
+	public interface IQualifiedAliasExpression : IExpression { }
+	public interface IMemberInitializerExpression : IExpression { }
+	public interface IAnonymousMethodExpression : IExpression, IWithParameters {
+		IElementCollection Body { get; }
+	}
+	public interface ILambdaExpression : IAnonymousMethodExpression { }
+	public interface IAnonymousConstructorExpression : IAnonymousMethodExpression { }
+
+	// statements
+	public interface IVariableDeclarationStatement : IStatement, IBaseVariable {
+		bool IsLocal { get; }
+	}
+	public interface IAssignmentStatement : IStatement {
+		IExpression LeftSide { get; }
+		IExpression RightSide { get; }
+		AssignmentOperatorType AssignmentOperator { get; }
+	}
+	public interface IBlockStatement : IStatement { }
+	public interface ICallStatement : IStatement { }
+	public interface IFakeStatement : IStatement { }
+	public interface ICheckedStatement : IFakeStatement { }
+	public interface IUncheckedStatement : IFakeStatement { }
+	public interface IUnsafeStatement : IFakeStatement { }
+	public interface IBreakStatement : IStatement { }
+	public interface ICaseStatement : IStatement { }
+	public interface ICaseClauseStatement : IStatement { }
+	public interface IAttributeSectionElement : IElement { }
+
+	// files, projects, solutions
+	public interface ISourceFile : IElement {
+		string FilePath { get; }
+	}
+	public interface IProjectElement : IElement {
+		string FilePath { get; }
+	}
+	public interface ISolutionElement : IElement {
+		string FilePath { get; }
+		IResolvingCache ResolvingCache { get; }
+		IProjectElementCollection Projects { get; }
+	}
+
+	// collections
+	public interface IExpressionCollection : IEnumerable {
+		int Count { get; }
+		IExpression this[int index] { get; }
+	}
+	public interface ITypeReferenceExpressionCollection : IEnumerable {
+		int Count { get; }
+		ITypeReferenceExpression this[int index] { get; }
+	}
+	public interface IMemberElementCollection : IEnumerable {
+		int Count { get; }
+		IMemberElement this[int index] { get; }
+	}
+	public interface ITypeElementCollection : IEnumerable {
+		int Count { get; }
+		ITypeElement this[int index] { get; }
+	}
+	public interface INamespaceElementCollection : IEnumerable {
+		int Count { get; }
+		INamespaceElement this[int index] { get; }
+	}
+	public interface IParameterElementCollection : IEnumerable {
+		int Count { get; }
+		IParameterElement this[int index] { get; }
+	}
+	public interface ITypeParameterCollection : IEnumerable {
+		int Count { get; }
+		ITypeParameter this[int index] { get; }
+	}
+	public interface ITypeParameterConstraintCollection : IEnumerable {
+		int Count { get; }
+		ITypeParameterConstraint this[int index] { get; }
+	}
+	public interface IAttributeElementCollection : IEnumerable {
+		int Count { get; }
+		IAttributeElement this[int index] { get; }
+	}
+	public interface ISourceFileCollection : IEnumerable {
+		int Count { get; }
+		ISourceFile this[int index] { get; }
+	}
+	public interface IProjectElementCollection : IEnumerable {
+		int Count { get; }
+		IProjectElement this[int index] { get; }
+	}
+
+	// modifiers: the setters the compact elements and converters call
+	public interface ITypeElementModifier { }
+	public interface IGenericElementModifier { }
+	public interface IWithParametersModifier { }
+	public interface IHasAttributesModifier { }
+	public interface IMemberElementModifier { }
+	public interface IParameterElementModifier { }
+	public interface IWithArgumentsModifier { }
+	public interface ITypeParameterModifier { }
+}

@@ -1,0 +1,416 @@
+// Stand-in for the add-in's parsed-source element tree: the base element, node lists and cloning.
+using System;
+using System.Collections;
+using System.Collections.Generic;
+
+namespace DevExpress.SolriNex.StructuralParser {
+	public class ElementCloneOptions {
+		public bool CloneComments { get; set; }
+		public bool SaveParent { get; set; }
+	}
+
+	[Serializable]
+	public abstract class BaseElement {
+		string _InternalName = string.Empty;
+		protected string InternalName {
+			get { return _InternalName; }
+			set { _InternalName = value; }
+		}
+		public virtual string Name {
+			get { return _InternalName; }
+			set { _InternalName = value; }
+		}
+		public virtual BaseElement Clone() { return Clone(new ElementCloneOptions()); }
+		public abstract BaseElement Clone(ElementCloneOptions options);
+		public virtual void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
+			if (source != null)
+				_InternalName = source._InternalName;
+		}
+	}
+
+	/// <summary>A node of the tree: its kind, name, ranges, parent and two child lists (code nodes and detail nodes).</summary>
+	[Serializable]
+	public class LanguageElement : BaseElement, IElement {
+		LanguageElementType _ElementType;
+		LanguageElement _Parent;
+		NodeList _Nodes;
+		NodeList _DetailNodes;
+		SourceRange _Range;
+		SourceRange _NameRange;
+
+		public LanguageElement() { }
+		public LanguageElement(LanguageElementType elementType, string name) {
+			_ElementType = elementType;
+			InternalName = name ?? string.Empty;
+		}
+
+		public virtual LanguageElementType ElementType {
+			get { return _ElementType; }
+		}
+		public void SetElementType(LanguageElementType elementType) { _ElementType = elementType; }
+		public LanguageElement Parent {
+			get { return _Parent; }
+			set { _Parent = value; }
+		}
+		public void SetParent(LanguageElement parent) { _Parent = parent; }
+		public NodeList Nodes {
+			get {
+				if (_Nodes == null)
+					_Nodes = new NodeList(this);
+				return _Nodes;
+			}
+		}
+		public NodeList DetailNodes {
+			get {
+				if (_DetailNodes == null)
+					_DetailNodes = new NodeList(this);
+				return _DetailNodes;
+			}
+		}
+		public int NodeCount { get { return _Nodes == null ? 0 : _Nodes.Count; } }
+		public int DetailNodeCount { get { return _DetailNodes == null ? 0 : _DetailNodes.Count; } }
+		public bool IsDetailNode { get { return _Parent != null && _Parent._DetailNodes != null && _Parent._DetailNodes.Contains(this); } }
+
+		public void AddNode(LanguageElement node) {
+			if (node == null) return;
+			Nodes.Add(node);
+		}
+		public void AddNodes(IEnumerable nodes) {
+			if (nodes == null) return;
+			foreach (LanguageElement node in nodes)
+				AddNode(node);
+		}
+		public void AddDetailNode(LanguageElement node) {
+			if (node == null) return;
+			DetailNodes.Add(node);
+		}
+		public void InsertNode(int index, LanguageElement node) {
+			if (node == null) return;
+			Nodes.Insert(index, node);
+		}
+		public void RemoveNode(LanguageElement node) {
+			if (node == null) return;
+			if (_Nodes != null && _Nodes.Contains(node))
+				_Nodes.Remove(node);
+			else if (_DetailNodes != null)
+				_DetailNodes.Remove(node);
+		}
+		public void RemoveDetailNode(LanguageElement node) {
+			if (node != null && _DetailNodes != null)
+				_DetailNodes.Remove(node);
+		}
+		/// <summary>Puts newElement in oldElement's place under oldElement's parent.</summary>
+		public static void ReplaceChildElement(LanguageElement oldElement, LanguageElement newElement) {
+			if (oldElement == null || oldElement == newElement || oldElement.Parent == null)
+				return;
+			oldElement.Parent.ReplaceNode(oldElement, newElement);
+		}
+		public void RemoveNodes() {
+			if (_Nodes != null)
+				_Nodes.Clear();
+		}
+		/// <summary>Puts newNode where oldNode is, in whichever list holds it.</summary>
+		public void ReplaceNode(LanguageElement oldNode, LanguageElement newNode) {
+			if (oldNode == null) return;
+			NodeList list = _Nodes != null && _Nodes.Contains(oldNode) ? _Nodes : _DetailNodes;
+			if (list == null) return;
+			int index = list.IndexOf(oldNode);
+			if (index < 0) return;
+			if (newNode == null) {
+				list.RemoveAt(index);
+				return;
+			}
+			list[index] = newNode;
+		}
+		public LanguageElement PreviousSibling {
+			get {
+				if (_Parent == null) return null;
+				NodeList list = IsDetailNode ? _Parent._DetailNodes : _Parent._Nodes;
+				int index = list == null ? -1 : list.IndexOf(this);
+				return index > 0 ? (LanguageElement)list[index - 1] : null;
+			}
+		}
+		public LanguageElement NextSibling {
+			get {
+				if (_Parent == null) return null;
+				NodeList list = IsDetailNode ? _Parent._DetailNodes : _Parent._Nodes;
+				int index = list == null ? -1 : list.IndexOf(this);
+				return index >= 0 && index + 1 < list.Count ? (LanguageElement)list[index + 1] : null;
+			}
+		}
+
+		public SourceRange Range {
+			get { return _Range; }
+		}
+		public void SetRange(SourceRange range) { _Range = range; }
+		public SourceRange NameRange {
+			get { return _NameRange.IsEmpty ? _Range : _NameRange; }
+		}
+		public void SetNameRange(SourceRange range) { _NameRange = range; }
+		public virtual SourceRange[] Ranges { get { return new SourceRange[] { Range }; } }
+		public virtual SourceRange[] NameRanges { get { return new SourceRange[] { NameRange }; } }
+		public SourceRange FirstRange { get { return Range; } }
+		public SourceRange FirstNameRange { get { return NameRange; } }
+		public string Text { get; set; }
+
+		public virtual string FullName {
+			get {
+				LanguageElement scope = _Parent;
+				while (scope != null && !(scope is TypeDeclaration || scope is Namespace))
+					scope = scope._Parent;
+				if (scope == null || string.IsNullOrEmpty(scope.FullName))
+					return Name;
+				return scope.FullName + "." + Name;
+			}
+		}
+
+		public SourceFile FileNode {
+			get {
+				LanguageElement element = this;
+				while (element != null && !(element is SourceFile))
+					element = element._Parent;
+				return (SourceFile)element;
+			}
+		}
+		public ProjectElement Project {
+			get {
+				SourceFile file = FileNode;
+				if (file != null)
+					return file.ProjectElement;
+				LanguageElement element = this;
+				while (element != null && !(element is ProjectElement))
+					element = element._Parent;
+				return (ProjectElement)element;
+			}
+		}
+		public LanguageElement TopLevelParent {
+			get {
+				LanguageElement element = this;
+				while (element._Parent != null)
+					element = element._Parent;
+				return element;
+			}
+		}
+		public LanguageElement GetParent(LanguageElementType type) {
+			for (LanguageElement element = _Parent; element != null; element = element._Parent)
+				if (element.ElementType == type)
+					return element;
+			return null;
+		}
+		public LanguageElement GetParent(params LanguageElementType[] types) {
+			for (LanguageElement element = _Parent; element != null; element = element._Parent)
+				if (Array.IndexOf(types, element.ElementType) >= 0)
+					return element;
+			return null;
+		}
+		public bool IsParentedBy(IElement element) {
+			for (LanguageElement parent = _Parent; parent != null; parent = parent._Parent)
+				if (parent == element)
+					return true;
+			return false;
+		}
+		public TypeDeclaration ParentType {
+			get {
+				for (LanguageElement element = _Parent; element != null; element = element._Parent)
+					if (element is TypeDeclaration)
+						return (TypeDeclaration)element;
+				return null;
+			}
+		}
+		public TypeDeclaration GetParentTypeDeclaration() { return ParentType; }
+		public Namespace ParentNamespace {
+			get {
+				for (LanguageElement element = _Parent; element != null; element = element._Parent)
+					if (element is Namespace)
+						return (Namespace)element;
+				return null;
+			}
+		}
+		public Method ParentMethod {
+			get {
+				for (LanguageElement element = _Parent; element != null; element = element._Parent)
+					if (element is Method)
+						return (Method)element;
+				return null;
+			}
+		}
+		public LanguageElement ParentMethodOrPropertyOrEvent {
+			get {
+				for (LanguageElement element = _Parent; element != null; element = element._Parent)
+					if (element is Method || element is Property || element is Event)
+						return element;
+				return null;
+			}
+		}
+
+		/// <summary>All nodes of the subtree below this one (detail nodes first, then code nodes), depth first.</summary>
+		public IEnumerable<LanguageElement> AllDescendants() {
+			foreach (LanguageElement child in AllChildNodes()) {
+				yield return child;
+				foreach (LanguageElement descendant in child.AllDescendants())
+					yield return descendant;
+			}
+		}
+		IEnumerable<LanguageElement> AllChildNodes() {
+			if (_DetailNodes != null)
+				foreach (LanguageElement child in _DetailNodes)
+					yield return child;
+			if (_Nodes != null)
+				foreach (LanguageElement child in _Nodes)
+					yield return child;
+		}
+		public LanguageElement FindChildByElementType(LanguageElementType type) {
+			foreach (LanguageElement child in AllChildNodes())
+				if (child.ElementType == type)
+					return child;
+			return null;
+		}
+		public LanguageElement FindChildByName(string name) {
+			foreach (LanguageElement child in AllChildNodes())
+				if (child.Name == name)
+					return child;
+			return null;
+		}
+
+		public override BaseElement Clone(ElementCloneOptions options) {
+			LanguageElement clone = (LanguageElement)Activator.CreateInstance(GetType());
+			clone.CloneDataFrom(this, options);
+			return clone;
+		}
+		public new LanguageElement Clone() { return (LanguageElement)Clone(new ElementCloneOptions()); }
+		/// <summary>Copies the data and clones the children of source below this element.</summary>
+		public override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
+			base.CloneDataFrom(source, options);
+			LanguageElement element = source as LanguageElement;
+			if (element == null) return;
+			_ElementType = element._ElementType;
+			_Range = element._Range;
+			_NameRange = element._NameRange;
+			Text = element.Text;
+			if (options != null && options.SaveParent)
+				_Parent = element._Parent;
+			if (element._DetailNodes != null)
+				foreach (LanguageElement child in element._DetailNodes)
+					AddDetailNode((LanguageElement)child.Clone(options));
+			if (element._Nodes != null)
+				foreach (LanguageElement child in element._Nodes)
+					AddNode((LanguageElement)child.Clone(options));
+		}
+
+		public virtual bool IsIdenticalTo(IElement element) {
+			LanguageElement other = element as LanguageElement;
+			if (other == null || other.GetType() != GetType() || other.ElementType != ElementType || other.Name != Name)
+				return false;
+			if (other.NodeCount != NodeCount || other.DetailNodeCount != DetailNodeCount)
+				return false;
+			for (int i = 0; i < NodeCount; i++)
+				if (!((LanguageElement)_Nodes[i]).IsIdenticalTo((LanguageElement)other._Nodes[i]))
+					return false;
+			for (int i = 0; i < DetailNodeCount; i++)
+				if (!((LanguageElement)_DetailNodes[i]).IsIdenticalTo((LanguageElement)other._DetailNodes[i]))
+					return false;
+			return true;
+		}
+
+		public LanguageElement ToLanguageElement() { return this; }
+		public virtual IElement GetDeclaration() { return GetDeclaration(null); }
+		public virtual IElement GetDeclaration(ISourceTreeResolver resolver) {
+			if (resolver == null)
+				return null;
+			return resolver.GetDeclaration(this);
+		}
+		public virtual IElement Resolve(ISourceTreeResolver resolver) {
+			return GetDeclaration(resolver);
+		}
+		public virtual void Accept(IElementVisitor visitor) {
+			if (visitor != null)
+				visitor.Visit(this);
+		}
+		public override string ToString() { return ElementType + " " + Name; }
+
+		#region IElement
+		IElement IElement.Parent { get { return _Parent; } }
+		IElementCollection IElement.Children { get { return new IElementCollection(AllChildNodes()); } }
+		IElementCollection IElement.AllChildren { get { return new IElementCollection(AllChildNodes()); } }
+		IElementCollection IElement.CodeChildren { get { return new IElementCollection(Nodes); } }
+		IElementCollection IElement.DetailNodes { get { return new IElementCollection(DetailNodes); } }
+		IElementCollection IElement.Nodes { get { return new IElementCollection(Nodes); } }
+		ISourceFile IElement.FirstFile { get { return FileNode; } }
+		IProjectElement IElement.Project { get { return Project; } }
+		public ISolutionElement Solution {
+			get {
+				for (LanguageElement element = this; element != null; element = element.Parent)
+					if (element is ISolutionElement)
+						return (ISolutionElement)element;
+				ProjectElement project = Project;
+				return project == null ? null : project.Parent as ISolutionElement;
+			}
+		}
+		IElement IElement.ParentMethodOrPropertyOrEvent { get { return ParentMethodOrPropertyOrEvent; } }
+		ITypeElement IElement.ParentType { get { return ParentType; } }
+		INamespaceElement IElement.ParentNamespace { get { return ParentNamespace; } }
+		IMethodElement IElement.ParentMethod { get { return ParentMethod; } }
+		IElement IElement.GetParent(LanguageElementType type) { return GetParent(type); }
+		IElement IElement.GetParent(params LanguageElementType[] types) { return GetParent(types); }
+		#endregion
+	}
+
+	/// <summary>An element put into a tree only while it is worked on; it is taken out before the tree is used.</summary>
+	public class SupportElement : LanguageElement { }
+
+	/// <summary>Enumerates the elements of a type below an element (its direct nodes, or all descendants).</summary>
+	public class ElementEnumerable : IEnumerable {
+		readonly LanguageElement _Start;
+		readonly Type _Type;
+		readonly bool _Recursive;
+		public ElementEnumerable(LanguageElement start, Type type) : this(start, type, false) { }
+		public ElementEnumerable(LanguageElement start, Type type, bool recursive) {
+			_Start = start;
+			_Type = type;
+			_Recursive = recursive;
+		}
+		public IEnumerator GetEnumerator() {
+			if (_Start == null)
+				yield break;
+			IEnumerable elements = _Recursive ? (IEnumerable)new List<LanguageElement>(_Start.AllDescendants()) : _Start.Nodes.ToArray();
+			foreach (object element in elements)
+				if (_Type == null || _Type.IsInstanceOfType(element))
+					yield return element;
+		}
+	}
+
+	/// <summary>A child list of an element; adding a node sets its parent.</summary>
+	[Serializable]
+	public class NodeList : ArrayList {
+		public static readonly NodeList Empty = new NodeList();
+		LanguageElement _Owner;
+		public NodeList() { }
+		public NodeList(LanguageElement owner) { _Owner = owner; }
+		public override int Add(object value) {
+			SetOwner(value);
+			return base.Add(value);
+		}
+		public override void Insert(int index, object value) {
+			SetOwner(value);
+			base.Insert(index, value);
+		}
+		public override object this[int index] {
+			get { return base[index]; }
+			set {
+				SetOwner(value);
+				base[index] = value;
+			}
+		}
+		void SetOwner(object value) {
+			LanguageElement element = value as LanguageElement;
+			if (_Owner != null && element != null)
+				element.Parent = _Owner;
+		}
+		public LanguageElement Owner { get { return _Owner; } }
+	}
+
+	public class LanguageElementCollection : List<LanguageElement> {
+		public LanguageElementCollection() { }
+		public LanguageElementCollection(IEnumerable<LanguageElement> elements) : base(elements) { }
+	}
+}

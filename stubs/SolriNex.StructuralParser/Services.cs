@@ -1,0 +1,289 @@
+// Stand-in for the add-in's parser services around the tree: parse worker, files cache, assembly references, settings types.
+using System;
+using System.Collections;
+using System.Collections.Generic;
+using System.IO;
+using System.Threading;
+
+namespace DevExpress.SolriNex.StructuralParser {
+	public enum VisualStudioVersion { Unknown, Vs80, VS2005 = Vs80, Vs90, VS2008 = Vs90, Vs100, VisualStudio2010 = Vs100, Vs110, Vs120, Vs140, Vs150, Vs160, Vs170 }
+
+	public interface ITabSettings {
+		int TabSize { get; }
+		int IndentSize { get; }
+		bool InsertSpaces { get; }
+	}
+	/// <summary>The text of an open document.</summary>
+	public interface IDocument {
+		string FullName { get; }
+		string Text { get; }
+	}
+	public interface IFormattingService { }
+	public interface IPriority {
+		long LastAccessTime { get; }
+	}
+	public interface ICachedMemberType {
+		bool CanReleaseMembers { get; }
+		void ReleaseMembers();
+	}
+	public interface IHtmlScriptDefinition : IElement {
+		SourceRange CodeRange { get; }
+	}
+	public interface IObjectInitializerExpression : IExpression { }
+
+	public class Comment : LanguageElement {
+		public Comment() : base(LanguageElementType.Comment, string.Empty) { }
+		public Comment(string text) : base(LanguageElementType.Comment, string.Empty) { Text = text; }
+	}
+	public class CommentCollection : List<Comment> { }
+
+	public class ProjectElementRemovedEventArgs : EventArgs {
+		public ProjectElementRemovedEventArgs(ProjectElement project) { Project = project; }
+		public ProjectElement Project { get; private set; }
+	}
+
+	/// <summary>Disk cache of parsed files that a solution keeps; this stand-in keeps none, so there is nothing to read or write.</summary>
+	public class FilesCacheBase {
+		public virtual void DeserializeCache() { }
+		public virtual void SerializeCache() { }
+	}
+
+	/// <summary>Helpers for naming cache files.</summary>
+	public static class CacheUtils {
+		/// <summary>A file name made of the path's stable hash (the same path gives the same name in every run).</summary>
+		public static string GetHashedFileName(string path) {
+			unchecked {
+				uint hash = 2166136261;
+				foreach (char c in (path ?? string.Empty).ToLowerInvariant()) {
+					hash ^= c;
+					hash *= 16777619;
+				}
+				return Path.GetFileNameWithoutExtension(path) + "_" + hash.ToString("x8");
+			}
+		}
+	}
+
+	/// <summary>A reference of a project to an assembly or to another project.</summary>
+	public class AssemblyReference {
+		string _SourceProjectFullName;
+		public AssemblyReference(string name) { Name = name; }
+		public string Name { get; set; }
+		public string FilePath { get; set; }
+		public bool IsProjectReference { get { return !string.IsNullOrEmpty(_SourceProjectFullName); } }
+		public string SourceProjectFullName { get { return _SourceProjectFullName; } }
+		public void SetSourceProjectFullName(string fullName) { _SourceProjectFullName = fullName; }
+		public void ClearSourceProject(ProjectElement project) {
+			if (project != null && string.Equals(project.FullName, _SourceProjectFullName, StringComparison.OrdinalIgnoreCase))
+				_SourceProjectFullName = null;
+		}
+	}
+
+	/// <summary>Keeps which solution the assembly references belong to and where their caches go.</summary>
+	public class AssemblyReferenceManager {
+		static readonly AssemblyReferenceManager _Instance = new AssemblyReferenceManager();
+		ISolutionElement _Solution;
+		public static AssemblyReferenceManager Instance { get { return _Instance; } }
+		public ISolutionElement ParentSolution { get { return _Solution; } }
+		public void SetParentSolution(ISolutionElement solution) { _Solution = solution; }
+		public int Version { get; private set; }
+		public void Rebuild() { Version++; }
+		public void Clear() { Version = 0; }
+		public string GetAssemblyCachePath(ISolutionElement solution, string assemblyPath) {
+			string root = solution == null || string.IsNullOrEmpty(solution.FilePath) ? Path.GetTempPath() : Path.GetDirectoryName(solution.FilePath);
+			return Path.Combine(root, CacheUtils.GetHashedFileName(assemblyPath));
+		}
+	}
+
+	/// <summary>The worker that parses queued files in the background, in the order queued.</summary>
+	public class ParseWorkerThread {
+		static ParseWorkerThread _Instance;
+		static readonly object _InstanceLock = new object();
+		readonly Queue<SourceFile> _Queue = new Queue<SourceFile>();
+		readonly object _QueueLock = new object();
+		Thread _Thread;
+		bool _Stopping;
+		bool _Suspended;
+
+		public static ParseWorkerThread Instance {
+			get {
+				lock (_InstanceLock) {
+					if (_Instance == null)
+						_Instance = new ParseWorkerThread();
+					return _Instance;
+				}
+			}
+		}
+		public static void Start() { Instance.StartWorker(); }
+		public static void Stop() { Instance.StopWorker(); }
+
+		void StartWorker() {
+			lock (_QueueLock) {
+				if (_Thread != null) return;
+				_Stopping = false;
+				_Thread = new Thread(Work) { Name = "Parse Worker", IsBackground = true };
+				_Thread.Start();
+			}
+		}
+		void StopWorker() {
+			Thread thread;
+			lock (_QueueLock) {
+				_Stopping = true;
+				_Queue.Clear();
+				Monitor.PulseAll(_QueueLock);
+				thread = _Thread;
+				_Thread = null;
+			}
+			if (thread != null && thread != Thread.CurrentThread)
+				thread.Join();
+		}
+		public void Suspend() {
+			lock (_QueueLock) _Suspended = true;
+		}
+		public void Resume() {
+			lock (_QueueLock) {
+				_Suspended = false;
+				Monitor.PulseAll(_QueueLock);
+			}
+		}
+		public bool IsBusy { get { lock (_QueueLock) return _Queue.Count > 0; } }
+		public void AddFile(SourceFile file) {
+			if (file == null) return;
+			lock (_QueueLock) {
+				_Queue.Enqueue(file);
+				Monitor.PulseAll(_QueueLock);
+			}
+		}
+		public void AddFiles(IEnumerable files) {
+			if (files == null) return;
+			foreach (object file in files)
+				AddFile(file as SourceFile);
+		}
+		public void AddProject(ProjectElement project) {
+			if (project == null) return;
+			AddFiles(project.AllFiles);
+		}
+		void Work() {
+			while (true) {
+				SourceFile file;
+				lock (_QueueLock) {
+					while ((_Queue.Count == 0 || _Suspended) && !_Stopping)
+						Monitor.Wait(_QueueLock);
+					if (_Stopping) return;
+					file = _Queue.Dequeue();
+				}
+				try {
+					file.LoadCache();
+				} catch (Exception e) {
+					System.Diagnostics.Trace.WriteLine("Parse failed: " + file.FilePath + ": " + e.Message);
+				}
+				bool finished;
+				lock (_QueueLock) finished = _Queue.Count == 0;
+				if (finished && Finished != null)
+					Finished(this, EventArgs.Empty);
+			}
+		}
+		public event EventHandler Finished;
+	}
+
+	/// <summary>A string table shared by the compact elements.</summary>
+	public static class GlobalStringStorage {
+		static readonly Dictionary<string, string> _Strings = new Dictionary<string, string>();
+		public static string Get(string value) {
+			if (value == null) return null;
+			lock (_Strings) {
+				string result;
+				if (!_Strings.TryGetValue(value, out result))
+					_Strings.Add(value, result = value);
+				return result;
+			}
+		}
+		public static void Clear() {
+			lock (_Strings) _Strings.Clear();
+		}
+	}
+
+
+	/// <summary>Reads the projects of a Visual Studio solution.</summary>
+	public static class EnvDTEUtils {
+		public static ArrayList GetProjects(EnvDTE.Solution solution) {
+			ArrayList result = new ArrayList();
+			if (solution == null) return result;
+			foreach (EnvDTE.Project project in solution.Projects)
+				AddProject(result, project);
+			return result;
+		}
+		static void AddProject(ArrayList result, EnvDTE.Project project) {
+			if (project == null) return;
+			// solution folders hold their projects as sub-project items
+			if (project.Kind == "{66A26720-8FB5-11D2-AA7E-00C04F688DDE}") {
+				foreach (EnvDTE.ProjectItem item in project.ProjectItems)
+					AddProject(result, item.SubProject);
+				return;
+			}
+			result.Add(project);
+		}
+	}
+}
+
+namespace DevExpress.SolriNex.Common {
+	/// <summary>Settings storage of a solution, a project or the add-in.</summary>
+	public interface IDecoupledStorage : IDisposable { }
+
+	/// <summary>The add-in's cache folder, for the structural parser only: stubs/SolriNex's ZenmeRixPaths lacks CacheStorageRoot (internal until it has it).</summary>
+	internal class ZenmeRixPaths {
+		static readonly ZenmeRixPaths _Instance = new ZenmeRixPaths();
+		public static ZenmeRixPaths GetInstance() { return _Instance; }
+		/// <summary>Where solution caches go; the ZENMERIX_CACHE variable points it elsewhere.</summary>
+		public string CacheStorageRoot {
+			get {
+				string root = Environment.GetEnvironmentVariable("ZENMERIX_CACHE");
+				if (string.IsNullOrEmpty(root))
+					root = Path.Combine(Path.GetTempPath(), "ZenmeRix", "Cache");
+				return root;
+			}
+		}
+	}
+}
+
+namespace DevExpress.SolriNex.Text {
+	/// <summary>A tag found in text: its name and where it stands.</summary>
+	public class TagText {
+		public TagText(string text, int start) {
+			Text = text;
+			Start = start;
+		}
+		public string Text { get; private set; }
+		public int Start { get; private set; }
+	}
+}
+
+namespace DevExpress.ZenmeRix.MetaData {
+	/// <summary>For the structural parser only: 026's ScopeManager lacks ClearAll (internal until it has it).</summary>
+	internal static class ScopeManager {
+		public static event EventHandler Cleared;
+		public static void ClearAll() {
+			if (Cleared != null)
+				Cleared(null, EventArgs.Empty);
+		}
+	}
+}
+
+namespace DevExpress.SolriNex.Diagnostics.Parser {
+	/// <summary>The parser's log: writes to the trace listeners.</summary>
+	public static class Log {
+		public static void SendException(string message, Exception e) {
+			System.Diagnostics.Trace.WriteLine(message + e);
+		}
+		public static void SendError(string message) {
+			System.Diagnostics.Trace.WriteLine(message);
+		}
+	}
+}
+
+namespace DevExpress.SolriNex.StructuralParser.Diagnostics {
+	public static class Log {
+		public static void SendException(Exception e) {
+			System.Diagnostics.Trace.WriteLine(e);
+		}
+	}
+}

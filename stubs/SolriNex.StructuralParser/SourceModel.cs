@@ -1,0 +1,332 @@
+// Stand-in for the add-in's source-model helpers: filters, collectors, reference search and the per-project symbol cache.
+using System;
+using System.Collections;
+using System.Collections.Generic;
+using System.IO;
+
+namespace DevExpress.SolriNex.StructuralParser {
+	public abstract class ElementFilterBase : IElementFilter {
+		public abstract bool Apply(IElement element);
+		public virtual bool SkipChildren(IElement element) { return false; }
+	}
+	public class PredicateElementFilter : ElementFilterBase {
+		readonly Predicate<IElement> _Predicate;
+		public PredicateElementFilter(Predicate<IElement> predicate) { _Predicate = predicate; }
+		public override bool Apply(IElement element) { return _Predicate(element); }
+	}
+	public class ElementTypeFilter : ElementFilterBase {
+		readonly Type[] _Types;
+		public ElementTypeFilter(params Type[] types) { _Types = types; }
+		public override bool Apply(IElement element) {
+			foreach (Type type in _Types)
+				if (type.IsInstanceOfType(element))
+					return true;
+			return false;
+		}
+	}
+
+	public static class ElementFilters {
+		public static readonly IElementFilter Member = new PredicateElementFilter(IsMember);
+		public static readonly IElementFilter Type = new PredicateElementFilter(e => e is ITypeElement && !(e is ITypeParameter));
+		public static bool IsMethod(IElement element) { return element is IMethodElement && !(element.Parent is IPropertyElement || element.Parent is IEventElement); }
+		public static bool IsProperty(IElement element) { return element is IPropertyElement; }
+		public static bool IsEvent(IElement element) { return element is IEventElement || element != null && element.ElementType == LanguageElementType.Event; }
+		public static bool IsField(IElement element) { return element is IFieldElement; }
+		public static bool IsLocal(IElement element) { return element is ILocalDeclaration && !(element is IParameterElement); }
+		public static bool IsMember(IElement element) {
+			return element is IMemberElement && !(element is ILocalDeclaration) && !(element.Parent is IPropertyElement || element.Parent is IEventElement);
+		}
+		public static bool IsTypeOrNamespace(IElement element) { return element is ITypeElement || element is INamespaceElement; }
+	}
+
+	public static class ElementCollector {
+		/// <summary>The elements at or below element that the filter takes, in tree order.</summary>
+		public static IElementCollection Collect(IElement element, IElementFilter filter) {
+			IElementCollection result = new IElementCollection();
+			Collect(element, filter, result);
+			return result;
+		}
+		static void Collect(IElement element, IElementFilter filter, IElementCollection result) {
+			if (element == null) return;
+			if (filter == null || filter.Apply(element))
+				result.Add(element);
+			if (filter != null && filter.SkipChildren(element))
+				return;
+			foreach (IElement child in element.AllChildren)
+				Collect(child, filter, result);
+		}
+	}
+
+	/// <summary>Finds the references to a declaration inside a scope.</summary>
+	public class ReferenceSearcher {
+		readonly ISourceTreeResolver _Resolver;
+		public ReferenceSearcher() { }
+		public ReferenceSearcher(ISourceTreeResolver resolver) { _Resolver = resolver; }
+		public bool UseFilters { get; set; } = true;
+		public bool UseProjectCache { get; set; } = true;
+		public bool CheckReferenceLocation { get; set; } = true;
+		public bool UsesExternalResolver { get; set; }
+
+		public IElementCollection FindLiteReferences(IElement scope, IElement declaration) {
+			return FindLiteReferences(scope, declaration, -1);
+		}
+		/// <summary>The plain (unqualified) name references below scope that stand for declaration; count &lt; 0 means all.</summary>
+		public IElementCollection FindLiteReferences(IElement scope, IElement declaration, int count) {
+			IElementCollection result = new IElementCollection();
+			if (scope == null || declaration == null || count == 0)
+				return result;
+			foreach (IElement candidate in ElementCollector.Collect(scope, new ElementTypeFilter(typeof(IReferenceExpression)))) {
+				IReferenceExpression reference = (IReferenceExpression)candidate;
+				if (reference.Source != null || reference is ITypeReferenceExpression || !NamesMatch(reference, declaration))
+					continue;
+				if (FindDeclaration(reference) != declaration)
+					continue;
+				result.Add(reference);
+				if (count > 0 && result.Count >= count)
+					break;
+			}
+			return result;
+		}
+		static bool NamesMatch(IElement reference, IElement declaration) {
+			ISourceFile file = reference.FirstFile;
+			bool caseSensitive = file == null || !string.Equals(Path.GetExtension(file.FilePath), ".vb", StringComparison.OrdinalIgnoreCase);
+			return string.Equals(reference.Name, declaration.Name, caseSensitive ? StringComparison.Ordinal : StringComparison.OrdinalIgnoreCase);
+		}
+		IElement FindDeclaration(IElement reference) {
+			if (_Resolver != null) {
+				IElement declaration = _Resolver.GetDeclaration(reference);
+				if (declaration != null)
+					return declaration;
+			}
+			return LocalDeclarations.Find(reference);
+		}
+	}
+
+	/// <summary>Finds the local, parameter or member that a plain name stands for, by the scopes around it.</summary>
+	public static class LocalDeclarations {
+		public static IElement Find(IElement reference) {
+			if (reference == null) return null;
+			string name = reference.Name;
+			IElement child = reference;
+			for (IElement scope = reference.Parent; scope != null; child = scope, scope = scope.Parent) {
+				// locals declared before the reference in the same or an enclosing block
+				foreach (IElement sibling in scope.AllChildren) {
+					if (sibling == child)
+						break;
+					if (sibling is IBaseVariable && sibling.Name == name && !(sibling is IFieldElement))
+						return sibling;
+				}
+				IWithParameters withParameters = scope as IWithParameters;
+				if (withParameters != null)
+					foreach (IParameterElement parameter in withParameters.Parameters)
+						if (parameter.Name == name)
+							return parameter;
+				// lambda parameters are its detail nodes
+				if (scope is IExpression && scope.ElementType == LanguageElementType.LambdaExpression || scope.ElementType == LanguageElementType.AnonymousMethodExpression)
+					foreach (IElement parameter in scope.DetailNodes)
+						if (parameter is IParameterElement && parameter.Name == name)
+							return parameter;
+				ITypeElement type = scope as ITypeElement;
+				if (type != null)
+					foreach (IMemberElement member in type.Members)
+						if (member.Name == name)
+							return member;
+			}
+			return null;
+		}
+	}
+
+	/// <summary>A name → value table that can be looked up with or without case.</summary>
+	public class HybridObjectStorage {
+		readonly Dictionary<string, object> _Exact = new Dictionary<string, object>(StringComparer.Ordinal);
+		readonly Dictionary<string, object> _IgnoreCase = new Dictionary<string, object>(StringComparer.OrdinalIgnoreCase);
+		public void Add(string name, object value) {
+			_Exact[name] = value;
+			if (!_IgnoreCase.ContainsKey(name))
+				_IgnoreCase.Add(name, value);
+		}
+		public bool Contains(string name, bool ignoreCase) {
+			return name != null && (ignoreCase ? _IgnoreCase.ContainsKey(name) : _Exact.ContainsKey(name));
+		}
+		public object Get(string name, bool ignoreCase) {
+			object result;
+			if (name != null && (ignoreCase ? _IgnoreCase : _Exact).TryGetValue(name, out result))
+				return result;
+			return null;
+		}
+	}
+
+	/// <summary>The symbols of a project: its types by full name, and ASP.NET base classes waiting for their declarations.</summary>
+	public class ProjectSourceModelCache {
+		readonly ProjectElement _Project;
+		readonly Hashtable _ProjectSymbols = new Hashtable();
+		readonly Hashtable _AspBaseClasses = new Hashtable();
+		bool _SyncDisabled;
+		public static bool UseSeparateMembersStorage { get; set; }
+		public static bool LoadMembersOnDemand { get; set; }
+
+		public ProjectSourceModelCache(ProjectElement project) { _Project = project; }
+		public Hashtable ProjectSymbols { get { return _ProjectSymbols; } }
+		public Hashtable AspBaseClasses { get { return _AspBaseClasses; } }
+		public ICollection AspBaseClassesNames { get { return _AspBaseClasses.Keys; } }
+		public void DisableSymbolsSync() { _SyncDisabled = true; }
+		public void EnableSymbolsSync() { _SyncDisabled = false; }
+		/// <summary>Fills the symbol table with the project's types.</summary>
+		public void SyncProjectSymbols() {
+			if (_SyncDisabled) return;
+			_ProjectSymbols.Clear();
+			foreach (TypeDeclaration type in _Project.AllTypes)
+				_ProjectSymbols[type.FullName] = type;
+		}
+		/// <summary>The elements of the named file that the filter takes (top-down, without descending into taken ones).</summary>
+		public IEnumerable<IElement> GetFileEnumerator(string fileName, IElementFilter filter) {
+			SourceFile file = _Project.FindDiskFile(fileName);
+			if (file == null) yield break;
+			file.LoadCache();
+			Queue<IElement> queue = new Queue<IElement>(((IElement)file).AllChildren);
+			while (queue.Count > 0) {
+				IElement element = queue.Dequeue();
+				if (filter == null || filter.Apply(element)) {
+					yield return element;
+					continue;
+				}
+				if (element is INamespaceElement)
+					foreach (IElement child in element.AllChildren)
+						queue.Enqueue(child);
+			}
+		}
+		/// <summary>The innermost element of file whose range holds point.</summary>
+		public LanguageElement GetElementAtPoint(SourceFile file, SourcePoint point) {
+			if (file == null) return null;
+			LanguageElement result = null;
+			foreach (LanguageElement element in file.AllDescendants())
+				if (element.Range.Contains(point) && (result == null || result.Range.Contains(element.Range)))
+					result = element;
+			return result;
+		}
+		/// <summary>The element of the project's current tree that stands where element stood (same file, kind and name range).</summary>
+		public IElement FindElementInSnapshotStructure(IElement element) {
+			if (element == null || element.FirstFile == null) return element;
+			SourceFile file = _Project.FindDiskFile(element.FirstFile.FilePath);
+			if (file == null) return element;
+			foreach (LanguageElement candidate in file.AllDescendants())
+				if (candidate.ElementType == element.ElementType && candidate.Name == element.Name && candidate.FirstNameRange == element.FirstNameRange)
+					return candidate;
+			return element;
+		}
+	}
+
+	public static class QualifiedExpressionHelper {
+		/// <summary>True when the reference and its qualifiers are plain names (no calls, indexers or casts in the chain).</summary>
+		public static bool HasCleanReferences(IElement element) {
+			for (IElement current = element; current != null; ) {
+				IReferenceExpression reference = current as IReferenceExpression;
+				if (reference == null)
+					return current is IThisReferenceExpression;
+				if (reference.Source == null)
+					return true;
+				current = reference.Source;
+			}
+			return true;
+		}
+	}
+
+	public static class SourceModelUtils {
+		public static IResolvingCache CreateResolvingCache() { return ResolvingCacheFactory.Create(); }
+		public static bool IsDesignerFile(SourceFile file) {
+			return file != null && file.FilePath.EndsWith(".designer" + Path.GetExtension(file.FilePath), StringComparison.OrdinalIgnoreCase);
+		}
+		public static bool IsJavaScriptFile(SourceFile file) {
+			return file != null && string.Equals(Path.GetExtension(file.FilePath), ".js", StringComparison.OrdinalIgnoreCase);
+		}
+		/// <summary>True when a binary expression of op may stand without parentheses as an operand of parensOp with the same meaning (both associative and of one family).</summary>
+		public static bool IsCompatibleBinaryOperator(BinaryOperatorType op, BinaryOperatorType parensOp) {
+			if (op == parensOp)
+				return op == BinaryOperatorType.Add || op == BinaryOperatorType.Multiply || op == BinaryOperatorType.BitwiseAnd ||
+					op == BinaryOperatorType.BitwiseOr || op == BinaryOperatorType.ExclusiveOr || op == BinaryOperatorType.BooleanAnd ||
+					op == BinaryOperatorType.BooleanOr || op == BinaryOperatorType.LogicalOr || op == BinaryOperatorType.LogicalAnd;
+			return (op == BinaryOperatorType.Add && parensOp == BinaryOperatorType.Subtract);
+		}
+	}
+
+	/// <summary>Where SourceModelUtils gets a fresh resolving cache from; the structural parser registers its own.</summary>
+	public static class ResolvingCacheFactory {
+		public static Func<IResolvingCache> Create { get; set; } = () => null;
+	}
+
+	public static class LiteModelUtils {
+		static ICssSelector Find(ICssSelector selector, CssSelectorType type) {
+			for (ICssSelector current = selector; current != null; current = current.ChildSelector)
+				if (current.SelectorType == type)
+					return current;
+			return null;
+		}
+		/// <summary>The class name of the selector's chain (".a" in "div.a"), or null.</summary>
+		public static string GetCssClassSelectorName(ICssSelector selector) {
+			ICssSelector result = Find(selector, CssSelectorType.ClassName);
+			return result == null ? null : result.Name;
+		}
+		/// <summary>The id of the selector's chain ("#a" in "div#a"), or null.</summary>
+		public static string GetCssHashSelectorName(ICssSelector selector) {
+			ICssSelector result = Find(selector, CssSelectorType.Hash);
+			return result == null ? null : result.Name;
+		}
+		/// <summary>The element name of the selector's chain ("div" in "div.a"), or an empty string.</summary>
+		public static string GetCssNameSelectorName(ICssSelector selector) {
+			ICssSelector result = Find(selector, CssSelectorType.Element);
+			return result == null ? string.Empty : result.Name;
+		}
+		/// <summary>True for a variable declared in a statement's header (for, foreach, using, catch), whose scope is that statement.</summary>
+		public static bool IsStatementScopeDeclaration(IElement element) {
+			if (element == null || !(element is IBaseVariable) || element.Parent == null || !(element.Parent is IStatement))
+				return false;
+			foreach (IElement detail in element.Parent.DetailNodes)
+				if (detail == element)
+					return true;
+			return false;
+		}
+		/// <summary>True for an element of a JavaScript file or of a script block of a page.</summary>
+		public static bool InJavaScript(IElement element) {
+			if (element == null) return false;
+			for (IElement parent = element; parent != null; parent = parent.Parent)
+				if (parent is IHtmlScriptDefinition)
+					return true;
+			ISourceFile file = element.FirstFile;
+			return file != null && string.Equals(Path.GetExtension(file.FilePath), ".js", StringComparison.OrdinalIgnoreCase);
+		}
+		/// <summary>The element that stands for element in its project's current tree.</summary>
+		public static IElement FindElementInSnapshotStructure(IElement element) {
+			ProjectElement project = element == null ? null : element.Project as ProjectElement;
+			return project == null ? element : project.SourceModel.FindElementInSnapshotStructure(element);
+		}
+		/// <summary>The master page of an ASP.NET file, if it names one that is loaded.</summary>
+		public static ISourceFile GetMasterPageFile(ISourceFile file) {
+			IAspSourceFile aspFile = file as IAspSourceFile;
+			return aspFile == null ? null : aspFile.MasterPageFile;
+		}
+	}
+
+	public interface IAspSourceFile : ISourceFile {
+		System.Collections.Specialized.StringCollection IncludedStyleSheetFiles { get; }
+		ISourceFile MasterPageFile { get; }
+	}
+
+	// statement kinds that callers test by interface
+	public interface ICatchStatement : IStatement { }
+	public interface IFinallyStatement : IStatement { }
+	public interface IForStatement : IStatement { }
+	public interface IForEachStatement : IStatement { }
+	public interface IWhileStatement : IStatement { }
+	public interface IDoStatement : IStatement { }
+
+	/// <summary>A call used as a statement.</summary>
+	public class MethodCall : Statement, IWithArguments, ICallStatement {
+		public MethodCall() : base(LanguageElementType.ExpressionStatement) { }
+		public MethodCall(MethodCallExpression call) : this() {
+			if (call != null) AddDetailNode(call);
+		}
+		public MethodCallExpression Call { get { return DetailNodeCount > 0 ? DetailNodes[0] as MethodCallExpression : null; } }
+		public ExpressionCollection Arguments { get { return Call == null ? new ExpressionCollection() : Call.Arguments; } }
+		IExpressionCollection IWithArguments.Args { get { return Arguments; } }
+	}
+}
