@@ -1,3 +1,24 @@
 # Sourced by scripts/test.sh and scripts/start.sh: starts, on 127.0.0.1, the servers the programs and
 # tests need, each once. Every block below belongs to one stand-in (README, "Stand-ins").
 export MONO_IOMAP=all
+
+# --- SQL Server stand-in (stubs/SqlServer): TDS on 127.0.0.1:1433 over the local PostgreSQL; database evteno2
+# with the schema 001_zenmetor/src/evteno2.sql, loaded through the stand-in when the database is empty.
+sqlserver_port=${SQLSERVER_PORT:-1433}
+export SQLSERVER_PG="Host=127.0.0.1;Port=5432;Username=sqlserver;Password=sqlserver"
+export EVTENO2_CONNECTION_STRING="Data Source=127.0.0.1,$sqlserver_port;Initial Catalog=evteno2;User ID=sa;Password=evteno2"
+if ! (exec 3<>"/dev/tcp/127.0.0.1/$sqlserver_port") 2>/dev/null; then
+  pg_isready -q -h 127.0.0.1 -p 5432 || pg_ctlcluster 15 main start
+  for _ in 1 2 3 4 5 6 7 8 9 10; do pg_isready -q -h 127.0.0.1 -p 5432 && break; sleep 1; done
+  runuser -u postgres -- psql -qAtc "DO \$\$BEGIN IF NOT EXISTS (SELECT 1 FROM pg_roles WHERE rolname = 'sqlserver')
+    THEN CREATE ROLE sqlserver LOGIN SUPERUSER PASSWORD 'sqlserver'; END IF; END\$\$;" >/dev/null
+  sqlserver_dll=stubs/SqlServer/bin/Debug/net10.0/SqlServer.dll
+  [ -f "$sqlserver_dll" ] || dotnet build stubs/SqlServer/SqlServer.csproj -nologo -v q -clp:ErrorsOnly
+  tables=$(PGPASSWORD=sqlserver psql -h 127.0.0.1 -U sqlserver -d evteno2 -qAtc \
+    "SELECT count(*) FROM pg_tables WHERE schemaname = 'dbo'" 2>/dev/null || echo 0)
+  if [ "${tables:-0}" = 0 ] && [ -f 001_zenmetor/src/evteno2.sql ]; then
+    dotnet "$sqlserver_dll" --load 001_zenmetor/src/evteno2.sql --database evteno2
+  fi
+  nohup dotnet "$sqlserver_dll" --port "$sqlserver_port" >/tmp/sqlserver-stand-in.log 2>&1 &
+  for _ in $(seq 1 30); do (exec 3<>"/dev/tcp/127.0.0.1/$sqlserver_port") 2>/dev/null && break; sleep 0.5; done
+fi
