@@ -500,6 +500,15 @@ namespace DevExpress.ZenmeRix.MetaData.Internal.Info {
 		public override Visibility Visibility { get { return Visibility.Public; } }
 		public int Index { get { return (int)m_Row.Index; } }
 		public uint Flags { get { return m_Row.Flags; } }
+		public TypeParameterDirection TypeParameterDirection {
+			get {
+				switch (m_Row.Flags & 0x3) {
+					case 1: return TypeParameterDirection.Covariant;
+					case 2: return TypeParameterDirection.Contravariant;
+				}
+				return TypeParameterDirection.None;
+			}
+		}
 		public ITypeInfo[] GenericParamConstraints {
 			get {
 				if (m_Constraints == null) {

@@ -119,6 +119,7 @@ namespace DevExpress.ZenmeRix.MetaData {
 		uint Flags { get; }
 		ITypeInfo[] GenericParamConstraints { get; }
 		IMetaDataInfo Owner { get; }
+		TypeParameterDirection TypeParameterDirection { get; }
 	}
 	public interface IMemberInfo : IMetaDataInfo, IModuleItem, IAttributeSupporter {
 		ITypeInfo ParentType { get; }

@@ -34,6 +34,14 @@ namespace DevExpress.ZenmeRix.MetaData {
 		Family = Protected,
 		FamilyOrAssembly = ProtectedOrInternal
 	}
+	/// <summary>
+	/// The variance of a generic parameter (out is covariant, in contravariant).
+	/// </summary>
+	public enum TypeParameterDirection {
+		None,
+		Covariant,
+		Contravariant
+	}
 	public enum MetaDataTableType {
 		Module, TypeRef, TypeDef, FieldPtr, Field, MethodPtr, MethodDef, ParamPtr, Param, InterfaceImpl, MemberRef,
 		Constant, CustomAttribute, FieldMarshal, DeclSecurity, ClassLayout, FieldLayout, StandAloneSig, EventMap, EventPtr,
