@@ -749,12 +749,12 @@ namespace DevExpress.SolriNex.StructuralParser {
 			Expression left = BuildExpression(binary.Left);
 			Expression right = BuildExpression(binary.Right);
 			switch (binary.Kind()) {
-				case SyntaxKind.EqualsExpression: return new RelationalOperation(left, RelationalOperator.EqualityCheck, right) { Name = "==" };
-				case SyntaxKind.NotEqualsExpression: return new RelationalOperation(left, RelationalOperator.InequalityCheck, right) { Name = "!=" };
-				case SyntaxKind.LessThanExpression: return new RelationalOperation(left, RelationalOperator.LessThan, right) { Name = "<" };
-				case SyntaxKind.LessThanOrEqualExpression: return new RelationalOperation(left, RelationalOperator.LessOrEqual, right) { Name = "<=" };
-				case SyntaxKind.GreaterThanExpression: return new RelationalOperation(left, RelationalOperator.GreaterThan, right) { Name = ">" };
-				case SyntaxKind.GreaterThanOrEqualExpression: return new RelationalOperation(left, RelationalOperator.GreaterOrEqual, right) { Name = ">=" };
+				case SyntaxKind.EqualsExpression: return new RelationalOperation(left, RelationalOperator.EqualityCheck, right) { BinaryOperator = BinaryOperatorType.Equality, Name = "==" };
+				case SyntaxKind.NotEqualsExpression: return new RelationalOperation(left, RelationalOperator.InequalityCheck, right) { BinaryOperator = BinaryOperatorType.Inequality, Name = "!=" };
+				case SyntaxKind.LessThanExpression: return new RelationalOperation(left, RelationalOperator.LessThan, right) { BinaryOperator = BinaryOperatorType.LessThan, Name = "<" };
+				case SyntaxKind.LessThanOrEqualExpression: return new RelationalOperation(left, RelationalOperator.LessOrEqual, right) { BinaryOperator = BinaryOperatorType.LessOrEqual, Name = "<=" };
+				case SyntaxKind.GreaterThanExpression: return new RelationalOperation(left, RelationalOperator.GreaterThan, right) { BinaryOperator = BinaryOperatorType.Greater, Name = ">" };
+				case SyntaxKind.GreaterThanOrEqualExpression: return new RelationalOperation(left, RelationalOperator.GreaterOrEqual, right) { BinaryOperator = BinaryOperatorType.GreaterOrEqual, Name = ">=" };
 				case SyntaxKind.LogicalAndExpression: return new LogicalOperation(left, BinaryOperatorType.BooleanAnd, right) { Name = "&&" };
 				case SyntaxKind.LogicalOrExpression: return new LogicalOperation(left, BinaryOperatorType.BooleanOr, right) { Name = "||" };
 				case SyntaxKind.IsExpression:
