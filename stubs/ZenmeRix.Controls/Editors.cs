@@ -297,3 +297,32 @@ namespace DevExpress.ZenmeRix.Controls.Utils.CodedUISupport {
 		}
 	}
 }
+namespace DevExpress.ZenmeRix.Controls.XtraEditors {
+	public enum ImageAlignToText { None, LeftTop, LeftCenter, LeftBottom, RightTop, RightCenter, RightBottom, TopLeft, TopCenter, TopRight, BottomLeft, BottomCenter, BottomRight }
+	// A label drawn from its appearance: the image beside the text as ImageAlignToText says.
+	public class LabelControl : Control {
+		readonly AppearanceObject appearance = new AppearanceObject();
+		public LabelControl() {
+			SetStyle(ControlStyles.UserPaint | ControlStyles.AllPaintingInWmPaint | ControlStyles.OptimizedDoubleBuffer, true);
+			appearance.Changed += (s, e) => Invalidate();
+		}
+		public AppearanceObject Appearance { get { return appearance; } }
+		public ImageAlignToText ImageAlignToText { get; set; }
+		protected override Size DefaultSize { get { return new Size(75, 14); } }
+		// The y of the text's baseline inside the label.
+		public int GetTextBaselineY() {
+			Font font = appearance.Font;
+			float lineHeight = font.GetHeight();
+			int top = Math.Max(0, (Height - (int)Math.Ceiling(lineHeight)) / 2);
+			return top + (int)Math.Round(lineHeight * font.FontFamily.GetCellAscent(font.Style) / font.FontFamily.GetLineSpacing(font.Style));
+		}
+		protected override void OnPaint(PaintEventArgs e) {
+			Rectangle text = ClientRectangle;
+			if(appearance.Image != null && ImageAlignToText != ImageAlignToText.None) {
+				e.Graphics.DrawImage(appearance.Image, 0, 0, appearance.Image.Width, appearance.Image.Height);
+				text = new Rectangle(appearance.Image.Width + 2, 0, Width - appearance.Image.Width - 2, Height);
+			}
+			appearance.DrawString(e.Graphics, Text, text);
+		}
+	}
+}

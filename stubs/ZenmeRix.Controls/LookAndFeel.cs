@@ -1,7 +1,7 @@
 // Stand-in of the framework's look and feel (DevExpress.ZenmeRix.Controls.LookAndFeel): a style name inherited from a parent, no skin painting.
 using System;
 namespace DevExpress.ZenmeRix.Controls.LookAndFeel {
-	public enum LookAndFeelStyle { Flat, UltraFlat, Style3D, Office2003, Skin }
+	public enum LookAndFeelStyle { Flat, UltraFlat, Style3D, Office2003, WindowsXP, Skin }
 	public enum ActiveLookAndFeelStyle { Flat, UltraFlat, Style3D, Office2003, WindowsXP, Skin }
 	public interface ISupportLookAndFeel {
 		bool IgnoreChildren { get; }
