@@ -106,6 +106,8 @@ namespace DevExpress.ZenmeRix.Shell {
         /// </summary>
         public const int SchemesComboBoxGetListCmdId = 0x108;
 
+        public enum CommandId { LoadZenmeRix = LoadCmdId, AutoLoad = ToolsLoadCmdId, SchemaName = SchemesComboBoxItemSelectedCmdId, GetSchemeNames = SchemesComboBoxGetListCmdId }
+
         /// <summary>
         /// PackageId refers to the GUID of the ZenmeRix Package.
         /// </summary>

@@ -30,6 +30,8 @@ using DevExpress.ZenmeRix.Interop;
 using DevExpress.ZenmeRix.Loader;
 using DevExpress.ZenmeRix.Shell.Updater;
 using DevExpress.ZenmeRix.Win32;
+using VisualStudioServices = DevExpress.ZenmeRix.Interop.VisualStudioServices;
+using Log = DevExpress.ZenmeRix.Diagnostics.Shell.Log;
 
 namespace DevExpress.ZenmeRix.Shell {
 	[Guid("BD359A86-BF88-4c4e-A7D2-6CDDA36C3B79")]
@@ -559,14 +561,14 @@ namespace DevExpress.ZenmeRix.Shell {
 				return HResult.E_UNEXPECTED;
 			}
 
-			// LoadZenmeRix and AutoLoad both load with a Manual cause. They are ignored while an
+			// LoadZenmeRix and AutoLoad both load with a User cause. They are ignored while an
 			// update is in progress. The later checks do not return early, so they still run, but
 			// they cannot match the same command ID.
 			if ((nCmdID == (uint)Constants.CommandId.LoadZenmeRix || nCmdID == (uint)Constants.CommandId.AutoLoad) &&
 				pguidCmdGroup == Constants.CommandGroup) {
 				if (_Updater != null && _Updater.IsInProgress)
 					return HResult.S_OK;
-				LoadZenmeRix(SolriNexStateCause.Manual);
+				LoadZenmeRix(SolriNexStateCause.User);
 			}
 			// The scheme names are returned as a string array in a VARIANT, and only when the
 			// caller supplies an output buffer.

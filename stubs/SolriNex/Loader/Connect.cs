@@ -2,7 +2,7 @@
 using System;
 using DevExpress.SolriNex.Core;
 
-namespace DevExpress.ZenmeRix.Loader {
+namespace DevExpress.ZenmeRix {
 	public class ConnectEventArgs : EventArgs {
 		readonly SolriNexStateCause _Cause;
 		public ConnectEventArgs(SolriNexStateCause cause) {
@@ -26,6 +26,9 @@ namespace DevExpress.ZenmeRix.Loader {
 	public delegate void LoadedEventHandler(LoadedEventArgs ea);
 	public delegate void UnloadingEventHandler(UnloadingEventArgs ea);
 	public delegate void UnloadedEventHandler(UnloadedEventArgs ea);
+}
+
+namespace DevExpress.ZenmeRix.Loader {
 
 	public static class Connect {
 		public static event LoadingEventHandler Loading;

@@ -1,0 +1,238 @@
+// The members of the automation interfaces that nothing here calls yet (the rest of each stand-in class).
+using System;
+
+namespace VisualStudio.Automation {
+	public sealed partial class Dte {
+		object global::EnvDTE.DTE.CommandBars { get { throw new NotImplementedException(); } }
+		global::EnvDTE.Windows global::EnvDTE.DTE.Windows { get { throw new NotImplementedException(); } }
+		global::EnvDTE.AddIns global::EnvDTE.DTE.AddIns { get { throw new NotImplementedException(); } }
+		global::EnvDTE.Window global::EnvDTE.DTE.ActiveWindow { get { throw new NotImplementedException(); } }
+		global::EnvDTE.vsDisplay global::EnvDTE.DTE.DisplayMode { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
+		global::EnvDTE.Commands global::EnvDTE.DTE.Commands { get { throw new NotImplementedException(); } }
+		global::EnvDTE.SelectedItems global::EnvDTE.DTE.SelectedItems { get { throw new NotImplementedException(); } }
+		string global::EnvDTE.DTE.CommandLineArguments { get { throw new NotImplementedException(); } }
+		int global::EnvDTE.DTE.LocaleID { get { throw new NotImplementedException(); } }
+		global::EnvDTE.WindowConfigurations global::EnvDTE.DTE.WindowConfigurations { get { throw new NotImplementedException(); } }
+		global::EnvDTE.Globals global::EnvDTE.DTE.Globals { get { throw new NotImplementedException(); } }
+		global::EnvDTE.StatusBar global::EnvDTE.DTE.StatusBar { get { throw new NotImplementedException(); } }
+		bool global::EnvDTE.DTE.UserControl { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
+		global::EnvDTE.ObjectExtenders global::EnvDTE.DTE.ObjectExtenders { get { throw new NotImplementedException(); } }
+		global::EnvDTE.Find global::EnvDTE.DTE.Find { get { throw new NotImplementedException(); } }
+		global::EnvDTE.ItemOperations global::EnvDTE.DTE.ItemOperations { get { throw new NotImplementedException(); } }
+		global::EnvDTE.UndoContext global::EnvDTE.DTE.UndoContext { get { throw new NotImplementedException(); } }
+		global::EnvDTE.Macros global::EnvDTE.DTE.Macros { get { throw new NotImplementedException(); } }
+		object global::EnvDTE.DTE.ActiveSolutionProjects { get { throw new NotImplementedException(); } }
+		global::EnvDTE.DTE global::EnvDTE.DTE.MacrosIDE { get { throw new NotImplementedException(); } }
+		string global::EnvDTE.DTE.RegistryRoot { get { throw new NotImplementedException(); } }
+		global::EnvDTE.ContextAttributes global::EnvDTE.DTE.ContextAttributes { get { throw new NotImplementedException(); } }
+		global::EnvDTE.SourceControl global::EnvDTE.DTE.SourceControl { get { throw new NotImplementedException(); } }
+		bool global::EnvDTE.DTE.SuppressUI { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
+		global::EnvDTE.Debugger global::EnvDTE.DTE.Debugger { get { throw new NotImplementedException(); } }
+		string global::EnvDTE.DTE.Edition { get { throw new NotImplementedException(); } }
+		object global::EnvDTE.DTE.GetObject(string Name) { throw new NotImplementedException(); }
+		global::EnvDTE.Properties global::EnvDTE.DTE.get_Properties(string Category, string Page) { throw new NotImplementedException(); }
+		void global::EnvDTE.DTE.ExecuteCommand(string CommandName, string CommandArgs) { throw new NotImplementedException(); }
+		global::EnvDTE.wizardResult global::EnvDTE.DTE.LaunchWizard(string VSZFile, ref object[] ContextParams) { throw new NotImplementedException(); }
+		string global::EnvDTE.DTE.SatelliteDllPath(string Path, string Name) { throw new NotImplementedException(); }
+	}
+	public sealed partial class MainWindow {
+		global::EnvDTE.Windows global::EnvDTE.Window.Collection { get { throw new NotImplementedException(); } }
+		bool global::EnvDTE.Window.Visible { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
+		int global::EnvDTE.Window.Left { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
+		int global::EnvDTE.Window.Top { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
+		int global::EnvDTE.Window.Width { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
+		int global::EnvDTE.Window.Height { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
+		global::EnvDTE.vsWindowState global::EnvDTE.Window.WindowState { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
+		global::EnvDTE.LinkedWindows global::EnvDTE.Window.LinkedWindows { get { throw new NotImplementedException(); } }
+		global::EnvDTE.Window global::EnvDTE.Window.LinkedWindowFrame { get { throw new NotImplementedException(); } }
+		string global::EnvDTE.Window.Kind { get { throw new NotImplementedException(); } }
+		string global::EnvDTE.Window.ObjectKind { get { throw new NotImplementedException(); } }
+		object global::EnvDTE.Window.Object { get { throw new NotImplementedException(); } }
+		global::EnvDTE.ProjectItem global::EnvDTE.Window.ProjectItem { get { throw new NotImplementedException(); } }
+		global::EnvDTE.Project global::EnvDTE.Window.Project { get { throw new NotImplementedException(); } }
+		object global::EnvDTE.Window.Selection { get { throw new NotImplementedException(); } }
+		bool global::EnvDTE.Window.Linkable { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
+		string global::EnvDTE.Window.Caption { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
+		bool global::EnvDTE.Window.IsFloating { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
+		bool global::EnvDTE.Window.AutoHides { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
+		global::EnvDTE.ContextAttributes global::EnvDTE.Window.ContextAttributes { get { throw new NotImplementedException(); } }
+		void global::EnvDTE.Window.SetFocus() { throw new NotImplementedException(); }
+		void global::EnvDTE.Window.SetKind(global::EnvDTE.vsWindowType eKind) { throw new NotImplementedException(); }
+		void global::EnvDTE.Window.Detach() { throw new NotImplementedException(); }
+		void global::EnvDTE.Window.Attach(IntPtr lWindowHandle) { throw new NotImplementedException(); }
+		object global::EnvDTE.Window.get_DocumentData(string bstrWhichData) { throw new NotImplementedException(); }
+		void global::EnvDTE.Window.Activate() { throw new NotImplementedException(); }
+		void global::EnvDTE.Window.Close(global::EnvDTE.vsSaveChanges SaveChanges) { throw new NotImplementedException(); }
+		void global::EnvDTE.Window.SetSelectionContainer(ref object[] Objects) { throw new NotImplementedException(); }
+		void global::EnvDTE.Window.SetTabPicture(object Picture) { throw new NotImplementedException(); }
+	}
+	public sealed partial class DocumentWindow {
+		global::EnvDTE.Windows global::EnvDTE.Window.Collection { get { throw new NotImplementedException(); } }
+		bool global::EnvDTE.Window.Visible { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
+		int global::EnvDTE.Window.Left { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
+		int global::EnvDTE.Window.Top { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
+		int global::EnvDTE.Window.Width { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
+		int global::EnvDTE.Window.Height { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
+		global::EnvDTE.vsWindowState global::EnvDTE.Window.WindowState { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
+		global::EnvDTE.LinkedWindows global::EnvDTE.Window.LinkedWindows { get { throw new NotImplementedException(); } }
+		global::EnvDTE.Window global::EnvDTE.Window.LinkedWindowFrame { get { throw new NotImplementedException(); } }
+		string global::EnvDTE.Window.Kind { get { throw new NotImplementedException(); } }
+		string global::EnvDTE.Window.ObjectKind { get { throw new NotImplementedException(); } }
+		object global::EnvDTE.Window.Object { get { throw new NotImplementedException(); } }
+		global::EnvDTE.ProjectItem global::EnvDTE.Window.ProjectItem { get { throw new NotImplementedException(); } }
+		global::EnvDTE.Project global::EnvDTE.Window.Project { get { throw new NotImplementedException(); } }
+		object global::EnvDTE.Window.Selection { get { throw new NotImplementedException(); } }
+		bool global::EnvDTE.Window.Linkable { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
+		string global::EnvDTE.Window.Caption { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
+		bool global::EnvDTE.Window.IsFloating { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
+		bool global::EnvDTE.Window.AutoHides { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
+		global::EnvDTE.ContextAttributes global::EnvDTE.Window.ContextAttributes { get { throw new NotImplementedException(); } }
+		void global::EnvDTE.Window.SetFocus() { throw new NotImplementedException(); }
+		void global::EnvDTE.Window.SetKind(global::EnvDTE.vsWindowType eKind) { throw new NotImplementedException(); }
+		void global::EnvDTE.Window.Detach() { throw new NotImplementedException(); }
+		void global::EnvDTE.Window.Attach(IntPtr lWindowHandle) { throw new NotImplementedException(); }
+		object global::EnvDTE.Window.get_DocumentData(string bstrWhichData) { throw new NotImplementedException(); }
+		void global::EnvDTE.Window.Activate() { throw new NotImplementedException(); }
+		void global::EnvDTE.Window.Close(global::EnvDTE.vsSaveChanges SaveChanges) { throw new NotImplementedException(); }
+		void global::EnvDTE.Window.SetSelectionContainer(ref object[] Objects) { throw new NotImplementedException(); }
+		void global::EnvDTE.Window.SetTabPicture(object Picture) { throw new NotImplementedException(); }
+	}
+	public sealed partial class SolutionFolder {
+		global::EnvDTE.Properties global::EnvDTE._Solution.Properties { get { throw new NotImplementedException(); } }
+		bool global::EnvDTE._Solution.IsDirty { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
+		bool global::EnvDTE._Solution.Saved { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
+		global::EnvDTE.Globals global::EnvDTE._Solution.Globals { get { throw new NotImplementedException(); } }
+		global::EnvDTE.AddIns global::EnvDTE._Solution.AddIns { get { throw new NotImplementedException(); } }
+		object global::EnvDTE._Solution.ExtenderNames { get { throw new NotImplementedException(); } }
+		string global::EnvDTE._Solution.ExtenderCATID { get { throw new NotImplementedException(); } }
+		global::EnvDTE.SolutionBuild global::EnvDTE._Solution.SolutionBuild { get { throw new NotImplementedException(); } }
+		void global::EnvDTE._Solution.SaveAs(string FileName) { throw new NotImplementedException(); }
+		global::EnvDTE.Project global::EnvDTE._Solution.AddFromTemplate(string FileName, string Destination, string ProjectName, bool Exclusive) { throw new NotImplementedException(); }
+		global::EnvDTE.Project global::EnvDTE._Solution.AddFromFile(string FileName, bool Exclusive) { throw new NotImplementedException(); }
+		void global::EnvDTE._Solution.Remove(global::EnvDTE.Project proj) { throw new NotImplementedException(); }
+		string global::EnvDTE._Solution.get_TemplatePath(string ProjectType) { throw new NotImplementedException(); }
+		object global::EnvDTE._Solution.get_Extender(string ExtenderName) { throw new NotImplementedException(); }
+		void global::EnvDTE._Solution.Create(string Destination, string Name) { throw new NotImplementedException(); }
+		string global::EnvDTE._Solution.ProjectItemsTemplatePath(string ProjectKind) { throw new NotImplementedException(); }
+		global::EnvDTE.Properties global::EnvDTE.Projects.Properties { get { throw new NotImplementedException(); } }
+	}
+	public sealed partial class ProjectFile {
+		bool global::EnvDTE.Project.IsDirty { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
+		global::EnvDTE.Properties global::EnvDTE.Project.Properties { get { throw new NotImplementedException(); } }
+		object global::EnvDTE.Project.Object { get { throw new NotImplementedException(); } }
+		object global::EnvDTE.Project.ExtenderNames { get { throw new NotImplementedException(); } }
+		string global::EnvDTE.Project.ExtenderCATID { get { throw new NotImplementedException(); } }
+		bool global::EnvDTE.Project.Saved { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
+		global::EnvDTE.ConfigurationManager global::EnvDTE.Project.ConfigurationManager { get { throw new NotImplementedException(); } }
+		global::EnvDTE.Globals global::EnvDTE.Project.Globals { get { throw new NotImplementedException(); } }
+		global::EnvDTE.ProjectItem global::EnvDTE.Project.ParentProjectItem { get { throw new NotImplementedException(); } }
+		global::EnvDTE.CodeModel global::EnvDTE.Project.CodeModel { get { throw new NotImplementedException(); } }
+		void global::EnvDTE.Project.SaveAs(string NewFileName) { throw new NotImplementedException(); }
+		object global::EnvDTE.Project.get_Extender(string ExtenderName) { throw new NotImplementedException(); }
+		void global::EnvDTE.Project.Save(string FileName) { throw new NotImplementedException(); }
+		void global::EnvDTE.Project.Delete() { throw new NotImplementedException(); }
+		global::EnvDTE.ProjectItem global::EnvDTE.ProjectItems.AddFromFile(string FileName) { throw new NotImplementedException(); }
+		global::EnvDTE.ProjectItem global::EnvDTE.ProjectItems.AddFromTemplate(string FileName, string Name) { throw new NotImplementedException(); }
+		global::EnvDTE.ProjectItem global::EnvDTE.ProjectItems.AddFromDirectory(string Directory) { throw new NotImplementedException(); }
+		global::EnvDTE.ProjectItem global::EnvDTE.ProjectItems.AddFolder(string Name, string Kind) { throw new NotImplementedException(); }
+		global::EnvDTE.ProjectItem global::EnvDTE.ProjectItems.AddFromFileCopy(string FilePath) { throw new NotImplementedException(); }
+	}
+	public sealed partial class ProjectFileItem {
+		bool global::EnvDTE.ProjectItem.IsDirty { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
+		global::EnvDTE.Properties global::EnvDTE.ProjectItem.Properties { get { throw new NotImplementedException(); } }
+		object global::EnvDTE.ProjectItem.Object { get { throw new NotImplementedException(); } }
+		object global::EnvDTE.ProjectItem.ExtenderNames { get { throw new NotImplementedException(); } }
+		string global::EnvDTE.ProjectItem.ExtenderCATID { get { throw new NotImplementedException(); } }
+		bool global::EnvDTE.ProjectItem.Saved { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
+		global::EnvDTE.ConfigurationManager global::EnvDTE.ProjectItem.ConfigurationManager { get { throw new NotImplementedException(); } }
+		global::EnvDTE.FileCodeModel global::EnvDTE.ProjectItem.FileCodeModel { get { throw new NotImplementedException(); } }
+		global::EnvDTE.Project global::EnvDTE.ProjectItem.SubProject { get { throw new NotImplementedException(); } }
+		bool global::EnvDTE.ProjectItem.SaveAs(string NewFileName) { throw new NotImplementedException(); }
+		void global::EnvDTE.ProjectItem.Remove() { throw new NotImplementedException(); }
+		void global::EnvDTE.ProjectItem.ExpandView() { throw new NotImplementedException(); }
+		object global::EnvDTE.ProjectItem.get_Extender(string ExtenderName) { throw new NotImplementedException(); }
+		void global::EnvDTE.ProjectItem.Save(string FileName) { throw new NotImplementedException(); }
+		void global::EnvDTE.ProjectItem.Delete() { throw new NotImplementedException(); }
+		global::EnvDTE.ProjectItem global::EnvDTE.ProjectItems.AddFromFile(string FileName) { throw new NotImplementedException(); }
+		global::EnvDTE.ProjectItem global::EnvDTE.ProjectItems.AddFromTemplate(string FileName, string Name) { throw new NotImplementedException(); }
+		global::EnvDTE.ProjectItem global::EnvDTE.ProjectItems.AddFromDirectory(string Directory) { throw new NotImplementedException(); }
+		global::EnvDTE.ProjectItem global::EnvDTE.ProjectItems.AddFolder(string Name, string Kind) { throw new NotImplementedException(); }
+		global::EnvDTE.ProjectItem global::EnvDTE.ProjectItems.AddFromFileCopy(string FilePath) { throw new NotImplementedException(); }
+	}
+	public sealed partial class DocumentList {
+		global::EnvDTE.Document global::EnvDTE.Documents.Add(string Kind) { throw new NotImplementedException(); }
+	}
+	public sealed partial class OpenDocument {
+		global::EnvDTE.Windows global::EnvDTE.Document.Windows { get { throw new NotImplementedException(); } }
+		object global::EnvDTE.Document.Selection { get { throw new NotImplementedException(); } }
+		object global::EnvDTE.Document.ExtenderNames { get { throw new NotImplementedException(); } }
+		string global::EnvDTE.Document.ExtenderCATID { get { throw new NotImplementedException(); } }
+		int global::EnvDTE.Document.IndentSize { get { throw new NotImplementedException(); } }
+		int global::EnvDTE.Document.TabSize { get { throw new NotImplementedException(); } }
+		global::EnvDTE.Window global::EnvDTE.Document.NewWindow() { throw new NotImplementedException(); }
+		bool global::EnvDTE.Document.Redo() { throw new NotImplementedException(); }
+		bool global::EnvDTE.Document.Undo() { throw new NotImplementedException(); }
+		object global::EnvDTE.Document.get_Extender(string ExtenderName) { throw new NotImplementedException(); }
+		void global::EnvDTE.Document.PrintOut() { throw new NotImplementedException(); }
+		void global::EnvDTE.Document.ClearBookmarks() { throw new NotImplementedException(); }
+		bool global::EnvDTE.Document.MarkText(string Pattern, int Flags) { throw new NotImplementedException(); }
+		bool global::EnvDTE.Document.ReplaceText(string FindText, string ReplaceText, int Flags) { throw new NotImplementedException(); }
+		global::EnvDTE.TextSelection global::EnvDTE.TextDocument.Selection { get { throw new NotImplementedException(); } }
+		int global::EnvDTE.TextDocument.IndentSize { get { throw new NotImplementedException(); } }
+		int global::EnvDTE.TextDocument.TabSize { get { throw new NotImplementedException(); } }
+		void global::EnvDTE.TextDocument.ClearBookmarks() { throw new NotImplementedException(); }
+		bool global::EnvDTE.TextDocument.MarkText(string Pattern, int vsFindOptionsValue) { throw new NotImplementedException(); }
+		bool global::EnvDTE.TextDocument.ReplacePattern(string Pattern, string Replace, int vsFindOptionsValue, ref global::EnvDTE.TextRanges Tags) { throw new NotImplementedException(); }
+		bool global::EnvDTE.TextDocument.ReplaceText(string FindText, string ReplaceText, int vsFindOptionsValue) { throw new NotImplementedException(); }
+		void global::EnvDTE.TextDocument.PrintOut() { throw new NotImplementedException(); }
+	}
+	public sealed partial class BufferPoint {
+		bool global::EnvDTE.EditPoint.TryToShow(global::EnvDTE.vsPaneShowHow How, object PointOrCount) { throw new NotImplementedException(); }
+		global::EnvDTE.CodeElement global::EnvDTE.EditPoint.get_CodeElement(global::EnvDTE.vsCMElement Scope) { throw new NotImplementedException(); }
+		void global::EnvDTE.EditPoint.WordLeft(int Count) { throw new NotImplementedException(); }
+		void global::EnvDTE.EditPoint.WordRight(int Count) { throw new NotImplementedException(); }
+		void global::EnvDTE.EditPoint.SetBookmark() { throw new NotImplementedException(); }
+		void global::EnvDTE.EditPoint.ClearBookmark() { throw new NotImplementedException(); }
+		bool global::EnvDTE.EditPoint.NextBookmark() { throw new NotImplementedException(); }
+		bool global::EnvDTE.EditPoint.PreviousBookmark() { throw new NotImplementedException(); }
+		void global::EnvDTE.EditPoint.PadToColumn(int Column) { throw new NotImplementedException(); }
+		void global::EnvDTE.EditPoint.InsertFromFile(string File) { throw new NotImplementedException(); }
+		void global::EnvDTE.EditPoint.Copy(object PointOrCount, bool Append) { throw new NotImplementedException(); }
+		void global::EnvDTE.EditPoint.Cut(object PointOrCount, bool Append) { throw new NotImplementedException(); }
+		void global::EnvDTE.EditPoint.Paste() { throw new NotImplementedException(); }
+		bool global::EnvDTE.EditPoint.ReadOnly(object PointOrCount) { throw new NotImplementedException(); }
+		bool global::EnvDTE.EditPoint.FindPattern(string Pattern, int vsFindOptionsValue, ref global::EnvDTE.EditPoint EndPoint, ref global::EnvDTE.TextRanges Tags) { throw new NotImplementedException(); }
+		bool global::EnvDTE.EditPoint.ReplacePattern(global::EnvDTE.TextPoint Point, string Pattern, string Replace, int vsFindOptionsValue, ref global::EnvDTE.TextRanges Tags) { throw new NotImplementedException(); }
+		void global::EnvDTE.EditPoint.Indent(global::EnvDTE.TextPoint Point, int Count) { throw new NotImplementedException(); }
+		void global::EnvDTE.EditPoint.Unindent(global::EnvDTE.TextPoint Point, int Count) { throw new NotImplementedException(); }
+		void global::EnvDTE.EditPoint.SmartFormat(global::EnvDTE.TextPoint Point) { throw new NotImplementedException(); }
+		void global::EnvDTE.EditPoint.OutlineSection(object PointOrCount) { throw new NotImplementedException(); }
+		void global::EnvDTE.EditPoint.ChangeCase(object PointOrCount, global::EnvDTE.vsCaseOptions How) { throw new NotImplementedException(); }
+		void global::EnvDTE.EditPoint.DeleteWhitespace(global::EnvDTE.vsWhitespaceOptions Direction) { throw new NotImplementedException(); }
+		bool global::EnvDTE.TextPoint.TryToShow(global::EnvDTE.vsPaneShowHow How, object PointOrCount) { throw new NotImplementedException(); }
+		global::EnvDTE.CodeElement global::EnvDTE.TextPoint.get_CodeElement(global::EnvDTE.vsCMElement Scope) { throw new NotImplementedException(); }
+	}
+	public sealed partial class HostEvents {
+		global::EnvDTE.SelectionEvents global::EnvDTE.Events.SelectionEvents { get { throw new NotImplementedException(); } }
+		global::EnvDTE.BuildEvents global::EnvDTE.Events.BuildEvents { get { throw new NotImplementedException(); } }
+		global::EnvDTE.FindEvents global::EnvDTE.Events.FindEvents { get { throw new NotImplementedException(); } }
+		global::EnvDTE.DTEEvents global::EnvDTE.Events.DTEEvents { get { throw new NotImplementedException(); } }
+		global::EnvDTE.ProjectItemsEvents global::EnvDTE.Events.SolutionItemsEvents { get { throw new NotImplementedException(); } }
+		global::EnvDTE.ProjectItemsEvents global::EnvDTE.Events.MiscFilesEvents { get { throw new NotImplementedException(); } }
+		global::EnvDTE.DebuggerEvents global::EnvDTE.Events.DebuggerEvents { get { throw new NotImplementedException(); } }
+		global::EnvDTE.CommandBarEvents global::EnvDTE.Events.get_CommandBarEvents(object CommandBarControl) { throw new NotImplementedException(); }
+		global::EnvDTE.CommandEvents global::EnvDTE.Events.get_CommandEvents(string Guid, int ID) { throw new NotImplementedException(); }
+		global::EnvDTE.WindowEvents global::EnvDTE.Events.get_WindowEvents(global::EnvDTE.Window WindowFilter) { throw new NotImplementedException(); }
+		global::EnvDTE.OutputWindowEvents global::EnvDTE.Events.get_OutputWindowEvents(string Pane) { throw new NotImplementedException(); }
+		global::EnvDTE.TaskListEvents global::EnvDTE.Events.get_TaskListEvents(string Filter) { throw new NotImplementedException(); }
+		global::EnvDTE.TextEditorEvents global::EnvDTE.Events.get_TextEditorEvents(global::EnvDTE.TextDocument TextDocumentFilter) { throw new NotImplementedException(); }
+		object global::EnvDTE.Events.GetObject(string Name) { throw new NotImplementedException(); }
+	}
+	public sealed partial class SolutionEventSource {
+		event global::EnvDTE._dispSolutionEvents_QueryCloseSolutionEventHandler global::EnvDTE._dispSolutionEvents_Event.QueryCloseSolution { add { throw new NotImplementedException(); } remove { throw new NotImplementedException(); } }
+		event global::EnvDTE._dispSolutionEvents_RenamedEventHandler global::EnvDTE._dispSolutionEvents_Event.Renamed { add { throw new NotImplementedException(); } remove { throw new NotImplementedException(); } }
+		event global::EnvDTE._dispSolutionEvents_ProjectAddedEventHandler global::EnvDTE._dispSolutionEvents_Event.ProjectAdded { add { throw new NotImplementedException(); } remove { throw new NotImplementedException(); } }
+		event global::EnvDTE._dispSolutionEvents_ProjectRemovedEventHandler global::EnvDTE._dispSolutionEvents_Event.ProjectRemoved { add { throw new NotImplementedException(); } remove { throw new NotImplementedException(); } }
+		event global::EnvDTE._dispSolutionEvents_ProjectRenamedEventHandler global::EnvDTE._dispSolutionEvents_Event.ProjectRenamed { add { throw new NotImplementedException(); } remove { throw new NotImplementedException(); } }
+	}
+}

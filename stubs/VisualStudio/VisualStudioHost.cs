@@ -1,0 +1,120 @@
+// Stand-in of the Visual Studio host: a DTE over a solution folder, the shell's services and its UI thread;
+// it creates and sites a package, reports startup complete, raises UI-context changes and runs commands.
+using System;
+using System.ComponentModel.Design;
+using System.Drawing.Design;
+using System.Reflection;
+using System.Runtime.InteropServices;
+using System.Threading;
+using EnvDTE;
+using Microsoft.VisualStudio.OLE.Interop;
+using Microsoft.VisualStudio.Shell.Interop;
+
+namespace VisualStudio {
+	public sealed class VisualStudioHost {
+		/// <summary>
+		/// The host reports itself as Visual Studio 2010.
+		/// </summary>
+		public const string Version = "10.0";
+		const int VariantSize = 24;
+
+		readonly UIThread _UIThread = new UIThread();
+		readonly Shell _Shell = new Shell();
+		readonly MonitorSelection _MonitorSelection = new MonitorSelection();
+		readonly Toolbox _Toolbox = new Toolbox();
+		readonly Automation.Dte _DTE;
+		readonly ServiceProvider _Services = new ServiceProvider();
+		IVsPackage _Package;
+
+		public VisualStudioHost(string solutionFolder) {
+			SynchronizationContext.SetSynchronizationContext(_UIThread);
+			_DTE = new Automation.Dte(Version, solutionFolder);
+			_Services.Add(typeof(SVsShell), _Shell);
+			_Services.Add(typeof(SVsShellMonitorSelection), _MonitorSelection);
+			_Services.Add(typeof(SDTE), _DTE);
+			_Services.Add(typeof(IToolboxService), _Toolbox);
+		}
+
+		public UIThread UIThread { get { return _UIThread; } }
+		public Shell Shell { get { return _Shell; } }
+		public MonitorSelection MonitorSelection { get { return _MonitorSelection; } }
+		public Toolbox Toolbox { get { return _Toolbox; } }
+		public Automation.Dte DTE { get { return _DTE; } }
+		public IVsPackage Package { get { return _Package; } }
+
+		/// <summary>
+		/// Creates the package class of the assembly that carries the package's GUID, as the shell does from
+		/// the package's registration, and sites it.
+		/// </summary>
+		public int CreatePackage(string assemblyPath, Guid packageGuid) {
+			Assembly assembly = Assembly.LoadFrom(assemblyPath);
+			foreach (Type type in assembly.GetExportedTypes()) {
+				if (type.GUID != packageGuid || !typeof(IVsPackage).IsAssignableFrom(type))
+					continue;
+				_Package = (IVsPackage)Activator.CreateInstance(type);
+				return _Package.SetSite(_Services);
+			}
+			throw new TypeLoadException(string.Format("No package {0:B} in {1}", packageGuid, assemblyPath));
+		}
+		/// <summary>
+		/// The shell leaves its zombie state, and what that posts to the UI thread runs.
+		/// </summary>
+		public void StartupComplete() {
+			_Shell.SetProperty((int)__VSSPROPID.VSSPROPID_Zombie, false);
+			_UIThread.DoEvents();
+		}
+		public void SetUIContext(Guid context, bool active) {
+			uint cookie;
+			_MonitorSelection.GetCmdUIContextCookie(ref context, out cookie);
+			_MonitorSelection.SetCmdUIContext(cookie, active ? 1 : 0);
+			_UIThread.DoEvents();
+		}
+		/// <summary>
+		/// Runs a command of the package: input goes in a VARIANT when given; with readOutput the package fills
+		/// an output VARIANT, which comes back as output.
+		/// </summary>
+		public int Exec(Guid commandGroup, uint commandId, object input, bool readOutput, out object output) {
+			IntPtr pvaIn = IntPtr.Zero, pvaOut = IntPtr.Zero;
+			output = null;
+			try {
+				if (input != null) {
+					pvaIn = Marshal.AllocCoTaskMem(VariantSize);
+					Marshal.GetNativeVariantForObject(input, pvaIn);
+				}
+				if (readOutput) {
+					pvaOut = Marshal.AllocCoTaskMem(VariantSize);
+					for (int i = 0; i < VariantSize; i++)
+						Marshal.WriteByte(pvaOut, i, 0);
+				}
+				int hr = ((IOleCommandTarget)_Package).Exec(ref commandGroup, commandId, 0, pvaIn, pvaOut);
+				if (readOutput)
+					output = Marshal.GetObjectForNativeVariant(pvaOut);
+				_UIThread.DoEvents();
+				return hr;
+			}
+			finally {
+				if (pvaIn != IntPtr.Zero)
+					Marshal.FreeCoTaskMem(pvaIn);
+				if (pvaOut != IntPtr.Zero)
+					Marshal.FreeCoTaskMem(pvaOut);
+			}
+		}
+		/// <summary>
+		/// Asks the package for one command's state, as the shell does before it shows the command.
+		/// </summary>
+		public int QueryStatus(Guid commandGroup, uint commandId, out uint commandFlags) {
+			OLECMD[] commands = new OLECMD[] { new OLECMD { cmdID = commandId } };
+			int hr = ((IOleCommandTarget)_Package).QueryStatus(ref commandGroup, 1, commands, IntPtr.Zero);
+			commandFlags = commands[0].cmdf;
+			return hr;
+		}
+		public int ResetDefaults() {
+			return _Package.ResetDefaults(0);
+		}
+		public int Close() {
+			int hr = _Package.Close();
+			_UIThread.DoEvents();
+			return hr;
+		}
+	}
+}
