@@ -48,14 +48,17 @@ namespace DevExpress.SolriNex.Common {
 			return ReadValue("AutoLoadContexts") as string[];
 		}
 		/// <summary>
-		/// The install folder of a product: the provider's folder, where the product's files lie side by side.
+		/// The install folder of a product: the folder of the provider set when the add-in was started, where
+		/// the products' files lie side by side; null before that.
 		/// </summary>
 		public string GetInstallPath(string productName) {
-			IDXInfoProvider provider = _DXInfoProvider ?? new DXInfoProvider();
-			return provider.InstallPath;
+			return _DXInfoProvider == null ? null : _DXInfoProvider.InstallPath;
 		}
 		public string PlugInsPath {
-			get { return ReadValue("PlugInsPath") as string ?? Path.Combine(GetInstallPath("ZenmeRix"), "PlugIns"); }
+			get {
+				string installPath = GetInstallPath("ZenmeRix");
+				return ReadValue("PlugInsPath") as string ?? (installPath == null ? null : Path.Combine(installPath, "PlugIns"));
+			}
 		}
 		/// <summary>
 		/// The user's settings folder; each option scheme is a folder in it.
