@@ -18,6 +18,15 @@ CREATE TABLE IF NOT EXISTS tsql.modules (
 	definition text,
 	created timestamp NOT NULL DEFAULT localtimestamp);
 
+-- T-SQL names longer than PostgreSQL's 63 bytes, by the shortened name that stands for them.
+CREATE TABLE IF NOT EXISTS tsql.names (pg text PRIMARY KEY, tsql text NOT NULL);
+
+CREATE OR REPLACE FUNCTION tsql.tsql_name(pg name) RETURNS text LANGUAGE sql STABLE AS $$
+	SELECT coalesce((SELECT tsql FROM tsql.names WHERE names.pg = $1::text), $1::text) $$;
+
+-- Lower case by Unicode rules (catalog names come in collation "C", which leaves Greek as it is).
+CREATE OR REPLACE FUNCTION tsql.lc(t text) RETURNS text LANGUAGE sql IMMUTABLE AS $$ SELECT lower(t COLLATE "und-x-icu") $$;
+
 CREATE OR REPLACE FUNCTION tsql.unquote(n text) RETURNS text LANGUAGE sql IMMUTABLE AS $$
 	SELECT CASE WHEN n LIKE '[%]' THEN substr(n, 2, length(n) - 2) WHEN n LIKE '"%"' THEN substr(n, 2, length(n) - 2) ELSE n END $$;
 
@@ -37,12 +46,12 @@ BEGIN
 	IF nm IS NULL THEN RETURN NULL; END IF;
 	IF t IS NULL OR upper(t) IN ('U', 'V') THEN
 		SELECT c.oid::int INTO r FROM pg_class c JOIN pg_namespace s ON s.oid = c.relnamespace
-		WHERE s.nspname = 'dbo' AND lower(c.relname) = lower(nm)
+		WHERE s.nspname = 'dbo' AND tsql.lc(tsql.tsql_name(c.relname)) = tsql.lc(nm)
 			AND c.relkind = ANY (CASE WHEN t IS NULL THEN ARRAY['r','v','p']::"char"[] WHEN upper(t) = 'U' THEN ARRAY['r','p']::"char"[] ELSE ARRAY['v']::"char"[] END)
 		LIMIT 1;
 		IF r IS NOT NULL THEN RETURN r; END IF;
 	END IF;
-	SELECT m.object_id INTO r FROM tsql.modules m WHERE lower(m.name) = lower(nm) AND m.type <> 'V' AND (t IS NULL OR upper(t) = rtrim(m.type)) LIMIT 1;
+	SELECT m.object_id INTO r FROM tsql.modules m WHERE tsql.lc(m.name) = tsql.lc(nm) AND m.type <> 'V' AND (t IS NULL OR upper(t) = rtrim(m.type)) LIMIT 1;
 	RETURN r;
 END $$;
 
@@ -51,11 +60,11 @@ CREATE OR REPLACE FUNCTION tsql.col_length(t text, c text) RETURNS int LANGUAGE 
 		WHEN a.atttypmod > 4 AND a.atttypid IN ('varchar'::regtype, 'bpchar'::regtype) THEN (a.atttypmod - 4) * 2
 		ELSE a.attlen::int END
 	FROM pg_attribute a JOIN pg_class cl ON cl.oid = a.attrelid JOIN pg_namespace s ON s.oid = cl.relnamespace
-	WHERE s.nspname = 'dbo' AND lower(cl.relname) = lower(tsql.object_name_part(t)) AND lower(a.attname) = lower(c)
+	WHERE s.nspname = 'dbo' AND tsql.lc(tsql.tsql_name(cl.relname)) = tsql.lc(tsql.object_name_part(t)) AND tsql.lc(tsql.tsql_name(a.attname)) = tsql.lc(c)
 		AND a.attnum > 0 AND NOT a.attisdropped LIMIT 1 $$;
 
 CREATE OR REPLACE FUNCTION tsql.object_name(id int) RETURNS text LANGUAGE sql STABLE AS $$
-	SELECT coalesce((SELECT relname::text FROM pg_class WHERE oid = id::oid), (SELECT name FROM tsql.modules WHERE object_id = id)) $$;
+	SELECT coalesce((SELECT tsql.tsql_name(relname) FROM pg_class WHERE oid = id::oid), (SELECT name FROM tsql.modules WHERE object_id = id)) $$;
 
 -- Conversions with T-SQL rules.
 CREATE OR REPLACE FUNCTION tsql.to_bit(v numeric) RETURNS smallint LANGUAGE sql IMMUTABLE AS $$ SELECT CASE WHEN v IS NULL THEN NULL WHEN v <> 0 THEN 1::smallint ELSE 0::smallint END $$;
@@ -199,7 +208,7 @@ CREATE OR REPLACE FUNCTION tsql.str(v float8, len int DEFAULT 10, decimals int D
 
 -- Catalog views in the shape of SQL Server's.
 CREATE OR REPLACE VIEW sys.objects AS
-	SELECT c.oid::int AS object_id, c.relname::text AS name, 1 AS schema_id, 0 AS parent_object_id,
+	SELECT c.oid::int AS object_id, tsql.tsql_name(c.relname) AS name, 1 AS schema_id, 0 AS parent_object_id,
 		CASE c.relkind WHEN 'v' THEN 'V ' ELSE 'U ' END::char(2) AS type,
 		CASE c.relkind WHEN 'v' THEN 'VIEW' ELSE 'USER_TABLE' END::text AS type_desc,
 		localtimestamp AS create_date, localtimestamp AS modify_date, 0::smallint AS is_ms_shipped
@@ -218,7 +227,7 @@ CREATE OR REPLACE VIEW sys.triggers AS
 CREATE OR REPLACE VIEW sys.sql_modules AS SELECT object_id, definition FROM tsql.modules;
 
 CREATE OR REPLACE VIEW sys.columns AS
-	SELECT a.attrelid::int AS object_id, a.attname::text AS name, a.attnum::int AS column_id,
+	SELECT a.attrelid::int AS object_id, tsql.tsql_name(a.attname) AS name, a.attnum::int AS column_id,
 		CASE WHEN a.atttypid = 'uuid'::regtype THEN 36 WHEN a.atttypid IN ('varchar'::regtype, 'text'::regtype) THEN 231
 			WHEN a.atttypid = 'int2'::regtype THEN 104 WHEN a.atttypid = 'int4'::regtype THEN 56 WHEN a.atttypid = 'int8'::regtype THEN 127
 			WHEN a.atttypid = 'numeric'::regtype THEN 106 WHEN a.atttypid = 'timestamp'::regtype THEN 61 WHEN a.atttypid = 'float4'::regtype THEN 59
@@ -230,7 +239,7 @@ CREATE OR REPLACE VIEW sys.columns AS
 	WHERE s.nspname = 'dbo' AND c.relkind IN ('r', 'v', 'p') AND a.attnum > 0 AND NOT a.attisdropped;
 
 CREATE OR REPLACE VIEW sys.indexes AS
-	SELECT i.indrelid::int AS object_id, ic.relname::text AS name, row_number() OVER (PARTITION BY i.indrelid ORDER BY i.indexrelid)::int AS index_id,
+	SELECT i.indrelid::int AS object_id, tsql.tsql_name(ic.relname) AS name, row_number() OVER (PARTITION BY i.indrelid ORDER BY i.indexrelid)::int AS index_id,
 		CASE WHEN i.indisprimary THEN 1 ELSE 2 END::smallint AS type,
 		CASE WHEN i.indisunique THEN 1 ELSE 0 END::smallint AS is_unique,
 		CASE WHEN i.indisprimary THEN 1 ELSE 0 END::smallint AS is_primary_key
@@ -244,13 +253,13 @@ CREATE OR REPLACE VIEW sys.syscolumns AS
 	SELECT object_id AS id, name, column_id AS colid, system_type_id AS xtype, max_length AS length, is_nullable AS isnullable FROM sys.columns;
 
 CREATE OR REPLACE VIEW "INFORMATION_SCHEMA"."TABLES" AS
-	SELECT current_database()::text AS "TABLE_CATALOG", 'dbo'::text AS "TABLE_SCHEMA", c.relname::text AS "TABLE_NAME",
+	SELECT current_database()::text AS "TABLE_CATALOG", 'dbo'::text AS "TABLE_SCHEMA", tsql.tsql_name(c.relname) AS "TABLE_NAME",
 		CASE c.relkind WHEN 'v' THEN 'VIEW' ELSE 'BASE TABLE' END::text AS "TABLE_TYPE"
 	FROM pg_class c JOIN pg_namespace s ON s.oid = c.relnamespace WHERE s.nspname = 'dbo' AND c.relkind IN ('r', 'v', 'p');
 
 CREATE OR REPLACE VIEW "INFORMATION_SCHEMA"."COLUMNS" AS
-	SELECT current_database()::text AS "TABLE_CATALOG", 'dbo'::text AS "TABLE_SCHEMA", c.relname::text AS "TABLE_NAME",
-		a.attname::text AS "COLUMN_NAME", a.attnum::int AS "ORDINAL_POSITION",
+	SELECT current_database()::text AS "TABLE_CATALOG", 'dbo'::text AS "TABLE_SCHEMA", tsql.tsql_name(c.relname) AS "TABLE_NAME",
+		tsql.tsql_name(a.attname) AS "COLUMN_NAME", a.attnum::int AS "ORDINAL_POSITION",
 		CASE WHEN a.attnotnull THEN 'NO' ELSE 'YES' END::text AS "IS_NULLABLE",
 		CASE WHEN a.atttypid = 'uuid'::regtype THEN 'uniqueidentifier' WHEN a.atttypid IN ('varchar'::regtype, 'text'::regtype) THEN 'nvarchar'
 			WHEN a.atttypid = 'int2'::regtype THEN 'bit' WHEN a.atttypid = 'int4'::regtype THEN 'int' WHEN a.atttypid = 'int8'::regtype THEN 'bigint'

@@ -90,7 +90,38 @@ namespace SqlServerStandIn
 		public ColumnDef Find(string name) { ByName.TryGetValue(name, out var c); return c; }
 		public IEnumerable<ColumnDef> KeyColumns() { foreach (var c in Columns) if (c.Key) yield return c; }
 		public string PgName => Quote(Schema) + "." + Quote(Name);
-		public static string Quote(string s) => "\"" + s.Replace("\"", "\"\"") + "\"";
+		public static string Quote(string s) => "\"" + Names.Pg(s).Replace("\"", "\"\"") + "\"";
+	}
+
+	/// <summary>
+	/// PostgreSQL keeps 63 bytes of a name and Greek letters take two: a longer T-SQL name becomes a shorter
+	/// one ending in a hash of the whole name, and tsql.names maps it back.
+	/// </summary>
+	static class Names
+	{
+		public static readonly System.Collections.Concurrent.ConcurrentDictionary<string, string> Long = new System.Collections.Concurrent.ConcurrentDictionary<string, string>();
+		public static string Pg(string name)
+		{
+			if (System.Text.Encoding.UTF8.GetByteCount(name) <= 63) return name;
+			var hash = Convert.ToHexString(System.Security.Cryptography.MD5.HashData(System.Text.Encoding.UTF8.GetBytes(name))).Substring(0, 8).ToLowerInvariant();
+			int n = name.Length;
+			while (System.Text.Encoding.UTF8.GetByteCount(name.Substring(0, n)) > 54) n--;
+			var pg = name.Substring(0, n) + "~" + hash;
+			Long[pg] = name;
+			return pg;
+		}
+
+		/// <summary>Stores the long names met so far, so that the catalog can show them.</summary>
+		public static void Save(NpgsqlConnection conn, NpgsqlTransaction tx)
+		{
+			foreach (var kv in Long)
+				using (var cmd = new NpgsqlCommand("INSERT INTO tsql.names (pg, tsql) VALUES ($1, $2) ON CONFLICT (pg) DO NOTHING", conn, tx))
+				{
+					cmd.Parameters.Add(new NpgsqlParameter { Value = kv.Key });
+					cmd.Parameters.Add(new NpgsqlParameter { Value = kv.Value });
+					cmd.ExecuteNonQuery();
+				}
+		}
 	}
 
 	/// <summary>Snapshot of the catalog; reloaded after DDL (Version changes).</summary>
@@ -101,6 +132,7 @@ namespace SqlServerStandIn
 		public readonly Dictionary<string, TableDef> Tables = new Dictionary<string, TableDef>(StringComparer.OrdinalIgnoreCase); // "schema.name"
 		public readonly Dictionary<uint, TableDef> ByOid = new Dictionary<uint, TableDef>();
 		public readonly Dictionary<string, string> Functions = new Dictionary<string, string>(StringComparer.OrdinalIgnoreCase);
+		public Dictionary<string, string> PgToTsql = new Dictionary<string, string>();
 		public readonly Dictionary<string, string> ColumnNames = new Dictionary<string, string>(StringComparer.OrdinalIgnoreCase);
 
 		public static void Changed() { System.Threading.Interlocked.Increment(ref Version); }
@@ -109,6 +141,12 @@ namespace SqlServerStandIn
 		{
 			Tables.Clear(); ByOid.Clear(); Functions.Clear(); ColumnNames.Clear();
 			int version = Version;
+			var names = new Dictionary<string, string>();
+			using (var cmd = new NpgsqlCommand("SELECT pg, tsql FROM tsql.names", conn, tx))
+			using (var r = cmd.ExecuteReader())
+				while (r.Read()) names[r.GetString(0)] = r.GetString(1);
+			string T(string pg) => names.TryGetValue(pg, out var t) ? t : pg;
+			PgToTsql = names;
 			using (var cmd = new NpgsqlCommand(@"SELECT c.oid, n.nspname, c.relname, c.relkind, a.attnum, a.attname, a.atttypid, a.atttypmod, a.attnotnull, a.attidentity <> '',
 				EXISTS (SELECT 1 FROM pg_index i WHERE i.indrelid = c.oid AND i.indisprimary AND a.attnum = ANY (i.indkey))
 				FROM pg_class c JOIN pg_namespace n ON n.oid = c.relnamespace
@@ -123,13 +161,13 @@ namespace SqlServerStandIn
 					uint oid = (uint)r.GetValue(0);
 					if (t == null || t.Oid != oid)
 					{
-						t = new TableDef { Oid = oid, Schema = r.GetString(1), Name = r.GetString(2), IsView = r.GetChar(3) == 'v' };
+						t = new TableDef { Oid = oid, Schema = r.GetString(1), Name = T(r.GetString(2)), IsView = r.GetChar(3) == 'v' };
 						Tables[t.Schema + "." + t.Name] = t;
 						ByOid[oid] = t;
 					}
 					var c = new ColumnDef
 					{
-						AttNum = r.GetInt16(4), Name = r.GetString(5), Type = TType.FromPg((uint)r.GetValue(6), r.GetInt32(7)),
+						AttNum = r.GetInt16(4), Name = T(r.GetString(5)), Type = TType.FromPg((uint)r.GetValue(6), r.GetInt32(7)),
 						NotNull = r.GetBoolean(8), Identity = r.GetBoolean(9), Key = r.GetBoolean(10)
 					};
 					t.Columns.Add(c);

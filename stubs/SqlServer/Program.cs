@@ -44,7 +44,9 @@ namespace SqlServerStandIn
 					if (line.Trim().Equals("GO", StringComparison.OrdinalIgnoreCase))
 					{
 						s.ClearVariables();
+						int before = sink.Errors;
 						s.ExecuteBatch(batch.ToString());
+						if (sink.Errors > before) Console.Error.WriteLine("  in the batch: " + batch.ToString().Trim().Split('\n')[0]);
 						batch.Clear();
 					}
 					else batch.Append(line).Append('\n');

@@ -15,6 +15,7 @@ namespace SqlServerStandIn
 		void ExecDdl(string sql)
 		{
 			using (var cmd = new NpgsqlCommand(sql, conn, tx)) cmd.ExecuteNonQuery();
+			if (!Names.Long.IsEmpty) Names.Save(conn, tx);
 		}
 
 		object Scalar(string sql, params object[] args)
@@ -38,6 +39,7 @@ namespace SqlServerStandIn
 
 		void AfterSchemaChange()
 		{
+			if (!Names.Long.IsEmpty) Names.Save(conn, tx);
 			Catalog.Changed();
 			RecreateViews();
 		}
@@ -173,8 +175,8 @@ namespace SqlServerStandIn
 					AfterSchemaChange();
 					break;
 				case CreateIndexStatement ci:
-					if (Scalar("SELECT 1 FROM pg_class c JOIN pg_index i ON i.indexrelid = c.oid WHERE c.relname = $1 AND i.indrelid = $2", ci.Name.Value,
-						(tr.Browse ? Cat : Cat).Find(ci.OnName.SchemaIdentifier?.Value, ci.OnName.BaseIdentifier.Value)?.Oid ?? 0u) != null)
+					if (Scalar("SELECT 1 FROM pg_class c JOIN pg_index i ON i.indexrelid = c.oid WHERE c.relname = $1 AND i.indrelid = $2::bigint::oid", Names.Pg(ci.Name.Value),
+						(long)(Cat.Find(ci.OnName.SchemaIdentifier?.Value, ci.OnName.BaseIdentifier.Value)?.Oid ?? 0u)) != null)
 						throw new SqlError(1913, $"The operation failed because an index or statistics with name '{ci.Name.Value}' already exists on table '{ci.OnName.BaseIdentifier.Value}'.");
 					ExecDdl(tr.CreateIndex(ci));
 					Catalog.Changed();

@@ -528,6 +528,7 @@ namespace SqlServerStandIn
 						attnum = (short)ft.GetProperty("ColumnAttributeNumber", BindingFlags.Instance | BindingFlags.Public | BindingFlags.NonPublic).GetValue(fd);
 					}
 					string name = r.GetName(i);
+					if (Cat.PgToTsql.TryGetValue(name, out var tsqlName) || Names.Long.TryGetValue(name, out tsqlName)) name = tsqlName;
 					var col = new TdsColumn { Name = name, Type = TType.FromPg(typeOid, typmod), Nullable = true, Updatable = 0 };
 					if (name.StartsWith("__col", StringComparison.Ordinal)) col.Name = "";
 					if (name.StartsWith("__hidden_", StringComparison.Ordinal)) { col.Name = name.Substring(9); col.Hidden = true; }

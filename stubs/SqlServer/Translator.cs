@@ -439,6 +439,9 @@ namespace SqlServerStandIn
 		{
 			if (e is ColumnReferenceExpression c) return c.MultiPartIdentifier.Identifiers.Last().Value.ToLowerInvariant();
 			if (e is StringLiteral s) return s.Value.ToLowerInvariant();
+			if (e is IdentifierLiteral il) return il.Value.ToLowerInvariant();
+			if (e != null && e.FirstTokenIndex >= 0)
+				return string.Concat(Enumerable.Range(e.FirstTokenIndex, e.LastTokenIndex - e.FirstTokenIndex + 1).Select(i => e.ScriptTokenStream[i].Text)).Trim().ToLowerInvariant();
 			throw new TranslateException(155, "Invalid datepart.");
 		}
 
