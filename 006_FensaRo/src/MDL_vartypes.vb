@@ -160,7 +160,7 @@ Public Class MDL_vartypes : Implements IDisposable
             yy = Convert.ToString(Year(Ημερομηνία))
             ' Month and day are zero-padded to two digits, so month 3 becomes "03".
             mm = Right("0" & Convert.ToString(Month(Ημερομηνία)), 2)
-            dd = Right("0" & Convert.ToString(Day(Ημερομηνία)), 2)
+            dd = Right("0" & Convert.ToString(DateAndTime.Day(Ημερομηνία)), 2)
 
             Return String.Format("CONVERT(DATETIME, '{0}-{1}-{2}', 102)", yy, mm, dd)
 
@@ -178,7 +178,7 @@ Public Class MDL_vartypes : Implements IDisposable
 
             yy = Convert.ToString(Year(ΗμερομηνίαΩρα))
             mm = Right("0" & Convert.ToString(Month(ΗμερομηνίαΩρα)), 2)
-            dd = Right("0" & Convert.ToString(Day(ΗμερομηνίαΩρα)), 2)
+            dd = Right("0" & Convert.ToString(DateAndTime.Day(ΗμερομηνίαΩρα)), 2)
             hh = Right("0" & Convert.ToString(Hour(ΗμερομηνίαΩρα)), 2)
             mi = Right("0" & Convert.ToString(Minute(ΗμερομηνίαΩρα)), 2)
 
@@ -200,7 +200,7 @@ Public Class MDL_vartypes : Implements IDisposable
 
             yy = Convert.ToString(Year(Ημερομηνία))
             mm = Right("0" & Convert.ToString(Month(Ημερομηνία)), 2)
-            dd = Right("0" & Convert.ToString(Day(Ημερομηνία)), 2)
+            dd = Right("0" & Convert.ToString(DateAndTime.Day(Ημερομηνία)), 2)
             hh = Right("0" & Convert.ToString(Hour(Ημερομηνία)), 2)
             mi = Right("0" & Convert.ToString(Minute(Ημερομηνία)), 2)
             ss = Right("0" & Convert.ToString(Second(Ημερομηνία)), 2)

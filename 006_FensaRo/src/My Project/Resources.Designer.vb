@@ -1,0 +1,70 @@
+Option Strict On
+Option Explicit On
+
+Namespace My.Resources
+
+    '<summary>
+    '  A strongly-typed resource class, for looking up localized strings, etc.
+    '</summary>
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Resources.Tools.StronglyTypedResourceBuilder", "4.0.0.0"),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute(),  _
+     Global.Microsoft.VisualBasic.HideModuleNameAttribute()>  _
+    Friend Module Resources
+
+        Private resourceMan As Global.System.Resources.ResourceManager
+
+        Private resourceCulture As Global.System.Globalization.CultureInfo
+
+        <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
+        Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                If Object.ReferenceEquals(resourceMan, Nothing) Then
+                    Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("FensaRo.Resources", GetType(Resources).Assembly)
+                    resourceMan = temp
+                End If
+                Return resourceMan
+            End Get
+        End Property
+
+        <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
+        Friend Property Culture() As Global.System.Globalization.CultureInfo
+            Get
+                Return resourceCulture
+            End Get
+            Set
+                resourceCulture = value
+            End Set
+        End Property
+
+        Friend ReadOnly Property ΕκτύπωσηΑγοΠωλXReportSQL() As String
+            Get
+                Return ResourceManager.GetString("ΕκτύπωσηΑγοΠωλXReportSQL", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property ΕκτύπωσηΑγοΠωλXReportSQLΑνάλυσηΦΠΑ() As String
+            Get
+                Return ResourceManager.GetString("ΕκτύπωσηΑγοΠωλXReportSQLΑνάλυσηΦΠΑ", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property ΕκτύπωσηΕισπΠληρXReportSQL() As String
+            Get
+                Return ResourceManager.GetString("ΕκτύπωσηΕισπΠληρXReportSQL", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property ΕκτύπωσηΑπογραφέςXReportSQL() As String
+            Get
+                Return ResourceManager.GetString("ΕκτύπωσηΑπογραφέςXReportSQL", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property RepX_SynalKin() As String
+            Get
+                Return ResourceManager.GetString("RepX_SynalKin", resourceCulture)
+            End Get
+        End Property
+    End Module
+End Namespace
