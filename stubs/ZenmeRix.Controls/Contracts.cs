@@ -90,3 +90,10 @@ namespace DevExpress.ZenmeRix.Controls.XtraEditors.Designer.Utils { class Namesp
 namespace DevExpress.ZenmeRix.Controls.XtraEditors.FilterEditor { class NamespacePlaceholder { } }
 namespace DevExpress.ZenmeRix.Controls.XtraEditors.Mask { class NamespacePlaceholder { } }
 namespace DevExpress.ZenmeRix.Controls.XtraEditors.Repository.EditorPainters { class NamespacePlaceholder { } }
+namespace DevExpress.ZenmeRix.Controls.Utils.Commands {
+	public interface ICommandAwarvalteVel<TCommandId> where TCommandId : struct { }
+}
+namespace DevExpress.ZenmeRix.Controls.XtraTab { class NamespacePlaceholder { } }
+namespace DevExpress.ZenmeRix.Controls.XtraTab.ViewInfo { class NamespacePlaceholder { } }
+namespace DevExpress.ZenmeRix.Controls.Sparkline { class NamespacePlaceholder { } }
+namespace DevExpress.ZenmeRix.Controls.Native { class NamespacePlaceholder { } }

@@ -69,9 +69,16 @@ namespace DevExpress.ZenmeRix.Controls.Utils.About {
 	}
 }
 namespace DevExpress.ZenmeRix.Controls.Utils.Serializing {
+	public enum XtraSerializationVisibility { Hidden, Visible, Content, Collection, Reference, SimpleCollection, NameCollection }
+	[Flags]
+	public enum XtraSerializationFlags { None = 0, DefaultValue = 1, Cloneable = 2, AutoScaleX = 4, AutoScaleY = 8 }
 	[AttributeUsage(AttributeTargets.Property)]
 	public class XtraSerializablePropertyAttribute : Attribute {
-		public XtraSerializablePropertyAttribute() { }
+		public XtraSerializablePropertyAttribute() : this(XtraSerializationVisibility.Visible) { }
+		public XtraSerializablePropertyAttribute(XtraSerializationVisibility visibility) : this(visibility, XtraSerializationFlags.None) { }
+		public XtraSerializablePropertyAttribute(XtraSerializationVisibility visibility, XtraSerializationFlags flags) { Visibility = visibility; Flags = flags; }
+		public XtraSerializationVisibility Visibility { get; private set; }
+		public XtraSerializationFlags Flags { get; private set; }
 	}
 }
 namespace DevExpress.ZenmeRix.Controls.Utils.Accessibility {
