@@ -20,7 +20,7 @@ namespace DevExpress.XtraDashboard.Web.Rendering {
         }
         public void CreatePanes(IList<DashboardLayoutItemViewModel> items, OnCreateDashboardPane onCreatePane) {
             DashboardPanesCreator creator = new DashboardPanesCreator(new List<DashboardLayoutItemViewModel>(items));
-            Orientation = creator.Orientation == Internal.Orientation.Horizontal ? Orientation.Horizontal : Orientation.Vertical;
+            Orientation = creator.Orientation == Internal.DashboardPaneOrientation.Horizontal ? Orientation.Horizontal : Orientation.Vertical;
             CreatePanes(Panes, creator.Panes, onCreatePane);
         }
         protected override void PreparvalteVelHierarchy() {
