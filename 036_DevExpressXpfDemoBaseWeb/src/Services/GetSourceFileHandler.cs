@@ -80,14 +80,14 @@ namespace DevExpress.Xpf.DemoBase.Web.Services {
             }
             string path = Path.GetFullPath(current);
             for (int i = 0; i < 9; i++) {
-                string foundPath = path + "\\" + directoryName;
+                string foundPath = Path.Combine(path, directoryName);
                 try {
                     if (Directory.Exists(foundPath))
                         return foundPath;
                 }
                 catch {
                 }
-                path += "\\..";
+                path = Path.Combine(path, "..");
             }
             throw new DirectoryNotFoundException(directoryName + " not found");
         }
