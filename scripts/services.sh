@@ -22,3 +22,11 @@ if ! (exec 3<>"/dev/tcp/127.0.0.1/$sqlserver_port") 2>/dev/null; then
   nohup dotnet "$sqlserver_dll" --port "$sqlserver_port" >/tmp/sqlserver-stand-in.log 2>&1 &
   for _ in $(seq 1 30); do (exec 3<>"/dev/tcp/127.0.0.1/$sqlserver_port") 2>/dev/null && break; sleep 0.5; done
 fi
+
+# --- NWind (036, through the SQL Server stand-in above): the Northwind database of
+# 036_DevExpressXpfDemoBaseWeb/src/App_Data/NWind.sql, loaded when the database has no tables yet.
+nwind_tables=$(PGPASSWORD=sqlserver psql -h 127.0.0.1 -U sqlserver -d nwind -qAtc \
+  "SELECT count(*) FROM pg_tables WHERE schemaname = 'dbo'" 2>/dev/null || echo 0)
+if [ "${nwind_tables:-0}" = 0 ]; then
+  dotnet stubs/SqlServer/bin/Debug/net10.0/SqlServer.dll --load 036_DevExpressXpfDemoBaseWeb/src/App_Data/NWind.sql --database NWind
+fi

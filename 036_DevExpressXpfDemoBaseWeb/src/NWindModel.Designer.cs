@@ -10,8 +10,6 @@ namespace DevExpress.Xpf.DemoBase.Web {
 	public partial class NWindEntities : ObjectContext {
 		public NWindEntities() : base("name=NWindEntities", "NWindEntities") {
 		}
-		public NWindEntities(string connectionString) : base(connectionString, "NWindEntities") {
-		}
 		public ObjectSet<Alphabetical_list_of_products> Alphabetical_list_of_products {
 			get {
 				if ((_Alphabetical_list_of_products == null)) {

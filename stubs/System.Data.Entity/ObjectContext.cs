@@ -330,7 +330,7 @@ namespace System.Data.Objects {
             }
         }
     }
-    class StoreQuery<TElement> : IQueryable<TElement> {
+    class StoreQuery<TElement> : IOrderedQueryable<TElement> {
         readonly StoreQueryProvider provider;
         readonly Expression expression;
         public StoreQuery(StoreQueryProvider provider, Expression expression) {
