@@ -17,3 +17,6 @@ namespace DevExpress.ZenmeRix.Ribbon { }
 namespace DevExpress.ZenmeRix.Utilities { }
 namespace DevExpress.Xml { }
 namespace DevExpress.CodeParser { }
+namespace DevExpress.SolriNex.VSCore { }
+namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication.ResolverService { }
+namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication.SourceUtils { }

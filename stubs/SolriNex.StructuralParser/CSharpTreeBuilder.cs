@@ -333,8 +333,16 @@ namespace DevExpress.SolriNex.StructuralParser {
 		void AddStatement(LanguageElement parent, StatementSyntax statement) {
 			LocalDeclarationStatementSyntax local = statement as LocalDeclarationStatementSyntax;
 			if (local != null) {
-				foreach (VariableDeclaratorSyntax variable in local.Declaration.Variables)
-					parent.AddNode(BuildLocal(local.Declaration.Type, variable, local.IsConst));
+				Variable previous = null;
+				foreach (VariableDeclaratorSyntax variable in local.Declaration.Variables) {
+					Variable current = BuildLocal(local.Declaration.Type, variable, local.IsConst);
+					if (previous != null) {
+						previous.SetNextVariable(current);
+						current.SetPreviousVariable(previous);
+					}
+					parent.AddNode(current);
+					previous = current;
+				}
 				return;
 			}
 			LanguageElement element = BuildStatement(statement);
@@ -342,7 +350,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 				parent.AddNode(element);
 		}
 		Variable BuildLocal(TypeSyntax type, VariableDeclaratorSyntax variable, bool isConst) {
-			Variable result = variable.Initializer == null ? new Variable(variable.Identifier.Text) : new InitializedVariable(variable.Identifier.Text);
+			Variable result = variable.Initializer == null ? new Variable(variable.Identifier.Text) : type.IsVar ? new ImplicitVariable() { Name = variable.Identifier.Text } : new InitializedVariable(variable.Identifier.Text);
 			Place(result, variable);
 			result.SetNameRange(RangeOf(variable.Identifier));
 			result.IsConst = isConst;
@@ -363,6 +371,10 @@ namespace DevExpress.SolriNex.StructuralParser {
 			} else if (body != null)
 				AddStatement(owner, body);
 		}
+		static Expression Tag(Expression expression, string part) {
+			expression.Text = part;
+			return expression;
+		}
 		Statement NewStatement(LanguageElementType type, string name, SyntaxNode node) {
 			return Place(new Statement(type, name), node);
 		}
@@ -370,7 +382,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		LanguageElement BuildStatement(StatementSyntax statement) {
 			switch (statement.Kind()) {
 				case SyntaxKind.Block: {
-					Statement result = NewStatement(LanguageElementType.Block, string.Empty, statement);
+					Statement result = Place(new Block(), statement);
 					AddEmbedded(result, statement);
 					return result;
 				}
@@ -382,17 +394,20 @@ namespace DevExpress.SolriNex.StructuralParser {
 						result.AssignmentOperator = AssignmentOperatorOf(assignment.Kind());
 						return result;
 					}
-					Statement call = NewStatement(LanguageElementType.ExpressionStatement, string.Empty, statement);
-					call.AddDetailNode(BuildExpression(expression));
+					Expression built = BuildExpression(expression);
+					Statement call = built is MethodCallExpression && !(built is ObjectCreationExpression) ? Place(new MethodCall((MethodCallExpression)built), statement) : NewStatement(LanguageElementType.ExpressionStatement, string.Empty, statement);
+					if (call.DetailNodeCount == 0)
+						call.AddDetailNode(built);
 					return call;
 				}
 				case SyntaxKind.IfStatement: {
 					IfStatementSyntax ifStatement = (IfStatementSyntax)statement;
-					Statement result = NewStatement(ifStatement.Else == null ? LanguageElementType.IfStatement : LanguageElementType.IfElseStatement, "if", statement);
+					If result = Place(new If(), statement);
+					if (ifStatement.Else != null) result.SetElementType(LanguageElementType.IfElseStatement);
 					result.AddDetailNode(BuildExpression(ifStatement.Condition));
 					AddEmbedded(result, ifStatement.Statement);
 					if (ifStatement.Else != null) {
-						Statement elseStatement = NewStatement(LanguageElementType.ElseStatement, "else", ifStatement.Else);
+						Statement elseStatement = Place(new Else(), ifStatement.Else);
 						if (ifStatement.Else.Statement is IfStatementSyntax)
 							elseStatement.SetElementType(LanguageElementType.IfElseIfStatement);
 						AddEmbedded(elseStatement, ifStatement.Else.Statement);
@@ -402,22 +417,22 @@ namespace DevExpress.SolriNex.StructuralParser {
 				}
 				case SyntaxKind.ForStatement: {
 					ForStatementSyntax forStatement = (ForStatementSyntax)statement;
-					Statement result = NewStatement(LanguageElementType.ForStatement, "for", statement);
+					Statement result = Place(new For(), statement);
 					if (forStatement.Declaration != null)
 						foreach (VariableDeclaratorSyntax variable in forStatement.Declaration.Variables)
 							result.AddDetailNode(BuildLocal(forStatement.Declaration.Type, variable, false));
 					foreach (ExpressionSyntax initializer in forStatement.Initializers)
-						result.AddDetailNode(BuildExpression(initializer));
+						result.AddDetailNode(Tag(BuildExpression(initializer), "init"));
 					if (forStatement.Condition != null)
-						result.AddDetailNode(BuildExpression(forStatement.Condition));
+						result.AddDetailNode(Tag(BuildExpression(forStatement.Condition), "condition"));
 					foreach (ExpressionSyntax incrementor in forStatement.Incrementors)
-						result.AddDetailNode(BuildExpression(incrementor));
+						result.AddDetailNode(Tag(BuildExpression(incrementor), "iteration"));
 					AddEmbedded(result, forStatement.Statement);
 					return result;
 				}
 				case SyntaxKind.ForEachStatement: {
 					ForEachStatementSyntax forEach = (ForEachStatementSyntax)statement;
-					Statement result = NewStatement(LanguageElementType.ForEachStatement, "foreach", statement);
+					Statement result = Place(new ForEach(), statement);
 					Variable variable = Place(new Variable(forEach.Identifier.Text), forEach.Identifier.Parent);
 					variable.SetRange(RangeOf(forEach.Identifier));
 					variable.IsImplicitlyTyped = forEach.Type.IsVar;
@@ -430,34 +445,34 @@ namespace DevExpress.SolriNex.StructuralParser {
 				}
 				case SyntaxKind.WhileStatement: {
 					WhileStatementSyntax whileStatement = (WhileStatementSyntax)statement;
-					Statement result = NewStatement(LanguageElementType.While, "while", statement);
+					Statement result = Place(new While(), statement);
 					result.AddDetailNode(BuildExpression(whileStatement.Condition));
 					AddEmbedded(result, whileStatement.Statement);
 					return result;
 				}
 				case SyntaxKind.DoStatement: {
 					DoStatementSyntax doStatement = (DoStatementSyntax)statement;
-					Statement result = NewStatement(LanguageElementType.DoStatement, "do", statement);
+					Statement result = Place(new Do(), statement);
 					result.AddDetailNode(BuildExpression(doStatement.Condition));
 					AddEmbedded(result, doStatement.Statement);
 					return result;
 				}
 				case SyntaxKind.ReturnStatement: {
-					Statement result = NewStatement(LanguageElementType.ReturnStatement, "return", statement);
+					Statement result = Place(new Return(), statement);
 					ExpressionSyntax expression = ((ReturnStatementSyntax)statement).Expression;
 					if (expression != null)
 						result.AddDetailNode(BuildExpression(expression));
 					return result;
 				}
 				case SyntaxKind.ThrowStatement: {
-					Statement result = NewStatement(LanguageElementType.ThrowStatement, "throw", statement);
+					Statement result = Place(new Throw(), statement);
 					ExpressionSyntax expression = ((ThrowStatementSyntax)statement).Expression;
 					if (expression != null)
 						result.AddDetailNode(BuildExpression(expression));
 					return result;
 				}
-				case SyntaxKind.BreakStatement: return NewStatement(LanguageElementType.Break, "break", statement);
-				case SyntaxKind.ContinueStatement: return NewStatement(LanguageElementType.Continue, "continue", statement);
+				case SyntaxKind.BreakStatement: return Place(new Break(), statement);
+				case SyntaxKind.ContinueStatement: return Place(new Continue(), statement);
 				case SyntaxKind.YieldReturnStatement: {
 					Statement result = NewStatement(LanguageElementType.Yield, "yield", statement);
 					result.AddDetailNode(BuildExpression(((YieldStatementSyntax)statement).Expression));
@@ -466,12 +481,12 @@ namespace DevExpress.SolriNex.StructuralParser {
 				case SyntaxKind.YieldBreakStatement: return NewStatement(LanguageElementType.YieldBreak, "yield", statement);
 				case SyntaxKind.SwitchStatement: {
 					SwitchStatementSyntax switchStatement = (SwitchStatementSyntax)statement;
-					Statement result = NewStatement(LanguageElementType.Switch, "switch", statement);
+					Statement result = Place(new Switch(), statement);
 					result.AddDetailNode(BuildExpression(switchStatement.Expression));
 					foreach (SwitchSectionSyntax section in switchStatement.Sections) {
-						Statement caseStatement = NewStatement(LanguageElementType.CaseStatement, "case", section);
+						Statement caseStatement = Place(new Case(), section);
 						foreach (SwitchLabelSyntax label in section.Labels) {
-							Statement clause = NewStatement(LanguageElementType.CaseClause, label.Keyword.Text, label);
+							Statement clause = Place(new CaseClause(label.Keyword.Text), label);
 							CaseSwitchLabelSyntax caseLabel = label as CaseSwitchLabelSyntax;
 							if (caseLabel != null)
 								clause.AddDetailNode(BuildExpression(caseLabel.Value));
@@ -485,21 +500,21 @@ namespace DevExpress.SolriNex.StructuralParser {
 				}
 				case SyntaxKind.TryStatement: {
 					TryStatementSyntax tryStatement = (TryStatementSyntax)statement;
-					Statement result = NewStatement(LanguageElementType.TryStatement, "try", statement);
+					Statement result = Place(new Try(), statement);
 					AddEmbedded(result, tryStatement.Block);
 					// catch and finally blocks follow the try as its siblings, as the tree model has them
 					foreach (CatchClauseSyntax catchClause in tryStatement.Catches) {
-						Statement catchStatement = NewStatement(LanguageElementType.CatchStatement, "catch", catchClause);
+						Statement catchStatement = Place(new Catch(), catchClause);
 						if (catchClause.Declaration != null) {
-							Statement clause = NewStatement(LanguageElementType.CatchClause, catchClause.Declaration.Identifier.Text, catchClause.Declaration);
-							clause.AddDetailNode(BuildType(catchClause.Declaration.Type));
-							catchStatement.AddDetailNode(clause);
+							Variable exception = Place(new Variable(catchClause.Declaration.Identifier.Text), catchClause.Declaration);
+							exception.MemberTypeReference = BuildType(catchClause.Declaration.Type);
+							catchStatement.AddDetailNode(exception);
 						}
 						AddEmbedded(catchStatement, catchClause.Block);
 						result.AddNode(catchStatement);
 					}
 					if (tryStatement.Finally != null) {
-						Statement finallyStatement = NewStatement(LanguageElementType.Statement, "finally", tryStatement.Finally);
+						Statement finallyStatement = Place(new Finally(), tryStatement.Finally);
 						AddEmbedded(finallyStatement, tryStatement.Finally.Block);
 						result.AddNode(finallyStatement);
 					}
@@ -507,7 +522,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 				}
 				case SyntaxKind.UsingStatement: {
 					UsingStatementSyntax usingStatement = (UsingStatementSyntax)statement;
-					Statement result = NewStatement(LanguageElementType.Using, "using", statement);
+					Statement result = Place(new UsingStatement(), statement);
 					if (usingStatement.Declaration != null)
 						foreach (VariableDeclaratorSyntax variable in usingStatement.Declaration.Variables)
 							result.AddDetailNode(BuildLocal(usingStatement.Declaration.Type, variable, false));
@@ -518,7 +533,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 				}
 				case SyntaxKind.LockStatement: {
 					LockStatementSyntax lockStatement = (LockStatementSyntax)statement;
-					Statement result = NewStatement(LanguageElementType.Lock, "lock", statement);
+					Statement result = Place(new Lock(), statement);
 					result.AddDetailNode(BuildExpression(lockStatement.Expression));
 					AddEmbedded(result, lockStatement.Statement);
 					return result;
@@ -526,13 +541,13 @@ namespace DevExpress.SolriNex.StructuralParser {
 				case SyntaxKind.CheckedStatement:
 				case SyntaxKind.UncheckedStatement:
 				case SyntaxKind.UnsafeStatement: {
-					Statement result = NewStatement(statement.Kind() == SyntaxKind.CheckedStatement ? LanguageElementType.CheckedStatement :
-						statement.Kind() == SyntaxKind.UncheckedStatement ? LanguageElementType.UncheckedStatement : LanguageElementType.UnsafeStatement, string.Empty, statement);
+					Statement result = Place(statement.Kind() == SyntaxKind.CheckedStatement ? new CheckedStatement() :
+						statement.Kind() == SyntaxKind.UncheckedStatement ? (Statement)new UncheckedStatement() : new UnsafeStatement(), statement);
 					CheckedStatementSyntax checkedStatement = statement as CheckedStatementSyntax;
 					AddEmbedded(result, checkedStatement != null ? checkedStatement.Block : ((UnsafeStatementSyntax)statement).Block);
 					return result;
 				}
-				case SyntaxKind.EmptyStatement: return null;
+				case SyntaxKind.EmptyStatement: return Place(new EmptyStatement(), statement);
 			}
 			return NewStatement(LanguageElementType.Statement, statement.ToString(), statement);
 		}
@@ -665,6 +680,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 					return BuildBinary(binary);
 				case AssignmentExpressionSyntax assignment:
 					return new AssignmentExpression(BuildExpression(assignment.Left), AssignmentOperatorOf(assignment.Kind()), BuildExpression(assignment.Right));
+				case PrefixUnaryExpressionSyntax prefix when prefix.IsKind(SyntaxKind.LogicalNotExpression):
+					return new LogicalInversion(BuildExpression(prefix.Operand));
 				case PrefixUnaryExpressionSyntax prefix:
 					return new UnaryOperatorExpression(LanguageElementType.PrefixUnaryOperatorExpression, UnaryOperatorOf(prefix.Kind()), BuildExpression(prefix.Operand)) { Name = prefix.OperatorToken.Text };
 				case PostfixUnaryExpressionSyntax postfix:
@@ -677,7 +694,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 					return result;
 				}
 				case ElementAccessExpressionSyntax elementAccess: {
-					Expression result = new Expression(LanguageElementType.IndexerExpression);
+					Expression result = new IndexerExpression();
 					result.AddDetailNode(BuildExpression(elementAccess.Expression));
 					foreach (ArgumentSyntax argument in elementAccess.ArgumentList.Arguments)
 						result.AddDetailNode(BuildArgument(argument));
@@ -735,9 +752,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 			Expression value = BuildExpression(argument.Expression);
 			if (argument.RefKindKeyword.IsKind(SyntaxKind.None))
 				return value;
-			Expression result = Place(new Expression(LanguageElementType.MethodArgument, argument.RefKindKeyword.Text), argument);
-			result.AddDetailNode(value);
-			return result;
+			ArgumentDirection direction = argument.RefKindKeyword.IsKind(SyntaxKind.OutKeyword) ? ArgumentDirection.Out : argument.RefKindKeyword.IsKind(SyntaxKind.RefKeyword) ? ArgumentDirection.Ref : ArgumentDirection.In;
+			return Place(new ArgumentDirectionExpression(direction, value), argument);
 		}
 		Expression BuildInitializer(InitializerExpressionSyntax initializer) {
 			Expression result = Place(new Expression(LanguageElementType.ArrayInitializationListExpression), initializer);

@@ -226,13 +226,20 @@ namespace DevExpress.SolriNex.StructuralParser {
 				}
 				case LanguageElementType.ForStatement: {
 					List<string> parts = new List<string>();
+					List<string> conditions = new List<string>(), iterations = new List<string>();
 					foreach (LanguageElement detail in statement.DetailNodes) {
 						Variable variable = detail as Variable;
-						parts.Add(variable != null ? (variable.IsImplicitlyTyped || variable.MemberTypeReference == null ? "var" : TypeName(variable.MemberTypeReference)) + " " + variable.Name +
-							(variable.Expression != null ? " = " + Expr(variable.Expression) : string.Empty) : Expr(detail as Expression));
+						if (variable != null)
+							parts.Add((variable.IsImplicitlyTyped || variable.MemberTypeReference == null ? "var" : TypeName(variable.MemberTypeReference)) + " " + variable.Name +
+								(variable.Expression != null ? " = " + Expr(variable.Expression) : string.Empty));
+						else if (detail.Text == "condition")
+							conditions.Add(Expr(detail as Expression));
+						else if (detail.Text == "iteration")
+							iterations.Add(Expr(detail as Expression));
+						else
+							parts.Add(Expr(detail as Expression));
 					}
-					while (parts.Count < 3) parts.Add(string.Empty);
-					Line("for (" + parts[0] + "; " + parts[1] + "; " + string.Join(", ", parts.GetRange(2, parts.Count - 2)) + ")");
+					Line("for (" + string.Join(", ", parts) + "; " + string.Join(string.Empty, conditions) + "; " + string.Join(", ", iterations) + ")");
 					Embedded(statement);
 					return;
 				}
@@ -275,8 +282,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 					Embedded(statement);
 					foreach (LanguageElement node in statement.Nodes) {
 						if (node.ElementType == LanguageElementType.CatchStatement) {
-							LanguageElement clause = node.DetailNodeCount > 0 ? (LanguageElement)node.DetailNodes[0] : null;
-							Line(clause == null ? "catch" : "catch (" + Expr(Detail(clause, 0)) + (string.IsNullOrEmpty(clause.Name) ? string.Empty : " " + clause.Name) + ")");
+							BaseVariable exception = ((Catch)node).ExceptionVariable;
+							Line(exception == null ? "catch" : "catch (" + TypeName(exception.MemberTypeReference) + (string.IsNullOrEmpty(exception.Name) ? string.Empty : " " + exception.Name) + ")");
 							Embedded((Statement)node);
 						} else if (node.Name == "finally") {
 							Line("finally");

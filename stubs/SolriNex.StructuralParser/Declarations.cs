@@ -4,6 +4,7 @@ using System.Collections;
 using System.Collections.Generic;
 
 namespace DevExpress.SolriNex.StructuralParser {
+	[Serializable]
 	public class Namespace : CodeElement, INamespaceElement {
 		public Namespace() : base(LanguageElementType.Namespace, string.Empty) { }
 		public Namespace(string name) : base(LanguageElementType.Namespace, name) { }
@@ -31,6 +32,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		}
 	}
 
+	[Serializable]
 	public class TypeDeclaration : AccessSpecifiedElement, ITypeElement {
 		public TypeDeclaration() : base(LanguageElementType.TypeDeclaration, string.Empty) { }
 		public TypeDeclaration(string name) : base(LanguageElementType.TypeDeclaration, name) { }
@@ -52,13 +54,6 @@ namespace DevExpress.SolriNex.StructuralParser {
 			ancestor.Parent = this;
 			SecondaryAncestorTypes.Add(ancestor);
 		}
-		public List<TypeParameter> TypeParameters { get; } = new List<TypeParameter>();
-		public void AddTypeParameter(TypeParameter typeParameter) {
-			if (typeParameter == null) return;
-			typeParameter.Parent = this;
-			TypeParameters.Add(typeParameter);
-		}
-		public bool IsGeneric { get { return TypeParameters.Count > 0; } }
 		public IEnumerable<Member> Members {
 			get {
 				foreach (object node in Nodes)
@@ -105,8 +100,6 @@ namespace DevExpress.SolriNex.StructuralParser {
 				PrimaryAncestorType = (TypeReferenceExpression)type.PrimaryAncestorType.Clone(options);
 			foreach (TypeReferenceExpression ancestor in type.SecondaryAncestorTypes)
 				AddSecondaryAncestor((TypeReferenceExpression)ancestor.Clone(options));
-			foreach (TypeParameter typeParameter in type.TypeParameters)
-				AddTypeParameter((TypeParameter)typeParameter.Clone(options));
 		}
 		ITypeReferenceExpression ITypeElement.PrimaryAncestorType { get { return PrimaryAncestorType; } }
 		ITypeReferenceExpressionCollection ITypeElement.SecondaryAncestorTypes { get { return new ElementCollection<ITypeReferenceExpression>(SecondaryAncestorTypes); } }
@@ -122,22 +115,27 @@ namespace DevExpress.SolriNex.StructuralParser {
 		ITypeParameterCollection IGenericElement.TypeParameters { get { return new ElementCollection<ITypeParameter>(TypeParameters); } }
 		IGenericElement IGenericElement.GenericTemplate { get { return null; } }
 	}
+	[Serializable]
 	public class Class : TypeDeclaration, IClassElement {
 		public Class() : base(LanguageElementType.Class, string.Empty) { }
 		public Class(string name) : base(LanguageElementType.Class, name) { }
 	}
+	[Serializable]
 	public class Struct : TypeDeclaration, IStructElement {
 		public Struct() : base(LanguageElementType.Struct, string.Empty) { }
 		public Struct(string name) : base(LanguageElementType.Struct, name) { }
 	}
+	[Serializable]
 	public class Interface : TypeDeclaration, IInterfaceElement {
 		public Interface() : base(LanguageElementType.Interface, string.Empty) { }
 		public Interface(string name) : base(LanguageElementType.Interface, name) { }
 	}
+	[Serializable]
 	public class Enumeration : TypeDeclaration, IEnumerationElement {
 		public Enumeration() : base(LanguageElementType.EnumDeclaration, string.Empty) { }
 		public Enumeration(string name) : base(LanguageElementType.EnumDeclaration, name) { }
 	}
+	[Serializable]
 	public class DelegateDefinition : TypeDeclaration, IDelegateElement {
 		public DelegateDefinition() : base(LanguageElementType.Delegate, string.Empty) { }
 		public DelegateDefinition(string name) : base(LanguageElementType.Delegate, name) { }
@@ -145,6 +143,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		IParameterElementCollection IWithParameters.Parameters { get { return new ElementCollection<IParameterElement>(Parameters); } }
 	}
 
+	[Serializable]
 	public class TypeParameter : TypeDeclaration, ITypeParameter {
 		public TypeParameter() : base(LanguageElementType.TypeParameter, string.Empty) { }
 		public TypeParameter(string name) : base(LanguageElementType.TypeParameter, name) { }
@@ -158,10 +157,12 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public override string FullName { get { return Name; } }
 		ITypeParameterConstraintCollection ITypeParameter.Constraints { get { return new ElementCollection<ITypeParameterConstraint>(Constraints); } }
 	}
+	[Serializable]
 	public class TypeParameterConstraint : CodeElement, ITypeParameterConstraint {
 		public TypeParameterConstraint() { }
 		public TypeParameterConstraint(LanguageElementType elementType, string name) : base(elementType, name) { }
 	}
+	[Serializable]
 	public class NamedTypeParameterConstraint : TypeParameterConstraint, INamedTypeParameterConstraint {
 		public NamedTypeParameterConstraint() : base(LanguageElementType.NamedTypeParameterConstraint, string.Empty) { }
 		public NamedTypeParameterConstraint(TypeReferenceExpression type) : base(LanguageElementType.NamedTypeParameterConstraint, type == null ? string.Empty : type.Name) {
@@ -172,6 +173,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		ITypeReferenceExpression INamedTypeParameterConstraint.TypeReference { get { return TypeReference; } }
 	}
 
+	[Serializable]
 	public class Method : Member, IMethodElement {
 		public Method() : base(LanguageElementType.Method, string.Empty) { }
 		public Method(string name) : base(LanguageElementType.Method, name) { }
@@ -201,20 +203,26 @@ namespace DevExpress.SolriNex.StructuralParser {
 			parameter.Parent = this;
 			Parameters.Insert(index, parameter);
 		}
-		public void AddParameters(IEnumerable<Param> parameters) {
+		public void AddParameters(IEnumerable parameters) {
 			foreach (Param parameter in parameters)
 				AddParameter(parameter);
 		}
 		public void RemoveParameter(Param parameter) { Parameters.Remove(parameter); }
 		public void RemoveParameters() { Parameters.Clear(); }
-		public List<TypeParameter> TypeParameters { get; } = new List<TypeParameter>();
-		public void AddTypeParameter(TypeParameter typeParameter) {
-			if (typeParameter == null) return;
-			typeParameter.Parent = this;
-			TypeParameters.Add(typeParameter);
+		public void RemoveParameters(IEnumerable parameters) {
+			foreach (Param parameter in parameters)
+				Parameters.Remove(parameter);
 		}
-		public bool IsGeneric { get { return TypeParameters.Count > 0; } }
 		public TypeReferenceExpression ReturnType { get { return MemberTypeReference; } }
+		/// <summary>The range of the method's body statements.</summary>
+		public SourceRange BlockCodeRange {
+			get {
+				SourceRange result = SourceRange.Empty;
+				foreach (LanguageElement node in Nodes)
+					result = result.Union(node.Range);
+				return result;
+			}
+		}
 		public override string Signature {
 			get {
 				List<string> types = new List<string>();
@@ -230,8 +238,6 @@ namespace DevExpress.SolriNex.StructuralParser {
 			MethodType = method.MethodType;
 			foreach (Param parameter in method.Parameters)
 				AddParameter((Param)parameter.Clone(options));
-			foreach (TypeParameter typeParameter in method.TypeParameters)
-				AddTypeParameter((TypeParameter)typeParameter.Clone(options));
 		}
 		IParameterElementCollection IWithParameters.Parameters { get { return new ElementCollection<IParameterElement>(Parameters); } }
 		ITypeParameterCollection IGenericElement.TypeParameters { get { return new ElementCollection<ITypeParameter>(TypeParameters); } }
@@ -239,6 +245,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		ITypeReferenceExpression IMethodElement.ReturnType { get { return ReturnType; } }
 	}
 
+	[Serializable]
 	public class Property : Member, IPropertyElement {
 		public Property() : base(LanguageElementType.Property, string.Empty) { }
 		public Property(string name) : base(LanguageElementType.Property, name) { }
@@ -267,6 +274,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		IMethodElement IPropertyElement.Setter { get { return Setter; } }
 	}
 
+	[Serializable]
 	public class Event : Member, IEventElement {
 		public Event() : base(LanguageElementType.Event, string.Empty) { }
 		public Event(string name) : base(LanguageElementType.Event, name) { }
@@ -276,16 +284,28 @@ namespace DevExpress.SolriNex.StructuralParser {
 		IMethodElement IEventElement.RemoveMethod { get { return RemoveMethod; } }
 	}
 
+	[Serializable]
 	public class BaseVariable : Member, IBaseVariable {
 		public BaseVariable() : base(LanguageElementType.Variable, string.Empty) { }
 		public BaseVariable(LanguageElementType elementType, string name) : base(elementType, name) { }
 		public bool IsImplicitlyTyped { get; set; }
 		public bool IsLocal { get { return Parent != null && !(Parent is TypeDeclaration); } }
-		/// <summary>The initial value, if any.</summary>
-		public Expression Expression { get; set; }
+		/// <summary>The initial value, if any (a detail node).</summary>
+		public Expression Expression {
+			get {
+				foreach (object detail in DetailNodes)
+					if (detail is Expression)
+						return (Expression)detail;
+				return null;
+			}
+			set { SetExpression(value); }
+		}
 		public void SetExpression(Expression expression) {
-			Expression = expression;
-			if (expression != null) expression.Parent = this;
+			Expression old = Expression;
+			if (old != null)
+				RemoveDetailNode(old);
+			if (expression != null)
+				AddDetailNode(expression);
 		}
 		public TypeReferenceExpression Type { get { return MemberTypeReference; } }
 		public override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
@@ -293,28 +313,41 @@ namespace DevExpress.SolriNex.StructuralParser {
 			BaseVariable variable = source as BaseVariable;
 			if (variable == null) return;
 			IsImplicitlyTyped = variable.IsImplicitlyTyped;
-			if (variable.Expression != null)
-				SetExpression((Expression)variable.Expression.Clone(options));
 		}
 		IExpression IBaseVariable.Expression { get { return Expression; } }
 		ITypeReferenceExpression IHasType.Type { get { return MemberTypeReference; } }
 	}
+	[Serializable]
 	public class Variable : BaseVariable, ILocalDeclaration, IVariableDeclarationStatement {
+		Variable _PreviousVariable;
+		Variable _NextVariable;
+		/// <summary>The variables declared together with this one (int a, b;) are chained.</summary>
+		public Variable PreviousVariable { get { return _PreviousVariable; } }
+		public Variable NextVariable { get { return _NextVariable; } }
+		public void SetPreviousVariable(Variable variable) { _PreviousVariable = variable; }
+		public void SetNextVariable(Variable variable) { _NextVariable = variable; }
+		public bool IsInDeclarationList { get { return _PreviousVariable != null || _NextVariable != null; } }
+		/// <summary>True for a loop variable of a foreach (its value comes from the iteration).</summary>
+		public bool HasIterationExpression { get { return Parent is ForEach && ((ForEach)Parent).LoopVariable == this; } }
 		public Variable() : base(LanguageElementType.Variable, string.Empty) { }
 		public Variable(string name) : base(LanguageElementType.Variable, name) { }
 		public Variable(string type, string name) : base(LanguageElementType.Variable, name) { MemberType = type; }
 		protected Variable(LanguageElementType elementType, string name) : base(elementType, name) { }
 	}
+	[Serializable]
 	public class InitializedVariable : Variable {
 		public InitializedVariable() : base(LanguageElementType.InitializedVariable, string.Empty) { }
 		public InitializedVariable(string name) : base(LanguageElementType.InitializedVariable, name) { }
 		public InitializedVariable(string type, string name) : base(LanguageElementType.InitializedVariable, name) { MemberType = type; }
+		public InitializedVariable(string type, string name, Expression expression) : this(type, name) { SetExpression(expression); }
 	}
 	/// <summary>A field of a type.</summary>
+	[Serializable]
 	public class Field : BaseVariable, IFieldElement {
 		public Field() : base(LanguageElementType.Field, string.Empty) { }
 		public Field(string name) : base(LanguageElementType.Field, name) { }
 	}
+	[Serializable]
 	public class Param : BaseVariable, IParameterElement, ILocalDeclaration {
 		public Param() : base(LanguageElementType.Param, string.Empty) { }
 		public Param(string name) : base(LanguageElementType.Param, name) { }
@@ -334,6 +367,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		IExpression IParameterElement.DefaultValue { get { return DefaultValue; } }
 	}
 
+	[Serializable]
 	public class Attribute : CodeElement, IAttributeElement {
 		public Attribute() : base(LanguageElementType.Attribute, string.Empty) { }
 		public Attribute(string name) : base(LanguageElementType.Attribute, name) { }
@@ -348,6 +382,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		ITypeReferenceExpression IAttributeElement.Type { get { return new TypeReferenceExpression(Name); } }
 		IExpressionCollection IWithArguments.Args { get { return new ElementCollection<IExpression>(new List<Expression>(Arguments)); } }
 	}
+	[Serializable]
 	public class AttributeSection : CodeElement, IAttributeSectionElement {
 		public AttributeSection() : base(LanguageElementType.Attribute, string.Empty) { }
 	}

@@ -4,15 +4,36 @@ using System.Collections;
 using System.Collections.Generic;
 
 namespace DevExpress.SolriNex.StructuralParser {
-	public enum MethodTypeEnum { Void, Function, Procedure = Void, Constructor, Destructor, Operator }
+	public enum MethodTypeEnum { Void, Function, Procedure = Void, NonVoid = Function, Constructor, Destructor, Operator }
+
+	/// <summary>The type parameter list of a generic type or method (its nodes are the TypeParameters).</summary>
+	[Serializable]
+	public class GenericModifier : LanguageElement {
+		public GenericModifier() : base(LanguageElementType.TypeParameter, string.Empty) { }
+		public GenericModifier(IEnumerable typeParameters) : this() {
+			if (typeParameters != null)
+				foreach (object typeParameter in typeParameters)
+					AddNode(typeParameter is TypeParameter ? (TypeParameter)typeParameter : new TypeParameter(((IElement)typeParameter).Name));
+		}
+		public List<TypeParameter> TypeParameters {
+			get {
+				List<TypeParameter> result = new List<TypeParameter>();
+				foreach (object node in Nodes)
+					result.Add((TypeParameter)node);
+				return result;
+			}
+		}
+	}
 
 	/// <summary>An element with code of its own (statements, members, types).</summary>
+	[Serializable]
 	public class CodeElement : LanguageElement {
 		public CodeElement() { }
 		public CodeElement(LanguageElementType elementType, string name) : base(elementType, name) { }
 	}
 
 	/// <summary>A text fragment that is inserted as it is.</summary>
+	[Serializable]
 	public class SnippetCodeElement : CodeElement {
 		public SnippetCodeElement() { }
 		public SnippetCodeElement(string code) : base(LanguageElementType.Unknown, string.Empty) { Code = code; }
@@ -25,6 +46,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 	}
 
 	/// <summary>A declaration with a visibility and modifiers.</summary>
+	[Serializable]
 	public class AccessSpecifiedElement : CodeElement, IMemberElement {
 		public AccessSpecifiedElement() { }
 		public AccessSpecifiedElement(LanguageElementType elementType, string name) : base(elementType, name) { }
@@ -58,6 +80,21 @@ namespace DevExpress.SolriNex.StructuralParser {
 		}
 		public virtual string Signature { get { return Name; } }
 		public LanguageElementCollection Attributes { get; } = new LanguageElementCollection();
+		GenericModifier _GenericModifier;
+		public GenericModifier GenericModifier { get { return _GenericModifier; } }
+		public void SetGenericModifier(GenericModifier modifier) {
+			_GenericModifier = modifier;
+			if (modifier != null) modifier.Parent = this;
+		}
+		/// <summary>The type parameters (the generic modifier's nodes).</summary>
+		public List<TypeParameter> TypeParameters { get { return _GenericModifier == null ? new List<TypeParameter>() : _GenericModifier.TypeParameters; } }
+		public void AddTypeParameter(TypeParameter typeParameter) {
+			if (typeParameter == null) return;
+			if (_GenericModifier == null)
+				SetGenericModifier(new GenericModifier());
+			_GenericModifier.AddNode(typeParameter);
+		}
+		public bool IsGeneric { get { return TypeParameters.Count > 0; } }
 		public void AddAttribute(Attribute attribute) {
 			if (attribute == null) return;
 			attribute.Parent = this;
@@ -84,16 +121,20 @@ namespace DevExpress.SolriNex.StructuralParser {
 				MemberTypeReference = (TypeReferenceExpression)member.MemberTypeReference.Clone(options);
 			foreach (Attribute attribute in member.Attributes)
 				AddAttribute((Attribute)attribute.Clone(options));
+			if (member.GenericModifier != null)
+				SetGenericModifier((GenericModifier)member.GenericModifier.Clone(options));
 		}
 		ITypeReferenceExpression IMemberElement.MemberTypeReference { get { return MemberTypeReference; } }
 		IAttributeElementCollection IHasAttributes.Attributes { get { return new ElementCollection<IAttributeElement>(Attributes); } }
 	}
+	[Serializable]
 	public class Member : AccessSpecifiedElement {
 		public Member() { }
 		public Member(LanguageElementType elementType, string name) : base(elementType, name) { }
 	}
 
 	/// <summary>A typed collection over a list of elements.</summary>
+	[Serializable]
 	public class ElementCollection<T> : IExpressionCollection, ITypeReferenceExpressionCollection, IMemberElementCollection, ITypeElementCollection,
 		INamespaceElementCollection, IParameterElementCollection, ITypeParameterCollection, ITypeParameterConstraintCollection,
 		IAttributeElementCollection, ISourceFileCollection, IProjectElementCollection, IEnumerable<T> where T : class, IElement {

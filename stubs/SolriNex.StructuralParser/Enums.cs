@@ -195,7 +195,6 @@ namespace DevExpress.SolriNex.StructuralParser {
 	[Flags]
 	public enum ParsingMode { None = 0, BindComments = 1, SaveUserFormat = 2 }
 	public enum SourceFileBuildAction { None, Build, Compile = Build, Content, EmbeddedResource, Page }
-	public enum GenericModifier { None, Generic, Template }
 	public enum CollectionType { Element, Collection }
 	public enum CssSelectorType { None, Element, Class, ClassName = Class, Hash, Id = Hash, Attribute, PseudoClass, Universal }
 	public enum CssStyleFindingMode { ByClassName, ById }

@@ -5,13 +5,20 @@ using System.Collections.Generic;
 
 namespace DevExpress.SolriNex.StructuralParser {
 	/// <summary>A statement; its kind tells which (if, for, return, ...). Its body is in Nodes, its expressions in DetailNodes.</summary>
+	[Serializable]
 	public class Statement : CodeElement, IStatement {
 		public Statement() : base(LanguageElementType.Statement, string.Empty) { }
 		public Statement(LanguageElementType elementType) : base(elementType, string.Empty) { }
 		public Statement(LanguageElementType elementType, string name) : base(elementType, name) { }
 		public bool HasDelimitedBlock { get; set; }
 	}
+	[Serializable]
 	public class Assignment : Statement, IAssignmentStatement {
+		public void SetLeftSide(Expression leftSide) { LeftSide = leftSide; }
+		public void SetExpression(Expression expression) { RightSide = expression; }
+		/// <summary>The assigned value (the right side).</summary>
+		public Expression Expression { get { return RightSide; } }
+		IExpression IAssignmentStatement.Expression { get { return RightSide; } }
 		public Assignment() : base(LanguageElementType.AssignmentStatement) { }
 		public Assignment(Expression leftSide, Expression rightSide) : this() {
 			LeftSide = leftSide;
@@ -41,11 +48,54 @@ namespace DevExpress.SolriNex.StructuralParser {
 	}
 
 	/// <summary>An expression; its operands are in DetailNodes.</summary>
+	[Serializable]
 	public class Expression : LanguageElement, IExpression {
 		public Expression() : base(LanguageElementType.SimpleExpression, string.Empty) { }
 		public Expression(LanguageElementType elementType) : base(elementType, string.Empty) { }
 		public Expression(LanguageElementType elementType, string name) : base(elementType, name) { }
 		public new Expression Clone() { return (Expression)Clone(new ElementCloneOptions()); }
+		/// <summary>The logical negation of this condition: relational operators flip, ! is dropped, other expressions get a !.</summary>
+		public virtual Expression Invert() {
+			Expression copy = Clone();
+			RelationalOperation relational = copy as RelationalOperation;
+			if (relational != null) {
+				switch (relational.RelationalOperator) {
+					case RelationalOperator.EqualityCheck: relational.RelationalOperator = RelationalOperator.InequalityCheck; relational.BinaryOperator = BinaryOperatorType.Inequality; relational.Name = "!="; return relational;
+					case RelationalOperator.InequalityCheck: relational.RelationalOperator = RelationalOperator.EqualityCheck; relational.BinaryOperator = BinaryOperatorType.Equality; relational.Name = "=="; return relational;
+					case RelationalOperator.LessThan: relational.RelationalOperator = RelationalOperator.GreaterOrEqual; relational.BinaryOperator = BinaryOperatorType.GreaterOrEqual; relational.Name = ">="; return relational;
+					case RelationalOperator.GreaterOrEqual: relational.RelationalOperator = RelationalOperator.LessThan; relational.BinaryOperator = BinaryOperatorType.LessThan; relational.Name = "<"; return relational;
+					case RelationalOperator.GreaterThan: relational.RelationalOperator = RelationalOperator.LessOrEqual; relational.BinaryOperator = BinaryOperatorType.LessOrEqual; relational.Name = "<="; return relational;
+					case RelationalOperator.LessOrEqual: relational.RelationalOperator = RelationalOperator.GreaterThan; relational.BinaryOperator = BinaryOperatorType.Greater; relational.Name = ">"; return relational;
+				}
+			}
+			UnaryOperatorExpression unary = copy as UnaryOperatorExpression;
+			if (unary != null && unary.UnaryOperator == UnaryOperatorType.LogicalNot)
+				return unary.Expression;
+			PrimitiveExpression primitive = copy as PrimitiveExpression;
+			if (primitive != null && primitive.PrimitiveValue is bool) {
+				bool value = !(bool)primitive.PrimitiveValue;
+				return new PrimitiveExpression(value ? "true" : "false") { PrimitiveType = PrimitiveType.Bool, PrimitiveValue = value };
+			}
+			bool simple = copy is ReferenceExpressionBase || copy is MethodCallExpression || copy is ParenthesizedExpression;
+			return new LogicalInversion(simple ? copy : new ParenthesizedExpression(copy));
+		}
+		/// <summary>The expression without parentheses that change nothing and without double negation.</summary>
+		public virtual Expression Simplify() {
+			Expression copy = Clone();
+			ParenthesizedExpression parenthesized = copy as ParenthesizedExpression;
+			if (parenthesized != null && parenthesized.Expression != null && (parenthesized.Expression is ReferenceExpressionBase || parenthesized.Expression is PrimitiveExpression || parenthesized.Expression is ParenthesizedExpression || parenthesized.Expression is MethodCallExpression))
+				return parenthesized.Expression.Simplify();
+			UnaryOperatorExpression unary = copy as UnaryOperatorExpression;
+			if (unary != null && unary.UnaryOperator == UnaryOperatorType.LogicalNot) {
+				Expression operand = unary.Expression;
+				while (operand is ParenthesizedExpression)
+					operand = ((ParenthesizedExpression)operand).Expression;
+				UnaryOperatorExpression inner = operand as UnaryOperatorExpression;
+				if (inner != null && inner.UnaryOperator == UnaryOperatorType.LogicalNot)
+					return inner.Expression.Simplify();
+			}
+			return copy;
+		}
 		IExpression IExpression.Clone() { return Clone(); }
 		public bool IsIdenticalTo(IExpression expression) { return base.IsIdenticalTo(expression); }
 		protected Expression Operand(int index) {
@@ -57,6 +107,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 			DetailNodes[index] = value ?? new Expression(LanguageElementType.EmptyArgumentExpression);
 		}
 	}
+	[Serializable]
 	public class ExpressionCollection : List<Expression>, IExpressionCollection {
 		public ExpressionCollection() { }
 		public ExpressionCollection(IEnumerable<Expression> expressions) : base(expressions) { }
@@ -64,6 +115,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		IExpression IExpressionCollection.this[int index] { get { return this[index]; } }
 	}
 
+	[Serializable]
 	public class ReferenceExpressionBase : Expression, IReferenceExpression {
 		public ReferenceExpressionBase(LanguageElementType elementType, string name) : base(elementType, name) { }
 		/// <summary>What the name is qualified by (a.b: a), or null.</summary>
@@ -91,8 +143,9 @@ namespace DevExpress.SolriNex.StructuralParser {
 			foreach (TypeReferenceExpression argument in reference.TypeArguments)
 				AddTypeArgument((TypeReferenceExpression)argument.Clone(options));
 		}
-		IExpression IReferenceExpression.Source { get { return Qualifier; } }
+		IExpression IWithSource.Source { get { return Qualifier; } }
 	}
+	[Serializable]
 	public class ElementReferenceExpression : ReferenceExpressionBase, IElementReferenceExpression, IGenericExpression {
 		public ElementReferenceExpression() : base(LanguageElementType.ElementReferenceExpression, string.Empty) { }
 		public ElementReferenceExpression(string name) : base(LanguageElementType.ElementReferenceExpression, name) { }
@@ -100,10 +153,13 @@ namespace DevExpress.SolriNex.StructuralParser {
 		protected ElementReferenceExpression(LanguageElementType elementType, string name) : base(elementType, name) { }
 		ITypeReferenceExpressionCollection IGenericExpression.TypeArguments { get { return new ElementCollection<ITypeReferenceExpression>(TypeArguments); } }
 	}
+	[Serializable]
 	public class QualifiedElementReference : ElementReferenceExpression, IQualifiedElementReferenceExpression {
 		public QualifiedElementReference() : base(LanguageElementType.ElementReferenceExpression, string.Empty) { }
+		public QualifiedElementReference(string name, SourceRange range) : base(LanguageElementType.ElementReferenceExpression, name) { SetRange(range); }
 		public QualifiedElementReference(Expression qualifier, string name) : base(LanguageElementType.ElementReferenceExpression, name) { Qualifier = qualifier; }
 	}
+	[Serializable]
 	public class MethodReferenceExpression : ReferenceExpressionBase, IMethodReferenceExpression {
 		public MethodReferenceExpression() : base(LanguageElementType.MethodReferenceExpression, string.Empty) { }
 		public MethodReferenceExpression(string name) : base(LanguageElementType.MethodReferenceExpression, name) { }
@@ -111,10 +167,12 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public MethodReferenceExpression(Expression qualifier, string name) : this(name) { Qualifier = qualifier; }
 		public MethodReferenceExpression(Expression qualifier, string name, SourceRange range) : this(qualifier, name) { SetRange(range); }
 	}
+	[Serializable]
 	public class PropertyReferenceExpression : ReferenceExpressionBase {
 		public PropertyReferenceExpression() : base(LanguageElementType.PropertyReferenceExpression, string.Empty) { }
 		public PropertyReferenceExpression(string name) : base(LanguageElementType.PropertyReferenceExpression, name) { }
 	}
+	[Serializable]
 	public class TypeReferenceExpression : ReferenceExpressionBase, ITypeReferenceExpression {
 		public TypeReferenceExpression() : base(LanguageElementType.TypeReferenceExpression, string.Empty) { }
 		public TypeReferenceExpression(string name) : base(LanguageElementType.TypeReferenceExpression, name ?? string.Empty) { }
@@ -169,7 +227,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 		ITypeReferenceExpression ITypeReferenceExpression.BaseType { get { return BaseType; } }
 	}
 
-	public class MethodCallExpression : Expression, IWithArguments {
+	[Serializable]
+	public class MethodCallExpression : Expression, IWithArguments, IMethodCallExpression {
 		public MethodCallExpression() : base(LanguageElementType.MethodCallExpression) { }
 		public MethodCallExpression(Expression qualifier) : this() { Qualifier = qualifier; }
 		/// <summary>The called reference (first detail node); the arguments follow it.</summary>
@@ -191,11 +250,13 @@ namespace DevExpress.SolriNex.StructuralParser {
 		}
 		IExpressionCollection IWithArguments.Args { get { return Arguments; } }
 	}
-	public class ObjectCreationExpression : MethodCallExpression {
+	[Serializable]
+	public class ObjectCreationExpression : MethodCallExpression, IObjectCreationExpression {
 		public ObjectCreationExpression() { SetElementType(LanguageElementType.NewExpression); }
 		public ObjectCreationExpression(TypeReferenceExpression type) : this() { Qualifier = type; }
 	}
 
+	[Serializable]
 	public class PrimitiveExpression : Expression, IPrimitiveExpression {
 		public PrimitiveExpression() : base(LanguageElementType.PrimitiveExpression) { }
 		public PrimitiveExpression(string text) : base(LanguageElementType.PrimitiveExpression, text) { }
@@ -216,6 +277,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		}
 	}
 
+	[Serializable]
 	public class BinaryOperatorExpression : Expression, IBinaryOperatorExpression {
 		public BinaryOperatorExpression() : base(LanguageElementType.BinaryOperatorExpression) { }
 		public BinaryOperatorExpression(Expression leftSide, BinaryOperatorType binaryOperator, Expression rightSide) : this() {
@@ -245,6 +307,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		IExpression IBinaryOperatorExpression.LeftSide { get { return LeftSide; } }
 		IExpression IBinaryOperatorExpression.RightSide { get { return RightSide; } }
 	}
+	[Serializable]
 	public class LogicalOperation : BinaryOperatorExpression, ILogicalOperationExpression {
 		public LogicalOperation() : base(LanguageElementType.LogicalOperation) { }
 		public LogicalOperation(Expression leftSide, BinaryOperatorType binaryOperator, Expression rightSide) : this() {
@@ -253,6 +316,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 			RightSide = rightSide;
 		}
 	}
+	[Serializable]
 	public class RelationalOperation : BinaryOperatorExpression, IRelationalOperationExpression {
 		public RelationalOperation() : base(LanguageElementType.BinaryOperatorExpression) { }
 		public RelationalOperation(Expression leftSide, RelationalOperator relationalOperator, Expression rightSide) : this() {
@@ -271,6 +335,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 			if (relational != null) RelationalOperator = relational.RelationalOperator;
 		}
 	}
+	[Serializable]
 	public class UnaryOperatorExpression : Expression, IUnaryOperatorExpression {
 		public UnaryOperatorExpression() : base(LanguageElementType.UnaryOperatorExpression) { }
 		public UnaryOperatorExpression(LanguageElementType elementType, UnaryOperatorType unaryOperator, Expression expression) : base(elementType) {
@@ -293,6 +358,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		}
 		IExpression IUnaryOperatorExpression.Expression { get { return Expression; } }
 	}
+	[Serializable]
 	public class AssignmentExpression : Expression, IAssignmentExpression {
 		public AssignmentExpression() : base(LanguageElementType.AssignmentExpression) { }
 		public AssignmentExpression(Expression leftSide, AssignmentOperatorType assignmentOperator, Expression rightSide) : this() {
@@ -317,6 +383,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		IExpression IAssignmentExpression.LeftSide { get { return LeftSide; } }
 		IExpression IAssignmentExpression.RightSide { get { return RightSide; } }
 	}
+	[Serializable]
 	public class ParenthesizedExpression : Expression, IParenthesizedExpression {
 		public ParenthesizedExpression() : base(LanguageElementType.ParenthesizedExpression) { }
 		public ParenthesizedExpression(Expression expression) : this() { Expression = expression; }
@@ -326,9 +393,11 @@ namespace DevExpress.SolriNex.StructuralParser {
 		}
 		IExpression IParenthesizedExpression.Expression { get { return Expression; } }
 	}
+	[Serializable]
 	public class ThisReferenceExpression : Expression, IThisReferenceExpression {
 		public ThisReferenceExpression() : base(LanguageElementType.ThisReferenceExpression, "this") { }
 	}
+	[Serializable]
 	public class BaseReferenceExpression : Expression {
 		public BaseReferenceExpression() : base(LanguageElementType.BaseReferenceExpression, "base") { }
 	}

@@ -6,6 +6,7 @@ using System.IO;
 
 namespace DevExpress.SolriNex.StructuralParser {
 	/// <summary>An element that stands for a file on disk.</summary>
+	[Serializable]
 	public class PathElement : LanguageElement {
 		string _FilePath = string.Empty;
 		public PathElement() { }
@@ -20,6 +21,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 	}
 
 	/// <summary>A source file; its nodes are the parsed tree of its text.</summary>
+	[Serializable]
 	public class SourceFile : PathElement, ISourceFile {
 		ProjectElement _Project;
 		public SourceFile() : base(LanguageElementType.SourceFile, string.Empty) { }
@@ -38,6 +40,16 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public DateTime LastWriteTime { get; set; }
 		public bool IsOpened { get; private set; }
 		public void Open() { IsOpened = true; }
+		readonly object _ThreadLock = new object();
+		/// <summary>Keeps other threads out of the file's tree until EndThreadHandling.</summary>
+		public void StartThreadHandling() {
+			System.Threading.Monitor.Enter(_ThreadLock);
+			IsThreadHandling = true;
+		}
+		public void EndThreadHandling() {
+			IsThreadHandling = false;
+			System.Threading.Monitor.Exit(_ThreadLock);
+		}
 		public bool NeedReload { get; set; }
 		/// <summary>Takes over the parsed tree of file.</summary>
 		public void Synchronize(SourceFile file) {
@@ -80,6 +92,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 	}
 
 	/// <summary>A project: its files (as nodes) and its properties.</summary>
+	[Serializable]
 	public class ProjectElement : PathElement, IProjectElement {
 		ProjectSourceModelCache _SourceModel;
 		FilesCacheBase _FilesCache;
@@ -128,6 +141,12 @@ namespace DevExpress.SolriNex.StructuralParser {
 			}
 		}
 		public void RebuildSourceModelCache() { _SourceModel = null; }
+		/// <summary>Where the project's caches are kept: under the add-in's cache folder, by the project's path.</summary>
+		public string GetStorageBasePath() {
+			if (string.IsNullOrEmpty(FilePath))
+				return string.Empty;
+			return Path.Combine(DevExpress.SolriNex.Common.ZenmeRixPaths.GetInstance().CacheStorageRoot, CacheUtils.GetHashedFileName(FilePath));
+		}
 		public FilesCacheBase CreateFilesCache(ISolutionElement solution) { return new FilesCacheBase(); }
 		public void SetFilesCache(FilesCacheBase cache) { _FilesCache = cache; }
 		public void StopFileWatcher() { }
@@ -148,7 +167,12 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public string FullName { get { return FilePath; } }
 		public string RootNamespace { get; set; }
 		public ParserLanguageID Language { get; set; } = ParserLanguageID.CSharp;
-		public bool IsCaseSensitive { get { return Language != ParserLanguageID.Basic; } }
+		public bool IsCaseSensitive() { return Language != ParserLanguageID.Basic; }
+		/// <summary>Whether names are case sensitive where element stands (its file's language).</summary>
+		public bool IsCaseSensitive(IElement element) {
+			ISourceFile file = element == null ? null : element.FirstFile;
+			return file == null ? IsCaseSensitive() : SourceFileParser.GetLanguage(file.FilePath) != ParserLanguageID.Basic;
+		}
 		public bool SupportsRootNamespace { get { return Language == ParserLanguageID.Basic; } }
 		/// <summary>Adds the file as a node of the project and loads it.</summary>
 		public SourceFile AddFile(string path) {

@@ -41,6 +41,17 @@ namespace DevExpress.SolriNex.StructuralParser {
 				return first == second;
 			return NameOf(resolver, first) == NameOf(resolver, second);
 		}
+		/// <summary>True when both elements are the same type declaration (or types of the same full name).</summary>
+		public static bool TypesAreEqual(ISourceTreeResolver resolver, IElement first, IElement second) {
+			if (first == null || second == null)
+				return first == second;
+			ITypeReferenceExpression firstReference = first as ITypeReferenceExpression, secondReference = second as ITypeReferenceExpression;
+			if (firstReference != null && secondReference != null)
+				return TypesAreEqual(resolver, firstReference, secondReference);
+			if (firstReference != null && resolver != null) first = resolver.ResolveExpression(firstReference) ?? first;
+			if (secondReference != null && resolver != null) second = resolver.ResolveExpression(secondReference) ?? second;
+			return first == second || first.FullName == second.FullName;
+		}
 		/// <summary>True when the two generic elements have type parameters that pair up as equal types.</summary>
 		public static bool HasImplicitGenericTypeParametersConversion(ISourceTreeResolver resolver, IGenericElement first, IGenericElement second) {
 			if (first == null || second == null)

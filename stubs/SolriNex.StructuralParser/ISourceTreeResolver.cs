@@ -14,6 +14,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		IElement FindFirstDeclaration(IElement element);
 		ITypeElement[] ResolveBaseTypes(ITypeElement type);
 		ITypeElement[] ResolveAllBaseTypes(ITypeElement type);
+		IResolvingCache GetResolvingCache();
 		void BeginResolve();
 		void EndResolve();
 	}

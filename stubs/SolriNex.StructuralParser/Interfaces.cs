@@ -31,6 +31,13 @@ namespace DevExpress.SolriNex.StructuralParser {
 		bool IsParentedBy(IElement element);
 		bool IsIdenticalTo(IElement element);
 		LanguageElement ToLanguageElement();
+		IElement Clone();
+		IElement NextSibling { get; }
+		IElement PreviousSibling { get; }
+		IElement FindChildByName(string name);
+		ISourceFileCollection Files { get; }
+		IElementCollection FindAllReferences();
+		IElement GetParentStatementOrVariable();
 		IElement GetDeclaration();
 		IElement GetDeclaration(ISourceTreeResolver resolver);
 		IElement Resolve(ISourceTreeResolver resolver);
@@ -38,9 +45,22 @@ namespace DevExpress.SolriNex.StructuralParser {
 	}
 
 	/// <summary>A list of elements.</summary>
+	[Serializable]
 	public class IElementCollection : List<IElement> {
+		public static readonly IElementCollection Empty = new IElementCollection();
 		public IElementCollection() { }
 		public IElementCollection(IEnumerable<IElement> elements) : base(elements) { }
+		/// <summary>The range from the first element's start to the last one's end.</summary>
+		public SourceRange GetRange() {
+			SourceRange result = SourceRange.Empty;
+			foreach (IElement element in this)
+				result = result.Union(element.FirstRange);
+			return result;
+		}
+		/// <summary>The range of element (its first range).</summary>
+		public static SourceRange GetRange(IElement element) { return element == null ? SourceRange.Empty : element.FirstRange; }
+		/// <summary>The range covering the elements.</summary>
+		public static SourceRange GetRange(IEnumerable<IElement> elements) { return new IElementCollection(elements).GetRange(); }
 		public IElementCollection(IEnumerable elements) {
 			if (elements != null)
 				foreach (object element in elements)
@@ -183,9 +203,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 	}
 
 	// expressions
-	public interface IReferenceExpression : IExpression {
-		IExpression Source { get; }
-	}
+	public interface IReferenceExpression : IExpression, IWithSource { }
 	public interface IElementReferenceExpression : IReferenceExpression { }
 	public interface IQualifiedElementReferenceExpression : IElementReferenceExpression { }
 	public interface IMethodReferenceExpression : IReferenceExpression { }
@@ -249,8 +267,10 @@ namespace DevExpress.SolriNex.StructuralParser {
 	// statements
 	public interface IVariableDeclarationStatement : IStatement, IBaseVariable {
 		bool IsLocal { get; }
+		bool HasIterationExpression { get; }
 	}
 	public interface IAssignmentStatement : IStatement {
+		IExpression Expression { get; }
 		IExpression LeftSide { get; }
 		IExpression RightSide { get; }
 		AssignmentOperatorType AssignmentOperator { get; }
@@ -272,6 +292,9 @@ namespace DevExpress.SolriNex.StructuralParser {
 	}
 	public interface IProjectElement : IElement {
 		string FilePath { get; }
+		bool IsCaseSensitive();
+		bool IsCaseSensitive(IElement element);
+		ProjectSourceModelCache SourceModel { get; }
 	}
 	public interface ISolutionElement : IElement {
 		string FilePath { get; }

@@ -30,8 +30,9 @@ namespace DevExpress.SolriNex.StructuralParser {
 
 	/// <summary>A node of the tree: its kind, name, ranges, parent and two child lists (code nodes and detail nodes).</summary>
 	[Serializable]
-	public class LanguageElement : BaseElement, IElement {
+	public class LanguageElement : BaseElement, IElement, IElementModifier {
 		LanguageElementType _ElementType;
+		[NonSerialized]
 		LanguageElement _Parent;
 		NodeList _Nodes;
 		NodeList _DetailNodes;
@@ -183,6 +184,13 @@ namespace DevExpress.SolriNex.StructuralParser {
 				return (ProjectElement)element;
 			}
 		}
+		/// <summary>Sets the parent of every node below this one (after the tree was read back).</summary>
+		public void RestoreParents() {
+			foreach (LanguageElement child in AllChildNodes()) {
+				child._Parent = this;
+				child.RestoreParents();
+			}
+		}
 		public LanguageElement TopLevelParent {
 			get {
 				LanguageElement element = this;
@@ -265,8 +273,9 @@ namespace DevExpress.SolriNex.StructuralParser {
 					return child;
 			return null;
 		}
+		/// <summary>The first element (depth first, at any depth) with the name.</summary>
 		public LanguageElement FindChildByName(string name) {
-			foreach (LanguageElement child in AllChildNodes())
+			foreach (LanguageElement child in AllDescendants())
 				if (child.Name == name)
 					return child;
 			return null;
@@ -328,7 +337,52 @@ namespace DevExpress.SolriNex.StructuralParser {
 		}
 		public override string ToString() { return ElementType + " " + Name; }
 
+		/// <summary>The references to this declaration in its solution (or the top of its tree).</summary>
+		public IElementCollection FindAllReferences() {
+			LanguageElement scope = (LanguageElement)(Solution as LanguageElement) ?? TopLevelParent;
+			return new ReferenceSearcher(ParserServicesLink.Resolver).FindLiteReferences(scope, this);
+		}
+		/// <summary>The statement or variable declaration this element is part of.</summary>
+		public LanguageElement GetParentStatementOrVariable() {
+			for (LanguageElement element = this; element != null; element = element._Parent)
+				if (element is Statement || element is BaseVariable)
+					return element;
+			return null;
+		}
+		public LanguageElement GetParentMethodOrPropertyOrEvent() { return ParentMethodOrPropertyOrEvent; }
+		/// <summary>The child (at any depth) with the name and its range starting at line, offset.</summary>
+		public LanguageElement GetChildAt(int line, int offset) {
+			SourcePoint point = new SourcePoint(line, offset);
+			foreach (LanguageElement element in AllDescendants())
+				if (element.NameRange.Start == point || element.Range.Start == point)
+					return element;
+			return null;
+		}
+
+		#region IElementModifier
+		public void SetParent(IElement parent) { _Parent = parent as LanguageElement; }
+		public void SetName(string name) { Name = name; }
+		public void InsertChild(int index, IElement child) {
+			LanguageElement element = child as LanguageElement;
+			if (element == null) return;
+			if (index < 0 || index > NodeCount) index = NodeCount;
+			Nodes.Insert(index, element);
+		}
+		public void ReplaceChild(IElement child, IElement newChild) { ReplaceNode(child as LanguageElement, newChild as LanguageElement); }
+		#endregion
+
 		#region IElement
+		IElement IElement.Clone() { return Clone(); }
+		IElement IElement.NextSibling { get { return NextSibling; } }
+		IElement IElement.PreviousSibling { get { return PreviousSibling; } }
+		IElement IElement.FindChildByName(string name) { return FindChildByName(name); }
+		ISourceFileCollection IElement.Files {
+			get {
+				SourceFile file = FileNode;
+				return new ElementCollection<ISourceFile>(file == null ? new ArrayList() : new ArrayList { file });
+			}
+		}
+		IElement IElement.GetParentStatementOrVariable() { return GetParentStatementOrVariable(); }
 		IElement IElement.Parent { get { return _Parent; } }
 		IElementCollection IElement.Children { get { return new IElementCollection(AllChildNodes()); } }
 		IElementCollection IElement.AllChildren { get { return new IElementCollection(AllChildNodes()); } }
@@ -356,6 +410,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 	}
 
 	/// <summary>An element put into a tree only while it is worked on; it is taken out before the tree is used.</summary>
+	[Serializable]
 	public class SupportElement : LanguageElement { }
 
 	/// <summary>Enumerates the elements of a type below an element (its direct nodes, or all descendants).</summary>
@@ -364,17 +419,38 @@ namespace DevExpress.SolriNex.StructuralParser {
 		readonly Type _Type;
 		readonly bool _Recursive;
 		public ElementEnumerable(LanguageElement start, Type type) : this(start, type, false) { }
+		readonly Type[] _Types;
+		public ElementEnumerable(LanguageElement start, Type[] types, bool recursive) : this(start, (Type)null, recursive) { _Types = types; }
+		readonly IEnumerable _Starts;
+		readonly LanguageElementType _ElementType;
 		public ElementEnumerable(LanguageElement start, Type type, bool recursive) {
 			_Start = start;
 			_Type = type;
 			_Recursive = recursive;
 		}
+		/// <summary>The elements of the given kind among elements (and, recursive, below them).</summary>
+		public ElementEnumerable(IEnumerable elements, LanguageElementType elementType, bool recursive) {
+			_Starts = elements;
+			_ElementType = elementType;
+			_Recursive = recursive;
+		}
 		public IEnumerator GetEnumerator() {
+			if (_Starts != null) {
+				foreach (LanguageElement element in _Starts) {
+					if (element.ElementType == _ElementType)
+						yield return element;
+					if (_Recursive)
+						foreach (LanguageElement descendant in element.AllDescendants())
+							if (descendant.ElementType == _ElementType)
+								yield return descendant;
+				}
+				yield break;
+			}
 			if (_Start == null)
 				yield break;
 			IEnumerable elements = _Recursive ? (IEnumerable)new List<LanguageElement>(_Start.AllDescendants()) : _Start.Nodes.ToArray();
 			foreach (object element in elements)
-				if (_Type == null || _Type.IsInstanceOfType(element))
+				if (_Types != null ? Array.Exists(_Types, t => t.IsInstanceOfType(element)) : _Type == null || _Type.IsInstanceOfType(element))
 					yield return element;
 		}
 	}
@@ -409,8 +485,20 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public LanguageElement Owner { get { return _Owner; } }
 	}
 
+	[Serializable]
 	public class LanguageElementCollection : List<LanguageElement> {
 		public LanguageElementCollection() { }
 		public LanguageElementCollection(IEnumerable<LanguageElement> elements) : base(elements) { }
+		public void AddRange(IEnumerable elements) {
+			foreach (object element in elements)
+				Add((LanguageElement)element);
+		}
+		/// <summary>The range from the first element's start to the last one's end.</summary>
+		public SourceRange GetRange() {
+			SourceRange result = SourceRange.Empty;
+			foreach (LanguageElement element in this)
+				result = result.Union(element.Range);
+			return result;
+		}
 	}
 }

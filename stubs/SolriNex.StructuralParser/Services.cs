@@ -31,10 +31,12 @@ namespace DevExpress.SolriNex.StructuralParser {
 	}
 	public interface IObjectInitializerExpression : IExpression { }
 
+	[Serializable]
 	public class Comment : LanguageElement {
 		public Comment() : base(LanguageElementType.Comment, string.Empty) { }
 		public Comment(string text) : base(LanguageElementType.Comment, string.Empty) { Text = text; }
 	}
+	[Serializable]
 	public class CommentCollection : List<Comment> { }
 
 	public class ProjectElementRemovedEventArgs : EventArgs {
@@ -197,6 +199,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 				return result;
 			}
 		}
+		public static string Intern(string value) { return Get(value); }
 		public static void Clear() {
 			lock (_Strings) _Strings.Clear();
 		}
@@ -286,4 +289,63 @@ namespace DevExpress.SolriNex.StructuralParser.Diagnostics {
 			System.Diagnostics.Trace.WriteLine(e);
 		}
 	}
+}
+
+namespace DevExpress.SolriNex.StructuralParser {
+	/// <summary>The signature of a file on disk (its name, size and write time): a cache entry is valid while they match.</summary>
+	public class FileSignature {
+		FileSignature() { }
+		/// <summary>Throws when the file cannot be read.</summary>
+		public FileSignature(string fileName) {
+			FileInfo info = new FileInfo(fileName);
+			FileName = fileName;
+			Size = info.Length;
+			LastWriteTime = info.LastWriteTimeUtc.Ticks;
+		}
+		public string FileName { get; private set; }
+		public long Size { get; private set; }
+		public long LastWriteTime { get; private set; }
+		public void Write(BinaryWriter writer) {
+			writer.Write(FileName ?? string.Empty);
+			writer.Write(Size);
+			writer.Write(LastWriteTime);
+		}
+		public static FileSignature Read(BinaryReader reader) {
+			return new FileSignature { FileName = reader.ReadString(), Size = reader.ReadInt64(), LastWriteTime = reader.ReadInt64() };
+		}
+		public bool Match(FileSignature other) {
+			return other != null && string.Equals(FileName, other.FileName, StringComparison.OrdinalIgnoreCase) && Size == other.Size && LastWriteTime == other.LastWriteTime;
+		}
+	}
+
+	[Serializable]
+	public class TypeReferenceExpressionCollection : List<TypeReferenceExpression>, ITypeReferenceExpressionCollection {
+		ITypeReferenceExpression ITypeReferenceExpressionCollection.this[int index] { get { return this[index]; } }
+	}
+	[Serializable]
+	public class TypeParameterCollection : NodeList { }
+	/// <summary>A list of elements generated together (a declaration with its dependencies).</summary>
+	[Serializable]
+	public class ElementList : List<LanguageElement> {
+		public ElementList() { }
+		public ElementList(IEnumerable<LanguageElement> elements, bool clone) {
+			foreach (LanguageElement element in elements)
+				Add(clone ? (LanguageElement)element.Clone() : element);
+		}
+	}
+	public interface ILambdaActivationCache {
+		bool Contains(IAnonymousMethodExpression lambda, IDelegateElement delegateType);
+		IAnonymousMethodExpression GetActivatedLambda(IAnonymousMethodExpression lambda, IDelegateElement delegateType);
+		void AddActivatedLambda(IAnonymousMethodExpression lambda, IDelegateElement delegateType, IAnonymousMethodExpression activatedLambda);
+	}
+}
+
+namespace DevExpress.ZenmeRix.Common {
+	/// <summary>A plain tree of values.</summary>
+	public class NodeTree {
+		public NodeTree(object value) { Value = value; }
+		public object Value { get; private set; }
+		public System.Collections.Generic.List<NodeTree> Children { get; } = new System.Collections.Generic.List<NodeTree>();
+	}
+	public class NodeList : System.Collections.Generic.List<NodeTree> { }
 }

@@ -165,6 +165,33 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public static bool UseSeparateMembersStorage { get; set; }
 		public static bool LoadMembersOnDemand { get; set; }
 
+		/// <summary>Writes element trees in binary form (each tree cut off from its parent).</summary>
+		public static void Write(BinaryWriter writer, IElementCollection elements) {
+			List<LanguageElement> trees = new List<LanguageElement>();
+			foreach (IElement element in elements)
+				trees.Add(element.ToLanguageElement());
+			using (MemoryStream buffer = new MemoryStream()) {
+				new System.Runtime.Serialization.Formatters.Binary.BinaryFormatter().Serialize(buffer, trees);
+				writer.Write((int)buffer.Length);
+				writer.Write(buffer.ToArray());
+			}
+		}
+		/// <summary>Reads trees that Write wrote; their parents are set again below each root.</summary>
+		public static IElementCollection Read(BinaryReader reader, ProjectElement project, SourceFile file) {
+			int length = reader.ReadInt32();
+			List<LanguageElement> trees;
+			using (MemoryStream buffer = new MemoryStream(reader.ReadBytes(length)))
+				trees = (List<LanguageElement>)new System.Runtime.Serialization.Formatters.Binary.BinaryFormatter().Deserialize(buffer);
+			IElementCollection result = new IElementCollection();
+			foreach (LanguageElement tree in trees) {
+				tree.RestoreParents();
+				if (file != null)
+					tree.SetParent(file);
+				result.Add(tree);
+			}
+			return result;
+		}
+
 		public ProjectSourceModelCache(ProjectElement project) { _Project = project; }
 		public Hashtable ProjectSymbols { get { return _ProjectSymbols; } }
 		public Hashtable AspBaseClasses { get { return _AspBaseClasses; } }
@@ -232,6 +259,10 @@ namespace DevExpress.SolriNex.StructuralParser {
 	}
 
 	public static class SourceModelUtils {
+		/// <summary>The elements at or below start that the filter takes, in tree order.</summary>
+		public static IEnumerable<IElement> GetElementEnumerator(IElement start, IElementFilter filter) {
+			return ElementCollector.Collect(start, filter);
+		}
 		public static IResolvingCache CreateResolvingCache() { return ResolvingCacheFactory.Create(); }
 		public static bool IsDesignerFile(SourceFile file) {
 			return file != null && file.FilePath.EndsWith(".designer" + Path.GetExtension(file.FilePath), StringComparison.OrdinalIgnoreCase);
@@ -255,6 +286,12 @@ namespace DevExpress.SolriNex.StructuralParser {
 	}
 
 	public static class LiteModelUtils {
+		/// <summary>Lets the visitor visit each element of the list.</summary>
+		public static void VisitNodeList(IEnumerable elements, IElementVisitor visitor) {
+			if (elements == null || visitor == null) return;
+			foreach (IElement element in elements)
+				element.Accept(visitor);
+		}
 		static ICssSelector Find(ICssSelector selector, CssSelectorType type) {
 			for (ICssSelector current = selector; current != null; current = current.ChildSelector)
 				if (current.SelectorType == type)
@@ -312,14 +349,21 @@ namespace DevExpress.SolriNex.StructuralParser {
 	}
 
 	// statement kinds that callers test by interface
-	public interface ICatchStatement : IStatement { }
+	public interface ICatchStatement : IStatement {
+		IBaseVariable ExceptionVariable { get; }
+	}
 	public interface IFinallyStatement : IStatement { }
-	public interface IForStatement : IStatement { }
-	public interface IForEachStatement : IStatement { }
+	public interface IForStatement : IStatement {
+		IElementCollection Initializers { get; }
+	}
+	public interface IForEachStatement : IStatement {
+		IBaseVariable LoopVariable { get; }
+	}
 	public interface IWhileStatement : IStatement { }
 	public interface IDoStatement : IStatement { }
 
 	/// <summary>A call used as a statement.</summary>
+	[Serializable]
 	public class MethodCall : Statement, IWithArguments, ICallStatement {
 		public MethodCall() : base(LanguageElementType.ExpressionStatement) { }
 		public MethodCall(MethodCallExpression call) : this() {
@@ -328,5 +372,77 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public MethodCallExpression Call { get { return DetailNodeCount > 0 ? DetailNodes[0] as MethodCallExpression : null; } }
 		public ExpressionCollection Arguments { get { return Call == null ? new ExpressionCollection() : Call.Arguments; } }
 		IExpressionCollection IWithArguments.Args { get { return Arguments; } }
+	}
+}
+
+namespace DevExpress.SolriNex.StructuralParser {
+	public class ParametersHelperContext {
+		/// <summary>Whether a variable whose first use inside the range assigns it may become an out parameter.</summary>
+		public bool CheckFirstReferenceInsideIsReassignment { get; set; } = true;
+	}
+
+	/// <summary>Works out which variables a range of a member reads or writes from outside, as parameters of a method made of the range.</summary>
+	public static class ParametersHelper {
+		public static LanguageElementCollection CalculateRequiredParameters(LanguageElement scope, SourceRange range, object selection, object excluded,
+			IDictionary<IElement, IElement> paramToDeclarationMap, ParametersHelperContext context, out LanguageElement resultParams) {
+			resultParams = null;
+			LanguageElementCollection result = new LanguageElementCollection();
+			if (scope == null)
+				return result;
+			List<IElement> declarations = new List<IElement>();
+			Dictionary<IElement, List<LanguageElement>> inside = new Dictionary<IElement, List<LanguageElement>>();
+			Dictionary<IElement, bool> usedAfter = new Dictionary<IElement, bool>();
+			foreach (LanguageElement element in scope.AllDescendants()) {
+				ReferenceExpressionBase reference = element as ReferenceExpressionBase;
+				if (reference == null || reference.Qualifier != null || reference is TypeReferenceExpression || reference is MethodReferenceExpression)
+					continue;
+				IElement declaration = LocalDeclarations.Find(reference);
+				if (!(declaration is BaseVariable) || declaration is Field)
+					continue;
+				// declared inside the range: the new method declares it itself
+				if (range.Contains(((BaseVariable)declaration).Range.Start))
+					continue;
+				if (range.Contains(reference.Range.Start)) {
+					if (!inside.ContainsKey(declaration)) {
+						inside.Add(declaration, new List<LanguageElement>());
+						declarations.Add(declaration);
+					}
+					inside[declaration].Add(reference);
+				} else if (reference.Range.Start > range.End)
+					usedAfter[declaration] = true;
+			}
+			foreach (IElement declaration in declarations) {
+				BaseVariable variable = (BaseVariable)declaration;
+				Param parameter = new Param(variable.MemberType, variable.Name);
+				if (variable.MemberTypeReference != null)
+					parameter.MemberTypeReference = (TypeReferenceExpression)variable.MemberTypeReference.Clone();
+				bool written = false, firstIsWrite = false;
+				for (int i = 0; i < inside[declaration].Count; i++) {
+					bool write = IsWrite(inside[declaration][i]);
+					written |= write;
+					if (i == 0) firstIsWrite = write;
+				}
+				if (written && usedAfter.ContainsKey(declaration))
+					parameter.Direction = firstIsWrite && context != null && context.CheckFirstReferenceInsideIsReassignment ? ArgumentDirection.Out : ArgumentDirection.Ref;
+				else if (declaration is Param)
+					parameter.Direction = ((Param)declaration).Direction == ArgumentDirection.ParamArray ? ArgumentDirection.None : ((Param)declaration).Direction;
+				if (paramToDeclarationMap != null)
+					paramToDeclarationMap[parameter] = declaration;
+				result.Add(parameter);
+			}
+			return result;
+		}
+		/// <summary>True when the reference is assigned (left side, ++/--, out or ref argument).</summary>
+		static bool IsWrite(LanguageElement reference) {
+			LanguageElement parent = reference.Parent;
+			Assignment assignment = parent as Assignment;
+			if (assignment != null) return assignment.LeftSide == reference;
+			AssignmentExpression assignmentExpression = parent as AssignmentExpression;
+			if (assignmentExpression != null) return assignmentExpression.LeftSide == reference;
+			UnaryOperatorExpression unary = parent as UnaryOperatorExpression;
+			if (unary != null) return unary.UnaryOperator == UnaryOperatorType.Increment || unary.UnaryOperator == UnaryOperatorType.Decrement;
+			ArgumentDirectionExpression argument = parent as ArgumentDirectionExpression;
+			return argument != null && (argument.Direction == ArgumentDirection.Out || argument.Direction == ArgumentDirection.Ref);
+		}
 	}
 }

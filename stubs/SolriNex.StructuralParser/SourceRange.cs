@@ -61,6 +61,18 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public SourceRange OffsetRange(int lines, int offset) {
 			return new SourceRange(_Start.Line + lines, _Start.Offset + offset, _End.Line + lines, _End.Offset + offset);
 		}
+		public SourceRange ToSourceRange() { return this; }
+		/// <summary>The range with its start before its end.</summary>
+		public SourceRange LogicalRange { get { return new SourceRange(Top, Bottom); } }
+		public bool StartsBefore(SourcePoint point) { return Top < point; }
+		public bool StartsBefore(int line, int offset) { return Top < new SourcePoint(line, offset); }
+		public bool StartsAfter(int line, int offset) { return Top > new SourcePoint(line, offset); }
+		public bool EndsBefore(int line, int offset) { return Bottom < new SourcePoint(line, offset); }
+		public bool StartsBefore(SourceRange range) { return Top < range.Top; }
+		public bool StartsAfter(SourcePoint point) { return Top > point; }
+		public bool StartsAfter(SourceRange range) { return Top > range.Bottom; }
+		public bool EndsBefore(SourcePoint point) { return Bottom < point; }
+		public bool EndsBefore(SourceRange range) { return Bottom < range.Top; }
 		public SourceRange Union(SourceRange range) {
 			if (IsEmpty) return range;
 			if (range.IsEmpty) return this;
@@ -109,6 +121,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public TextPoint End { get { return _End; } }
 		public bool IsEmpty { get { return _Start.Line == _End.Line && _Start.Offset == _End.Offset; } }
 		public bool Contains(TextPoint point) { return ((SourceRange)this).Contains((SourcePoint)point); }
+		public SourceRange ToSourceRange() { return this; }
 		public static bool operator ==(TextRange a, TextRange b) { return (SourceRange)a == (SourceRange)b; }
 		public static bool operator !=(TextRange a, TextRange b) { return !(a == b); }
 		public override bool Equals(object obj) { return obj is TextRange && this == (TextRange)obj; }

@@ -11,5 +11,13 @@ namespace DevExpress.SolriNex.StructuralParser {
 	}
 	public static class EmptyLiteElements {
 		public static readonly IProjectElementCollection EmptyIProjectElementCollection = new LiteProjectElementCollection();
+		public static readonly IElementCollection EmptyIElementCollection = new IElementCollection();
+		public static readonly ITextRangeCollection EmptyTextRangeCollection = new TextRangeCollection();
+	}
+}
+namespace DevExpress.SolriNex.StructuralParser {
+	public class LiteExpressionCollection : List<IExpression>, IExpressionCollection {
+		public LiteExpressionCollection() { }
+		public LiteExpressionCollection(IEnumerable<IExpression> expressions) : base(expressions) { }
 	}
 }

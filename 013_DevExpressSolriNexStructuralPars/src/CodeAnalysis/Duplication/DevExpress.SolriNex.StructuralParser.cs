@@ -685,7 +685,7 @@ namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication.Normaliz
   public class ConsolidationNormalizationRulesProvider : NormalizationRulesProvider {
     public override IEnumerable<INormalizationRule> Get() {
       yield return new RemoveEmptyStatementNormalizationRule();
-      yield return new QualificationNormalizationRule();
+      yield return new MemberQualificationRule();
       yield return new SortLocalsNormalizationRule();
       yield return new MoveInitizationToDeclarationNormalizationRule();
       yield return new InlineTempsNormalizationRule();
@@ -700,7 +700,7 @@ namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication.Normaliz
       UseInlineTemps = true;
     }
     public override IEnumerable<INormalizationRule> Get() {
-      yield return new QualificationNormalizationRule();
+      yield return new MemberQualificationRule();
       yield return new SortLocalsNormalizationRule();
       yield return new MoveInitizationToDeclarationNormalizationRule();
       if (UseInlineTemps) {

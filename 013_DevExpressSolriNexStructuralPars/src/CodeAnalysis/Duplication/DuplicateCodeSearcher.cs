@@ -82,7 +82,7 @@ namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication {
         public DuplicateCodeSearchTaskResult FindDuplicateCodeInsideSolution(SolutionElement solution, ITaskProgress progress) {
             if(solution == null) return null;
             List<SourceFile> fileList = new List<SourceFile>();
-            foreach(var file in solution.AllFiles) {
+            foreach(SourceFile file in solution.AllFiles) {
                 fileList.Add(file);
             }
             // This progress range, the file count, is replaced by the action count once the search
