@@ -37,5 +37,67 @@ namespace DevExpress.SolriNex.StructuralParser.Tests {
 			List<string> files = cluster.Duplicates.Select(d => Path.GetFileName(d.FilePath)).OrderBy(f => f).ToList();
 			Assert.Equal(new[] { "Invoices.cs", "Orders.cs" }, files);
 		}
+	
+		static DuplicateCodeSearchTaskResult Search(DuplicateCodeEngine engine) {
+			DuplicateCodeSearchTaskResult result = null;
+			engine.SearchForDuplicateCode(new Progress(), found => result = found);
+			return result;
+		}
+
+		[Fact]
+		public void EngineSearchesInTheBackgroundAndKeepsItsCacheInStep() {
+			UseFreshCache();
+			SolutionElement solution = TreeTests.ShopSolution();
+			DuplicateCodeEngine engine = new DuplicateCodeEngine();
+			engine.Start();
+			try {
+				engine.OpenSolution(solution);
+				Assert.Equal(1, Search(engine).ClusterCount);
+				SourceFile invoices = solution.FindSourceFile(TreeTests.Data("Shop/Invoices.cs"));
+				engine.RemoveFilesFromCache(new[] { invoices });
+				Assert.Equal(0, Search(engine).ClusterCount);
+				engine.SyncSourceFileData(invoices);
+				Assert.Equal(1, Search(engine).ClusterCount);
+				engine.CloseSolution();
+			} finally {
+				engine.Stop();
+			}
+		}
+
+		[Fact]
+		public void ReportIsSavedAndLoaded() {
+			UseFreshCache();
+			DuplicateCodeSearchTaskResult result = new DuplicateCodeSearcher().FindDuplicateCodeInsideSolution(TreeTests.ShopSolution(), null);
+			string path = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") + ".xml");
+			DuplicateCodeXmlReport.Save(result, path);
+			DuplicateCodeSearchTaskResult loaded = DuplicateCodeXmlReport.Load(path);
+			File.Delete(path);
+			DuplicateCodeItem[] saved = result.Clusters.Single().Duplicates.ToArray();
+			DuplicateCodeItem[] read = loaded.Clusters.Single().Duplicates.ToArray();
+			Assert.Equal(saved.Select(d => d.FilePath), read.Select(d => d.FilePath));
+			Assert.Equal(saved.Select(d => d.Range), read.Select(d => d.Range));
+		}
+
+		[Fact]
+		public void NormalizerRenamesLocalsOfACopy() {
+			SolutionElement solution = TreeTests.ShopSolution();
+			Method sum = solution.AllTypes.Cast<TypeDeclaration>().First().Nodes.OfType<Method>().First(m => m.Name == "Sum");
+			SourceTreeNormalizer normalizer = new SourceTreeNormalizer(new DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication.Normalization.DefaultNormalizationRulesProvider());
+			LanguageElement normalized = (LanguageElement)normalizer.Translate(sum);
+			string[] locals = normalized.AllDescendants().OfType<Variable>().Select(v => v.Name).ToArray();
+			Assert.Equal(new[] { "l0_1", "l0_2" }, locals);
+			Assert.Equal(new[] { "result", "line" }, sum.AllDescendants().OfType<Variable>().Select(v => v.Name).ToArray());
+			Assert.Equal("result", normalizer.Context.GetVariableMapping().GetOriginalName("l0_1"));
+		}
+
+		[Fact]
+		public void ChunksAreTheMethods() {
+			SourceFile file = TreeTests.ShopSolution().FindSourceFile(TreeTests.Data("Shop/Orders.cs"));
+			ChunkingTask task = new ChunkingTask();
+			ChunkingSettings settings = new ChunkingSettings { ChunkingFlags = ChunkingFlags.Method };
+			string[] chunks = task.GetChunksRecursively(settings, file).Select(c => c.GetNodeAt(0).Name).ToArray();
+			Assert.Equal(new[] { "get", "set", "get", "set", "Sum", "Discounted" }, chunks);
+			Assert.Empty(task.GetChunksRecursively(new ChunkingSettings { ChunkingFlags = ChunkingFlags.Type }, file));
+		}
 	}
 }
