@@ -43,6 +43,11 @@ Public Class RepX
         Ειδη = 3
         ΑπογραφεςΕιδων = 4
         Φακελος_Forms = 5
+        Παραστατικά = 6
+        Καταχωρήσεις = 7
+        Παραγωγή = 8
+        _315_Αποθήκη = 9
+        _Διαχείρισής_Γονικών_Παραστατικών = 10
     End Enum
 
 
@@ -65,16 +70,18 @@ Public Class RepX
 
         ' Each section keeps its forms in its own subfolder under the application's Forms folder.
         Select Case _ενοτηταΦορμων
-            Case ενοτηταΦορμων.ΠωλησειςΑγορες
+            Case ενοτηταΦορμων.ΠωλησειςΑγορες, ενοτηταΦορμων.Παραστατικά, ενοτηταΦορμων._Διαχείρισής_Γονικών_Παραστατικών
                 fn = My.Application.Info.DirectoryPath & "\Forms\Trans"
-            Case ενοτηταΦορμων.ΕισπραξειςΠληρωμες
+            Case ενοτηταΦορμων.ΕισπραξειςΠληρωμες, ενοτηταΦορμων.Καταχωρήσεις
                 fn = My.Application.Info.DirectoryPath & "\Forms\Money"
             Case ενοτηταΦορμων.Ειδη
                 fn = My.Application.Info.DirectoryPath & "\Forms\Items"
             Case ενοτηταΦορμων.Συναλλασσομενοι
                 fn = My.Application.Info.DirectoryPath & "\Forms\Traders"
-            Case ενοτηταΦορμων.ΑπογραφεςΕιδων
+            Case ενοτηταΦορμων.ΑπογραφεςΕιδων, ενοτηταΦορμων._315_Αποθήκη
                 fn = My.Application.Info.DirectoryPath & "\Forms\Inven"
+            Case ενοτηταΦορμων.Παραγωγή
+                fn = My.Application.Info.DirectoryPath & "\Forms\Production"
             Case ενοτηταΦορμων.Φακελος_Forms
                 fn = My.Application.Info.DirectoryPath & "\Forms"
         End Select
@@ -423,9 +430,9 @@ Public Class RepX
         Dim XReportSQL As String = ""
 
         Select Case _ενοτηταΦορμων
-            Case ενοτηταΦορμων.ΠωλησειςΑγορες
+            Case ενοτηταΦορμων.ΠωλησειςΑγορες, ενοτηταΦορμων.Παραστατικά, ενοτηταΦορμων._315_Αποθήκη, ενοτηταΦορμων._Διαχείρισής_Γονικών_Παραστατικών
                 XReportSQL = My.Resources.ΕκτύπωσηΑγοΠωλXReportSQL
-            Case ενοτηταΦορμων.ΕισπραξειςΠληρωμες
+            Case ενοτηταΦορμων.ΕισπραξειςΠληρωμες, ενοτηταΦορμων.Καταχωρήσεις
                 XReportSQL = My.Resources.ΕκτύπωσηΕισπΠληρXReportSQL
             Case ενοτηταΦορμων.ΑπογραφεςΕιδων
                 XReportSQL = My.Resources.ΕκτύπωσηΑπογραφέςXReportSQL

@@ -170,6 +170,9 @@ namespace DevExpress.XtraLayout
             set { int i = tabPages.IndexOf(value); if (i >= 0) SelectedTabPageIndex = i; }
         }
         public event EventHandler SelectedPageChanged;
+        // Without headers the pages switch only from code.
+        public DefaultBoolean ShowTabHeader { get { return showTabHeader; } set { showTabHeader = value; Changed(); } }
+        DefaultBoolean showTabHeader = DefaultBoolean.Default;
         public LayoutControlGroup AddTabPage(string text) { var g = new LayoutControlGroup { Text = text }; tabPages.Add(g); return g; }
         internal override IEnumerable<Control> AllControls() { return tabPages.SelectMany(i => i.AllControls()); }
         // A tab header strip over the group; only the selected page's items are shown.
@@ -189,7 +192,7 @@ namespace DevExpress.XtraLayout
             int sel = visible.IndexOf(selectedIndex);
             if (sel >= 0) Tabs.SelectedIndex = sel;
             Tabs.Bounds = bounds;
-            Tabs.Visible = shown;
+            Tabs.Visible = shown && showTabHeader != DefaultBoolean.False;
             Tabs.SendToBack();
             int w = tabPages.Count == 0 ? 0 : tabPages.Max(p => p.Size.Width), h = tabPages.Count == 0 ? 0 : tabPages.Max(p => p.Size.Height);
             int dx = Math.Max(0, (Size.Width - w) / 2), dy = Math.Max(0, Size.Height - h - dx);
