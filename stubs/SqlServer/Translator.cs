@@ -613,7 +613,8 @@ namespace SqlServerStandIn
 				int P(int i, int def) => s.Parameters.Count > i ? (s.Parameters[i] is MaxLiteral ? -1 : int.Parse(s.Parameters[i].Value, CultureInfo.InvariantCulture)) : def;
 				switch (s.SqlDataTypeOption)
 				{
-					case SqlDataTypeOption.Bit: case SqlDataTypeOption.TinyInt: case SqlDataTypeOption.SmallInt: return TType.Bit;
+					case SqlDataTypeOption.Bit: return TType.Bit;
+					case SqlDataTypeOption.TinyInt: case SqlDataTypeOption.SmallInt: return TType.Int;
 					case SqlDataTypeOption.Int: return TType.Int;
 					case SqlDataTypeOption.BigInt: return TType.BigInt;
 					case SqlDataTypeOption.Real: return TType.Real;
