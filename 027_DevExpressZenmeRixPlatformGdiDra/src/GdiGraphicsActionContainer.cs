@@ -22,12 +22,13 @@ namespace DevExpress.ZenmeRix.Platform.Gdi.Drawing {
 		public void BindProperty(Property p) { }
 		/// <summary>
 		/// Maps the object's local 0,0-based space onto its location; coordinates are truncated to
-		/// whole pixels.
+		/// whole pixels. The two rectangles have one size, so the mapping is a translation, set as
+		/// such because libgdiplus ignores the rectangles of BeginContainer.
 		/// </summary>
 		public object BeginContainer(Point location, Size size) {
 			var rect1 = new System.Drawing.Rectangle((int)location.X, (int)location.Y, (int)size.Width, (int)size.Height);
-			var rect2 = new System.Drawing.Rectangle(0, 0, (int)size.Width, (int)size.Height);
-			var state = _Graphics.BeginContainer(rect1, rect2, System.Drawing.GraphicsUnit.Pixel);
+			var state = _Graphics.BeginContainer();
+			_Graphics.TranslateTransform(rect1.X, rect1.Y);
 			return state;
 		}
 		public void EndContainer(object obj) {

@@ -1,5 +1,6 @@
 using DevExpress.ZenmeRix.Platform.Drawing;
 using System.Drawing;
+using Image = System.Drawing.Image;
 namespace DevExpress.ZenmeRix.Platform.Gdi.Drawing.Actions {
 	/// <summary>
 	/// Fills the whole target image with one color, or with transparent when no color is given.

@@ -1,6 +1,7 @@
 using DevExpress.ZenmeRix.Platform.Drawing;
 using System.Drawing;
 using System.Drawing.Imaging;
+using Image = System.Drawing.Image;
 using Size = DevExpress.ZenmeRix.Platform.Drawing.Size;
 namespace DevExpress.ZenmeRix.Platform.Gdi.Drawing.Actions {
 	/// <summary>

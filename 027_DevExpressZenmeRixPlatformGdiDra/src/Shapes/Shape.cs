@@ -8,6 +8,7 @@ using DevExpress.ZenmeRix.Platform.Helpers;
 using DevExpress.ZenmeRix.Platform.Gdi.Drawing.Shapes;
 
 using Point = DevExpress.ZenmeRix.Platform.Drawing.Point;
+using Color = System.Drawing.Color;
 
 namespace DevExpress.ZenmeRix.Platform.Gdi.Drawing.Shapes {
     /// <summary>
