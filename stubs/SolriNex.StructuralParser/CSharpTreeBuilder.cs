@@ -19,6 +19,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public void Build() {
 			CompilationUnitSyntax root = (CompilationUnitSyntax)_Tree.GetRoot();
 			_File.SetRange(RangeOf(root));
+			AddUsings(_File, root.Usings);
 			foreach (MemberDeclarationSyntax member in root.Members)
 				AddMember(_File, member);
 		}
@@ -46,6 +47,15 @@ namespace DevExpress.SolriNex.StructuralParser {
 			return element;
 		}
 
+		void AddUsings(LanguageElement parent, SyntaxList<UsingDirectiveSyntax> usings) {
+			foreach (UsingDirectiveSyntax usingDirective in usings) {
+				NamespaceReference reference = Place(new NamespaceReference(usingDirective.Name.ToString()), usingDirective);
+				if (usingDirective.Alias != null)
+					reference.Alias = usingDirective.Alias.Name.Identifier.Text;
+				parent.AddNode(reference);
+			}
+		}
+
 		void AddMember(LanguageElement parent, MemberDeclarationSyntax member) {
 			LanguageElement element = BuildMember(member);
 			if (element != null)
@@ -57,6 +67,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 			if (ns != null) {
 				Namespace result = Place(new Namespace(ns.Name.ToString()), ns);
 				result.SetNameRange(RangeOf(ns.Name));
+				AddUsings(result, ns.Usings);
 				foreach (MemberDeclarationSyntax child in ns.Members)
 					AddMember(result, child);
 				return result;

@@ -97,6 +97,9 @@ namespace DevExpress.SolriNex.StructuralParser {
 					return;
 				case TypeParameter _:
 					return;
+				case NamespaceReference reference:
+					Line("using " + (reference.IsAlias ? reference.Alias + " = " : string.Empty) + reference.Name + ";");
+					return;
 				case DelegateDefinition del:
 					Line(Modifiers(del) + "delegate " + TypeName(del.MemberTypeReference) + " " + del.Name + "(" + Parameters(del.Parameters) + ");");
 					return;

@@ -46,7 +46,14 @@ namespace DevExpress.SolriNex.StructuralParser {
 				return parentNamespace == null ? Name : parentNamespace.FullName + "." + Name;
 			}
 		}
-		public TypeReferenceExpression PrimaryAncestorType { get; set; }
+		TypeReferenceExpression _PrimaryAncestorType;
+		public TypeReferenceExpression PrimaryAncestorType {
+			get { return _PrimaryAncestorType; }
+			set {
+				_PrimaryAncestorType = value;
+				if (value != null) value.Parent = this;
+			}
+		}
 		public void SetPrimaryAncestor(TypeReferenceExpression ancestor) { PrimaryAncestorType = ancestor; }
 		public List<TypeReferenceExpression> SecondaryAncestorTypes { get; } = new List<TypeReferenceExpression>();
 		public void AddSecondaryAncestor(TypeReferenceExpression ancestor) {
@@ -365,6 +372,15 @@ namespace DevExpress.SolriNex.StructuralParser {
 			IsExtensionParam = parameter.IsExtensionParam;
 		}
 		IExpression IParameterElement.DefaultValue { get { return DefaultValue; } }
+	}
+
+	/// <summary>A using directive (using System.IO; or using IO = System.IO;).</summary>
+	[Serializable]
+	public class NamespaceReference : CodeElement {
+		public NamespaceReference() : base(LanguageElementType.NamespaceReference, string.Empty) { }
+		public NamespaceReference(string name) : base(LanguageElementType.NamespaceReference, name) { }
+		public string Alias { get; set; }
+		public bool IsAlias { get { return !string.IsNullOrEmpty(Alias); } }
 	}
 
 	[Serializable]

@@ -72,7 +72,15 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public bool IsVolatile { get; set; }
 		public bool IsAsynchronous { get; set; }
 		/// <summary>The declared type as written (field, property, method return, parameter).</summary>
-		public TypeReferenceExpression MemberTypeReference { get; set; }
+		TypeReferenceExpression _MemberTypeReference;
+		/// <summary>The type as written; its parent is this element (it is not one of its nodes).</summary>
+		public TypeReferenceExpression MemberTypeReference {
+			get { return _MemberTypeReference; }
+			set {
+				_MemberTypeReference = value;
+				if (value != null) value.Parent = this;
+			}
+		}
 		public void SetMemberTypeReference(TypeReferenceExpression type) { MemberTypeReference = type; }
 		public string MemberType {
 			get { return MemberTypeReference == null ? string.Empty : MemberTypeReference.FullName; }

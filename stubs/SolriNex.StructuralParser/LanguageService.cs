@@ -75,6 +75,13 @@ namespace DevExpress.SolriNex.StructuralParser {
 			return (language == Basic ? "' " : "// ") + text;
 		}
 		public string TypeAccessOperator { get { return "."; } }
+		/// <summary>The full name of a C# keyword type (int → System.Int32); other names as they are.</summary>
+		public static string GetFullTypeName(string name) {
+			foreach (KeyValuePair<string, string> pair in _SimpleTypeNames)
+				if (pair.Value == name)
+					return pair.Key;
+			return name;
+		}
 		public string GetSimpleTypeName(string fullTypeName) {
 			string result;
 			if (fullTypeName != null && _SimpleTypeNames.TryGetValue(fullTypeName, out result))

@@ -10,9 +10,13 @@ namespace DevExpress.SolriNex.StructuralParser {
 			ResolvingCacheFactory.Create = () => new ResolvingCache();
 		}
 
-		/// <summary>The resolver the tree's elements use.</summary>
+		/// <summary>The resolver the tree's elements use; a plain SourceTreeResolver unless one is registered.</summary>
 		public static ISourceTreeResolver SourceTreeResolver {
-			get { return _SourceTreeResolver; }
+			get {
+				if (_SourceTreeResolver == null)
+					SourceTreeResolver = new SourceTreeResolver();
+				return _SourceTreeResolver;
+			}
 			set {
 				_SourceTreeResolver = value;
 				ParserServicesLink.Resolver = value;
