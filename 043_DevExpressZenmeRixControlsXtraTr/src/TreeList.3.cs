@@ -14,7 +14,6 @@ using DevExpress.ZenmeRix.Controls.XtraTreeList.Columns;
 using DevExpress.ZenmeRix.Controls.XtraTreeList.Nodes;
 using DevExpress.ZenmeRix.Controls.XtraTreeList.Nodes.Operations;
 using DevExpress.ZenmeRix.Controls.XtraTreeList.Printing;
-using DevExpress.ZenmeRix.Controls.XtraTreeList.Utils;
 using DevExpress.ZenmeRix.Controls.XtraTreeList.ViewInfo;
 using DevExpress.ZenmeRix.Controls.XtraTreeList.Menu;
 using DevExpress.ZenmeRix.Controls.XtraTreeList.Data;

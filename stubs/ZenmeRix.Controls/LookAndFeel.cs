@@ -46,6 +46,8 @@ namespace DevExpress.ZenmeRix.Controls.LookAndFeel {
 		protected virtual void OnStyleChanged() { if(StyleChanged != null) StyleChanged(this, EventArgs.Empty); }
 		public virtual void Dispose() { ParentLookAndFeel = null; }
 	}
+}
+namespace DevExpress.ZenmeRix.Controls.LookAndFeel.Helpers {
 	public class ControlUserLookAndFeel : UserLookAndFeel {
 		public ControlUserLookAndFeel(System.Windows.Forms.Control owner) : base(owner) { }
 	}
