@@ -504,7 +504,7 @@ namespace DevExpress.XtraDashboard.Web{
 				toolbarContainer.CssClass = "dxdbDashboardItemToolbar";
 				// A null entry marks a pane with no toolbar; it is passed on as the menu of
 				// callback results.
-				toolbarControls[itemName] = new DashboardToolbarCallbackResultItem(DashboardItemHelper.GetMasterFilterState(item) == ButtonState.Visible, DashboardItemHelper.GetSelectedElementIndex(item));
+				toolbarControls[itemName] = new DashboardToolbarCallbackResultItem(DashboardItemHelper.GetMasterFilterState(item) == ButtonState.Enabled, DashboardItemHelper.GetSelectedElementIndex(item));
 			} else
 				toolbarControls[itemName] = null;
 		}

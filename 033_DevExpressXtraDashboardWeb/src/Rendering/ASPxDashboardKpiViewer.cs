@@ -58,8 +58,8 @@ namespace DevExpress.XtraDashboard.Web.Rendering {
                     if(!string.IsNullOrEmpty(subTitle))
                         values1["subTitle"] = subTitle;
                     // A row is marked selected only while the clear-master-filter button is
-                    // pressed and its selection values equal the item's selected values.
-                    if(viewModel.ClearMasterFilterState == ButtonState.Pressed && AreListsEqual(selectionValues, Data.SelectedValues))
+                    // enabled and its selection values equal the item's selected values.
+                    if(viewModel.ClearMasterFilterState == ButtonState.Enabled && AreListsEqual(selectionValues, Data.SelectedValues))
                         values1["isSelected"] = true;
                     // Both casts unbox, so every row needs a non-null IndicatorType and bool in
                     // these columns.

@@ -42,7 +42,7 @@ namespace DevExpress.XtraDashboard.Web.Rendering {
 						valuesSeries["tag"] = TagValuesProvider.GetTagValue(selectionValues);
 					// A series is drawn selected only while a master filter is active and its
 					// selection values match the current selection exactly.
-					if (viewModel.ClearMasterFilterState == ButtonState.Active && AreListsEqual(selectionValues, Data.SelectedValues))
+					if (viewModel.ClearMasterFilterState == ButtonState.Enabled && AreListsEqual(selectionValues, Data.SelectedValues))
 						valuesSeries["isSelected"] = true;
 				}
 				// Without selection values the raw series name is the title; otherwise the title

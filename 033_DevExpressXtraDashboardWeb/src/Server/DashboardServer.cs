@@ -131,7 +131,8 @@ namespace DevExpress.XtraDashboard.Web.Server {
             return oid;
         }
         void IDashboardServer.DestroyDashboardSession(Guid oid) {
-            DestroySession(oid);
+            lock(sessionsSyncObject)
+                DestroySession(oid);
         }
         /// <summary>
         /// Expired sessions are only pruned here, so sessions are cleaned up only when validity is
