@@ -27,7 +27,8 @@ public class PageTests {
 		int port = ((IPEndPoint)probe.LocalEndpoint).Port;
 		probe.Stop();
 		string app = Path.Combine(SalesSession.Root, "stubs", "DashboardHost");
-		Process host = Process.Start(new ProcessStartInfo("mono", string.Format("\"{0}\" \"{1}\" {2}", Path.Combine(app, "bin", "AspNetHost.exe"), app, port)) { UseShellExecute = false, RedirectStandardOutput = true });
+		string server = Path.Combine(SalesSession.Root, "stubs", "AspNetHost", "bin", "Debug", "net48", "AspNetHost.exe");
+		Process host = Process.Start(new ProcessStartInfo("mono", string.Format("\"{0}\" {1} \"{2}\"", server, port, app)) { UseShellExecute = false, RedirectStandardOutput = true });
 		try {
 			Assert.StartsWith("Serving", host.StandardOutput.ReadLine());
 			using(HttpClient client = new HttpClient { Timeout = TimeSpan.FromMinutes(3) }) {
