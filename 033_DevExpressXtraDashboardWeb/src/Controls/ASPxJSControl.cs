@@ -75,7 +75,7 @@ namespace DevExpress.XtraDashboard.Web.Controls {
 			script.Append(ClientID);
 			script.Append("').");
 			script.Append(GetJSClassName());
-			script.Append(GetJSPropertiesString());
+			script.Append("(" + GetJSPropertiesString() + ")");
 			script.Append(";");
 			script.Append(OnAfterInitializationScript());
 			script.Append("; jsDXControlInit = false;");
