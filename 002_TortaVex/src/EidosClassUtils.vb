@@ -11,12 +11,12 @@ Public Class EidosClassUtils
     Public Sub New(ByVal ConStr As String, ByVal idΕιδους As Guid)
         ' My.Settings is application-wide. Every member reads the connection string from here, so
         ' constructing another instance with a different string also redirects this one.
-        My.Settings("Evteno2ConnectionString") = ConStr
+        My.Settings("evteno2ConnectionString") = ConStr
         _id = idΕιδους
         mdlExecuteSQL = New FensaRo.MdlExecuteSQL(My.Settings.evteno2ConnectionString)
         appParams = New GaltaRix.appParamsClass(My.Settings.evteno2ConnectionString)
     End Sub
-    Default Public ReadOnly Property ΦερεΠοσοστοΦΠΑΕιδους_ΜεΒασειGUIDΕιδους(ByVal oΕίδους, ByVal oΚατΦορολογίαςΦΠΑ) As Decimal
+    Default Public ReadOnly Property ΦερεΠοσοστοΦΠΑΕιδους_ΜεΒασειGUIDΕιδους(ByVal oΕίδους As Object, ByVal oΚατΦορολογίαςΦΠΑ As Object) As Decimal
         Get
             Try
 
@@ -55,7 +55,7 @@ Public Class EidosClassUtils
     ''' <summary>
     ''' Unlike the GUID overload, there is no fallback when the category is Nothing.
     ''' </summary>
-    Public ReadOnly Property ΦερεΠοσοστοΦΠΑΕιδους_ΜεΒασειΚωδικαΕιδους(ByVal ΚωδικόςΕίδους As String, ByVal oΚατΦορολογίαςΦΠΑ) As Decimal
+    Public ReadOnly Property ΦερεΠοσοστοΦΠΑΕιδους_ΜεΒασειΚωδικαΕιδους(ByVal ΚωδικόςΕίδους As String, ByVal oΚατΦορολογίαςΦΠΑ As Object) As Decimal
         Get
             Try
 
@@ -103,7 +103,7 @@ Public Class EidosClassUtils
             End Try
         End Get
     End Property
-    Public ReadOnly Property ΑνΥπαρχειΉδηΚωδικος(ByVal κωδικος As String, ByVal διαφοροΤοGUID) As Boolean
+    Public ReadOnly Property ΑνΥπαρχειΉδηΚωδικος(ByVal κωδικος As String, ByVal διαφοροΤοGUID As Object) As Boolean
         Get
             Try
                 ' The item's own id is excluded, so saving an existing item under its own code
@@ -271,9 +271,9 @@ Public Class EidosClassUtils
                 sSQL = String.Format(sSQL, ΚείμενοSQL(oidΕιδους.ToString))
 
 
-                Dim Υπολοιπο As Decimal
-                Υπολοιπο = mdlExecuteSQL.SQLExecuteFromStringReturnFirstNumericlValueOrZero(sSQL, False)
-                Return Υπολοιπο
+                Dim ΥπολοιποΕιδους As Decimal
+                ΥπολοιποΕιδους = mdlExecuteSQL.SQLExecuteFromStringReturnFirstNumericlValueOrZero(sSQL, False)
+                Return ΥπολοιποΕιδους
             Catch ex As Exception
                 Return 0
             End Try

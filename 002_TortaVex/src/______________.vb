@@ -6,7 +6,7 @@ Public Class ΛισταΑπογραφών
         ' This call is required by the designer.
         InitializeComponent()
         ' Add any initialization after the InitializeComponent() call.
-        My.Settings("Evteno2ConnectionString") = connStr
+        My.Settings("evteno2ConnectionString") = connStr
         Using ic As New FensaRo.icons
             Me.ΕξοδοςToolStripButton.Image = ic._exitImage16                    'Έξοδος
             Me.ΝέαΕγγραφήToolStripButton.Image = ic._addImage16                 'Νέα εγγραφή

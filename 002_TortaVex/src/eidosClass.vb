@@ -617,43 +617,43 @@ Public Class eidosClass
             Γραψε_ΣεΠεδιο("ΠεριγραφήΞενη", Value, Τύπος.stringType)
         End Set
     End Property
-    Public Property Integer1 As System.Integer 
+    Public Property Integer1 As Integer 
         Get
-            Return CType(Φερε_ΤοΠεριεχόμενοΤουΠεδίου("Integer1", Τύπος.integerType), system.Integer)
+            Return CType(Φερε_ΤοΠεριεχόμενοΤουΠεδίου("Integer1", Τύπος.integerType), Integer)
         End Get
-        Set(ByVal Value As system.Integer )
+        Set(ByVal Value As Integer )
             Γραψε_ΣεΠεδιο("Integer1", Value, Τύπος.integerType)
         End Set
     End Property
-    Public Property Integer2 As System.Integer 
+    Public Property Integer2 As Integer 
         Get
-            Return CType(Φερε_ΤοΠεριεχόμενοΤουΠεδίου("Integer2", Τύπος.integerType), system.Integer)
+            Return CType(Φερε_ΤοΠεριεχόμενοΤουΠεδίου("Integer2", Τύπος.integerType), Integer)
         End Get
-        Set(ByVal Value As system.Integer )
+        Set(ByVal Value As Integer )
             Γραψε_ΣεΠεδιο("Integer2", Value, Τύπος.integerType)
         End Set
     End Property
-    Public Property Integer3 As System.Integer 
+    Public Property Integer3 As Integer 
         Get
-            Return CType(Φερε_ΤοΠεριεχόμενοΤουΠεδίου("Integer3", Τύπος.integerType), system.Integer)
+            Return CType(Φερε_ΤοΠεριεχόμενοΤουΠεδίου("Integer3", Τύπος.integerType), Integer)
         End Get
-        Set(ByVal Value As system.Integer )
+        Set(ByVal Value As Integer )
             Γραψε_ΣεΠεδιο("Integer3", Value, Τύπος.integerType)
         End Set
     End Property
-    Public Property Integer4 As System.Integer 
+    Public Property Integer4 As Integer 
         Get
-            Return CType(Φερε_ΤοΠεριεχόμενοΤουΠεδίου("Integer4", Τύπος.integerType), system.Integer)
+            Return CType(Φερε_ΤοΠεριεχόμενοΤουΠεδίου("Integer4", Τύπος.integerType), Integer)
         End Get
-        Set(ByVal Value As system.Integer )
+        Set(ByVal Value As Integer )
             Γραψε_ΣεΠεδιο("Integer4", Value, Τύπος.integerType)
         End Set
     End Property
-     Public Property AA  As System.Integer 
+     Public Property AA  As Integer 
         Get
-            Return CType(Φερε_ΤοΠεριεχόμενοΤουΠεδίου("AA" , Τύπος.integerType), system.Integer)
+            Return CType(Φερε_ΤοΠεριεχόμενοΤουΠεδίου("AA" , Τύπος.integerType), Integer)
         End Get
-        Set(ByVal Value As system.Integer  )
+        Set(ByVal Value As Integer  )
             Γραψε_ΣεΠεδιο("AA", Value, Τύπος.integerType)
         End Set
     End Property

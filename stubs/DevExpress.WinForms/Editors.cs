@@ -473,8 +473,10 @@ namespace DevExpress.XtraEditors
         public object StylvalteVeller { get; set; }
     }
 
-    public class PanelControl : Panel
+    public class PanelControl : Panel, ISupportInitialize
     {
+        public void BeginInit() { }
+        public void EndInit() { }
         readonly AppearanceObject appearance = new AppearanceObject();
         public PanelControl() { appearance.Changed += (s, e) => appearance.ApplyTo(this); }
         public AppearanceObject Appearance { get { return appearance; } }
