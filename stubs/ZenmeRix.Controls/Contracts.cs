@@ -7,7 +7,11 @@ using System.Drawing;
 using System.Windows.Forms;
 namespace DevExpress.ZenmeRix.Controls.Utils {
 	// Shows one hint at a time; the hint's text is kept for whoever draws it.
+	public enum ToolTipType { Default, Standard }
 	public class ToolTipController : Component {
+		static readonly ToolTipController defaultController = new ToolTipController();
+		public static ToolTipController DefaultController { get { return defaultController; } }
+		public ToolTipType ToolTipType { get; set; }
 		public string ActiveText { get; private set; }
 		public string ActiveTitle { get; private set; }
 		public bool IsHintShown { get; private set; }

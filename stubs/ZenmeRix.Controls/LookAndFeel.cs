@@ -40,11 +40,17 @@ namespace DevExpress.ZenmeRix.Controls.LookAndFeel {
 		}
 		public ActiveLookAndFeelStyle ActiveStyle { get { return (ActiveLookAndFeelStyle)Enum.Parse(typeof(ActiveLookAndFeelStyle), ActiveLookAndFeel.style.ToString()); } }
 		public void SetSkinStyle(string name) { skinName = name; Style = LookAndFeelStyle.Skin; }
+		public void SetWindowsXPStyle() { Style = LookAndFeelStyle.WindowsXP; }
 		public bool ShouldSerialize() { return !UseDefaultLookAndFeel; }
 		public void Reset() { useDefaultLookAndFeel = true; style = LookAndFeelStyle.Skin; OnStyleChanged(); }
 		void OnParentStyleChanged(object sender, EventArgs e) { OnStyleChanged(); }
 		protected virtual void OnStyleChanged() { if(StyleChanged != null) StyleChanged(this, EventArgs.Empty); }
 		public virtual void Dispose() { ParentLookAndFeel = null; }
+	}
+}
+namespace DevExpress.ZenmeRix.Controls.LookAndFeel {
+	public class DefaultLookAndFeel : System.ComponentModel.Component {
+		public UserLookAndFeel LookAndFeel { get { return UserLookAndFeel.Default; } }
 	}
 }
 namespace DevExpress.ZenmeRix.Controls.LookAndFeel.Helpers {

@@ -6,6 +6,7 @@ using System.ComponentModel;
 using System.Drawing;
 using System.Reflection;
 using System.Windows.Forms;
+using DevExpress.ZenmeRix.Controls.LookAndFeel;
 using DevExpress.ZenmeRix.Controls.Utils;
 using DevExpress.ZenmeRix.Controls.XtraBars.Controls;
 using DevExpress.ZenmeRix.Controls.XtraBars.ViewInfo;
@@ -17,7 +18,15 @@ namespace DevExpress.ZenmeRix.Controls.XtraBars {
 		int SpringMinWidth { get; }
 		int SpringTempWidth { get; set; }
 	}
-	public class BarAndDockingController : Component { }
+	public class BarAndDockingController : Component {
+		readonly UserLookAndFeel lookAndFeel = new UserLookAndFeel(null);
+		public UserLookAndFeel LookAndFeel { get { return lookAndFeel; } }
+		public string PaintStyleName { get; set; }
+	}
+	public class DefaultBarAndDockingController : Component {
+		readonly BarAndDockingController controller = new BarAndDockingController();
+		public BarAndDockingController Controller { get { return controller; } }
+	}
 	public class BarManager : Component {
 		readonly List<BarItem> items = new List<BarItem>();
 		public List<BarItem> Items { get { return items; } }
