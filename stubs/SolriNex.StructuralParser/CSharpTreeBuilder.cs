@@ -81,11 +81,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 				SetModifiers(result, del.Modifiers, del.AttributeLists);
 				result.SetNameRange(RangeOf(del.Identifier));
 				result.MemberTypeReference = BuildType(del.ReturnType);
-				foreach (ParameterSyntax parameter in del.ParameterList.Parameters) {
-					Param param = BuildParameter(parameter);
-					param.Parent = result;
-					result.Parameters.Add(param);
-				}
+				foreach (ParameterSyntax parameter in del.ParameterList.Parameters)
+					result.AddDetailNode(BuildParameter(parameter));
 				return result;
 			}
 			MethodDeclarationSyntax method = member as MethodDeclarationSyntax;
@@ -158,11 +155,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 				prop.MemberTypeReference = BuildType(property.Type);
 				IndexerDeclarationSyntax indexer = property as IndexerDeclarationSyntax;
 				if (indexer != null)
-					foreach (ParameterSyntax parameter in indexer.ParameterList.Parameters) {
-						Param param = BuildParameter(parameter);
-						param.Parent = prop;
-						prop.Parameters.Add(param);
-					}
+					foreach (ParameterSyntax parameter in indexer.ParameterList.Parameters)
+						prop.AddDetailNode(BuildParameter(parameter));
 				PropertyDeclarationSyntax propertySyntax = property as PropertyDeclarationSyntax;
 				if (propertySyntax != null) {
 					prop.SetNameRange(RangeOf(propertySyntax.Identifier));

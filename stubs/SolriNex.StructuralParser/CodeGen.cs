@@ -132,7 +132,10 @@ namespace DevExpress.SolriNex.StructuralParser {
 					}
 					string returnType = method.IsConstructor || method.IsDestructor ? string.Empty : TypeName(method.MemberTypeReference) + " ";
 					string header = Modifiers(method) + returnType + method.Name + TypeParameters(method.TypeParameters) + "(" + Parameters(method.Parameters) + ")";
-					MethodCallExpression initializer = method.DetailNodeCount > 0 ? method.DetailNodes[0] as MethodCallExpression : null;
+					MethodCallExpression initializer = null;
+					foreach (object detail in method.DetailNodes)
+						if (detail is MethodCallExpression)
+							initializer = (MethodCallExpression)detail;
 					if (initializer != null && initializer.ElementType == LanguageElementType.ConstructorInitializer)
 						header += " : " + initializer.Name + "(" + Arguments(initializer.Arguments) + ")";
 					if (method.IsAbstract || method.IsExtern || method.Parent is Interface)

@@ -146,7 +146,15 @@ namespace DevExpress.SolriNex.StructuralParser {
 	public class DelegateDefinition : TypeDeclaration, IDelegateElement {
 		public DelegateDefinition() : base(LanguageElementType.Delegate, string.Empty) { }
 		public DelegateDefinition(string name) : base(LanguageElementType.Delegate, name) { }
-		public List<Param> Parameters { get; } = new List<Param>();
+		public List<Param> Parameters {
+			get {
+				List<Param> result = new List<Param>();
+				foreach (object detail in DetailNodes)
+					if (detail is Param)
+						result.Add((Param)detail);
+				return result;
+			}
+		}
 		IParameterElementCollection IWithParameters.Parameters { get { return new ElementCollection<IParameterElement>(Parameters); } }
 	}
 
@@ -198,27 +206,41 @@ namespace DevExpress.SolriNex.StructuralParser {
 				return false;
 			}
 		}
-		public List<Param> Parameters { get; } = new List<Param>();
+		/// <summary>The parameters (detail nodes), in order.</summary>
+		public List<Param> Parameters {
+			get {
+				List<Param> result = new List<Param>();
+				foreach (object detail in DetailNodes)
+					if (detail is Param)
+						result.Add((Param)detail);
+				return result;
+			}
+		}
 		public int ParameterCount { get { return Parameters.Count; } }
 		public void AddParameter(Param parameter) {
 			if (parameter == null) return;
-			parameter.Parent = this;
-			Parameters.Add(parameter);
+			AddDetailNode(parameter);
 		}
 		public void InsertParameter(int index, Param parameter) {
 			if (parameter == null) return;
-			parameter.Parent = this;
-			Parameters.Insert(index, parameter);
+			List<Param> parameters = Parameters;
+			if (index >= parameters.Count)
+				AddDetailNode(parameter);
+			else
+				DetailNodes.Insert(DetailNodes.IndexOf(parameters[index]), parameter);
 		}
 		public void AddParameters(IEnumerable parameters) {
 			foreach (Param parameter in parameters)
 				AddParameter(parameter);
 		}
-		public void RemoveParameter(Param parameter) { Parameters.Remove(parameter); }
-		public void RemoveParameters() { Parameters.Clear(); }
+		public void RemoveParameter(Param parameter) { RemoveDetailNode(parameter); }
+		public void RemoveParameters() {
+			foreach (Param parameter in Parameters)
+				RemoveDetailNode(parameter);
+		}
 		public void RemoveParameters(IEnumerable parameters) {
 			foreach (Param parameter in parameters)
-				Parameters.Remove(parameter);
+				RemoveDetailNode(parameter);
 		}
 		public TypeReferenceExpression ReturnType { get { return MemberTypeReference; } }
 		/// <summary>The range of the method's body statements.</summary>
@@ -243,8 +265,6 @@ namespace DevExpress.SolriNex.StructuralParser {
 			Method method = source as Method;
 			if (method == null) return;
 			MethodType = method.MethodType;
-			foreach (Param parameter in method.Parameters)
-				AddParameter((Param)parameter.Clone(options));
 		}
 		IParameterElementCollection IWithParameters.Parameters { get { return new ElementCollection<IParameterElement>(Parameters); } }
 		ITypeParameterCollection IGenericElement.TypeParameters { get { return new ElementCollection<ITypeParameter>(TypeParameters); } }
@@ -256,7 +276,16 @@ namespace DevExpress.SolriNex.StructuralParser {
 	public class Property : Member, IPropertyElement {
 		public Property() : base(LanguageElementType.Property, string.Empty) { }
 		public Property(string name) : base(LanguageElementType.Property, name) { }
-		public List<Param> Parameters { get; } = new List<Param>();
+		/// <summary>The indexer's parameters (detail nodes).</summary>
+		public List<Param> Parameters {
+			get {
+				List<Param> result = new List<Param>();
+				foreach (object detail in DetailNodes)
+					if (detail is Param)
+						result.Add((Param)detail);
+				return result;
+			}
+		}
 		public bool IsIndexed { get { return Parameters.Count > 0; } }
 		public bool IsAutoImplemented { get; set; }
 		public Method Getter { get; set; }
@@ -266,11 +295,6 @@ namespace DevExpress.SolriNex.StructuralParser {
 			Property property = source as Property;
 			if (property == null) return;
 			IsAutoImplemented = property.IsAutoImplemented;
-			foreach (Param parameter in property.Parameters) {
-				Param clone = (Param)parameter.Clone(options);
-				clone.Parent = this;
-				Parameters.Add(clone);
-			}
 			foreach (LanguageElement node in Nodes) {
 				if (node.Name == "get") Getter = node as Method;
 				else if (node.Name == "set") Setter = node as Method;

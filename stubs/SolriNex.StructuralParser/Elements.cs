@@ -145,7 +145,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 	[Serializable]
 	public class ElementCollection<T> : IExpressionCollection, ITypeReferenceExpressionCollection, IMemberElementCollection, ITypeElementCollection,
 		INamespaceElementCollection, IParameterElementCollection, ITypeParameterCollection, ITypeParameterConstraintCollection,
-		IAttributeElementCollection, ISourceFileCollection, IProjectElementCollection, IEnumerable<T> where T : class, IElement {
+		IAttributeElementCollection, ISourceFileCollection, IProjectElementCollection, ICssSelectorCollection, IEnumerable<T> where T : class, IElement {
 		readonly IList _Items;
 		public ElementCollection(IList items) { _Items = items ?? new ArrayList(); }
 		public int Count { get { return _Items.Count; } }
@@ -166,5 +166,6 @@ namespace DevExpress.SolriNex.StructuralParser {
 		IAttributeElement IAttributeElementCollection.this[int index] { get { return (IAttributeElement)_Items[index]; } }
 		ISourceFile ISourceFileCollection.this[int index] { get { return (ISourceFile)_Items[index]; } }
 		IProjectElement IProjectElementCollection.this[int index] { get { return (IProjectElement)_Items[index]; } }
+		ICssSelector ICssSelectorCollection.this[int index] { get { return (ICssSelector)_Items[index]; } }
 	}
 }

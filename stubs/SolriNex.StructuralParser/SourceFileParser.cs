@@ -28,6 +28,12 @@ namespace DevExpress.SolriNex.StructuralParser {
 				case ParserLanguageID.Basic:
 					new BasicTreeBuilder(file, code).Build();
 					break;
+				case ParserLanguageID.JavaScript:
+					new JavaScriptTreeBuilder(file, code).Build();
+					break;
+				case ParserLanguageID.Css:
+					new CssTreeBuilder(file, code).Build();
+					break;
 			}
 		}
 	}

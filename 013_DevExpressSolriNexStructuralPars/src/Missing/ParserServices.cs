@@ -6,8 +6,13 @@ namespace DevExpress.SolriNex.StructuralParser {
 		static ISourceTreeResolver _SourceTreeResolver;
 		static ILanguageService _LanguageService;
 
+		/// <summary>The services join the tree stand-in: caches it creates are resolving caches, and every script parsed is indexed by the script scope model.</summary>
 		static ParserServices() {
 			ResolvingCacheFactory.Create = () => new ResolvingCache();
+			JavaScriptTreeBuilder.ScriptParsed += (file, script) => {
+				ScriptScopeModel.Instance.Clear(file.Name);
+				ScriptScopeModel.Instance.RegisterScript(script);
+			};
 		}
 
 		/// <summary>The resolver the tree's elements use; a plain SourceTreeResolver unless one is registered.</summary>
