@@ -96,7 +96,6 @@ namespace DevExpress.DashboardCommon {
 	public class DataSource {
 		public string Name { get; set; }
 		public string ConnectionName { get; set; }
-		public string FileName { get; set; }
 		public object Data { get; set; }
 		internal IList GetList() {
 			IListSource listSource = Data as IListSource;
