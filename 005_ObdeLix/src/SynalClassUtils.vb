@@ -72,7 +72,7 @@ Public Class SynalClassUtils
         End Try
     End Function
 
-    Default Public ReadOnly Property ΑνΥπαρχειΉδηΚωδικος(κωδικος As String, διαφοροΤοGUID) As Boolean
+    Default Public ReadOnly Property ΑνΥπαρχειΉδηΚωδικος(κωδικος As String, διαφοροΤοGUID As Object) As Boolean
         Get
             Try
                 Dim sql As String = String.Format("Select count(*) from Συναλλασσόμενοι where id <> '{0}' and Κωδικός = '{1}'", SqlText(διαφοροΤοGUID), SqlText(κωδικος))
@@ -97,7 +97,7 @@ Public Class SynalClassUtils
 		End Get
 	End Property
 
-    Public ReadOnly Property ΥπολοιποΣεΗμερομηνία(SynalGUID,hm as DateTime) As Decimal
+    Public ReadOnly Property ΥπολοιποΣεΗμερομηνία(SynalGUID As Object,hm as DateTime) As Decimal
         Get
             Try
                 Dim ΜέσαΣτοΣυναλ As String
@@ -113,7 +113,7 @@ Public Class SynalClassUtils
             End Try
         End Get
     End Property
-    Public Function ΦερεΣυναλλασσομενοGUID_ΑπόΚωδικό(Φίλτρο As String, ΚατηγορίαΣυναλλασσόμενουGUID) As Guid
+    Public Function ΦερεΣυναλλασσομενοGUID_ΑπόΚωδικό(Φίλτρο As String, ΚατηγορίαΣυναλλασσόμενουGUID As Object) As Guid
 
             Try
                 Using k As New FensaRo.Φίλτρο(My.Settings.evteno2ConnectionString) : Φίλτρο = k.ΦίλτροΓιαLike(Φίλτρο) : Φίλτρο = k._SearchAny_new(Φίλτρο) : End Using
@@ -145,7 +145,7 @@ Public Class SynalClassUtils
             End Try
 
     End Function
-    Public Function ΦερεΣυναλλασσομενοGUID_ΑπόΕπωνυμία(Φίλτρο As String, ΚατηγορίαΣυναλλασσόμενουGUID) As Guid
+    Public Function ΦερεΣυναλλασσομενοGUID_ΑπόΕπωνυμία(Φίλτρο As String, ΚατηγορίαΣυναλλασσόμενουGUID As Object) As Guid
         Try
             Using k As New FensaRo.Φίλτρο(My.Settings.evteno2ConnectionString) : Φίλτρο = k.ΦίλτροΓιαLike(Φίλτρο) : Φίλτρο = k._SearchAny_new(Φίλτρο) : End Using
 
@@ -177,11 +177,17 @@ Public Class SynalClassUtils
 
     End Function
 
+    ''' <summary>
+    ''' The customer search text, which 003's document form runs too.
+    ''' </summary>
+    Public Shared Function sqlΑναζήτησηςΠελάτηΑπόResources() As String
+        Return My.Resources.sqlΑναζήτησηΠελάτη
+    End Function
+
     Public Function ΦερεΣυναλλασσομενοGUID(Φίλτρο As String,ΚατηγορίαΣυναλλασσόμενου As String) As Guid
         Using k As New FensaRo.Φίλτρο(My.Settings.evteno2ConnectionString) : Φίλτρο = k.ΦίλτροΓιαLike(Φίλτρο) : Φίλτρο = k._SearchAny_new(Φίλτρο) : End Using
 
-        Using p As New PelvaBex.Parast(My.Settings.evteno2ConnectionString)
-            Dim sql As String = p.sqlΑναζήτησηςΠελάτηΑπόResources()
+            Dim sql As String = sqlΑναζήτησηςΠελάτηΑπόResources()
             sql = sql.Replace("@Επωνυμία", String.Format("'{0}'", Φίλτρο))
             sql = sql.Replace("Πελάτες", SqlText(ΚατηγορίαΣυναλλασσόμενου))
             Using g As New FensaRo.Grid
@@ -200,7 +206,6 @@ Public Class SynalClassUtils
 
                 End Using
             End Using
-        End Using
     End Function
 
     Function φερεΚατηγοριαΣυναλλασσομενου( _ομαδαΠαραστατικων_Like as String,ΚωδικόςΠαραστατικούGUID As Guid) As String
