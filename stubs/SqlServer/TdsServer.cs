@@ -453,7 +453,11 @@ namespace SqlServerStandIn
 					{
 						var text = ps.Count > 0 ? System.Convert.ToString(ps[0].value) : "";
 						for (int i = 2; i < ps.Count; i++) s.SetParameter(ps[i].name, ps[i].type, ps[i].value);
-						s.ExecuteBatch(text);
+						// SET options given inside sp_executesql last until it ends, as in SQL Server (SqlClient puts
+						// FMTONLY and NO_BROWSETABLE in the text of a parameterized schema query and resets nothing).
+						var (noCount, fmtOnly, browse, quoted) = (s.NoCount, s.FmtOnly, s.Browse, s.QuotedIdentifier);
+						try { s.ExecuteBatch(text); }
+						finally { (s.NoCount, s.FmtOnly, s.Browse, s.QuotedIdentifier) = (noCount, fmtOnly, browse, quoted); }
 						break;
 					}
 				case "sp_reset_connection": s.Reset(); break;
