@@ -20,3 +20,4 @@ namespace DevExpress.CodeParser { }
 namespace DevExpress.SolriNex.VSCore { }
 namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication.ResolverService { }
 namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication.SourceUtils { }
+namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication.Filters { }

@@ -7,6 +7,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		ExplicitConversion = 0,
 		ImplicitConversion = 1,
 		ImplicitAndExplicitConversion = 2,
-		ImplicitOrExplicitConversion = 3
+		ImplicitOrExplicitConversion = 3,
+		Widening = 4
 	}
 }

@@ -49,9 +49,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 
 		void AddUsings(LanguageElement parent, SyntaxList<UsingDirectiveSyntax> usings) {
 			foreach (UsingDirectiveSyntax usingDirective in usings) {
-				NamespaceReference reference = Place(new NamespaceReference(usingDirective.Name.ToString()), usingDirective);
-				if (usingDirective.Alias != null)
-					reference.Alias = usingDirective.Alias.Name.Identifier.Text;
+				NamespaceReference reference = usingDirective.Alias != null ? new AliasDeclaration(usingDirective.Alias.Name.Identifier.Text, usingDirective.Name.ToString()) : new NamespaceReference(usingDirective.Name.ToString());
+				Place(reference, usingDirective);
 				parent.AddNode(reference);
 			}
 		}
@@ -107,9 +106,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 				result.MethodType = MethodTypeEnum.Constructor;
 				AddParameters(result, ctor.ParameterList);
 				if (ctor.Initializer != null) {
-					MethodCallExpression call = Place(new MethodCallExpression(), ctor.Initializer);
-					call.SetElementType(LanguageElementType.ConstructorInitializer);
-					call.Name = ctor.Initializer.ThisOrBaseKeyword.Text;
+					MethodCallExpression call = Place(new ConstructorInitializer(ctor.Initializer.ThisOrBaseKeyword.Text), ctor.Initializer);
 					foreach (ArgumentSyntax argument in ctor.Initializer.ArgumentList.Arguments)
 						call.AddArgument(BuildExpression(argument.Expression));
 					result.AddDetailNode(call);

@@ -1,5 +1,6 @@
 // Stand-in for the add-in's code generator: writes the element tree back out as C# (or Visual Basic declarations).
 using System;
+using System.Collections;
 using System.Collections.Generic;
 using System.Text;
 
@@ -59,7 +60,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		string TypeName(TypeReferenceExpression type) {
 			return type == null ? (_Basic ? "Object" : "void") : type.FullName;
 		}
-		string Parameters(IEnumerable<Param> parameters) {
+		string Parameters(IEnumerable parameters) {
 			List<string> result = new List<string>();
 			foreach (Param parameter in parameters) {
 				string prefix = parameter.IsExtensionParam ? "this " : string.Empty;
@@ -98,7 +99,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 				case TypeParameter _:
 					return;
 				case NamespaceReference reference:
-					Line("using " + (reference.IsAlias ? reference.Alias + " = " : string.Empty) + reference.Name + ";");
+					Line("using " + (reference.IsAlias ? reference.Alias + " = " + ((AliasDeclaration)reference).Expression : reference.Name) + ";");
 					return;
 				case DelegateDefinition del:
 					Line(Modifiers(del) + "delegate " + TypeName(del.MemberTypeReference) + " " + del.Name + "(" + Parameters(del.Parameters) + ");");

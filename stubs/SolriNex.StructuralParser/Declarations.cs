@@ -99,6 +99,19 @@ namespace DevExpress.SolriNex.StructuralParser {
 			return false;
 		}
 		public bool DescendsFrom(ITypeElement type) { return type != null && DescendsFrom(type.FullName); }
+		/// <summary>True when this type is type or derives from it.</summary>
+		public bool Is(ITypeElement type) { return type != null && (type == this || FullName == type.FullName || DescendsFrom(type)); }
+		public bool Is(string fullTypeName) { return FullName == fullTypeName || DescendsFrom(fullTypeName); }
+		public ITypeReferenceExpression PrimaryAncestor { get { return PrimaryAncestorType; } }
+		/// <summary>Declarations from source have no assembly model.</summary>
+		public IAssemblyModel AssemblyModel { get { return null; } }
+		public IEnumerable<LanguageElement> AllMembers {
+			get {
+				foreach (LanguageElement node in Nodes)
+					if (node is Member)
+						yield return node;
+			}
+		}
 		public override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
 			base.CloneDataFrom(source, options);
 			TypeDeclaration type = source as TypeDeclaration;
@@ -158,12 +171,66 @@ namespace DevExpress.SolriNex.StructuralParser {
 		IParameterElementCollection IWithParameters.Parameters { get { return new ElementCollection<IParameterElement>(Parameters); } }
 	}
 
+	/// <summary>A lambda parameter written without a type.</summary>
+	[Serializable]
+	public class LambdaImplicitlyTypedParam : Param {
+		public LambdaImplicitlyTypedParam() { }
+		public LambdaImplicitlyTypedParam(string name) : base(name) { }
+	}
+	[Serializable]
+	public class MethodPrototype : Method, IMethodPrototypeElement {
+		public MethodPrototype() { SetElementType(LanguageElementType.ProcedurePrototype); }
+		public MethodPrototype(string name) : this() { Name = name; }
+	}
+	/// <summary>An accessor of a property or event.</summary>
+	[Serializable]
+	public class PropertyAccessor : Method {
+		public PropertyAccessor() { }
+		public PropertyAccessor(string name) : base(name) { }
+	}
+	[Serializable]
+	public class Get : PropertyAccessor {
+		public Get() : base("get") { }
+	}
+	[Serializable]
+	public class Set : PropertyAccessor {
+		public Set() : base("set") { }
+	}
+	[Serializable]
+	public class EventAdd : PropertyAccessor {
+		public EventAdd() : base("add") { }
+	}
+	[Serializable]
+	public class EventRemove : PropertyAccessor {
+		public EventRemove() : base("remove") { }
+	}
+	[Serializable]
+	public class TypeParameterConstraintCollection : List<TypeParameterConstraint> { }
+	[Serializable]
+	public class ClassTypeParameterConstraint : TypeParameterConstraint, IClassTypeParameterConstraint {
+		public ClassTypeParameterConstraint() : base(LanguageElementType.ClassTypeParameterConstraint, "class") { }
+		public ClassTypeParameterConstraint(string name, SourceRange range) : this() { SetRange(range); }
+	}
+	[Serializable]
+	public class NewTypeParameterConstraint : TypeParameterConstraint, INewTypeParameterConstraint {
+		public NewTypeParameterConstraint() : base(LanguageElementType.NewTypeParameterConstraint, "new()") { }
+		public NewTypeParameterConstraint(string name, SourceRange range) : this() { SetRange(range); }
+	}
+
 	[Serializable]
 	public class TypeParameter : TypeDeclaration, ITypeParameter {
 		public TypeParameter() : base(LanguageElementType.TypeParameter, string.Empty) { }
 		public TypeParameter(string name) : base(LanguageElementType.TypeParameter, name) { }
 		public TypeParameterDirection Direction { get; set; }
-		public List<TypeParameterConstraint> Constraints { get; } = new List<TypeParameterConstraint>();
+		TypeParameterConstraintCollection _Constraints = new TypeParameterConstraintCollection();
+		public TypeParameterConstraintCollection Constraints {
+			get { return _Constraints; }
+			set {
+				_Constraints = value ?? new TypeParameterConstraintCollection();
+				foreach (TypeParameterConstraint constraint in _Constraints)
+					constraint.Parent = this;
+			}
+		}
 		public void AddConstraint(TypeParameterConstraint constraint) {
 			if (constraint == null) return;
 			constraint.Parent = this;
@@ -188,28 +255,15 @@ namespace DevExpress.SolriNex.StructuralParser {
 		ITypeReferenceExpression INamedTypeParameterConstraint.TypeReference { get { return TypeReference; } }
 	}
 
+	/// <summary>A member with a parameter list (detail nodes).</summary>
 	[Serializable]
-	public class Method : Member, IMethodElement {
-		public Method() : base(LanguageElementType.Method, string.Empty) { }
-		public Method(string name) : base(LanguageElementType.Method, name) { }
-		public Method(string memberType, string name) : base(LanguageElementType.Method, name) { MemberType = memberType; }
-		public MethodTypeEnum MethodType { get; set; }
-		public bool IsConstructor { get { return MethodType == MethodTypeEnum.Constructor; } }
-		public bool IsDestructor { get { return MethodType == MethodTypeEnum.Destructor; } }
-		public bool IsClassOperator { get { return MethodType == MethodTypeEnum.Operator; } }
-		public bool IsExtensionMethod { get { return Parameters.Count > 0 && Parameters[0].IsExtensionParam; } }
-		public bool HasYieldStatements {
-			get {
-				foreach (LanguageElement element in AllDescendants())
-					if (element.ElementType == LanguageElementType.Yield || element.ElementType == LanguageElementType.YieldBreak)
-						return true;
-				return false;
-			}
-		}
+	public class MemberWithParameters : Member {
+		public MemberWithParameters() { }
+		public MemberWithParameters(LanguageElementType elementType, string name) : base(elementType, name) { }
 		/// <summary>The parameters (detail nodes), in order.</summary>
-		public List<Param> Parameters {
+		public LanguageElementCollection Parameters {
 			get {
-				List<Param> result = new List<Param>();
+				LanguageElementCollection result = new LanguageElementCollection();
 				foreach (object detail in DetailNodes)
 					if (detail is Param)
 						result.Add((Param)detail);
@@ -217,13 +271,14 @@ namespace DevExpress.SolriNex.StructuralParser {
 			}
 		}
 		public int ParameterCount { get { return Parameters.Count; } }
+		public Param GetParameter(int index) { return index >= 0 && index < ParameterCount ? (Param)Parameters[index] : null; }
 		public void AddParameter(Param parameter) {
 			if (parameter == null) return;
 			AddDetailNode(parameter);
 		}
 		public void InsertParameter(int index, Param parameter) {
 			if (parameter == null) return;
-			List<Param> parameters = Parameters;
+			LanguageElementCollection parameters = Parameters;
 			if (index >= parameters.Count)
 				AddDetailNode(parameter);
 			else
@@ -242,6 +297,30 @@ namespace DevExpress.SolriNex.StructuralParser {
 			foreach (Param parameter in parameters)
 				RemoveDetailNode(parameter);
 		}
+		IParameterElementCollection ParametersOfElement { get { return Parameters; } }
+	}
+
+	[Serializable]
+	public class Method : MemberWithParameters, IMethodElement {
+		public Method() : base(LanguageElementType.Method, string.Empty) { }
+		public Method(string name) : base(LanguageElementType.Method, name) { }
+		public Method(string memberType, string name) : base(LanguageElementType.Method, name) { MemberType = memberType; }
+		public MethodTypeEnum MethodType { get; set; }
+		public bool IsConstructor { get { return MethodType == MethodTypeEnum.Constructor; } }
+		public bool IsDestructor { get { return MethodType == MethodTypeEnum.Destructor; } }
+		public bool IsClassOperator { get { return MethodType == MethodTypeEnum.Operator; } }
+		public bool IsExtensionMethod() { return ParameterCount > 0 && GetParameter(0).IsExtensionParam; }
+		public bool HasYieldStatements {
+			get {
+				foreach (LanguageElement element in AllDescendants())
+					if (element.ElementType == LanguageElementType.Yield || element.ElementType == LanguageElementType.YieldBreak)
+						return true;
+				return false;
+			}
+		}
+		/// <summary>Whether the generator writes a body (braces) even when there are no statements.</summary>
+		public bool GenerateCodeBlock { get; set; }
+		public TypeDeclaration GetParentClass() { return ParentType; }
 		public TypeReferenceExpression ReturnType { get { return MemberTypeReference; } }
 		/// <summary>The range of the method's body statements.</summary>
 		public SourceRange BlockCodeRange {
@@ -252,6 +331,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 				return result;
 			}
 		}
+		public TypeReferenceExpression Type { get { return MemberTypeReference; } }
+		ITypeReferenceExpression IMethodElement.Type { get { return MemberTypeReference; } }
 		public override string Signature {
 			get {
 				List<string> types = new List<string>();
@@ -266,26 +347,29 @@ namespace DevExpress.SolriNex.StructuralParser {
 			if (method == null) return;
 			MethodType = method.MethodType;
 		}
-		IParameterElementCollection IWithParameters.Parameters { get { return new ElementCollection<IParameterElement>(Parameters); } }
+		IParameterElementCollection IWithParameters.Parameters { get { return Parameters; } }
 		ITypeParameterCollection IGenericElement.TypeParameters { get { return new ElementCollection<ITypeParameter>(TypeParameters); } }
 		IGenericElement IGenericElement.GenericTemplate { get { return null; } }
 		ITypeReferenceExpression IMethodElement.ReturnType { get { return ReturnType; } }
 	}
 
 	[Serializable]
-	public class Property : Member, IPropertyElement {
+	public class Property : MemberWithParameters, IPropertyElement {
 		public Property() : base(LanguageElementType.Property, string.Empty) { }
 		public Property(string name) : base(LanguageElementType.Property, name) { }
-		/// <summary>The indexer's parameters (detail nodes).</summary>
-		public List<Param> Parameters {
-			get {
-				List<Param> result = new List<Param>();
-				foreach (object detail in DetailNodes)
-					if (detail is Param)
-						result.Add((Param)detail);
-				return result;
-			}
+		public bool HasGetter { get { return FindAccessor("get") != null; } }
+		public bool HasSetter { get { return FindAccessor("set") != null; } }
+		public bool IsWriteOnly { get { return HasSetter && !HasGetter; } }
+		Method FindAccessor(string name) {
+			foreach (object node in Nodes)
+				if (node is Method && ((Method)node).Name == name)
+					return (Method)node;
+			return null;
 		}
+		public Method GetMethod { get { return FindAccessor("get"); } }
+		public Method SetMethod { get { return FindAccessor("set"); } }
+		IMethodElement IPropertyElement.GetMethod { get { return GetMethod; } }
+		IMethodElement IPropertyElement.SetMethod { get { return SetMethod; } }
 		public bool IsIndexed { get { return Parameters.Count > 0; } }
 		public bool IsAutoImplemented { get; set; }
 		public Method Getter { get; set; }
@@ -300,7 +384,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 				else if (node.Name == "set") Setter = node as Method;
 			}
 		}
-		IParameterElementCollection IWithParameters.Parameters { get { return new ElementCollection<IParameterElement>(Parameters); } }
+		IParameterElementCollection IWithParameters.Parameters { get { return Parameters; } }
 		IMethodElement IPropertyElement.Getter { get { return Getter; } }
 		IMethodElement IPropertyElement.Setter { get { return Setter; } }
 	}
@@ -316,10 +400,11 @@ namespace DevExpress.SolriNex.StructuralParser {
 	}
 
 	[Serializable]
-	public class BaseVariable : Member, IBaseVariable {
+	public class BaseVariable : Member, IBaseVariable, ILocalDeclaration {
 		public BaseVariable() : base(LanguageElementType.Variable, string.Empty) { }
 		public BaseVariable(LanguageElementType elementType, string name) : base(elementType, name) { }
 		public bool IsImplicitlyTyped { get; set; }
+		public virtual bool IsImplicit { get { return IsImplicitlyTyped; } }
 		public bool IsLocal { get { return Parent != null && !(Parent is TypeDeclaration); } }
 		/// <summary>The initial value, if any (a detail node).</summary>
 		public Expression Expression {
@@ -349,7 +434,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		ITypeReferenceExpression IHasType.Type { get { return MemberTypeReference; } }
 	}
 	[Serializable]
-	public class Variable : BaseVariable, ILocalDeclaration, IVariableDeclarationStatement {
+	public class Variable : InitializedValue, ILocalDeclaration, IVariableDeclarationStatement {
 		Variable _PreviousVariable;
 		Variable _NextVariable;
 		/// <summary>The variables declared together with this one (int a, b;) are chained.</summary>
@@ -365,6 +450,12 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public Variable(string type, string name) : base(LanguageElementType.Variable, name) { MemberType = type; }
 		protected Variable(LanguageElementType elementType, string name) : base(elementType, name) { }
 	}
+	/// <summary>A variable that can hold an initial value.</summary>
+	[Serializable]
+	public class InitializedValue : BaseVariable {
+		public InitializedValue() { }
+		public InitializedValue(LanguageElementType elementType, string name) : base(elementType, name) { }
+	}
 	[Serializable]
 	public class InitializedVariable : Variable {
 		public InitializedVariable() : base(LanguageElementType.InitializedVariable, string.Empty) { }
@@ -375,6 +466,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 	/// <summary>A field of a type.</summary>
 	[Serializable]
 	public class Field : BaseVariable, IFieldElement {
+		bool IFieldElement.IsLocal { get { return false; } }
 		public Field() : base(LanguageElementType.Field, string.Empty) { }
 		public Field(string name) : base(LanguageElementType.Field, name) { }
 	}
@@ -387,6 +479,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public bool IsParamArray { get { return Direction == ArgumentDirection.ParamArray; } }
 		public bool IsOptional { get { return DefaultValue != null; } }
 		public bool IsExtensionParam { get; set; }
+		public bool IsOutParam { get { return Direction == ArgumentDirection.Out; } }
+		public override bool IsImplicit { get { return MemberTypeReference == null; } }
 		public Expression DefaultValue { get { return Expression; } }
 		public override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
 			base.CloneDataFrom(source, options);
@@ -398,13 +492,24 @@ namespace DevExpress.SolriNex.StructuralParser {
 		IExpression IParameterElement.DefaultValue { get { return DefaultValue; } }
 	}
 
-	/// <summary>A using directive (using System.IO; or using IO = System.IO;).</summary>
+	/// <summary>A using directive (using System.IO;); with an alias (using IO = System.IO;) it is an alias declaration.</summary>
 	[Serializable]
 	public class NamespaceReference : CodeElement {
 		public NamespaceReference() : base(LanguageElementType.NamespaceReference, string.Empty) { }
 		public NamespaceReference(string name) : base(LanguageElementType.NamespaceReference, name) { }
 		public string Alias { get; set; }
 		public bool IsAlias { get { return !string.IsNullOrEmpty(Alias); } }
+	}
+	/// <summary>using Alias = Namespace.Or.Type; (its name is the alias).</summary>
+	[Serializable]
+	public class AliasDeclaration : NamespaceReference, IAliasDeclaration {
+		public AliasDeclaration() { }
+		public AliasDeclaration(string alias, string expression) : base(expression) {
+			Alias = alias;
+			Expression = expression;
+		}
+		public override string Name { get { return Alias ?? base.Name; } set { Alias = value; } }
+		public string Expression { get; set; }
 	}
 
 	[Serializable]

@@ -88,6 +88,28 @@ namespace DevExpress.SolriNex.StructuralParser {
 		}
 		public virtual string Signature { get { return Name; } }
 		public LanguageElementCollection Attributes { get; } = new LanguageElementCollection();
+		public XmlDocComment DocComment { get; private set; }
+		public void SetDocComment(XmlDocComment comment) {
+			DocComment = comment;
+			if (comment != null) comment.Parent = this;
+		}
+		/// <summary>What the member implements explicitly (interface member names) and as expressions.</summary>
+		public System.Collections.Specialized.StringCollection Implements { get; } = new System.Collections.Specialized.StringCollection();
+		public ExpressionCollection ImplementsExpressions { get; } = new ExpressionCollection();
+		public void AddImplementsExpression(Expression expression) {
+			if (expression == null) return;
+			expression.Parent = this;
+			ImplementsExpressions.Add(expression);
+		}
+		/// <summary>True when the visibility is the language's default and is not written.</summary>
+		public bool IsDefaultVisibility { get; set; }
+		public AccessSpecifiers AccessSpecifiers {
+			get { return new AccessSpecifiers(this); }
+			set { if (value != null) value.ApplyTo(this); }
+		}
+		/// <summary>The attribute sections: here one section an attribute.</summary>
+		public LanguageElementCollection AttributeSections { get { return Attributes; } }
+		public int AttributeSectionsCount { get { return Attributes.Count; } }
 		GenericModifier _GenericModifier;
 		public GenericModifier GenericModifier { get { return _GenericModifier; } }
 		public void SetGenericModifier(GenericModifier modifier) {
@@ -129,6 +151,13 @@ namespace DevExpress.SolriNex.StructuralParser {
 				MemberTypeReference = (TypeReferenceExpression)member.MemberTypeReference.Clone(options);
 			foreach (Attribute attribute in member.Attributes)
 				AddAttribute((Attribute)attribute.Clone(options));
+			if (member.DocComment != null)
+				SetDocComment((XmlDocComment)member.DocComment.Clone(options));
+			foreach (string implemented in member.Implements)
+				Implements.Add(implemented);
+			foreach (Expression expression in member.ImplementsExpressions)
+				AddImplementsExpression((Expression)expression.Clone(options));
+			IsDefaultVisibility = member.IsDefaultVisibility;
 			if (member.GenericModifier != null)
 				SetGenericModifier((GenericModifier)member.GenericModifier.Clone(options));
 		}
@@ -141,6 +170,36 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public Member(LanguageElementType elementType, string name) : base(elementType, name) { }
 	}
 
+	/// <summary>The modifiers of a member, to copy them to another.</summary>
+	[Serializable]
+	public class AccessSpecifiers {
+		readonly MemberVisibility _Visibility;
+		readonly bool _IsStatic, _IsAbstract, _IsVirtual, _IsOverride, _IsSealed, _IsNew, _IsExtern, _IsReadOnly;
+		public AccessSpecifiers(AccessSpecifiedElement element) {
+			_Visibility = element.Visibility;
+			_IsStatic = element.IsStatic;
+			_IsAbstract = element.IsAbstract;
+			_IsVirtual = element.IsVirtual;
+			_IsOverride = element.IsOverride;
+			_IsSealed = element.IsSealed;
+			_IsNew = element.IsNew;
+			_IsExtern = element.IsExtern;
+			_IsReadOnly = element.IsReadOnly;
+		}
+		public AccessSpecifiers Clone() { return (AccessSpecifiers)MemberwiseClone(); }
+		public void ApplyTo(AccessSpecifiedElement element) {
+			element.Visibility = _Visibility;
+			element.IsStatic = _IsStatic;
+			element.IsAbstract = _IsAbstract;
+			element.IsVirtual = _IsVirtual;
+			element.IsOverride = _IsOverride;
+			element.IsSealed = _IsSealed;
+			element.IsNew = _IsNew;
+			element.IsExtern = _IsExtern;
+			element.IsReadOnly = _IsReadOnly;
+		}
+	}
+
 	/// <summary>A typed collection over a list of elements.</summary>
 	[Serializable]
 	public class ElementCollection<T> : IExpressionCollection, ITypeReferenceExpressionCollection, IMemberElementCollection, ITypeElementCollection,
@@ -150,6 +209,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public ElementCollection(IList items) { _Items = items ?? new ArrayList(); }
 		public int Count { get { return _Items.Count; } }
 		public T this[int index] { get { return (T)_Items[index]; } }
+		public int IndexOf(IElement element) { return _Items.IndexOf(element); }
+		public bool Contains(IElement element) { return _Items.Contains(element); }
 		public IEnumerator<T> GetEnumerator() {
 			foreach (object item in _Items)
 				yield return (T)item;

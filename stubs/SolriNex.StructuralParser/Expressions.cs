@@ -17,7 +17,10 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public void SetLeftSide(Expression leftSide) { LeftSide = leftSide; }
 		public void SetExpression(Expression expression) { RightSide = expression; }
 		/// <summary>The assigned value (the right side).</summary>
-		public Expression Expression { get { return RightSide; } }
+		public Expression Expression {
+			get { return RightSide; }
+			set { RightSide = value; }
+		}
 		IExpression IAssignmentStatement.Expression { get { return RightSide; } }
 		public Assignment() : base(LanguageElementType.AssignmentStatement) { }
 		public Assignment(Expression leftSide, Expression rightSide) : this() {
@@ -111,12 +114,18 @@ namespace DevExpress.SolriNex.StructuralParser {
 	public class ExpressionCollection : List<Expression>, IExpressionCollection {
 		public ExpressionCollection() { }
 		public ExpressionCollection(IEnumerable<Expression> expressions) : base(expressions) { }
-		public bool Contains(LanguageElement element) { return Contains(element as Expression); }
+		public new void Add(Expression expression) { base.Add(expression); }
+		public void Add(IExpression expression) { base.Add((Expression)expression.ToLanguageElement()); }
+		public void Add(LanguageElement expression) { base.Add((Expression)expression); }
+		public new bool Contains(Expression element) { return base.Contains(element); }
+		public bool Contains(IElement element) { return base.Contains(element as Expression); }
+		public new int IndexOf(Expression element) { return base.IndexOf(element); }
+		public int IndexOf(IElement element) { return base.IndexOf(element as Expression); }
 		IExpression IExpressionCollection.this[int index] { get { return this[index]; } }
 	}
 
 	[Serializable]
-	public class ReferenceExpressionBase : Expression, IReferenceExpression {
+	public class ReferenceExpressionBase : Expression, IReferenceExpression, IHasQualifier {
 		public ReferenceExpressionBase(LanguageElementType elementType, string name) : base(elementType, name) { }
 		/// <summary>What the name is qualified by (a.b: a), or null.</summary>
 		public Expression Qualifier {
@@ -129,7 +138,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public override string FullName {
 			get { return Qualifier == null ? Name : Qualifier.FullName + "." + Name; }
 		}
-		public List<TypeReferenceExpression> TypeArguments { get; } = new List<TypeReferenceExpression>();
+		public TypeReferenceExpressionCollection TypeArguments { get; } = new TypeReferenceExpressionCollection();
 		public bool IsGeneric { get { return TypeArguments.Count > 0; } }
 		public void AddTypeArgument(TypeReferenceExpression argument) {
 			if (argument == null) return;
@@ -157,6 +166,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 	public class QualifiedElementReference : ElementReferenceExpression, IQualifiedElementReferenceExpression {
 		public QualifiedElementReference() : base(LanguageElementType.ElementReferenceExpression, string.Empty) { }
 		public QualifiedElementReference(string name, SourceRange range) : base(LanguageElementType.ElementReferenceExpression, name) { SetRange(range); }
+		public QualifiedElementReference(Expression qualifier, string name, SourceRange range) : this(qualifier, name) { SetRange(range); }
 		public QualifiedElementReference(Expression qualifier, string name) : base(LanguageElementType.ElementReferenceExpression, name) { Qualifier = qualifier; }
 	}
 	[Serializable]
@@ -193,7 +203,21 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public bool IsDynamic { get; set; }
 		public bool IsArrayType { get { return TypeReferenceType == TypeReferenceType.Array; } }
 		public bool IsPointer { get { return TypeReferenceType == TypeReferenceType.Pointer; } }
-		public bool IsNullable { get { return TypeReferenceType == TypeReferenceType.Nullable; } }
+		public bool IsNullable {
+			get { return TypeReferenceType == TypeReferenceType.Nullable; }
+			set {
+				if (value == IsNullable) return;
+				if (value) {
+					BaseType = (TypeReferenceExpression)Clone();
+					TypeReferenceType = TypeReferenceType.Nullable;
+				} else {
+					TypeReferenceType = TypeReferenceType.Normal;
+					BaseType = null;
+				}
+			}
+		}
+		/// <summary>The element type of an array, pointer or nullable type; null for other types.</summary>
+		public TypeReferenceExpression GetElementType() { return TypeReferenceType == TypeReferenceType.Normal ? null : BaseType; }
 		public TypeReferenceExpression BaseType { get; set; }
 		public override string FullName {
 			get {
@@ -228,7 +252,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 	}
 
 	[Serializable]
-	public class MethodCallExpression : Expression, IWithArguments, IMethodCallExpression {
+	public class MethodCallExpression : Expression, IWithArguments, IMethodCallExpression, IHasArguments, IHasQualifier {
 		public MethodCallExpression() : base(LanguageElementType.MethodCallExpression) { }
 		public MethodCallExpression(Expression qualifier) : this() { Qualifier = qualifier; }
 		/// <summary>The called reference (first detail node); the arguments follow it.</summary>
@@ -248,12 +272,17 @@ namespace DevExpress.SolriNex.StructuralParser {
 			if (DetailNodeCount == 0) SetOperand(0, null);
 			DetailNodes.Add(argument);
 		}
+		public int ArgumentsCount { get { return Math.Max(0, DetailNodeCount - 1); } }
 		IExpressionCollection IWithArguments.Args { get { return Arguments; } }
 	}
 	[Serializable]
 	public class ObjectCreationExpression : MethodCallExpression, IObjectCreationExpression {
 		public ObjectCreationExpression() { SetElementType(LanguageElementType.NewExpression); }
 		public ObjectCreationExpression(TypeReferenceExpression type) : this() { Qualifier = type; }
+		/// <summary>The created type.</summary>
+		public TypeReferenceExpression ObjectType { get { return Qualifier as TypeReferenceExpression; } }
+		ITypeReferenceExpression IObjectCreationExpression.ObjectType { get { return ObjectType; } }
+		IExpressionCollection IObjectCreationExpression.Arguments { get { return Arguments; } }
 	}
 
 	[Serializable]
@@ -263,6 +292,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public PrimitiveType PrimitiveType { get; set; }
 		public object PrimitiveValue { get; set; }
 		public bool IsVerbatimString { get; set; }
+		public object Value { get { return PrimitiveValue; } }
 		public override bool IsIdenticalTo(IElement element) {
 			PrimitiveExpression other = element as PrimitiveExpression;
 			return other != null && other.PrimitiveType == PrimitiveType && Equals(other.PrimitiveValue, PrimitiveValue);
@@ -310,6 +340,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 	[Serializable]
 	public class LogicalOperation : BinaryOperatorExpression, ILogicalOperationExpression {
 		public LogicalOperation() : base(LanguageElementType.LogicalOperation) { }
+		public BinaryOperatorType LogicalOperator { get { return BinaryOperator; } }
 		public LogicalOperation(Expression leftSide, BinaryOperatorType binaryOperator, Expression rightSide) : this() {
 			LeftSide = leftSide;
 			BinaryOperator = binaryOperator;
@@ -398,7 +429,57 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public ThisReferenceExpression() : base(LanguageElementType.ThisReferenceExpression, "this") { }
 	}
 	[Serializable]
-	public class BaseReferenceExpression : Expression {
+	public class BaseReferenceExpression : Expression, IBaseReferenceExpression {
 		public BaseReferenceExpression() : base(LanguageElementType.BaseReferenceExpression, "base") { }
+	}
+}
+
+namespace DevExpress.SolriNex.StructuralParser {
+	/// <summary>(Type)target.</summary>
+	[Serializable]
+	public class TypeCastExpression : Expression, ITypeCastExpression {
+		public TypeCastExpression() : base(LanguageElementType.CastExpression) { }
+		public TypeCastExpression(TypeReferenceExpression type, Expression target) : this() {
+			SetOperand(0, type);
+			SetOperand(1, target);
+		}
+		public TypeReferenceExpression TypeReference { get { return Operand(0) as TypeReferenceExpression; } }
+		public Expression Target { get { return Operand(1); } }
+		IExpression ITypeCastExpression.Target { get { return Target; } }
+		ITypeReferenceExpression ITypeCastExpression.TypeReference { get { return TypeReference; } }
+	}
+	/// <summary>left as Type.</summary>
+	[Serializable]
+	public class ConditionalTypeCast : BinaryOperatorExpression, IConditionalTypeCast {
+		public ConditionalTypeCast() : base(LanguageElementType.TypeOfExpression) { Name = "as"; }
+	}
+	/// <summary>default(Type).</summary>
+	[Serializable]
+	public class DefaultValueExpression : Expression {
+		public DefaultValueExpression() : base(LanguageElementType.SimpleExpression, "default") { }
+		public DefaultValueExpression(TypeReferenceExpression type) : this() { SetOperand(0, type); }
+		public TypeReferenceExpression TypeReference { get { return Operand(0) as TypeReferenceExpression; } }
+	}
+	/// <summary>An expression written as text, inserted as it is.</summary>
+	[Serializable]
+	public class SnippetExpression : Expression {
+		public SnippetExpression() : base(LanguageElementType.SimpleExpression) { }
+		public SnippetExpression(string code) : base(LanguageElementType.SimpleExpression, code) { }
+	}
+	/// <summary>gcnew Type(...) of managed C++.</summary>
+	[Serializable]
+	public class ManagedObjectCreationExpression : ObjectCreationExpression {
+		public ManagedObjectCreationExpression() { }
+		public ManagedObjectCreationExpression(TypeReferenceExpression type) : base(type) { }
+	}
+	[Serializable]
+	public class UnaryIncrement : UnaryOperatorExpression {
+		public UnaryIncrement() : base(LanguageElementType.PostfixUnaryOperatorExpression, UnaryOperatorType.Increment, null) { Name = "++"; }
+		public UnaryIncrement(Expression expression, bool isPostfix) : base(isPostfix ? LanguageElementType.PostfixUnaryOperatorExpression : LanguageElementType.PrefixUnaryOperatorExpression, UnaryOperatorType.Increment, expression) { Name = "++"; }
+	}
+	[Serializable]
+	public class UnaryDecrement : UnaryOperatorExpression {
+		public UnaryDecrement() : base(LanguageElementType.PostfixUnaryOperatorExpression, UnaryOperatorType.Decrement, null) { Name = "--"; }
+		public UnaryDecrement(Expression expression, bool isPostfix) : base(isPostfix ? LanguageElementType.PostfixUnaryOperatorExpression : LanguageElementType.PrefixUnaryOperatorExpression, UnaryOperatorType.Decrement, expression) { Name = "--"; }
 	}
 }

@@ -72,6 +72,26 @@ namespace DevExpress.SolriNex.StructuralParser {
 		/// <summary>The file as it stands on disk (the element caches keep this proxy, not the tree).</summary>
 		public SourceFile GetSourceFileProxy() { return this; }
 		public SourceFileBuildAction LoadBuildAction { get { return BuildAction; } }
+		/// <summary>The innermost node whose range holds point.</summary>
+		public LanguageElement GetNodeAt(SourcePoint point) {
+			LanguageElement result = null;
+			foreach (LanguageElement element in AllDescendants())
+				if (element.Range.Contains(point) && (result == null || result.Range.Contains(element.Range)))
+					result = element;
+			return result;
+		}
+		/// <summary>The file's using aliases (alias → namespace or type).</summary>
+		public System.Collections.Specialized.NameValueCollection AliasList {
+			get {
+				System.Collections.Specialized.NameValueCollection result = new System.Collections.Specialized.NameValueCollection();
+				foreach (LanguageElement element in AllDescendants()) {
+					AliasDeclaration alias = element as AliasDeclaration;
+					if (alias != null)
+						result[alias.Alias] = alias.Expression;
+				}
+				return result;
+			}
+		}
 		public ParserLanguageID Language { get; set; }
 		public SourceFileBuildAction BuildAction { get; set; } = SourceFileBuildAction.Build;
 		public bool IsLoaded { get; protected set; }
@@ -130,7 +150,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 			}
 		}
 		public string Kind { get; set; }
-		public ArrayList AssemblyReferences { get; } = new ArrayList();
+		public NodeList AssemblyReferences { get; } = new NodeList();
 		public ProjectSourceModelCache SourceModel {
 			get {
 				if (_SourceModel == null) {

@@ -28,6 +28,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		bool IsDetailNode { get; }
 		IElement GetParent(LanguageElementType type);
 		IElement GetParent(params LanguageElementType[] types);
+		IElement GetParent(LanguageElementType type, LanguageElementType[] types);
 		bool IsParentedBy(IElement element);
 		bool IsIdenticalTo(IElement element);
 		LanguageElement ToLanguageElement();
@@ -38,6 +39,12 @@ namespace DevExpress.SolriNex.StructuralParser {
 		ISourceFileCollection Files { get; }
 		IElementCollection FindAllReferences();
 		IElement GetParentStatementOrVariable();
+		IElement GetDeclaration(bool restore);
+		IElementCollection FindAllReferences(IElement scope);
+		/// <summary>True for a declaration read from an assembly rather than from source.</summary>
+		bool InReferencedAssembly { get; }
+		/// <summary>The member the element belongs to (null for a type's own members).</summary>
+		IMemberElement ParentMember { get; }
 		IElement GetDeclaration();
 		IElement GetDeclaration(ISourceTreeResolver resolver);
 		IElement Resolve(ISourceTreeResolver resolver);
@@ -61,6 +68,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public static SourceRange GetRange(IElement element) { return element == null ? SourceRange.Empty : element.FirstRange; }
 		/// <summary>The range covering the elements.</summary>
 		public static SourceRange GetRange(IEnumerable<IElement> elements) { return new IElementCollection(elements).GetRange(); }
+		public void Sort(IComparer comparer) { Sort((x, y) => comparer.Compare(x, y)); }
 		public IElementCollection(IEnumerable elements) {
 			if (elements != null)
 				foreach (object element in elements)
@@ -130,6 +138,10 @@ namespace DevExpress.SolriNex.StructuralParser {
 		ITypeElement[] GetBaseTypes(ISourceTreeResolver resolver);
 		bool DescendsFrom(string fullTypeName);
 		bool DescendsFrom(ITypeElement type);
+		bool Is(ITypeElement type);
+		bool Is(string fullTypeName);
+		ITypeReferenceExpression PrimaryAncestor { get; }
+		IAssemblyModel AssemblyModel { get; }
 	}
 	public interface IClassElement : ITypeElement { }
 	public interface IStructElement : ITypeElement { }
@@ -159,7 +171,9 @@ namespace DevExpress.SolriNex.StructuralParser {
 		bool IsConstructor { get; }
 		bool IsDestructor { get; }
 		bool IsClassOperator { get; }
-		bool IsExtensionMethod { get; }
+		bool IsExtensionMethod();
+		MethodTypeEnum MethodType { get; }
+		ITypeReferenceExpression Type { get; }
 		bool IsAsynchronous { get; }
 		bool HasYieldStatements { get; }
 		ITypeReferenceExpression ReturnType { get; }
@@ -170,6 +184,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 		bool IsAutoImplemented { get; }
 		IMethodElement Getter { get; }
 		IMethodElement Setter { get; }
+		IMethodElement GetMethod { get; }
+		IMethodElement SetMethod { get; }
 	}
 	public interface IEventElement : IMemberElement {
 		IMethodElement AddMethod { get; }
@@ -180,9 +196,13 @@ namespace DevExpress.SolriNex.StructuralParser {
 		bool IsImplicitlyTyped { get; }
 		IExpression Expression { get; }
 	}
-	public interface IFieldElement : IBaseVariable { }
-	public interface ILocalDeclaration : IElement { }
-	public interface IParameterElement : IBaseVariable {
+	public interface IFieldElement : IBaseVariable {
+		bool IsLocal { get; }
+	}
+	public interface ILocalDeclaration : IElement {
+		bool IsImplicit { get; }
+	}
+	public interface IParameterElement : IBaseVariable, ILocalDeclaration {
 		ArgumentDirection Direction { get; }
 		bool IsParamArray { get; }
 		bool IsOptional { get; }
@@ -221,6 +241,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 	public interface IPrimitiveExpression : IExpression {
 		PrimitiveType PrimitiveType { get; }
 		object PrimitiveValue { get; }
+		object Value { get; }
 		bool IsVerbatimString { get; }
 	}
 	public interface IBinaryOperatorExpression : IExpression {
@@ -228,7 +249,9 @@ namespace DevExpress.SolriNex.StructuralParser {
 		IExpression RightSide { get; }
 		BinaryOperatorType BinaryOperator { get; }
 	}
-	public interface ILogicalOperationExpression : IBinaryOperatorExpression { }
+	public interface ILogicalOperationExpression : IBinaryOperatorExpression {
+		BinaryOperatorType LogicalOperator { get; }
+	}
 	public interface IRelationalOperationExpression : IBinaryOperatorExpression {
 		RelationalOperator RelationalOperator { get; }
 	}
@@ -289,11 +312,15 @@ namespace DevExpress.SolriNex.StructuralParser {
 	// files, projects, solutions
 	public interface ISourceFile : IElement {
 		string FilePath { get; }
+		/// <summary>The using aliases of the file (alias → full name).</summary>
+		System.Collections.Specialized.NameValueCollection AliasList { get; }
 	}
 	public interface IProjectElement : IElement {
 		string FilePath { get; }
 		bool IsCaseSensitive();
 		bool IsCaseSensitive(IElement element);
+		bool SupportsRootNamespace { get; }
+		string RootNamespace { get; }
 		ProjectSourceModelCache SourceModel { get; }
 	}
 	public interface ISolutionElement : IElement {
@@ -306,6 +333,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 	public interface IExpressionCollection : IEnumerable {
 		int Count { get; }
 		IExpression this[int index] { get; }
+		int IndexOf(IElement element);
 	}
 	public interface ITypeReferenceExpressionCollection : IEnumerable {
 		int Count { get; }
@@ -326,6 +354,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 	public interface IParameterElementCollection : IEnumerable {
 		int Count { get; }
 		IParameterElement this[int index] { get; }
+		int IndexOf(IElement element);
+		bool Contains(IElement element);
 	}
 	public interface ITypeParameterCollection : IEnumerable {
 		int Count { get; }
@@ -357,4 +387,33 @@ namespace DevExpress.SolriNex.StructuralParser {
 	public interface IParameterElementModifier { }
 	public interface IWithArgumentsModifier { }
 	public interface ITypeParameterModifier { }
+}
+
+namespace DevExpress.SolriNex.StructuralParser {
+	public interface IAssemblyReference {
+		string Name { get; }
+		string FilePath { get; }
+	}
+	/// <summary>Where a declaration read from an assembly comes from.</summary>
+	public interface IAssemblyModel {
+		IAssemblyReference Assembly { get; }
+	}
+	public interface IHasArguments : IElement {
+		ExpressionCollection Arguments { get; }
+		int ArgumentsCount { get; }
+		void AddArgument(Expression argument);
+	}
+	public interface IHasQualifier : IElement {
+		Expression Qualifier { get; set; }
+	}
+	public interface ITypeCastExpression : IExpression {
+		IExpression Target { get; }
+		ITypeReferenceExpression TypeReference { get; }
+	}
+	public interface IConditionalTypeCast : IBinaryOperatorExpression { }
+	public interface IBaseReferenceExpression : IExpression { }
+	/// <summary>A using alias (using A = B;).</summary>
+	public interface IAliasDeclaration : IElement {
+		string Expression { get; }
+	}
 }

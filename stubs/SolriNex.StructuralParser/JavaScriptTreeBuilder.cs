@@ -14,17 +14,20 @@ namespace DevExpress.SolriNex.StructuralParser {
 	[Serializable]
 	public class AnonymousMethodExpression : Expression, IAnonymousMethodExpression {
 		public AnonymousMethodExpression() : base(LanguageElementType.AnonymousMethodExpression) { }
-		public List<Param> Parameters {
+		public LanguageElementCollection Parameters {
 			get {
-				List<Param> result = new List<Param>();
+				LanguageElementCollection result = new LanguageElementCollection();
 				foreach (object detail in DetailNodes)
 					if (detail is Param)
 						result.Add((Param)detail);
 				return result;
 			}
 		}
-		IParameterElementCollection IWithParameters.Parameters { get { return new ElementCollection<IParameterElement>(Parameters); } }
+		IParameterElementCollection IWithParameters.Parameters { get { return Parameters; } }
 		IElementCollection IAnonymousMethodExpression.Body { get { return new IElementCollection(Nodes); } }
+		public void AddParameter(Param parameter) {
+			if (parameter != null) AddDetailNode(parameter);
+		}
 	}
 	[Serializable]
 	public class LambdaExpression : AnonymousMethodExpression, ILambdaExpression {

@@ -205,6 +205,23 @@ namespace DevExpress.SolriNex.StructuralParser {
 					return element;
 			return null;
 		}
+		/// <summary>The nearest ancestor of the first kind or of one of the others (statement kinds match their loop kinds: For is ForStatement ...).</summary>
+		public LanguageElement GetParent(LanguageElementType first, LanguageElementType[] others) {
+			List<LanguageElementType> types = new List<LanguageElementType> { first };
+			if (others != null) types.AddRange(others);
+			for (LanguageElement element = _Parent; element != null; element = element._Parent)
+				if (types.Contains(element.ElementType) || types.Contains(LoopKind(element.ElementType)))
+					return element;
+			return null;
+		}
+		static LanguageElementType LoopKind(LanguageElementType type) {
+			switch (type) {
+				case LanguageElementType.ForStatement: return LanguageElementType.For;
+				case LanguageElementType.ForEachStatement: return LanguageElementType.ForEach;
+				case LanguageElementType.DoStatement: return LanguageElementType.Do;
+			}
+			return type;
+		}
 		public LanguageElement GetParent(params LanguageElementType[] types) {
 			for (LanguageElement element = _Parent; element != null; element = element._Parent)
 				if (Array.IndexOf(types, element.ElementType) >= 0)
@@ -266,6 +283,13 @@ namespace DevExpress.SolriNex.StructuralParser {
 			if (_Nodes != null)
 				foreach (LanguageElement child in _Nodes)
 					yield return child;
+		}
+		public LanguageElement FindChildByElementType(LanguageElementType type, bool recursive) {
+			if (!recursive) return FindChildByElementType(type);
+			foreach (LanguageElement child in AllDescendants())
+				if (child.ElementType == type)
+					return child;
+			return null;
 		}
 		public LanguageElement FindChildByElementType(LanguageElementType type) {
 			foreach (LanguageElement child in AllChildNodes())
@@ -350,6 +374,62 @@ namespace DevExpress.SolriNex.StructuralParser {
 			return null;
 		}
 		public LanguageElement GetParentMethodOrPropertyOrEvent() { return ParentMethodOrPropertyOrEvent; }
+		public LanguageElement GetParentMethodOrProperty() {
+			for (LanguageElement element = _Parent; element != null; element = element._Parent)
+				if (element is Method || element is Property)
+					return element;
+			return null;
+		}
+		public Method GetParentMethod() { return ParentMethod; }
+		public Method GetMethod() { return this as Method ?? ParentMethod; }
+		public Namespace GetParentNamespace() { return ParentNamespace; }
+		public LanguageElement GetParentAnonymousExpression() {
+			for (LanguageElement element = _Parent; element != null; element = element._Parent)
+				if (element is IAnonymousMethodExpression)
+					return element;
+			return null;
+		}
+		/// <summary>The range from the element's start to its end, comments and attributes included.</summary>
+		public SourceRange GetFullBlockRange() { return Range; }
+		/// <summary>The next sibling that is a statement of its own (not a detail node).</summary>
+		public LanguageElement NextStandaloneCodeSibling() {
+			for (LanguageElement sibling = NextSibling; sibling != null; sibling = sibling.NextSibling)
+				if (!(sibling is Comment))
+					return sibling;
+			return null;
+		}
+		public void ReplaceDetailNode(LanguageElement oldNode, LanguageElement newNode) {
+			int index = _DetailNodes == null ? -1 : _DetailNodes.IndexOf(oldNode);
+			if (index < 0) return;
+			if (newNode == null) _DetailNodes.RemoveAt(index);
+			else _DetailNodes[index] = newNode;
+		}
+		public void RemoveAllNodes() { RemoveNodes(); }
+		public void RemoveNodesFromIndex(int index) {
+			while (_Nodes != null && _Nodes.Count > index)
+				_Nodes.RemoveAt(_Nodes.Count - 1);
+		}
+		public void InsertNodes(int index, IEnumerable nodes) {
+			if (nodes == null) return;
+			foreach (LanguageElement node in nodes)
+				InsertNode(index++, node);
+		}
+		public IElement GetDeclaration(bool restore) { return GetDeclaration(ParserServicesLink.Resolver); }
+		public IElementCollection FindAllReferences(IElement scope) {
+			return new ReferenceSearcher(ParserServicesLink.Resolver).FindLiteReferences(scope ?? TopLevelParent, this);
+		}
+		public virtual bool InReferencedAssembly { get { return false; } }
+		public IMemberElement ParentMember {
+			get {
+				for (LanguageElement element = _Parent; element != null; element = element._Parent) {
+					if (element is TypeDeclaration || element is Namespace)
+						return null;
+					if (element is IMemberElement && !(element is ILocalDeclaration))
+						return (IMemberElement)element;
+				}
+				return null;
+			}
+		}
 		/// <summary>The child (at any depth) with the name and its range starting at line, offset.</summary>
 		public LanguageElement GetChildAt(int line, int offset) {
 			SourcePoint point = new SourcePoint(line, offset);
@@ -406,6 +486,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 		IMethodElement IElement.ParentMethod { get { return ParentMethod; } }
 		IElement IElement.GetParent(LanguageElementType type) { return GetParent(type); }
 		IElement IElement.GetParent(params LanguageElementType[] types) { return GetParent(types); }
+		IElement IElement.GetParent(LanguageElementType type, LanguageElementType[] types) { return GetParent(type, types); }
+		IElement IElement.GetDeclaration(bool restore) { return GetDeclaration(restore); }
 		#endregion
 	}
 
@@ -421,6 +503,10 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public ElementEnumerable(LanguageElement start, Type type) : this(start, type, false) { }
 		readonly Type[] _Types;
 		public ElementEnumerable(LanguageElement start, Type[] types, bool recursive) : this(start, (Type)null, recursive) { _Types = types; }
+		readonly LanguageElementType[] _ElementTypes;
+		/// <summary>The elements of the kind (or kinds) below start.</summary>
+		public ElementEnumerable(LanguageElement start, LanguageElementType elementType, bool recursive) : this(start, new[] { elementType }, recursive) { }
+		public ElementEnumerable(LanguageElement start, LanguageElementType[] elementTypes, bool recursive) : this(start, (Type)null, recursive) { _ElementTypes = elementTypes; }
 		readonly IEnumerable _Starts;
 		readonly LanguageElementType _ElementType;
 		public ElementEnumerable(LanguageElement start, Type type, bool recursive) {
@@ -450,7 +536,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 				yield break;
 			IEnumerable elements = _Recursive ? (IEnumerable)new List<LanguageElement>(_Start.AllDescendants()) : _Start.Nodes.ToArray();
 			foreach (object element in elements)
-				if (_Types != null ? Array.Exists(_Types, t => t.IsInstanceOfType(element)) : _Type == null || _Type.IsInstanceOfType(element))
+				if (_ElementTypes != null ? Array.IndexOf(_ElementTypes, ((LanguageElement)element).ElementType) >= 0 :
+					_Types != null ? Array.Exists(_Types, t => t.IsInstanceOfType(element)) : _Type == null || _Type.IsInstanceOfType(element))
 					yield return element;
 		}
 	}
@@ -486,9 +573,15 @@ namespace DevExpress.SolriNex.StructuralParser {
 	}
 
 	[Serializable]
-	public class LanguageElementCollection : List<LanguageElement> {
+	public class LanguageElementCollection : List<LanguageElement>, IParameterElementCollection, IExpressionCollection {
 		public LanguageElementCollection() { }
 		public LanguageElementCollection(IEnumerable<LanguageElement> elements) : base(elements) { }
+		public new int IndexOf(LanguageElement element) { return base.IndexOf(element); }
+		public int IndexOf(IElement element) { return base.IndexOf(element as LanguageElement); }
+		public new bool Contains(LanguageElement element) { return base.Contains(element); }
+		public bool Contains(IElement element) { return base.Contains(element as LanguageElement); }
+		IParameterElement IParameterElementCollection.this[int index] { get { return (IParameterElement)this[index]; } }
+		IExpression IExpressionCollection.this[int index] { get { return (IExpression)this[index]; } }
 		public void AddRange(IEnumerable elements) {
 			foreach (object element in elements)
 				Add((LanguageElement)element);

@@ -12,9 +12,10 @@ namespace DevExpress.SolriNex.StructuralParser {
 		string GetLanguageID(string extensionOrLanguageName);
 		string GetLanguageID(IElement element);
 		bool IsJavaScriptLanguage(string language);
-		bool IsCaseSensitive(string language);
-		bool IsCPlusPlus(string language);
-		bool IsNativeCPlusPlus(string language);
+		bool IsCaseSensitive { get; }
+		bool IsCPlusPlus { get; }
+		bool IsNativeCPlusPlus { get; }
+		ElementBuilder GetActiveElementBuilder();
 		string GetComment(string text, string language);
 		string TypeAccessOperator { get; }
 		string GetSimpleTypeName(string fullTypeName);
@@ -67,9 +68,11 @@ namespace DevExpress.SolriNex.StructuralParser {
 			return file == null ? Language : GetLanguageID(Path.GetExtension(file.FilePath));
 		}
 		public bool IsJavaScriptLanguage(string language) { return language == JavaScript; }
-		public bool IsCaseSensitive(string language) { return language != Basic; }
-		public bool IsCPlusPlus(string language) { return language == "C/C++"; }
-		public bool IsNativeCPlusPlus(string language) { return false; }
+		/// <summary>Of the active language.</summary>
+		public bool IsCaseSensitive { get { return Language != Basic; } }
+		public bool IsCPlusPlus { get { return Language == "C/C++"; } }
+		public bool IsNativeCPlusPlus { get { return false; } }
+		public ElementBuilder GetActiveElementBuilder() { return new ElementBuilder(); }
 		/// <summary>The text as a line comment of the language.</summary>
 		public string GetComment(string text, string language) {
 			return (language == Basic ? "' " : "// ") + text;

@@ -17,7 +17,10 @@ namespace DevExpress.SolriNex.StructuralParser {
 	public interface IQueryIdent : IBaseVariable { }
 	public interface ILogicalInversionExpression : IUnaryOperatorExpression { }
 	public interface IIndexerExpression : IExpression, IWithSource { }
-	public interface IObjectCreationExpression : IExpression, IWithArguments { }
+	public interface IObjectCreationExpression : IExpression, IWithArguments {
+		ITypeReferenceExpression ObjectType { get; }
+		IExpressionCollection Arguments { get; }
+	}
 	public interface IArrayCreateExpression : IExpression { }
 	public interface IArrayInitializerExpression : IExpression { }
 	public interface IMethodCallExpression : IExpression, IWithArguments { }
@@ -59,6 +62,11 @@ namespace DevExpress.SolriNex.StructuralParser {
 	[Serializable]
 	public class IndexerExpression : Expression, IIndexerExpression {
 		public IndexerExpression() : base(LanguageElementType.IndexerExpression) { }
+		public IndexerExpression(Expression source) : this() { SetOperand(0, source); }
+		public void AddArgument(Expression argument) {
+			if (DetailNodeCount == 0) SetOperand(0, null);
+			AddDetailNode(argument);
+		}
 		/// <summary>The indexed expression (first detail node).</summary>
 		public Expression Source { get { return Operand(0); } }
 		IExpression IWithSource.Source { get { return Source; } }
@@ -78,6 +86,181 @@ namespace DevExpress.SolriNex.StructuralParser {
 			if (file == null || file.Document == null || !System.IO.File.Exists(file.FilePath))
 				return false;
 			return file.Document.Text != System.IO.File.ReadAllText(file.FilePath);
+		}
+	}
+}
+
+namespace DevExpress.SolriNex.StructuralParser {
+	/// <summary>: base(...) or : this(...) of a constructor.</summary>
+	[Serializable]
+	public class ConstructorInitializer : MethodCallExpression {
+		public ConstructorInitializer() { SetElementType(LanguageElementType.ConstructorInitializer); }
+		public ConstructorInitializer(string target) : this() { Name = target; }
+	}
+	/// <summary>A /// comment.</summary>
+	[Serializable]
+	public class XmlDocComment : Comment {
+		public XmlDocComment() { SetElementType(LanguageElementType.XmlDocComment); }
+		public XmlDocComment(string text) : this() { Text = text; }
+	}
+	/// <summary>What a member implementation is asked for: the member to implement and where.</summary>
+	public class MemberImplementationArgs {
+		public IMemberElement Member { get; set; }
+		public TypeDeclaration ActiveType { get; set; }
+		public bool IsExplicitImplementation { get; set; }
+		public bool IsInterfaceMember { get; set; }
+		public bool CalculateName { get; set; }
+	}
+}
+
+namespace DevExpress.SolriNex.StructuralParser {
+	/// <summary>Builds elements of the active language.</summary>
+	public class ElementBuilder {
+		public ConstructorInitializer BuildConstructorInitializer(string target, IEnumerable<Expression> arguments) {
+			ConstructorInitializer result = new ConstructorInitializer(target);
+			if (arguments != null)
+				foreach (Expression argument in arguments)
+					result.AddArgument(argument);
+			return result;
+		}
+		public void AddConstructorInitializer(Method constructor, ConstructorInitializer initializer) {
+			if (constructor == null || initializer == null) return;
+			constructor.AddDetailNode(initializer);
+		}
+	}
+
+	/// <summary>Finds names that clash with nothing in a scope.</summary>
+	public static class NameCollision {
+		static bool IsUsed(LanguageElement scope, string name) {
+			if (scope == null) return false;
+			if (scope.Name == name) return true;
+			foreach (LanguageElement element in scope.AllDescendants())
+				if (element.Name == name && (element is BaseVariable || element is Member || element is ReferenceExpressionBase))
+					return true;
+			return false;
+		}
+		/// <summary>name, or name with the first free number after it, unused below scope.</summary>
+		public static string GetUniqueNameInsideScope(LanguageElement scope, string name) {
+			string result = name;
+			for (int i = 1; IsUsed(scope, result); i++)
+				result = name + i;
+			return result;
+		}
+		/// <summary>name, made unique among the names of the element's namespace (or file).</summary>
+		public static string ResolveNameConflicts(IElement element, string name) {
+			LanguageElement scope = element == null ? null : element.ToLanguageElement();
+			LanguageElement container = scope == null ? null : (LanguageElement)scope.ParentNamespace ?? scope.FileNode;
+			return GetUniqueNameInsideScope(container, name);
+		}
+	}
+
+	public static class PrimitiveTypeUtils {
+		static readonly string[] _Primitives = { "System.Boolean", "System.Byte", "System.SByte", "System.Char", "System.Int16", "System.UInt16", "System.Int32", "System.UInt32",
+			"System.Int64", "System.UInt64", "System.Single", "System.Double", "System.Decimal", "System.String", "System.Object",
+			"bool", "byte", "sbyte", "char", "short", "ushort", "int", "uint", "long", "ulong", "float", "double", "decimal", "string", "object" };
+		public static bool IsPrimitiveType(string typeName) { return Array.IndexOf(_Primitives, typeName) >= 0; }
+		/// <summary>The value a variable of the type holds before it is set.</summary>
+		public static object GetDefaultValue(PrimitiveType type) {
+			switch (type) {
+				case PrimitiveType.Bool: return false;
+				case PrimitiveType.Char: return '\0';
+				case PrimitiveType.Int: return 0;
+				case PrimitiveType.Uint: return 0u;
+				case PrimitiveType.Long: return 0L;
+				case PrimitiveType.Ulong: return 0UL;
+				case PrimitiveType.Float: return 0f;
+				case PrimitiveType.Double: return 0d;
+				case PrimitiveType.Decimal: return 0m;
+			}
+			return null;
+		}
+	}
+
+	public static class DefaultValueGenerator {
+		/// <summary>The default value of the type, as code: 0, false, null or default(T).</summary>
+		public static string GenerateDefaultValueForType(TypeReferenceExpression type) {
+			if (type == null) return "null";
+			string name = LanguageService.GetFullTypeName(type.FullName);
+			switch (name) {
+				case "System.Boolean": return "false";
+				case "System.Char": return "'\\0'";
+				case "System.String": case "System.Object": return "null";
+				case "System.Byte": case "System.SByte": case "System.Int16": case "System.UInt16": case "System.Int32": case "System.UInt32":
+				case "System.Int64": case "System.UInt64": case "System.Single": case "System.Double": case "System.Decimal": return "0";
+			}
+			return "default(" + type.FullName + ")";
+		}
+	}
+
+	public static class SignatureBuilder {
+		/// <summary>name(type, type, ...) of a method, property or event.</summary>
+		public static string GetSignature(IElement member) {
+			if (member == null) return string.Empty;
+			List<string> types = new List<string>();
+			IWithParameters withParameters = member as IWithParameters;
+			if (withParameters != null && withParameters.Parameters != null)
+				foreach (IParameterElement parameter in withParameters.Parameters)
+					types.Add(parameter.Type == null ? string.Empty : parameter.Type.FullName);
+			return member.Name + "(" + string.Join(",", types) + ")";
+		}
+	}
+
+	public static class SignatureHelper {
+		/// <summary>True when both have the same number of parameters, of the same types and directions.</summary>
+		public static bool SignaturesMatch(ISourceTreeResolver resolver, IWithParameters first, IWithParameters second) {
+			if (first == null || second == null) return first == second;
+			IParameterElementCollection firstParameters = first.Parameters, secondParameters = second.Parameters;
+			if (firstParameters.Count != secondParameters.Count) return false;
+			for (int i = 0; i < firstParameters.Count; i++) {
+				IParameterElement a = firstParameters[i], b = secondParameters[i];
+				if (a.Direction != b.Direction) return false;
+				string typeA = a.Type == null ? null : a.Type.FullName, typeB = b.Type == null ? null : b.Type.FullName;
+				if (typeA != typeB) {
+					IElement declarationA = resolver == null || a.Type == null ? null : resolver.ResolveExpression(a.Type);
+					IElement declarationB = resolver == null || b.Type == null ? null : resolver.ResolveExpression(b.Type);
+					if (declarationA == null || declarationA != declarationB) return false;
+				}
+			}
+			return true;
+		}
+	}
+
+	/// <summary>Instantiates generic declarations with type arguments; the tree keeps declarations as written, so a member stands for its instances.</summary>
+	public static class GenericElementActivator {
+		public static IElement ActivateMemberIfNeeded(ISourceTreeResolver resolver, IElement member, IElement context, ITypeReferenceExpressionCollection typeArguments, System.Collections.Hashtable activated) {
+			return member;
+		}
+	}
+}
+
+namespace DevExpress.SolriNex.StructuralParser.Helpers {
+	/// <summary>Plain text inside a doc comment.</summary>
+	[Serializable]
+	public class XmlText : LanguageElement {
+		public XmlText() : base(LanguageElementType.Comment, string.Empty) { }
+		public XmlText(string text) : base(LanguageElementType.Comment, text) { }
+	}
+	/// <summary>An attribute of a doc comment tag (cref="...").</summary>
+	[Serializable]
+	public class XmlAttribute : LanguageElement {
+		public XmlAttribute() : base(LanguageElementType.HtmlAttribute, string.Empty) { }
+		public XmlAttribute(string name, string value) : base(LanguageElementType.HtmlAttribute, name) { Value = value; }
+		public string Value { get; set; }
+	}
+
+
+	public static class Helper {
+		/// <summary>The last part of a dotted name (System.IO.File gives File).</summary>
+		public static string GetShortTypeName(string typeName) {
+			if (string.IsNullOrEmpty(typeName)) return typeName;
+			int generic = typeName.IndexOf('<');
+			int dot = typeName.LastIndexOf('.', generic < 0 ? typeName.Length - 1 : generic);
+			return dot < 0 ? typeName : typeName.Substring(dot + 1);
+		}
+		/// <summary>The name with empty parts dropped (A..B. gives A.B).</summary>
+		public static string RemoveMultiLink(string typeName) {
+			if (string.IsNullOrEmpty(typeName)) return typeName;
+			return string.Join(".", typeName.Split(new[] { '.' }, StringSplitOptions.RemoveEmptyEntries));
 		}
 	}
 }

@@ -66,13 +66,25 @@ namespace DevExpress.SolriNex.StructuralParser {
 	}
 
 	/// <summary>A reference of a project to an assembly or to another project.</summary>
-	public class AssemblyReference {
+	public class AssemblyReference : IAssemblyReference {
 		string _SourceProjectFullName;
 		public AssemblyReference(string name) { Name = name; }
 		public string Name { get; set; }
 		public string FilePath { get; set; }
 		public bool IsProjectReference { get { return !string.IsNullOrEmpty(_SourceProjectFullName); } }
 		public string SourceProjectFullName { get { return _SourceProjectFullName; } }
+		/// <summary>The referenced project of the solution, for a project reference.</summary>
+		public ProjectElement SourceProject {
+			get {
+				ISolutionElement solution = AssemblyReferenceManager.Instance.ParentSolution;
+				if (!IsProjectReference || solution == null || solution.Projects == null)
+					return null;
+				foreach (IProjectElement project in solution.Projects)
+					if (string.Equals(project.FilePath, _SourceProjectFullName, StringComparison.OrdinalIgnoreCase))
+						return project as ProjectElement;
+				return null;
+			}
+		}
 		public void SetSourceProjectFullName(string fullName) { _SourceProjectFullName = fullName; }
 		public void ClearSourceProject(ProjectElement project) {
 			if (project != null && string.Equals(project.FullName, _SourceProjectFullName, StringComparison.OrdinalIgnoreCase))
@@ -320,17 +332,21 @@ namespace DevExpress.SolriNex.StructuralParser {
 
 	[Serializable]
 	public class TypeReferenceExpressionCollection : List<TypeReferenceExpression>, ITypeReferenceExpressionCollection {
+		public new void Add(TypeReferenceExpression type) { base.Add(type); }
+		public void Add(IElement type) { base.Add((TypeReferenceExpression)type); }
 		ITypeReferenceExpression ITypeReferenceExpressionCollection.this[int index] { get { return this[index]; } }
 	}
 	[Serializable]
 	public class TypeParameterCollection : NodeList { }
-	/// <summary>A list of elements generated together (a declaration with its dependencies).</summary>
+	/// <summary>Elements generated together (a declaration with its dependencies), as the nodes of one container.</summary>
 	[Serializable]
-	public class ElementList : List<LanguageElement> {
-		public ElementList() { }
-		public ElementList(IEnumerable<LanguageElement> elements, bool clone) {
-			foreach (LanguageElement element in elements)
-				Add(clone ? (LanguageElement)element.Clone() : element);
+	public class ElementList : LanguageElement {
+		public ElementList() : base(LanguageElementType.Unknown, string.Empty) { }
+		public ElementList(IEnumerable elements) : this(elements, false) { }
+		public ElementList(IEnumerable elements, bool clone) : this() {
+			if (elements != null)
+				foreach (LanguageElement element in elements)
+					AddNode(clone ? (LanguageElement)element.Clone() : element);
 		}
 	}
 	public interface ILambdaActivationCache {
@@ -348,4 +364,11 @@ namespace DevExpress.ZenmeRix.Common {
 		public System.Collections.Generic.List<NodeTree> Children { get; } = new System.Collections.Generic.List<NodeTree>();
 	}
 	public class NodeList : System.Collections.Generic.List<NodeTree> { }
+}
+
+namespace DevExpress.SolriNex.Core {
+	public static class Helper {
+		/// <summary>The text put where the caret goes in generated code.</summary>
+		public const string CaretCaption = "/* caret */";
+	}
 }

@@ -16,8 +16,12 @@ namespace DevExpress.SolriNex.StructuralParser {
 	}
 	public class ElementTypeFilter : ElementFilterBase {
 		readonly Type[] _Types;
+		readonly LanguageElementType[] _ElementTypes;
 		public ElementTypeFilter(params Type[] types) { _Types = types; }
+		public ElementTypeFilter(params LanguageElementType[] elementTypes) { _ElementTypes = elementTypes; }
 		public override bool Apply(IElement element) {
+			if (_ElementTypes != null)
+				return element != null && Array.IndexOf(_ElementTypes, element.ElementType) >= 0;
 			foreach (Type type in _Types)
 				if (type.IsInstanceOfType(element))
 					return true;
@@ -243,105 +247,13 @@ namespace DevExpress.SolriNex.StructuralParser {
 		}
 	}
 
-	public static class QualifiedExpressionHelper {
-		/// <summary>True when the reference and its qualifiers are plain names (no calls, indexers or casts in the chain).</summary>
-		public static bool HasCleanReferences(IElement element) {
-			for (IElement current = element; current != null; ) {
-				IReferenceExpression reference = current as IReferenceExpression;
-				if (reference == null)
-					return current is IThisReferenceExpression;
-				if (reference.Source == null)
-					return true;
-				current = reference.Source;
-			}
-			return true;
-		}
-	}
 
-	public static class SourceModelUtils {
-		/// <summary>The elements at or below start that the filter takes, in tree order.</summary>
-		public static IEnumerable<IElement> GetElementEnumerator(IElement start, IElementFilter filter) {
-			return ElementCollector.Collect(start, filter);
-		}
-		public static IResolvingCache CreateResolvingCache() { return ResolvingCacheFactory.Create(); }
-		public static bool IsDesignerFile(SourceFile file) {
-			return file != null && file.FilePath.EndsWith(".designer" + Path.GetExtension(file.FilePath), StringComparison.OrdinalIgnoreCase);
-		}
-		public static bool IsJavaScriptFile(SourceFile file) {
-			return file != null && string.Equals(Path.GetExtension(file.FilePath), ".js", StringComparison.OrdinalIgnoreCase);
-		}
-		/// <summary>True when a binary expression of op may stand without parentheses as an operand of parensOp with the same meaning (both associative and of one family).</summary>
-		public static bool IsCompatibleBinaryOperator(BinaryOperatorType op, BinaryOperatorType parensOp) {
-			if (op == parensOp)
-				return op == BinaryOperatorType.Add || op == BinaryOperatorType.Multiply || op == BinaryOperatorType.BitwiseAnd ||
-					op == BinaryOperatorType.BitwiseOr || op == BinaryOperatorType.ExclusiveOr || op == BinaryOperatorType.BooleanAnd ||
-					op == BinaryOperatorType.BooleanOr || op == BinaryOperatorType.LogicalOr || op == BinaryOperatorType.LogicalAnd;
-			return (op == BinaryOperatorType.Add && parensOp == BinaryOperatorType.Subtract);
-		}
-	}
 
-	/// <summary>Where SourceModelUtils gets a fresh resolving cache from; the structural parser registers its own.</summary>
-	public static class ResolvingCacheFactory {
-		public static Func<IResolvingCache> Create { get; set; } = () => null;
-	}
 
-	public static class LiteModelUtils {
-		/// <summary>Lets the visitor visit each element of the list.</summary>
-		public static void VisitNodeList(IEnumerable elements, IElementVisitor visitor) {
-			if (elements == null || visitor == null) return;
-			foreach (IElement element in elements)
-				element.Accept(visitor);
-		}
-		static ICssSelector Find(ICssSelector selector, CssSelectorType type) {
-			for (ICssSelector current = selector; current != null; current = current.ChildSelector)
-				if (current.SelectorType == type)
-					return current;
-			return null;
-		}
-		/// <summary>The class name of the selector's chain (".a" in "div.a"), or null.</summary>
-		public static string GetCssClassSelectorName(ICssSelector selector) {
-			ICssSelector result = Find(selector, CssSelectorType.ClassName);
-			return result == null ? null : result.Name;
-		}
-		/// <summary>The id of the selector's chain ("#a" in "div#a"), or null.</summary>
-		public static string GetCssHashSelectorName(ICssSelector selector) {
-			ICssSelector result = Find(selector, CssSelectorType.Hash);
-			return result == null ? null : result.Name;
-		}
-		/// <summary>The element name of the selector's chain ("div" in "div.a"), or an empty string.</summary>
-		public static string GetCssNameSelectorName(ICssSelector selector) {
-			ICssSelector result = Find(selector, CssSelectorType.Element);
-			return result == null ? string.Empty : result.Name;
-		}
-		/// <summary>True for a variable declared in a statement's header (for, foreach, using, catch), whose scope is that statement.</summary>
-		public static bool IsStatementScopeDeclaration(IElement element) {
-			if (element == null || !(element is IBaseVariable) || element.Parent == null || !(element.Parent is IStatement))
-				return false;
-			foreach (IElement detail in element.Parent.DetailNodes)
-				if (detail == element)
-					return true;
-			return false;
-		}
-		/// <summary>True for an element of a JavaScript file or of a script block of a page.</summary>
-		public static bool InJavaScript(IElement element) {
-			if (element == null) return false;
-			for (IElement parent = element; parent != null; parent = parent.Parent)
-				if (parent is IHtmlScriptDefinition)
-					return true;
-			ISourceFile file = element.FirstFile;
-			return file != null && string.Equals(Path.GetExtension(file.FilePath), ".js", StringComparison.OrdinalIgnoreCase);
-		}
-		/// <summary>The element that stands for element in its project's current tree.</summary>
-		public static IElement FindElementInSnapshotStructure(IElement element) {
-			ProjectElement project = element == null ? null : element.Project as ProjectElement;
-			return project == null ? element : project.SourceModel.FindElementInSnapshotStructure(element);
-		}
-		/// <summary>The master page of an ASP.NET file, if it names one that is loaded.</summary>
-		public static ISourceFile GetMasterPageFile(ISourceFile file) {
-			IAspSourceFile aspFile = file as IAspSourceFile;
-			return aspFile == null ? null : aspFile.MasterPageFile;
-		}
-	}
+
+	
+
+
 
 	public interface IAspSourceFile : ISourceFile {
 		System.Collections.Specialized.StringCollection IncludedStyleSheetFiles { get; }
@@ -358,18 +270,38 @@ namespace DevExpress.SolriNex.StructuralParser {
 	}
 	public interface IForEachStatement : IStatement {
 		IBaseVariable LoopVariable { get; }
+		IExpression Expression { get; }
 	}
 	public interface IWhileStatement : IStatement { }
 	public interface IDoStatement : IStatement { }
 
 	/// <summary>A call used as a statement.</summary>
 	[Serializable]
-	public class MethodCall : Statement, IWithArguments, ICallStatement {
+	public class MethodCall : Statement, IWithArguments, ICallStatement, IHasArguments, IHasQualifier {
 		public MethodCall() : base(LanguageElementType.ExpressionStatement) { }
 		public MethodCall(MethodCallExpression call) : this() {
 			if (call != null) AddDetailNode(call);
 		}
-		public MethodCallExpression Call { get { return DetailNodeCount > 0 ? DetailNodes[0] as MethodCallExpression : null; } }
+		public MethodCallExpression Call {
+			get {
+				if (DetailNodeCount == 0)
+					AddDetailNode(new MethodCallExpression());
+				return (MethodCallExpression)DetailNodes[0];
+			}
+		}
+		/// <summary>The called reference.</summary>
+		public Expression Qualifier {
+			get { return Call.Qualifier; }
+			set { Call.Qualifier = value; }
+		}
+		public void AddArgument(Expression argument) { Call.AddArgument(argument); }
+		public int ArgumentsCount { get { return Call.ArgumentsCount; } }
+		public static MethodCall FromMethodCallExpression(MethodCallExpression call) {
+			if (call == null) return null;
+			MethodCall result = new MethodCall(call);
+			result.SetRange(call.Range);
+			return result;
+		}
 		public ExpressionCollection Arguments { get { return Call == null ? new ExpressionCollection() : Call.Arguments; } }
 		IExpressionCollection IWithArguments.Args { get { return Arguments; } }
 	}
@@ -443,6 +375,17 @@ namespace DevExpress.SolriNex.StructuralParser {
 			if (unary != null) return unary.UnaryOperator == UnaryOperatorType.Increment || unary.UnaryOperator == UnaryOperatorType.Decrement;
 			ArgumentDirectionExpression argument = parent as ArgumentDirectionExpression;
 			return argument != null && (argument.Direction == ArgumentDirection.Out || argument.Direction == ArgumentDirection.Ref);
+		}
+	}
+}
+
+namespace DevExpress.SolriNex.StructuralParser {
+	/// <summary>Takes the references whose range lies inside a range.</summary>
+	public class ReferenceFilter : ElementFilterBase {
+		readonly SourceRange _Range;
+		public ReferenceFilter(SourceRange range) { _Range = range; }
+		public override bool Apply(IElement element) {
+			return element is IReferenceExpression && _Range.Contains(((SourceRange)element.FirstRange).Start);
 		}
 	}
 }

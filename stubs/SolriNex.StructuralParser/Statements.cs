@@ -18,7 +18,9 @@ namespace DevExpress.SolriNex.StructuralParser {
 	public interface IContinueStatement : IStatement { }
 	public interface ISwitchStatement : IStatement { }
 	public interface ITryStatement : IStatement { }
-	public interface ILockStatement : IStatement { }
+	public interface ILockStatement : IStatement {
+		IExpression Expression { get; }
+	}
 
 	/// <summary>A statement whose first detail nodes are its header expressions and whose nodes are its body.</summary>
 	[Serializable]
@@ -43,6 +45,14 @@ namespace DevExpress.SolriNex.StructuralParser {
 	[Serializable]
 	public class If : HeaderStatement, IIfStatement {
 		public If() : base(LanguageElementType.IfStatement, "if") { }
+		public If(Expression condition, LanguageElement body) : this() {
+			if (condition != null) AddDetailNode(condition);
+			if (body != null) AddNode(body);
+		}
+		public If(Expression condition, IEnumerable body) : this() {
+			if (condition != null) AddDetailNode(condition);
+			AddNodes(body);
+		}
 		public Expression Condition { get { return Header(0); } }
 		public Else Else {
 			get {
@@ -87,6 +97,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public BaseVariable LoopVariable { get { return HeaderVariables().Count > 0 ? (BaseVariable)HeaderVariables()[0] : null; } }
 		public Expression Expression { get { return Header(0); } }
 		IBaseVariable IForEachStatement.LoopVariable { get { return LoopVariable; } }
+		IExpression IForEachStatement.Expression { get { return Expression; } }
 	}
 	[Serializable]
 	public class While : HeaderStatement, IWhileStatement {
@@ -135,16 +146,30 @@ namespace DevExpress.SolriNex.StructuralParser {
 	[Serializable]
 	public class Lock : HeaderStatement, ILockStatement {
 		public Lock() : base(LanguageElementType.Lock, "lock") { }
+		public Expression Expression { get { return Header(0); } }
+		IExpression ILockStatement.Expression { get { return Expression; } }
 	}
 	[Serializable]
 	public class Return : HeaderStatement, IReturnStatement {
 		public Return() : base(LanguageElementType.ReturnStatement, "return") { }
+		public Return(Expression expression) : this() {
+			if (expression != null) AddDetailNode(expression);
+		}
 		public Expression Expression { get { return Header(0); } }
 		IExpression IReturnStatement.Expression { get { return Expression; } }
 	}
 	[Serializable]
 	public class Throw : HeaderStatement, IThrowStatement {
 		public Throw() : base(LanguageElementType.ThrowStatement, "throw") { }
+		/// <summary>The thrown exception (null for a rethrow).</summary>
+		public Expression Expression {
+			get { return Header(0); }
+			set {
+				Expression old = Header(0);
+				if (old != null) RemoveDetailNode(old);
+				if (value != null) AddDetailNode(value);
+			}
+		}
 	}
 	[Serializable]
 	public class Break : Statement, IBreakStatement {

@@ -11,6 +11,7 @@ namespace DevExpress.SolriNex.StructuralParser.Helpers
   [EditorBrowsable(EditorBrowsableState.Never)] // Hidden from CRL
   public class MissingConstructorsHelper
   {
+    public const string DefaultIndent = "\t";
     private const string STR_SystemObject = "System.Object";
 
     public const string STR_Caret = "«Caret»";

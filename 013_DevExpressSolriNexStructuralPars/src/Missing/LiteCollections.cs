@@ -19,5 +19,13 @@ namespace DevExpress.SolriNex.StructuralParser {
 	public class LiteExpressionCollection : List<IExpression>, IExpressionCollection {
 		public LiteExpressionCollection() { }
 		public LiteExpressionCollection(IEnumerable<IExpression> expressions) : base(expressions) { }
+		public int IndexOf(IElement element) { return base.IndexOf(element as IExpression); }
+	}
+}
+
+namespace DevExpress.SolriNex.StructuralParser {
+	public class LiteTypeReferenceExpressionCollection : List<ITypeReferenceExpression>, ITypeReferenceExpressionCollection {
+		public LiteTypeReferenceExpressionCollection() { }
+		public LiteTypeReferenceExpressionCollection(IEnumerable<ITypeReferenceExpression> types) : base(types) { }
 	}
 }

@@ -111,6 +111,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public bool IsDetailNode { get { return _Parent != null && !_Parent.CodeChildren.Contains(this); } }
 		public IElement GetParent(LanguageElementType type) { return Ancestor(e => e.ElementType == type); }
 		public IElement GetParent(params LanguageElementType[] types) { return Ancestor(e => Array.IndexOf(types, e.ElementType) >= 0); }
+		public IElement GetParent(LanguageElementType type, LanguageElementType[] types) { return Ancestor(e => e.ElementType == type || Array.IndexOf(types, e.ElementType) >= 0); }
 		public bool IsParentedBy(IElement element) { return Ancestor(e => e == element) != null; }
 		IElement Sibling(int delta) {
 			if (_Parent == null) return null;
@@ -131,6 +132,23 @@ namespace DevExpress.SolriNex.StructuralParser {
 				if (element is IStatement || element is IBaseVariable)
 					return element;
 			return null;
+		}
+		public IElement GetDeclaration(bool restore) { return GetDeclaration(); }
+		public IElementCollection FindAllReferences(IElement scope) {
+			return new ReferenceSearcher(ParserServices.SourceTreeResolver).FindLiteReferences(scope ?? this, this);
+		}
+		/// <summary>Compact elements read from assembly metadata say so; these from source do not.</summary>
+		public virtual bool InReferencedAssembly { get { return false; } }
+		public IMemberElement ParentMember {
+			get {
+				for (IElement element = _Parent; element != null; element = element.Parent) {
+					if (element is ITypeElement || element is INamespaceElement)
+						return null;
+					if (element is IMemberElement && !(element is ILocalDeclaration))
+						return (IMemberElement)element;
+				}
+				return null;
+			}
 		}
 		public IElementCollection FindAllReferences() {
 			IElement scope = (IElement)Solution ?? this;

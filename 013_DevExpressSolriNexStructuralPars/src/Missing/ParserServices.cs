@@ -8,7 +8,6 @@ namespace DevExpress.SolriNex.StructuralParser {
 
 		/// <summary>The services join the tree stand-in: caches it creates are resolving caches, and every script parsed is indexed by the script scope model.</summary>
 		static ParserServices() {
-			ResolvingCacheFactory.Create = () => new ResolvingCache();
 			JavaScriptTreeBuilder.ScriptParsed += (file, script) => {
 				ScriptScopeModel.Instance.Clear(file.Name);
 				ScriptScopeModel.Instance.RegisterScript(script);
@@ -44,9 +43,14 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public static IVSSettingsService VSSettingsService { get; set; }
 		/// <summary>The language of the active file (CSharp unless set).</summary>
 		public static string ActiveLanguage { get; set; } = StructuralParser.LanguageService.CSharp;
-		public static bool IsInVisualBasic { get { return ActiveLanguage == StructuralParser.LanguageService.Basic; } }
-		public static bool IsInJavaScript { get { return ActiveLanguage == StructuralParser.LanguageService.JavaScript; } }
-		public static bool IsCaseSensitiveLanguage { get { return !IsInVisualBasic; } }
+		static string LanguageOf(IElement element) {
+			ISourceFile file = element == null ? null : element.FirstFile;
+			return file == null ? ActiveLanguage : LanguageService.GetLanguageID(System.IO.Path.GetExtension(file.FilePath));
+		}
+		/// <summary>Whether the element's file is Visual Basic (the active language when it has none).</summary>
+		public static bool IsInVisualBasic(IElement element) { return LanguageOf(element) == StructuralParser.LanguageService.Basic; }
+		public static bool IsInJavaScript(IElement element) { return LanguageOf(element) == StructuralParser.LanguageService.JavaScript; }
+		public static bool IsCaseSensitiveLanguage(IElement element) { return !IsInVisualBasic(element); }
 		public static bool SupportsPartialClasses { get { return true; } }
 		public static bool SupportsPrototypesAndImplementations { get { return false; } }
 	}

@@ -71,6 +71,9 @@ namespace DevExpress.SolriNex.StructuralParser {
 			_BaseFilter = baseFilter;
 			_Flags = flags;
 		}
+		/// <summary>Resolves every reference the filter takes (all references without one), types and locals included.</summary>
+		public ScopeReferencesResolver(IElementFilter baseFilter) : this(baseFilter ?? new ElementTypeFilter(typeof(IReferenceExpression)), ScopeReferencesFlags.ResolveLocals | ScopeReferencesFlags.ResolveTypes) { }
+		public ScopeResolveResult Resolve(IElement scope) { return Resolve(scope, false, ParserServices.SourceTreeResolver); }
 		/// <summary>
 		/// Every reference below scope is resolved; type references only with ResolveTypes, and references to locals
 		/// and parameters only with ResolveLocals.

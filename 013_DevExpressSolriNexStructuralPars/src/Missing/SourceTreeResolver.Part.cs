@@ -9,8 +9,12 @@ namespace DevExpress.SolriNex.StructuralParser {
 		int _ResolveDepth;
 		ILambdaActivationCache _LambdaCache;
 
+		SourceTreeResolverOptions _Options = new SourceTreeResolverOptions();
+
 		public SourceTreeResolver() { }
 		public SourceTreeResolver(IResolvingCache cache) { _ResolvingCache = cache; }
+		public SourceTreeResolver(SourceTreeResolverOptions options) { _Options = options ?? new SourceTreeResolverOptions(); }
+		public SourceTreeResolverOptions Options { get { return _Options; } }
 
 		public void SetResolvingCache(IResolvingCache cache) { _ResolvingCache = cache; }
 		public IResolvingCache GetResolvingCache() { return _ResolvingCache; }
@@ -164,6 +168,17 @@ namespace DevExpress.SolriNex.StructuralParser {
 		}
 		#endregion
 
+		/// <summary>The using alias named name that is visible at start.</summary>
+		static IElement FindAlias(IElement start, string name) {
+			for (IElement scope = start; scope != null; scope = scope.Parent)
+				foreach (IElement child in scope.AllChildren) {
+					AliasDeclaration alias = child as AliasDeclaration;
+					if (alias != null && alias.Name == name)
+						return alias;
+				}
+			return null;
+		}
+
 		#region public calls
 		/// <summary>The declaration an element stands for (a declaration stands for itself).</summary>
 		public IElement GetDeclaration(IElement element) {
@@ -191,6 +206,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 			IExpression source = reference.Source;
 			if (source == null) {
 				IElement local = FindLocalDeclaration(element, element.Name);
+				if (local == null && _Options.ResolveAliases)
+					local = FindAlias(element, element.Name);
 				return local ?? FindType(element, element.Name);
 			}
 			// a member of the qualifier's type, or of the type the qualifier names (static access)
@@ -324,5 +341,12 @@ namespace DevExpress.SolriNex.StructuralParser {
 			return result.ToArray();
 		}
 		#endregion
+	}
+}
+
+namespace DevExpress.SolriNex.StructuralParser {
+	public class SourceTreeResolverOptions {
+		/// <summary>Whether a plain name may resolve to a using alias.</summary>
+		public bool ResolveAliases { get; set; }
 	}
 }

@@ -8,6 +8,7 @@ namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication {
 		ExistingClass,
 		NewHelperClass,
 		NewAncestorClass,
-		ExistingMethod
+		ExistingMethod,
+		NewRootClass
 	}
 }

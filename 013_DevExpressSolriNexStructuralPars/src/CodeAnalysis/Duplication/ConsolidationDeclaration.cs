@@ -1214,7 +1214,7 @@ namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication
             // A trailing return with the type's default value is appended only for non-void
             // methods whose body can fall through. If flow analysis reports a break, every path
             // already returns and nothing is added.
-            if (breakResult != FlowBreakAnalysisResult.Break && !Helper.IsVoidMethod(methodDeclaration))
+            if (breakResult != FlowBreakAnalysisResult.Breaked && !Helper.IsVoidMethod(methodDeclaration))
             {
                 string defaultValue = DefaultValueGenerator.GenerateDefaultValueForType(methodDeclaration.MemberTypeReference);
                 Return returnStatement = new Return(new SnippetExpression(defaultValue));

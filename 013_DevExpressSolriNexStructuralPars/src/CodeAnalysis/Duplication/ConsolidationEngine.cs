@@ -659,14 +659,14 @@ namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication {
 					// The visibility follows from the placement. Base class gets protected so
 					// derived types can call it, current class gets private, and helper or
 					// existing classes get public static.
-					accessSpecified.Visibility = Parsers.MemberVisibility.Protected;
+					accessSpecified.Visibility = MemberVisibility.Protected;
 					break;
 				case ConsolidatedDeclarationPosition.CurrentClass:
-					accessSpecified.Visibility = Parsers.MemberVisibility.Private;
+					accessSpecified.Visibility = MemberVisibility.Private;
 					break;
 				case ConsolidatedDeclarationPosition.NewHelperClass:
 				case ConsolidatedDeclarationPosition.ExistingClass:
-					accessSpecified.Visibility = Parsers.MemberVisibility.Public;
+					accessSpecified.Visibility = MemberVisibility.Public;
 					accessSpecified.IsStatic = true;
 					break;
 			}

@@ -4,6 +4,7 @@ namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication {
 	/// </summary>
 	public enum DependencyMembersConsolidation {
 		CreateVirtualOrAbstractMembersInAncestor,
-		PassDependenciesAsParameters
+		PassDependenciesAsParameters,
+		MethodOnly
 	}
 }

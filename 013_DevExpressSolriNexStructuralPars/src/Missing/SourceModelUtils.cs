@@ -1,0 +1,275 @@
+// Source-model helpers of the add-in framework that need this part's types (resolver, member implementation, conversion modes).
+using System;
+using System.Collections;
+using System.Collections.Generic;
+using System.IO;
+
+namespace DevExpress.SolriNex.StructuralParser {
+	public static class QualifiedExpressionHelper {
+		/// <summary>True when the reference and its qualifiers are plain names (no calls, indexers or casts in the chain).</summary>
+		public static bool HasCleanReferences(IElement element) {
+			for (IElement current = element; current != null; ) {
+				IReferenceExpression reference = current as IReferenceExpression;
+				if (reference == null)
+					return current is IThisReferenceExpression;
+				if (reference.Source == null)
+					return true;
+				current = reference.Source;
+			}
+			return true;
+		}
+	}
+
+	public static class SourceModelUtils {
+		/// <summary>A type reference for a type declaration or a copy of a type reference (fullName: written with its namespace).</summary>
+		public static TypeReferenceExpression CreateTypeReferenceExpression(IElement type) { return CreateTypeReferenceExpression(type, false); }
+		public static TypeReferenceExpression CreateTypeReferenceExpression(IElement type, bool fullName) {
+			if (type == null) return null;
+			TypeReferenceExpression reference = type as TypeReferenceExpression;
+			if (reference != null) return (TypeReferenceExpression)reference.Clone();
+			ITypeReferenceExpression typeReference = type as ITypeReferenceExpression;
+			if (typeReference != null) return CSharpTreeBuilder.ParseType(typeReference.FullName);
+			ITypeElement typeElement = type as ITypeElement;
+			if (typeElement == null) return null;
+			TypeReferenceExpression result = CSharpTreeBuilder.ParseType(fullName ? typeElement.FullName : typeElement.Name);
+			if (typeElement.IsGeneric)
+				foreach (ITypeParameter typeParameter in typeElement.TypeParameters)
+					result.AddTypeArgument(new TypeReferenceExpression(typeParameter.Name));
+			return result;
+		}
+		public static TypeReferenceExpression CreateTypeReference(ITypeElement type) { return CreateTypeReferenceExpression(type, true); }
+		/// <summary>The type reference written as short as the file's usings allow.</summary>
+		public static TypeReferenceExpression SimplifyTypeReference(SourceFile file, TypeReferenceExpression type) {
+			if (type == null || file == null) return type;
+			string name = type.FullName;
+			foreach (LanguageElement element in file.AllDescendants()) {
+				NamespaceReference reference = element as NamespaceReference;
+				if (reference != null && !reference.IsAlias && name.StartsWith(reference.Name + ".") && name.IndexOf('.', reference.Name.Length + 1) < 0)
+					return CSharpTreeBuilder.ParseType(name.Substring(reference.Name.Length + 1));
+			}
+			return type;
+		}
+		/// <summary>The nodes of container (at any depth) whose range meets range.</summary>
+		public static LanguageElement[] GetNodesAffectedByRange(LanguageElement container, SourceRange range) {
+			List<LanguageElement> result = new List<LanguageElement>();
+			if (container != null)
+				foreach (LanguageElement element in container.AllDescendants())
+					if (!element.IsDetailNode && element.Range.IntersectsWith(range))
+						result.Add(element);
+			return result.ToArray();
+		}
+		/// <summary>The nodes wholly inside range that have no ancestor among them.</summary>
+		public static LanguageElement[] GetRootNodesInsideRange(LanguageElement[] nodes, SourceRange range) {
+			List<LanguageElement> inside = new List<LanguageElement>();
+			foreach (LanguageElement node in nodes)
+				if (range.Contains(node.Range))
+					inside.Add(node);
+			return inside.FindAll(node => !inside.Exists(other => other != node && node.IsParentedBy(other))).ToArray();
+		}
+		/// <summary>The constructors of a type (with the base types' ones too when inherited).</summary>
+		public static IElementCollection GetConstructors(ITypeElement type, bool inherited) {
+			IElementCollection result = new IElementCollection();
+			if (type == null) return result;
+			foreach (IMemberElement member in type.Members)
+				if (member is IMethodElement && ((IMethodElement)member).IsConstructor)
+					result.Add(member);
+			if (inherited && result.Count == 0)
+				foreach (ITypeElement baseType in ParserServices.SourceTreeResolver.ResolveBaseTypes(type) ?? new ITypeElement[0])
+					result.AddRange(GetConstructors(baseType, true));
+			return result;
+		}
+		/// <summary>An implementation (override) of an abstract or interface member in type.</summary>
+		public static Member ImplementMember(TypeDeclaration type, IMemberElement member, bool isExplicitImplementation, bool isInterfaceMember) {
+			return DevExpress.SolriNex.StructuralParser.Helpers.MemberImplementationHelper.ImplementMember(new MemberImplementationArgs {
+				ActiveType = type, Member = member, IsExplicitImplementation = isExplicitImplementation, IsInterfaceMember = isInterfaceMember
+			});
+		}
+		/// <summary>True when the member implements a member of an interface of its type.</summary>
+		public static bool IsInterfaceImplementedMember(IMemberElement member) {
+			IMemberElement interfaceMember;
+			return IsInterfaceImplementedMember(member, out interfaceMember);
+		}
+		public static bool IsInterfaceImplementedMember(IMemberElement member, out IMemberElement interfaceMember) {
+			interfaceMember = null;
+			ITypeElement type = member == null ? null : member.ParentType;
+			if (type == null) return false;
+			foreach (ITypeElement baseType in ParserServices.SourceTreeResolver.ResolveAllBaseTypes(type) ?? new ITypeElement[0]) {
+				if (!(baseType is IInterfaceElement)) continue;
+				foreach (IMemberElement candidate in baseType.Members)
+					if (candidate.Name == member.Name && candidate.ElementType == member.ElementType) {
+						interfaceMember = candidate;
+						return true;
+					}
+			}
+			return false;
+		}
+		/// <summary>The elements at or below start that the filter takes, in tree order.</summary>
+		public static IEnumerable<IElement> GetElementEnumerator(IElement start, IElementFilter filter) {
+			return ElementCollector.Collect(start, filter);
+		}
+		public static IResolvingCache CreateResolvingCache() { return new ResolvingCache(); }
+		public static bool IsDesignerFile(SourceFile file) {
+			return file != null && file.FilePath.EndsWith(".designer" + Path.GetExtension(file.FilePath), StringComparison.OrdinalIgnoreCase);
+		}
+		public static bool IsJavaScriptFile(SourceFile file) {
+			return file != null && string.Equals(Path.GetExtension(file.FilePath), ".js", StringComparison.OrdinalIgnoreCase);
+		}
+		/// <summary>True when a binary expression of op may stand without parentheses as an operand of parensOp with the same meaning (both associative and of one family).</summary>
+		public static bool IsCompatibleBinaryOperator(BinaryOperatorType op, BinaryOperatorType parensOp) {
+			if (op == parensOp)
+				return op == BinaryOperatorType.Add || op == BinaryOperatorType.Multiply || op == BinaryOperatorType.BitwiseAnd ||
+					op == BinaryOperatorType.BitwiseOr || op == BinaryOperatorType.ExclusiveOr || op == BinaryOperatorType.BooleanAnd ||
+					op == BinaryOperatorType.BooleanOr || op == BinaryOperatorType.LogicalOr || op == BinaryOperatorType.LogicalAnd;
+			return (op == BinaryOperatorType.Add && parensOp == BinaryOperatorType.Subtract);
+		}
+	}
+
+	public static class LiteModelUtils {
+		public static bool NamesMatch(IElement first, IElement second, bool caseSensitive) {
+			if (first == null || second == null) return false;
+			return string.Equals(first.Name, second.Name, caseSensitive ? StringComparison.Ordinal : StringComparison.OrdinalIgnoreCase);
+		}
+		/// <summary>True for the same declaration, or for members of one name and signature in types of one full name (a declaration and its copy).</summary>
+		public static bool ExtensiveDeclarationsMatch(ISourceTreeResolver resolver, IElement first, IElement second) {
+			if (first == null || second == null) return false;
+			if (first == second) return true;
+			if (first.ElementType != second.ElementType || first.Name != second.Name) return false;
+			if (first is IWithParameters && second is IWithParameters && !SignatureHelper.SignaturesMatch(resolver, (IWithParameters)first, (IWithParameters)second))
+				return false;
+			ITypeElement firstType = first as ITypeElement ?? first.ParentType, secondType = second as ITypeElement ?? second.ParentType;
+			return firstType != null && secondType != null && firstType.FullName == secondType.FullName;
+		}
+		public static IElementCollection GetConstructorsFromType(ISourceTreeResolver resolver, ITypeElement type) { return SourceModelUtils.GetConstructors(type, false); }
+		/// <summary>The constructor without parameters, if the type declares one.</summary>
+		public static IElement GetDefaultConstructor(ISourceTreeResolver resolver, ITypeElement type) {
+			foreach (IMethodElement constructor in GetConstructorsFromType(resolver, type))
+				if (constructor.Parameters == null || constructor.Parameters.Count == 0)
+					return constructor;
+			return null;
+		}
+		/// <summary>Lets the visitor visit each element of the list.</summary>
+		public static void VisitNodeList(IEnumerable elements, IElementVisitor visitor) {
+			if (elements == null || visitor == null) return;
+			foreach (IElement element in elements)
+				element.Accept(visitor);
+		}
+		static ICssSelector Find(ICssSelector selector, CssSelectorType type) {
+			for (ICssSelector current = selector; current != null; current = current.ChildSelector)
+				if (current.SelectorType == type)
+					return current;
+			return null;
+		}
+		/// <summary>The class name of the selector's chain (".a" in "div.a"), or null.</summary>
+		public static string GetCssClassSelectorName(ICssSelector selector) {
+			ICssSelector result = Find(selector, CssSelectorType.ClassName);
+			return result == null ? null : result.Name;
+		}
+		/// <summary>The id of the selector's chain ("#a" in "div#a"), or null.</summary>
+		public static string GetCssHashSelectorName(ICssSelector selector) {
+			ICssSelector result = Find(selector, CssSelectorType.Hash);
+			return result == null ? null : result.Name;
+		}
+		/// <summary>The element name of the selector's chain ("div" in "div.a"), or an empty string.</summary>
+		public static string GetCssNameSelectorName(ICssSelector selector) {
+			ICssSelector result = Find(selector, CssSelectorType.Element);
+			return result == null ? string.Empty : result.Name;
+		}
+		/// <summary>True for a variable declared in a statement's header (for, foreach, using, catch), whose scope is that statement.</summary>
+		public static bool IsStatementScopeDeclaration(IElement element) {
+			if (element == null || !(element is IBaseVariable) || element.Parent == null || !(element.Parent is IStatement))
+				return false;
+			foreach (IElement detail in element.Parent.DetailNodes)
+				if (detail == element)
+					return true;
+			return false;
+		}
+		/// <summary>True for an element of a JavaScript file or of a script block of a page.</summary>
+		public static bool InJavaScript(IElement element) {
+			if (element == null) return false;
+			for (IElement parent = element; parent != null; parent = parent.Parent)
+				if (parent is IHtmlScriptDefinition)
+					return true;
+			ISourceFile file = element.FirstFile;
+			return file != null && string.Equals(Path.GetExtension(file.FilePath), ".js", StringComparison.OrdinalIgnoreCase);
+		}
+		/// <summary>The element that stands for element in its project's current tree.</summary>
+		public static IElement FindElementInSnapshotStructure(IElement element) {
+			ProjectElement project = element == null ? null : element.Project as ProjectElement;
+			return project == null ? element : project.SourceModel.FindElementInSnapshotStructure(element);
+		}
+		/// <summary>The master page of an ASP.NET file, if it names one that is loaded.</summary>
+		public static ISourceFile GetMasterPageFile(ISourceFile file) {
+			IAspSourceFile aspFile = file as IAspSourceFile;
+			return aspFile == null ? null : aspFile.MasterPageFile;
+		}
+	}
+
+	public static class TypeComparer {
+		/// <summary>True when type derives (directly or not) from baseType.</summary>
+		public static bool TypeIsDerivedFrom(ISourceTreeResolver resolver, ITypeElement type, ITypeElement baseType) {
+			if (type == null || baseType == null || resolver == null) return false;
+			foreach (ITypeElement ancestor in resolver.ResolveAllBaseTypes(type) ?? new ITypeElement[0])
+				if (ancestor == baseType || ancestor.FullName == baseType.FullName)
+					return true;
+			return false;
+		}
+		static readonly string[] _NumericWidening = { "System.SByte", "System.Byte", "System.Int16", "System.UInt16", "System.Int32", "System.UInt32", "System.Int64", "System.UInt64", "System.Single", "System.Double", "System.Decimal" };
+		/// <summary>True when a value of from converts to to without a cast: the same type, a base type, or a wider number.</summary>
+		public static bool HasImplicitConversion(ISourceTreeResolver resolver, IElement from, IElement to) {
+			if (from == null || to == null) return false;
+			if (TypesAreEqual(resolver, from, to) || to.FullName == "System.Object") return true;
+			ITypeElement fromType = from as ITypeElement, toType = to as ITypeElement;
+			if (fromType != null && toType != null && TypeIsDerivedFrom(resolver, fromType, toType)) return true;
+			int fromIndex = Array.IndexOf(_NumericWidening, from.FullName), toIndex = Array.IndexOf(_NumericWidening, to.FullName);
+			return fromIndex >= 0 && toIndex > fromIndex;
+		}
+		public static bool HasConversion(ISourceTreeResolver resolver, IElement from, IElement to, TypeConversionMode mode) {
+			switch (mode) {
+				case TypeConversionMode.ExplicitConversion:
+					return HasImplicitConversion(resolver, to, from);
+				case TypeConversionMode.ImplicitAndExplicitConversion:
+					return HasImplicitConversion(resolver, from, to) && HasImplicitConversion(resolver, to, from);
+				case TypeConversionMode.ImplicitOrExplicitConversion:
+					return HasImplicitConversion(resolver, from, to) || HasImplicitConversion(resolver, to, from);
+			}
+			return HasImplicitConversion(resolver, from, to);
+		}
+		static string NameOf(ISourceTreeResolver resolver, ITypeReferenceExpression type) {
+			if (type == null) return null;
+			IElement declaration = resolver == null ? null : resolver.ResolveExpression(type);
+			return declaration != null ? declaration.FullName : type.FullName;
+		}
+		/// <summary>True when both references stand for the same type (by its declaration where the resolver finds one).</summary>
+		public static bool TypesAreEqual(ISourceTreeResolver resolver, ITypeReferenceExpression first, ITypeReferenceExpression second) {
+			if (first == null || second == null)
+				return first == second;
+			return NameOf(resolver, first) == NameOf(resolver, second);
+		}
+		/// <summary>True when both elements are the same type declaration (or types of the same full name).</summary>
+		public static bool TypesAreEqual(ISourceTreeResolver resolver, IElement first, IElement second) {
+			if (first == null || second == null)
+				return first == second;
+			ITypeReferenceExpression firstReference = first as ITypeReferenceExpression, secondReference = second as ITypeReferenceExpression;
+			if (firstReference != null && secondReference != null)
+				return TypesAreEqual(resolver, firstReference, secondReference);
+			if (firstReference != null && resolver != null) first = resolver.ResolveExpression(firstReference) ?? first;
+			if (secondReference != null && resolver != null) second = resolver.ResolveExpression(secondReference) ?? second;
+			return first == second || first.FullName == second.FullName;
+		}
+		/// <summary>True when the two generic elements have type parameters that pair up as equal types.</summary>
+		public static bool HasImplicitGenericTypeParametersConversion(ISourceTreeResolver resolver, IGenericElement first, IGenericElement second) {
+			if (first == null || second == null)
+				return false;
+			ITypeParameterCollection firstParameters = first.TypeParameters;
+			ITypeParameterCollection secondParameters = second.TypeParameters;
+			if (firstParameters == null || secondParameters == null)
+				return firstParameters == secondParameters;
+			if (firstParameters.Count != secondParameters.Count)
+				return false;
+			for (int i = 0; i < firstParameters.Count; i++)
+				if (firstParameters[i].Name != secondParameters[i].Name)
+					return false;
+			return true;
+		}
+	}
+}
