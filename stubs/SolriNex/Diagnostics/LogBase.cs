@@ -31,6 +31,24 @@ namespace DevExpress.SolriNex.Diagnostics {
 		public static void SendException(string message, Exception e) {
 			Write("Exception", message + Environment.NewLine + e);
 		}
+		public static void SendException(Exception e) {
+			Write("Exception", e.ToString());
+		}
+		public static void SendExceptionSync(string message, Exception e) {
+			SendException(message, e);
+		}
+		public static void SendExceptionSync(Exception e) {
+			SendException(e);
+		}
+		public static void Send(string format, params object[] args) {
+			SendMsg(format, args);
+		}
+		public static void SendError(string format, params object[] args) {
+			Write("Error", Format(format, args));
+		}
+		public static void SendWarning(string format, params object[] args) {
+			Write("Warning", Format(format, args));
+		}
 	}
 
 	/// <summary>
@@ -58,5 +76,47 @@ namespace DevExpress.SolriNex.Diagnostics.Core {
 	public sealed class Log : LogBase<Log> {
 		protected override string Category { get { return "Core"; } }
 		protected override Color Color { get { return Color.FromArgb(0x00, 0x80, 0xFF); } }
+	}
+}
+
+namespace DevExpress.SolriNex.Diagnostics.General {
+	public sealed class Log : LogBase<Log> {
+		protected override string Category { get { return "General"; } }
+		protected override Color Color { get { return Color.FromArgb(0x40, 0x40, 0x40); } }
+	}
+}
+
+namespace DevExpress.SolriNex.Diagnostics.Commands {
+	public sealed class Log : LogBase<Log> {
+		protected override string Category { get { return "Commands"; } }
+		protected override Color Color { get { return Color.FromArgb(0x80, 0x00, 0x80); } }
+	}
+}
+
+namespace DevExpress.SolriNex.Diagnostics.Events {
+	public sealed class Log : LogBase<Log> {
+		protected override string Category { get { return "Events"; } }
+		protected override Color Color { get { return Color.FromArgb(0x00, 0x80, 0x00); } }
+	}
+}
+
+namespace DevExpress.SolriNex.Diagnostics.Menus {
+	public sealed class Log : LogBase<Log> {
+		protected override string Category { get { return "Menus"; } }
+		protected override Color Color { get { return Color.FromArgb(0x80, 0x40, 0x00); } }
+	}
+}
+
+namespace DevExpress.SolriNex.Diagnostics.Messages {
+	public sealed class Log : LogBase<Log> {
+		protected override string Category { get { return "Messages"; } }
+		protected override Color Color { get { return Color.FromArgb(0x00, 0x40, 0x80); } }
+	}
+}
+
+namespace DevExpress.SolriNex.Diagnostics.Wizards {
+	public sealed class Log : LogBase<Log> {
+		protected override string Category { get { return "Wizards"; } }
+		protected override Color Color { get { return Color.FromArgb(0x80, 0x80, 0x00); } }
 	}
 }

@@ -3,7 +3,7 @@ using System;
 using EnvDTE;
 using EnvDTE80;
 
-using DevExpress.ZenmeRix.Interop.VisualStudioServices;
+using static DevExpress.ZenmeRix.Interop.VisualStudioServices;
 using DevExpress.SolriNex.Diagnostics.General;
 
 using System.ComponentModel;

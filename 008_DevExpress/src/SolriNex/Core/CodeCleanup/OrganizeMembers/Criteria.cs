@@ -2,6 +2,7 @@ using System;
 using System.Collections.Generic;
 using DevExpress.SolriNex.StructuralParser;
 using DevExpress.ZenmeRix.Controls.Data.Filtering;
+using BinaryOperatorType = DevExpress.ZenmeRix.Controls.Data.Filtering.BinaryOperatorType;
 
 namespace DevExpress.SolriNex.Core.CodeCleanup.OrganizeMembers
 {

@@ -1,0 +1,271 @@
+// The core's missing base classes and data types, with the members their subclasses and callers use.
+using System;
+using System.Collections;
+using System.Collections.Generic;
+using System.ComponentModel;
+
+namespace DevExpress.SolriNex.Core {
+	public abstract class ContentProvider : ProviderBase {
+		protected ContentProvider(IContainer container) : base(container) { }
+		protected ContentProvider() { }
+		/// <summary>Plug-ins handle CheckAvailability to tell whether the provider applies where the caret is.</summary>
+		public event EventHandler<CheckContentAvailabilityEventArgs> CheckAvailability;
+		public event EventHandler Apply;
+		public override bool IsLanguageSupported(string languageID) {
+			return true;
+		}
+		protected virtual bool GetAdditionalAvailability() {
+			return true;
+		}
+		public bool IsAvailable {
+			get {
+				if (!Enabled || !GetAdditionalAvailability())
+					return false;
+				if (CheckAvailability == null)
+					return true;
+				CheckContentAvailabilityEventArgs ea = new CheckContentAvailabilityEventArgs();
+				CheckAvailability(this, ea);
+				return ea.Available;
+			}
+		}
+		/// <summary>Runs the provider; it reports itself as the last executed one.</summary>
+		public virtual void Execute() {
+			if (Apply != null)
+				Apply(this, EventArgs.Empty);
+		}
+		public int CompareTo(object obj) {
+			ContentProvider other = obj as ContentProvider;
+			if (other == null)
+				return 1;
+			return string.Compare(DisplayName, other.DisplayName, StringComparison.CurrentCulture);
+		}
+	}
+
+	public abstract class ContextProviderBase : ProviderBase {
+	}
+	public abstract class CodeIssueProvider : ProviderBase {
+	}
+	/// <summary>A searcher that a code-issue provider runs over a scope; it adds the issues it finds to the event's arguments.</summary>
+	public abstract class BaseCodeIssueSearcher {
+		public abstract void CheckCodeIssues(CheckCodeIssuesEventArgs ea);
+	}
+	public class CodeIssue {
+	}
+	public class CodeIssueFileSignature {
+	}
+	public abstract class CodeIssueInfoBase {
+	}
+	public class SourceFileCodeIssueInfo : CodeIssueInfoBase {
+	}
+	public abstract class HintAppearanceBase {
+		public abstract void UpdateColors();
+		public abstract bool IsDarkThemeEnabled();
+		public abstract ColorSettingGroup HintingColors { get; }
+		public abstract bool UsePaintingOptions { get; set; }
+	}
+
+	public class ColorSetting {
+	}
+	public class OptionsPage : System.Windows.Forms.UserControl {
+	}
+	public abstract class LoadOnDemandType {
+		protected abstract string ClassName { get; }
+		protected abstract DevExpress.SolriNex.Common.DemandType DemandType { get; }
+		protected abstract string UniqueID { get; }
+		public string TypeName { get { return ClassName; } }
+		public string ID { get { return UniqueID; } }
+	}
+
+	public class ParameterCollection {
+	}
+	public class LanguageDynamicLists {
+	}
+	public class DynamicListVariable {
+	}
+	public class ContextPickerData {
+	}
+	public class DynamicMatch {
+	}
+	public class TemplateCategory {
+	}
+	public class TemplateCategoryCollection {
+	}
+	public class TemplateData {
+	}
+	public class TemplateDataCollection {
+	}
+	public class SmartTagContext {
+	}
+	public class SmartTagManagerRegistry {
+	}
+	public class StateStack {
+	}
+	public class TransparentBitmap {
+	}
+	public class HintSurface {
+	}
+	public abstract class VSSettings {
+		protected abstract string Category { get; }
+		protected abstract string Page { get; }
+		EnvDTE.Properties GetProperties() {
+			return SolriNex.ApplicationObject.get_Properties(Category, Page);
+		}
+		/// <summary>The value of a property of this Tools/Options page (DTE.Properties).</summary>
+		protected object GetPropertyValue(string name) {
+			return GetProperties().Item(name).Value;
+		}
+		protected void SetPropertyValue(string name, object value) {
+			GetProperties().Item(name).Value = value;
+		}
+	}
+
+	public class Project {
+	}
+	public class CodeDifference {
+	}
+	public class ProductModule {
+	}
+	public class TestFile {
+	}
+	public class TestSolution {
+	}
+}
+
+namespace DevExpress.ZenmeRix.Achievements {
+	/// <summary>One entry of the achievements' CategoryInfo file: an "item" element holding its values.</summary>
+	public class CategoryInfo : IReadWriteItem {
+		public string Name { get; set; }
+		public string DisplayName { get; set; }
+		public string Description { get; set; }
+		public void Write(System.Xml.XmlWriter writer) {
+			writer.WriteStartElement("item");
+			ReadWriteUtils.WriteValue(writer, "Name", Name);
+			ReadWriteUtils.WriteValue(writer, "DisplayName", DisplayName);
+			ReadWriteUtils.WriteValue(writer, "Description", Description);
+			writer.WriteEndElement();
+		}
+		/// <summary>Moves to the next item; false at the end of the file.</summary>
+		public bool Read(System.Xml.XmlReader reader) {
+			System.Xml.XmlTextReader textReader = (System.Xml.XmlTextReader)reader;
+			string value;
+			if (!ReadWriteUtils.SkipAndReadValue(textReader, "Name", out value))
+				return false;
+			Name = value;
+			textReader.MoveToContent();
+			DisplayName = ReadWriteUtils.ReadValue<string>(textReader, "DisplayName");
+			Description = ReadWriteUtils.ReadValue<string>(textReader, "Description");
+			return true;
+		}
+	}
+	/// <summary>One entry of the achievements' CriteriaInfo file: an "item" element holding its values.</summary>
+	public class CriteriaInfo : IReadWriteItem {
+		public string Name { get; set; }
+		public string Category { get; set; }
+		public string Description { get; set; }
+		public void Write(System.Xml.XmlWriter writer) {
+			writer.WriteStartElement("item");
+			ReadWriteUtils.WriteValue(writer, "Name", Name);
+			ReadWriteUtils.WriteValue(writer, "Category", Category);
+			ReadWriteUtils.WriteValue(writer, "Description", Description);
+			writer.WriteEndElement();
+		}
+		/// <summary>Moves to the next item; false at the end of the file.</summary>
+		public bool Read(System.Xml.XmlReader reader) {
+			System.Xml.XmlTextReader textReader = (System.Xml.XmlTextReader)reader;
+			string value;
+			if (!ReadWriteUtils.SkipAndReadValue(textReader, "Name", out value))
+				return false;
+			Name = value;
+			textReader.MoveToContent();
+			Category = ReadWriteUtils.ReadValue<string>(textReader, "Category");
+			Description = ReadWriteUtils.ReadValue<string>(textReader, "Description");
+			return true;
+		}
+	}
+	/// <summary>One entry of the achievements' LevelInfo file: an "item" element holding its values.</summary>
+	public class LevelInfo : IReadWriteItem {
+		public string Name { get; set; }
+		public int Points { get; set; }
+		public void Write(System.Xml.XmlWriter writer) {
+			writer.WriteStartElement("item");
+			ReadWriteUtils.WriteValue(writer, "Name", Name);
+			ReadWriteUtils.WriteValue(writer, "Points", Points);
+			writer.WriteEndElement();
+		}
+		/// <summary>Moves to the next item; false at the end of the file.</summary>
+		public bool Read(System.Xml.XmlReader reader) {
+			System.Xml.XmlTextReader textReader = (System.Xml.XmlTextReader)reader;
+			string value;
+			if (!ReadWriteUtils.SkipAndReadValue(textReader, "Name", out value))
+				return false;
+			Name = value;
+			textReader.MoveToContent();
+			Points = ReadWriteUtils.ReadValue<int>(textReader, "Points");
+			return true;
+		}
+	}
+}
+
+namespace DevExpress.SolriNex.Core.Testing {
+	public class ExecuteTestData {
+	}
+	public class NativeTestMethod {
+	}
+	public class TestResult {
+	}
+	public class TestMethodCollection {
+	}
+}
+
+namespace DevExpress.SolriNex.Common {
+	/// <summary>A class that releases its resources once, on Dispose or when collected.</summary>
+	public abstract class DisposableObject : System.IDisposable {
+		bool _IsDisposed;
+		~DisposableObject() {
+			Dispose(false);
+		}
+		public void Dispose() {
+			if (_IsDisposed)
+				return;
+			Dispose(true);
+			_IsDisposed = true;
+			GC.SuppressFinalize(this);
+		}
+		protected virtual void Dispose(bool disposing) {
+		}
+		public bool IsDisposed { get { return _IsDisposed; } }
+	}
+}
+
+namespace DevExpress.SolriNex.Interop.OLE.Helpers {
+	/// <summary>One step of the host's undo stack: it is done once and can be reversed.</summary>
+	public abstract class UndoUnit {
+		protected abstract void Execute();
+		protected abstract UndoUnit ReverseUnit();
+		protected abstract string Description { get; }
+		/// <summary>Does the step and gives the step that reverses it.</summary>
+		public UndoUnit Do() {
+			Execute();
+			return ReverseUnit();
+		}
+		public string Text { get { return Description; } }
+	}
+}
+
+namespace DevExpress.Refactor.Core {
+	public class VSProject {
+	}
+}
+
+namespace DevExpress.SolriNex.Core.Design {
+	/// <summary>Edits a text property in a multi-line box of the property grid.</summary>
+	public class TextEditor : System.Drawing.Design.UITypeEditor {
+		readonly System.ComponentModel.Design.MultilineStringEditor _Editor = new System.ComponentModel.Design.MultilineStringEditor();
+		public override System.Drawing.Design.UITypeEditorEditStyle GetEditStyle(ITypeDescriptorContext context) {
+			return _Editor.GetEditStyle(context);
+		}
+		public override object EditValue(ITypeDescriptorContext context, IServiceProvider provider, object value) {
+			return _Editor.EditValue(context, provider, value);
+		}
+	}
+}

@@ -1,0 +1,66 @@
+// The core's interfaces that its classes implement and its callers use.
+using System;
+using System.Collections;
+using System.Collections.Generic;
+using System.ComponentModel;
+
+namespace DevExpress.SolriNex.Common {
+	public interface IService {
+		void InitializeService(DevExpress.SolriNex.Core.InitializeCause cause);
+		void FinalizeService(DevExpress.SolriNex.Core.FinalizeCause cause);
+		void LoaderEngineRegistered();
+		string Name { get; }
+	}
+}
+
+namespace DevExpress.SolriNex.Core {
+	public interface IMultiLanguageExtension {
+	}
+	public interface IFeatureInfo {
+	}
+	public interface IFilterable {
+	}
+	public interface IFilterableDescription {
+	}
+	public interface IFontAndColorSetting {
+	}
+	public interface IColorSamplePreviewProvider {
+	}
+	public interface ILinkClient {
+	}
+	public interface ITagLinkClient {
+	}
+	public interface ISolutionService {
+	}
+	public interface ISynchronizationService {
+	}
+	public interface IMultiDocumentLinkedIdentifierContainter {
+	}
+	public interface ILinkedIdentifierList {
+	}
+	public interface IVSSmartTagListener {
+	}
+	public interface ISmartTagItem {
+	}
+	public interface ISmartTagManager {
+	}
+	public interface ISmartTagManagerProvider {
+	}
+}
+
+namespace DevExpress.ZenmeRix.Achievements {
+	public interface IHasProgress {
+	}
+	/// <summary>An item that an ItemsStorer writes to and reads from its XML file.</summary>
+	public interface IReadWriteItem {
+		void Write(System.Xml.XmlWriter writer);
+		bool Read(System.Xml.XmlReader reader);
+	}
+}
+
+namespace DevExpress.SolriNex.Core.Testing {
+	public interface ITestFilter {
+	}
+	public interface IUnitTestExecuteListener {
+	}
+}
