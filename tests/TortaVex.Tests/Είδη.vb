@@ -1,0 +1,69 @@
+Imports DevExpress.XtraEditors
+Imports DevExpress.XtraGrid
+Imports DevExpress.XtraGrid.Views.Grid
+Imports TortaVex
+Imports Xunit
+
+Public Class ΚαρτέλαΕίδους
+    Inherits Βάση
+
+    <Fact>
+    Public Sub ΑποθηκεύειΤαΠεδίαΤουΕίδους()
+        Dim κωδικός As String = "ΚΡ" & Αριθμός
+        Dim id As Guid = Γραμμή("Είδη", "Κωδικός, Περιγραφή", κωδικός, "Παλιά περιγραφή")
+        Dim μονάδα As Guid = Γραμμή("ΕίδηΜονΜέτρ", "Περιγραφή", "Τεμ" & Αριθμός)
+        ΣβήσεΣτοΤέλος("ΕίδηΕναλλΜΜ", "idΕίδους", id)
+
+        Using φόρμα As New Eidos(Σύνδεση, id, False)
+            φόρμα.Show()
+            Assert.Equal(κωδικός, Στοιχείο(Of TextEdit)(φόρμα, "ΚωδικόςTextEdit").Text)
+            Στοιχείο(Of TextEdit)(φόρμα, "ΠεριγραφήTextEdit").EditValue = "Νέα περιγραφή"
+            Στοιχείο(Of CalcEdit)(φόρμα, "ΤιμήΠώλησηςΛCalcEdit").EditValue = 12.5D
+            Στοιχείο(Of LookUpEdit)(φόρμα, "ΜονάδαΜέτρησηςGUIDLookUpEdit").EditValue = μονάδα
+            Κουμπί(φόρμα, "ΑποθήκευσηToolStripButton").PerformClick()
+            Assert.Equal(DialogResult.OK, φόρμα.DialogResult)
+        End Using
+
+        Assert.Equal("Νέα περιγραφή", Εκτέλεσε("SELECT Περιγραφή FROM Είδη WHERE id = @p0", id))
+        Assert.Equal(12.5D, CDec(Εκτέλεσε("SELECT ΤιμήΠώλησηςΛ FROM Είδη WHERE id = @p0", id)))
+        ' The base unit got its row among the item's units.
+        Assert.Equal(μονάδα, Εκτέλεσε("SELECT idΜονάδας FROM ΕίδηΕναλλΜΜ WHERE idΕίδους = @p0 AND Βασική = 1", id))
+    End Sub
+
+End Class
+
+Public Class ΚίνησηΕίδους
+    Inherits Βάση
+
+    <Fact>
+    Public Sub ΔείχνειΤιςΓραμμέςΜεΠροοδευτικόΥπόλοιπο()
+        Dim είδος As Guid = Γραμμή("Είδη", "Κωδικός, Περιγραφή", "ΚΙ" & Αριθμός, "Είδος κίνησης")
+        Dim πελάτης As Guid = Γραμμή("Συναλλασσόμενοι", "Επωνυμία, ΑΦΜ", "Πελάτης " & Αριθμός, "123456789")
+        Dim τύπος As Guid = Γραμμή("ΠαραστατικάΠαράμετροι", "Κωδικός, Περιγραφή", "ΤΔΑ", "Τιμολόγιο")
+        Dim Παραστατικό = Function(ημέρα As Date, αριθμός As Integer) Γραμμή("Παραστατικά",
+            "Αριθμός, ΗμερομηνίαΠαραστατικού, Παραστατικό, ΚωδικόςΠαραστατικούGUID, ΣυναλλασσόμενοςGUID", αριθμός, ημέρα, "ΤΔΑ", τύπος, πελάτης)
+        Dim Γραμμή_ = Function(παρ As Guid, ποσότητα As Decimal, χρέωση As Integer, πίστωση As Integer) Γραμμή("ΚινήσειςΕιδών",
+            "ΠαραστατικόGUID, ΕίδουςGUID, Ποσότητα, Τιμή, Αξία, ΣυντΧρεώσηςΠοσότητας, ΣυντΠίστωσηςΠοσότητας", παρ, είδος, ποσότητα, 2D, ποσότητα * 2, χρέωση, πίστωση)
+        Γραμμή_(Παραστατικό(New Date(2020, 1, 10), 1), 10, 1, 0)
+        Γραμμή_(Παραστατικό(New Date(2020, 3, 5), 2), 5, 1, 0)
+        Γραμμή_(Παραστατικό(New Date(2020, 4, 20), 3), 3, 0, 1)
+        Γραμμή_(Παραστατικό(New Date(2020, 9, 1), 4), 100, 1, 0)
+
+        Using φόρμα As New EidosKinisi(Σύνδεση, είδος)
+            Στοιχείο(Of DateEdit)(φόρμα, "ΑπόDateEdit").EditValue = New Date(2020, 2, 1)
+            Στοιχείο(Of DateEdit)(φόρμα, "ΈωςDateEdit").EditValue = New Date(2020, 4, 20)
+            φόρμα.Show()
+            Dim πίνακας As GridView = DirectCast(Στοιχείο(Of GridControl)(φόρμα, "ΕίδηΚίνησηGridControl").MainView, GridView)
+            Assert.Equal(2, πίνακας.RowCount)
+            Assert.Equal(10D, CDec(Στοιχείο(Of TextEdit)(φόρμα, "ΠροηγούμενοΥπόλοιποTextEdit").EditValue))
+            Assert.Equal(15D, CDec(πίνακας.GetRowCellValue(0, "ΠοοδευτικόΥπόλοιπο")))
+            Assert.Equal(12D, CDec(πίνακας.GetRowCellValue(1, "ΠοοδευτικόΥπόλοιπο")))
+            Assert.Equal(3D, CDec(πίνακας.GetRowCellValue(1, "ΠίστωσηΠοσότητα")))
+            Assert.Equal("Πελάτης " & Αριθμός, πίνακας.GetRowCellValue(0, "Επωνυμία"))
+            Assert.Equal("Τιμολόγιο", πίνακας.GetRowCellValue(0, "Περιγραφή"))
+        End Using
+        ' The scratch rows stayed inside the window's transaction.
+        Assert.Equal(0, CInt(Εκτέλεσε("SELECT COUNT(*) FROM _tmp WHERE ΕίδουςGUID = @p0", είδος)))
+    End Sub
+
+End Class
