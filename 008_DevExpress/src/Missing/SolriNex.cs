@@ -225,6 +225,7 @@ namespace DevExpress.SolriNex.Core {
 		}
 	}
 	public class ColorServices {
+		public static IColorSchemesEngine Engine { get; set; }
 		readonly System.Collections.Generic.Dictionary<string, ColorSettingGroup> _Groups = new System.Collections.Generic.Dictionary<string, ColorSettingGroup>();
 		public ColorSettingGroup GetColorSettingGroup(string name) {
 			ColorSettingGroup result;
@@ -236,6 +237,7 @@ namespace DevExpress.SolriNex.Core {
 		}
 	}
 	public class RefactoringServices {
+		public static IRefactoringEngine Engine { get; set; }
 		public bool SuppressActionHints { get; set; }
 		public bool IsSmartTagActive { get { return false; } }
 		public void HideSmartTag() { }
