@@ -138,7 +138,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 						if (detail is MethodCallExpression)
 							initializer = (MethodCallExpression)detail;
 					if (initializer != null && initializer.ElementType == LanguageElementType.ConstructorInitializer)
-						header += " : " + initializer.Name + "(" + Arguments(initializer.Arguments) + ")";
+						header += " : " + (initializer.Name == "this" ? "this" : "base") + "(" + Arguments(initializer.Arguments) + ")";
 					if (method.IsAbstract || method.IsExtern || method.Parent is Interface)
 						Line(header + ";");
 					else {

@@ -260,14 +260,14 @@ namespace DevExpress.SolriNex.StructuralParser {
 	public class MemberWithParameters : Member {
 		public MemberWithParameters() { }
 		public MemberWithParameters(LanguageElementType elementType, string name) : base(elementType, name) { }
-		/// <summary>The parameters (detail nodes), in order.</summary>
+		/// <summary>The parameters (detail nodes), in order; adding to the collection adds a parameter.</summary>
 		public LanguageElementCollection Parameters {
 			get {
-				LanguageElementCollection result = new LanguageElementCollection();
+				List<LanguageElement> parameters = new List<LanguageElement>();
 				foreach (object detail in DetailNodes)
 					if (detail is Param)
-						result.Add((Param)detail);
-				return result;
+						parameters.Add((Param)detail);
+				return LanguageElementCollection.ParametersOf(this, parameters);
 			}
 		}
 		public int ParameterCount { get { return Parameters.Count; } }

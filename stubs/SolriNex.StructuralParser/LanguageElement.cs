@@ -28,6 +28,29 @@ namespace DevExpress.SolriNex.StructuralParser {
 		}
 	}
 
+	/// <summary>Kinds that stand for the same statement (Return and ReturnStatement, For and ForStatement ...).</summary>
+	public static class LanguageElementTypes {
+		public static LanguageElementType Normalize(LanguageElementType type) {
+			switch (type) {
+				case LanguageElementType.ReturnStatement: return LanguageElementType.Return;
+				case LanguageElementType.ForStatement: return LanguageElementType.For;
+				case LanguageElementType.ForEachStatement: return LanguageElementType.ForEach;
+				case LanguageElementType.DoStatement: return LanguageElementType.Do;
+				case LanguageElementType.IfStatement: return LanguageElementType.If;
+				case LanguageElementType.CatchStatement: return LanguageElementType.Catch;
+				case LanguageElementType.ElseStatement: return LanguageElementType.Else;
+			}
+			return type;
+		}
+		public static bool SameKind(LanguageElementType first, LanguageElementType second) { return Normalize(first) == Normalize(second); }
+		public static bool Contains(IEnumerable<LanguageElementType> types, LanguageElementType type) {
+			foreach (LanguageElementType candidate in types)
+				if (SameKind(candidate, type))
+					return true;
+			return false;
+		}
+	}
+
 	/// <summary>A node of the tree: its kind, name, ranges, parent and two child lists (code nodes and detail nodes).</summary>
 	[Serializable]
 	public class LanguageElement : BaseElement, IElement, IElementModifier {
@@ -201,7 +224,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		}
 		public LanguageElement GetParent(LanguageElementType type) {
 			for (LanguageElement element = _Parent; element != null; element = element._Parent)
-				if (element.ElementType == type)
+				if (LanguageElementTypes.SameKind(element.ElementType, type))
 					return element;
 			return null;
 		}
@@ -210,21 +233,13 @@ namespace DevExpress.SolriNex.StructuralParser {
 			List<LanguageElementType> types = new List<LanguageElementType> { first };
 			if (others != null) types.AddRange(others);
 			for (LanguageElement element = _Parent; element != null; element = element._Parent)
-				if (types.Contains(element.ElementType) || types.Contains(LoopKind(element.ElementType)))
+				if (LanguageElementTypes.Contains(types, element.ElementType))
 					return element;
 			return null;
 		}
-		static LanguageElementType LoopKind(LanguageElementType type) {
-			switch (type) {
-				case LanguageElementType.ForStatement: return LanguageElementType.For;
-				case LanguageElementType.ForEachStatement: return LanguageElementType.ForEach;
-				case LanguageElementType.DoStatement: return LanguageElementType.Do;
-			}
-			return type;
-		}
 		public LanguageElement GetParent(params LanguageElementType[] types) {
 			for (LanguageElement element = _Parent; element != null; element = element._Parent)
-				if (Array.IndexOf(types, element.ElementType) >= 0)
+				if (LanguageElementTypes.Contains(types, element.ElementType))
 					return element;
 			return null;
 		}
@@ -320,8 +335,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 			_Range = element._Range;
 			_NameRange = element._NameRange;
 			Text = element.Text;
-			if (options != null && options.SaveParent)
-				_Parent = element._Parent;
+			// a copy still knows where the original stands (its nodes get the copy as parent)
+			_Parent = element._Parent;
 			if (element._DetailNodes != null)
 				foreach (LanguageElement child in element._DetailNodes)
 					AddDetailNode((LanguageElement)child.Clone(options));
@@ -523,11 +538,11 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public IEnumerator GetEnumerator() {
 			if (_Starts != null) {
 				foreach (LanguageElement element in _Starts) {
-					if (element.ElementType == _ElementType)
+					if (LanguageElementTypes.SameKind(element.ElementType, _ElementType))
 						yield return element;
 					if (_Recursive)
 						foreach (LanguageElement descendant in element.AllDescendants())
-							if (descendant.ElementType == _ElementType)
+							if (LanguageElementTypes.SameKind(descendant.ElementType, _ElementType))
 								yield return descendant;
 				}
 				yield break;
@@ -536,7 +551,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 				yield break;
 			IEnumerable elements = _Recursive ? (IEnumerable)new List<LanguageElement>(_Start.AllDescendants()) : _Start.Nodes.ToArray();
 			foreach (object element in elements)
-				if (_ElementTypes != null ? Array.IndexOf(_ElementTypes, ((LanguageElement)element).ElementType) >= 0 :
+				if (_ElementTypes != null ? LanguageElementTypes.Contains(_ElementTypes, ((LanguageElement)element).ElementType) :
 					_Types != null ? Array.Exists(_Types, t => t.IsInstanceOfType(element)) : _Type == null || _Type.IsInstanceOfType(element))
 					yield return element;
 		}
@@ -576,6 +591,19 @@ namespace DevExpress.SolriNex.StructuralParser {
 	public class LanguageElementCollection : List<LanguageElement>, IParameterElementCollection, IExpressionCollection {
 		public LanguageElementCollection() { }
 		public LanguageElementCollection(IEnumerable<LanguageElement> elements) : base(elements) { }
+		[NonSerialized]
+		LanguageElement _ParametersOwner;
+		/// <summary>A collection of a member's parameters: adding a parameter adds it to the member.</summary>
+		internal static LanguageElementCollection ParametersOf(LanguageElement owner, IEnumerable<LanguageElement> parameters) {
+			LanguageElementCollection result = new LanguageElementCollection(parameters);
+			result._ParametersOwner = owner;
+			return result;
+		}
+		public new void Add(LanguageElement element) {
+			base.Add(element);
+			if (_ParametersOwner != null && element != null)
+				_ParametersOwner.AddDetailNode(element);
+		}
 		public new int IndexOf(LanguageElement element) { return base.IndexOf(element); }
 		public int IndexOf(IElement element) { return base.IndexOf(element as LanguageElement); }
 		public new bool Contains(LanguageElement element) { return base.Contains(element); }

@@ -257,10 +257,10 @@ namespace DevExpress.SolriNex.StructuralParser.Helpers {
 			int dot = typeName.LastIndexOf('.', generic < 0 ? typeName.Length - 1 : generic);
 			return dot < 0 ? typeName : typeName.Substring(dot + 1);
 		}
-		/// <summary>The name with empty parts dropped (A..B. gives A.B).</summary>
+		/// <summary>The name with its linked-field marks taken off («MultiLink(Name)» gives Name).</summary>
 		public static string RemoveMultiLink(string typeName) {
 			if (string.IsNullOrEmpty(typeName)) return typeName;
-			return string.Join(".", typeName.Split(new[] { '.' }, StringSplitOptions.RemoveEmptyEntries));
+			return System.Text.RegularExpressions.Regex.Replace(typeName, @"«MultiLink\((.*?)\)»", "$1");
 		}
 	}
 }

@@ -21,7 +21,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public ElementTypeFilter(params LanguageElementType[] elementTypes) { _ElementTypes = elementTypes; }
 		public override bool Apply(IElement element) {
 			if (_ElementTypes != null)
-				return element != null && Array.IndexOf(_ElementTypes, element.ElementType) >= 0;
+				return element != null && LanguageElementTypes.Contains(_ElementTypes, element.ElementType);
 			foreach (Type type in _Types)
 				if (type.IsInstanceOfType(element))
 					return true;

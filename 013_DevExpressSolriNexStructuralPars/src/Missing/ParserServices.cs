@@ -35,9 +35,9 @@ namespace DevExpress.SolriNex.StructuralParser {
 			set { _LanguageService = value; }
 		}
 		public static bool HasLanguageService { get { return LanguageService != null; } }
-		public static ISourceModelService SourceModelService { get; set; }
+		public static ISourceModelService SourceModelService { get; set; } = new SourceModelService();
 		public static bool HasSourceModelService { get { return SourceModelService != null; } }
-		public static IStringService StringService { get; set; }
+		public static IStringService StringService { get; set; } = new StringService();
 		public static IDocumentServices DocumentServices { get; set; }
 		public static bool HasDocumentServices { get { return DocumentServices != null; } }
 		public static IVSSettingsService VSSettingsService { get; set; }
