@@ -4,7 +4,7 @@
 set -u
 cd "$(dirname "$0")/.."
 export MONO_IOMAP=all
-if ! dotnet build Enterprise.slnx -nologo -v q -clp:ErrorsOnly; then
+if ! dotnet build Enterprise.slnx -nologo -nr:false -v q -clp:ErrorsOnly; then
   echo "0 passed, 1 failed"; exit 1
 fi
 . scripts/services.sh
