@@ -443,7 +443,7 @@ Public Class RepX
 
         Try
 
-            f = New RepX_ΕρώτΕκύπΠαρ(_connStr, idPar)
+            f = New RepX_ΕρώτΕκύπΠαρ(_connStr, idPar, _ενοτηταΦορμων)
 
             f._αμεσηΕκτυπωση = _αμεσηΕκτυπωση
 

@@ -64,6 +64,7 @@ Public Class RepX_ΕρώτΕκύπΠαρ
             For i As Integer = 0 To Me.ΠαραστατικάΠαράμετροιΛεπτΕκτBindingSource.Count - 1
                 With ΠαρΠαρΛεπτΕκτBindingSource
                     .AddNew()
+                    .Position = .Count - 1 ' Mono's BindingSource.AddNew leaves Position on the row before.
                     .Current("τίτλοςΑντιγράφου") = ΠαραστατικάΠαράμετροιΛεπτΕκτBindingSource(i)("τίτλοςΑντιγράφου")
                     .Current("ΑντίγραφοΛεκτικό") = ΠαραστατικάΠαράμετροιΛεπτΕκτBindingSource(i)("ΑντίγραφοΛεκτικό")
                     .Current("ΦόρμαΕκτύπωσης") = ΠαραστατικάΠαράμετροιΛεπτΕκτBindingSource(i)("ΦόρμαΕκτύπωσης")
