@@ -23,13 +23,13 @@ Public Class LookUpRepository
                                       ByVal connString As String, ByVal sq As String,
                                       ByVal valueMember As String, ByVal displayMember As String)
 
-        Using dt As DataTable = Nothing
+        Using dt As New DataTable
 
             ' Any exception is swallowed here, including a column name missing from the grid, and
             ' the grid column keeps its previous editor.
             Try
                 Using adma As New MdlExecuteSQL(connString)
-
+                    dt.Merge(adma.SelectRows_ToDataset_ΜεΕνανΠίνακα(sq).Tables(0))
                 End Using
 
                 ' A new repository item is created on every call and is owned by the grid column
