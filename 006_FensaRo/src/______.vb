@@ -42,6 +42,7 @@ Public Class Φίλτρο
         Me.SearchAny_Από = "ΑΆαάΒβγΓdDδΔΕεΈέΖζΗηΉήΥυΎύΫϋΙιΊίΪϊYyhθΘkKκΚlLλΛΜμΝνjJξΞΟοΌόΩωΏώπΠpPσΣςρΡrRΤτφΦfFΧχΨψcC*,."
         Me.SearchAny__Σε = "AAAABBGGDDDDEEEEZZHHHHYYYYYYIIIIIIYYHUUKKKKLLLLMMNNJJJJOOOOVVVVPPPPSSSRRRRTTFFFFXXCCCC%.."
         Me.cn = ConnStr
+        Me.MdlExecuteSQL = New MdlExecuteSQL(ConnStr) ' the field's initializer ran before cn was set
     End Sub
     ''' <summary>
     ''' Empty text returns "%" so a LIKE filter matches everything. Κείμενο must not be Nothing,

@@ -118,4 +118,23 @@ Public Module Βοηθητικά
         Next
         Return id
     End Function
+
+    ''' <summary>
+    ''' Watches for message boxes while a job runs: each is answered with its first button and its text kept, so a
+    ''' test can show what went wrong instead of hanging on it.
+    ''' </summary>
+    Public Function ΜηνύματαΠουΕμφανίστηκαν() As List(Of String)
+        Dim κείμενα As New List(Of String)
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+                                   If f.Visible AndAlso f.GetType.Name = "MessageBoxForm" Then
+                                       κείμενα.Add(CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
+                                       Όλα(f).OfType(Of Button).First.PerformClick()
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Return κείμενα
+    End Function
 End Module
