@@ -15,13 +15,13 @@ Public Class UpdateProgramm
 #Region "Properties"
     Private ReadOnly Property _ftpFullPath() As String
         Get
-            Return String.Format("ftp://www.updates.example/httpdocs/Files/Applic/{0}", LCase(Application.ProductName))
+            Return String.Format("{0}{1}", My.Settings.UpdatesFtpUrl, LCase(Application.ProductName))
         End Get
     End Property
 
     Private ReadOnly Property _httpFullPath() As String
         Get
-            Return String.Format("http://www.updates.example/Applic/{0}/", LCase(Application.ProductName))
+            Return String.Format("{0}{1}/", My.Settings.UpdatesHttpUrl, LCase(Application.ProductName))
         End Get
     End Property
 #End Region 'Properties

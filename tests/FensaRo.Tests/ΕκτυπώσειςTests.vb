@@ -118,4 +118,36 @@ Public Class ΕκτυπώσειςTests
             End Using
         End Using
     End Sub
+
+    ''' <summary>
+    ''' From the print dialog the user opens the e-mail part, adds a recipient and sends: the focused copy goes as a
+    ''' PDF attachment to each recipient, with the dialog's subject.
+    ''' </summary>
+    <Fact>
+    Public Sub ΕκτύπωσηΠαραστατικού_ΑποστολήΜεEmail()
+        ΑποστολέςTests.ΡυθμίσειςEmail()
+        Dim σήμα = Guid.NewGuid.ToString("N").Substring(0, 10)
+        Dim αρ = "ΔΑ " & σήμα
+        Dim id = ΝέοΠαραστατικό(αρ, "ΠΡΩΤΟΤΥΠΟ", "Laser")
+        ΌτανΑνοίξει(Function(f) f.Text = "Προετοιμασία εκτύπωσης",
+                    Sub(f)
+                        ΚάνεΚλικ(f, "Αποστολή με e-mail >>")
+                        Dim παραλήπτες = Όλα(f).Single(Function(c) c.Name = "emailsButtonEdit")
+                        παραλήπτες.Text &= "; logistis" & σήμα & "@example.org"
+                        Όλα(f).Single(Function(c) c.Name = "μηνυμαRichEditControl").Text = "Σας στέλνουμε το παραστατικό."
+                        ΌτανΑνοίξει(Function(m) m.GetType.Name = "MessageBoxForm", Sub(m) ΚάνεΚλικ(m, "Yes"))
+                        ΚάνεΚλικ(f, "Αποστολή με e-mail")
+                    End Sub)
+        Using r As New RepX(ConnStr, RepX.ενοτηταΦορμων.Παραστατικά)
+            Assert.True(r.ΕκτυπωσηΠαραστατικου(id))
+        End Using
+        Dim πελάτης = ΑποστολέςTests.ΜήνυμαΜε("To: pelatis@example.org")
+        Dim λογιστής = ΑποστολέςTests.ΜήνυμαΜε("logistis" & σήμα & "@example.org")
+        Assert.NotNull(λογιστής)
+        Assert.Contains("application/pdf", λογιστής)
+        Assert.Contains("text/html", λογιστής)
+        Dim pdf = Path.Combine(ΦάκελοςΠρογράμματος, (αρ & " Παπαδόπουλος " & αρ).Replace(" ", "_") & ".pdf")
+        Assert.Contains("ΛεκτικόΕντύπου: ΠΡΩΤΟΤΥΠΟ", ΚείμενοPDF(pdf))
+        File.Delete(pdf)
+    End Sub
 End Class

@@ -28,5 +28,23 @@ Namespace My
                 Return CType(Me("Evteno2ConnectionString"),String)
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://www.updates.example/Applic/")>  _
+        Public ReadOnly Property UpdatesHttpUrl() As String
+            Get
+                Return CType(Me("UpdatesHttpUrl"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("ftp://www.updates.example/httpdocs/Files/Applic/")>  _
+        Public ReadOnly Property UpdatesFtpUrl() As String
+            Get
+                Return CType(Me("UpdatesFtpUrl"),String)
+            End Get
+        End Property
     End Class
 End Namespace

@@ -1,0 +1,61 @@
+Imports FensaRo
+
+''' <summary>E-mail to the SMTP sink and the program's update from (and publishing to) the local update hosts.</summary>
+Public Class ΑποστολέςTests
+
+    Private Shared Function Περιβάλλον(ByVal όνομα As String, ByVal αλλιώς As String) As String
+        Dim s = Environment.GetEnvironmentVariable(όνομα)
+        Return If(String.IsNullOrEmpty(s), αλλιώς, s)
+    End Function
+
+    ''' <summary>The raw message the SMTP sink kept whose text holds the token (Nothing while none has come).</summary>
+    Friend Shared Function ΜήνυμαΜε(ByVal σήμα As String) As String
+        Dim φάκελος = Path.Combine(Περιβάλλον("SMTP_SINK_MAILDIR", "/tmp/fensaro-smtp-sink"), "new")
+        Dim μηνύματα As String() = {}
+        ΠερίμενεΜέχρι(Function()
+                          μηνύματα = If(Directory.Exists(φάκελος), Directory.GetFiles(φάκελος).Select(Function(f) File.ReadAllText(f)).Where(Function(t) t.Contains(σήμα)).ToArray, {})
+                          Return μηνύματα.Length > 0
+                      End Function)
+        Return μηνύματα.FirstOrDefault
+    End Function
+
+    ''' <summary>The mail settings of AppParams point at the SMTP sink on this machine.</summary>
+    Friend Shared Sub ΡυθμίσειςEmail()
+        If CInt(Sql("SELECT COUNT(*) FROM AppParams")) = 0 Then Sql("INSERT INTO AppParams (id) VALUES (@p0)", Guid.NewGuid)
+        Sql("UPDATE AppParams SET email_serverSMTP = '127.0.0.1', email_user = 'grafeio@example.org', email_password = 'kodikos', email_enableSSL = 0")
+    End Sub
+
+    ''' <summary>
+    ''' e_mail reads server, user and SSL from AppParams and sends an HTML message with its attachment; emailer sends
+    ''' plain text to the server it is given.
+    ''' </summary>
+    <Fact>
+    Public Sub Email_ΑπόΤιςΡυθμίσειςΤηςΒάσηςΣτονΔιακομιστή()
+        ΡυθμίσειςEmail()
+        Dim σήμα = Guid.NewGuid.ToString("N")
+        Dim συνημμένο = Path.Combine(ΝέοςΦάκελος(), "τιμολόγιο.txt")
+        File.WriteAllText(συνημμένο, "γραμμή " & σήμα)
+        Using m As New e_mail(ConnStr)
+            m._emailΠαραλήπτη = "pelatis@example.org"
+            m._θεμα = "Τιμολόγιο " & σήμα
+            m._Μηνυμα = "<p>Καλημέρα σας</p>"
+            m._αρχειο = συνημμένο
+            Assert.True(m.στειλεΤώρα())
+        End Using
+        Dim μήνυμα = ΜήνυμαΜε(σήμα)
+        Assert.NotNull(μήνυμα)
+        Assert.Contains("From: grafeio@example.org", μήνυμα)
+        Assert.Contains("To: pelatis@example.org", μήνυμα)
+        Assert.Contains("text/html", μήνυμα)
+        Assert.Contains(Convert.ToBase64String(Text.Encoding.UTF8.GetBytes("γραμμή " & σήμα)).Substring(0, 20), μήνυμα.Replace(vbCrLf, "").Replace(vbLf, ""))
+
+        Dim σήμα2 = Guid.NewGuid.ToString("N")
+        Using e As New emailer
+            Assert.True(e.Στειλε_email("127.0.0.1", "grafeio@example.org", "kodikos", "logistirio@example.org", "Report " & σήμα2, "Hello", "", 587, False, "Grafeio"))
+            Assert.False(e.Στειλε_email("127.0.0.1", "grafeio@example.org", "kodikos", "logistirio@example.org", "x", "y", "/δεν/υπάρχει.pdf", 587, False))
+        End Using
+        Dim μήνυμα2 = ΜήνυμαΜε(σήμα2)
+        Assert.Contains("To: logistirio@example.org", μήνυμα2)
+        Assert.Contains("Grafeio", μήνυμα2)
+    End Sub
+End Class
