@@ -32,19 +32,20 @@ if [ "${nwind_tables:-0}" = 0 ]; then
 fi
 
 # --- 006's mail, update and publishing hosts on 127.0.0.1, from Debian packages: an SMTP sink on port 587 (the port
-# 006's e_mail sends to; python3-aiosmtpd) that keeps each message in a Maildir, the update web folder (python3's
-# http.server) and the publishing FTP folder (python3-pyftpdlib, with the user and password the code names).
-export SMTP_SINK_MAILDIR=/tmp/fensaro-smtp-sink UPDATES_HTTP_ROOT=/tmp/fensaro-updates-http UPDATES_FTP_ROOT=/tmp/fensaro-updates-ftp
+# 006's e_mail sends to; python3-aiosmtpd) that keeps each message in a Maildir, and the update site: one folder
+# served by python3's http.server (downloads) and by python3-pyftpdlib (publishing, with the user and password the
+# code names).
+export SMTP_SINK_MAILDIR=/tmp/fensaro-smtp-sink UPDATES_ROOT=/tmp/fensaro-updates
 export UPDATES_HTTP_URL=http://127.0.0.1:8808/ UPDATES_FTP_URL=ftp://127.0.0.1:2121/
-mkdir -p "$SMTP_SINK_MAILDIR"/tmp "$SMTP_SINK_MAILDIR"/new "$SMTP_SINK_MAILDIR"/cur "$UPDATES_HTTP_ROOT" "$UPDATES_FTP_ROOT"
+mkdir -p "$SMTP_SINK_MAILDIR"/tmp "$SMTP_SINK_MAILDIR"/new "$SMTP_SINK_MAILDIR"/cur "$UPDATES_ROOT"
 if ! (exec 3<>/dev/tcp/127.0.0.1/587) 2>/dev/null; then
   nohup /usr/bin/python3 -m aiosmtpd -n -l 127.0.0.1:587 -c aiosmtpd.handlers.Mailbox "$SMTP_SINK_MAILDIR" >/tmp/fensaro-smtp-sink.log 2>&1 &
 fi
 if ! (exec 3<>/dev/tcp/127.0.0.1/8808) 2>/dev/null; then
-  nohup /usr/bin/python3 -m http.server 8808 --bind 127.0.0.1 --directory "$UPDATES_HTTP_ROOT" >/tmp/fensaro-updates-http.log 2>&1 &
+  nohup /usr/bin/python3 -m http.server 8808 --bind 127.0.0.1 --directory "$UPDATES_ROOT" >/tmp/fensaro-updates-http.log 2>&1 &
 fi
 if ! (exec 3<>/dev/tcp/127.0.0.1/2121) 2>/dev/null; then
-  nohup /usr/bin/python3 -m pyftpdlib -i 127.0.0.1 -p 2121 -w -d "$UPDATES_FTP_ROOT" -u '<FTP_USER>' -P '<FTP_PASSWORD>' >/tmp/fensaro-updates-ftp.log 2>&1 &
+  nohup /usr/bin/python3 -m pyftpdlib -i 127.0.0.1 -p 2121 -w -d "$UPDATES_ROOT" -u '<FTP_USER>' -P '<FTP_PASSWORD>' >/tmp/fensaro-updates-ftp.log 2>&1 &
 fi
 for port in 587 8808 2121; do
   for _ in $(seq 1 20); do (exec 3<>"/dev/tcp/127.0.0.1/$port") 2>/dev/null && break; sleep 0.25; done

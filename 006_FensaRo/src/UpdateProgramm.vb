@@ -165,7 +165,7 @@ Public Class UpdateProgramm
             dtFTP = dsFTP.Tables("files").Copy
             dtFTP.Columns.Add("dateModifyOld", GetType(String))
             dtFTP.Columns.Add("status", GetType(String))
-            Dim pk(1) As DataColumn
+            Dim pk(0) As DataColumn
             pk(0) = dtFTP.Columns("fileName")
             dtFTP.PrimaryKey = pk
             dtFTP.AcceptChanges()
@@ -236,7 +236,7 @@ Public Class UpdateProgramm
         If downloadFromHTTP("forDownload.xml.deploy", GetForDownload_FromFTP_xml) Then
             ds.ReadXml(GetForDownload_FromFTP_xml)
             Try
-                Dim pk(2) As DataColumn
+                Dim pk(1) As DataColumn
                 pk(0) = ds.Tables("files").Columns("subfolder")
                 pk(1) = ds.Tables("files").Columns("fileName")
                 ds.Tables("files").PrimaryKey = pk

@@ -58,4 +58,57 @@ Public Class ΑποστολέςTests
         Assert.Contains("To: logistirio@example.org", μήνυμα2)
         Assert.Contains("Grafeio", μήνυμα2)
     End Sub
+
+    ''' <summary>
+    ''' Publishing: the program's files are listed with their dates, the user confirms the list and the upload, and
+    ''' each file goes by FTP as name.deploy with the list as forDownload.xml.deploy. Updating: a program whose file
+    ''' is older than the list's downloads that file's .deploy beside it, dated as the list says.
+    ''' </summary>
+    <Fact>
+    Public Sub Ενημέρωση_ΑνέβασμαΚαιΛήψη()
+        Ρύθμιση("UpdatesHttpUrl", Περιβάλλον("UPDATES_HTTP_URL", "http://127.0.0.1:8808/"))
+        Ρύθμιση("UpdatesFtpUrl", Περιβάλλον("UPDATES_FTP_URL", "ftp://127.0.0.1:2121/"))
+        Dim προϊόν = LCase(Application.ProductName)
+        Dim site = Path.Combine(Περιβάλλον("UPDATES_ROOT", "/tmp/fensaro-updates"), προϊόν)
+        If Directory.Exists(site) Then Directory.Delete(site, True)
+        Directory.CreateDirectory(site)
+        Dim όνομα = "Ενημέρωση" & Guid.NewGuid.ToString("N").Substring(0, 6) & ".dll"
+        Dim αρχείο = Path.Combine(ΦάκελοςΠρογράμματος, όνομα)
+        File.WriteAllText(αρχείο, "έκδοση 2")
+        Dim πότε = New Date(2023, 5, 6, 7, 8, 0)
+        File.SetLastWriteTime(αρχείο, πότε)
+        Try
+            Dim μηνύματα = ΜηνύματαΠουΕμφανίστηκαν()
+            Dim κατάσταση As String = Nothing
+            ΌτανΑνοίξει(Of f_GridViewDialog)(Sub(d)
+                                                 ΌτανΑνοίξει(Of f_GridViewDialog)(Sub(d2)
+                                                                                      Dim gv = d2.GridView1
+                                                                                      κατάσταση = CStr(gv.GetRowCellValue(Enumerable.Range(0, gv.RowCount).First(Function(i) CStr(gv.GetRowCellValue(i, "fileName")) = όνομα), "status"))
+                                                                                      CType(Όλα(d2).Single(Function(c) c.Name = "ΟΚSimpleButton"), Button).PerformClick()
+                                                                                  End Sub)
+                                                 ΌτανΑνοίξει(Function(m) m.GetType.Name = "MessageBoxForm" AndAlso Όλα(m).OfType(Of Button).Any(Function(b) b.Text.Replace("&", "") = "Yes"), Sub(m) ΚάνεΚλικ(m, "Yes"))
+                                                 CType(Όλα(d).Single(Function(c) c.Name = "ΟΚSimpleButton"), Button).PerformClick()
+                                             End Sub)
+            Using u As New UpdateProgramm
+                u.ανέβασμαDeploys()
+            End Using
+            Assert.Equal("uploaded", κατάσταση)
+            Assert.Equal("έκδοση 2", File.ReadAllText(Path.Combine(site, όνομα & ".deploy")))
+            Dim λίστα As New DataSet
+            λίστα.ReadXml(Path.Combine(site, "forDownload.xml.deploy"))
+            Dim γραμμή = λίστα.Tables("files").Select().Single(Function(r) CStr(r("fileName")) = όνομα)
+            Assert.Equal("202305060708", γραμμή("dateModify"))
+
+            File.SetLastWriteTime(αρχείο, πότε.AddDays(-3))
+            Using u As New UpdateProgramm
+                u.ληψηDeploys(True)
+            End Using
+            Assert.Equal("έκδοση 2", File.ReadAllText(αρχείο & ".deploy"))
+            Assert.Equal(πότε, File.GetLastWriteTime(αρχείο & ".deploy"))
+            Assert.False(File.Exists(Path.Combine(ΦάκελοςΠρογράμματος, "FensaRo.Tests.dll.deploy")))
+        Finally
+            File.Delete(αρχείο)
+            File.Delete(αρχείο & ".deploy")
+        End Try
+    End Sub
 End Class
