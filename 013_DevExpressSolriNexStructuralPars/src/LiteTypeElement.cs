@@ -172,6 +172,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 				// This path returns without calling RestoreNestedTypes, so after an inline write
 				// _MembersList no longer holds the nested types.
 				LiteElement.Write(writer, _MembersList);
+				RestoreNestedTypes(members, _NestedTypeList);
 				return;
 			}
 
@@ -220,6 +221,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 			bool separateMembersStorage = reader.ReadBoolean();
 			if (!separateMembersStorage) {
 				ReadMemberElements<LiteMemberElementCollection>(ref _MembersList, reader);
+				RestoreNestedTypes(_MembersList, _NestedTypeList);
 				return;
 			}
 

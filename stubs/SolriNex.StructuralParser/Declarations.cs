@@ -102,9 +102,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 		/// <summary>True when this type is type or derives from it.</summary>
 		public bool Is(ITypeElement type) { return type != null && (type == this || FullName == type.FullName || DescendsFrom(type)); }
 		public bool Is(string fullTypeName) { return FullName == fullTypeName || DescendsFrom(fullTypeName); }
+		public bool Is(ISourceTreeResolver resolver, string fullTypeName) { return Is(fullTypeName); }
 		public ITypeReferenceExpression PrimaryAncestor { get { return PrimaryAncestorType; } }
-		/// <summary>Declarations from source have no assembly model.</summary>
-		public IAssemblyModel AssemblyModel { get { return null; } }
 		public IEnumerable<LanguageElement> AllMembers {
 			get {
 				foreach (LanguageElement node in Nodes)
@@ -121,10 +120,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 			foreach (TypeReferenceExpression ancestor in type.SecondaryAncestorTypes)
 				AddSecondaryAncestor((TypeReferenceExpression)ancestor.Clone(options));
 		}
-		ITypeReferenceExpression ITypeElement.PrimaryAncestorType { get { return PrimaryAncestorType; } }
-		ITypeReferenceExpressionCollection ITypeElement.SecondaryAncestorTypes { get { return new ElementCollection<ITypeReferenceExpression>(SecondaryAncestorTypes); } }
+		public ITypeReferenceExpressionCollection SecondaryAncestors { get { return new ElementCollection<ITypeReferenceExpression>(SecondaryAncestorTypes); } }
 		IMemberElementCollection ITypeElement.Members { get { return new ElementCollection<IMemberElement>(new List<Member>(Members)); } }
-		ITypeElementCollection ITypeElement.NestedTypes { get { return new ElementCollection<ITypeElement>(new List<TypeDeclaration>(NestedTypes)); } }
 		public IEnumerable<TypeDeclaration> NestedTypes {
 			get {
 				foreach (object node in Nodes)

@@ -189,7 +189,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 	public enum Visibility { Private, Protected, Internal, ProtectedOrInternal, Public }
 	public enum ArgumentDirection { None, Normal = None, In, Out, Ref, InOut, ParamArray, Params = ParamArray }
 	public enum AttributeTargetType { Unspecified, Assembly, Module, Type, Method, Field, Property, Event, Param, Return }
-	public enum TypeReferenceType { None, Normal, Array, Pointer, Nullable }
+	public enum TypeReferenceType { None, Normal = None, Array, Pointer, Nullable }
 	public enum TypeParameterDirection { None, In, Out, Contravariant = In, Covariant = Out }
 	public enum ParserLanguageID { None, CSharp, Basic, JavaScript, Html, Xml, Css, Xaml }
 	[Flags]
@@ -198,4 +198,6 @@ namespace DevExpress.SolriNex.StructuralParser {
 	public enum CollectionType { Element, Collection }
 	public enum CssSelectorType { None, Element, Class, ClassName = Class, Hash, Id = Hash, Attribute, PseudoClass, Universal }
 	public enum CssStyleFindingMode { ByClassName, ById }
+	/// <summary>Indexes of the element icons.</summary>
+	public enum SolriNexIcons { iiStructure = 1, iiModule = 2, iiParameters = 35 }
 }

@@ -153,6 +153,9 @@ namespace DevExpress.SolriNex.StructuralParser {
 				AddTypeArgument((TypeReferenceExpression)argument.Clone(options));
 		}
 		IExpression IWithSource.Source { get { return Qualifier; } }
+		public virtual string FullSignature { get { return FullName; } }
+		IExpression IReferenceExpression.NameQualifier { get { return null; } }
+		bool IReferenceExpression.IsMulOperator { get { return false; } }
 	}
 	[Serializable]
 	public class ElementReferenceExpression : ReferenceExpressionBase, IElementReferenceExpression, IGenericExpression {
@@ -249,6 +252,13 @@ namespace DevExpress.SolriNex.StructuralParser {
 		}
 		ITypeReferenceExpressionCollection ITypeReferenceExpression.TypeArguments { get { return new ElementCollection<ITypeReferenceExpression>(TypeArguments); } }
 		ITypeReferenceExpression ITypeReferenceExpression.BaseType { get { return BaseType; } }
+		ITypeReferenceExpression ITypeReferenceExpression.GetElementType() { return GetElementType(); }
+		public bool HasElementType { get { return TypeReferenceType != TypeReferenceType.Normal; } }
+		public int TypeArity { get { return TypeArguments.Count; } }
+		bool ITypeReferenceExpression.IsConst { get { return false; } }
+		bool ITypeReferenceExpression.IsVolatile { get { return false; } }
+		bool ITypeReferenceExpression.IsManaged { get { return false; } }
+		bool ITypeReferenceExpression.IsUnbound { get { return false; } }
 	}
 
 	[Serializable]

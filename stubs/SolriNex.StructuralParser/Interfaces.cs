@@ -17,10 +17,10 @@ namespace DevExpress.SolriNex.StructuralParser {
 		ISourceFile FirstFile { get; }
 		IProjectElement Project { get; }
 		ISolutionElement Solution { get; }
-		SourceRange FirstRange { get; }
-		SourceRange FirstNameRange { get; }
-		SourceRange[] Ranges { get; }
-		SourceRange[] NameRanges { get; }
+		TextRange FirstRange { get; }
+		TextRange FirstNameRange { get; }
+		ITextRangeCollection Ranges { get; }
+		ITextRangeCollection NameRanges { get; }
 		IElement ParentMethodOrPropertyOrEvent { get; }
 		ITypeElement ParentType { get; }
 		INamespaceElement ParentNamespace { get; }
@@ -49,11 +49,14 @@ namespace DevExpress.SolriNex.StructuralParser {
 		IElement GetDeclaration(ISourceTreeResolver resolver);
 		IElement Resolve(ISourceTreeResolver resolver);
 		void Accept(IElementVisitor visitor);
+		/// <summary>The assembly a declaration read from metadata comes from (null for source).</summary>
+		IAssemblyModel AssemblyModel { get; }
 	}
 
 	/// <summary>A list of elements.</summary>
 	[Serializable]
-	public class IElementCollection : List<IElement> {
+	public class IElementCollection : List<IElement>, ISerializableCollection {
+		public CollectionType CollectionType { get { return CollectionType.Element; } }
 		public static readonly IElementCollection Empty = new IElementCollection();
 		public IElementCollection() { }
 		public IElementCollection(IEnumerable<IElement> elements) : base(elements) { }
@@ -74,6 +77,10 @@ namespace DevExpress.SolriNex.StructuralParser {
 				foreach (object element in elements)
 					Add((IElement)element);
 		}
+	}
+	/// <summary>A collection of elements that is written in binary form as a whole.</summary>
+	public interface ISerializableCollection : IEnumerable {
+		CollectionType CollectionType { get; }
 	}
 	public interface IElementVisitor {
 		void Visit(IElement element);
@@ -124,16 +131,10 @@ namespace DevExpress.SolriNex.StructuralParser {
 		string Signature { get; }
 	}
 	public interface ITypeElement : IMemberElement, IGenericElement {
-		ITypeReferenceExpression PrimaryAncestorType { get; }
-		ITypeReferenceExpressionCollection SecondaryAncestorTypes { get; }
+		ITypeReferenceExpressionCollection SecondaryAncestors { get; }
 		IMemberElementCollection Members { get; }
-		ITypeElementCollection NestedTypes { get; }
-		bool IsClass { get; }
-		bool IsStructure { get; }
-		bool IsInterface { get; }
-		bool IsEnum { get; }
-		bool IsDelegate { get; }
 		bool IsTypeParameter { get; }
+		bool Is(ISourceTreeResolver resolver, string fullTypeName);
 		ITypeElement[] GetBaseTypes();
 		ITypeElement[] GetBaseTypes(ISourceTreeResolver resolver);
 		bool DescendsFrom(string fullTypeName);
@@ -141,7 +142,6 @@ namespace DevExpress.SolriNex.StructuralParser {
 		bool Is(ITypeElement type);
 		bool Is(string fullTypeName);
 		ITypeReferenceExpression PrimaryAncestor { get; }
-		IAssemblyModel AssemblyModel { get; }
 	}
 	public interface IClassElement : ITypeElement { }
 	public interface IStructElement : ITypeElement { }
@@ -219,11 +219,16 @@ namespace DevExpress.SolriNex.StructuralParser {
 		AttributeTargetType TargetType { get; }
 	}
 	public interface IArrayNameModifier : IElement {
-		int Rank { get; }
+		IExpressionCollection SizeInitializers { get; }
 	}
 
 	// expressions
-	public interface IReferenceExpression : IExpression, IWithSource { }
+	public interface IReferenceExpression : IExpression, IWithSource {
+		/// <summary>The dotted name with type arguments, as System.Collections.Generic.List&lt;T&gt;.</summary>
+		string FullSignature { get; }
+		IExpression NameQualifier { get; }
+		bool IsMulOperator { get; }
+	}
 	public interface IElementReferenceExpression : IReferenceExpression { }
 	public interface IQualifiedElementReferenceExpression : IElementReferenceExpression { }
 	public interface IMethodReferenceExpression : IReferenceExpression { }
@@ -234,6 +239,14 @@ namespace DevExpress.SolriNex.StructuralParser {
 		bool IsArrayType { get; }
 		int Rank { get; }
 		ITypeReferenceExpression BaseType { get; }
+		bool IsConst { get; }
+		bool IsVolatile { get; }
+		bool IsManaged { get; }
+		bool IsUnbound { get; }
+		bool IsNullable { get; }
+		int TypeArity { get; }
+		bool HasElementType { get; }
+		ITypeReferenceExpression GetElementType();
 	}
 	public interface IGenericExpression : IExpression {
 		ITypeReferenceExpressionCollection TypeArguments { get; }
@@ -270,20 +283,20 @@ namespace DevExpress.SolriNex.StructuralParser {
 	public interface IThisReferenceExpression : IExpression { }
 	public interface IMyClassExpression : IThisReferenceExpression { }
 	public interface IAwaitExpression : IExpression {
-		IExpression Expression { get; }
+		IExpression SourceExpression { get; }
 	}
 	public interface IEmptyArgumentExpression : IExpression { }
 	public interface IArgumentDirectionExpression : IExpression {
 		ArgumentDirection Direction { get; }
 		IExpression Expression { get; }
 	}
-	public interface IQueryableCollectionReferenceExpression : IExpression { }
+	public interface IQueryableCollectionReferenceExpression : IExpression {
+		IExpressionCollection AdditionalExpressions { get; }
+	}
 	public interface IQueryExpression : IExpression { }
 	public interface IQualifiedAliasExpression : IExpression { }
 	public interface IMemberInitializerExpression : IExpression { }
-	public interface IAnonymousMethodExpression : IExpression, IWithParameters {
-		IElementCollection Body { get; }
-	}
+	public interface IAnonymousMethodExpression : IExpression, IWithParameters, IWithParametersModifier { }
 	public interface ILambdaExpression : IAnonymousMethodExpression { }
 	public interface IAnonymousConstructorExpression : IAnonymousMethodExpression { }
 
@@ -299,7 +312,9 @@ namespace DevExpress.SolriNex.StructuralParser {
 		AssignmentOperatorType AssignmentOperator { get; }
 	}
 	public interface IBlockStatement : IStatement { }
-	public interface ICallStatement : IStatement { }
+	public interface ICallStatement : IStatement {
+		IExpression CalledExpression { get; }
+	}
 	public interface IFakeStatement : IStatement { }
 	public interface ICheckedStatement : IFakeStatement { }
 	public interface IUncheckedStatement : IFakeStatement { }
@@ -378,10 +393,26 @@ namespace DevExpress.SolriNex.StructuralParser {
 		IProjectElement this[int index] { get; }
 	}
 
+	/// <summary>A file that is itself a project's source model cache.</summary>
+	public interface IProjectSourceModelCache { }
+
 	// modifiers: the setters the compact elements and converters call
-	public interface ITypeElementModifier { }
-	public interface IGenericElementModifier { }
-	public interface IWithParametersModifier { }
+	public interface ITypeElementModifier {
+		void SetPrimaryAncestor(ITypeReferenceExpression type);
+		void AddSecondaryAncestor(ITypeReferenceExpression type);
+		void AddMember(IMemberElement member);
+		void RemoveMember(IMemberElement member);
+	}
+	public interface IGenericElementModifier {
+		void AddTypeParameter(ITypeParameter typeParameter);
+		void InsertTypeParameter(int index, ITypeParameter typeParameter);
+		void RemoveTypeParameter(ITypeParameter typeParameter);
+	}
+	public interface IWithParametersModifier {
+		void AddParameter(IParameterElement parameter);
+		void RemoveParameter(IParameterElement parameter);
+		void InsertParameter(int index, IParameterElement parameter);
+	}
 	public interface IHasAttributesModifier { }
 	public interface IMemberElementModifier { }
 	public interface IParameterElementModifier { }

@@ -24,10 +24,12 @@ namespace DevExpress.SolriNex.StructuralParser {
 			}
 		}
 		IParameterElementCollection IWithParameters.Parameters { get { return Parameters; } }
-		IElementCollection IAnonymousMethodExpression.Body { get { return new IElementCollection(Nodes); } }
 		public void AddParameter(Param parameter) {
 			if (parameter != null) AddDetailNode(parameter);
 		}
+		void IWithParametersModifier.AddParameter(IParameterElement parameter) { AddParameter(parameter as Param); }
+		void IWithParametersModifier.RemoveParameter(IParameterElement parameter) { RemoveDetailNode(parameter as Param); }
+		void IWithParametersModifier.InsertParameter(int index, IParameterElement parameter) { AddParameter(parameter as Param); }
 	}
 	[Serializable]
 	public class LambdaExpression : AnonymousMethodExpression, ILambdaExpression {

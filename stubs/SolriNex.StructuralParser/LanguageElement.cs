@@ -7,6 +7,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 	public class ElementCloneOptions {
 		public bool CloneComments { get; set; }
 		public bool SaveParent { get; set; }
+		/// <summary>Whether a cloned type keeps its source as its generic template.</summary>
+		public bool KeepAccessSpecifierTemplate { get; set; }
 	}
 
 	[Serializable]
@@ -171,10 +173,14 @@ namespace DevExpress.SolriNex.StructuralParser {
 			get { return _NameRange.IsEmpty ? _Range : _NameRange; }
 		}
 		public void SetNameRange(SourceRange range) { _NameRange = range; }
-		public virtual SourceRange[] Ranges { get { return new SourceRange[] { Range }; } }
-		public virtual SourceRange[] NameRanges { get { return new SourceRange[] { NameRange }; } }
+		public virtual ITextRangeCollection Ranges { get { return new TextRangeCollection { Range }; } }
+		public virtual ITextRangeCollection NameRanges { get { return new TextRangeCollection { NameRange }; } }
 		public SourceRange FirstRange { get { return Range; } }
 		public SourceRange FirstNameRange { get { return NameRange; } }
+		TextRange IElement.FirstRange { get { return Range; } }
+		/// <summary>Elements parsed from source have no assembly model.</summary>
+		public IAssemblyModel AssemblyModel { get { return null; } }
+		TextRange IElement.FirstNameRange { get { return NameRange; } }
 		public string Text { get; set; }
 
 		public virtual string FullName {
@@ -370,9 +376,11 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public virtual IElement Resolve(ISourceTreeResolver resolver) {
 			return GetDeclaration(resolver);
 		}
+		/// <summary>Hands the element's parts (its children) to the visitor.</summary>
 		public virtual void Accept(IElementVisitor visitor) {
 			if (visitor != null)
-				visitor.Visit(this);
+				foreach (IElement child in ((IElement)this).AllChildren)
+					visitor.Visit(child);
 		}
 		public override string ToString() { return ElementType + " " + Name; }
 
@@ -561,6 +569,13 @@ namespace DevExpress.SolriNex.StructuralParser {
 	[Serializable]
 	public class NodeList : ArrayList {
 		public static readonly NodeList Empty = new NodeList();
+		/// <summary>A node list holding the collection's elements.</summary>
+		public static implicit operator NodeList(IElementCollection elements) {
+			if (elements == null) return null;
+			NodeList result = new NodeList();
+			result.AddRange(elements);
+			return result;
+		}
 		LanguageElement _Owner;
 		public NodeList() { }
 		public NodeList(LanguageElement owner) { _Owner = owner; }

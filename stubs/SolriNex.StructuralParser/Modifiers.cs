@@ -81,7 +81,16 @@ namespace DevExpress.SolriNex.StructuralParser {
 	}
 
 	/// <summary>Whether a file's editor holds changes not saved to disk.</summary>
-	public static class SourceCacheManager {
+	public class SourceCacheManager {
+		/// <summary>Whether a file the type is declared in is gone from disk.</summary>
+		public bool TypePartsAreMissed(ITypeElement type) {
+			if (type == null || type.Files == null)
+				return false;
+			foreach (ISourceFile file in type.Files)
+				if (file != null && !System.IO.File.Exists(file.FilePath))
+					return true;
+			return false;
+		}
 		public static bool HasChangesInMemory(SourceFile file) {
 			if (file == null || file.Document == null || !System.IO.File.Exists(file.FilePath))
 				return false;

@@ -19,13 +19,6 @@ namespace DevExpress.SolriNex.StructuralParser {
 		string Text { get; }
 	}
 	public interface IFormattingService { }
-	public interface IPriority {
-		long LastAccessTime { get; }
-	}
-	public interface ICachedMemberType {
-		bool CanReleaseMembers { get; }
-		void ReleaseMembers();
-	}
 	public interface IHtmlScriptDefinition : IElement {
 		SourceRange CodeRange { get; }
 	}

@@ -197,6 +197,30 @@ namespace DevExpress.SolriNex.StructuralParser {
 		}
 
 		public ProjectSourceModelCache(ProjectElement project) { _Project = project; }
+		readonly SourceCacheManager _CacheManager = new SourceCacheManager();
+		readonly Dictionary<string, NodeList> _MembersStorage = new Dictionary<string, NodeList>();
+		public SourceCacheManager CacheManager { get { return _CacheManager; } }
+		/// <summary>Separate members storage: the type's members are kept here, and the stream gets the key they are kept under.</summary>
+		public void WriteMembers(ITypeElement type, NodeList members, BinaryWriter writer) {
+			string key = type.FullName ?? string.Empty;
+			NodeList stored = new NodeList();
+			if (members != null)
+				stored.AddRange(members);
+			lock (_MembersStorage)
+				_MembersStorage[key] = stored;
+			writer.Write(key);
+		}
+		/// <summary>The members WriteMembers kept under the key read from the stream (an empty list when none are kept).</summary>
+		public NodeList ReadMembers(ITypeElement type, BinaryReader reader) {
+			string key = reader.ReadString();
+			NodeList stored;
+			lock (_MembersStorage)
+				if (!_MembersStorage.TryGetValue(key, out stored))
+					return new NodeList();
+			NodeList result = new NodeList();
+			result.AddRange(stored);
+			return result;
+		}
 		public Hashtable ProjectSymbols { get { return _ProjectSymbols; } }
 		public Hashtable AspBaseClasses { get { return _AspBaseClasses; } }
 		public ICollection AspBaseClassesNames { get { return _AspBaseClasses.Keys; } }
@@ -241,7 +265,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 			SourceFile file = _Project.FindDiskFile(element.FirstFile.FilePath);
 			if (file == null) return element;
 			foreach (LanguageElement candidate in file.AllDescendants())
-				if (candidate.ElementType == element.ElementType && candidate.Name == element.Name && candidate.FirstNameRange == element.FirstNameRange)
+				if (candidate.ElementType == element.ElementType && candidate.Name == element.Name && candidate.FirstNameRange == (SourceRange)element.FirstNameRange)
 					return candidate;
 			return element;
 		}
@@ -282,6 +306,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public MethodCall(MethodCallExpression call) : this() {
 			if (call != null) AddDetailNode(call);
 		}
+		IExpression ICallStatement.CalledExpression { get { return Call; } }
 		public MethodCallExpression Call {
 			get {
 				if (DetailNodeCount == 0)

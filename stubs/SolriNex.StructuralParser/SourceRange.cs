@@ -62,6 +62,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 			return new SourceRange(_Start.Line + lines, _Start.Offset + offset, _End.Line + lines, _End.Offset + offset);
 		}
 		public SourceRange ToSourceRange() { return this; }
+		public TextRange Clone() { return new TextRange(_Start, _End); }
 		/// <summary>The range with its start before its end.</summary>
 		public SourceRange LogicalRange { get { return new SourceRange(Top, Bottom); } }
 		public bool StartsBefore(SourcePoint point) { return Top < point; }
@@ -104,6 +105,10 @@ namespace DevExpress.SolriNex.StructuralParser {
 		}
 		public int Line { get { return _Line; } }
 		public int Offset { get { return _Offset; } }
+		public void Set(int line, int offset) {
+			_Line = line;
+			_Offset = offset;
+		}
 		public static implicit operator SourcePoint(TextPoint p) { return new SourcePoint(p._Line, p._Offset); }
 	}
 
@@ -122,6 +127,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public bool IsEmpty { get { return _Start.Line == _End.Line && _Start.Offset == _End.Offset; } }
 		public bool Contains(TextPoint point) { return ((SourceRange)this).Contains((SourcePoint)point); }
 		public SourceRange ToSourceRange() { return this; }
+		public TextRange Clone() { return new TextRange(_Start, _End); }
 		public static bool operator ==(TextRange a, TextRange b) { return (SourceRange)a == (SourceRange)b; }
 		public static bool operator !=(TextRange a, TextRange b) { return !(a == b); }
 		public override bool Equals(object obj) { return obj is TextRange && this == (TextRange)obj; }
@@ -141,5 +147,10 @@ namespace DevExpress.SolriNex.StructuralParser {
 	public interface ITextRangeCollection : IEnumerable<TextRange> {
 		int Count { get; }
 		TextRange this[int index] { get; }
+	}
+	[Serializable]
+	public class TextRangeCollection : List<TextRange>, ITextRangeCollection {
+		public TextRangeCollection() { }
+		public TextRangeCollection(IEnumerable<TextRange> ranges) : base(ranges) { }
 	}
 }

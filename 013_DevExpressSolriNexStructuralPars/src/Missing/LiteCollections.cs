@@ -13,10 +13,18 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public static readonly IProjectElementCollection EmptyIProjectElementCollection = new LiteProjectElementCollection();
 		public static readonly IElementCollection EmptyIElementCollection = new IElementCollection();
 		public static readonly ITextRangeCollection EmptyTextRangeCollection = new TextRangeCollection();
+		public static readonly IParameterElementCollection EmptyIParameterElementCollection = new LiteParameterElementCollection();
+		public static readonly ITypeReferenceExpressionCollection EmptyITypeReferenceExpressionCollection = new LiteTypeReferenceExpressionCollection();
+		public static readonly IMemberElementCollection EmptyIMemberElementCollection = new LiteMemberElementCollection();
+		public static readonly ITypeParameterCollection EmptyITypeParameterCollection = new LiteTypeParameterCollection();
+		public static readonly ITypeParameterConstraintCollection EmptyITypeParameterConstraintCollection = new LiteTypeParameterConstraintCollection();
+		public static readonly IExpressionCollection EmptyIExpressionCollection = new LiteExpressionCollection();
+		public static readonly IAttributeElementCollection EmptyIAttributeElementCollection = new ElementCollection<IAttributeElement>(new ArrayList());
 	}
 }
 namespace DevExpress.SolriNex.StructuralParser {
-	public class LiteExpressionCollection : List<IExpression>, IExpressionCollection {
+	public class LiteExpressionCollection : List<IExpression>, IExpressionCollection, ISerializableCollection {
+		public CollectionType CollectionType { get { return CollectionType.Element; } }
 		public LiteExpressionCollection() { }
 		public LiteExpressionCollection(IEnumerable<IExpression> expressions) : base(expressions) { }
 		public int IndexOf(IElement element) { return base.IndexOf(element as IExpression); }
@@ -24,7 +32,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 }
 
 namespace DevExpress.SolriNex.StructuralParser {
-	public class LiteTypeReferenceExpressionCollection : List<ITypeReferenceExpression>, ITypeReferenceExpressionCollection {
+	public class LiteTypeReferenceExpressionCollection : List<ITypeReferenceExpression>, ITypeReferenceExpressionCollection, ISerializableCollection {
+		public CollectionType CollectionType { get { return CollectionType.Element; } }
 		public LiteTypeReferenceExpressionCollection() { }
 		public LiteTypeReferenceExpressionCollection(IEnumerable<ITypeReferenceExpression> types) : base(types) { }
 	}

@@ -6,7 +6,7 @@ using System.IO;
 
 namespace DevExpress.SolriNex.StructuralParser {
 	[Serializable]
-	public abstract class LiteElement : IElement, IElementModifier {
+	public abstract class LiteElement : IElement, IElementModifier, ISerializableElement {
 		protected string _Name;
 		protected byte _Flags;
 		[NonSerialized]
@@ -31,9 +31,9 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public virtual int ImageIndex { get { return -1; } }
 		public IElement Parent { get { return _Parent; } }
 		public void SetParent(IElement parent) { _Parent = parent; }
-		protected void SetParent(IElementCollection children) {
+		protected void SetParent(IEnumerable children) {
 			if (children != null)
-				foreach (IElement child in children) {
+				foreach (object child in children) {
 					LiteElement lite = child as LiteElement;
 					if (lite != null) lite.SetParent(this);
 				}
@@ -70,7 +70,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 
 		// location
 		public virtual ISourceFile FirstFile { get { return _Parent == null ? null : _Parent.FirstFile; } }
-		protected ISourceFile FirstSourceFile { get { return FirstFile; } }
+		public ISourceFile FirstSourceFile { get { return FirstFile; } }
+		public virtual IAssemblyModel AssemblyModel { get { return null; } }
 		public virtual ISourceFileCollection Files {
 			get {
 				ISourceFile file = FirstFile;
@@ -84,16 +85,6 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public virtual void AddLocation(SourceFile file, TextRange range, TextRange nameRange) { }
 		public virtual void RemoveLocation(SourceFile file) { }
 		public virtual void RemoveLocationAt(int index) { }
-		SourceRange IElement.FirstRange { get { return FirstRange; } }
-		SourceRange IElement.FirstNameRange { get { return FirstNameRange; } }
-		SourceRange[] IElement.Ranges { get { return ToArray(Ranges); } }
-		SourceRange[] IElement.NameRanges { get { return ToArray(NameRanges); } }
-		static SourceRange[] ToArray(ITextRangeCollection ranges) {
-			List<SourceRange> result = new List<SourceRange>();
-			foreach (TextRange range in ranges)
-				result.Add(range);
-			return result.ToArray();
-		}
 
 		// navigation
 		public IProjectElement Project { get { return _Parent == null ? null : _Parent.Project; } }
@@ -170,10 +161,10 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public virtual IElement Resolve(ISourceTreeResolver resolver) { return resolver == null ? null : resolver.Resolve(this); }
 		public IElement GetDeclaration() { return GetDeclaration(ParserServices.SourceTreeResolver); }
 		public IElement GetDeclaration(ISourceTreeResolver resolver) { return resolver == null ? null : resolver.GetDeclaration(this); }
+		/// <summary>Hands the element's parts (its children) to the visitor.</summary>
 		void IElement.Accept(IElementVisitor visitor) {
 			if (visitor != null)
-				visitor.Visit(this);
-			Accept(visitor);
+				Accept(visitor);
 		}
 		/// <summary>The element as a full tree element: same kind, name and location, children converted in turn.</summary>
 		public LanguageElement ToLanguageElement() { return LanguageElementConverter.ConvertElement(this); }
@@ -202,6 +193,20 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public virtual void WriteData(BinaryWriter writer) {
 			writer.Write(_Name ?? string.Empty);
 			writer.Write(_Flags);
+		}
+		protected static void WriteFile(BinaryWriter writer, ISourceFile file) {
+			LiteDataWriter dataWriter = writer as LiteDataWriter;
+			if (dataWriter != null)
+				dataWriter.WriteFile(file);
+			else
+				writer.Write(file == null ? string.Empty : file.Name);
+		}
+		protected static ISourceFile ReadFile(BinaryReader reader) {
+			LiteDataReader dataReader = reader as LiteDataReader;
+			if (dataReader != null)
+				return dataReader.ReadFile();
+			reader.ReadString();
+			return null;
 		}
 		protected static TextRange ReadRange(BinaryReader reader) {
 			return new TextRange(new TextPoint(reader.ReadInt32(), reader.ReadInt32()), new TextPoint(reader.ReadInt32(), reader.ReadInt32()));
@@ -235,10 +240,11 @@ namespace DevExpress.SolriNex.StructuralParser {
 			if (element != null)
 				element.WriteData(writer);
 		}
-		public static void Write(BinaryWriter writer, IElementCollection elements) {
-			writer.Write(elements == null ? -1 : elements.Count);
-			if (elements != null)
-				foreach (IElement element in elements)
+		public static void Write(BinaryWriter writer, ISerializableCollection elements) {
+			ICollection collection = elements as ICollection;
+			writer.Write(collection == null ? -1 : collection.Count);
+			if (collection != null)
+				foreach (object element in collection)
 					Write(writer, element as LiteElement);
 		}
 		public static LiteElement Read(BinaryReader reader) { return Read(reader, null); }
@@ -248,19 +254,22 @@ namespace DevExpress.SolriNex.StructuralParser {
 				element.ReadData(reader);
 			return element;
 		}
-		protected void ReadElements(ref IElementCollection elements, BinaryReader reader) { ReadElements(ref elements, reader, FirstSourceFile); }
-		protected virtual void ReadElements(ref IElementCollection elements, BinaryReader reader, ISourceFile file) {
+		protected void ReadMemberElements<T>(ref T elements, BinaryReader reader) where T : class, ISerializableCollection, new() { ReadElements(ref elements, reader, FirstSourceFile); }
+		protected void ReadElements<T>(ref T elements, BinaryReader reader) where T : class, ISerializableCollection, new() { ReadElements(ref elements, reader, FirstSourceFile); }
+		/// <summary>Reads what Write(writer, collection) wrote: the count (-1 for none), then each element.</summary>
+		protected void ReadElements<T>(ref T elements, BinaryReader reader, ISourceFile file) where T : class, ISerializableCollection, new() {
 			int count = reader.ReadInt32();
 			if (count < 0) {
 				elements = null;
 				return;
 			}
-			elements = new IElementCollection();
+			elements = new T();
+			IList list = (IList)elements;
 			for (int i = 0; i < count; i++) {
 				LiteElement element = Read(reader, file);
 				if (element != null) {
 					element.SetParent(this);
-					elements.Add(element);
+					list.Add(element);
 				}
 			}
 		}
@@ -317,16 +326,14 @@ namespace DevExpress.SolriNex.StructuralParser {
 		}
 	}
 
-	public class TextRangeCollection : List<TextRange>, ITextRangeCollection { }
-
 	public static class LiteElementHelper {
 		public static bool BitIsSet(byte flags, int bit) { return (flags & (1 << bit)) != 0; }
 		public static void ChangeBit(ref byte flags, int bit, bool value) {
 			if (value) flags |= (byte)(1 << bit);
 			else flags &= (byte)~(1 << bit);
 		}
-		public static bool Contains(IElementCollection elements, LiteElement element) { return elements != null && element != null && elements.Contains(element); }
-		public static void Replace(IElementCollection elements, LiteElement oldElement, LiteElement newElement) {
+		public static bool Contains(IList elements, object element) { return elements != null && element != null && elements.Contains(element); }
+		public static void Replace(IList elements, object oldElement, object newElement) {
 			int index = elements == null ? -1 : elements.IndexOf(oldElement);
 			if (index < 0) return;
 			if (newElement == null)
@@ -334,27 +341,46 @@ namespace DevExpress.SolriNex.StructuralParser {
 			else
 				elements[index] = newElement;
 		}
-		public static void AddElement(LiteElement parent, IElementCollection elements, LiteElement element) {
+		public static void AddElement(LiteElement parent, IList elements, ISerializableElement element) {
 			if (elements == null || element == null) return;
 			elements.Add(element);
-			element.SetParent(parent);
+			LiteElement lite = element as LiteElement;
+			if (lite != null) lite.SetParent(parent);
 		}
-		public static void AddElements(LiteElement parent, IElementCollection elements, IEnumerable<LiteElement> added) {
+		public static void AddElements(LiteElement parent, IList elements, IEnumerable added) {
 			if (added == null) return;
-			foreach (LiteElement element in added)
-				AddElement(parent, elements, element);
+			foreach (object element in added)
+				AddElement(parent, elements, element as ISerializableElement);
 		}
-		public static void InsertElement(LiteElement parent, IElementCollection elements, int index, LiteElement element) {
+		public static void InsertElement(LiteElement parent, IList elements, int index, ISerializableElement element) {
 			if (elements == null || element == null) return;
 			elements.Insert(Math.Max(0, Math.Min(index, elements.Count)), element);
-			element.SetParent(parent);
+			LiteElement lite = element as LiteElement;
+			if (lite != null) lite.SetParent(parent);
 		}
-		public static void RemoveElement(IElementCollection elements, LiteElement element) {
+		public static void RemoveElement(IList elements, object element) {
 			if (elements != null) elements.Remove(element);
 		}
 	}
 
+	/// <summary>An element that has a binary form.</summary>
+	public interface ISerializableElement {
+		void ReadData(BinaryReader reader);
+		void WriteData(BinaryWriter writer);
+	}
+
 	public static class LiteElementCollectionExtensions {
+		/// <summary>A collection of the same kind with every element cloned.</summary>
+		public static ISerializableCollection DeepClone(this ISerializableCollection elements, ElementCloneOptions options) {
+			if (elements == null) return null;
+			IList result = (IList)Activator.CreateInstance(elements.GetType());
+			foreach (object element in elements) {
+				LiteElement lite = element as LiteElement;
+				result.Add(lite != null ? lite.Clone(options) : element);
+			}
+			return (ISerializableCollection)result;
+		}
+		public static ISerializableCollection DeepClone(this ISerializableCollection elements) { return DeepClone(elements, new ElementCloneOptions()); }
 		/// <summary>A copy of the collection with every element cloned.</summary>
 		public static IElementCollection DeepClone(this IElementCollection elements, ElementCloneOptions options) {
 			if (elements == null) return null;

@@ -21,6 +21,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 	}
 
 	public static class SourceModelUtils {
+		/// <summary>The element type of an array, pointer or nullable type reference.</summary>
+		public static ITypeReferenceExpression GetInnerType(ITypeReferenceExpression type) { return type == null ? null : type.BaseType; }
 		/// <summary>A type reference for a type declaration or a copy of a type reference (fullName: written with its namespace).</summary>
 		public static TypeReferenceExpression CreateTypeReferenceExpression(IElement type) { return CreateTypeReferenceExpression(type, false); }
 		public static TypeReferenceExpression CreateTypeReferenceExpression(IElement type, bool fullName) {
@@ -125,6 +127,10 @@ namespace DevExpress.SolriNex.StructuralParser {
 	}
 
 	public static class LiteModelUtils {
+		/// <summary>Whether the names match, compared as the first element's language does (case-insensitive in Basic).</summary>
+		public static bool NamesMatch(IElement first, IElement second) {
+			return NamesMatch(first, second, first == null || ParserServices.IsCaseSensitiveLanguage(first));
+		}
 		public static bool NamesMatch(IElement first, IElement second, bool caseSensitive) {
 			if (first == null || second == null) return false;
 			return string.Equals(first.Name, second.Name, caseSensitive ? StringComparison.Ordinal : StringComparison.OrdinalIgnoreCase);
@@ -148,10 +154,73 @@ namespace DevExpress.SolriNex.StructuralParser {
 			return null;
 		}
 		/// <summary>Lets the visitor visit each element of the list.</summary>
+		#region descendants and members of compact types
+		public static ITypeElement[] GetDescendants(ITypeElement type) { return GetDescendants(ParserServices.SourceTreeResolver, type, null); }
+		public static ITypeElement[] GetDescendants(ITypeElement type, IElement scope) { return GetDescendants(ParserServices.SourceTreeResolver, type, scope); }
+		public static ITypeElement[] GetDescendants(ISourceTreeResolver resolver, ITypeElement type) { return GetDescendants(resolver, type, null); }
+		/// <summary>The types in scope (the type's solution when none is given) that name type as a direct base.</summary>
+		public static ITypeElement[] GetDescendants(ISourceTreeResolver resolver, ITypeElement type, IElement scope) {
+			List<ITypeElement> result = new List<ITypeElement>();
+			if (type == null || resolver == null)
+				return result.ToArray();
+			IElement root = scope ?? (IElement)type.Solution;
+			if (root == null)
+				for (root = type; root.Parent != null; root = root.Parent) { }
+			foreach (IElement element in ElementCollector.Collect(root, new ElementTypeFilter(typeof(ITypeElement)))) {
+				ITypeElement candidate = element as ITypeElement;
+				if (candidate == null || candidate == type || candidate is ITypeParameter)
+					continue;
+				ITypeElement[] bases = resolver.ResolveBaseTypes(candidate);
+				if (bases != null && Array.IndexOf(bases, type) >= 0 && !result.Contains(candidate))
+					result.Add(candidate);
+			}
+			return result.ToArray();
+		}
+		public static ITypeElement[] GetAllDescendants(ITypeElement type) { return GetAllDescendants(ParserServices.SourceTreeResolver, type, null); }
+		public static ITypeElement[] GetAllDescendants(ITypeElement type, IElement scope) { return GetAllDescendants(ParserServices.SourceTreeResolver, type, scope); }
+		public static ITypeElement[] GetAllDescendants(ISourceTreeResolver resolver, ITypeElement type) { return GetAllDescendants(resolver, type, null); }
+		/// <summary>The descendants at any depth, nearest first.</summary>
+		public static ITypeElement[] GetAllDescendants(ISourceTreeResolver resolver, ITypeElement type, IElement scope) {
+			List<ITypeElement> result = new List<ITypeElement>();
+			Queue<ITypeElement> queue = new Queue<ITypeElement>();
+			queue.Enqueue(type);
+			while (queue.Count > 0)
+				foreach (ITypeElement descendant in GetDescendants(resolver, queue.Dequeue(), scope))
+					if (descendant != type && !result.Contains(descendant)) {
+						result.Add(descendant);
+						queue.Enqueue(descendant);
+					}
+			return result.ToArray();
+		}
+		public static IMemberElement FindMember(ITypeElement type, string name, IElementFilter filter, bool searchInAncestors) {
+			IMemberElementCollection members = FindMembers(type, name, filter, searchInAncestors);
+			return members.Count == 0 ? null : members[0];
+		}
+		public static IMemberElementCollection FindMembers(ITypeElement type, string name, IElementFilter filter, bool searchInAncestors) {
+			return FindMembers(ParserServices.SourceTreeResolver, type, name, filter, searchInAncestors);
+		}
+		/// <summary>The members named name that the filter takes: the type's own, then (when asked) its base types', nearest first.</summary>
+		public static IMemberElementCollection FindMembers(ISourceTreeResolver resolver, ITypeElement type, string name, IElementFilter filter, bool searchInAncestors) {
+			LiteMemberElementCollection result = new LiteMemberElementCollection();
+			if (type == null)
+				return result;
+			bool caseSensitive = ParserServices.IsCaseSensitiveLanguage(type);
+			List<ITypeElement> types = new List<ITypeElement> { type };
+			if (searchInAncestors && resolver != null)
+				types.AddRange(resolver.ResolveAllBaseTypes(type) ?? new ITypeElement[0]);
+			foreach (ITypeElement current in types)
+				foreach (IMemberElement member in current.Members)
+					if (member != null && string.Equals(member.Name, name, caseSensitive ? StringComparison.Ordinal : StringComparison.OrdinalIgnoreCase)
+						&& (filter == null || filter.Apply(member)))
+						result.Add(member);
+			return result;
+		}
+		#endregion
+		/// <summary>Hands each element of the list to the visitor.</summary>
 		public static void VisitNodeList(IEnumerable elements, IElementVisitor visitor) {
 			if (elements == null || visitor == null) return;
 			foreach (IElement element in elements)
-				element.Accept(visitor);
+				visitor.Visit(element);
 		}
 		static ICssSelector Find(ICssSelector selector, CssSelectorType type) {
 			for (ICssSelector current = selector; current != null; current = current.ChildSelector)

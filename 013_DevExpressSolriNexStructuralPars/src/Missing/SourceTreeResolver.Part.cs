@@ -85,9 +85,9 @@ namespace DevExpress.SolriNex.StructuralParser {
 				if (typeScope != null) {
 					if (typeScope.Name == name)
 						return typeScope;
-					foreach (ITypeElement nested in typeScope.NestedTypes)
-						if (nested.Name == name)
-							return nested;
+					foreach (IMemberElement nested in typeScope.Members)
+						if (nested is ITypeElement && nested.Name == name)
+							return (ITypeElement)nested;
 				}
 			}
 			List<string> namespaces = VisibleNamespaces(start);
@@ -311,10 +311,10 @@ namespace DevExpress.SolriNex.StructuralParser {
 				return null;
 			List<ITypeElement> result = new List<ITypeElement>();
 			List<ITypeReferenceExpression> ancestors = new List<ITypeReferenceExpression>();
-			if (type.PrimaryAncestorType != null)
-				ancestors.Add(type.PrimaryAncestorType);
-			if (type.SecondaryAncestorTypes != null)
-				foreach (ITypeReferenceExpression ancestor in type.SecondaryAncestorTypes)
+			if (type.PrimaryAncestor != null)
+				ancestors.Add(type.PrimaryAncestor);
+			if (type.SecondaryAncestors != null)
+				foreach (ITypeReferenceExpression ancestor in type.SecondaryAncestors)
 					ancestors.Add(ancestor);
 			foreach (ITypeReferenceExpression ancestor in ancestors) {
 				ITypeElement baseType = FindType(type.Parent ?? type, ancestor.FullName) as ITypeElement;
