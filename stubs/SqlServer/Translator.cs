@@ -266,6 +266,13 @@ namespace SqlServerStandIn
 			return "tsql.cs_as";
 		}
 
+		/// <summary>
+		/// A datetime now as SQL Server makes it: on the 1/300-second grid, and in the microseconds that a parameter
+		/// of that value comes back as, so that a row read and compared again (optimistic updates) finds itself.
+		/// </summary>
+		static string DateTimeNow(string ts) =>
+			"(date_trunc('day', " + ts + ") + floor(round(round(extract(epoch FROM " + ts + " - date_trunc('day', " + ts + ")) * 300) * 100000 / 3.0) / 10) * interval '1 microsecond')";
+
 		string ExprCore(ScalarExpression e, out TType t)
 		{
 			switch (e)
@@ -355,7 +362,7 @@ namespace SqlServerStandIn
 				case ParameterlessCall pc:
 					switch (pc.ParameterlessCallType)
 					{
-						case ParameterlessCallType.CurrentTimestamp: t = TType.DateTime; return "statement_timestamp()::timestamp(3)";
+						case ParameterlessCallType.CurrentTimestamp: t = TType.DateTime; return DateTimeNow("statement_timestamp()::timestamp");
 						default: t = TType.String; return "'dbo'";
 					}
 				case LeftFunctionCall lf:
@@ -484,8 +491,10 @@ namespace SqlServerStandIn
 						var conv = Convert(b, tb, ta);
 						return "COALESCE(" + a + ", CAST(" + conv + " AS " + ta.PgName() + "))";
 					}
-				case "GETDATE": case "SYSDATETIME": case "CURRENT_TIMESTAMP": t = TType.DateTime; return "statement_timestamp()::timestamp(3)";
-				case "GETUTCDATE": case "SYSUTCDATETIME": t = TType.DateTime; return "(statement_timestamp() AT TIME ZONE 'UTC')::timestamp(3)";
+				case "GETDATE": case "CURRENT_TIMESTAMP": t = TType.DateTime; return DateTimeNow("statement_timestamp()::timestamp");
+				case "SYSDATETIME": t = TType.DateTime; return "statement_timestamp()::timestamp(3)";
+				case "GETUTCDATE": t = TType.DateTime; return DateTimeNow("(statement_timestamp() AT TIME ZONE 'UTC')");
+				case "SYSUTCDATETIME": t = TType.DateTime; return "(statement_timestamp() AT TIME ZONE 'UTC')::timestamp(3)";
 				case "NEWID": case "NEWSEQUENTIALID": t = TType.Guid; return "gen_random_uuid()";
 				case "LEN": t = TType.Int; return "tsql.len(" + S(0) + ")";
 				case "DATALENGTH": { var a = A(0, out var ta); t = TType.Int; return ta.Kind == Kind.Binary ? "octet_length(" + a + ")" : ta.IsString ? "(length(" + Txt(a, ta) + ") * 2)" : "octet_length((" + a + ")::text)"; }
