@@ -30,6 +30,37 @@ Public Class ΚαρτέλαΕίδους
         Assert.Equal(μονάδα, Εκτέλεσε("SELECT idΜονάδας FROM ΕίδηΕναλλΜΜ WHERE idΕίδους = @p0 AND Βασική = 1", id))
     End Sub
 
+    <Fact>
+    Public Sub ΝέοΕίδοςΠαίρνειΤονΕπόμενοΚωδικό()
+        ' Codes are numbered to 9 digits; the highest code of that length here is 999999990.
+        Dim παλιά As New List(Of Object())
+        Using cn As New System.Data.SqlClient.SqlConnection(Σύνδεση), cmd As New System.Data.SqlClient.SqlCommand("SELECT id, ΜήκοςΨηφίωνΑυτόματηςΑρίθμησηςΕιδών FROM AppParams", cn)
+            cn.Open()
+            Using r = cmd.ExecuteReader()
+                While r.Read()
+                    παλιά.Add({r(0), r(1)})
+                End While
+            End Using
+        End Using
+        If παλιά.Count = 0 Then Γραμμή("AppParams", "ΜήκοςΨηφίωνΑυτόματηςΑρίθμησηςΕιδών", 9)
+        Εκτέλεσε("UPDATE AppParams SET ΜήκοςΨηφίωνΑυτόματηςΑρίθμησηςΕιδών = 9")
+        ΣτοΤέλος(Sub() παλιά.ForEach(Sub(π) Εκτέλεσε("UPDATE AppParams SET ΜήκοςΨηφίωνΑυτόματηςΑρίθμησηςΕιδών = @p1 WHERE id = @p0", π(0), π(1))))
+        Γραμμή("Είδη", "Κωδικός, Περιγραφή", "999999990", "Τελευταίο")
+        Dim νέο As Guid = Guid.NewGuid()
+        ΣβήσεΣτοΤέλος("Είδη", "id", νέο)
+
+        Using φόρμα As New Eidos(Σύνδεση, νέο, True)
+            φόρμα.Show()
+            Assert.Equal("999999991", Στοιχείο(Of TextEdit)(φόρμα, "ΚωδικόςTextEdit").Text)
+            Στοιχείο(Of TextEdit)(φόρμα, "ΠεριγραφήTextEdit").EditValue = "Νέο είδος " & Αριθμός
+            Κουμπί(φόρμα, "ΑποθήκευσηToolStripButton").PerformClick()
+            Assert.Equal(DialogResult.OK, φόρμα.DialogResult)
+        End Using
+
+        Assert.Equal("999999991", Εκτέλεσε("SELECT Κωδικός FROM Είδη WHERE id = @p0", νέο))
+        Assert.Equal("Νέο είδος " & Αριθμός, Εκτέλεσε("SELECT Περιγραφή FROM Είδη WHERE id = @p0", νέο))
+    End Sub
+
 End Class
 
 Public Class ΚίνησηΕίδους
