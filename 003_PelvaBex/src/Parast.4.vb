@@ -275,7 +275,7 @@ Partial Public Class Parast
       Dim _Επωνυμία = ΕπωνυμιαButtonEdit.Text
       _Επωνυμία = ΦίλτροΓιαLike(_Επωνυμία)
       _Επωνυμία = _SearchAny_new(_Επωνυμία)
-      sqlΕυρεσηςΣυναλλασσομένου = My.Resources.sqlΑναζήτησηΠελάτη
+      sqlΕυρεσηςΣυναλλασσομένου = SynalClassUtils.sqlΑναζήτησηςΠελάτηΑπόResources()
       sqlΕυρεσηςΣυναλλασσομένου = sqlΕυρεσηςΣυναλλασσομένου.Replace("@Επωνυμία", String.Format("'{0}'", _Επωνυμία))
       Dim _SynalClassUtils = New SynalClassUtils(My.Settings.evteno2ConnectionString, False)
       Try
@@ -317,7 +317,7 @@ Partial Public Class Parast
    End Sub
 
    Public Function sqlΑναζήτησηςΠελάτηΑπόResources() As String
-      Return My.Resources.sqlΑναζήτησηΠελάτη
+      Return SynalClassUtils.sqlΑναζήτησηςΠελάτηΑπόResources()
    End Function
 
    Private Sub ΣυναλλασσόμενοςGUIDButtonEdit_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ΕπωνυμιαButtonEdit.KeyPress

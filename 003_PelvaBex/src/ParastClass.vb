@@ -79,7 +79,7 @@ Partial Public Class Parast
         GridView1.SetFocusedRowCellValue(colΠοσότηταΜονάδαΜέτρησης, ποσοτητα)
 
         '3)
-        Select Case Left(ΟμαδαΠαραστατικων_Like, 2)
+        Select Case Strings.Left(ΟμαδαΠαραστατικων_Like, 2)
 
             ' The first two characters of the document group pick the pricing rule. With any
             ' other prefix the price and discount cells are not written.
@@ -187,7 +187,7 @@ Partial Public Class Parast
         ' The stock balance at the document date is only queried when the Αριθμός1 column is
         ' shown. A VisibleIndex of -1 means hidden.
         If GridView1.Columns("Αριθμός1").VisibleIndex <> -1 Then
-            Using classΚιν As New TortaVex.KinEidClassUtils(My.Settings.evteno2ConnectionString)
+            Using classΚιν As New KinEidClassUtils(My.Settings.evteno2ConnectionString)
                 Dim ΧΡΗΣΗ2 As Decimal = classΚιν.ΦερεΥπολοιποΕιδουςΤηνΗμερομηνια(gΕίδους, _ΗμερομηνίαΠαραστατικού)
 
                 GridView1.SetFocusedRowCellValue(colΑριθμός1, ΧΡΗΣΗ2)
@@ -365,7 +365,7 @@ Partial Public Class Parast
                         ' For groups starting with "315", Αριθμός1 loses focus only. Its
                         ' AllowEdit stays as it was, and the same applies to the unit
                         ' description below.
-                        If Left(ΟμαδαΠαραστατικων_Like, 3) = "315" Then
+                        If Strings.Left(ΟμαδαΠαραστατικων_Like, 3) = "315" Then
                             'Χρεόγραφα UNIt;
                             GridView1.VisibleColumns(i).OptionsColumn.AllowFocus = False
                             GridView1.VisibleColumns(i).BestFit()

@@ -10,7 +10,12 @@ using DevExpress.Utils;
 namespace DevExpress.XtraNavBar.ViewInfo
 {
     public class BaseViewInfoRegistrator { }
-    public class StandardSkinExplorerBarViewInfoRegistrator : BaseViewInfoRegistrator { }
+    public class StandardSkinExplorerBarViewInfoRegistrator : BaseViewInfoRegistrator
+    {
+        public StandardSkinExplorerBarViewInfoRegistrator() { }
+        public StandardSkinExplorerBarViewInfoRegistrator(string skinName) { SkinName = skinName; }
+        public string SkinName { get; private set; }
+    }
 }
 
 namespace DevExpress.XtraNavBar

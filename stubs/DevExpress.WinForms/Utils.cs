@@ -122,6 +122,8 @@ namespace DevExpress.Utils
 
     public class ToolTipController : Component
     {
+        public bool CloseOnClick { get; set; }
+        public int AutoPopDelay { get; set; }
         public ToolTipController() { }
         public ToolTipController(IContainer container) { container.Add(this); }
     }
