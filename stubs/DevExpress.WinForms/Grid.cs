@@ -947,6 +947,8 @@ namespace DevExpress.XtraGrid.Views.Base
             if (grid != null) grid.EndEdit();
             syncing = true;
             try { source.AddNew(); } finally { syncing = false; }
+            // The bound DataGridView moves the position back to its current row: the new row keeps the focus.
+            if (source.Current is DataRowView d && !d.IsNew) FocusedRowHandle = GridControl.NewItemRowHandle;
             if (InitNewRow != null) InitNewRow(this, new InitNewRowEventArgs(GridControl.NewItemRowHandle));
             RaiseFocusedIfChanged();
             if (grid != null) grid.Invalidate();
