@@ -750,9 +750,9 @@ namespace DevExpress.SolriNex.StructuralParser {
 
             IQualifiedAliasExpression alias = expr as IQualifiedAliasExpression;
             if (alias != null) {
-              IElementCollection declarations = FindExpressionDeclarationInAlias(alias, expression);
-              if (declarations != null && declarations.Count > 0)
-                return declarations;
+              IElementCollection aliasDeclarations = FindExpressionDeclarationInAlias(alias, expression);
+              if (aliasDeclarations != null && aliasDeclarations.Count > 0)
+                return aliasDeclarations;
             }
 
             // When a name qualifier is present, it takes over from the source, so the global check

@@ -464,6 +464,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 	[Serializable]
 	public class Field : BaseVariable, IFieldElement {
 		bool IFieldElement.IsLocal { get { return false; } }
+		bool IFieldElement.IsField { get { return true; } }
+		bool IFieldElement.IsAspxTag { get { return false; } }
 		public Field() : base(LanguageElementType.Field, string.Empty) { }
 		public Field(string name) : base(LanguageElementType.Field, name) { }
 	}
@@ -472,6 +474,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public Param() : base(LanguageElementType.Param, string.Empty) { }
 		public Param(string name) : base(LanguageElementType.Param, name) { }
 		public Param(string type, string name) : base(LanguageElementType.Param, name) { MemberType = type; }
+		public bool IsArgList { get { return Name == "__arglist"; } }
 		public ArgumentDirection Direction { get; set; }
 		public bool IsParamArray { get { return Direction == ArgumentDirection.ParamArray; } }
 		public bool IsOptional { get { return DefaultValue != null; } }
@@ -491,7 +494,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 
 	/// <summary>A using directive (using System.IO;); with an alias (using IO = System.IO;) it is an alias declaration.</summary>
 	[Serializable]
-	public class NamespaceReference : CodeElement {
+	public class NamespaceReference : CodeElement, INamespaceReference {
 		public NamespaceReference() : base(LanguageElementType.NamespaceReference, string.Empty) { }
 		public NamespaceReference(string name) : base(LanguageElementType.NamespaceReference, name) { }
 		public string Alias { get; set; }
@@ -507,6 +510,16 @@ namespace DevExpress.SolriNex.StructuralParser {
 		}
 		public override string Name { get { return Alias ?? base.Name; } set { Alias = value; } }
 		public string Expression { get; set; }
+	}
+
+	/// <summary>extern alias Name; with the assemblies it stands for.</summary>
+	[Serializable]
+	public class ExternAliasDeclaration : CodeElement, IExternAlias {
+		readonly IElementCollection _References = new IElementCollection();
+		public ExternAliasDeclaration() : base(LanguageElementType.ExternAlias, string.Empty) { }
+		public ExternAliasDeclaration(string name) : base(LanguageElementType.ExternAlias, name) { }
+		/// <summary>The assembly references compiled under this alias.</summary>
+		public IElementCollection References { get { return _References; } }
 	}
 
 	[Serializable]

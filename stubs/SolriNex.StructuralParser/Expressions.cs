@@ -483,12 +483,12 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public ManagedObjectCreationExpression(TypeReferenceExpression type) : base(type) { }
 	}
 	[Serializable]
-	public class UnaryIncrement : UnaryOperatorExpression {
+	public class UnaryIncrement : UnaryOperatorExpression, IUnaryIncrementExpression {
 		public UnaryIncrement() : base(LanguageElementType.PostfixUnaryOperatorExpression, UnaryOperatorType.Increment, null) { Name = "++"; }
 		public UnaryIncrement(Expression expression, bool isPostfix) : base(isPostfix ? LanguageElementType.PostfixUnaryOperatorExpression : LanguageElementType.PrefixUnaryOperatorExpression, UnaryOperatorType.Increment, expression) { Name = "++"; }
 	}
 	[Serializable]
-	public class UnaryDecrement : UnaryOperatorExpression {
+	public class UnaryDecrement : UnaryOperatorExpression, IUnaryDecrementExpression {
 		public UnaryDecrement() : base(LanguageElementType.PostfixUnaryOperatorExpression, UnaryOperatorType.Decrement, null) { Name = "--"; }
 		public UnaryDecrement(Expression expression, bool isPostfix) : base(isPostfix ? LanguageElementType.PostfixUnaryOperatorExpression : LanguageElementType.PrefixUnaryOperatorExpression, UnaryOperatorType.Decrement, expression) { Name = "--"; }
 	}

@@ -31,32 +31,3 @@ namespace DevExpress.SolriNex.StructuralParser {
 
 
 }
-
-namespace DevExpress.SolriNex.StructuralParser {
-	/// <summary>Arguments and type arguments measured against declarations.</summary>
-	public static class ArgumentsHelper {
-		/// <summary>Whether the reference names one of the generic element's type parameters.</summary>
-		public static bool IsTypeParameter(ITypeReferenceExpression type, IGenericElement generic) {
-			if (type == null || generic == null || generic.TypeParameters == null)
-				return false;
-			foreach (ITypeParameter parameter in generic.TypeParameters)
-				if (parameter != null && parameter.Name == type.Name)
-					return true;
-			return false;
-		}
-		/// <summary>Whether the reference, its element type or one of its type arguments is a type parameter of the generic element.</summary>
-		public static bool UsesTypeParameters(ITypeReferenceExpression type, IGenericElement generic) {
-			if (type == null)
-				return false;
-			if (IsTypeParameter(type, generic))
-				return true;
-			if (type.BaseType != null && type.BaseType != type && UsesTypeParameters(type.BaseType, generic))
-				return true;
-			if (type.TypeArguments != null)
-				foreach (ITypeReferenceExpression argument in type.TypeArguments)
-					if (UsesTypeParameters(argument, generic))
-						return true;
-			return false;
-		}
-	}
-}

@@ -14,6 +14,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 		IElement FindFirstDeclaration(IElement element);
 		ITypeElement[] ResolveBaseTypes(ITypeElement type);
 		ITypeElement[] ResolveAllBaseTypes(ITypeElement type);
+		IElement FindLocalDeclaration(IElement reference);
+		IElement ResolveSystemDelegateType(IElement start);
 		IResolvingCache GetResolvingCache();
 		void BeginResolve();
 		void EndResolve();

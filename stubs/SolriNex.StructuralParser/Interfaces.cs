@@ -64,14 +64,21 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public SourceRange GetRange() {
 			SourceRange result = SourceRange.Empty;
 			foreach (IElement element in this)
-				result = result.Union(element.FirstRange);
+				result = result.Union((SourceRange)element.FirstRange);
 			return result;
 		}
 		/// <summary>The range of element (its first range).</summary>
-		public static SourceRange GetRange(IElement element) { return element == null ? SourceRange.Empty : element.FirstRange; }
+		public static SourceRange GetRange(IElement element) { return element == null ? SourceRange.Empty : (SourceRange)element.FirstRange; }
 		/// <summary>The range covering the elements.</summary>
 		public static SourceRange GetRange(IEnumerable<IElement> elements) { return new IElementCollection(elements).GetRange(); }
 		public void Sort(IComparer comparer) { Sort((x, y) => comparer.Compare(x, y)); }
+		/// <summary>The elements in an array of the given element type.</summary>
+		public Array ToArray(Type type) {
+			Array result = Array.CreateInstance(type, Count);
+			for (int i = 0; i < Count; i++)
+				result.SetValue(this[i], i);
+			return result;
+		}
 		public IElementCollection(IEnumerable elements) {
 			if (elements != null)
 				foreach (object element in elements)
@@ -198,6 +205,10 @@ namespace DevExpress.SolriNex.StructuralParser {
 	}
 	public interface IFieldElement : IBaseVariable {
 		bool IsLocal { get; }
+		/// <summary>A field of a type (not a markup tag standing as a field).</summary>
+		bool IsField { get; }
+		/// <summary>A server tag of an ASP.NET page or a XAML element, standing as a field of the page's class.</summary>
+		bool IsAspxTag { get; }
 	}
 	public interface ILocalDeclaration : IElement {
 		bool IsImplicit { get; }
@@ -207,6 +218,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 		bool IsParamArray { get; }
 		bool IsOptional { get; }
 		IExpression DefaultValue { get; }
+		/// <summary>C++/C# __arglist (a variable argument list).</summary>
+		bool IsArgList { get; }
 	}
 	public interface IExtensionMethodParam : IParameterElement { }
 	public interface INamespaceElement : IElement {
@@ -214,6 +227,13 @@ namespace DevExpress.SolriNex.StructuralParser {
 		ITypeElementCollection Types { get; }
 	}
 	public interface IExternAlias : IElement { }
+	public interface INamespaceReference : IElement { }
+	/// <summary>The dynamic type (C# dynamic).</summary>
+	public interface IDynamicTypeElement : ITypeElement { }
+	/// <summary>An array type standing as a type declaration.</summary>
+	public interface IArrayTypeElement : ITypeElement { }
+	/// <summary>An attribute of a markup tag.</summary>
+	public interface IHtmlAttribute : IElement { }
 	public interface IAttributeElement : IWithArguments {
 		ITypeReferenceExpression Type { get; }
 		AttributeTargetType TargetType { get; }
@@ -272,6 +292,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 		IExpression Expression { get; }
 		UnaryOperatorType UnaryOperator { get; }
 	}
+	public interface IUnaryIncrementExpression : IUnaryOperatorExpression { }
+	public interface IUnaryDecrementExpression : IUnaryOperatorExpression { }
 	public interface IAssignmentExpression : IExpression {
 		IExpression LeftSide { get; }
 		IExpression RightSide { get; }
@@ -294,7 +316,10 @@ namespace DevExpress.SolriNex.StructuralParser {
 		IExpressionCollection AdditionalExpressions { get; }
 	}
 	public interface IQueryExpression : IExpression { }
-	public interface IQualifiedAliasExpression : IExpression { }
+	/// <summary>alias::Name (global::Name).</summary>
+	public interface IQualifiedAliasExpression : IExpression {
+		bool IsGlobal { get; }
+	}
 	public interface IMemberInitializerExpression : IExpression { }
 	public interface IAnonymousMethodExpression : IExpression, IWithParameters, IWithParametersModifier { }
 	public interface ILambdaExpression : IAnonymousMethodExpression { }
@@ -303,6 +328,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 	// statements
 	public interface IVariableDeclarationStatement : IStatement, IBaseVariable {
 		bool IsLocal { get; }
+		/// <summary>Declared without a type (var x = ..., Dim x = ... with inference, or an implicit Basic variable).</summary>
+		bool IsImplicit { get; }
 		bool HasIterationExpression { get; }
 	}
 	public interface IAssignmentStatement : IStatement {

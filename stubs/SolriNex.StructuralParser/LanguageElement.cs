@@ -454,6 +454,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 			}
 		}
 		/// <summary>The child (at any depth) with the name and its range starting at line, offset.</summary>
+		public LanguageElement GetChildAt(SourcePoint point) { return GetChildAt(point.Line, point.Offset); }
 		public LanguageElement GetChildAt(int line, int offset) {
 			SourcePoint point = new SourcePoint(line, offset);
 			foreach (LanguageElement element in AllDescendants())

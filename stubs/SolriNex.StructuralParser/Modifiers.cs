@@ -214,30 +214,35 @@ namespace DevExpress.SolriNex.StructuralParser {
 		}
 	}
 
-	public static class SignatureHelper {
-		/// <summary>True when both have the same number of parameters, of the same types and directions.</summary>
-		public static bool SignaturesMatch(ISourceTreeResolver resolver, IWithParameters first, IWithParameters second) {
-			if (first == null || second == null) return first == second;
-			IParameterElementCollection firstParameters = first.Parameters, secondParameters = second.Parameters;
-			if (firstParameters.Count != secondParameters.Count) return false;
-			for (int i = 0; i < firstParameters.Count; i++) {
-				IParameterElement a = firstParameters[i], b = secondParameters[i];
-				if (a.Direction != b.Direction) return false;
-				string typeA = a.Type == null ? null : a.Type.FullName, typeB = b.Type == null ? null : b.Type.FullName;
-				if (typeA != typeB) {
-					IElement declarationA = resolver == null || a.Type == null ? null : resolver.ResolveExpression(a.Type);
-					IElement declarationB = resolver == null || b.Type == null ? null : resolver.ResolveExpression(b.Type);
-					if (declarationA == null || declarationA != declarationB) return false;
-				}
-			}
-			return true;
-		}
-	}
-
 	/// <summary>Instantiates generic declarations with type arguments; the tree keeps declarations as written, so a member stands for its instances.</summary>
 	public static class GenericElementActivator {
-		public static IElement ActivateMemberIfNeeded(ISourceTreeResolver resolver, IElement member, IElement context, ITypeReferenceExpressionCollection typeArguments, System.Collections.Hashtable activated) {
+		public static IElement ActivateMemberIfNeeded(ISourceTreeResolver resolver, IElement member, IExpressionCollection arguments, ITypeReferenceExpressionCollection typeArguments, System.Collections.Hashtable argumentTypes) {
 			return member;
+		}
+		/// <summary>The declaration a reference found, instantiated with the reference's type arguments (the declaration as written here).</summary>
+		public static IElement ActivateGenericElementIfNeeded(ISourceTreeResolver resolver, IElement element, IExpression reference) {
+			return element;
+		}
+		public static void ActivateGenericElementIfNeeded(IElement element, IExpression reference) { }
+	}
+
+	/// <summary>Delegate types and lambdas measured against each other.</summary>
+	public static class TypeInferenceHelper {
+		/// <summary>The delegate declaration a type reference names, or null when it names no delegate.</summary>
+		public static IDelegateElement GetLambdaDelegate(ISourceTreeResolver resolver, ITypeReferenceExpression type) {
+			return resolver == null || type == null ? null : resolver.ResolveType(type) as IDelegateElement;
+		}
+		/// <summary>The types of the parameters, in order.</summary>
+		public static ITypeReferenceExpressionCollection GetParameterTypes(IParameterElementCollection parameters) {
+			System.Collections.ArrayList types = new System.Collections.ArrayList();
+			if (parameters != null)
+				foreach (IParameterElement parameter in parameters)
+					types.Add(parameter.Type);
+			return new ElementCollection<ITypeReferenceExpression>(types);
+		}
+		/// <summary>The lambda with its parameters typed by the delegate (the lambda as written here).</summary>
+		public static IElement ActivateLambdaExpression(IAnonymousMethodExpression lambda, ITypeReferenceExpressionCollection parameterTypes) {
+			return lambda;
 		}
 	}
 }

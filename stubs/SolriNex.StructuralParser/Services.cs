@@ -65,6 +65,22 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public string Name { get; set; }
 		public string FilePath { get; set; }
 		public bool IsProjectReference { get { return !string.IsNullOrEmpty(_SourceProjectFullName); } }
+		/// <summary>The type or namespace of the full name that the reference brings in: found among a referenced project's types
+		/// (an assembly's own declarations are not read here).</summary>
+		public IElement FindElementByFullName(string fullName, bool searchNamespaces, bool caseSensitive) {
+			ProjectElement project = SourceProject;
+			if (project == null || string.IsNullOrEmpty(fullName))
+				return null;
+			StringComparison comparison = caseSensitive ? StringComparison.Ordinal : StringComparison.OrdinalIgnoreCase;
+			foreach (IElement type in project.AllTypes)
+				if (string.Equals(type.FullName, fullName, comparison))
+					return type;
+			if (searchNamespaces)
+				foreach (IElement ns in ElementCollector.Collect(project, new ElementTypeFilter(typeof(INamespaceElement))))
+					if (string.Equals(ns.FullName, fullName, comparison))
+						return ns;
+			return null;
+		}
 		public string SourceProjectFullName { get { return _SourceProjectFullName; } }
 		/// <summary>The referenced project of the solution, for a project reference.</summary>
 		public ProjectElement SourceProject {

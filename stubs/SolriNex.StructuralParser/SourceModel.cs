@@ -29,6 +29,12 @@ namespace DevExpress.SolriNex.StructuralParser {
 		}
 	}
 
+	/// <summary>Takes members (methods, properties, events, fields, types).</summary>
+	public class MemberFilter : IElementFilter {
+		public bool Apply(IElement element) { return element is IMemberElement; }
+		public bool SkipChildren(IElement element) { return false; }
+	}
+
 	public static class ElementFilters {
 		public static readonly IElementFilter Member = new PredicateElementFilter(IsMember);
 		public static readonly IElementFilter Type = new PredicateElementFilter(e => e is ITypeElement && !(e is ITypeParameter));

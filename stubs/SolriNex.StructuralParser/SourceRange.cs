@@ -126,10 +126,14 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public TextPoint End { get { return _End; } }
 		public bool IsEmpty { get { return _Start.Line == _End.Line && _Start.Offset == _End.Offset; } }
 		public bool Contains(TextPoint point) { return ((SourceRange)this).Contains((SourcePoint)point); }
-		public SourceRange ToSourceRange() { return this; }
+		public SourceRange ToSourceRange() { return (SourceRange)this; }
 		public TextRange Clone() { return new TextRange(_Start, _End); }
 		public static bool operator ==(TextRange a, TextRange b) { return (SourceRange)a == (SourceRange)b; }
 		public static bool operator !=(TextRange a, TextRange b) { return !(a == b); }
+		public static bool operator ==(TextRange a, SourceRange b) { return (SourceRange)a == b; }
+		public static bool operator !=(TextRange a, SourceRange b) { return !(a == b); }
+		public static bool operator ==(SourceRange a, TextRange b) { return a == (SourceRange)b; }
+		public static bool operator !=(SourceRange a, TextRange b) { return !(a == b); }
 		public override bool Equals(object obj) { return obj is TextRange && this == (TextRange)obj; }
 		public override int GetHashCode() { return ((SourceRange)this).GetHashCode(); }
 	}

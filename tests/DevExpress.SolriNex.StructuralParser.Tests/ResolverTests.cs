@@ -47,6 +47,52 @@ namespace Shop.Logic {
 		}
 
 		[Fact]
+		public void QualifiedNamesOverloadsAndAliases() {
+			SourceFile file = new SourceFile("Store.cs");
+			file.Parse(@"
+using M = Shop.Model;
+namespace Shop.Model {
+	public class Price { public static int Round(int x) { return x; } public static int Round(int x, int digits) { return x; } }
+}
+namespace Shop.Logic {
+	public class Till {
+		int Total() { return Shop.Model.Price.Round(1, 2) + M.Price.Round(3); }
+	}
+}");
+			MethodCallExpression[] calls = file.AllDescendants().OfType<MethodCallExpression>().ToArray();
+			SourceTreeResolver resolver = new SourceTreeResolver();
+			// through the namespaces Shop and Shop.Model, then the overload with two parameters
+			IWithParameters twoArguments = (IWithParameters)resolver.GetDeclaration(calls[0]);
+			Assert.Equal("Shop.Model.Price.Round", ((IElement)twoArguments).FullName);
+			Assert.Equal(2, twoArguments.Parameters.Count);
+			// through the alias M, then the overload with one parameter
+			Assert.Equal(1, ((IWithParameters)resolver.GetDeclaration(calls[1])).Parameters.Count);
+			ElementReferenceExpression alias = file.AllDescendants().OfType<ElementReferenceExpression>().First(r => r.Name == "M");
+			Assert.Equal("Shop.Model", resolver.GetDeclaration(alias).FullName);
+			Assert.IsType<AliasDeclaration>(new SourceTreeResolver(new SourceTreeResolverOptions { ResolveAliases = true }).GetDeclaration(alias));
+		}
+
+		[Fact]
+		public void BasicFindsModuleMembersWhateverTheCase() {
+			SourceFile file = new SourceFile("Tools.vb");
+			file.Parse(@"
+Module Tools
+	Function Twice(x As Integer) As Integer
+		Return x * 2
+	End Function
+End Module
+Class Sheet
+	Function Cell() As Integer
+		Return TWICE(4)
+	End Function
+End Class");
+			// the Basic tree keeps statements as text: the name is looked up where the statement stands
+			LanguageElement statement = file.AllDescendants().OfType<Method>().Single(m => m.Name == "Cell").Nodes.Cast<LanguageElement>().Single();
+			Assert.Equal("Tools.Twice", ParserServices.SourceModelService.GetDeclaration(statement, "TWICE").FullName);
+			Assert.Null(ParserServices.SourceModelService.GetDeclaration(statement, "Thrice"));
+		}
+
+		[Fact]
 		public void TypesOfExpressionsAndAncestors() {
 			SourceFile file = Parse();
 			SourceTreeResolver resolver = new SourceTreeResolver();

@@ -272,6 +272,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public bool IsOptional { get { return Expression != null; } }
 		public IExpression DefaultValue { get { return Expression; } }
 		public bool IsImplicit { get { return false; } }
+		public bool IsArgList { get { return Name == "__arglist"; } }
 		protected override void CloneDataFrom(LiteElement source, ElementCloneOptions options) {
 			base.CloneDataFrom(source, options);
 			LiteParameterElement parameter = source as LiteParameterElement;

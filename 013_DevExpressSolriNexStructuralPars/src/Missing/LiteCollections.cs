@@ -27,6 +27,11 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public CollectionType CollectionType { get { return CollectionType.Element; } }
 		public LiteExpressionCollection() { }
 		public LiteExpressionCollection(IEnumerable<IExpression> expressions) : base(expressions) { }
+		public void AddRange(ITypeReferenceExpressionCollection types) {
+			if (types != null)
+				foreach (ITypeReferenceExpression type in types)
+					Add(type);
+		}
 		public int IndexOf(IElement element) { return base.IndexOf(element as IExpression); }
 	}
 }

@@ -52,6 +52,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public static bool IsInJavaScript(IElement element) { return LanguageOf(element) == StructuralParser.LanguageService.JavaScript; }
 		public static bool IsCaseSensitiveLanguage(IElement element) { return !IsInVisualBasic(element); }
 		public static bool SupportsPartialClasses { get { return true; } }
-		public static bool SupportsPrototypesAndImplementations { get { return false; } }
+		/// <summary>Whether the element's language declares members apart from their bodies (C++); C#, Basic and script do not.</summary>
+		public static bool SupportsPrototypesAndImplementations(IElement element) { return false; }
 	}
 }

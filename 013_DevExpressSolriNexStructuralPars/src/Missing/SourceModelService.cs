@@ -106,7 +106,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public IElement GetDeclaration(IElement element, bool restore) { return GetDeclaration(element); }
 		public IElement GetDeclaration(IElement start, string identifier) {
 			SourceTreeResolver resolver = ParserServices.SourceTreeResolver as SourceTreeResolver;
-			return resolver == null ? null : resolver.FindLocalDeclaration(start, identifier) ?? resolver.FindType(start, identifier);
+			return resolver == null ? null : resolver.FindDeclaration(start, identifier);
 		}
 		public IElement GetDeclaration(IElement start, string identifier, bool restore) { return GetDeclaration(start, identifier); }
 		public ITypeElement[] GetBaseTypes(ITypeElement element) { return ParserServices.SourceTreeResolver.ResolveBaseTypes(element); }

@@ -3,6 +3,7 @@ using System;
 using System.Collections;
 using System.Collections.Generic;
 using System.IO;
+using DevExpress.SolriNex.StructuralParser.CodeAnalysis;
 
 namespace DevExpress.SolriNex.StructuralParser {
 	public static class QualifiedExpressionHelper {
@@ -23,6 +24,21 @@ namespace DevExpress.SolriNex.StructuralParser {
 	public static class SourceModelUtils {
 		/// <summary>The element type of an array, pointer or nullable type reference.</summary>
 		public static ITypeReferenceExpression GetInnerType(ITypeReferenceExpression type) { return type == null ? null : type.BaseType; }
+		/// <summary>Whether start's Basic file turns Option Explicit off (names may be used undeclared).</summary>
+		public static bool IsExplicitOptionOff(IElement start) {
+			if (start == null || !ParserServices.IsInVisualBasic(start))
+				return false;
+			SourceFile file = start.FirstFile as SourceFile;
+			string text = file == null ? null : file.Text;
+			if (text == null && file != null && File.Exists(file.FilePath))
+				text = File.ReadAllText(file.FilePath);
+			return text != null && System.Text.RegularExpressions.Regex.IsMatch(text, @"^\s*Option\s+Explicit\s+Off\b", System.Text.RegularExpressions.RegexOptions.IgnoreCase | System.Text.RegularExpressions.RegexOptions.Multiline);
+		}
+		/// <summary>global (in global::Name).</summary>
+		public static bool IsGlobalReferenceExpression(IReferenceExpression reference) {
+			return reference != null && reference.Name == "global" && reference.Source == null;
+		}
+		public static bool IsArglistExpression(IExpression expression) { return expression != null && expression.Name == "__arglist"; }
 		/// <summary>A type reference for a type declaration or a copy of a type reference (fullName: written with its namespace).</summary>
 		public static TypeReferenceExpression CreateTypeReferenceExpression(IElement type) { return CreateTypeReferenceExpression(type, false); }
 		public static TypeReferenceExpression CreateTypeReferenceExpression(IElement type, bool fullName) {
@@ -154,6 +170,82 @@ namespace DevExpress.SolriNex.StructuralParser {
 			return null;
 		}
 		/// <summary>Lets the visitor visit each element of the list.</summary>
+		public static bool IsCaseSensitive(IElement element) { return element == null || ParserServices.IsCaseSensitiveLanguage(element); }
+		/// <summary>An element's own part of a dotted signature: its name, with type arguments where it has them (List&lt;T&gt;).</summary>
+		public static string GetSignaturePart(IElement element) {
+			if (element == null)
+				return string.Empty;
+			LiteExpression lite = element as LiteExpression;
+			if (lite != null)
+				return lite.GetSignaturePart();
+			IGenericExpression generic = element as IGenericExpression;
+			ITypeReferenceExpression type = element as ITypeReferenceExpression;
+			ITypeReferenceExpressionCollection arguments = type != null ? type.TypeArguments : generic != null ? generic.TypeArguments : null;
+			if (arguments == null || arguments.Count == 0)
+				return element.Name;
+			List<string> names = new List<string>();
+			foreach (ITypeReferenceExpression argument in arguments)
+				names.Add(argument.FullSignature);
+			return element.Name + "<" + string.Join(",", names) + ">";
+		}
+		/// <summary>A compact reference to the type (by its full name).</summary>
+		public static ITypeReferenceExpression CreateTypeReferenceExpression(IElement type) {
+			return type == null ? null : new LiteSimpleTypeReferenceExpression(type.FullName);
+		}
+		/// <summary>The members named name of the type itself.</summary>
+		public static IElementCollection FindMembers(ITypeElement type, string name, bool caseSensitive) {
+			IElementCollection result = new IElementCollection();
+			if (type != null)
+				foreach (IMemberElement member in type.Members)
+					if (string.Equals(member.Name, name, caseSensitive ? StringComparison.Ordinal : StringComparison.OrdinalIgnoreCase))
+						result.Add(member);
+			return result;
+		}
+		/// <summary>The type or nested namespace named name in the namespace (recursive: in its nested namespaces too).</summary>
+		public static IElement FindTypeOrNamespace(INamespaceElement ns, string name, bool recursive, bool caseSensitive) {
+			if (ns == null)
+				return null;
+			StringComparison comparison = caseSensitive ? StringComparison.Ordinal : StringComparison.OrdinalIgnoreCase;
+			if (ns.Types != null)
+				foreach (ITypeElement type in ns.Types)
+					if (string.Equals(type.Name, name, comparison))
+						return type;
+			if (ns.Namespaces != null)
+				foreach (INamespaceElement nested in ns.Namespaces) {
+					string nestedName = nested.Name;
+					if (string.Equals(nestedName, name, comparison) || string.Equals(nested.FullName, GetFullName(ns.FullName, name), comparison))
+						return nested;
+					IElement found = recursive ? FindTypeOrNamespace(nested, name, true, caseSensitive) : null;
+					if (found != null)
+						return found;
+				}
+			return null;
+		}
+		static string GetFullName(string scope, string name) { return string.IsNullOrEmpty(scope) ? name : scope + "." + name; }
+		/// <summary>The delegate type of an event.</summary>
+		public static ITypeReferenceExpression GetEventType(IEventElement eventElement) { return eventElement == null ? null : eventElement.MemberTypeReference; }
+		/// <summary>A reference inside a XAML file (an event handler named in markup).</summary>
+		public static bool IsXamlElementReference(IExpression expression) {
+			ISourceFile file = expression == null ? null : expression.FirstFile;
+			return file != null && file.FilePath != null && file.FilePath.EndsWith(".xaml", StringComparison.OrdinalIgnoreCase);
+		}
+		/// <summary>A member access on a value of type Object in Basic, bound only at run time.</summary>
+		public static bool IsLateBindingReference(ISourceTreeResolver resolver, IExpression expression) {
+			if (resolver == null || expression == null || !ParserServices.IsInVisualBasic(expression))
+				return false;
+			IWithSource withSource = expression as IWithSource;
+			IElement sourceType = withSource == null || withSource.Source == null ? null : resolver.ResolveExpression(withSource.Source);
+			return sourceType != null && sourceType.FullName == "System.Object";
+		}
+		/// <summary>The argument when it names a method without calling it (a method group, as in list.ForEach(Print)); else null.</summary>
+		public static IExpression GetMethodGroupReference(IExpression argument) {
+			if (argument is IMethodReferenceExpression)
+				return argument;
+			IElementReferenceExpression reference = argument as IElementReferenceExpression;
+			if (reference == null || ParserServices.SourceTreeResolver == null)
+				return null;
+			return ParserServices.SourceTreeResolver.GetDeclaration(reference) is IMethodElement ? reference : null;
+		}
 		#region descendants and members of compact types
 		public static ITypeElement[] GetDescendants(ITypeElement type) { return GetDescendants(ParserServices.SourceTreeResolver, type, null); }
 		public static ITypeElement[] GetDescendants(ITypeElement type, IElement scope) { return GetDescendants(ParserServices.SourceTreeResolver, type, scope); }
@@ -273,6 +365,9 @@ namespace DevExpress.SolriNex.StructuralParser {
 		}
 	}
 
+}
+
+namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis {
 	public static class TypeComparer {
 		/// <summary>True when type derives (directly or not) from baseType.</summary>
 		public static bool TypeIsDerivedFrom(ISourceTreeResolver resolver, ITypeElement type, ITypeElement baseType) {
