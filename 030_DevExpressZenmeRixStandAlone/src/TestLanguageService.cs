@@ -11,6 +11,7 @@ namespace DevExpress.ZenmeRix.StandAlone {
  using DevExpress.SolriNex.Core;
  using DevExpress.SolriNex.StructuralParser.CSharp;
  using DevExpress.SolriNex.StructuralParser.VB;
+ using Expression = DevExpress.SolriNex.StructuralParser.Expression;
 
 	//==============================================================================
 	//Test interface
