@@ -833,8 +833,9 @@ namespace DevExpress.XtraGrid.Views.Base
         }
         public bool Editable { get { var g = this as GridView; return g == null || (g.OptionsBehavior.Editable && !g.OptionsBehavior.ReadOnly); } }
 
-        public int RowCount { get { return List.Count; } }
-        public int DataRowCount { get { return List.Count; } }
+        // The row being added (the new-item row) is not counted until it is committed.
+        public int RowCount { get { return List.Count - (IndexOfHandle(GridControl.NewItemRowHandle) >= 0 ? 1 : 0); } }
+        public int DataRowCount { get { return RowCount; } }
         public int FocusedRowHandle
         {
             get
@@ -945,8 +946,16 @@ namespace DevExpress.XtraGrid.Views.Base
             if (source == null) return;
             var grid = Grid;
             if (grid != null) grid.EndEdit();
+            // The grid's own new-item row is put away while the row is added from code, else the grid takes
+            // the added row for one its user typed and drops it again.
+            bool newItemRow = grid != null && grid.AllowUserToAddRows;
             syncing = true;
-            try { source.AddNew(); } finally { syncing = false; }
+            try
+            {
+                if (newItemRow) grid.AllowUserToAddRows = false;
+                source.AddNew();
+            }
+            finally { syncing = false; if (newItemRow) grid.AllowUserToAddRows = true; }
             // The bound DataGridView moves the position back to its current row: the new row keeps the focus.
             if (source.Current is DataRowView d && !d.IsNew) FocusedRowHandle = GridControl.NewItemRowHandle;
             if (InitNewRow != null) InitNewRow(this, new InitNewRowEventArgs(GridControl.NewItemRowHandle));
