@@ -402,6 +402,10 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public BaseVariable(LanguageElementType elementType, string name) : base(elementType, name) { }
 		public bool IsImplicitlyTyped { get; set; }
 		public virtual bool IsImplicit { get { return IsImplicitlyTyped; } }
+		/// <summary>A server tag of a page or a XAML element, standing as a field of the page's class.</summary>
+		public bool IsAspxTag { get; set; }
+		/// <summary>The tag has runat="server".</summary>
+		public bool IsRunAtServer { get; set; }
 		public bool IsLocal { get { return Parent != null && !(Parent is TypeDeclaration); } }
 		/// <summary>The initial value, if any (a detail node).</summary>
 		public Expression Expression {
@@ -465,7 +469,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 	public class Field : BaseVariable, IFieldElement {
 		bool IFieldElement.IsLocal { get { return false; } }
 		bool IFieldElement.IsField { get { return true; } }
-		bool IFieldElement.IsAspxTag { get { return false; } }
+		bool IFieldElement.IsAspxTag { get { return IsAspxTag; } }
 		public Field() : base(LanguageElementType.Field, string.Empty) { }
 		public Field(string name) : base(LanguageElementType.Field, name) { }
 	}

@@ -16,6 +16,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		ArrayInitializationListExpression,
 		ArrayIteratorExpression,
 		ArrayNameModifier,
+		AspCodeEmbedding,
 		AspxAssemblyDirective,
 		AspxImportDirective,
 		AspxPageDirective,
@@ -198,6 +199,13 @@ namespace DevExpress.SolriNex.StructuralParser {
 	public enum CollectionType { Element, Collection }
 	public enum CssSelectorType { None, Element, Class, ClassName = Class, Hash, Id = Hash, Attribute, PseudoClass, Universal }
 	public enum CssStyleFindingMode { ByClassName, ById }
+	public static class ParserLanguage {
+		/// <summary>The language of a name ("CSharp", "Basic", "JavaScript"...); None for others.</summary>
+		public static ParserLanguageID FromString(string language) {
+			ParserLanguageID result;
+			return Enum.TryParse(language, true, out result) ? result : ParserLanguageID.None;
+		}
+	}
 	/// <summary>Indexes of the element icons.</summary>
 	public enum SolriNexIcons { iiStructure = 1, iiModule = 2, iiParameters = 35 }
 }

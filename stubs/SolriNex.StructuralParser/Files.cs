@@ -22,7 +22,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 
 	/// <summary>A source file; its nodes are the parsed tree of its text.</summary>
 	[Serializable]
-	public class SourceFile : PathElement, ISourceFile {
+	public class SourceFile : PathElement, ISourceFile, Patterns.IDemandObjectProxy {
 		ProjectElement _Project;
 		public SourceFile() : base(LanguageElementType.SourceFile, string.Empty) { }
 		public SourceFile(string path) : base(LanguageElementType.SourceFile, path) {
@@ -51,12 +51,25 @@ namespace DevExpress.SolriNex.StructuralParser {
 			System.Threading.Monitor.Exit(_ThreadLock);
 		}
 		public bool NeedReload { get; set; }
+		/// <summary>Drops the file's types from its project's symbol table (a rename or a change makes them stale).</summary>
+		public void InvalidateProjectSymbols() {
+			ProjectSourceModelCache model = _Project == null ? null : _Project.SourceModel;
+			if (model == null)
+				return;
+			System.Collections.ArrayList stale = new System.Collections.ArrayList();
+			foreach (System.Collections.DictionaryEntry entry in model.ProjectSymbols)
+				if (entry.Value is IElement && ((IElement)entry.Value).FirstFile == this)
+					stale.Add(entry.Key);
+			foreach (object key in stale)
+				model.ProjectSymbols.Remove(key);
+		}
 		/// <summary>Takes over the parsed tree of file.</summary>
 		public void Synchronize(SourceFile file) {
 			if (file == null || file == this) return;
 			RemoveNodes();
 			foreach (LanguageElement node in file.Nodes.ToArray())
 				AddNode(node);
+			SourceCode = file.SourceCode;
 			Code = file.Code;
 			Language = file.Language;
 			IsLoaded = true;
@@ -96,7 +109,9 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public SourceFileBuildAction BuildAction { get; set; } = SourceFileBuildAction.Build;
 		public bool IsLoaded { get; protected set; }
 		/// <summary>The text the tree was parsed from.</summary>
-		public string Code { get; set; }
+		public string SourceCode { get; set; }
+		/// <summary>The server code of a page (its &lt;% %&gt; blocks), or null.</summary>
+		public LanguageElement Code { get; set; }
 		/// <summary>Reads the file from disk and parses it, if its language has a parser.</summary>
 		public virtual void LoadCache() {
 			if (IsLoaded || string.IsNullOrEmpty(FilePath) || !File.Exists(FilePath))
@@ -107,6 +122,13 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public void Parse(string code) {
 			IsLoaded = true;
 			SourceFileParser.Parse(this, code);
+		}
+		/// <summary>A file made of code in the named language ("CSharp", "Basic", "JavaScript").</summary>
+		public static SourceFile Parse(string code, string language) {
+			ParserLanguageID id = ParserLanguage.FromString(language);
+			SourceFile file = new SourceFile("Generated" + (id == ParserLanguageID.Basic ? ".vb" : id == ParserLanguageID.JavaScript ? ".js" : ".cs"));
+			file.Parse(code);
+			return file;
 		}
 		string ISourceFile.FilePath { get { return FilePath; } }
 	}
@@ -187,6 +209,14 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public string FullName { get { return FilePath; } }
 		public string RootNamespace { get; set; }
 		public ParserLanguageID Language { get; set; } = ParserLanguageID.CSharp;
+		string IProjectElement.Language { get { return Language.ToString(); } }
+		/// <summary>A web site project (its kind, or a folder opened without a project file).</summary>
+		public bool IsWebSite {
+			get { return string.Equals(Kind, WebSiteKind, StringComparison.OrdinalIgnoreCase) || (!string.IsNullOrEmpty(FilePath) && Directory.Exists(FilePath)); }
+		}
+		/// <summary>The project kind of Visual Studio web sites.</summary>
+		public const string WebSiteKind = "{E24C65DC-7377-472b-9ABA-BC803B73C61A}";
+		public ISourceFileCollection GetAllFiles() { return new ElementCollection<ISourceFile>(new List<SourceFile>(AllFiles)); }
 		public bool IsCaseSensitive() { return Language != ParserLanguageID.Basic; }
 		/// <summary>Whether names are case sensitive where element stands (its file's language).</summary>
 		public bool IsCaseSensitive(IElement element) {

@@ -364,6 +364,12 @@ namespace DevExpress.SolriNex.StructuralParser {
 		bool SupportsRootNamespace { get; }
 		string RootNamespace { get; }
 		ProjectSourceModelCache SourceModel { get; }
+		/// <summary>The project's language by name ("CSharp", "Basic").</summary>
+		string Language { get; }
+		/// <summary>A web site (files compiled by the server; no project file lists them).</summary>
+		bool IsWebSite { get; }
+		ISourceFileCollection GetAllFiles();
+		SourceFile FindDiskFile(string fileName);
 	}
 	public interface ISolutionElement : IElement {
 		string FilePath { get; }

@@ -7,7 +7,7 @@ using Esprima.Ast;
 namespace DevExpress.SolriNex.StructuralParser {
 	/// <summary>A script: a JavaScript file's code or a page's script block.</summary>
 	[Serializable]
-	public class HtmlScriptDefinition : CodeElement, IHtmlScriptDefinition {
+	public class HtmlScriptDefinition : HtmlElement, IHtmlScriptDefinition {
 		public HtmlScriptDefinition() : base(LanguageElementType.HtmlTag, "script") { }
 		public SourceRange CodeRange { get; set; }
 	}

@@ -9,6 +9,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public bool SaveParent { get; set; }
 		/// <summary>Whether a cloned type keeps its source as its generic template.</summary>
 		public bool KeepAccessSpecifierTemplate { get; set; }
+		/// <summary>Whether the copy gets copies of the nodes (its detail nodes are always copied).</summary>
+		public bool CloneNodes { get; set; } = true;
 	}
 
 	[Serializable]
@@ -171,6 +173,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public void SetRange(SourceRange range) { _Range = range; }
 		public SourceRange NameRange {
 			get { return _NameRange.IsEmpty ? _Range : _NameRange; }
+			set { _NameRange = value; }
 		}
 		public void SetNameRange(SourceRange range) { _NameRange = range; }
 		public virtual ITextRangeCollection Ranges { get { return new TextRangeCollection { Range }; } }
@@ -326,6 +329,10 @@ namespace DevExpress.SolriNex.StructuralParser {
 			return null;
 		}
 
+		/// <summary>Made up by the source model (a page's generated class), not written in the file.</summary>
+		public bool IsFake { get; private set; }
+		public void SetFakeFlag(bool value) { IsFake = value; }
+		public LanguageElement GetFirstCodeChild() { return NodeCount == 0 ? null : (LanguageElement)Nodes[0]; }
 		public override BaseElement Clone(ElementCloneOptions options) {
 			LanguageElement clone = (LanguageElement)Activator.CreateInstance(GetType());
 			clone.CloneDataFrom(this, options);
@@ -346,9 +353,10 @@ namespace DevExpress.SolriNex.StructuralParser {
 			if (element._DetailNodes != null)
 				foreach (LanguageElement child in element._DetailNodes)
 					AddDetailNode((LanguageElement)child.Clone(options));
-			if (element._Nodes != null)
+			if (element._Nodes != null && (options == null || options.CloneNodes))
 				foreach (LanguageElement child in element._Nodes)
 					AddNode((LanguageElement)child.Clone(options));
+			IsFake = element.IsFake;
 		}
 
 		public virtual bool IsIdenticalTo(IElement element) {
@@ -533,6 +541,22 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public ElementEnumerable(LanguageElement start, LanguageElementType[] elementTypes, bool recursive) : this(start, (Type)null, recursive) { _ElementTypes = elementTypes; }
 		readonly IEnumerable _Starts;
 		readonly LanguageElementType _ElementType;
+		readonly IElementFilter _Filter;
+		/// <summary>The elements below start (at any depth when recursive) that the filter takes.</summary>
+		public ElementEnumerable(LanguageElement start, IElementFilter filter, bool recursive) : this(start, (Type)null, recursive) { _Filter = filter; }
+		IEnumerable<LanguageElement> Filtered(LanguageElement parent) {
+			foreach (object node in parent.Nodes.ToArray()) {
+				LanguageElement element = node as LanguageElement;
+				if (element == null)
+					continue;
+				bool taken = _Filter.Apply(element);
+				if (taken)
+					yield return element;
+				if (_Recursive)
+					foreach (LanguageElement descendant in Filtered(element))
+						yield return descendant;
+			}
+		}
 		public ElementEnumerable(LanguageElement start, Type type, bool recursive) {
 			_Start = start;
 			_Type = type;
@@ -558,6 +582,11 @@ namespace DevExpress.SolriNex.StructuralParser {
 			}
 			if (_Start == null)
 				yield break;
+			if (_Filter != null) {
+				foreach (LanguageElement element in Filtered(_Start))
+					yield return element;
+				yield break;
+			}
 			IEnumerable elements = _Recursive ? (IEnumerable)new List<LanguageElement>(_Start.AllDescendants()) : _Start.Nodes.ToArray();
 			foreach (object element in elements)
 				if (_ElementTypes != null ? LanguageElementTypes.Contains(_ElementTypes, ((LanguageElement)element).ElementType) :
@@ -605,6 +634,10 @@ namespace DevExpress.SolriNex.StructuralParser {
 
 	[Serializable]
 	public class LanguageElementCollection : List<LanguageElement>, IParameterElementCollection, IExpressionCollection {
+		public void Add(LanguageElementCollection elements) {
+			if (elements != null)
+				AddRange(elements);
+		}
 		public LanguageElementCollection() { }
 		public LanguageElementCollection(IEnumerable<LanguageElement> elements) : base(elements) { }
 		[NonSerialized]

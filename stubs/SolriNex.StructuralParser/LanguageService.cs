@@ -22,7 +22,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		bool IsBuiltInType(string fullTypeName);
 		bool IsKeyword(string name);
 		bool IsTrailingIdentifierChar(char c);
-		string[] GetSupportedFileExtensions(string language);
+		string GetSupportedFileExtensions(string language);
 		Expression ParseExpression(string code, int line, int offset, string language);
 		Expression ParseTypeReferenceExpression(string code, int line, int offset, string language);
 		string GenerateElement(LanguageElement element);
@@ -96,13 +96,14 @@ namespace DevExpress.SolriNex.StructuralParser {
 		}
 		public bool IsKeyword(string name) { return name != null && _Keywords.Contains(name); }
 		public bool IsTrailingIdentifierChar(char c) { return char.IsLetterOrDigit(c) || c == '_'; }
-		public string[] GetSupportedFileExtensions(string language) {
+		/// <summary>The file extensions of the language, separated by ';'.</summary>
+		public string GetSupportedFileExtensions(string language) {
 			switch (language) {
-				case CSharp: return new[] { ".cs" };
-				case Basic: return new[] { ".vb" };
-				case JavaScript: return new[] { ".js" };
+				case CSharp: return ".cs";
+				case Basic: return ".vb";
+				case JavaScript: return ".js";
 			}
-			return new string[0];
+			return string.Empty;
 		}
 		/// <summary>Parses an expression and moves its ranges to start at line, offset.</summary>
 		public Expression ParseExpression(string code, int line, int offset, string language) {
@@ -115,13 +116,22 @@ namespace DevExpress.SolriNex.StructuralParser {
 			ShiftRanges(result, line - 1, offset - 1);
 			return result;
 		}
-		static void ShiftRanges(LanguageElement element, int lines, int offset) {
+		/// <summary>Moves the ranges of element and of all below it: lines down by lines, and the first line's offsets right by offset.</summary>
+		internal static void ShiftRanges(LanguageElement element, int lines, int offset) {
 			if (element == null) return;
-			SourceRange range = element.Range;
-			element.SetRange(new SourceRange(range.Start.Line + lines, range.Start.Line == 1 ? range.Start.Offset + offset : range.Start.Offset,
-				range.End.Line + lines, range.End.Line == 1 ? range.End.Offset + offset : range.End.Offset));
+			Shift(element, lines, offset);
 			foreach (LanguageElement child in element.AllDescendants())
-				ShiftRanges(child, lines, offset);
+				Shift(child, lines, offset);
+		}
+		static void Shift(LanguageElement element, int lines, int offset) {
+			SourceRange range = element.Range, name = element.NameRange;
+			element.SetRange(Shift(range, lines, offset));
+			if (name != range)
+				element.SetNameRange(Shift(name, lines, offset));
+		}
+		static SourceRange Shift(SourceRange range, int lines, int offset) {
+			return new SourceRange(range.Start.Line + lines, range.Start.Line == 1 ? range.Start.Offset + offset : range.Start.Offset,
+				range.End.Line + lines, range.End.Line == 1 ? range.End.Offset + offset : range.End.Offset);
 		}
 		public string GenerateElement(LanguageElement element) { return GenerateElement(element, Language); }
 		public string GenerateElement(LanguageElement element, string language) {

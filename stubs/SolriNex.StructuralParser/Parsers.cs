@@ -40,7 +40,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 			SourceFile file = context.SourceFile ?? new SourceFile();
 			string code = reader.ReadToEnd();
 			file.RemoveNodes();
-			file.Code = code;
+			file.SourceCode = code;
 			Build(file, code);
 			return file;
 		}

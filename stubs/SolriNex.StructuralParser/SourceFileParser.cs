@@ -10,7 +10,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 				case ".vb": return ParserLanguageID.Basic;
 				case ".js": return ParserLanguageID.JavaScript;
 				case ".css": return ParserLanguageID.Css;
-				case ".htm": case ".html": case ".aspx": case ".ascx": case ".master": return ParserLanguageID.Html;
+				case ".htm": case ".html": case ".aspx": case ".ascx": case ".master": case ".cshtml": case ".vbhtml": return ParserLanguageID.Html;
 				case ".xaml": return ParserLanguageID.Xaml;
 				case ".xml": case ".xsd": case ".resx": case ".wsdl": case ".config": return ParserLanguageID.Xml;
 			}
@@ -19,7 +19,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 		/// <summary>Parses code into file (its nodes are replaced).</summary>
 		public static void Parse(SourceFile file, string code) {
 			file.RemoveNodes();
-			file.Code = code;
+			file.SourceCode = code;
+			file.Code = null;
 			file.Language = GetLanguage(file.FilePath);
 			switch (file.Language) {
 				case ParserLanguageID.CSharp:
@@ -33,6 +34,10 @@ namespace DevExpress.SolriNex.StructuralParser {
 					break;
 				case ParserLanguageID.Css:
 					new CssTreeBuilder(file, code).Build();
+					break;
+				case ParserLanguageID.Html:
+				case ParserLanguageID.Xaml:
+					new MarkupTreeBuilder(file, code, file.Language == ParserLanguageID.Xaml).Build();
 					break;
 			}
 		}

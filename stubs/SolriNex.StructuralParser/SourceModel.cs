@@ -203,6 +203,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		}
 
 		public ProjectSourceModelCache(ProjectElement project) { _Project = project; }
+		public IProjectElement Project { get { return _Project; } }
 		readonly SourceCacheManager _CacheManager = new SourceCacheManager();
 		readonly Dictionary<string, NodeList> _MembersStorage = new Dictionary<string, NodeList>();
 		public SourceCacheManager CacheManager { get { return _CacheManager; } }

@@ -39,6 +39,24 @@ namespace DevExpress.SolriNex.StructuralParser.Tests {
 			Assert.Empty(solution.AllProjects.Cast<object>());
 		}
 
+		[Fact]
+		public void DiskFilesAreParsedOnDemand() {
+			SourceFileManager manager = new SourceFileManager(ParserServices.LanguageService);
+			string path = Data("Shop/Orders.cs");
+			SourceFile proxy = manager.AddDiskFile(path);
+			Assert.Same(proxy, manager.AddDiskFile(path));
+			SourceFile parsed = (SourceFile)((ISourceFileManager)manager).GetParsedFile(proxy, true);
+			Assert.Equal(new[] { "Shop.Order" }, parsed.AllDescendants().OfType<TypeDeclaration>().Select(t => t.FullName));
+			Assert.Equal(new FileInfo(path).Length, proxy.FileSize);
+
+			string renamed = Path.Combine(Path.GetDirectoryName(path), "Renamed.cs");
+			manager.RenameDiskFile(path, renamed);
+			Assert.Same(proxy, manager.FindDiskFile(renamed));
+			Assert.Null(manager.FindDiskFile(path));
+			manager.RemoveDiskFile(renamed);
+			Assert.Empty(manager.DiskFiles);
+		}
+
 		class Listener : ISolutionParsvalteVellerListener {
 			public readonly ManualResetEvent Parsed = new ManualResetEvent(false);
 			public readonly List<string> Projects = new List<string>();

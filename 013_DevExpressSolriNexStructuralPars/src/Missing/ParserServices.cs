@@ -51,7 +51,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public static bool IsInVisualBasic(IElement element) { return LanguageOf(element) == StructuralParser.LanguageService.Basic; }
 		public static bool IsInJavaScript(IElement element) { return LanguageOf(element) == StructuralParser.LanguageService.JavaScript; }
 		public static bool IsCaseSensitiveLanguage(IElement element) { return !IsInVisualBasic(element); }
-		public static bool SupportsPartialClasses { get { return true; } }
+		/// <summary>C# and Basic, the languages of the code files here, have partial classes.</summary>
+		public static bool SupportsPartialClasses() { return true; }
 		/// <summary>Whether the element's language declares members apart from their bodies (C++); C#, Basic and script do not.</summary>
 		public static bool SupportsPrototypesAndImplementations(IElement element) { return false; }
 	}

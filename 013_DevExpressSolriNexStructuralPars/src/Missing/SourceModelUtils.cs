@@ -129,6 +129,89 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public static bool IsDesignerFile(SourceFile file) {
 			return file != null && file.FilePath.EndsWith(".designer" + Path.GetExtension(file.FilePath), StringComparison.OrdinalIgnoreCase);
 		}
+		static bool HasExtension(SourceFile file, params string[] extensions) {
+			string extension = file == null || file.FilePath == null ? null : Path.GetExtension(file.FilePath);
+			foreach (string candidate in extensions)
+				if (string.Equals(extension, candidate, StringComparison.OrdinalIgnoreCase))
+					return true;
+			return false;
+		}
+		public static bool IsRazorFile(SourceFile file) { return HasExtension(file, ".cshtml", ".vbhtml"); }
+		/// <summary>An ASP.NET page, control, master page or Razor view.</summary>
+		public static bool IsAspxFile(SourceFile file) { return HasExtension(file, ".aspx", ".ascx", ".master", ".asax", ".cshtml", ".vbhtml"); }
+		public static bool IsCssFile(SourceFile file) { return HasExtension(file, ".css"); }
+		public static bool IsHtmlFile(SourceFile file) { return HasExtension(file, ".htm", ".html"); }
+		public static bool IsXamlFile(SourceFile file) { return HasExtension(file, ".xaml"); }
+		public static bool IsXsdFile(SourceFile file) { return HasExtension(file, ".xsd"); }
+		public static bool IsResXFile(SourceFile file) { return HasExtension(file, ".resx"); }
+		public static bool IsWsdlFile(SourceFile file) { return HasExtension(file, ".wsdl"); }
+		public static string GetRazorLanguage(SourceFile file) { return HasExtension(file, ".vbhtml") ? "Basic" : "CSharp"; }
+		public static string GetFullName(string scope, string name) { return string.IsNullOrEmpty(scope) ? name : scope + "." + name; }
+		/// <summary>Script in an attribute (an event handler attribute, onclick="...").</summary>
+		public static bool ContainsJScript(HtmlAttribute attribute) {
+			return attribute != null && (attribute.ScriptCode.Count > 0 || (attribute.Name != null && attribute.Name.StartsWith("on", StringComparison.OrdinalIgnoreCase)));
+		}
+		public static bool IsRunAtServerAttribute(HtmlAttribute attribute) {
+			return attribute != null && string.Equals(attribute.Name, "runat", StringComparison.OrdinalIgnoreCase) && string.Equals(attribute.Value, "server", StringComparison.OrdinalIgnoreCase);
+		}
+		const string XamlNamespace = "http://schemas.microsoft.com/winfx/2006/xaml";
+		/// <summary>The prefix the XAML file gives the XAML language namespace (x in xmlns:x="...").</summary>
+		public static string GetXamlNamesQualifier(SourceFile file) {
+			HtmlElement root = file == null ? null : file.GetFirstCodeChild() as HtmlElement;
+			if (root != null)
+				foreach (HtmlAttribute attribute in root.Attributes)
+					if (attribute.Name.StartsWith("xmlns:", StringComparison.OrdinalIgnoreCase) && attribute.Value == XamlNamespace)
+						return attribute.Name.Substring(6);
+			return string.Empty;
+		}
+		public static string GetXamlQualifiedName(string name, string qualifier) { return string.IsNullOrEmpty(qualifier) ? name : qualifier + ":" + name; }
+		public static string GetXamlQualifierFromName(HtmlElement element) {
+			int colon = element == null || element.Name == null ? -1 : element.Name.IndexOf(':');
+			return colon < 0 ? string.Empty : element.Name.Substring(0, colon);
+		}
+		public static string GetXamlNameWithoutQualifier(HtmlElement element) {
+			if (element == null || element.Name == null)
+				return string.Empty;
+			return element.Name.Substring(element.Name.IndexOf(':') + 1);
+		}
+		public static string GetRootNamespaceName(IElement project) {
+			IProjectElement projectElement = project as IProjectElement;
+			return projectElement == null ? null : projectElement.RootNamespace;
+		}
+		static HtmlElement GetPageDirective(SourceFile file) {
+			foreach (HtmlElement directive in new ElementEnumerable(file, LanguageElementType.AspxPageDirective, false))
+				return directive;
+			return null;
+		}
+		/// <summary>The class of a page: its Page directive's ClassName; with a code file, the code file's class (Inherits);
+		/// else the one ASP.NET makes (ASP.default_aspx).</summary>
+		public static string GetAspxPageClassName(SourceFile file) {
+			HtmlElement page = GetPageDirective(file);
+			HtmlAttribute name = page == null ? null : page.Attributes["ClassName"] ?? (AspxHasNoCodeFile(file) ? null : page.Attributes["Inherits"]);
+			if (name != null && !string.IsNullOrEmpty(name.Value))
+				return name.Value;
+			return "ASP." + Path.GetFileName(file.FilePath).Replace('.', '_').ToLowerInvariant();
+		}
+		/// <summary>A page with no code file (no CodeFile or CodeBehind in its Page directive).</summary>
+		public static bool AspxHasNoCodeFile(SourceFile file) {
+			HtmlElement page = GetPageDirective(file);
+			return page == null || (page.Attributes["CodeFile"] == null && page.Attributes["CodeBehind"] == null);
+		}
+		/// <summary>The namespace of the dotted name as nested namespaces, the outermost put in list; returns the innermost.</summary>
+		public static Namespace RequestNamespace(LanguageElementCollection list, string name) {
+			Namespace outer = null, inner = null;
+			foreach (string part in (name ?? string.Empty).Split('.')) {
+				Namespace ns = new Namespace(part);
+				if (inner == null)
+					outer = ns;
+				else
+					inner.AddNode(ns);
+				inner = ns;
+			}
+			if (outer != null && list != null)
+				list.Add(outer);
+			return inner;
+		}
 		public static bool IsJavaScriptFile(SourceFile file) {
 			return file != null && string.Equals(Path.GetExtension(file.FilePath), ".js", StringComparison.OrdinalIgnoreCase);
 		}
@@ -170,6 +253,15 @@ namespace DevExpress.SolriNex.StructuralParser {
 			return null;
 		}
 		/// <summary>Lets the visitor visit each element of the list.</summary>
+		public static bool IsCssClassHtmlAttribute(IElement element) { return element is HtmlAttribute && string.Equals(element.Name, "class", StringComparison.OrdinalIgnoreCase); }
+		public static bool IsIdHtmlAttribute(IElement element) { return element is HtmlAttribute && string.Equals(element.Name, "id", StringComparison.OrdinalIgnoreCase); }
+		/// <summary>A script that is JavaScript: its type or language says so, or it names none and is not server code.</summary>
+		public static bool ContainsJavaScriptAttribute(HtmlScriptDefinition script) {
+			if (script == null || script.Attributes["runat"] != null)
+				return false;
+			HtmlAttribute type = script.Attributes["type"] ?? script.Attributes["language"];
+			return type == null || type.Value.IndexOf("javascript", StringComparison.OrdinalIgnoreCase) >= 0 || type.Value.IndexOf("jscript", StringComparison.OrdinalIgnoreCase) >= 0;
+		}
 		public static bool IsCaseSensitive(IElement element) { return element == null || ParserServices.IsCaseSensitiveLanguage(element); }
 		/// <summary>An element's own part of a dotted signature: its name, with type arguments where it has them (List&lt;T&gt;).</summary>
 		public static string GetSignaturePart(IElement element) {
