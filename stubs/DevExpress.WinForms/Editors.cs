@@ -425,6 +425,22 @@ namespace DevExpress.XtraEditors
     public class XtraForm : Form
     {
         public XtraForm() { }
+        static readonly System.Reflection.MethodInfo onValidating = typeof(Control).GetMethod("OnValidating", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic);
+        static readonly System.Reflection.MethodInfo onValidated = typeof(Control).GetMethod("OnValidated", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic);
+        // Mono's ContainerControl.Validate does nothing: here the focused control and its parents up to the form are
+        // validated, as Windows Forms does, so that their data bindings write the edited value.
+        public new bool Validate()
+        {
+            for (Control c = ActiveControl; c != null && c != this; c = c.Parent)
+            {
+                if (!c.CausesValidation) continue;
+                var e = new CancelEventArgs();
+                onValidating.Invoke(c, new object[] { e });
+                if (e.Cancel) return false;
+                onValidated.Invoke(c, new object[] { EventArgs.Empty });
+            }
+            return true;
+        }
     }
 
     public static class XtraMessageBox
