@@ -340,8 +340,8 @@ Partial Class ΛισταΑπογραφών
         '
         'ΑπογραφέςΕιδώνΛεπτBindingSource
         '
-        Me.ΑπογραφέςΕιδώνΛεπτBindingSource.DataMember = "ΑπογραφέςΕιδώνΕπικεφ_ΑπογραφέςΕιδώνΛεπτ"
         Me.ΑπογραφέςΕιδώνΛεπτBindingSource.DataSource = Me.ΑπογραφέςΕιδώνΕπικεφBindingSource
+        Me.ΑπογραφέςΕιδώνΛεπτBindingSource.DataMember = "ΑπογραφέςΕιδώνΕπικεφ_ΑπογραφέςΕιδώνΛεπτ"
         '
         'GridView2
         '
