@@ -144,8 +144,12 @@ namespace DevExpress.SolriNex.StructuralParser {
 			File = file;
 			Range = range;
 		}
+		/// <summary>A range of an element, in the element's first file.</summary>
+		public FileSourceRange(IElement element, SourceRange range) : this(element == null ? null : element.FirstFile as SourceFile, range) { }
 		public SourceFile File { get; private set; }
-		public SourceRange Range { get; private set; }
+		public SourceRange Range { get; set; }
+		/// <summary>What the core keeps with a changed range (the ranges to link inside it).</summary>
+		public object Data { get; set; }
 	}
 
 	public interface ITextRangeCollection : IEnumerable<TextRange> {

@@ -118,6 +118,12 @@ namespace DevExpress.ZenmeRix.Controls.Utils {
 		public ToolboxTabNameAttribute(string tabName) { TabName = tabName; }
 		public string TabName { get; private set; }
 	}
+	// Names the property holding the image list whose images an image-index property picks from.
+	[AttributeUsage(AttributeTargets.Property)]
+	public class ImageListAttribute : Attribute {
+		public ImageListAttribute(string imageList) { ImageList = imageList; }
+		public string ImageList { get; private set; }
+	}
 	public static class DragWindow {
 		public static readonly Point InvisiblePoint = new Point(-10000, -10000);
 	}
@@ -139,6 +145,10 @@ namespace DevExpress.ZenmeRix.Controls.Utils {
 }
 namespace DevExpress.ZenmeRix.Controls.Utils.Design {
 	public class ImageCollectionImagesConverter : TypeConverter { }
+	// The property-grid editor of an image index: picks from the images of the ImageList attribute's list.
+	public class ImageIndexesEditor : System.Drawing.Design.UITypeEditor { }
+	// The class whose namespace roots the controls' toolbox bitmaps.
+	public class ToolboxIconsRootNamespaceClass { }
 }
 namespace DevExpress.ZenmeRix.Controls.Utils.Editors {
 	public class UIObjectEditor : System.Drawing.Design.UITypeEditor { }

@@ -41,66 +41,56 @@ namespace DevExpress.SolriNex.Core {
 		}
 	}
 
-	public abstract class ContextProviderBase : ProviderBase {
-	}
-	public abstract class CodeIssueProvider : ProviderBase {
-	}
 	/// <summary>A searcher that a code-issue provider runs over a scope; it adds the issues it finds to the event's arguments.</summary>
 	public abstract class BaseCodeIssueSearcher {
 		public abstract void CheckCodeIssues(CheckCodeIssuesEventArgs ea);
 	}
-	public class CodeIssue {
-	}
-	public class CodeIssueFileSignature {
-	}
-	public abstract class CodeIssueInfoBase {
-	}
-	public class SourceFileCodeIssueInfo : CodeIssueInfoBase {
-	}
-	public abstract class HintAppearanceBase {
-		public abstract void UpdateColors();
-		public abstract bool IsDarkThemeEnabled();
-		public abstract ColorSettingGroup HintingColors { get; }
-		public abstract bool UsePaintingOptions { get; set; }
-	}
-
-	public class ColorSetting {
-	}
-	public class OptionsPage : System.Windows.Forms.UserControl {
-	}
-	public abstract class LoadOnDemandType {
-		protected abstract string ClassName { get; }
-		protected abstract DevExpress.SolriNex.Common.DemandType DemandType { get; }
-		protected abstract string UniqueID { get; }
-		public string TypeName { get { return ClassName; } }
-		public string ID { get { return UniqueID; } }
-	}
-
-	public class ParameterCollection {
-	}
-	public class LanguageDynamicLists {
-	}
-	public class DynamicListVariable {
-	}
-	public class ContextPickerData {
-	}
-	public class DynamicMatch {
-	}
-	public class TemplateCategory {
-	}
-	public class TemplateCategoryCollection {
-	}
-	public class TemplateData {
-	}
-	public class TemplateDataCollection {
-	}
+	/// <summary>Where the smart tags look: the view, the caret and the selection, as last updated.</summary>
 	public class SmartTagContext {
+		public TextView TextView { get; private set; }
+		public DevExpress.SolriNex.StructuralParser.SourcePoint CaretPosition { get; private set; }
+		public DevExpress.SolriNex.StructuralParser.SourceRange SelectionRange { get; private set; }
+		public void Clear() {
+			TextView = null;
+			CaretPosition = DevExpress.SolriNex.StructuralParser.SourcePoint.Empty;
+			SelectionRange = DevExpress.SolriNex.StructuralParser.SourceRange.Empty;
+		}
+		/// <summary>From the active view: its caret and selection.</summary>
+		public void Update() {
+			TextView view = SolriNex.Documents.ActiveTextView;
+			if (view == null) {
+				Clear();
+				return;
+			}
+			Update(view, view.Caret.SourcePoint, view.Selection.LogicalRange);
+		}
+		public void Update(TextView textView, DevExpress.SolriNex.StructuralParser.SourcePoint caretPosition, DevExpress.SolriNex.StructuralParser.SourceRange selectionRange) {
+			TextView = textView ?? SolriNex.Documents.ActiveTextView;
+			CaretPosition = caretPosition;
+			SelectionRange = selectionRange;
+		}
 	}
+	/// <summary>The providers of smart-tag managers, by manager type.</summary>
 	public class SmartTagManagerRegistry {
+		readonly Dictionary<string, ISmartTagManagerProvider> _Providers = new Dictionary<string, ISmartTagManagerProvider>();
+		public void Register(string type, ISmartTagManagerProvider provider) {
+			_Providers[type] = provider;
+		}
+		public ISmartTagManager CreateManager(string type) {
+			ISmartTagManagerProvider provider;
+			return type != null && _Providers.TryGetValue(type, out provider) ? provider.CreateManager() : null;
+		}
 	}
-	public class StateStack {
-	}
+	/// <summary>A bitmap with the colour that stands for transparent in it.</summary>
 	public class TransparentBitmap {
+		public TransparentBitmap(System.Drawing.Bitmap bitmap) {
+			Bitmap = bitmap;
+		}
+		public TransparentBitmap(System.Drawing.Color transparentColor) {
+			TransparentColor = transparentColor;
+		}
+		public System.Drawing.Bitmap Bitmap { get; set; }
+		public System.Drawing.Color TransparentColor { get; set; }
 	}
 	public class HintSurface {
 	}
@@ -119,15 +109,9 @@ namespace DevExpress.SolriNex.Core {
 		}
 	}
 
-	public class Project {
-	}
 	public class CodeDifference {
 	}
 	public class ProductModule {
-	}
-	public class TestFile {
-	}
-	public class TestSolution {
 	}
 }
 
@@ -207,33 +191,33 @@ namespace DevExpress.ZenmeRix.Achievements {
 }
 
 namespace DevExpress.SolriNex.Core.Testing {
-	public class ExecuteTestData {
-	}
-	public class NativeTestMethod {
-	}
-	public class TestResult {
-	}
-	public class TestMethodCollection {
-	}
 }
 
 namespace DevExpress.SolriNex.Common {
 	/// <summary>A class that releases its resources once, on Dispose or when collected.</summary>
 	public abstract class DisposableObject : System.IDisposable {
 		bool _IsDisposed;
+		bool _IsDisposing;
 		~DisposableObject() {
 			Dispose(false);
 		}
 		public void Dispose() {
-			if (_IsDisposed)
+			if (_IsDisposed || _IsDisposing)
 				return;
-			Dispose(true);
+			_IsDisposing = true;
+			try {
+				Dispose(true);
+			}
+			finally {
+				_IsDisposing = false;
+			}
 			_IsDisposed = true;
 			GC.SuppressFinalize(this);
 		}
 		protected virtual void Dispose(bool disposing) {
 		}
 		public bool IsDisposed { get { return _IsDisposed; } }
+		public bool IsDisposing { get { return _IsDisposing; } }
 	}
 }
 
@@ -252,10 +236,6 @@ namespace DevExpress.SolriNex.Interop.OLE.Helpers {
 	}
 }
 
-namespace DevExpress.Refactor.Core {
-	public class VSProject {
-	}
-}
 
 namespace DevExpress.SolriNex.Core.Design {
 	/// <summary>Edits a text property in a multi-line box of the property grid.</summary>

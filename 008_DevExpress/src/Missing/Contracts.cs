@@ -15,6 +15,7 @@ namespace DevExpress.SolriNex.Common {
 
 namespace DevExpress.SolriNex.Core {
 	public interface IMultiLanguageExtension {
+		bool IsLanguageSupported(string languageID);
 	}
 	public interface IFeatureInfo {
 	}
@@ -36,15 +37,18 @@ namespace DevExpress.SolriNex.Core {
 	}
 	public interface IMultiDocumentLinkedIdentifierContainter {
 	}
-	public interface ILinkedIdentifierList {
-	}
 	public interface IVSSmartTagListener {
 	}
+	/// <summary>An item of a smart tag's menu: it may hold sub-items, found by name.</summary>
 	public interface ISmartTagItem {
+		string Name { get; }
+		SmartTagProviderBase Provider { get; set; }
+		ISmartTagItem GetSubMenuItem(string name);
 	}
 	public interface ISmartTagManager {
 	}
 	public interface ISmartTagManagerProvider {
+		ISmartTagManager CreateManager();
 	}
 }
 

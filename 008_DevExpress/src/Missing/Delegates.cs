@@ -32,7 +32,6 @@ namespace DevExpress.SolriNex.Core {
 	public delegate void SolutionBuildStartingEventHandler(SolutionBuildStartingEventArgs ea);
 	public delegate void SolutionBuildDoneEventHandler(SolutionBuildDoneEventArgs ea);
 	public delegate void SolutionConfigurationChangedEventHandler(SolutionConfigurationChangedEventArgs ea);
-	public delegate void ProjectConfigurationChangedEventHandler(ProjectConfigurationChangedEventArgs ea);
 	public delegate void WindowActivatedHandler(EnvDTE.Window gotFocus, EnvDTE.Window lostFocus);
 	public delegate void TextEditorLineChangedHandler(EnvDTE.TextPoint startPoint, EnvDTE.TextPoint endPoint, LineChangedHints hint);
 	public delegate void SelectionChangedEventHandler(SelectionChangedEventArgs ea);

@@ -11,11 +11,10 @@ namespace DevExpress.SolriNex.Core {
 	public static class CodeStyleServices {
 		public static ICodeStyleServices Engine { get; set; }
 	}
-	public static class ContentServices {
+	/// <summary>The content providers' service: the provider run last, and the code preview window.</summary>
+	public class ContentServices {
 		public static IContentService Engine { get; set; }
-	}
-	public static class CriteriaServices {
-		public static ICriteriaEngine Engine { get; set; }
+		public ContentProvider LastExecutedProvider { get; set; }
 	}
 	public static class DecompilerServices {
 		public static IDecompilerEngine Engine { get; set; }
@@ -31,9 +30,6 @@ namespace DevExpress.SolriNex.Core {
 	}
 	public static class IntellassistServices {
 		public static IIntellassistEngine Engine { get; set; }
-	}
-	public static class IssueServices {
-		public static ICodeSmellEngine Engine { get; set; }
 	}
 	public static class KeyboardServices {
 		public static IShortcutEngine Engine { get; set; }

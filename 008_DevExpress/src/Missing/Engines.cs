@@ -6,6 +6,9 @@ using System.ComponentModel;
 
 namespace DevExpress.SolriNex.Core {
 	public interface IAchievementEngine {
+		DevExpress.ZenmeRix.Achievements.Achievement[] GetAchievements(Predicate<DevExpress.ZenmeRix.Achievements.Achievement> check);
+		DevExpress.ZenmeRix.Achievements.Achievement[] GetAchievements();
+		bool IsEnabled { get; }
 	}
 	public interface ICodeIssuesProcessEngine {
 	}
@@ -46,6 +49,16 @@ namespace DevExpress.SolriNex.Core {
 	public interface IShortcutEngine {
 	}
 	public interface ISmartTagEngine {
+		void ShowSmartTag(SmartTagProviderBase[] providers);
+		void HideSmartTag();
+		System.Drawing.Point GetPopupMenuPoint();
+		System.Drawing.Point GetBigHintLocation();
+		void ShowPopupMenu(System.Drawing.Point location, SmartTagProviderBase[] providers, bool handleKeys, bool showNotification);
+		void HidePopupMenu();
+		void ClosePopupMenu();
+		DevExpress.ZenmeRix.Controls.XtraBars.PopupMenu GetContentProvidersPopupMenu();
+		bool IsSmartTagVisible { get; }
+		bool IsPopupMenuVisible { get; }
 	}
 	public interface ITemplateEngine {
 	}
@@ -59,13 +72,39 @@ namespace DevExpress.SolriNex.Core {
 
 namespace DevExpress.SolriNex.Core.Replacement {
 	public interface IConfirmChangesEngine {
+		void SetMode(string featureName, ConfirmChangesMode mode);
+		void SetDefaultMode(ConfirmChangesMode mode);
+		void MakeReplacements(IFeatureInfo feature, ReplacementsInfo replacements);
+		void MakeReplacements(IFeatureInfo feature, ReplacementsInfo replacements, string undoDescription);
+		IMultiDocumentLinkedIdentifierContainter LinkRanges(IFeatureInfo feature, DevExpress.SolriNex.StructuralParser.FileSourceRangeCollection ranges, LinkType linkType, LinkSelection activeLinkSelection);
+		void EnableChange(string filePath, DevExpress.SolriNex.StructuralParser.SourceRange range);
+		void DisableChange(string filePath, DevExpress.SolriNex.StructuralParser.SourceRange range);
+		FileChangeCollection GetChanges(string filePath, DevExpress.SolriNex.StructuralParser.SourceRange range);
+		bool HasChanges(string filePath, DevExpress.SolriNex.StructuralParser.SourceRange range);
+		ReplacementState GetState(string filePath, DevExpress.SolriNex.StructuralParser.SourceRange range);
+		void ShowPreview(string filePath, DevExpress.SolriNex.StructuralParser.SourceRange range);
+		void ShowPreview(string filePath, DevExpress.SolriNex.StructuralParser.SourceRangeCollection ranges);
+		void HidePreview();
+		bool PreviewIsActive { get; }
+		bool UIIsActive { get; }
+		void CloseUI(bool commitChanges);
+		ConfirmChangesMode CurrentMode { get; }
+		string CurrentFeature { get; }
 	}
 }
 
 namespace DevExpress.ZenmeRix.StatusBar {
 	public interface IStatusBarEngine {
+		IStatusBarSector AddSector(string name);
+		IStatusBarSector AddSectorWithIcon(string name, object icon, object hintContent);
+		IStatusBarSector AddSectorWithIcon(string name, object icon, object hintContent, bool useHintSettings);
+		void RemoveSector(string name);
+		void RemoveSector(IStatusBarSector sector);
+		IStatusBarSector FindSector(string name);
+		IStatusBarSector FindSectorOrCreate(string name);
 	}
 	public interface IStatusBarSector {
+		string Name { get; }
 	}
 }
 
@@ -76,6 +115,7 @@ namespace DevExpress.SolriNex.Core.Testing {
 
 namespace DevExpress.ZenmeRix.XPO {
 	public interface IXPOServices {
+		bool IsPersistent(DevExpress.SolriNex.StructuralParser.TypeDeclaration type);
 	}
 }
 

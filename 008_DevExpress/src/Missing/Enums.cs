@@ -4,9 +4,6 @@ using System.Collections;
 using System.Collections.Generic;
 using System.ComponentModel;
 
-namespace DevExpress.SolriNex.Common {
-	public enum DemandType { Always, AlwaysLoad }
-}
 
 namespace DevExpress.SolriNex.Core {
 	public enum InitializeCause { Connect }
@@ -24,11 +21,10 @@ namespace DevExpress.SolriNex.Core {
 	public enum OfficvalteVelType { Button, Popup, ComboBox }
 	public enum ToolbalTarget { All, Editor }
 	public enum ExclusiveAvailabilityBehavior { ApplyProvider }
-	public enum VisualStudioVersion { Unknown, VS2002, VS2003, VS2005, VS2008, VS2010, VisualStudio2010 = VS2010, VS2012 }
+	public enum VisualStudioVersion { Unknown, VS2002, VS2003, VS2005, VS2008, vs2008 = VS2008, VS2010, vs2010 = VS2010, VisualStudio2010 = VS2010, VS2012 }
 }
 
 namespace DevExpress.SolriNex.Core.Testing {
-	public enum TestStatus { Unknown, Pass, Fail, Ignored }
 	public enum TargetFramework { Unknown, Net2, Net35, Net4, Net45, Silverlight }
 	public enum TargetPlatform { Default, x86, x64 }
 }

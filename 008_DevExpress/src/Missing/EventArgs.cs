@@ -3,6 +3,7 @@ using System;
 using System.Collections;
 using System.Collections.Generic;
 using System.ComponentModel;
+using DevExpress.SolriNex.StructuralParser;
 
 namespace DevExpress.SolriNex.Core {
 	public class AchievementChangedEventArgs : EventArgs {
@@ -39,7 +40,32 @@ namespace DevExpress.SolriNex.Core {
 	}
 	public class CheckActionAvailabilityEventArgs : EventArgs {
 	}
+	/// <summary>A code-issue check over a scope: searchers add the issues they find; the scope's references are resolved once.</summary>
 	public class CheckCodeIssuesEventArgs : EventArgs {
+		readonly List<CodeIssue> _Issues = new List<CodeIssue>();
+		ScopeResolveResult _ResolvedScope;
+		public CheckCodeIssuesEventArgs(CodeIssueProvider provider, IElement scope) {
+			Provider = provider;
+			Scope = scope;
+		}
+		public CodeIssueProvider Provider { get; set; }
+		public IElement Scope { get; private set; }
+		public List<CodeIssue> Issues { get { return _Issues; } }
+		public void SetResolvedScope(ScopeResolveResult resolvedScope) {
+			_ResolvedScope = resolvedScope;
+		}
+		/// <summary>The references of the scope with their declarations, resolved on first use.</summary>
+		public ScopeResolveResult ResolveScope() {
+			if (_ResolvedScope == null && Scope != null)
+				_ResolvedScope = new ScopeReferencesResolver(null).Resolve(Scope);
+			return _ResolvedScope;
+		}
+		public void AddIssue(CodeIssueType type, SourceRange range, string message) {
+			_Issues.Add(new CodeIssue(Provider, type, range, message));
+		}
+		public void AddDeadCode(SourceRange range, string message) {
+			AddIssue(CodeIssueType.DeadCode, range, message);
+		}
 	}
 	public class CheckIsExtensionMethodEventArgs : EventArgs {
 	}
@@ -60,6 +86,9 @@ namespace DevExpress.SolriNex.Core {
 		public int ID { get; private set; }
 		public object CustomIn { get; private set; }
 		public object CustomOut { get; private set; }
+		public System.Guid CommandGroup { get { return string.IsNullOrEmpty(Guid) ? System.Guid.Empty : new System.Guid(Guid); } }
+		public int CommandID { get { return ID; } }
+		public bool HasCustomIn { get { return CustomIn != null; } }
 	}
 	public class CommandExecutingEventArgs : EventArgs {
 		public CommandExecutingEventArgs(string commandName, string guid, int id, object customIn, object customOut, bool cancel) { CommandName = commandName; Guid = guid; ID = id; CustomIn = customIn; CustomOut = customOut; Cancel = cancel; }
@@ -68,9 +97,20 @@ namespace DevExpress.SolriNex.Core {
 		public int ID { get; private set; }
 		public object CustomIn { get; private set; }
 		public object CustomOut { get; private set; }
+		/// <summary>Set to keep the host from running the command itself.</summary>
 		public bool Cancel { get; set; }
+		public bool CancelDefault { get { return Cancel; } set { Cancel = value; } }
+		public System.Guid CommandGroup { get { return string.IsNullOrEmpty(Guid) ? System.Guid.Empty : new System.Guid(Guid); } }
+		public int CommandID { get { return ID; } }
+		public bool HasCustomIn { get { return CustomIn != null; } }
 	}
 	public class ContextSatisfiedEventArgs : EventArgs {
+		public void SetValues(ParameterCollection parameters) {
+			Parameters = parameters;
+			Satisfied = false;
+		}
+		public ParameterCollection Parameters { get; private set; }
+		public bool Satisfied { get; set; }
 	}
 	public class CreateLanguageElementEventArgs : EventArgs {
 	}
@@ -126,6 +166,27 @@ namespace DevExpress.SolriNex.Core {
 	public class DocumentRenamedEventArgs : EventArgs {
 	}
 	public class DocumentSetTextEventArgs : EventArgs {
+		public void SetValues(IDocument document, int linesAdded, int charactersAdded, int startLine, int startOffset, int endLine, int endOffset, SourceRange modifiedRange) {
+			Document = document;
+			LinesAdded = linesAdded;
+			CharactersAdded = charactersAdded;
+			StartLine = startLine;
+			StartOffset = startOffset;
+			EndLine = endLine;
+			EndOffset = endOffset;
+			ModifiedRange = modifiedRange;
+		}
+		public void ClearValues() {
+			SetValues(null, 0, 0, 0, 0, 0, 0, SourceRange.Empty);
+		}
+		public IDocument Document { get; private set; }
+		public int LinesAdded { get; private set; }
+		public int CharactersAdded { get; private set; }
+		public int StartLine { get; private set; }
+		public int StartOffset { get; private set; }
+		public int EndLine { get; private set; }
+		public int EndOffset { get; private set; }
+		public SourceRange ModifiedRange { get; private set; }
 	}
 	public class DrawIconEventArgs : EventArgs {
 	}
@@ -156,14 +217,25 @@ namespace DevExpress.SolriNex.Core {
 	public class ExecuteEventArgs : EventArgs {
 	}
 	public class GetStringEventArgs : EventArgs {
+		public void SetValues(ParameterCollection parameters) {
+			Parameters = parameters;
+			Value = null;
+		}
+		public ParameterCollection Parameters { get; private set; }
+		public string Value { get; set; }
 	}
 	public class LanguageSupportedEventArgs : EventArgs {
+		public void SetValues(string languageID) {
+			LanguageID = languageID;
+			Handled = false;
+		}
+		public string LanguageID { get; private set; }
+		/// <summary>Set by a handler when the language is supported.</summary>
+		public bool Handled { get; set; }
 	}
 	public class LinkedIdentifierEventArgs : EventArgs {
 	}
 	public class MenuButtonClickEventArgs : EventArgs {
-	}
-	public class ProjectConfigurationChangedEventArgs : EventArgs {
 	}
 	public class ProjectItemsChangedEventArgs : EventArgs {
 	}
@@ -187,26 +259,26 @@ namespace DevExpress.SolriNex.Core {
 	}
 }
 
-namespace DevExpress.SolriNex.Core.Testing {
-	public class AddTestMethodEventArgs : EventArgs {
-	}
-	public class IsProjectSupportedEventArgs : EventArgs {
-	}
-	public class IsTestFixtureEventArgs : EventArgs {
-	}
-	public class SolutionDataFormedEventArgs : EventArgs {
-	}
-}
 
 namespace DevExpress.SolriNex.Core.Sharing {
 	public class CheckSharingAuthorizationEventArgs : EventArgs {
+		/// <summary>Set by a handler when the user is authorized.</summary>
+		public bool Handled { get; set; }
 	}
 	public class PostSharingMessageEventArgs : EventArgs {
+		public PostSharingMessageEventArgs(string message) {
+			Message = message;
+		}
+		public string Message { get; private set; }
 	}
 }
 
 namespace DevExpress.ZenmeRix.TextBuffers {
 	public class TextBufferDisposingEventArgs : EventArgs {
+		public TextBufferDisposingEventArgs(ITextBuffer textBuffer) {
+			TextBuffer = textBuffer;
+		}
+		public ITextBuffer TextBuffer { get; private set; }
 	}
 }
 

@@ -22,7 +22,8 @@ namespace DevExpress.SolriNex.Menus {
 }
 
 namespace DevExpress.SolriNex.Core {
-	public class MenuItemCollection {
+	/// <summary>The items of a member's popup menu that plug-ins add.</summary>
+	public class MenuItemCollection : List<object> {
 	}
 	public class VsCommonBar {
 	}

@@ -30,7 +30,7 @@ namespace DevExpress.SolriNex.Core {
 		/// The storage of one options page: the file category/page.xml in the options folder.
 		/// </summary>
 		public DecoupledStorage GetStorage(string category, string pageName) {
-			return new DecoupledStorage(Path.Combine(Path.Combine(Folder ?? string.Empty, category ?? string.Empty), pageName + ".xml"));
+			return new DecoupledStorage(category, pageName);
 		}
 	}
 

@@ -1,15 +1,22 @@
 // Stand-in of the add-in's static facade SolriNex: the load state, the host (DTE), the loader engine and the
 // core's services, each created once; the sub-services hold only the members the core calls.
 using System;
+using System.Collections;
+using System.Collections.Generic;
 using System.Collections.Specialized;
 using System.IO;
 using System.Text;
 using DevExpress.SolriNex.Common;
 using DevExpress.SolriNex.StructuralParser;
+using DevExpress.ZenmeRix.Undo;
 
 namespace DevExpress.SolriNex.Core {
 	public static class SolriNex {
 		static SolriNexState _State = SolriNexState.Unloaded;
+		// First: the other services' fields are initialized from these.
+		static readonly ConstantServices _Constants = new ConstantServices();
+		static readonly StrUtilServices _StrUtil = new StrUtilServices();
+		static readonly TextCommandServices _TextCommands = new TextCommandServices();
 		static readonly OptionsServices _Options = new OptionsServices();
 		static readonly PlugInExtensionServices _PlugInExtensions = new PlugInExtensionServices();
 		static readonly SolutionServices _Solution = new SolutionServices();
@@ -20,13 +27,12 @@ namespace DevExpress.SolriNex.Core {
 		static readonly WizardsServices _Wizards = new WizardsServices();
 		static readonly DebuggerServices _Debugger = new DebuggerServices();
 		static readonly InterfaceRegistration _Interfaces = new InterfaceRegistration();
-		static readonly TextCommandServices _TextCommands = new TextCommandServices();
-		static readonly ConstantServices _Constants = new ConstantServices();
-		static readonly StrUtilServices _StrUtil = new StrUtilServices();
+		static readonly SynchronizationService _Synchronization = new SynchronizationService();
 		static readonly FileServices _File = new FileServices();
 		static readonly VSSettingsServices _VSSettings = new VSSettingsServices();
 		static readonly WindowServices _Windows = new WindowServices();
 		static readonly EditorIdleServices _EditorIdleMonitor = new EditorIdleServices();
+		static readonly TextBufferServices _TextBuffers = new TextBufferServices();
 		static readonly DocumentServices _Documents = new DocumentServices();
 		static readonly SourceServices _Source = new SourceServices();
 		static readonly LanguageServices _Language = new LanguageServices();
@@ -34,26 +40,40 @@ namespace DevExpress.SolriNex.Core {
 		static readonly RefactoringServices _Refactoring = new RefactoringServices();
 		static readonly CommandServices _Command = new CommandServices();
 		static readonly ContextServices _Context = new ContextServices();
+		static readonly HintsServices _Hints = new HintsServices();
+		static readonly SmartTagServices _SmartTags = new SmartTagServices();
+		static readonly ContentServices _Content = new ContentServices();
+		static readonly LinkedIdentifiersServices _LinkedIdentifiers = new LinkedIdentifiersServices();
+		static readonly ProjectServices _Project = new ProjectServices();
+		static readonly CriteriaServices _Criteria = new CriteriaServices();
+		static readonly UndoMonitor _UndoMonitor = new UndoMonitor();
 
 		/// <summary>
 		/// Set by the loader as it loads and unloads the add-in.
 		/// </summary>
 		public static SolriNexState State {
 			get { return _State; }
-			internal set { _State = value; }
+			set { _State = value; }
 		}
 		public static bool IsLoaded { get { return _State == SolriNexState.Loaded; } }
 		public static bool IsUnloaded { get { return _State == SolriNexState.Unloaded; } }
 		/// <summary>
 		/// True while the add-in is loaded because an auto-load UI context became active.
 		/// </summary>
-		public static bool LoadedAsAutoLoadContext { get; internal set; }
+		public static bool LoadedAsAutoLoadContext { get; set; }
 		/// <summary>True once the loader has handed the host and its engine to the core.</summary>
 		public static bool Initialized { get { return ApplicationObject != null && LoaderEngine != null; } }
 		/// <summary>The host's automation object, set by the loader.</summary>
-		public static EnvDTE.DTE ApplicationObject { get; internal set; }
+		public static EnvDTE.DTE ApplicationObject { get; private set; }
 		/// <summary>The loader that receives plug-in extensions and demand-loaded items.</summary>
-		public static ILoaderEngine LoaderEngine { get; internal set; }
+		public static ILoaderEngine LoaderEngine { get; private set; }
+		/// <summary>The host's main window, the owner of the core's message boxes.</summary>
+		public static System.Windows.Forms.IWin32Window IDE {
+			get {
+				IntPtr handle = ApplicationObject == null || ApplicationObject.MainWindow == null ? IntPtr.Zero : (IntPtr)ApplicationObject.MainWindow.HWnd;
+				return handle == IntPtr.Zero ? null : new HostWindow(handle);
+			}
+		}
 
 		public static OptionsServices Options { get { return _Options; } }
 		public static PlugInExtensionServices PlugInExtensions { get { return _PlugInExtensions; } }
@@ -65,6 +85,7 @@ namespace DevExpress.SolriNex.Core {
 		public static WizardsServices Wizards { get { return _Wizards; } }
 		public static DebuggerServices Debugger { get { return _Debugger; } }
 		public static InterfaceRegistration Interfaces { get { return _Interfaces; } }
+		public static SynchronizationService Synchronization { get { return _Synchronization; } }
 		public static TextCommandServices TextCommands { get { return _TextCommands; } }
 		public static ConstantServices Constants { get { return _Constants; } }
 		public static StrUtilServices StrUtil { get { return _StrUtil; } }
@@ -72,6 +93,7 @@ namespace DevExpress.SolriNex.Core {
 		public static VSSettingsServices VSSettings { get { return _VSSettings; } }
 		public static WindowServices Windows { get { return _Windows; } }
 		public static EditorIdleServices EditorIdleMonitor { get { return _EditorIdleMonitor; } }
+		public static TextBufferServices TextBuffers { get { return _TextBuffers; } }
 		public static DocumentServices Documents { get { return _Documents; } }
 		public static SourceServices Source { get { return _Source; } }
 		public static LanguageServices Language { get { return _Language; } }
@@ -79,13 +101,53 @@ namespace DevExpress.SolriNex.Core {
 		public static RefactoringServices Refactoring { get { return _Refactoring; } }
 		public static CommandServices Command { get { return _Command; } }
 		public static ContextServices Context { get { return _Context; } }
+		public static HintsServices Hints { get { return _Hints; } }
+		public static SmartTagServices SmartTags { get { return _SmartTags; } }
+		public static ContentServices Content { get { return _Content; } }
+		public static LinkedIdentifiersServices LinkedIdentifiers { get { return _LinkedIdentifiers; } }
+		public static ProjectServices Project { get { return _Project; } }
+		public static CriteriaServices Criteria { get { return _Criteria; } }
+		internal static UndoMonitor UndoMonitor { get { return _UndoMonitor; } }
 
 		/// <summary>The services in the order the loader initializes them.</summary>
 		internal static IService[] Services {
 			get {
-				return new IService[] { _Interfaces, _PlugInExtensions, _Solution, _Navigation, _Strings, _States, _DynamicLists, _Wizards, _Debugger };
+				return new IService[] { _Interfaces, _Synchronization, _PlugInExtensions, _Solution, _Navigation, _Strings, _States, _DynamicLists, _Wizards, _Debugger };
 			}
 		}
+
+		/// <summary>
+		/// Called by the loader as the add-in loads: the host and the loader join the core, the services and
+		/// monitors start and the host's events are hooked.
+		/// </summary>
+		public static void Initialize(EnvDTE.DTE applicationObject, ILoaderEngine loaderEngine) {
+			ApplicationObject = applicationObject;
+			LoaderEngine = loaderEngine;
+			foreach (IService service in Services)
+				service.InitializeService(InitializeCause.Connect);
+			foreach (IService service in Services)
+				service.LoaderEngineRegistered();
+			_UndoMonitor.InitializeMonitor(InitializeCause.Connect);
+			EventNexus.StartVSEvents(applicationObject);
+		}
+		/// <summary>Called by the loader as the add-in unloads: the reverse of Initialize.</summary>
+		public static void Finalize(FinalizeCause cause) {
+			EventNexus.StopVSEvents();
+			_UndoMonitor.FinalizeMonitor(cause);
+			IService[] services = Services;
+			for (int i = services.Length - 1; i >= 0; i--)
+				services[i].FinalizeService(cause);
+			_Source.Reset();
+			LoaderEngine = null;
+			ApplicationObject = null;
+		}
+	}
+
+	class HostWindow : System.Windows.Forms.IWin32Window {
+		public HostWindow(IntPtr handle) {
+			Handle = handle;
+		}
+		public IntPtr Handle { get; private set; }
 	}
 
 	/// <summary>The loader as the core sees it.</summary>
@@ -116,7 +178,7 @@ namespace DevExpress.SolriNex.Core {
 			return chars != null && chars.IndexOf(c) >= 0;
 		}
 		public bool IsNullOrEmpty(string text) {
-			return string.IsNullOrEmpty(text);
+			return DevExpress.SolriNex.Core.StrUtil.IsNullOrEmpty(text);
 		}
 		public string JoinLines(StringCollection lines) {
 			StringBuilder result = new StringBuilder();
@@ -126,6 +188,52 @@ namespace DevExpress.SolriNex.Core {
 				result.Append(lines[i]);
 			}
 			return result.ToString();
+		}
+		/// <summary>The range between two indexes of a text, as lines and columns (1-based) in that text.</summary>
+		public SourceRange ToSourceRange(string text, int startIndex, int endIndex) {
+			return new SourceRange(ToSourcePoint(text, startIndex), ToSourcePoint(text, endIndex));
+		}
+		static SourcePoint ToSourcePoint(string text, int index) {
+			int line = 1;
+			int lineStart = 0;
+			for (int i = 0; i < index && i < text.Length; i++)
+				if (text[i] == '\n') {
+					line++;
+					lineStart = i + 1;
+				}
+			return new SourcePoint(line, index - lineStart + 1);
+		}
+		/// <summary>Removes the «Link(text)» commands, leaving their text; gives where each text stands.</summary>
+		public ArrayList RemoveLinkTags(ref string text) {
+			string begin = SolriNex.Constants.TextCommandBegin + "Link(";
+			string end = ")" + SolriNex.Constants.TextCommandEnd;
+			return new ArrayList(RemoveTextTags(ref text, begin, end));
+		}
+		/// <summary>Removes each begin…end pair, leaving what stood between; gives where each of those stands.</summary>
+		public DevExpress.SolriNex.Text.TagText[] RemoveTextTags(ref string text, string begin, string end) {
+			List<DevExpress.SolriNex.Text.TagText> result = new List<DevExpress.SolriNex.Text.TagText>();
+			if (string.IsNullOrEmpty(text))
+				return result.ToArray();
+			int start = text.IndexOf(begin, StringComparison.Ordinal);
+			while (start >= 0) {
+				int close = text.IndexOf(end, start + begin.Length, StringComparison.Ordinal);
+				if (close < 0)
+					break;
+				string inner = text.Substring(start + begin.Length, close - start - begin.Length);
+				text = text.Substring(0, start) + inner + text.Substring(close + end.Length);
+				result.Add(new DevExpress.SolriNex.Text.TagText(inner, start));
+				start = text.IndexOf(begin, start + inner.Length, StringComparison.Ordinal);
+			}
+			return result.ToArray();
+		}
+		/// <summary>The values of a list separated by the separator, trimmed.</summary>
+		public string[] SeparateValues(string text, char separator) {
+			if (string.IsNullOrEmpty(text))
+				return new string[0];
+			string[] result = text.Split(separator);
+			for (int i = 0; i < result.Length; i++)
+				result[i] = result[i].Trim();
+			return result;
 		}
 	}
 	public class FileServices {
@@ -141,6 +249,13 @@ namespace DevExpress.SolriNex.Core {
 		}
 		public void WriteTextFile(string fileName, string text) {
 			System.IO.File.WriteAllText(fileName, text);
+		}
+		/// <summary>Opens the file in the host (once) and makes it the active document.</summary>
+		public void Activate(string fileName) {
+			EnvDTE.DTE dte = SolriNex.ApplicationObject;
+			if (dte == null || string.IsNullOrEmpty(fileName))
+				return;
+			dte.Documents.Open(Path.GetFullPath(fileName), "Auto", false).Activate();
 		}
 	}
 	public class VSSettingsServices {
@@ -172,6 +287,32 @@ namespace DevExpress.SolriNex.Core {
 			if (VSThemeChanged != null)
 				VSThemeChanged(this, EventArgs.Empty);
 		}
+		Microsoft.VisualStudio.Shell.Interop.IVsFontAndColorStorage _Storage;
+		/// <summary>Opens the host's font and colour storage on a category; CloseStorage closes it.</summary>
+		public Microsoft.VisualStudio.Shell.Interop.IVsFontAndColorStorage OpenStorage(Guid category) {
+			_Storage = DevExpress.ZenmeRix.Interop.VisualStudioServices.Query<Microsoft.VisualStudio.Shell.Interop.SVsFontAndColorStorage, Microsoft.VisualStudio.Shell.Interop.IVsFontAndColorStorage>();
+			if (_Storage == null)
+				return null;
+			if (_Storage.OpenCategory(ref category, (uint)(Microsoft.VisualStudio.Shell.Interop.__FCSTORAGEFLAGS.FCSF_LOADDEFAULTS | Microsoft.VisualStudio.Shell.Interop.__FCSTORAGEFLAGS.FCSF_PROPAGATECHANGES)) != 0)
+				return null;
+			return _Storage;
+		}
+		public void CloseStorage() {
+			if (_Storage != null)
+				_Storage.CloseCategory();
+			_Storage = null;
+		}
+		/// <summary>The editor's Plain Text colours (Fonts and Colors, Text Editor category).</summary>
+		public FontAndColorSetting PlainText {
+			get {
+				if (_Categories == null)
+					_Categories = new FontAndColorCategories();
+				FontAndColorCategory editor = _Categories["Text Editor"];
+				FontAndColorSetting result = editor == null ? null : editor["Plain Text"];
+				return result ?? DefaultFontAndColorSettings.ByName("Plain Text");
+			}
+		}
+		FontAndColorCategories _Categories;
 	}
 	public class WindowServices {
 		public bool IsCodeWindow(EnvDTE.Window window) {
@@ -203,44 +344,161 @@ namespace DevExpress.SolriNex.Core {
 		}
 		public bool IsIdleTimerEnabled { get { return _DisableCount == 0; } }
 	}
+	/// <summary>The host's open documents as the core's documents.</summary>
 	public class DocumentServices {
-		public TextDocument ActiveTextDocument { get; internal set; }
+		readonly Dictionary<EnvDTE.Document, Document> _Documents = new Dictionary<EnvDTE.Document, Document>();
+		internal Document Get(EnvDTE.Document document) {
+			if (document == null)
+				return null;
+			Document result;
+			if (!_Documents.TryGetValue(document, out result)) {
+				result = document.Object("TextDocument") != null ? new TextDocument(document) : new Document(document);
+				_Documents[document] = result;
+			}
+			return result;
+		}
+		internal void Closed(EnvDTE.Document document) {
+			_Documents.Remove(document);
+			SolriNex.TextBuffers.Closed(document);
+		}
+		public Document Active { get { return SolriNex.ApplicationObject == null ? null : Get(SolriNex.ApplicationObject.ActiveDocument); } }
+		public TextDocument ActiveTextDocument { get { return Active as TextDocument; } }
 		public TextView ActiveTextView { get { return ActiveTextDocument == null ? null : ActiveTextDocument.ActiveView; } }
+		public IEnumerable<Document> GetAllOpenedDocuments() {
+			List<Document> result = new List<Document>();
+			if (SolriNex.ApplicationObject != null)
+				foreach (EnvDTE.Document document in SolriNex.ApplicationObject.Documents)
+					result.Add(Get(document));
+			return result;
+		}
+		public TextDocument[] AllTextDocuments {
+			get {
+				List<TextDocument> result = new List<TextDocument>();
+				foreach (Document document in GetAllOpenedDocuments())
+					if (document is TextDocument)
+						result.Add((TextDocument)document);
+				return result.ToArray();
+			}
+		}
+		/// <summary>The open text document of a file; null when it is not open.</summary>
+		public TextDocument GetTextDocument(string fullName) {
+			foreach (TextDocument document in AllTextDocuments)
+				if (string.Equals(document.FullName, Path.GetFullPath(fullName), StringComparison.OrdinalIgnoreCase))
+					return document;
+			return null;
+		}
+		/// <summary>Deletes count characters to the left of the caret.</summary>
+		public void DeleteCharsLeft(EnvDTE.EditPoint caret, int count) {
+			caret.Delete(-count);
+		}
 	}
+	/// <summary>The parsed solution: built from the host's solution when first asked for, rebuilt when it changes.</summary>
 	public class SourceServices {
-		public SolutionElement ActiveSolution { get; internal set; }
+		SolutionElement _ActiveSolution;
+		string _SolutionName;
+		public SolutionElement ActiveSolution {
+			get {
+				EnvDTE.DTE dte = SolriNex.ApplicationObject;
+				if (dte == null || dte.Solution == null || !dte.Solution.IsOpen)
+					return _ActiveSolution;
+				if (_ActiveSolution == null || _SolutionName != dte.Solution.FullName) {
+					SolutionElement solution = new SolutionElement(dte.Solution.FullName);
+					foreach (EnvDTE.Project project in dte.Solution.Projects)
+						solution.AddProject(project);
+					_SolutionName = dte.Solution.FullName;
+					_ActiveSolution = solution;
+				}
+				return _ActiveSolution;
+			}
+			set { _ActiveSolution = value; }
+		}
+		internal void Reset() {
+			_ActiveSolution = null;
+			_SolutionName = null;
+		}
+		/// <summary>Parses the active document again when its text is not the one last parsed.</summary>
+		public void ParseIfTextChanged() {
+			TextDocument document = SolriNex.Documents.ActiveTextDocument;
+			if (document != null)
+				document.FileNode.ToString();
+		}
+		/// <summary>The element at the caret of the active view.</summary>
+		LanguageElement ActiveElement {
+			get {
+				TextDocument document = SolriNex.Documents.ActiveTextDocument;
+				SourceFile file = document == null ? null : document.FileNode as SourceFile;
+				if (file == null)
+					return null;
+				SourcePoint caret = document.ActiveView.Caret.SourcePoint;
+				return file.GetChildAt(caret.Line, caret.Offset);
+			}
+		}
+		public bool InsideMethodOrPropertyAccessor {
+			get {
+				LanguageElement element = ActiveElement;
+				return element != null && (element is Method || element.GetParentMethod() != null);
+			}
+		}
+		public bool InsideClassInterfaceOrStruct {
+			get {
+				for (LanguageElement element = ActiveElement; element != null; element = element.Parent as LanguageElement)
+					if (element is TypeDeclaration)
+						return true;
+				return false;
+			}
+		}
 	}
 	public class LanguageServices {
+		public static IIncrementalParserEngine IncParserEngine { get; set; }
 		public string Active {
 			get {
 				TextDocument document = SolriNex.Documents.ActiveTextDocument;
 				return document == null ? string.Empty : document.Language;
 			}
 		}
-		public bool IsCSharp(string language) {
-			return string.Equals(language, "CSharp", StringComparison.OrdinalIgnoreCase);
+		public bool IsCSharp { get { return string.Equals(Active, "CSharp", StringComparison.OrdinalIgnoreCase); } }
+		public bool IsBasic { get { return string.Equals(Active, "Basic", StringComparison.OrdinalIgnoreCase); } }
+		public bool IsComment(CaretLocation location) {
+			return location == CaretLocation.InSingleLineComment || location == CaretLocation.InDocComment || location == CaretLocation.InEmbeddedComment1 || location == CaretLocation.InEmbeddedComment2;
 		}
-		public bool IsBasic(string language) {
-			return string.Equals(language, "Basic", StringComparison.OrdinalIgnoreCase);
+		public bool IsString(CaretLocation location) {
+			return location == CaretLocation.InStringQuotes || location == CaretLocation.InCharQuotes;
 		}
 	}
 	public class ColorServices {
 		public static IColorSchemesEngine Engine { get; set; }
-		readonly System.Collections.Generic.Dictionary<string, ColorSettingGroup> _Groups = new System.Collections.Generic.Dictionary<string, ColorSettingGroup>();
+		readonly Dictionary<string, ColorSettingGroup> _Groups = new Dictionary<string, ColorSettingGroup>(StringComparer.OrdinalIgnoreCase);
 		public ColorSettingGroup GetColorSettingGroup(string name) {
 			ColorSettingGroup result;
 			_Groups.TryGetValue(name, out result);
 			return result;
 		}
+		/// <summary>Keeps the group and writes its colours to the options storage (Color/name).</summary>
 		public void Save(ColorSettingGroup group) {
 			_Groups[group.Name] = group;
+			using (DecoupledStorage storage = SolriNex.Options.GetStorage("Color", group.Name)) {
+				foreach (ColorSetting setting in group)
+					storage.WriteColor(group.Name, setting.Name, setting.Color);
+			}
 		}
 	}
 	public class RefactoringServices {
 		public static IRefactoringEngine Engine { get; set; }
+		readonly List<RefactoringProviderBase> _Active = new List<RefactoringProviderBase>();
 		public bool SuppressActionHints { get; set; }
-		public bool IsSmartTagActive { get { return false; } }
-		public void HideSmartTag() { }
+		public bool IsSmartTagActive { get { return SolriNex.SmartTags.IsSmartTagVisible; } }
+		public void HideSmartTag() {
+			SolriNex.SmartTags.HideSmartTag();
+		}
+		/// <summary>The refactoring providers that are on (a provider turns itself on once it is set up).</summary>
+		public RefactoringProviderBase[] ActiveRefactorings { get { return _Active.ToArray(); } }
+		public void ActivateRefactoring(RefactoringProviderBase provider) {
+			if (provider != null && !_Active.Contains(provider))
+				_Active.Add(provider);
+		}
+		public void DeactivateRefactoring(RefactoringProviderBase provider) {
+			_Active.Remove(provider);
+		}
 	}
 	public class CommandServices {
 		/// <summary>Runs a host command by name (DTE.ExecuteCommand); false when the host refuses it.</summary>
@@ -253,15 +511,179 @@ namespace DevExpress.SolriNex.Core {
 				return false;
 			}
 		}
+		/// <summary>Runs a host command by its group and id (DTE.Commands.Raise); false when the host refuses it.</summary>
+		public bool Execute(Guid group, int id) {
+			try {
+				object customIn = null;
+				object customOut = null;
+				SolriNex.ApplicationObject.Commands.Raise(group.ToString("B"), id, ref customIn, ref customOut);
+				return true;
+			}
+			catch (Exception) {
+				return false;
+			}
+		}
 	}
+	/// <summary>
+	/// Context checks: a context is a list of context names, separated by ';'; each name is satisfied when a
+	/// context provider of that name says so. Between BeginCheck and EndCheck the answers are kept.
+	/// </summary>
 	public class ContextServices {
+		Dictionary<string, bool> _Cache;
+		public void BeginCheck() {
+			_Cache = new Dictionary<string, bool>(StringComparer.OrdinalIgnoreCase);
+		}
+		public void EndCheck() {
+			_Cache = null;
+		}
 		public bool Satisfied(string context) {
-			return string.IsNullOrEmpty(context);
+			return Satisfied(context, true);
+		}
+		/// <summary>True when every context of the list is satisfied as expected (an empty list is).</summary>
+		public bool Satisfied(string context, bool expected) {
+			foreach (string name in SolriNex.StrUtil.SeparateValues(context, ';'))
+				if (name.Length > 0 && IsSatisfied(name) != expected)
+					return false;
+			return true;
+		}
+		bool IsSatisfied(string name) {
+			bool result;
+			if (_Cache != null && _Cache.TryGetValue(name, out result))
+				return result;
+			string parameters = string.Empty;
+			int open = name.IndexOf('(');
+			string providerName = name;
+			if (open > 0 && name.EndsWith(")")) {
+				providerName = name.Substring(0, open);
+				parameters = name.Substring(open + 1, name.Length - open - 2);
+			}
+			result = false;
+			foreach (PlugInExtension extension in SolriNex.PlugInExtensions[ContextProviderBase.STR_Category]) {
+				ContextProviderBase provider = extension as ContextProviderBase;
+				if (provider != null && string.Equals(provider.ProviderName, providerName, StringComparison.OrdinalIgnoreCase)) {
+					result = provider.IsContextSatisfied(parameters);
+					break;
+				}
+			}
+			if (_Cache != null)
+				_Cache[name] = result;
+			return result;
+		}
+	}
+	/// <summary>The colours of the hints (shortcut hints) that the hint appearances set.</summary>
+	public class HintSettings {
+		public System.Drawing.Color TitleBackgroundColor { get; set; }
+		public System.Drawing.Color LegendBackgroundColor { get; set; }
+		public System.Drawing.Color DataBackgroundColor { get; set; }
+		public System.Drawing.Color TitleColor { get; set; }
+		public System.Drawing.Color KeyTextColor { get; set; }
+		public System.Drawing.Color LegendTextColor { get; set; }
+		public System.Drawing.Color BehaviorTextColor { get; set; }
+		public System.Drawing.Color HorizontalLineColor { get; set; }
+		public System.Drawing.Color VerticalLineColor { get; set; }
+		public System.Drawing.Color KeyVerticalHighlightColor { get; set; }
+		public System.Drawing.Color KeyVerticalShadowColor { get; set; }
+		public System.Drawing.Color BehaviorVerticalHighlightColor { get; set; }
+		public System.Drawing.Color LegendHorizontalHighlightColor { get; set; }
+		public System.Drawing.Color LegendHorizontalShadowColor { get; set; }
+		public System.Drawing.Color TitleOutlineColor { get; set; }
+		public System.Drawing.Color TitleHighlightColor { get; set; }
+		public System.Drawing.Color TitleDiagonalHighlightColor { get; set; }
+		public System.Drawing.Color FormOutlineColor { get; set; }
+		public System.Drawing.Color FormTopLineColor { get; set; }
+		public System.Drawing.Color FormInsideLowerRightShadowColor { get; set; }
+		public System.Drawing.Color GroupSeparatorColor { get; set; }
+	}
+	public class HintsServices {
+		readonly HintSettings _Settings = new HintSettings();
+		public HintSettings Settings { get { return _Settings; } }
+	}
+	public enum LinkedIdentifierListOptions { None, AllowsOne }
+	public interface ILinkedIdentifierList {
+		LinkedIdentifierListOptions Options { get; set; }
+		void Add(SourceRange range);
+		SourceRange[] Ranges { get; }
+	}
+	public interface ILinkedIdentifierStorage {
+		ILinkedIdentifierList NewList();
+		ILinkedIdentifierList[] Lists { get; }
+	}
+	/// <summary>Each document's lists of linked ranges (ranges that are edited together).</summary>
+	public class LinkedIdentifiersServices {
+		readonly Dictionary<TextDocument, Storage> _Storages = new Dictionary<TextDocument, Storage>();
+		public ILinkedIdentifierStorage GetStorage(TextDocument document) {
+			if (document == null)
+				return null;
+			Storage result;
+			if (!_Storages.TryGetValue(document, out result)) {
+				result = new Storage();
+				_Storages[document] = result;
+			}
+			return result;
+		}
+		class Storage : ILinkedIdentifierStorage {
+			readonly List<ILinkedIdentifierList> _Lists = new List<ILinkedIdentifierList>();
+			public ILinkedIdentifierList NewList() {
+				List list = new List();
+				_Lists.Add(list);
+				return list;
+			}
+			public ILinkedIdentifierList[] Lists { get { return _Lists.ToArray(); } }
+		}
+		class List : ILinkedIdentifierList {
+			readonly List<SourceRange> _Ranges = new List<SourceRange>();
+			public LinkedIdentifierListOptions Options { get; set; }
+			public void Add(SourceRange range) {
+				if (!_Ranges.Contains(range))
+					_Ranges.Add(range);
+			}
+			public SourceRange[] Ranges { get { return _Ranges.ToArray(); } }
+		}
+	}
+	/// <summary>The projects of the host's solution, folders' projects included.</summary>
+	public class ProjectServices {
+		public IEnumerable<EnvDTE.Project> GetAllProjects() {
+			List<EnvDTE.Project> result = new List<EnvDTE.Project>();
+			EnvDTE.DTE dte = SolriNex.ApplicationObject;
+			if (dte != null && dte.Solution != null)
+				foreach (EnvDTE.Project project in dte.Solution.Projects)
+					Add(project, result);
+			return result;
+		}
+		static void Add(EnvDTE.Project project, List<EnvDTE.Project> result) {
+			if (project == null)
+				return;
+			if (EnvDTEUtils.IsValidProject(project))
+				result.Add(project);
+			if (project.ProjectItems != null)
+				foreach (EnvDTE.ProjectItem item in project.ProjectItems)
+					Add(item.SubProject, result);
+		}
+	}
+	/// <summary>Criteria of achievements: each is worked out by the criteria provider of its name.</summary>
+	public class CriteriaServices {
+		public static ICriteriaEngine Engine { get; set; }
+		public static DevExpress.ZenmeRix.Achievements.CriteriaProvider FindProvider(string criteria) {
+			foreach (PlugInExtension extension in SolriNex.PlugInExtensions["Criteria"])
+				if (string.Equals(extension.Name, criteria, StringComparison.OrdinalIgnoreCase))
+					return extension as DevExpress.ZenmeRix.Achievements.CriteriaProvider;
+			return null;
+		}
+		/// <summary>The progress (0 to 100) of a criteria: the provider compares the value with the maximum.</summary>
+		public double CalculateCriteriaProgress(string criteria, string[] parameters, object value) {
+			DevExpress.ZenmeRix.Achievements.CriteriaProvider provider = FindProvider(criteria);
+			if (provider == null)
+				return 0;
+			object maxValue = null;
+			if (parameters != null && parameters.Length > 0)
+				provider.TryGetValueFromString(parameters[0], out maxValue);
+			return provider.CalculateCriteriaProgress(maxValue, value);
 		}
 	}
 }
 
 namespace DevExpress.SolriNex.Common {
 	/// <summary>What the loader answers to a demand.</summary>
-	public enum DemandResult { Failed, Fail = Failed, DLM, Loaded }
+	[Flags]
+	public enum DemandResult { Loaded = 0, Fail = 1, Failed = Fail, DLM = 2 }
 }

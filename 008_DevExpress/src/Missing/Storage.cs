@@ -10,7 +10,11 @@ using System.Xml;
 
 namespace DevExpress.SolriNex.Core {
 	public class DecoupledStorage : System.IDisposable {
-		readonly string _FileName;
+		string _FileName;
+		readonly string _RootFolder;
+		readonly string _Page;
+		string _BaseFolder;
+		string _FolderName;
 		readonly Dictionary<string, Dictionary<string, string>> _Sections = new Dictionary<string, Dictionary<string, string>>(StringComparer.OrdinalIgnoreCase);
 		bool _Changed;
 
@@ -19,15 +23,63 @@ namespace DevExpress.SolriNex.Core {
 			if (!string.IsNullOrEmpty(fileName) && File.Exists(fileName))
 				Load();
 		}
+		/// <summary>The storage of an options page: category/page.xml in the options folder; its sub-folders are under category/page.</summary>
+		public DecoupledStorage(string category, string page) : this(Path.Combine(Path.Combine(SolriNex.Options.Folder ?? string.Empty, category ?? string.Empty), (page ?? string.Empty) + ".xml")) {
+			_Page = page ?? string.Empty;
+			_RootFolder = Path.Combine(Path.Combine(SolriNex.Options.Folder ?? string.Empty, category ?? string.Empty), _Page);
+		}
+		/// <summary>The storage of an options page type: its static GetCategory and GetPageName name it.</summary>
+		public DecoupledStorage(Type pageType) : this(CallStatic(pageType, "GetCategory"), CallStatic(pageType, "GetPageName")) { }
+		static string CallStatic(Type type, string name) {
+			System.Reflection.MethodInfo method = type == null ? null : type.GetMethod(name, System.Reflection.BindingFlags.Public | System.Reflection.BindingFlags.Static | System.Reflection.BindingFlags.FlattenHierarchy, null, Type.EmptyTypes, null);
+			return method == null ? string.Empty : (string)method.Invoke(null, null);
+		}
 		public string FileName { get { return _FileName; } }
+		/// <summary>The language whose sub-folders LoadSubFolders reads.</summary>
+		public string LanguageID { get; set; }
+		/// <summary>When set, a file that cannot be read is taken as empty without a report.</summary>
+		public bool SuppressErrorDialog { get; set; }
+		/// <summary>Reads the sub-folders of the language's folder (category/page/language).</summary>
+		public void LoadSubFolders(string languageID) {
+			_BaseFolder = Path.Combine(_RootFolder ?? Path.GetDirectoryName(_FileName ?? string.Empty) ?? string.Empty, languageID ?? string.Empty);
+		}
+		/// <summary>The sub-folders of a path below the loaded folder: name → full path.</summary>
+		public Hashtable GetSubFolders(string path) {
+			Hashtable result = new Hashtable(StringComparer.OrdinalIgnoreCase);
+			string folder = Path.Combine(_BaseFolder ?? _RootFolder ?? string.Empty, path ?? string.Empty);
+			if (Directory.Exists(folder))
+				foreach (string subFolder in Directory.GetDirectories(folder))
+					result[Path.GetFileName(subFolder)] = subFolder;
+			return result;
+		}
+		/// <summary>The sub-folder read and written: its own file (page.xml) in that folder; what was written before is saved first.</summary>
+		public string FolderName {
+			get { return _FolderName; }
+			set {
+				if (_Changed)
+					Save();
+				_FolderName = value;
+				_Sections.Clear();
+				_FileName = Path.Combine(Path.Combine(_BaseFolder ?? _RootFolder ?? string.Empty, value ?? string.Empty), (_Page ?? "Storage") + ".xml");
+				if (File.Exists(_FileName))
+					Load();
+			}
+		}
 
 		void Load() {
-			XmlDocument document = new XmlDocument();
-			document.Load(_FileName);
-			foreach (XmlElement section in document.DocumentElement.SelectNodes("section")) {
-				Dictionary<string, string> values = GetSection(section.GetAttribute("name"), true);
-				foreach (XmlElement value in section.SelectNodes("value"))
-					values[value.GetAttribute("name")] = value.InnerText;
+			try {
+				XmlDocument document = new XmlDocument();
+				document.Load(_FileName);
+				foreach (XmlElement section in document.DocumentElement.SelectNodes("section")) {
+					Dictionary<string, string> values = GetSection(section.GetAttribute("name"), true);
+					foreach (XmlElement value in section.SelectNodes("value"))
+						values[value.GetAttribute("name")] = value.InnerText;
+				}
+			}
+			catch (XmlException e) {
+				_Sections.Clear();
+				if (!SuppressErrorDialog)
+					DevExpress.SolriNex.Diagnostics.Core.Log.SendException(string.Format("Could not read the settings file {0}.", _FileName), e);
 			}
 		}
 		public void Save() {

@@ -4,5 +4,7 @@ namespace DevExpress.SolriNex.QuickLaunch {
 	/// </summary>
 	public interface IVsQuickLaunchManager {
 		void Initialize(EnvDTE.DTE applicationObject);
+		void RegisterSolriNexMenuSearcher();
+		void UnregisterSolriNexMenuSearcher();
 	}
 }

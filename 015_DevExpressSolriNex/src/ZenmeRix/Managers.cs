@@ -22,6 +22,17 @@ namespace DevExpress.ZenmeRix.Solution {
 			_DTE = null;
 		}
 		public EnvDTE.DTE DTE { get { return _DTE; } }
+		/// <summary>The host version's manager raises these as the host reports configuration changes.</summary>
+		public event DevExpress.SolriNex.Core.ActiveConfigurationChangedEventHandler ActiveConfigurationChanged;
+		public event DevExpress.SolriNex.Core.ProjectConfigurationChangedEventHandler ProjectConfigurationChanged;
+		protected void OnActiveConfigurationChanged(string name) {
+			if (ActiveConfigurationChanged != null)
+				ActiveConfigurationChanged(name);
+		}
+		protected void OnProjectConfigurationChanged(Microsoft.VisualStudio.Shell.Interop.IVsHierarchy hierarchy) {
+			if (ProjectConfigurationChanged != null)
+				ProjectConfigurationChanged(new DevExpress.SolriNex.Core.ProjectConfigurationChangedEventArgs(hierarchy));
+		}
 	}
 }
 

@@ -36,6 +36,22 @@ namespace DevExpress.ZenmeRix.Interop {
 				Marshal.Release(unknown);
 			}
 		}
+		/// <summary>The service registered under a service id as TInterface (null as for Query&lt;TService, TInterface&gt;).</summary>
+		public static TInterface Query<TInterface>(Guid service) where TInterface : class {
+			IOleServiceProvider serviceProvider = _ServiceProvider;
+			if (serviceProvider == null)
+				return null;
+			Guid iid = IID_IUnknown;
+			IntPtr unknown;
+			if (serviceProvider.QueryService(ref service, ref iid, out unknown) < 0 || unknown == IntPtr.Zero)
+				return null;
+			try {
+				return Marshal.GetObjectForIUnknown(unknown) as TInterface;
+			}
+			finally {
+				Marshal.Release(unknown);
+			}
+		}
 		public static IVsMonitorSelection VsShellMonitorSelection {
 			get { return Query<SVsShellMonitorSelection, IVsMonitorSelection>(); }
 		}

@@ -10,6 +10,19 @@ namespace DevExpress.SolriNex.Win32 {
 		public HWND(int handle) : this(new IntPtr(handle)) { }
 		public IntPtr Handle { get { return _Handle; } }
 	}
+	/// <summary>The same checks under the name the font-and-colour code uses, and the throw of a failure.</summary>
+	public static class HRESULT {
+		public static bool Succeeded(int hr) {
+			return DevExpress.ZenmeRix.Win32.HResult.Succeeded(hr);
+		}
+		public static bool Failed(int hr) {
+			return DevExpress.ZenmeRix.Win32.HResult.Failed(hr);
+		}
+		public static void ThrowOnError(int hr) {
+			if (Failed(hr))
+				System.Runtime.InteropServices.Marshal.ThrowExceptionForHR(hr);
+		}
+	}
 }
 
 namespace DevExpress.ZenmeRix.Win32 {

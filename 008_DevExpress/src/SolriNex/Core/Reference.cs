@@ -2,13 +2,13 @@ namespace DevExpress.SolriNex.Core {
     using System;
 
     public abstract class Reference {
-        private Project _Project;
+        private VSProject _Project;
 
         /// <summary>
         /// Rejecting null here keeps _Project set for the object's whole life, which Remove and
         /// Project rely on.
         /// </summary>
-        protected internal Reference(Project project) {
+        protected internal Reference(VSProject project) {
             if (project == null)
                 throw new ArgumentNullException("project");
             this._Project = project;
@@ -21,7 +21,7 @@ namespace DevExpress.SolriNex.Core {
             Diagnostics.Core.Log.SendErrorWithStackTrace("Cannot not remove a reference from a project of type, {0}.", _Project.Type);
         }
 
-        public Project Project { get { return _Project; } }
+        public VSProject Project { get { return _Project; } }
         public abstract string Name { get; }
         public abstract int BuildNumber { get; }
         public abstract bool CopyLocal { get; set; }

@@ -34,7 +34,7 @@ namespace DevExpress.SolriNex.Core
 		}
 		protected internal override void InitializeService(InitializeCause cause)
 		{
-			EnvDTE._DTE dte = SolriNex.ApplicationObject;
+			EnvDTE.DTE dte = SolriNex.ApplicationObject;
 			EnvDTE.Solution solution = dte.Solution;
 
 			try

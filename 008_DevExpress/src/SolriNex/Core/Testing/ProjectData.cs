@@ -6,6 +6,7 @@ using DevExpress.SolriNex.StructuralParser;
 using DevExpress.ZenmeRix.Common;
 using DevExpress.ZenmeRix.Platform;
 using EnvDTE;
+using Property = EnvDTE.Property;
 
 namespace DevExpress.SolriNex.Core.Testing {
 	[Serializable]

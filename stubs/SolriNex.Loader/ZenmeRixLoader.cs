@@ -1,5 +1,6 @@
-// Stand-in of the add-in's loader: loading creates the plug-ins found in the plug-ins folder and marks the
-// add-in loaded; unloading finalizes them and marks it unloaded. Connect raises the events around both.
+// Stand-in of the add-in's loader: loading hands the host (DTE) and the loader engine to the core, starts its
+// services and event hub, and creates the plug-ins found in the plug-ins folder; unloading finalizes them and
+// the core. Connect raises the events around both.
 using System;
 using System.Collections.Generic;
 using System.IO;
@@ -8,13 +9,17 @@ using DevExpress.SolriNex.Common;
 using DevExpress.SolriNex.Core;
 using DevExpress.SolriNex.Diagnostics;
 using DevExpress.SolriNex.Diagnostics.Core;
+using DevExpress.ZenmeRix.Interop;
+using Microsoft.VisualStudio.Shell.Interop;
 using Facade = DevExpress.SolriNex.Core.SolriNex;
 
 namespace DevExpress.ZenmeRix.Loader {
 	public static class ZenmeRixLoader {
 		static readonly List<IPlugIn> _PlugIns = new List<IPlugIn>();
+		static readonly LoaderEngine _Engine = new LoaderEngine();
 
 		public static IList<IPlugIn> PlugIns { get { return _PlugIns.AsReadOnly(); } }
+		public static LoaderEngine Engine { get { return _Engine; } }
 
 		public static void Load() {
 			Load(SolriNexStateCause.Host);
@@ -30,6 +35,13 @@ namespace DevExpress.ZenmeRix.Loader {
 				return;
 			Connect.OnLoading(cause);
 			Facade.State = SolriNexState.Loading;
+			EnvDTE.DTE dte = VisualStudioServices.Query<SDTE, EnvDTE.DTE>();
+			if (dte != null) {
+				SynchronizationManager.Initialize();
+				Facade.Initialize(dte, _Engine);
+			}
+			else
+				Log.SendError("The host gives no automation object (DTE); the core is not started.");
 			foreach (Type type in GetPlugInTypes(ZenmeRixPaths.GetInstance().PlugInsPath)) {
 				try {
 					IPlugIn plugIn = (IPlugIn)Activator.CreateInstance(type);
@@ -42,6 +54,8 @@ namespace DevExpress.ZenmeRix.Loader {
 				}
 			}
 			Facade.State = SolriNexState.Loaded;
+			if (Facade.Initialized)
+				EventNexus.OnZenmeRixLoaded(new ZenmeRixLoadedEventArgs());
 			Connect.OnLoaded(cause);
 		}
 		public static void Unload() {
@@ -49,6 +63,8 @@ namespace DevExpress.ZenmeRix.Loader {
 				return;
 			Connect.OnUnloading(SolriNexStateCause.Host);
 			Facade.State = SolriNexState.Unloading;
+			if (Facade.Initialized)
+				EventNexus.OnZenmeRixUnloading(new ZenmeRixUnloadingEventArgs());
 			for (int i = _PlugIns.Count - 1; i >= 0; i--) {
 				try {
 					_PlugIns[i].FinalizePlugIn();
@@ -58,6 +74,9 @@ namespace DevExpress.ZenmeRix.Loader {
 				}
 			}
 			_PlugIns.Clear();
+			if (Facade.Initialized)
+				Facade.Finalize(FinalizeCause.ZenmeRixUnloaded);
+			_Engine.Clear();
 			Facade.LoadedAsAutoLoadContext = false;
 			Facade.State = SolriNexState.Unloaded;
 			Connect.OnUnloaded(SolriNexStateCause.Host);
@@ -82,6 +101,41 @@ namespace DevExpress.ZenmeRix.Loader {
 				}
 			}
 			return result;
+		}
+	}
+
+	/// <summary>
+	/// The loader as the core sees it: it knows the items (engines, services, files) the plug-ins registered
+	/// and answers demands for them; every plug-in is created at load, so nothing is loaded later on demand.
+	/// </summary>
+	public class LoaderEngine : ILoaderEngine {
+		readonly Dictionary<string, DemandType> _Items = new Dictionary<string, DemandType>(StringComparer.OrdinalIgnoreCase);
+		readonly List<PlugInExtension> _Extensions = new List<PlugInExtension>();
+
+		public void RegisterDemandableItem(DemandType demandType, string name) {
+			if (!string.IsNullOrEmpty(name))
+				_Items[name] = demandType;
+		}
+		public bool IsRegistered(string name) {
+			return name != null && _Items.ContainsKey(name);
+		}
+		public DemandResult DemandService(string name) {
+			return IsRegistered(name) ? DemandResult.Loaded : DemandResult.Fail;
+		}
+		public DemandResult Demand(DemandType demandType, string name) {
+			if (IsRegistered(name))
+				return DemandResult.Loaded;
+			// An extension known only by its proxy has no package to load it from here.
+			return demandType == DemandType.DE ? DemandResult.Fail | DemandResult.DLM : DemandResult.Fail;
+		}
+		public void RegisterPlugInExtension(PlugInExtension extension) {
+			if (extension != null && !_Extensions.Contains(extension))
+				_Extensions.Add(extension);
+		}
+		public PlugInExtension[] Extensions { get { return _Extensions.ToArray(); } }
+		internal void Clear() {
+			_Items.Clear();
+			_Extensions.Clear();
 		}
 	}
 }
