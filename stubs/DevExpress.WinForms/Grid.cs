@@ -803,6 +803,7 @@ namespace DevExpress.XtraGrid.Views.Base
         {
             if (e.ListChangedType == ListChangedType.ItemAdded || e.ListChangedType == ListChangedType.ItemDeleted || e.ListChangedType == ListChangedType.Reset)
                 if (RowCountChanged != null) RowCountChanged(this, EventArgs.Empty);
+            if (source.Count <= 1) ApplyOptions();
             UpdateFooter();
         }
         void SourcePositionChanged(object sender, EventArgs e) { RaiseFocusedIfChanged(); }
@@ -1337,7 +1338,9 @@ namespace DevExpress.XtraGrid.Views.Grid
             var g = Grid;
             if (g == null) return;
             g.ReadOnly = !Editable;
-            g.AllowUserToAddRows = Editable && optionsView.NewItemRowPosition != NewItemRowPosition.None && OptionsBehavior.AllowAddRows != DefaultBoolean.False && DataSource != null && ((BindingSource)DataSource).AllowNew;
+            g.AllowUserToAddRows = Editable && optionsView.NewItemRowPosition != NewItemRowPosition.None && OptionsBehavior.AllowAddRows != DefaultBoolean.False && DataSource != null && ((BindingSource)DataSource).AllowNew
+                // Mono's DataGridView takes a fill of an empty list for the user entering its new row, and adds one.
+                && ((BindingSource)DataSource).Count > 0;
             g.AllowUserToDeleteRows = Editable && OptionsBehavior.AllowDeleteRows != DefaultBoolean.False;
             g.MultiSelect = optionsSelection.MultiSelect;
             g.SelectionMode = optionsSelection.MultiSelect && optionsSelection.MultiSelectMode == GridMultiSelectMode.RowSelect ? DataGridViewSelectionMode.FullRowSelect : DataGridViewSelectionMode.RowHeaderSelect;
