@@ -210,7 +210,6 @@ Partial Class ΦΠΑΠοσοστά
         '
         Me.SimpleButton1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.SimpleButton1.DialogResult = System.Windows.Forms.DialogResult.OK
-        Me.SimpleButton1.Enabled = False
         Me.SimpleButton1.Location = New System.Drawing.Point(400, 337)
         Me.SimpleButton1.Name = "SimpleButton1"
         Me.SimpleButton1.Size = New System.Drawing.Size(101, 34)

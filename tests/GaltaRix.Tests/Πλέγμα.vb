@@ -29,6 +29,12 @@ Module Πλέγμα
         v.FocusedRowHandle = Enumerable.Range(0, v.RowCount).Single(Function(h) v.GetRowCellDisplayText(h, πεδίο) = κείμενο)
     End Sub
 
+    ' The key of the item the column's lookup list shows with the text (what a pick in its drop-down sets).
+    Public Function Επιλογή(v As GridView, πεδίο As String, κείμενο As String) As Object
+        Dim l = DirectCast(v.Columns(πεδίο).ColumnEdit, DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)
+        Return DirectCast(l.DataSource, DataTable).Rows.Cast(Of DataRow)().Single(Function(r) CStr(r(l.DisplayMember)) = κείμενο)(l.ValueMember)
+    End Function
+
     ' Fills the new row with the values (field, value, field, value ...) and leaves it.
     Public Function ΝέαΓραμμή(v As GridView, ParamArray τιμές() As Object) As Boolean
         v.AddNewRow()

@@ -1,0 +1,84 @@
+Imports GaltaRix
+
+' Jobs 5-7: the library's forms, opened as README's example opens them, edited through their grids and editors and
+' saved through their own buttons.
+Public Class ΦόρμεςTests
+
+    <Fact>
+    Public Sub ΤρόποιΠληρωμής_ΝέοςΜεΠαραστατικάΕίσπραξηςΠληρωμήςΚαιΔιαγραφήΜόνοΑχρησιμοποίητου()
+        Dim δ = " δοκιμή " & Guid.NewGuid.ToString("N").Substring(0, 8)
+        Dim ομάδα310 = Guid.NewGuid, ομάδα311 = Guid.NewGuid, είσπραξη = Guid.NewGuid, πληρωμή = Guid.NewGuid
+        Dim χρησιμοποιείται = Guid.NewGuid, ελεύθερος = Guid.NewGuid, έγγραφο = Guid.NewGuid
+        Εκτέλεσε("INSERT INTO ΠαραστατικάΟμάδα (id, Περιγραφή) VALUES (@p0, @p1), (@p2, @p3)", ομάδα310, "310 - Εισπράξεις" & δ, ομάδα311, "311 - Πληρωμές" & δ)
+        Εκτέλεσε("INSERT INTO ΠαραστατικάΠαράμετροι (id, Κωδικός, Περιγραφή, ΟμάδαΠαραστατικώνGUID) VALUES (@p0, 'ΑΠΕ', @p1, @p2), (@p3, 'ΑΠΠ', @p4, @p5)",
+                 είσπραξη, "Απόδειξη είσπραξης" & δ, ομάδα310, πληρωμή, "Απόδειξη πληρωμής" & δ, ομάδα311)
+        Εκτέλεσε("INSERT INTO ΤρόποιΠληρωμής (id, Περιγραφή) VALUES (@p0, @p1), (@p2, @p3)", χρησιμοποιείται, "Επιταγή" & δ, ελεύθερος, "Κάρτα" & δ)
+        Εκτέλεσε("INSERT INTO Παραστατικά (id, ΤρόποςΠληρωμήςGUID) VALUES (@p0, @p1)", έγγραφο, χρησιμοποιείται)
+        Try
+            Using χ As New Χρήστης
+                χ.Όταν(Of ΤρόποιΠληρωμής)(
+                    Sub(f)
+                        Dim v = Όψη(f, "GridControl1")
+                        Assert.Throws(Of InvalidOperationException)(Function() Επιλογή(v, "ΠαραστατικούΚωδικόςGUID", "Απόδειξη πληρωμής" & δ))
+                        Assert.True(ΝέαΓραμμή(v, "Περιγραφή", "Μετρητά" & δ, "ΗμέρεςΕξόφλησης", 30, "ΕμφάνισηΚίνησηςΕίσπραξης", True,
+                                              "ΠαραστατικούΚωδικόςGUID", Επιλογή(v, "ΠαραστατικούΚωδικόςGUID", "Απόδειξη είσπραξης" & δ),
+                                              "ΠαραστατικούΚωδικόςGUIDΑγορών", Επιλογή(v, "ΠαραστατικούΚωδικόςGUIDΑγορών", "Απόδειξη πληρωμής" & δ)))
+                        Πήγαινε(v, "Περιγραφή", "Επιταγή" & δ)
+                        Κουμπί(f, "ΔιαγραφήToolStripButton").PerformClick()
+                        Πήγαινε(v, "Περιγραφή", "Κάρτα" & δ)
+                        Κουμπί(f, "ΔιαγραφήToolStripButton").PerformClick()
+                        Βρες(Of Button)(f, "ΟΚSimpleButton").PerformClick()
+                    End Sub)
+                Using f As New ΤρόποιΠληρωμής(Σύνδεση)
+                    Assert.Equal(DialogResult.OK, f.ShowDialog())
+                End Using
+                Assert.Equal({"Δεν επιτρέπεται η διαγραφή.", "Να αποθηκευτούν οι αλλαγές;"}, χ.Μηνύματα)
+            End Using
+            Assert.Equal(1, CInt(Τιμή("SELECT COUNT(*) FROM ΤρόποιΠληρωμής WHERE id = @p0", χρησιμοποιείται)))
+            Assert.Equal(0, CInt(Τιμή("SELECT COUNT(*) FROM ΤρόποιΠληρωμής WHERE id = @p0", ελεύθερος)))
+            Assert.Equal(30, CInt(Τιμή("SELECT ΗμέρεςΕξόφλησης FROM ΤρόποιΠληρωμής WHERE Περιγραφή = @p0", "Μετρητά" & δ)))
+            Assert.Equal(είσπραξη, Τιμή("SELECT ΠαραστατικούΚωδικόςGUID FROM ΤρόποιΠληρωμής WHERE Περιγραφή = @p0", "Μετρητά" & δ))
+            Assert.Equal(πληρωμή, Τιμή("SELECT ΠαραστατικούΚωδικόςGUIDΑγορών FROM ΤρόποιΠληρωμής WHERE Περιγραφή = @p0", "Μετρητά" & δ))
+        Finally
+            Εκτέλεσε("DELETE FROM Παραστατικά WHERE id = @p0", έγγραφο)
+            Εκτέλεσε("DELETE FROM ΤρόποιΠληρωμής WHERE Περιγραφή LIKE @p0", "%" & δ)
+            Εκτέλεσε("DELETE FROM ΠαραστατικάΠαράμετροι WHERE id IN (@p0, @p1)", είσπραξη, πληρωμή)
+            Εκτέλεσε("DELETE FROM ΠαραστατικάΟμάδα WHERE id IN (@p0, @p1)", ομάδα310, ομάδα311)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ΦΠΑΠοσοστά_ΝέαΠοσοστάΜεΑπόρριψηΔιπλήςΕγγραφής()
+        Dim δ = " δοκιμή " & Guid.NewGuid.ToString("N").Substring(0, 8)
+        Dim κανονικό = Guid.NewGuid, απαλλαγή = Guid.NewGuid, κλάση = Guid.NewGuid
+        Εκτέλεσε("INSERT INTO ΣυναλΚατΦΠΑ (id, Περιγραφή) VALUES (@p0, @p1), (@p2, @p3)", κανονικό, "Κανονικό" & δ, απαλλαγή, "Απαλλαγή" & δ)
+        Εκτέλεσε("INSERT INTO ΕίδηΚλάσηΦΠΑ (id, Περιγραφή) VALUES (@p0, @p1)", κλάση, "Τρόφιμα" & δ)
+        Try
+            Using χ As New Χρήστης
+                χ.Όταν(Of ΦΠΑΠοσοστά)(
+                    Sub(f)
+                        Dim v = Όψη(f, "ΕίδηΚατΦΠΑGridControl")
+                        Dim κ = Επιλογή(v, "ΣυναλΚατΦΠΑ", "Κανονικό" & δ), α = Επιλογή(v, "ΣυναλΚατΦΠΑ", "Απαλλαγή" & δ)
+                        Dim τ = Επιλογή(v, "ΕίδηΚλάσηΦΠΑ", "Τρόφιμα" & δ)
+                        Assert.True(ΝέαΓραμμή(v, "ΣυναλΚατΦΠΑ", κ, "ΕίδηΚλάσηΦΠΑ", τ, "Ποσοστό", 13))
+                        Assert.False(ΝέαΓραμμή(v, "ΣυναλΚατΦΠΑ", κ, "ΕίδηΚλάσηΦΠΑ", τ, "Ποσοστό", 24))
+                        v.SetFocusedRowCellValue("ΣυναλΚατΦΠΑ", α)
+                        v.SetFocusedRowCellValue("Ποσοστό", 0)
+                        Assert.True(v.UpdateCurrentRow())
+                        Βρες(Of Button)(f, "SimpleButton1").PerformClick()
+                    End Sub)
+                Using f As New ΦΠΑΠοσοστά(Σύνδεση)
+                    Assert.Equal(DialogResult.OK, f.ShowDialog())
+                End Using
+                Assert.Equal({"Υπάρχει διπλή εγγραφή!", "Να αποθηκευτούν οι αλλαγές;"}, χ.Μηνύματα)
+            End Using
+            Assert.Equal(13.0F, CSng(Τιμή("SELECT Ποσοστό FROM ΕίδηΚατΦΠΑ WHERE ΣυναλΚατΦΠΑ = @p0 AND ΕίδηΚλάσηΦΠΑ = @p1", κανονικό, κλάση)))
+            Assert.Equal(0.0F, CSng(Τιμή("SELECT Ποσοστό FROM ΕίδηΚατΦΠΑ WHERE ΣυναλΚατΦΠΑ = @p0 AND ΕίδηΚλάσηΦΠΑ = @p1", απαλλαγή, κλάση)))
+            Assert.Equal(2, CInt(Τιμή("SELECT COUNT(*) FROM ΕίδηΚατΦΠΑ WHERE ΕίδηΚλάσηΦΠΑ = @p0", κλάση)))
+        Finally
+            Εκτέλεσε("DELETE FROM ΕίδηΚατΦΠΑ WHERE ΕίδηΚλάσηΦΠΑ = @p0", κλάση)
+            Εκτέλεσε("DELETE FROM ΕίδηΚλάσηΦΠΑ WHERE id = @p0", κλάση)
+            Εκτέλεσε("DELETE FROM ΣυναλΚατΦΠΑ WHERE id IN (@p0, @p1)", κανονικό, απαλλαγή)
+        End Try
+    End Sub
+End Class
