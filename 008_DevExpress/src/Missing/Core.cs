@@ -825,3 +825,59 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public static System.Windows.Forms.ImageList List { get { return Images16x16; } }
 	}
 }
+
+namespace DevExpress.SolriNex.Core {
+	/// <summary>A plug-in component that is not a provider: it is registered under its category like the others.</summary>
+	public class ExtensionBase : PlugInExtension {
+		public ExtensionBase() { }
+		public ExtensionBase(IContainer container) : base(container) { }
+	}
+
+	public enum MetricGoal { Min, Max }
+	/// <summary>A code metric: how it measures a member, which members it measures and how values compare.</summary>
+	public interface ICodeMetricProvider {
+		string Name { get; }
+		string DisplayName { get; }
+		string Description { get; }
+		IComparer Comparer { get; }
+		int WarningValue { get; }
+		int GetValue(LanguageElement element);
+		bool IsValidMetric(LanguageElement element);
+	}
+	public interface ICodeMetricComparer {
+		ICodeMetricProvider Provider { get; }
+	}
+
+	/// <summary>The lists a dynamic-list provider hands back for all names.</summary>
+	public class GetDynamicListsEventArgs : EventArgs {
+		public DynamicListCollection Lists { get; set; }
+		public void ClearValues() {
+			Lists = null;
+		}
+	}
+	/// <summary>The lists a dynamic-list provider hands back for a name and a language.</summary>
+	public class GetNamedDynamicListsEventArgs : EventArgs {
+		public GetNamedDynamicListsEventArgs(string name, string languageID) {
+			SetValues(name, languageID);
+		}
+		public void SetValues(string name, string languageID) {
+			Name = name;
+			LanguageID = languageID;
+			Lists = null;
+		}
+		public string Name { get; private set; }
+		public string LanguageID { get; private set; }
+		public DynamicListCollection Lists { get; set; }
+	}
+	/// <summary>The lists of a language, by template variable, that a dynamic-list provider hands back.</summary>
+	public class GetLanguageDynamicListsEventArgs : EventArgs {
+		public GetLanguageDynamicListsEventArgs(string languageID) {
+			LanguageID = languageID;
+		}
+		public string LanguageID { get; private set; }
+		public LanguageDynamicLists LanguageDynamicLists { get; set; }
+	}
+	public delegate void GetListsEventHandler(GetDynamicListsEventArgs ea);
+	public delegate void GetNamedListsEventHandler(GetNamedDynamicListsEventArgs ea);
+	public delegate void GetLanguageDynamicListsEventHandler(GetLanguageDynamicListsEventArgs ea);
+}

@@ -53,14 +53,14 @@ namespace DevExpress.SolriNex.Core {
 		/// </summary>
 		public static SolriNexState State {
 			get { return _State; }
-			set { _State = value; }
+			internal set { _State = value; }
 		}
 		public static bool IsLoaded { get { return _State == SolriNexState.Loaded; } }
 		public static bool IsUnloaded { get { return _State == SolriNexState.Unloaded; } }
 		/// <summary>
 		/// True while the add-in is loaded because an auto-load UI context became active.
 		/// </summary>
-		public static bool LoadedAsAutoLoadContext { get; set; }
+		public static bool LoadedAsAutoLoadContext { get; internal set; }
 		/// <summary>True once the loader has handed the host and its engine to the core.</summary>
 		public static bool Initialized { get { return ApplicationObject != null && LoaderEngine != null; } }
 		/// <summary>The host's automation object, set by the loader.</summary>
@@ -120,7 +120,7 @@ namespace DevExpress.SolriNex.Core {
 		/// Called by the loader as the add-in loads: the host and the loader join the core, the services and
 		/// monitors start and the host's events are hooked.
 		/// </summary>
-		public static void Initialize(EnvDTE.DTE applicationObject, ILoaderEngine loaderEngine) {
+		internal static void Initialize(EnvDTE.DTE applicationObject, ILoaderEngine loaderEngine) {
 			ApplicationObject = applicationObject;
 			LoaderEngine = loaderEngine;
 			foreach (IService service in Services)
@@ -131,7 +131,7 @@ namespace DevExpress.SolriNex.Core {
 			EventNexus.StartVSEvents(applicationObject);
 		}
 		/// <summary>Called by the loader as the add-in unloads: the reverse of Initialize.</summary>
-		public static void Finalize(FinalizeCause cause) {
+		internal static void Finalize(FinalizeCause cause) {
 			EventNexus.StopVSEvents();
 			_UndoMonitor.FinalizeMonitor(cause);
 			IService[] services = Services;
