@@ -414,13 +414,19 @@ namespace DevExpress.SolriNex.Core {
 				return file;
 			}
 		}
-		/// <summary>The document's file in the solution's tree, as it was last parsed.</summary>
+		/// <summary>The document's file in the solution's tree (a file of its own when no project holds it), as it was last parsed.</summary>
 		public IElement FileNodeWithoutParse {
 			get {
 				SolutionElement solution = SolriNex.Source.ActiveSolution;
-				return solution == null ? null : solution.FindSourceFile(FullName);
+				SourceFile result = solution == null ? null : solution.FindSourceFile(FullName);
+				if (result != null)
+					return result;
+				if (_LooseFile == null)
+					_LooseFile = new SourceFile(FullName);
+				return _LooseFile;
 			}
 		}
+		SourceFile _LooseFile;
 		/// <summary>Formats the range by the document's language rules: each line keeps its indent, trailing blanks go.</summary>
 		public void Format(SourceRange range) {
 			TextBuffer buffer = TextBuffer;

@@ -429,8 +429,13 @@ namespace DevExpress.SolriNex.Core {
 				SourceFile file = document == null ? null : document.FileNode as SourceFile;
 				if (file == null)
 					return null;
+				// The deepest element whose range holds the caret.
 				SourcePoint caret = document.ActiveView.Caret.SourcePoint;
-				return file.GetChildAt(caret.Line, caret.Offset);
+				LanguageElement result = null;
+				foreach (LanguageElement element in file.AllDescendants())
+					if (element.Range.Contains(caret) && (result == null || result.Range.Contains(element.Range)))
+						result = element;
+				return result;
 			}
 		}
 		public bool InsideMethodOrPropertyAccessor {

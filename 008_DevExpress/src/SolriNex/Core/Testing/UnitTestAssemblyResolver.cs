@@ -30,12 +30,11 @@ namespace DevExpress.SolriNex.Core.Testing {
         }
 
         /// <summary>
-        /// A later instance leaves _Dirs null, so this Add would throw for every instance after the
-        /// first.
+        /// The folder goes to the shared instance's list (a later instance leaves its own null).
         /// </summary>
         public UnitTestAssemblyResolver(string basePath)
             : this() {
-            _Dirs.Add(basePath);
+            _Instance._Dirs.Add(basePath);
         }
 
         /// <summary>

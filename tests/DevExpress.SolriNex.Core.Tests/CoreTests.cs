@@ -1,0 +1,131 @@
+using System;
+using System.Collections.Generic;
+using System.IO;
+using DevExpress.SolriNex.Core.Replacement;
+using DevExpress.SolriNex.Core.Testing;
+using DevExpress.SolriNex.StructuralParser;
+using DevExpress.ZenmeRix.Loader;
+using Xunit;
+using Facade = DevExpress.SolriNex.Core.SolriNex;
+
+namespace DevExpress.SolriNex.Core.Tests {
+	public class CoreTests {
+		const string ClassA = "class A {\n\tvoid M() { }\n}\n";
+
+		[Fact]
+		public void TheLoaderStartsTheCoreAndItsPlugInsExpandTextCommands() {
+			using (AddIn addIn = new AddIn("A.cs", ClassA)) {
+				Assert.True(Facade.IsLoaded);
+				Assert.True(Facade.Initialized);
+				Assert.Single(ZenmeRixLoader.PlugIns);
+				Assert.Single(Facade.PlugInExtensions.Find("String", "Greeting"));
+
+				// Parameters are separated by commas, so the inner result "Hello, you" reaches the outer call as two.
+				Assert.Equal("Hello, World; Hello, Hello and you", Facade.Strings.Expand("«?Greeting(World)»; «?Greeting(«?Greeting(you)»)»"));
+			}
+			Assert.True(Facade.IsUnloaded);
+			Assert.Empty(Facade.PlugInExtensions["String"]);
+		}
+
+		[Fact]
+		public void DocumentsTheHostOpensReachTheEventHub() {
+			using (AddIn addIn = new AddIn("A.cs", ClassA)) {
+				List<string> opened = new List<string>();
+				DocumentEventHandler handler = delegate(DocumentEventArgs ea) { opened.Add(ea.Document.FullName); };
+				EventNexus.DocumentOpened += handler;
+				try {
+					addIn.Open("A.cs");
+				}
+				finally {
+					EventNexus.DocumentOpened -= handler;
+				}
+				Assert.Equal(new string[] { addIn.PathOf("A.cs") }, opened.ToArray());
+				Assert.Equal("CSharp", Facade.Language.Active);
+			}
+		}
+
+		[Fact]
+		public void FileChangesEditTheHostBuffersAndAreUndoneInOneStep() {
+			using (AddIn addIn = new AddIn("A.cs", ClassA)) {
+				EnvDTE.Document document = addIn.Open("A.cs");
+				FileChangeCollection changes = new FileChangeCollection();
+				changes.Add(new FileChange(addIn.PathOf("A.cs"), new SourceRange(1, 7, 1, 8), "B"));
+				changes.Add(new FileChange(addIn.PathOf("A.cs"), new SourceRange(2, 7, 2, 8), "«Link(Run)»"));
+				changes.Add(new FileChange(addIn.PathOf("A.cs"), new SourcePoint(3, 1), "// end\n"));
+
+				changes.Apply();
+
+				TextBuffer buffer = (TextBuffer)Facade.TextBuffers[addIn.PathOf("A.cs")];
+				Assert.Equal("class B {\n\tvoid Run() { }\n// end\n}\n", buffer.Text.Replace("\r\n", "\n"));
+				Assert.Equal(1, buffer.UndoManager.UndoCount);
+				buffer.UndoManager.Undo();
+				Assert.Equal(ClassA, buffer.Text.Replace("\r\n", "\n"));
+			}
+		}
+
+		[Fact]
+		public void ADynamicTemplateMatchesTheEntriesOfThePlugInsDynamicLists() {
+			using (AddIn addIn = new AddIn("A.cs", ClassA)) {
+				addIn.Open("A.cs");
+				Template template = new Template("v?Type?");
+
+				Assert.True(template.NameMatches("vs"));
+				Assert.Equal(TemplateMatchType.Dynamic, template.MatchType);
+				Assert.Equal("vs", template.MatchingName);
+				Assert.False(template.NameMatches("vx"));
+				Assert.True(template.NameMatches("vi"));
+				template.PrepareForExpansion();
+				template.DeclareDynamicNamespaces();
+				Assert.Equal("int", template.DynamicMatch.Variables["Type"]);
+				Assert.Empty(template.DynamicMatch.Namespaces);
+				Assert.True(template.NameMatches("vs"));
+				template.DeclareDynamicNamespaces();
+				Assert.Equal(new string[] { "System" }, template.DynamicMatch.Namespaces);
+			}
+		}
+
+		[Fact]
+		public void FoundIssuesAreCachedAndReadBackWhileTheirFileIsUnchanged() {
+			using (AddIn addIn = new AddIn("A.cs", "class A {\n\t// TODO: name\n}\n", "B.cs", "class B { } // TODO\n")) {
+				CodeIssueProvider provider = CodeIssueProviderList.Providers[0];
+				Dictionary<string, List<CodeIssue>> found = new Dictionary<string, List<CodeIssue>>();
+				foreach (string file in new string[] { "A.cs", "B.cs" }) {
+					CheckCodeIssuesEventArgs ea = new CheckCodeIssuesEventArgs(provider, new SourceFile(addIn.PathOf(file)));
+					provider.RaiseCheckCodeIssues(ea);
+					found[addIn.PathOf(file)] = ea.Issues;
+				}
+				Assert.Equal(new SourceRange(2, 5, 2, 9), found[addIn.PathOf("A.cs")][0].Range);
+				string storage = addIn.PathOf("Cache");
+				CodeIssuesCacheManager manager = new CodeIssuesCacheManager();
+				manager.SerializeCache(found, addIn.Folder, storage);
+				File.AppendAllText(addIn.PathOf("B.cs"), "// changed\n");
+
+				Dictionary<string, List<CodeIssue>> read = manager.DeserializeCache(addIn.Folder, storage);
+
+				Assert.Equal(new SourceRange(2, 5, 2, 9), read[addIn.PathOf("A.cs")][0].Range);
+				Assert.Same(provider, read[addIn.PathOf("A.cs")][0].Provider);
+				Assert.False(read.ContainsKey(addIn.PathOf("B.cs")));
+				Assert.Single(provider.CachedIssues);
+			}
+		}
+
+		[Fact]
+		public void EveryAssemblyResolverAddsItsFolderToTheSharedSearch() {
+			string first = Path.Combine(Path.GetTempPath(), "resolver-" + Guid.NewGuid().ToString("N"));
+			string second = Path.Combine(Path.GetTempPath(), "resolver-" + Guid.NewGuid().ToString("N"));
+			Directory.CreateDirectory(first);
+			Directory.CreateDirectory(second);
+			try {
+				File.Copy(typeof(CoreTests).Assembly.Location, Path.Combine(second, "Probe.dll"));
+				new UnitTestAssemblyResolver(first);
+				new UnitTestAssemblyResolver(second);
+
+				Assert.Equal(Path.Combine(second, "Probe.dll"), UnitTestAssemblyResolver.FindInDirectories("Probe"));
+			}
+			finally {
+				Directory.Delete(first, true);
+				Directory.Delete(second, true);
+			}
+		}
+	}
+}
