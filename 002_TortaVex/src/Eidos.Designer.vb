@@ -255,7 +255,7 @@ Partial Class Eidos
         '
         'ΚωδικόςTextEdit
         '
-        Me.ΚωδικόςTextEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.ΕίδηBindingSource, "Κωδικός", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
+        Me.ΚωδικόςTextEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.ΕίδηBindingSource, "Κωδικός", True))
         Me.ΚωδικόςTextEdit.Location = New System.Drawing.Point(120, 2)
         Me.ΚωδικόςTextEdit.Name = "ΚωδικόςTextEdit"
         Me.ΚωδικόςTextEdit.Size = New System.Drawing.Size(256, 20)
@@ -264,7 +264,7 @@ Partial Class Eidos
         '
         'ΕναλλακτικόςΚωδικόςTextEdit
         '
-        Me.ΕναλλακτικόςΚωδικόςTextEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.ΕίδηBindingSource, "ΕναλλακτικόςΚωδικός", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
+        Me.ΕναλλακτικόςΚωδικόςTextEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.ΕίδηBindingSource, "ΕναλλακτικόςΚωδικός", True))
         Me.ΕναλλακτικόςΚωδικόςTextEdit.Location = New System.Drawing.Point(500, 2)
         Me.ΕναλλακτικόςΚωδικόςTextEdit.Name = "ΕναλλακτικόςΚωδικόςTextEdit"
         Me.ΕναλλακτικόςΚωδικόςTextEdit.Size = New System.Drawing.Size(256, 20)
@@ -273,7 +273,7 @@ Partial Class Eidos
         '
         'ΠεριγραφήTextEdit
         '
-        Me.ΠεριγραφήTextEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.ΕίδηBindingSource, "Περιγραφή", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
+        Me.ΠεριγραφήTextEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.ΕίδηBindingSource, "Περιγραφή", True))
         Me.ΠεριγραφήTextEdit.Location = New System.Drawing.Point(120, 26)
         Me.ΠεριγραφήTextEdit.Name = "ΠεριγραφήTextEdit"
         Me.ΠεριγραφήTextEdit.Size = New System.Drawing.Size(636, 20)
@@ -282,7 +282,7 @@ Partial Class Eidos
         '
         'ΑλληΠεριγραφήTextEdit
         '
-        Me.ΑλληΠεριγραφήTextEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.ΕίδηBindingSource, "ΑλληΠεριγραφή", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
+        Me.ΑλληΠεριγραφήTextEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.ΕίδηBindingSource, "ΑλληΠεριγραφή", True))
         Me.ΑλληΠεριγραφήTextEdit.Location = New System.Drawing.Point(120, 50)
         Me.ΑλληΠεριγραφήTextEdit.Name = "ΑλληΠεριγραφήTextEdit"
         Me.ΑλληΠεριγραφήTextEdit.Size = New System.Drawing.Size(256, 20)
@@ -291,7 +291,7 @@ Partial Class Eidos
         '
         'ΠεριγραφήΞενηTextEdit
         '
-        Me.ΠεριγραφήΞενηTextEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.ΕίδηBindingSource, "ΠεριγραφήΞενη", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
+        Me.ΠεριγραφήΞενηTextEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.ΕίδηBindingSource, "ΠεριγραφήΞενη", True))
         Me.ΠεριγραφήΞενηTextEdit.Location = New System.Drawing.Point(500, 50)
         Me.ΠεριγραφήΞενηTextEdit.Name = "ΠεριγραφήΞενηTextEdit"
         Me.ΠεριγραφήΞενηTextEdit.Size = New System.Drawing.Size(256, 20)
@@ -300,7 +300,7 @@ Partial Class Eidos
         '
         'ΚατηγορίαGUIDLookUpEdit
         '
-        Me.ΚατηγορίαGUIDLookUpEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.ΕίδηBindingSource, "ΚατηγορίαGUID", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
+        Me.ΚατηγορίαGUIDLookUpEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.ΕίδηBindingSource, "ΚατηγορίαGUID", True))
         Me.ΚατηγορίαGUIDLookUpEdit.Location = New System.Drawing.Point(120, 74)
         Me.ΚατηγορίαGUIDLookUpEdit.Name = "ΚατηγορίαGUIDLookUpEdit"
         Me.ΚατηγορίαGUIDLookUpEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
@@ -315,7 +315,7 @@ Partial Class Eidos
         '
         'ΘέσηTextEdit
         '
-        Me.ΘέσηTextEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.ΕίδηBindingSource, "Θέση", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
+        Me.ΘέσηTextEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.ΕίδηBindingSource, "Θέση", True))
         Me.ΘέσηTextEdit.Location = New System.Drawing.Point(500, 74)
         Me.ΘέσηTextEdit.Name = "ΘέσηTextEdit"
         Me.ΘέσηTextEdit.Size = New System.Drawing.Size(256, 20)
@@ -324,7 +324,7 @@ Partial Class Eidos
         '
         'ΜονάδαΜέτρησηςGUIDLookUpEdit
         '
-        Me.ΜονάδαΜέτρησηςGUIDLookUpEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.ΕίδηBindingSource, "ΜονάδαΜέτρησηςGUID", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
+        Me.ΜονάδαΜέτρησηςGUIDLookUpEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.ΕίδηBindingSource, "ΜονάδαΜέτρησηςGUID", True))
         Me.ΜονάδαΜέτρησηςGUIDLookUpEdit.Location = New System.Drawing.Point(120, 98)
         Me.ΜονάδαΜέτρησηςGUIDLookUpEdit.Name = "ΜονάδαΜέτρησηςGUIDLookUpEdit"
         Me.ΜονάδαΜέτρησηςGUIDLookUpEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
@@ -339,7 +339,7 @@ Partial Class Eidos
         '
         'ΚλάσηΦΠΑGUIDLookUpEdit
         '
-        Me.ΚλάσηΦΠΑGUIDLookUpEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.ΕίδηBindingSource, "ΚλάσηΦΠΑGUID", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
+        Me.ΚλάσηΦΠΑGUIDLookUpEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.ΕίδηBindingSource, "ΚλάσηΦΠΑGUID", True))
         Me.ΚλάσηΦΠΑGUIDLookUpEdit.Location = New System.Drawing.Point(500, 98)
         Me.ΚλάσηΦΠΑGUIDLookUpEdit.Name = "ΚλάσηΦΠΑGUIDLookUpEdit"
         Me.ΚλάσηΦΠΑGUIDLookUpEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
@@ -354,7 +354,7 @@ Partial Class Eidos
         '
         'ΤιμήΑγοράςΧρήστηCalcEdit
         '
-        Me.ΤιμήΑγοράςΧρήστηCalcEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.ΕίδηBindingSource, "ΤιμήΑγοράςΧρήστη", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
+        Me.ΤιμήΑγοράςΧρήστηCalcEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.ΕίδηBindingSource, "ΤιμήΑγοράςΧρήστη", True))
         Me.ΤιμήΑγοράςΧρήστηCalcEdit.Location = New System.Drawing.Point(120, 122)
         Me.ΤιμήΑγοράςΧρήστηCalcEdit.Name = "ΤιμήΑγοράςΧρήστηCalcEdit"
         Me.ΤιμήΑγοράςΧρήστηCalcEdit.Properties.DisplayFormat.FormatString = "n2"
@@ -376,7 +376,7 @@ Partial Class Eidos
         '
         'ΤιμήΠώλησηςΧCalcEdit
         '
-        Me.ΤιμήΠώλησηςΧCalcEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.ΕίδηBindingSource, "ΤιμήΠώλησηςΧ", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
+        Me.ΤιμήΠώλησηςΧCalcEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.ΕίδηBindingSource, "ΤιμήΠώλησηςΧ", True))
         Me.ΤιμήΠώλησηςΧCalcEdit.Location = New System.Drawing.Point(120, 146)
         Me.ΤιμήΠώλησηςΧCalcEdit.Name = "ΤιμήΠώλησηςΧCalcEdit"
         Me.ΤιμήΠώλησηςΧCalcEdit.Properties.DisplayFormat.FormatString = "n2"
@@ -387,7 +387,7 @@ Partial Class Eidos
         '
         'ΤιμήΠώλησηςΛCalcEdit
         '
-        Me.ΤιμήΠώλησηςΛCalcEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.ΕίδηBindingSource, "ΤιμήΠώλησηςΛ", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
+        Me.ΤιμήΠώλησηςΛCalcEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.ΕίδηBindingSource, "ΤιμήΠώλησηςΛ", True))
         Me.ΤιμήΠώλησηςΛCalcEdit.Location = New System.Drawing.Point(500, 146)
         Me.ΤιμήΠώλησηςΛCalcEdit.Name = "ΤιμήΠώλησηςΛCalcEdit"
         Me.ΤιμήΠώλησηςΛCalcEdit.Properties.DisplayFormat.FormatString = "n2"
@@ -398,7 +398,7 @@ Partial Class Eidos
         '
         'ΜαρκάπCalcEdit
         '
-        Me.ΜαρκάπCalcEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.ΕίδηBindingSource, "Μαρκάπ", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
+        Me.ΜαρκάπCalcEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.ΕίδηBindingSource, "Μαρκάπ", True))
         Me.ΜαρκάπCalcEdit.Location = New System.Drawing.Point(120, 170)
         Me.ΜαρκάπCalcEdit.Name = "ΜαρκάπCalcEdit"
         Me.ΜαρκάπCalcEdit.Properties.DisplayFormat.FormatString = "n2"
@@ -409,7 +409,7 @@ Partial Class Eidos
         '
         'ΑνενεργόCheckEdit
         '
-        Me.ΑνενεργόCheckEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.ΕίδηBindingSource, "Ανενεργό", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
+        Me.ΑνενεργόCheckEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.ΕίδηBindingSource, "Ανενεργό", True))
         Me.ΑνενεργόCheckEdit.Location = New System.Drawing.Point(500, 170)
         Me.ΑνενεργόCheckEdit.Name = "ΑνενεργόCheckEdit"
         Me.ΑνενεργόCheckEdit.Properties.Caption = ""
@@ -419,7 +419,7 @@ Partial Class Eidos
         '
         'ΕλάχιστηΠοσότηταCalcEdit
         '
-        Me.ΕλάχιστηΠοσότηταCalcEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.ΕίδηBindingSource, "ΕλάχιστηΠοσότητα", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
+        Me.ΕλάχιστηΠοσότηταCalcEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.ΕίδηBindingSource, "ΕλάχιστηΠοσότητα", True))
         Me.ΕλάχιστηΠοσότηταCalcEdit.Location = New System.Drawing.Point(120, 194)
         Me.ΕλάχιστηΠοσότηταCalcEdit.Name = "ΕλάχιστηΠοσότηταCalcEdit"
         Me.ΕλάχιστηΠοσότηταCalcEdit.Properties.DisplayFormat.FormatString = "n2"
@@ -430,7 +430,7 @@ Partial Class Eidos
         '
         'ΕπιθυμητήΠοσότηταCalcEdit
         '
-        Me.ΕπιθυμητήΠοσότηταCalcEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.ΕίδηBindingSource, "ΕπιθυμητήΠοσότητα", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
+        Me.ΕπιθυμητήΠοσότηταCalcEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.ΕίδηBindingSource, "ΕπιθυμητήΠοσότητα", True))
         Me.ΕπιθυμητήΠοσότηταCalcEdit.Location = New System.Drawing.Point(500, 194)
         Me.ΕπιθυμητήΠοσότηταCalcEdit.Name = "ΕπιθυμητήΠοσότηταCalcEdit"
         Me.ΕπιθυμητήΠοσότηταCalcEdit.Properties.DisplayFormat.FormatString = "n2"
@@ -485,7 +485,7 @@ Partial Class Eidos
         '
         'ΣχόλιοMemoEdit
         '
-        Me.ΣχόλιοMemoEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.ΕίδηBindingSource, "Σχόλιο", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
+        Me.ΣχόλιοMemoEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.ΕίδηBindingSource, "Σχόλιο", True))
         Me.ΣχόλιοMemoEdit.Location = New System.Drawing.Point(120, 266)
         Me.ΣχόλιοMemoEdit.Name = "ΣχόλιοMemoEdit"
         Me.ΣχόλιοMemoEdit.Size = New System.Drawing.Size(636, 76)

@@ -17,9 +17,7 @@ Public Class ΑπογραφέςΕιδών
         Using φόρμα As New ΛισταΑπογραφών(Σύνδεση)
             φόρμα.Show()
             Κουμπί(φόρμα, "ΝέαΕγγραφήToolStripButton").PerformClick()
-            Dim περιγραφή = Στοιχείο(Of TextEdit)(φόρμα, "ΠεριγραφήTextEdit")
-            φόρμα.ActiveControl = περιγραφή
-            περιγραφή.EditValue = "Απογραφή " & Αριθμός
+            Γράψε(φόρμα, "ΠεριγραφήTextEdit", "Απογραφή " & Αριθμός)
             Dim πλέγμα = Στοιχείο(Of GridControl)(φόρμα, "ΑπογραφέςΕιδώνΛεπτGridControl")
             Dim μετρήσεις = DirectCast(πλέγμα.MainView, GridView)
             μετρήσεις.AddNewRow()

@@ -52,6 +52,13 @@ Public MustInherit Class Βάση
         Return DirectCast(φόρμα.Controls.Find(όνομα, True).Single(), T)
     End Function
 
+    ''' <summary>The user clicks into an editor of the form and enters a value.</summary>
+    Protected Shared Sub Γράψε(φόρμα As Form, όνομα As String, τιμή As Object)
+        Dim πεδίο = Στοιχείο(Of DevExpress.XtraEditors.BaseEdit)(φόρμα, όνομα)
+        φόρμα.ActiveControl = πεδίο
+        πεδίο.EditValue = τιμή
+    End Sub
+
     ''' <summary>A toolbar button of a form by its designer name.</summary>
     Protected Shared Function Κουμπί(φόρμα As Form, όνομα As String) As ToolStripButton
         Return ΌλαΤαΣτοιχεία(φόρμα).OfType(Of ToolStrip)().Select(Function(μ) μ.Items(όνομα)).OfType(Of ToolStripButton)().Single()

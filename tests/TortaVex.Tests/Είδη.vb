@@ -17,9 +17,9 @@ Public Class ΚαρτέλαΕίδους
         Using φόρμα As New Eidos(Σύνδεση, id, False)
             φόρμα.Show()
             Assert.Equal(κωδικός, Στοιχείο(Of TextEdit)(φόρμα, "ΚωδικόςTextEdit").Text)
-            Στοιχείο(Of TextEdit)(φόρμα, "ΠεριγραφήTextEdit").EditValue = "Νέα περιγραφή"
-            Στοιχείο(Of CalcEdit)(φόρμα, "ΤιμήΠώλησηςΛCalcEdit").EditValue = 12.5D
-            Στοιχείο(Of LookUpEdit)(φόρμα, "ΜονάδαΜέτρησηςGUIDLookUpEdit").EditValue = μονάδα
+            Γράψε(φόρμα, "ΠεριγραφήTextEdit", "Νέα περιγραφή")
+            Γράψε(φόρμα, "ΤιμήΠώλησηςΛCalcEdit", 12.5D)
+            Γράψε(φόρμα, "ΜονάδαΜέτρησηςGUIDLookUpEdit", μονάδα)
             Κουμπί(φόρμα, "ΑποθήκευσηToolStripButton").PerformClick()
             Assert.Equal(DialogResult.OK, φόρμα.DialogResult)
         End Using
@@ -30,9 +30,8 @@ Public Class ΚαρτέλαΕίδους
         Assert.Equal(μονάδα, Εκτέλεσε("SELECT idΜονάδας FROM ΕίδηΕναλλΜΜ WHERE idΕίδους = @p0 AND Βασική = 1", id))
     End Sub
 
-    <Fact>
-    Public Sub ΝέοΕίδοςΠαίρνειΤονΕπόμενοΚωδικό()
-        ' Codes are numbered to 9 digits; the highest code of that length here is 999999990.
+    ''' <summary>Item codes are numbered to the given length while the test runs.</summary>
+    Private Sub ΜήκοςΚωδικών(μήκος As Integer)
         Dim παλιά As New List(Of Object())
         Using cn As New System.Data.SqlClient.SqlConnection(Σύνδεση), cmd As New System.Data.SqlClient.SqlCommand("SELECT id, ΜήκοςΨηφίωνΑυτόματηςΑρίθμησηςΕιδών FROM AppParams", cn)
             cn.Open()
@@ -42,9 +41,15 @@ Public Class ΚαρτέλαΕίδους
                 End While
             End Using
         End Using
-        If παλιά.Count = 0 Then Γραμμή("AppParams", "ΜήκοςΨηφίωνΑυτόματηςΑρίθμησηςΕιδών", 9)
-        Εκτέλεσε("UPDATE AppParams SET ΜήκοςΨηφίωνΑυτόματηςΑρίθμησηςΕιδών = 9")
+        If παλιά.Count = 0 Then Γραμμή("AppParams", "ΜήκοςΨηφίωνΑυτόματηςΑρίθμησηςΕιδών", μήκος)
+        Εκτέλεσε("UPDATE AppParams SET ΜήκοςΨηφίωνΑυτόματηςΑρίθμησηςΕιδών = @p0", μήκος)
         ΣτοΤέλος(Sub() παλιά.ForEach(Sub(π) Εκτέλεσε("UPDATE AppParams SET ΜήκοςΨηφίωνΑυτόματηςΑρίθμησηςΕιδών = @p1 WHERE id = @p0", π(0), π(1))))
+    End Sub
+
+    <Fact>
+    Public Sub ΝέοΕίδοςΠαίρνειΤονΕπόμενοΚωδικό()
+        ' Codes are numbered to 9 digits; the highest code of that length here is 999999990.
+        ΜήκοςΚωδικών(9)
         Γραμμή("Είδη", "Κωδικός, Περιγραφή", "999999990", "Τελευταίο")
         Dim νέο As Guid = Guid.NewGuid()
         ΣβήσεΣτοΤέλος("Είδη", "id", νέο)
@@ -52,13 +57,30 @@ Public Class ΚαρτέλαΕίδους
         Using φόρμα As New Eidos(Σύνδεση, νέο, True)
             φόρμα.Show()
             Assert.Equal("999999991", Στοιχείο(Of TextEdit)(φόρμα, "ΚωδικόςTextEdit").Text)
-            Στοιχείο(Of TextEdit)(φόρμα, "ΠεριγραφήTextEdit").EditValue = "Νέο είδος " & Αριθμός
+            Γράψε(φόρμα, "ΠεριγραφήTextEdit", "Νέο είδος " & Αριθμός)
             Κουμπί(φόρμα, "ΑποθήκευσηToolStripButton").PerformClick()
             Assert.Equal(DialogResult.OK, φόρμα.DialogResult)
         End Using
 
         Assert.Equal("999999991", Εκτέλεσε("SELECT Κωδικός FROM Είδη WHERE id = @p0", νέο))
         Assert.Equal("Νέο είδος " & Αριθμός, Εκτέλεσε("SELECT Περιγραφή FROM Είδη WHERE id = @p0", νέο))
+    End Sub
+
+    <Fact>
+    Public Sub ΚωδικόςΜεΕρωτηματικόΓίνεταιΟΕπόμενοςΤουΠροθέματος()
+        ΜήκοςΚωδικών(9)
+        Dim πρόθεμα As String = "Χ" & Αριθμός.Substring(4)
+        Γραμμή("Είδη", "Κωδικός", πρόθεμα & "0041")
+        Dim νέο As Guid = Guid.NewGuid()
+        ΣβήσεΣτοΤέλος("Είδη", "id", νέο)
+
+        Using φόρμα As New Eidos(Σύνδεση, νέο, True)
+            φόρμα.Show()
+            Γράψε(φόρμα, "ΚωδικόςTextEdit", πρόθεμα & "?")
+            Κουμπί(φόρμα, "ΑποθήκευσηToolStripButton").PerformClick()
+        End Using
+
+        Assert.Equal(πρόθεμα & "0042", Εκτέλεσε("SELECT Κωδικός FROM Είδη WHERE id = @p0", νέο))
     End Sub
 
 End Class
