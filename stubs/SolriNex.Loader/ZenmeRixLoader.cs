@@ -38,6 +38,7 @@ namespace DevExpress.ZenmeRix.Loader {
 			EnvDTE.DTE dte = VisualStudioServices.Query<SDTE, EnvDTE.DTE>();
 			if (dte != null) {
 				SynchronizationManager.Initialize();
+				_Engine.AddInInstance = new ZenmeRixAddIn(dte);
 				Facade.Initialize(dte, _Engine);
 			}
 			else
@@ -133,9 +134,11 @@ namespace DevExpress.ZenmeRix.Loader {
 				_Extensions.Add(extension);
 		}
 		public PlugInExtension[] Extensions { get { return _Extensions.ToArray(); } }
+		public EnvDTE.AddIn AddInInstance { get; internal set; }
 		internal void Clear() {
 			_Items.Clear();
 			_Extensions.Clear();
+			AddInInstance = null;
 		}
 	}
 }

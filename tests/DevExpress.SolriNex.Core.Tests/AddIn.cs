@@ -19,6 +19,17 @@ namespace DevExpress.SolriNex.Core.Tests {
 			Add(new GreetingStringProvider(_Components) { ProviderName = "Greeting" });
 			Add(new TypesDynamicListProvider(_Components) { ProviderName = "Types" });
 			Add(new TodoIssueProvider(_Components) { ProviderName = "Todo" });
+			Action greet = new Action(_Components);
+			((ISupportInitialize)greet).BeginInit();
+			greet.ActionName = "InsertGreeting";
+			greet.ButtonText = "Insert Greeting";
+			greet.RegisterInVS = true;
+			greet.BeforeQueryStatus += delegate(QueryStatusEventArgs ea) { greet.Enabled = SolriNex.Documents.ActiveTextDocument != null; };
+			greet.Execute += delegate(ExecuteEventArgs ea) {
+				string text = SolriNex.Strings.Expand("// «?Greeting(" + ea.Parameters[0].Value + ")»\n");
+				SolriNex.TextBuffers.Active.SetText(new SourceRange(1, 1, 1, 1), text);
+			};
+			((ISupportInitialize)greet).EndInit();
 		}
 		static void Add(PlugInExtension extension) {
 			((ISupportInitialize)extension).BeginInit();

@@ -28,6 +28,28 @@ namespace DevExpress.SolriNex.Core.Tests {
 		}
 
 		[Fact]
+		public void AnActionIsAHostCommandThatRunsWhileItIsEnabled() {
+			using (AddIn addIn = new AddIn("A.cs", ClassA)) {
+				EnvDTE.Command command = addIn.Host.DTE.Commands.Item("SolriNex.Connect.InsertGreeting", -1);
+				Assert.False(command.IsAvailable);
+				Assert.Throws<System.Runtime.InteropServices.COMException>(() => addIn.Host.DTE.ExecuteCommand("SolriNex.Connect.InsertGreeting", "World"));
+				List<string> executed = new List<string>();
+				CommandExecuteEventHandler handler = delegate(ExecuteEventArgs ea) { executed.Add(ea.Action.ActionName); };
+				EventNexus.AfterActionExecute += handler;
+				try {
+					addIn.Open("A.cs");
+					Assert.True(command.IsAvailable);
+					addIn.Host.DTE.ExecuteCommand("SolriNex.Connect.InsertGreeting", "World");
+				}
+				finally {
+					EventNexus.AfterActionExecute -= handler;
+				}
+				Assert.Equal(new string[] { "InsertGreeting" }, executed.ToArray());
+				Assert.StartsWith("// Hello, World\nclass A {", ((TextBuffer)Facade.TextBuffers.Active).Text.Replace("\r\n", "\n"));
+			}
+		}
+
+		[Fact]
 		public void DocumentsTheHostOpensReachTheEventHub() {
 			using (AddIn addIn = new AddIn("A.cs", ClassA)) {
 				List<string> opened = new List<string>();

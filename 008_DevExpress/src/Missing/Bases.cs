@@ -81,7 +81,7 @@ namespace DevExpress.SolriNex.Core {
 			return type != null && _Providers.TryGetValue(type, out provider) ? provider.CreateManager() : null;
 		}
 	}
-	/// <summary>A bitmap with the colour that stands for transparent in it.</summary>
+	/// <summary>A bitmap with the colour that stands for transparent in it, and the mask that colour gives.</summary>
 	public class TransparentBitmap {
 		public TransparentBitmap(System.Drawing.Bitmap bitmap) {
 			Bitmap = bitmap;
@@ -91,6 +91,34 @@ namespace DevExpress.SolriNex.Core {
 		}
 		public System.Drawing.Bitmap Bitmap { get; set; }
 		public System.Drawing.Color TransparentColor { get; set; }
+		public bool IsEmptyBitmap { get { return Bitmap == null || Bitmap.Width == 0 || Bitmap.Height == 0; } }
+		/// <summary>A button face: 16x16 at most.</summary>
+		public bool IsValidBitmap { get { return !IsEmptyBitmap && Bitmap.Width <= 16 && Bitmap.Height <= 16; } }
+		/// <summary>White where the bitmap has the transparent colour, black elsewhere; none without a transparent colour.</summary>
+		public System.Drawing.Bitmap MaskBitmap {
+			get {
+				if (IsEmptyBitmap || TransparentColor.IsEmpty)
+					return null;
+				System.Drawing.Bitmap mask = new System.Drawing.Bitmap(Bitmap.Width, Bitmap.Height);
+				for (int x = 0; x < Bitmap.Width; x++)
+					for (int y = 0; y < Bitmap.Height; y++)
+						mask.SetPixel(x, y, Bitmap.GetPixel(x, y).ToArgb() == TransparentColor.ToArgb() ? System.Drawing.Color.White : System.Drawing.Color.Black);
+				return mask;
+			}
+		}
+	}
+	public static class TransparentBitmapHelper {
+		/// <summary>The image of the index in the shared 16x16 images; none for an index outside them.</summary>
+		public static TransparentBitmap GetAnyBitmap16x16(int imageIndex) {
+			return GetAnyBitmap16x16(imageIndex, null);
+		}
+		/// <summary>The image of the index in the shared 16x16 images, else the bitmap given.</summary>
+		public static TransparentBitmap GetAnyBitmap16x16(int imageIndex, TransparentBitmap bitmap) {
+			System.Windows.Forms.ImageList images = DevExpress.SolriNex.StructuralParser.SharedImages.Images16x16;
+			if (imageIndex >= 0 && imageIndex < images.Images.Count)
+				return new TransparentBitmap((System.Drawing.Bitmap)images.Images[imageIndex]);
+			return bitmap;
+		}
 	}
 	public class HintSurface {
 	}
@@ -237,8 +265,8 @@ namespace DevExpress.SolriNex.Interop.OLE.Helpers {
 }
 
 
-namespace DevExpress.SolriNex.Core.Design {
-	/// <summary>Edits a text property in a multi-line box of the property grid.</summary>
+namespace DevExpress.SolriNex.Core {
+	/// <summary>Edits a text property in a multi-line box of the property grid (the core's own, before EnvDTE's of that name).</summary>
 	public class TextEditor : System.Drawing.Design.UITypeEditor {
 		readonly System.ComponentModel.Design.MultilineStringEditor _Editor = new System.ComponentModel.Design.MultilineStringEditor();
 		public override System.Drawing.Design.UITypeEditorEditStyle GetEditStyle(ITypeDescriptorContext context) {

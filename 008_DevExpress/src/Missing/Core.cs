@@ -74,6 +74,13 @@ namespace DevExpress.SolriNex.Core {
 		public void AssignValues(string values) {
 			Assign(values);
 		}
+		public void AssignValues(string[] values) {
+			Assign(values == null ? null : string.Join(",", values));
+		}
+		public void ClearValues() {
+			foreach (Parameter parameter in List)
+				parameter.Value = string.Empty;
+		}
 		public string[] GetValues() {
 			string[] result = new string[Count];
 			for (int i = 0; i < Count; i++)

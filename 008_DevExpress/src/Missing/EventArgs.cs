@@ -39,6 +39,20 @@ namespace DevExpress.SolriNex.Core {
 	public class CaretMovedEventArgs : EventArgs {
 	}
 	public class CheckActionAvailabilityEventArgs : EventArgs {
+		readonly ParameterCollection _Parameters = new ParameterCollection();
+		public CheckActionAvailabilityEventArgs(Action action) {
+			Action = action;
+			Available = true;
+		}
+		public Action Action { get; set; }
+		public bool Available { get; set; }
+		public ParameterCollection Parameters { get { return _Parameters; } }
+		public void SetParameters(string parameters) {
+			_Parameters.AssignValues(parameters);
+		}
+		public void ClearValues() {
+			_Parameters.ClearValues();
+		}
 	}
 	/// <summary>A code-issue check over a scope: searchers add the issues they find; the scope's references are resolved once.</summary>
 	public class CheckCodeIssuesEventArgs : EventArgs {
@@ -215,6 +229,20 @@ namespace DevExpress.SolriNex.Core {
 	public class EditorSetCursorEventArgs : EditorEventArgs {
 	}
 	public class ExecuteEventArgs : EventArgs {
+		public void SetValues(ActionPromptOption option, Action action, object varIn, object varOut, bool handled) {
+			Option = option;
+			Action = action;
+			VarIn = varIn;
+			VarOut = varOut;
+			Handled = handled;
+		}
+		public ActionPromptOption Option { get; private set; }
+		public Action Action { get; private set; }
+		public object VarIn { get; set; }
+		public object VarOut { get; set; }
+		public bool Handled { get; set; }
+		/// <summary>The action's parameters as the command gave them.</summary>
+		public ParameterCollection Parameters { get { return Action == null ? null : Action.Parameters; } }
 	}
 	public class GetStringEventArgs : EventArgs {
 		public void SetValues(ParameterCollection parameters) {
@@ -235,17 +263,29 @@ namespace DevExpress.SolriNex.Core {
 	}
 	public class LinkedIdentifierEventArgs : EventArgs {
 	}
-	public class MenuButtonClickEventArgs : EventArgs {
-	}
 	public class ProjectItemsChangedEventArgs : EventArgs {
 	}
 	public class ProjectItemsRenamedEventArgs : EventArgs {
 	}
 	public class QueryStatusEventArgs : EventArgs {
+		public void SetValues(Action action, EnvDTE.vsCommandStatusTextWanted neededText, EnvDTE.vsCommandStatus status, object actionText) {
+			Action = action;
+			NeededText = neededText;
+			Status = status;
+			ActionText = actionText;
+		}
+		public Action Action { get; private set; }
+		public EnvDTE.vsCommandStatusTextWanted NeededText { get; private set; }
+		public EnvDTE.vsCommandStatus Status { get; set; }
+		public object ActionText { get; set; }
 	}
 	public class SearchForPreviewEventArgs : EventArgs {
 	}
 	public class ShowHelpEventArgs : EventArgs {
+		public Action Action { get; set; }
+		public object VarIn { get; set; }
+		public object VarOut { get; set; }
+		public bool Handled { get; set; }
 	}
 	public class SolriNexStateChangedEventArgs : EventArgs {
 	}

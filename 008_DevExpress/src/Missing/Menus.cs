@@ -1,25 +1,8 @@
-// The menu contracts (VSCore menus) and the core's Office-style bar wrappers' bases.
+// The core's Office-style bar wrappers' bases and the items of a member's popup menu.
 using System;
 using System.Collections;
 using System.Collections.Generic;
 using System.ComponentModel;
-
-namespace DevExpress.SolriNex.Menus {
-	public interface IMenuControl {
-	}
-	public interface IMenuButton : IMenuControl {
-	}
-	public interface IMenuComboBox : IMenuControl {
-	}
-	public interface IMenuContainer {
-	}
-	public interface IMenuPopup : IMenuButton, IMenuContainer {
-	}
-	public class MenuBar {
-	}
-	public class MenuBars {
-	}
-}
 
 namespace DevExpress.SolriNex.Core {
 	/// <summary>The items of a member's popup menu that plug-ins add.</summary>

@@ -46,6 +46,7 @@ namespace DevExpress.SolriNex.Core {
 		static readonly LinkedIdentifiersServices _LinkedIdentifiers = new LinkedIdentifiersServices();
 		static readonly ProjectServices _Project = new ProjectServices();
 		static readonly CriteriaServices _Criteria = new CriteriaServices();
+		static readonly KeyServices _Key = new KeyServices();
 		static readonly UndoMonitor _UndoMonitor = new UndoMonitor();
 
 		/// <summary>
@@ -107,6 +108,7 @@ namespace DevExpress.SolriNex.Core {
 		public static LinkedIdentifiersServices LinkedIdentifiers { get { return _LinkedIdentifiers; } }
 		public static ProjectServices Project { get { return _Project; } }
 		public static CriteriaServices Criteria { get { return _Criteria; } }
+		public static KeyServices Key { get { return _Key; } }
 		internal static UndoMonitor UndoMonitor { get { return _UndoMonitor; } }
 
 		/// <summary>The services in the order the loader initializes them.</summary>
@@ -138,6 +140,7 @@ namespace DevExpress.SolriNex.Core {
 			for (int i = services.Length - 1; i >= 0; i--)
 				services[i].FinalizeService(cause);
 			_Source.Reset();
+			_Command.Clear();
 			LoaderEngine = null;
 			ApplicationObject = null;
 		}
@@ -156,6 +159,8 @@ namespace DevExpress.SolriNex.Core {
 		DemandResult DemandService(string name);
 		DemandResult Demand(DemandType demandType, string name);
 		void RegisterPlugInExtension(PlugInExtension extension);
+		/// <summary>The add-in as the host knows it: the commands of the actions are the host's commands of it.</summary>
+		EnvDTE.AddIn AddInInstance { get; }
 	}
 
 	public class TextCommandServices {
@@ -225,6 +230,10 @@ namespace DevExpress.SolriNex.Core {
 				start = text.IndexOf(begin, start + inner.Length, StringComparison.Ordinal);
 			}
 			return result.ToArray();
+		}
+		/// <summary>The values joined by the separator.</summary>
+		public string SeparateValues(string[] values, string separator) {
+			return values == null ? string.Empty : string.Join(separator, values);
 		}
 		/// <summary>The values of a list separated by the separator, trimmed.</summary>
 		public string[] SeparateValues(string text, char separator) {
@@ -506,6 +515,42 @@ namespace DevExpress.SolriNex.Core {
 		}
 	}
 	public class CommandServices {
+		readonly Dictionary<string, Action> _Actions = new Dictionary<string, Action>(StringComparer.OrdinalIgnoreCase);
+		/// <summary>
+		/// Registers an action by its name; one that is registered in the host too becomes a named command of
+		/// the add-in (AddInProgID.ActionName), which the host runs through the add-in.
+		/// </summary>
+		public void Register(Action action) {
+			if (action == null || string.IsNullOrEmpty(action.ActionName))
+				return;
+			_Actions[action.ActionName] = action;
+			action.Registered = true;
+			ILoaderEngine loader = SolriNex.LoaderEngine;
+			if (!action.RegisterInVS || loader == null || loader.AddInInstance == null || SolriNex.ApplicationObject == null)
+				return;
+			EnvDTE.Commands commands = SolriNex.ApplicationObject.Commands;
+			string fullName = loader.AddInInstance.ProgID + "." + action.ActionName;
+			foreach (EnvDTE.Command command in commands)
+				if (command.Name == fullName)
+					return;
+			object[] contexts = new object[0];
+			commands.AddNamedCommand(loader.AddInInstance, action.ActionName, action.ButtonText, action.Description, true, 0, ref contexts,
+				(int)(EnvDTE.vsCommandStatus.vsCommandStatusSupported | EnvDTE.vsCommandStatus.vsCommandStatusEnabled));
+		}
+		public void Unregister(Action action) {
+			if (action != null && action.ActionName != null && _Actions.ContainsKey(action.ActionName) && _Actions[action.ActionName] == action) {
+				_Actions.Remove(action.ActionName);
+				action.Registered = false;
+			}
+		}
+		public Action Find(string actionName) {
+			Action result;
+			return actionName != null && _Actions.TryGetValue(actionName, out result) ? result : null;
+		}
+		public Action[] Actions { get { return new List<Action>(_Actions.Values).ToArray(); } }
+		internal void Clear() {
+			_Actions.Clear();
+		}
 		/// <summary>Runs a host command by name (DTE.ExecuteCommand); false when the host refuses it.</summary>
 		public bool Execute(string name) {
 			try {
@@ -663,6 +708,29 @@ namespace DevExpress.SolriNex.Core {
 			if (project.ProjectItems != null)
 				foreach (EnvDTE.ProjectItem item in project.ProjectItems)
 					Add(item.SubProject, result);
+		}
+	}
+	/// <summary>The key bindings of the actions: the host's bindings of their commands.</summary>
+	public class KeyServices {
+		/// <summary>The keys bound to the action's host command, without their scope ("Ctrl+Shift+A").</summary>
+		public string[] ActionToKeyNames(string actionName) {
+			List<string> result = new List<string>();
+			ILoaderEngine loader = SolriNex.LoaderEngine;
+			if (loader == null || loader.AddInInstance == null || SolriNex.ApplicationObject == null)
+				return result.ToArray();
+			string fullName = loader.AddInInstance.ProgID + "." + actionName;
+			foreach (EnvDTE.Command command in SolriNex.ApplicationObject.Commands) {
+				if (command.Name != fullName)
+					continue;
+				object[] bindings = command.Bindings as object[];
+				if (bindings != null)
+					foreach (object binding in bindings) {
+						string text = binding as string ?? string.Empty;
+						int scope = text.IndexOf("::", StringComparison.Ordinal);
+						result.Add(scope >= 0 ? text.Substring(scope + 2) : text);
+					}
+			}
+			return result.ToArray();
 		}
 	}
 	/// <summary>Criteria of achievements: each is worked out by the criteria provider of its name.</summary>

@@ -10,6 +10,10 @@ namespace DevExpress.SolriNex.Menus {
 		readonly List<MenuObject> _Objects = new List<MenuObject>();
 
 		protected internal abstract void Initialize(EnvDTE.DTE applicationObject);
+		/// <summary>A control on the bar that runs the host's command; a host version's manager creates it (none here).</summary>
+		public virtual IMenuControl CreatvalteVelForCommand(EnvDTE.Command command, MenuBar bar, int index) {
+			return null;
+		}
 		/// <summary>
 		/// Cleans up every registered object that is still alive and forgets them all.
 		/// </summary>

@@ -8,7 +8,6 @@ namespace VisualStudio.Automation {
 		global::EnvDTE.AddIns global::EnvDTE.DTE.AddIns { get { throw new NotImplementedException(); } }
 		global::EnvDTE.Window global::EnvDTE.DTE.ActiveWindow { get { throw new NotImplementedException(); } }
 		global::EnvDTE.vsDisplay global::EnvDTE.DTE.DisplayMode { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
-		global::EnvDTE.Commands global::EnvDTE.DTE.Commands { get { throw new NotImplementedException(); } }
 		global::EnvDTE.SelectedItems global::EnvDTE.DTE.SelectedItems { get { throw new NotImplementedException(); } }
 		string global::EnvDTE.DTE.CommandLineArguments { get { throw new NotImplementedException(); } }
 		int global::EnvDTE.DTE.LocaleID { get { throw new NotImplementedException(); } }
@@ -31,7 +30,6 @@ namespace VisualStudio.Automation {
 		string global::EnvDTE.DTE.Edition { get { throw new NotImplementedException(); } }
 		object global::EnvDTE.DTE.GetObject(string Name) { throw new NotImplementedException(); }
 		global::EnvDTE.Properties global::EnvDTE.DTE.get_Properties(string Category, string Page) { throw new NotImplementedException(); }
-		void global::EnvDTE.DTE.ExecuteCommand(string CommandName, string CommandArgs) { throw new NotImplementedException(); }
 		global::EnvDTE.wizardResult global::EnvDTE.DTE.LaunchWizard(string VSZFile, ref object[] ContextParams) { throw new NotImplementedException(); }
 		string global::EnvDTE.DTE.SatelliteDllPath(string Path, string Name) { throw new NotImplementedException(); }
 	}
@@ -234,5 +232,18 @@ namespace VisualStudio.Automation {
 		event global::EnvDTE._dispSolutionEvents_ProjectAddedEventHandler global::EnvDTE._dispSolutionEvents_Event.ProjectAdded { add { throw new NotImplementedException(); } remove { throw new NotImplementedException(); } }
 		event global::EnvDTE._dispSolutionEvents_ProjectRemovedEventHandler global::EnvDTE._dispSolutionEvents_Event.ProjectRemoved { add { throw new NotImplementedException(); } remove { throw new NotImplementedException(); } }
 		event global::EnvDTE._dispSolutionEvents_ProjectRenamedEventHandler global::EnvDTE._dispSolutionEvents_Event.ProjectRenamed { add { throw new NotImplementedException(); } remove { throw new NotImplementedException(); } }
+	}
+}
+
+namespace VisualStudio.Automation {
+	public sealed partial class HostCommands {
+		void global::EnvDTE.Commands.Add(string Guid, int ID, ref object Control) { throw new NotImplementedException(); }
+		object global::EnvDTE.Commands.AddCommandBar(string Name, global::EnvDTE.vsCommandBarType Type, object CommandBarParent, int Position) { throw new NotImplementedException(); }
+		void global::EnvDTE.Commands.CommandInfo(object CommandBarControl, out string Guid, out int ID) { throw new NotImplementedException(); }
+		void global::EnvDTE.Commands.Raise(string Guid, int ID, ref object CustomIn, ref object CustomOut) { throw new NotImplementedException(); }
+		void global::EnvDTE.Commands.RemoveCommandBar(object CommandBar) { throw new NotImplementedException(); }
+	}
+	public sealed partial class HostCommand {
+		object global::EnvDTE.Command.AddControl(object Owner, int Position) { throw new NotImplementedException(); }
 	}
 }
