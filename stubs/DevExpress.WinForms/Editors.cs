@@ -576,6 +576,20 @@ namespace DevExpress.XtraEditors
             if (EditValueChanged != null) EditValueChanged(this, EventArgs.Empty);
             properties.RaiseEditValueChanged(this, EventArgs.Empty);
             if (Modified != null) Modified(this, EventArgs.Empty);
+            WriteBoundValue();
+        }
+        // Windows Forms writes an edited value to its data source when the binding manager ends the edit; Mono's
+        // CurrencyManager.EndCurrentEdit does not, so a changed value is written here (only when it differs).
+        void WriteBoundValue()
+        {
+            foreach (Binding b in DataBindings)
+            {
+                if (b.PropertyName != "EditValue" || b.DataSourceUpdateMode == DataSourceUpdateMode.Never || b.BindingManagerBase == null) continue;
+                object row;
+                try { row = b.BindingManagerBase.Count > 0 ? b.BindingManagerBase.Current : null; } catch (IndexOutOfRangeException) { row = null; }
+                var p = row == null ? null : TypeDescriptor.GetProperties(row).Find(b.BindingMemberInfo.BindingField, true);
+                if (p != null && !RepositoryItemLookUpEditBase.SameValue(p.GetValue(row), editValue)) b.WriteValue();
+            }
         }
         internal void SetEditValueSilently(object value) { updating = true; try { SetEditValue(value, true); } finally { updating = false; } }
         protected internal virtual void UpdateDisplay() { }

@@ -804,6 +804,9 @@ namespace DevExpress.XtraGrid.Views.Base
             if (e.ListChangedType == ListChangedType.ItemAdded || e.ListChangedType == ListChangedType.ItemDeleted || e.ListChangedType == ListChangedType.Reset)
                 if (RowCountChanged != null) RowCountChanged(this, EventArgs.Empty);
             if (source.Count <= 1) ApplyOptions();
+            // A row being added keeps the focus (Mono's DataGridView puts the position back on its own current row).
+            int adding = IndexOfHandle(GridControl.NewItemRowHandle);
+            if (adding >= 0 && source.Position != adding) FocusedRowHandle = GridControl.NewItemRowHandle;
             UpdateFooter();
         }
         void SourcePositionChanged(object sender, EventArgs e) { RaiseFocusedIfChanged(); }
