@@ -45,8 +45,8 @@ Partial Class ΠαραστατικάΠαράμετροι
         '
         'ΠαραστατικάΠαράμετροιΛεπτΕκτBindingSource
         '
-        Me.ΠαραστατικάΠαράμετροιΛεπτΕκτBindingSource.DataMember = "ΠαραστατικάΠαράμετροι_ΠαραστατικάΠαράμετροιΛεπτΕκτ"
         Me.ΠαραστατικάΠαράμετροιΛεπτΕκτBindingSource.DataSource = Me.ΠαραστατικάΠαράμετροιBindingSource
+        Me.ΠαραστατικάΠαράμετροιΛεπτΕκτBindingSource.DataMember = "ΠαραστατικάΠαράμετροι_ΠαραστατικάΠαράμετροιΛεπτΕκτ"
         '
         'LastUpdateDateEdit
         '

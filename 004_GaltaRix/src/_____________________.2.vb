@@ -273,6 +273,9 @@ Partial Public Class ΠαραστατικάΠαράμετροι
     ''' Lookup texts and the field lock are refreshed for every row the user moves to.
     ''' </summary>
     Private Sub ΠαραστατικάΠαράμετροιBindingSource_PositionChanged(sender As Object, e As EventArgs) Handles ΠαραστατικάΠαράμετροιBindingSource.PositionChanged
+        ' Mono's binding manager also reports a position of -1 (while the form is built, and before a fill's first
+        ' row is current), where its Current throws: no row, nothing to show.
+        If ΠαραστατικάΠαράμετροιBindingSource.Position < 0 Then Exit Sub
         ΦερεΠελατηςΛιανικηςGUID()
         ΦερεΚωδικόςΑριθμητήGUID()
         ΦερεΚωδικόςΑριθμητήΑκυρωτικούGUID()

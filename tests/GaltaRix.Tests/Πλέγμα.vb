@@ -8,17 +8,42 @@ Module Πλέγμα
         Return DirectCast(f.Controls.Find(όνομα, True).Single(), T)
     End Function
 
-    ' A button of one of the window's tool bars.
-    Public Function Κουμπί(f As Control, όνομα As String) As ToolStripItem
-        Dim όλα As New List(Of Control)
+    ' Clicks the tab whose header shows the text.
+    Public Sub Καρτέλα(f As Control, κείμενο As String)
+        Dim t = Όλα(f).OfType(Of TabControl)().Single(Function(x) x.TabPages.Cast(Of TabPage)().Any(Function(p) p.Text = κείμενο))
+        t.SelectedIndex = t.TabPages.Cast(Of TabPage)().ToList().FindIndex(Function(p) p.Text = κείμενο)
+    End Sub
+
+    Private Function Όλα(f As Control) As List(Of Control)
+        Dim λίστα As New List(Of Control)
         Dim σειρά As New Queue(Of Control)({f})
         While σειρά.Count > 0
             Dim c = σειρά.Dequeue()
-            όλα.Add(c)
+            λίστα.Add(c)
             For Each x As Control In c.Controls : σειρά.Enqueue(x) : Next
         End While
-        Return όλα.OfType(Of ToolStrip)().SelectMany(Function(t) t.Items.Cast(Of ToolStripItem)()).Single(Function(b) b.Name = όνομα)
+        Return λίστα
     End Function
+
+    ' A button of one of the window's tool bars.
+    Public Function Κουμπί(f As Control, όνομα As String) As ToolStripItem
+        Return Όλα(f).OfType(Of ToolStrip)().SelectMany(Function(t) t.Items.Cast(Of ToolStripItem)()).Single(Function(b) b.Name = όνομα)
+    End Function
+
+    ' Types the value into the editor: the focus goes to it first, as a click does.
+    Public Sub Γράψε(f As Control, όνομα As String, τιμή As Object)
+        Dim e = Βρες(Of DevExpress.XtraEditors.BaseEdit)(f, όνομα)
+        e.Focus()
+        e.EditValue = τιμή
+    End Sub
+
+    ' Picks the item of the editor's drop-down list that shows the text.
+    Public Sub Διάλεξε(f As Control, όνομα As String, κείμενο As String)
+        Dim e = Βρες(Of DevExpress.XtraEditors.LookUpEdit)(f, όνομα)
+        Dim p = e.Properties
+        e.Focus()
+        e.EditValue = DirectCast(p.DataSource, BindingSource).List.Cast(Of DataRowView)().Single(Function(r) CStr(r(p.DisplayMember)) = κείμενο)(p.ValueMember)
+    End Sub
 
     Public Function Όψη(f As Control, όνομα As String) As GridView
         Return DirectCast(Βρες(Of GridControl)(f, όνομα).MainView, GridView)

@@ -81,4 +81,52 @@ Public Class ΦόρμεςTests
             Εκτέλεσε("DELETE FROM ΣυναλΚατΦΠΑ WHERE id IN (@p0, @p1)", κανονικό, απαλλαγή)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub ΠαραστατικάΠαράμετροι_ΝέοΠαραστατικόΜεΑριθμητήΚαιΈντυπο()
+        Dim δ = Guid.NewGuid.ToString("N").Substring(0, 8)
+        Dim ομάδα = Guid.NewGuid, επιρροή = Guid.NewGuid, υπάρχον = Guid.NewGuid
+        Dim όνομαΟμάδας = "Τιμολόγια δοκιμή " & δ, κωδικός = "Ν" & δ
+        Εκτέλεσε("INSERT INTO ΠαραστατικάΟμάδα (id, Περιγραφή) VALUES (@p0, @p1)", ομάδα, όνομαΟμάδας)
+        Εκτέλεσε("INSERT INTO ΠαραστατικάΠαράμετροιΕπιρεάζουν (id, Περιγραφή, ΣυναλλασΧρέωση) VALUES (@p0, @p1, 1)", επιρροή, "Πώληση δοκιμή " & δ)
+        Εκτέλεσε("INSERT INTO ΠαραστατικάΠαράμετροι (id, Κωδικός, Περιγραφή, ΣκοπόςΔιακίνησης, ΟμάδαΠαραστατικώνGUID, ΕπιρεάζειGUID, Εκκρεμότητα) VALUES (@p0, @p1, @p2, 'Πώληση', @p3, @p4, 1)",
+                 υπάρχον, "Υ" & δ, "Υπάρχον δοκιμή " & δ, ομάδα, επιρροή)
+        Try
+            Using χ As New Χρήστης
+                χ.Όταν(Of ΠαραστατικάΠαράμετροι)(
+                    Sub(f)
+                        Κουμπί(f, "ΝέαΕγγραφήToolStripButton").PerformClick()
+                        Γράψε(f, "ΚωδικόςTextEdit", κωδικός)
+                        Γράψε(f, "ΠεριγραφήTextEdit", "Νέο δοκιμή " & δ)
+                        Γράψε(f, "ΣκοπόςΔιακίνησηςTextEdit", "Πώληση")
+                        Διάλεξε(f, "ΟμάδαΠαραστατικώνGUIDLookUpEdit", όνομαΟμάδας)
+                        Καρτέλα(f, "Εκτύπωση")
+                        Κουμπί(f, "ΝέοΈντυποToolStripButton").PerformClick()
+                        Γράψε(f, "ΑντίγραφοΛεκτικόTextEdit", "Πρωτότυπο")
+                        Κουμπί(f, "ΑποθήκευσηΕκτΛεπτToolStripButton").PerformClick()
+                        Dim αποθήκευση = Βρες(Of Button)(f, "ΑποθήκευσηSimpleButton")
+                        αποθήκευση.Focus()
+                        αποθήκευση.PerformClick()
+                    End Sub)
+                Using f As New ΠαραστατικάΠαράμετροι(Σύνδεση, όνομαΟμάδας, FensaRo.RepX.ενοτηταΦορμων.Παραστατικά)
+                    Assert.Equal(DialogResult.OK, f.ShowDialog())
+                End Using
+                Assert.Equal({"Να αποθηκευτούν οι αλλαγές;"}, χ.Μηνύματα)
+            End Using
+            Dim νέο = Τιμή("SELECT id FROM ΠαραστατικάΠαράμετροι WHERE Κωδικός = @p0", κωδικός)
+            Assert.Equal("Νέο δοκιμή " & δ, Τιμή("SELECT Περιγραφή FROM ΠαραστατικάΠαράμετροι WHERE id = @p0", νέο))
+            Assert.Equal(ομάδα, Τιμή("SELECT ΟμάδαΠαραστατικώνGUID FROM ΠαραστατικάΠαράμετροι WHERE id = @p0", νέο))
+            Assert.Equal(επιρροή, Τιμή("SELECT ΕπιρεάζειGUID FROM ΠαραστατικάΠαράμετροι WHERE id = @p0", νέο))
+            Assert.True(CBool(Τιμή("SELECT Εκκρεμότητα FROM ΠαραστατικάΠαράμετροι WHERE id = @p0", νέο)))
+            Assert.Equal(New Guid("61591F64-BBBF-4923-B15B-43FDB8E81A69"), Τιμή("SELECT ΚωδικόςΑριθμητήΑκυρωτικούGUID FROM ΠαραστατικάΠαράμετροι WHERE id = @p0", νέο))
+            Assert.Equal(κωδικός, Τιμή("SELECT α.Κωδικός FROM Αριθμητές α INNER JOIN ΠαραστατικάΠαράμετροι π ON π.ΚωδικόςΑριθμητήGUID = α.id WHERE π.id = @p0", νέο))
+            Assert.Equal("Νέο δοκιμή " & δ & " / Πρωτότυπο", Τιμή("SELECT ΠεριγραφήΕντύπου FROM ΠαραστατικάΠαράμετροιΛεπτΕκτ WHERE ΠαραστατικάΠαράμετροιGUID = @p0", νέο))
+        Finally
+            Εκτέλεσε("DELETE FROM ΠαραστατικάΠαράμετροιΛεπτΕκτ WHERE ΠαραστατικάΠαράμετροιGUID IN (SELECT id FROM ΠαραστατικάΠαράμετροι WHERE ΟμάδαΠαραστατικώνGUID = @p0)", ομάδα)
+            Εκτέλεσε("DELETE FROM ΠαραστατικάΠαράμετροι WHERE ΟμάδαΠαραστατικώνGUID = @p0", ομάδα)
+            Εκτέλεσε("DELETE FROM Αριθμητές WHERE Κωδικός = @p0", κωδικός)
+            Εκτέλεσε("DELETE FROM ΠαραστατικάΠαράμετροιΕπιρεάζουν WHERE id = @p0", επιρροή)
+            Εκτέλεσε("DELETE FROM ΠαραστατικάΟμάδα WHERE id = @p0", ομάδα)
+        End Try
+    End Sub
 End Class
