@@ -129,4 +129,58 @@ Public Class ΦόρμεςTests
             Εκτέλεσε("DELETE FROM ΠαραστατικάΟμάδα WHERE id = @p0", ομάδα)
         End Try
     End Sub
+
+    ' The rules the document-type form's save and delete rest on: a type that has documents keeps its behaviour and is
+    ' not deleted, and a new type without a description is not written until it has one.
+    <Fact>
+    Public Sub ΠαραστατικάΠαράμετροι_ΚινημένοΔενΑλλάζειΟύτεΔιαγράφεταιΚαιΧωρίςΠεριγραφήΔενΑποθηκεύεται()
+        Dim δ = Guid.NewGuid.ToString("N").Substring(0, 8)
+        Dim ομάδα = Guid.NewGuid, επιρροή = Guid.NewGuid, κινημένο = Guid.NewGuid, έγγραφο = Guid.NewGuid
+        Dim όνομαΟμάδας = "Δελτία δοκιμή " & δ, κωδικός = "Β" & δ
+        Εκτέλεσε("INSERT INTO ΠαραστατικάΟμάδα (id, Περιγραφή) VALUES (@p0, @p1)", ομάδα, όνομαΟμάδας)
+        Εκτέλεσε("INSERT INTO ΠαραστατικάΠαράμετροιΕπιρεάζουν (id, Περιγραφή) VALUES (@p0, @p1)", επιρροή, "Αποστολή δοκιμή " & δ)
+        Εκτέλεσε("INSERT INTO ΠαραστατικάΠαράμετροι (id, Κωδικός, Περιγραφή, ΣκοπόςΔιακίνησης, ΟμάδαΠαραστατικώνGUID, ΕπιρεάζειGUID) VALUES (@p0, @p1, @p2, 'Αποστολή', @p3, @p4)",
+                 κινημένο, "Κ" & δ, "Κινημένο δοκιμή " & δ, ομάδα, επιρροή)
+        Εκτέλεσε("INSERT INTO Παραστατικά (id, ΚωδικόςΠαραστατικούGUID) VALUES (@p0, @p1)", έγγραφο, κινημένο)
+        Try
+            Dim κλειδωμένο, ξεκλείδωτο As Boolean
+            Using χ As New Χρήστης
+                χ.Όταν(Of ΠαραστατικάΠαράμετροι)(
+                    Sub(f)
+                        Dim επηρεάζει = Βρες(Of DevExpress.XtraEditors.LookUpEdit)(f, "ΕπιρεάζειGUIDLookUpEdit")
+                        κλειδωμένο = επηρεάζει.Properties.ReadOnly
+                        Κουμπί(f, "ΔιαγραφήToolStripButton").PerformClick()
+                        Κουμπί(f, "ΝέαΕγγραφήToolStripButton").PerformClick()
+                        ξεκλείδωτο = Not επηρεάζει.Properties.ReadOnly
+                        Γράψε(f, "ΚωδικόςTextEdit", κωδικός)
+                        Γράψε(f, "ΣκοπόςΔιακίνησηςTextEdit", "Αποστολή")
+                        Διάλεξε(f, "ΟμάδαΠαραστατικώνGUIDLookUpEdit", όνομαΟμάδας)
+                        Dim αποθήκευση = Βρες(Of Button)(f, "ΑποθήκευσηSimpleButton")
+                        αποθήκευση.Focus()
+                        αποθήκευση.PerformClick()
+                        Γράψε(f, "ΠεριγραφήTextEdit", "Δελτίο δοκιμή " & δ)
+                        αποθήκευση.Focus()
+                        αποθήκευση.PerformClick()
+                    End Sub)
+                Using f As New ΠαραστατικάΠαράμετροι(Σύνδεση, όνομαΟμάδας, FensaRo.RepX.ενοτηταΦορμων.Παραστατικά)
+                    Assert.Equal(DialogResult.OK, f.ShowDialog())
+                End Using
+                Assert.Equal(4, χ.Μηνύματα.Count)
+                Assert.Equal("Δεν διαγράφεται. Το παραστατικό έχει κινηθεί.", χ.Μηνύματα(0))
+                Assert.Contains("'Περιγραφή'", χ.Μηνύματα(2))
+                Assert.Equal("Να αποθηκευτούν οι αλλαγές;", χ.Μηνύματα(3))
+            End Using
+            Assert.True(κλειδωμένο)
+            Assert.True(ξεκλείδωτο)
+            Assert.Equal(1, CInt(Τιμή("SELECT COUNT(*) FROM ΠαραστατικάΠαράμετροι WHERE id = @p0", κινημένο)))
+            Assert.Equal("Δελτίο δοκιμή " & δ, Τιμή("SELECT Περιγραφή FROM ΠαραστατικάΠαράμετροι WHERE Κωδικός = @p0", κωδικός))
+            Assert.Equal(επιρροή, Τιμή("SELECT ΕπιρεάζειGUID FROM ΠαραστατικάΠαράμετροι WHERE Κωδικός = @p0", κωδικός))
+        Finally
+            Εκτέλεσε("DELETE FROM Παραστατικά WHERE id = @p0", έγγραφο)
+            Εκτέλεσε("DELETE FROM ΠαραστατικάΠαράμετροι WHERE ΟμάδαΠαραστατικώνGUID = @p0", ομάδα)
+            Εκτέλεσε("DELETE FROM Αριθμητές WHERE Κωδικός = @p0", κωδικός)
+            Εκτέλεσε("DELETE FROM ΠαραστατικάΠαράμετροιΕπιρεάζουν WHERE id = @p0", επιρροή)
+            Εκτέλεσε("DELETE FROM ΠαραστατικάΟμάδα WHERE id = @p0", ομάδα)
+        End Try
+    End Sub
 End Class
