@@ -150,6 +150,16 @@ BEGIN
 	RETURN r || '$';
 END $$;
 
+-- Text as a case- and accent-insensitive comparison sees it (upper case, accents dropped).
+CREATE OR REPLACE FUNCTION tsql.ai(t text) RETURNS text LANGUAGE sql IMMUTABLE AS $$
+	SELECT regexp_replace(normalize(upper(t COLLATE "default"), NFD), U&'[\0300-\036F]', '', 'g') $$;
+
+-- REPLACE under a case-insensitive collation: every match of f, in any case, becomes r.
+CREATE OR REPLACE FUNCTION tsql.replace_ci(s text, f text, r text) RETURNS text LANGUAGE sql IMMUTABLE AS $$
+	SELECT CASE WHEN f = '' THEN s COLLATE "default" ELSE regexp_replace(s COLLATE "default",
+		regexp_replace(f COLLATE "default", '([.\\+*?\[^\]$(){}=!<>|:\-#/])', '\\\1', 'g'),
+		replace(r COLLATE "default", '\', '\\'), 'gi') END $$;
+
 CREATE OR REPLACE FUNCTION tsql.like(v text, p text) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$
 	SELECT (v COLLATE "default") ~ tsql.like_regex(p COLLATE "default") $$;
 

@@ -14,6 +14,7 @@ namespace SqlServerStandIn
 		public int Length = -1;      // characters or bytes; -1 = max
 		public byte Precision = 18, Scale;
 		public bool Lit;             // a literal or a string parameter: PostgreSQL infers its type
+		public string Coll;          // a column's collation (PostgreSQL name), when not the database's
 		public TType(Kind k) { Kind = k; }
 		public static readonly TType Unknown = new TType(Kind.Unknown), Null = new TType(Kind.Null), Bit = new TType(Kind.Bit),
 			Int = new TType(Kind.Int), BigInt = new TType(Kind.BigInt), Float = new TType(Kind.Float), Real = new TType(Kind.Real),
@@ -148,7 +149,8 @@ namespace SqlServerStandIn
 			string T(string pg) => names.TryGetValue(pg, out var t) ? t : pg;
 			PgToTsql = names;
 			using (var cmd = new NpgsqlCommand(@"SELECT c.oid, n.nspname, c.relname, c.relkind, a.attnum, a.attname, a.atttypid, a.atttypmod, a.attnotnull, a.attidentity <> '',
-				EXISTS (SELECT 1 FROM pg_index i WHERE i.indrelid = c.oid AND i.indisprimary AND a.attnum = ANY (i.indkey))
+				EXISTS (SELECT 1 FROM pg_index i WHERE i.indrelid = c.oid AND i.indisprimary AND a.attnum = ANY (i.indkey)),
+				(SELECT co.collname FROM pg_collation co WHERE co.oid = a.attcollation AND a.attcollation <> 100)
 				FROM pg_class c JOIN pg_namespace n ON n.oid = c.relnamespace
 				JOIN pg_attribute a ON a.attrelid = c.oid AND a.attnum > 0 AND NOT a.attisdropped
 				WHERE n.nspname IN ('dbo', 'sys', 'INFORMATION_SCHEMA') AND c.relkind IN ('r', 'v', 'p', 'm')
@@ -170,6 +172,7 @@ namespace SqlServerStandIn
 						AttNum = r.GetInt16(4), Name = T(r.GetString(5)), Type = TType.FromPg((uint)r.GetValue(6), r.GetInt32(7)),
 						NotNull = r.GetBoolean(8), Identity = r.GetBoolean(9), Key = r.GetBoolean(10)
 					};
+					if (!r.IsDBNull(11)) c.Type = new TType(c.Type.Kind) { Length = c.Type.Length, Precision = c.Type.Precision, Scale = c.Type.Scale, Coll = r.GetString(11) };
 					t.Columns.Add(c);
 					t.ByName[c.Name] = c;
 					if (t.Schema == "dbo" && !ColumnNames.ContainsKey(c.Name)) ColumnNames[c.Name] = c.Name;

@@ -255,6 +255,7 @@ namespace SqlServerStandIn
 	sealed class TdsServer
 	{
 		readonly string pg;
+		readonly HashSet<string> bootstrapped = new HashSet<string>();
 		readonly int port;
 		public TdsServer(string pgConnectionString, int port) { pg = pgConnectionString; this.port = port; }
 
@@ -363,6 +364,8 @@ namespace SqlServerStandIn
 			Session s;
 			try
 			{
+				// A database loaded by an older stand-in gets this one's T-SQL functions (once a database a run).
+				lock (bootstrapped) if (database != "master" && bootstrapped.Add(database.ToLowerInvariant())) Database.Bootstrap(pg, database);
 				s = new Session(pg, database) { UserName = user, HostName = host, AppName = app };
 			}
 			catch (Exception ex)

@@ -489,7 +489,8 @@ namespace SqlServerStandIn
 		{
 			var t = TypeOf(c.DataType);
 			var sb = new StringBuilder(Q(c.ColumnIdentifier.Value) + " " + t.PgName());
-			if (c.Collation != null && t.IsString) sb.Append(" COLLATE ").Append(Collation(c.Collation.Value));
+			// Text compares as the database's default collation would (Greek_CI_AS-like) unless the column names another.
+			if (t.IsString) sb.Append(" COLLATE ").Append(c.Collation != null ? Collation(c.Collation.Value) : "tsql.ci_as");
 			if (c.IdentityOptions != null)
 			{
 				var seed = c.IdentityOptions.IdentitySeed != null ? Expr(c.IdentityOptions.IdentitySeed, out _) : "1";
@@ -605,7 +606,7 @@ namespace SqlServerStandIn
 				if (col.Type.Kind != nt.Kind)
 					conv = nt.Kind == Kind.String ? ToText(conv, col.Type) : Convert(conv, col.Type, nt);
 				stmts.Add("ALTER TABLE " + t.PgName + " ALTER COLUMN " + Q(col.Name) + " TYPE " + nt.PgName()
-					+ (s.Collation != null && nt.IsString ? " COLLATE " + Collation(s.Collation.Value) : "") + " USING " + conv);
+					+ (nt.IsString ? " COLLATE " + (s.Collation != null ? Collation(s.Collation.Value) : "tsql.ci_as") : "") + " USING " + conv);
 			}
 			var opt = s.AlterTableAlterColumnOption;
 			if (opt == AlterTableAlterColumnOption.NoOptionDefined && s.DataType != null)

@@ -273,6 +273,27 @@ namespace SqlServerStandIn
 		static string DateTimeNow(string ts) =>
 			"(date_trunc('day', " + ts + ") + floor(round(round(extract(epoch FROM " + ts + " - date_trunc('day', " + ts + ")) * 300) * 100000 / 3.0) / 10) * interval '1 microsecond')";
 
+		/// <summary>
+		/// How text compares where a LIKE or REPLACE reads it: "cs" (case- and accent-sensitive), "ai" (case- and
+		/// accent-insensitive) or "ci" (case-insensitive, accent-sensitive: the database's default), from an explicit
+		/// COLLATE or the column's collation.
+		/// </summary>
+		static string CompareClass(ScalarExpression e, TType t)
+		{
+			var coll = e is PrimaryExpression pe && pe.Collation != null ? Collation(pe.Collation.Value) : t.Coll == null ? "" : "tsql." + t.Coll;
+			if (coll == "tsql.ci_ai") return "ai";
+			if (coll == "tsql.cs_as" || coll == "tsql.C" || coll == "\"C\"") return "cs";
+			return "ci";
+		}
+
+		/// <summary>Text in the form that compares under the class (nondeterministic collations allow no LIKE or substring search).</summary>
+		static string Folded(string sql, string cls)
+		{
+			if (cls == "cs") return "((" + sql + ") COLLATE \"default\")";
+			if (cls == "ai") return "tsql.ai(" + sql + ")";
+			return "upper((" + sql + ") COLLATE \"default\")";
+		}
+
 		string ExprCore(ScalarExpression e, out TType t)
 		{
 			switch (e)
@@ -505,7 +526,13 @@ namespace SqlServerStandIn
 				case "RTRIM": t = TType.String; return "rtrim(" + S(0) + ")";
 				case "TRIM": t = TType.String; return "btrim(" + S(0) + ")";
 				case "REVERSE": t = TType.String; return "reverse(" + S(0) + ")";
-				case "REPLACE": t = TType.String; return "replace(" + S(0) + ", " + S(1) + ", " + S(2) + ")";
+				case "REPLACE":
+					{
+						t = TType.String;
+						Expr(p[0], out var t0);
+						if (CompareClass(p[0], t0) == "cs") return "replace((" + S(0) + ") COLLATE \"default\", (" + S(1) + ") COLLATE \"default\", " + S(2) + ")";
+						return "tsql.replace_ci(" + S(0) + ", " + S(1) + ", " + S(2) + ")";
+					}
 				case "CHARINDEX": t = TType.Int; return "tsql.charindex(" + S(0) + ", " + S(1) + (p.Count > 2 ? ", " + N(2) : "") + ")";
 				case "PATINDEX": t = TType.Int; return "coalesce((SELECT min(i) FROM generate_series(1, greatest(length(" + S(1) + "), 1)) i WHERE tsql.like(substr(" + S(1) + ", i), " + S(0) + ")), 0)";
 				case "CONCAT": t = TType.String; return "concat(" + string.Join(", ", Enumerable.Range(0, p.Count).Select(S)) + ")";
@@ -728,12 +755,14 @@ namespace SqlServerStandIn
 				case LikePredicate l:
 					{
 						var a = Expr(l.FirstExpression, out var ta); var p = Expr(l.SecondExpression, out var tp);
-						a = ToText(a, ta);
+						var cls = CompareClass(l.FirstExpression, ta);
+						if (cls == "ci" && l.SecondExpression is PrimaryExpression pp && pp.Collation != null) cls = CompareClass(l.SecondExpression, tp);
+						a = Folded(ToText(a, ta), cls);
 						string not = l.NotDefined ? "NOT " : "";
-						if (l.EscapeExpression != null) return a + " " + not + "LIKE " + Txt(p, tp) + " ESCAPE " + Expr(l.EscapeExpression, out _);
+						if (l.EscapeExpression != null) return a + " " + not + "LIKE " + Folded(Txt(p, tp), cls) + " ESCAPE " + Expr(l.EscapeExpression, out _);
 						if (l.SecondExpression is StringLiteral sl && sl.Value.Contains('['))
-							return not + "tsql.like(" + a + ", " + Txt(p, tp) + ")";
-						return a + " " + not + "LIKE " + ToText(p, tp) + " ESCAPE ''";
+							return not + "tsql.like(" + a + ", " + Folded(Txt(p, tp), cls) + ")";
+						return a + " " + not + "LIKE " + Folded(ToText(p, tp), cls) + " ESCAPE ''";
 					}
 				case BooleanTernaryExpression t:
 					{
