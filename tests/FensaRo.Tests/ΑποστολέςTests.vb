@@ -77,8 +77,8 @@ Public Class ΑποστολέςTests
         File.WriteAllText(αρχείο, "έκδοση 2")
         Dim πότε = New Date(2023, 5, 6, 7, 8, 0)
         File.SetLastWriteTime(αρχείο, πότε)
+        Dim μηνύματα As New ΜηνύματαΠουΕμφανίστηκαν
         Try
-            Dim μηνύματα = ΜηνύματαΠουΕμφανίστηκαν()
             Dim κατάσταση As String = Nothing
             ΌτανΑνοίξει(Of f_GridViewDialog)(Sub(d)
                                                  ΌτανΑνοίξει(Of f_GridViewDialog)(Sub(d2)
@@ -107,6 +107,7 @@ Public Class ΑποστολέςTests
             Assert.Equal(πότε, File.GetLastWriteTime(αρχείο & ".deploy"))
             Assert.False(File.Exists(Path.Combine(ΦάκελοςΠρογράμματος, "FensaRo.Tests.dll.deploy")))
         Finally
+            μηνύματα.Dispose()
             File.Delete(αρχείο)
             File.Delete(αρχείο & ".deploy")
         End Try

@@ -9,13 +9,12 @@ Public Class ΒοηθήματαTests
     ''' </summary>
     <Fact>
     Public Sub SearchAny_ΟΧάρτηςΚαιΤαΑντικείμεναΤηςΒάσης()
-        Dim μηνύματα = ΜηνύματαΠουΕμφανίστηκαν()
-        Using φ As New Φίλτρο(ConnStr)
+        Using μηνύματα As New ΜηνύματαΠουΕμφανίστηκαν, φ As New Φίλτρο(ConnStr)
             Assert.Equal("ARHS%", φ._SearchAny_new("Άρης*"))
             Assert.Equal("%", φ._SearchAny_new(""))
             Assert.Equal("ΆΡΗΣ%", φ.ΦίλτροΓιαLike("ΆΡΗΣ*"))
             φ.SearchAny_Από__Σε__Αρχικοποίηση()
-            Assert.Empty(μηνύματα)
+            Assert.Empty(μηνύματα.Κείμενα)
             Assert.Equal(φ.SearchAny_Από.Length, CInt(Sql("SELECT COUNT(*) FROM AppSearchAny")))
 
             Dim id = Guid.NewGuid, κ = "Κ" & Guid.NewGuid.ToString("N").Substring(0, 6)

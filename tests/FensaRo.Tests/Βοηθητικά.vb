@@ -118,23 +118,30 @@ Public Module Βοηθητικά
         Next
         Return id
     End Function
+End Module
 
-    ''' <summary>
-    ''' Watches for message boxes while a job runs: each is answered with its first button and its text kept, so a
-    ''' test can show what went wrong instead of hanging on it.
-    ''' </summary>
-    Public Function ΜηνύματαΠουΕμφανίστηκαν() As List(Of String)
-        Dim κείμενα As New List(Of String)
-        Dim t As New Timer With {.Interval = 200}
+''' <summary>
+''' Watches for message boxes while a job runs (until disposed): each is answered with its first button and its text
+''' kept, so a test can show what went wrong instead of hanging on it.
+''' </summary>
+Public Class ΜηνύματαΠουΕμφανίστηκαν
+    Implements IDisposable
+    Public ReadOnly Κείμενα As New List(Of String)
+    Private ReadOnly t As New Timer With {.Interval = 200}
+
+    Public Sub New()
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
                                    If f.Visible AndAlso f.GetType.Name = "MessageBoxForm" Then
-                                       κείμενα.Add(CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
+                                       Κείμενα.Add(CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
                                        Όλα(f).OfType(Of Button).First.PerformClick()
                                    End If
                                Next
                            End Sub
         t.Start()
-        Return κείμενα
-    End Function
-End Module
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        t.Dispose()
+    End Sub
+End Class

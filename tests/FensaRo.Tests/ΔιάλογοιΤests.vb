@@ -19,7 +19,8 @@ Public Class ΔιάλογοιTests
         For i = 0 To 2
             Sql("INSERT INTO Συναλλασσόμενοι (id, Κωδικός, Επωνυμία) VALUES (@p0, @p1, @p2)", ids(i), κ & i, "Πελάτης " & i)
         Next
-        Dim sq = String.Format("SELECT id, Κωδικός, Επωνυμία FROM Συναλλασσόμενοι WHERE Κωδικός LIKE '{0}%' ORDER BY Κωδικός", κ)
+        ' The database compares text without case (as SQL Server's Greek_CI_AS does): the lower-case prefix finds them.
+        Dim sq = String.Format("SELECT id, Κωδικός, Επωνυμία FROM Συναλλασσόμενοι WHERE Κωδικός LIKE '{0}%' ORDER BY Κωδικός", κ.ToLower)
         Using f As New f_GridViewDialog(ConnStr, sq, True, True)
             ΌτανΑνοίξει(Of f_GridViewDialog)(Sub(d)
                                                  d.GridView1.FocusedRowHandle = 1
@@ -42,11 +43,11 @@ Public Class ΔιάλογοιTests
             Assert.Equal(Guid.Empty, f.id)
         End Using
         ' A single row is picked at once; no row cancels at once.
-        Using f As New f_GridViewDialog(ConnStr, sq.Replace("LIKE '" & κ & "%'", "= '" & κ & "0'"), True, True)
+        Using f As New f_GridViewDialog(ConnStr, sq.Replace("LIKE '" & κ.ToLower & "%'", "= '" & κ.ToLower & "0'"), True, True)
             Assert.Equal(DialogResult.OK, f.ShowDialog())
             Assert.Equal(ids(0), f.id)
         End Using
-        Using f As New f_GridViewDialog(ConnStr, sq.Replace("LIKE '" & κ & "%'", "= 'κανένας'"), True, True)
+        Using f As New f_GridViewDialog(ConnStr, sq.Replace("LIKE '" & κ.ToLower & "%'", "= 'κανένας'"), True, True)
             Assert.Equal(DialogResult.Cancel, f.ShowDialog())
         End Using
     End Sub
