@@ -801,7 +801,8 @@ CREATE TABLE [dbo].[Χρήματα] (
 	[ΤίποταΕίσπραξηΠληρωμή] int NULL,
 	[ΔικήΜας] bit NULL,
 	[Εξοφλημένο] bit NULL,
-	[Ακυρωμένο] bit NULL
+	[Ακυρωμένο] bit NULL,
+	[ψηφιοποιημένοΑρχείο] nvarchar(max) NULL
 )
 GO
 
