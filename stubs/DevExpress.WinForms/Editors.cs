@@ -510,6 +510,7 @@ namespace DevExpress.XtraEditors
         protected RepositoryItem properties;
         object editValue;
         object oldEditValue;
+        bool editValueIsDbNull; // the empty value came as DBNull (an empty field of the data source)
         bool updating;
         public BaseEdit()
         {
@@ -548,13 +549,16 @@ namespace DevExpress.XtraEditors
         // Sets the value; returns False when a handler of EditValueChanging cancelled it.
         internal bool SetEditValue(object value, bool updateDisplay)
         {
-            if (value == DBNull.Value) value = null;
+            bool dbNull = value == DBNull.Value;
+            if (dbNull) value = null;
             if (RepositoryItemLookUpEditBase.SameValue(editValue, value) && (editValue == null) == (value == null) && (editValue == null || editValue.GetType() == value.GetType()))
             {
+                if (value == null) editValueIsDbNull = dbNull;
                 if (updateDisplay) UpdateDisplay();
                 return true;
             }
-            var e = new ChangingEventArgs(editValue, value);
+            // The changing event shows an editor's empty field as DBNull, as its data source holds it.
+            var e = new ChangingEventArgs(editValue ?? (editValueIsDbNull ? DBNull.Value : null), value);
             if (!updating)
             {
                 if (EditValueChanging != null) EditValueChanging(this, e);
@@ -562,6 +566,7 @@ namespace DevExpress.XtraEditors
                 if (e.Cancel) { UpdateDisplay(); return false; }
             }
             oldEditValue = editValue;
+            editValueIsDbNull = dbNull || e.NewValue == DBNull.Value;
             editValue = e.NewValue == DBNull.Value ? null : e.NewValue;
             if (updateDisplay) UpdateDisplay();
             if (!updating)
