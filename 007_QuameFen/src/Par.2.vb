@@ -76,11 +76,13 @@ Partial Public Class Par
         ΕπιλογεςΓιαΕπιταγηBindingSource.Current("visible") = True
 
         ΕπιλογεςΓιαΕπιταγηBindingSource.AddNew()
+        ΕπιλογεςΓιαΕπιταγηBindingSource.Position = ΕπιλογεςΓιαΕπιταγηBindingSource.Count - 1 ' Mono's BindingSource.AddNew leaves Position on the row before.
         ΕπιλογεςΓιαΕπιταγηBindingSource.Current("id") = 1
         ΕπιλογεςΓιαΕπιταγηBindingSource.Current("description") = "Μεταβολή"
         ΕπιλογεςΓιαΕπιταγηBindingSource.Current("visible") = True
 
         ΕπιλογεςΓιαΕπιταγηBindingSource.AddNew()
+        ΕπιλογεςΓιαΕπιταγηBindingSource.Position = ΕπιλογεςΓιαΕπιταγηBindingSource.Count - 1
         ΕπιλογεςΓιαΕπιταγηBindingSource.Current("id") = 2
         ΕπιλογεςΓιαΕπιταγηBindingSource.Current("description") = "Επιλογή αξιογράφων από λίστα διαθεσίμων"
         ΕπιλογεςΓιαΕπιταγηBindingSource.Current("visible") = True

@@ -319,8 +319,8 @@ Partial Class Par
         '
         'ΧρήματαΚινήσειςBindingSource
         '
-        Me.ΧρήματαΚινήσειςBindingSource.DataMember = "Παραστατικά_ΧρήματαΚινήσεις"
         Me.ΧρήματαΚινήσειςBindingSource.DataSource = Me.ΠαραστατικάBindingSource
+        Me.ΧρήματαΚινήσειςBindingSource.DataMember = "Παραστατικά_ΧρήματαΚινήσεις"
         '
         'GridView1
         '
