@@ -111,7 +111,7 @@ namespace DevExpress.SolriNex.StructuralParser {
     public virtual bool Is(ISourceTreeResolver resolver, string fullTypeName) {
       if (resolver == null)
         return false;
-      IExpression resolvedExpression = resolver.ResolveExpression(this);
+      IElement resolvedExpression = resolver.ResolveExpression(this);
       ITypeElement resolvedType = resolvedExpression as ITypeElement;
       if (resolvedType == null)
         return false;

@@ -7,7 +7,6 @@ namespace DevExpress.SolriNex.StructuralParser.ASPxParser.Files { }
 namespace DevExpress.SolriNex.StructuralParser.CodeStyle.Formatting { }
 namespace DevExpress.SolriNex.StructuralParser.Patterns { }
 namespace DevExpress.SolriNex.StructuralParser.LanguageSpecific.XamlStructure { }
-namespace DevExpress.SolriNex.StructuralParser.CSharp { }
 namespace DevExpress.SolriNex.Text { }
 namespace DevExpress.SolriNex.VSViewParsers { }
 namespace DevExpress.ZenmeRix.Controls.Utils { }

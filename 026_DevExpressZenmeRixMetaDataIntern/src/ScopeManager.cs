@@ -73,6 +73,20 @@ namespace DevExpress.ZenmeRix.MetaData {
 				options |= ScopeOptions.SkipInstructionArgumentsParsing;
 			return GetKey(scope.Location, options);
 		}
+		/// <summary>
+		/// Closes every open scope and forgets it (the structural parser calls it when a parse ends, to release what
+		/// the parse read); a later request opens the file again.
+		/// </summary>
+		public static void ClearAll() {
+			List<MetaDataScope> scopes;
+			lock (_Lock) {
+				scopes = new List<MetaDataScope>(_Scopes.Values);
+				_Scopes.Clear();
+				_LoadedScopes.Clear();
+			}
+			foreach (MetaDataScope scope in scopes)
+				scope.Close(true);
+		}
 		internal static void OnScopeOpened(MetaDataScope scope) {
 			lock (_Lock) {
 				if (!string.IsNullOrEmpty(scope.Location))

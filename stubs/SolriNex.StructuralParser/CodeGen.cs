@@ -123,10 +123,12 @@ namespace DevExpress.SolriNex.StructuralParser {
 				}
 				case Method method: {
 					if (method.Parent is Property || method.Parent is Event) {
+						// an accessor read from an assembly is named as its method (get_Level): its keyword is its kind
+						string accessor = method is Get ? "get" : method is Set ? "set" : method is EventAdd ? "add" : method is EventRemove ? "remove" : method.Name;
 						if (method.NodeCount == 0 && ((Member)method.Parent).IsAbstract)
-							Line(method.Name + ";");
+							Line(accessor + ";");
 						else {
-							Line(method.Name);
+							Line(accessor);
 							Block(method);
 						}
 						return;

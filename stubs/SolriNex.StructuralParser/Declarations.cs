@@ -131,6 +131,25 @@ namespace DevExpress.SolriNex.StructuralParser {
 		}
 		ITypeParameterCollection IGenericElement.TypeParameters { get { return new ElementCollection<ITypeParameter>(TypeParameters); } }
 		IGenericElement IGenericElement.GenericTemplate { get { return null; } }
+		void ITypeElementModifier.SetPrimaryAncestor(ITypeReferenceExpression type) { PrimaryAncestorType = type as TypeReferenceExpression; }
+		void ITypeElementModifier.AddSecondaryAncestor(ITypeReferenceExpression type) { AddSecondaryAncestor(type as TypeReferenceExpression); }
+		void ITypeElementModifier.AddMember(IMemberElement member) { AddMember(member as LanguageElement); }
+		void ITypeElementModifier.RemoveMember(IMemberElement member) { RemoveNode(member as LanguageElement); }
+	}
+	/// <summary>A Basic module (a class whose members are all shared).</summary>
+	[Serializable]
+	public class Module : TypeDeclaration, IModuleElement {
+		public Module() : base(LanguageElementType.Module, string.Empty) { }
+		public Module(string name) : base(LanguageElementType.Module, name) { }
+	}
+	/// <summary>A member of an enumeration, with its value.</summary>
+	[Serializable]
+	public class EnumElement : Member, IEnumElement {
+		public EnumElement() : base(LanguageElementType.EnumElement, string.Empty) { }
+		public EnumElement(string name, Expression value) : base(LanguageElementType.EnumElement, name) {
+			if (value != null) AddDetailNode(value);
+		}
+		public Expression ValueExpression { get { return DetailNodeCount > 0 ? DetailNodes[0] as Expression : null; } }
 	}
 	[Serializable]
 	public class Class : TypeDeclaration, IClassElement {
@@ -215,7 +234,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 	}
 
 	[Serializable]
-	public class TypeParameter : TypeDeclaration, ITypeParameter {
+	public class TypeParameter : TypeDeclaration, ITypeParameter, ITypeParameterModifier {
 		public TypeParameter() : base(LanguageElementType.TypeParameter, string.Empty) { }
 		public TypeParameter(string name) : base(LanguageElementType.TypeParameter, name) { }
 		public TypeParameterDirection Direction { get; set; }
@@ -235,6 +254,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 		}
 		public override string FullName { get { return Name; } }
 		ITypeParameterConstraintCollection ITypeParameter.Constraints { get { return new ElementCollection<ITypeParameterConstraint>(Constraints); } }
+		void ITypeParameterModifier.SetDirection(TypeParameterDirection direction) { Direction = direction; }
+		void ITypeParameterModifier.AddConstraint(ITypeParameterConstraint constraint) { AddConstraint(constraint as TypeParameterConstraint); }
 	}
 	[Serializable]
 	public class TypeParameterConstraint : CodeElement, ITypeParameterConstraint {
@@ -254,7 +275,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 
 	/// <summary>A member with a parameter list (detail nodes).</summary>
 	[Serializable]
-	public class MemberWithParameters : Member {
+	public class MemberWithParameters : Member, IWithParametersModifier {
 		public MemberWithParameters() { }
 		public MemberWithParameters(LanguageElementType elementType, string name) : base(elementType, name) { }
 		/// <summary>The parameters (detail nodes), in order; adding to the collection adds a parameter.</summary>
@@ -295,17 +316,28 @@ namespace DevExpress.SolriNex.StructuralParser {
 				RemoveDetailNode(parameter);
 		}
 		IParameterElementCollection ParametersOfElement { get { return Parameters; } }
+		void IWithParametersModifier.AddParameter(IParameterElement parameter) { AddParameter(parameter as Param); }
+		void IWithParametersModifier.RemoveParameter(IParameterElement parameter) { RemoveParameter(parameter as Param); }
+		void IWithParametersModifier.InsertParameter(int index, IParameterElement parameter) { InsertParameter(index, parameter as Param); }
 	}
 
 	[Serializable]
-	public class Method : MemberWithParameters, IMethodElement {
+	public class Method : MemberWithParameters, IMethodElement, IMethodElementModifier {
 		public Method() : base(LanguageElementType.Method, string.Empty) { }
 		public Method(string name) : base(LanguageElementType.Method, name) { }
 		public Method(string memberType, string name) : base(LanguageElementType.Method, name) { MemberType = memberType; }
 		public MethodTypeEnum MethodType { get; set; }
 		public bool IsConstructor { get { return MethodType == MethodTypeEnum.Constructor; } }
 		public bool IsDestructor { get { return MethodType == MethodTypeEnum.Destructor; } }
-		public bool IsClassOperator { get { return MethodType == MethodTypeEnum.Operator; } }
+		bool _IsClassOperator;
+		public bool IsClassOperator { get { return MethodType == MethodTypeEnum.Operator || _IsClassOperator; } }
+		public bool IsImplicitCast { get; set; }
+		public bool IsExplicitCast { get; set; }
+		/// <summary>The operator a class operator method overloads (op_Addition: +).</summary>
+		public OperatorType OverloadsOperator { get; set; }
+		void IMethodElementModifier.SetIsClassOperator(bool value) { _IsClassOperator = value; }
+		void IMethodElementModifier.SetIsImplicitCast(bool value) { IsImplicitCast = value; }
+		void IMethodElementModifier.SetIsExplicitCast(bool value) { IsExplicitCast = value; }
 		public bool IsExtensionMethod() { return ParameterCount > 0 && GetParameter(0).IsExtensionParam; }
 		public bool HasYieldStatements {
 			get {
@@ -343,6 +375,10 @@ namespace DevExpress.SolriNex.StructuralParser {
 			Method method = source as Method;
 			if (method == null) return;
 			MethodType = method.MethodType;
+			_IsClassOperator = method._IsClassOperator;
+			IsImplicitCast = method.IsImplicitCast;
+			IsExplicitCast = method.IsExplicitCast;
+			OverloadsOperator = method.OverloadsOperator;
 		}
 		IParameterElementCollection IWithParameters.Parameters { get { return Parameters; } }
 		ITypeParameterCollection IGenericElement.TypeParameters { get { return new ElementCollection<ITypeParameter>(TypeParameters); } }
@@ -351,7 +387,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 	}
 
 	[Serializable]
-	public class Property : MemberWithParameters, IPropertyElement {
+	public class Property : MemberWithParameters, IPropertyElement, IPropertyElementModifier {
 		public Property() : base(LanguageElementType.Property, string.Empty) { }
 		public Property(string name) : base(LanguageElementType.Property, name) { }
 		public bool HasGetter { get { return FindAccessor("get") != null; } }
@@ -384,20 +420,34 @@ namespace DevExpress.SolriNex.StructuralParser {
 		IParameterElementCollection IWithParameters.Parameters { get { return Parameters; } }
 		IMethodElement IPropertyElement.Getter { get { return Getter; } }
 		IMethodElement IPropertyElement.Setter { get { return Setter; } }
+		void IPropertyElementModifier.SetGetMethod(IMethodElement method) { Getter = SetAccessor(Getter, method as Method); }
+		void IPropertyElementModifier.SetSetMethod(IMethodElement method) { Setter = SetAccessor(Setter, method as Method); }
+		Method SetAccessor(Method old, Method accessor) {
+			if (old != null) RemoveNode(old);
+			if (accessor != null) AddNode(accessor);
+			return accessor;
+		}
 	}
 
 	[Serializable]
-	public class Event : Member, IEventElement {
+	public class Event : Member, IEventElement, IEventElementModifier {
 		public Event() : base(LanguageElementType.Event, string.Empty) { }
 		public Event(string name) : base(LanguageElementType.Event, name) { }
 		public Method AddMethod { get; set; }
 		public Method RemoveMethod { get; set; }
 		IMethodElement IEventElement.AddMethod { get { return AddMethod; } }
 		IMethodElement IEventElement.RemoveMethod { get { return RemoveMethod; } }
+		void IEventElementModifier.SetAddMethod(IMethodElement method) { AddMethod = SetAccessor(AddMethod, method as Method); }
+		void IEventElementModifier.SetRemoveMethod(IMethodElement method) { RemoveMethod = SetAccessor(RemoveMethod, method as Method); }
+		Method SetAccessor(Method old, Method accessor) {
+			if (old != null) RemoveNode(old);
+			if (accessor != null) AddNode(accessor);
+			return accessor;
+		}
 	}
 
 	[Serializable]
-	public class BaseVariable : Member, IBaseVariable, ILocalDeclaration {
+	public class BaseVariable : Member, IVariableElement, ILocalDeclaration {
 		public BaseVariable() : base(LanguageElementType.Variable, string.Empty) { }
 		public BaseVariable(LanguageElementType elementType, string name) : base(elementType, name) { }
 		public bool IsImplicitlyTyped { get; set; }
@@ -431,11 +481,11 @@ namespace DevExpress.SolriNex.StructuralParser {
 			if (variable == null) return;
 			IsImplicitlyTyped = variable.IsImplicitlyTyped;
 		}
-		IExpression IBaseVariable.Expression { get { return Expression; } }
+		IExpression IVariableElement.Expression { get { return Expression; } }
 		ITypeReferenceExpression IHasType.Type { get { return MemberTypeReference; } }
 	}
 	[Serializable]
-	public class Variable : InitializedValue, ILocalDeclaration, IVariableDeclarationStatement {
+	public class Variable : InitializedValue, ILocalDeclaration, IVariableDeclarationStatement, IFieldElement {
 		Variable _PreviousVariable;
 		Variable _NextVariable;
 		/// <summary>The variables declared together with this one (int a, b;) are chained.</summary>
@@ -450,6 +500,19 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public Variable(string name) : base(LanguageElementType.Variable, name) { }
 		public Variable(string type, string name) : base(LanguageElementType.Variable, name) { MemberType = type; }
 		protected Variable(LanguageElementType elementType, string name) : base(elementType, name) { }
+		/// <summary>A variable declared in a type (as the declarations read from an assembly) is a field.</summary>
+		bool IFieldElement.IsField { get { return Parent is TypeDeclaration; } }
+		bool IFieldElement.IsAspxTag { get { return IsAspxTag; } }
+	}
+	/// <summary>A constant, with its value.</summary>
+	[Serializable]
+	public class Const : Variable {
+		public Const() : base(LanguageElementType.Const, string.Empty) { IsConst = true; }
+		public Const(string name) : base(LanguageElementType.Const, name) { IsConst = true; }
+		public Expression Value {
+			get { return Expression; }
+			set { SetExpression(value); }
+		}
 	}
 	/// <summary>A variable that can hold an initial value.</summary>
 	[Serializable]
@@ -474,14 +537,24 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public Field(string name) : base(LanguageElementType.Field, name) { }
 	}
 	[Serializable]
-	public class Param : BaseVariable, IParameterElement, ILocalDeclaration {
+	public class Param : BaseVariable, IParameterElement, ILocalDeclaration, IParameterElementModifier {
 		public Param() : base(LanguageElementType.Param, string.Empty) { }
 		public Param(string name) : base(LanguageElementType.Param, name) { }
 		public Param(string type, string name) : base(LanguageElementType.Param, name) { MemberType = type; }
 		public bool IsArgList { get { return Name == "__arglist"; } }
 		public ArgumentDirection Direction { get; set; }
 		public bool IsParamArray { get { return Direction == ArgumentDirection.ParamArray; } }
-		public bool IsOptional { get { return DefaultValue != null; } }
+		bool _IsOptional;
+		public bool IsOptional {
+			get { return _IsOptional || DefaultValue != null; }
+			set { _IsOptional = value; }
+		}
+		public Expression DefaultValueExpression {
+			get { return DefaultValue; }
+			set { SetExpression(value); }
+		}
+		void IParameterElementModifier.SetType(ITypeReferenceExpression type) { MemberTypeReference = type as TypeReferenceExpression; }
+		void IParameterElementModifier.SetDirection(ArgumentDirection direction) { Direction = direction; }
 		public bool IsExtensionParam { get; set; }
 		public bool IsOutParam { get { return Direction == ArgumentDirection.Out; } }
 		public override bool IsImplicit { get { return MemberTypeReference == null; } }
@@ -492,6 +565,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 			if (parameter == null) return;
 			Direction = parameter.Direction;
 			IsExtensionParam = parameter.IsExtensionParam;
+			_IsOptional = parameter._IsOptional;
 		}
 		IExpression IParameterElement.DefaultValue { get { return DefaultValue; } }
 	}
@@ -538,11 +612,33 @@ namespace DevExpress.SolriNex.StructuralParser {
 						yield return (Expression)node;
 			}
 		}
-		ITypeReferenceExpression IAttributeElement.Type { get { return new TypeReferenceExpression(Name); } }
 		IExpressionCollection IWithArguments.Args { get { return new ElementCollection<IExpression>(new List<Expression>(Arguments)); } }
+		Expression _Qualifier;
+		/// <summary>What the attribute's name is qualified by (System.Runtime.InteropServices for DllImport), or null.</summary>
+		public Expression Qualifier {
+			get { return _Qualifier; }
+			set {
+				_Qualifier = value;
+				if (value != null) value.Parent = this;
+			}
+		}
+		public override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
+			base.CloneDataFrom(source, options);
+			Attribute attribute = source as Attribute;
+			if (attribute == null) return;
+			TargetType = attribute.TargetType;
+			if (attribute.Qualifier != null) Qualifier = (Expression)attribute.Qualifier.Clone(options);
+		}
+		IExpression IWithSource.Source { get { return Qualifier; } }
+		void IWithArgumentsModifier.AddArgument(IExpression argument) { AddDetailNode(argument as Expression); }
+		void IWithArgumentsModifier.InsertArgument(int index, IExpression argument) {
+			if (argument is Expression) DetailNodes.Insert(Math.Min(index, DetailNodeCount), argument);
+		}
+		void IWithArgumentsModifier.RemoveArgument(IExpression argument) { RemoveDetailNode(argument as Expression); }
 	}
 	[Serializable]
 	public class AttributeSection : CodeElement, IAttributeSectionElement {
 		public AttributeSection() : base(LanguageElementType.Attribute, string.Empty) { }
+		public void AddAttribute(Attribute attribute) { AddNode(attribute); }
 	}
 }

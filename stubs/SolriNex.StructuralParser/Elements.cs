@@ -47,7 +47,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 
 	/// <summary>A declaration with a visibility and modifiers.</summary>
 	[Serializable]
-	public class AccessSpecifiedElement : CodeElement, IMemberElement {
+	public class AccessSpecifiedElement : CodeElement, IMemberElement, IMemberElementModifier, IGenericElementModifier {
 		public AccessSpecifiedElement() { }
 		public AccessSpecifiedElement(LanguageElementType elementType, string name) : base(elementType, name) { }
 		public MemberVisibility Visibility { get; set; }
@@ -163,6 +163,18 @@ namespace DevExpress.SolriNex.StructuralParser {
 		}
 		ITypeReferenceExpression IMemberElement.MemberTypeReference { get { return MemberTypeReference; } }
 		IAttributeElementCollection IHasAttributes.Attributes { get { return new ElementCollection<IAttributeElement>(Attributes); } }
+		void IHasAttributesModifier.AddAttribute(IAttributeElement attribute) { AddAttribute(attribute as Attribute); }
+		void IHasAttributesModifier.RemoveAttribute(IAttributeElement attribute) { Attributes.Remove(attribute as Attribute); }
+		void IGenericElementModifier.AddTypeParameter(ITypeParameter typeParameter) { AddTypeParameter(typeParameter as TypeParameter); }
+		void IGenericElementModifier.InsertTypeParameter(int index, ITypeParameter typeParameter) {
+			if (!(typeParameter is TypeParameter)) return;
+			if (_GenericModifier == null)
+				SetGenericModifier(new GenericModifier());
+			_GenericModifier.InsertNode(Math.Min(index, _GenericModifier.NodeCount), (TypeParameter)typeParameter);
+		}
+		void IGenericElementModifier.RemoveTypeParameter(ITypeParameter typeParameter) {
+			if (_GenericModifier != null) _GenericModifier.RemoveNode(typeParameter as TypeParameter);
+		}
 	}
 	[Serializable]
 	public class Member : AccessSpecifiedElement {

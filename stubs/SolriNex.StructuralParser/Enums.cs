@@ -187,7 +187,6 @@ namespace DevExpress.SolriNex.StructuralParser {
 		Unknown, None, Private, Protected, Internal, ProtectedInternal, ProtectedOrInternal = ProtectedInternal, ProtectedAssembly,
 		ProtectedPublic, Public, Local
 	}
-	public enum Visibility { Private, Protected, Internal, ProtectedOrInternal, Public }
 	public enum ArgumentDirection { None, Normal = None, In, Out, Ref, InOut, ParamArray, Params = ParamArray }
 	public enum AttributeTargetType { Unspecified, Assembly, Module, Type, Method, Field, Property, Event, Param, Return }
 	public enum TypeReferenceType { None, Normal = None, Array, Pointer, Nullable }
@@ -196,7 +195,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 	[Flags]
 	public enum ParsingMode { None = 0, BindComments = 1, SaveUserFormat = 2 }
 	public enum SourceFileBuildAction { None, Build, Compile = Build, Content, EmbeddedResource, Page }
-	public enum CollectionType { Element, Collection }
+	/// <summary>The kind of a collection in the binary form of compact elements.</summary>
+	public enum CollectionType { Element, Collection, Expression, TypeReferenceExpression, Member, TypeParameter, TypeParameterConstraint, Parameter, Attribute }
 	public enum CssSelectorType { None, Element, Class, ClassName = Class, Hash, Id = Hash, Attribute, PseudoClass, Universal }
 	public enum CssStyleFindingMode { ByClassName, ById }
 	public static class ParserLanguage {

@@ -99,7 +99,6 @@ namespace DevExpress.SolriNex.StructuralParser {
 			}
 			return copy;
 		}
-		IExpression IExpression.Clone() { return Clone(); }
 		public bool IsIdenticalTo(IExpression expression) { return base.IsIdenticalTo(expression); }
 		protected Expression Operand(int index) {
 			return index < DetailNodeCount ? DetailNodes[index] as Expression : null;
@@ -138,7 +137,16 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public override string FullName {
 			get { return Qualifier == null ? Name : Qualifier.FullName + "." + Name; }
 		}
-		public TypeReferenceExpressionCollection TypeArguments { get; } = new TypeReferenceExpressionCollection();
+		TypeReferenceExpressionCollection _TypeArguments = new TypeReferenceExpressionCollection();
+		public TypeReferenceExpressionCollection TypeArguments {
+			get { return _TypeArguments; }
+			set {
+				_TypeArguments = new TypeReferenceExpressionCollection();
+				if (value != null)
+					foreach (TypeReferenceExpression argument in value)
+						AddTypeArgument(argument);
+			}
+		}
 		public bool IsGeneric { get { return TypeArguments.Count > 0; } }
 		public void AddTypeArgument(TypeReferenceExpression argument) {
 			if (argument == null) return;
@@ -164,6 +172,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public ElementReferenceExpression(string name, SourceRange range) : this(name) { SetRange(range); }
 		protected ElementReferenceExpression(LanguageElementType elementType, string name) : base(elementType, name) { }
 		ITypeReferenceExpressionCollection IGenericExpression.TypeArguments { get { return new ElementCollection<ITypeReferenceExpression>(TypeArguments); } }
+		public int TypeArity { get { return TypeArguments.Count; } }
+		public bool IsModified { get { return false; } }
 	}
 	[Serializable]
 	public class QualifiedElementReference : ElementReferenceExpression, IQualifiedElementReferenceExpression {
@@ -255,6 +265,13 @@ namespace DevExpress.SolriNex.StructuralParser {
 		ITypeReferenceExpression ITypeReferenceExpression.GetElementType() { return GetElementType(); }
 		public bool HasElementType { get { return TypeReferenceType != TypeReferenceType.Normal; } }
 		public int TypeArity { get { return TypeArguments.Count; } }
+		public bool Is(string fullTypeName) { return Is(ParserServicesLink.Resolver, fullTypeName); }
+		public bool Is(ITypeElement type) { return type != null && Is(type.FullName); }
+		public bool Is(Type type) { return type != null && Is(type.FullName); }
+		public bool Is(ISourceTreeResolver resolver, string fullTypeName) {
+			ITypeElement type = resolver == null ? null : resolver.ResolveType(this) as ITypeElement;
+			return type != null ? type.Is(resolver, fullTypeName) : FullName == fullTypeName;
+		}
 		bool ITypeReferenceExpression.IsConst { get { return false; } }
 		bool ITypeReferenceExpression.IsVolatile { get { return false; } }
 		bool ITypeReferenceExpression.IsManaged { get { return false; } }

@@ -33,6 +33,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		bool IsIdenticalTo(IElement element);
 		LanguageElement ToLanguageElement();
 		IElement Clone();
+		IElement Clone(ElementCloneOptions options);
 		IElement NextSibling { get; }
 		IElement PreviousSibling { get; }
 		IElement FindChildByName(string name);
@@ -97,10 +98,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		bool SkipChildren(IElement element);
 	}
 
-	public interface IExpression : IElement {
-		IExpression Clone();
-		bool IsIdenticalTo(IExpression expression);
-	}
+	public interface IExpression : IElement { }
 	public interface IStatement : IElement { }
 	public interface IHasType : IElement {
 		ITypeReferenceExpression Type { get; }
@@ -137,7 +135,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		string MemberType { get; }
 		string Signature { get; }
 	}
-	public interface ITypeElement : IMemberElement, IGenericElement {
+	public interface ITypeElement : IMemberElement, IGenericElement, ITypeElementModifier {
 		ITypeReferenceExpressionCollection SecondaryAncestors { get; }
 		IMemberElementCollection Members { get; }
 		bool IsTypeParameter { get; }
@@ -153,8 +151,9 @@ namespace DevExpress.SolriNex.StructuralParser {
 	public interface IClassElement : ITypeElement { }
 	public interface IStructElement : ITypeElement { }
 	public interface IInterfaceElement : ITypeElement { }
-	public interface IEnumElement : ITypeElement { }
-	public interface IEnumerationElement : IEnumElement { }
+	/// <summary>A member of an enumeration.</summary>
+	public interface IEnumElement : IMemberElement { }
+	public interface IEnumerationElement : ITypeElement { }
 	public interface IModuleElement : ITypeElement { }
 	public interface IUnionElement : IClassElement { }
 	public interface IRefClassElement : IClassElement { }
@@ -198,12 +197,14 @@ namespace DevExpress.SolriNex.StructuralParser {
 		IMethodElement AddMethod { get; }
 		IMethodElement RemoveMethod { get; }
 	}
-	public interface IBaseVariable : IMemberElement, IHasType {
+	public interface IBaseVariable : IHasType, IHasAttributes { }
+	/// <summary>A variable that is a declaration of its own (a field, a local): modifiers, a constant or inferred type, an initial value.</summary>
+	public interface IVariableElement : IBaseVariable, IMemberElement {
 		bool IsConst { get; }
 		bool IsImplicitlyTyped { get; }
 		IExpression Expression { get; }
 	}
-	public interface IFieldElement : IBaseVariable {
+	public interface IFieldElement : IVariableElement {
 		bool IsLocal { get; }
 		/// <summary>A field of a type (not a markup tag standing as a field).</summary>
 		bool IsField { get; }
@@ -234,8 +235,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 	public interface IArrayTypeElement : ITypeElement { }
 	/// <summary>An attribute of a markup tag.</summary>
 	public interface IHtmlAttribute : IElement { }
-	public interface IAttributeElement : IWithArguments {
-		ITypeReferenceExpression Type { get; }
+	public interface IAttributeElement : IWithArguments, IWithSource, IWithArgumentsModifier {
 		AttributeTargetType TargetType { get; }
 	}
 	public interface IArrayNameModifier : IElement {
@@ -249,7 +249,10 @@ namespace DevExpress.SolriNex.StructuralParser {
 		IExpression NameQualifier { get; }
 		bool IsMulOperator { get; }
 	}
-	public interface IElementReferenceExpression : IReferenceExpression { }
+	public interface IElementReferenceExpression : IReferenceExpression, IGenericExpression {
+		/// <summary>Written with a modifier that changes what it stands for (a Basic reference with a type character).</summary>
+		bool IsModified { get; }
+	}
 	public interface IQualifiedElementReferenceExpression : IElementReferenceExpression { }
 	public interface IMethodReferenceExpression : IReferenceExpression { }
 	public interface ITypeReferenceExpression : IReferenceExpression {
@@ -267,9 +270,16 @@ namespace DevExpress.SolriNex.StructuralParser {
 		int TypeArity { get; }
 		bool HasElementType { get; }
 		ITypeReferenceExpression GetElementType();
+		/// <summary>Whether the type referred to is the named type or derives from it.</summary>
+		bool Is(string fullTypeName);
+		bool Is(ITypeElement type);
+		bool Is(Type type);
+		bool Is(ISourceTreeResolver resolver, string fullTypeName);
 	}
 	public interface IGenericExpression : IExpression {
 		ITypeReferenceExpressionCollection TypeArguments { get; }
+		bool IsGeneric { get; }
+		int TypeArity { get; }
 	}
 	public interface IPrimitiveExpression : IExpression {
 		PrimitiveType PrimitiveType { get; }
@@ -326,7 +336,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 	public interface IAnonymousConstructorExpression : IAnonymousMethodExpression { }
 
 	// statements
-	public interface IVariableDeclarationStatement : IStatement, IBaseVariable {
+	public interface IVariableDeclarationStatement : IStatement, IVariableElement {
 		bool IsLocal { get; }
 		/// <summary>Declared without a type (var x = ..., Dim x = ... with inference, or an implicit Basic variable).</summary>
 		bool IsImplicit { get; }
@@ -430,7 +440,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 	public interface IProjectSourceModelCache { }
 
 	// modifiers: the setters the compact elements and converters call
-	public interface ITypeElementModifier {
+	public interface ITypeElementModifier : IMemberElementModifier, IGenericElementModifier {
 		void SetPrimaryAncestor(ITypeReferenceExpression type);
 		void AddSecondaryAncestor(ITypeReferenceExpression type);
 		void AddMember(IMemberElement member);
@@ -446,11 +456,46 @@ namespace DevExpress.SolriNex.StructuralParser {
 		void RemoveParameter(IParameterElement parameter);
 		void InsertParameter(int index, IParameterElement parameter);
 	}
-	public interface IHasAttributesModifier { }
-	public interface IMemberElementModifier { }
-	public interface IParameterElementModifier { }
-	public interface IWithArgumentsModifier { }
-	public interface ITypeParameterModifier { }
+	public interface IHasAttributesModifier {
+		void AddAttribute(IAttributeElement attribute);
+		void RemoveAttribute(IAttributeElement attribute);
+	}
+	public interface IMemberElementModifier : IHasAttributesModifier {
+		void SetVisibility(MemberVisibility visibility);
+		void SetIsStatic(bool value);
+		void SetIsAbstract(bool value);
+		void SetIsVirtual(bool value);
+		void SetIsOverride(bool value);
+		void SetIsSealed(bool value);
+		void SetIsExtern(bool value);
+		void SetIsReadOnly(bool value);
+	}
+	public interface IMethodElementModifier : IMemberElementModifier, IGenericElementModifier, IWithParametersModifier {
+		void SetIsClassOperator(bool value);
+		void SetIsImplicitCast(bool value);
+		void SetIsExplicitCast(bool value);
+	}
+	public interface IPropertyElementModifier : IMemberElementModifier, IWithParametersModifier {
+		void SetGetMethod(IMethodElement method);
+		void SetSetMethod(IMethodElement method);
+	}
+	public interface IEventElementModifier : IMemberElementModifier {
+		void SetAddMethod(IMethodElement method);
+		void SetRemoveMethod(IMethodElement method);
+	}
+	public interface IParameterElementModifier : IHasAttributesModifier {
+		void SetType(ITypeReferenceExpression type);
+		void SetDirection(ArgumentDirection direction);
+	}
+	public interface IWithArgumentsModifier {
+		void AddArgument(IExpression argument);
+		void InsertArgument(int index, IExpression argument);
+		void RemoveArgument(IExpression argument);
+	}
+	public interface ITypeParameterModifier {
+		void SetDirection(TypeParameterDirection direction);
+		void AddConstraint(ITypeParameterConstraint constraint);
+	}
 }
 
 namespace DevExpress.SolriNex.StructuralParser {

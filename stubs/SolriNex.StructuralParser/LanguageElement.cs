@@ -339,6 +339,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 			return clone;
 		}
 		public new LanguageElement Clone() { return (LanguageElement)Clone(new ElementCloneOptions()); }
+		IElement IElement.Clone(ElementCloneOptions options) { return (IElement)Clone(options); }
 		/// <summary>Copies the data and clones the children of source below this element.</summary>
 		public override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
 			base.CloneDataFrom(source, options);
@@ -597,7 +598,9 @@ namespace DevExpress.SolriNex.StructuralParser {
 
 	/// <summary>A child list of an element; adding a node sets its parent.</summary>
 	[Serializable]
-	public class NodeList : ArrayList {
+	public class NodeList : ArrayList, ISerializableCollection {
+		/// <summary>The kind of the list in the binary form of compact elements.</summary>
+		public virtual CollectionType CollectionType { get { return CollectionType.Element; } }
 		public static readonly NodeList Empty = new NodeList();
 		/// <summary>A node list holding the collection's elements.</summary>
 		public static implicit operator NodeList(IElementCollection elements) {

@@ -108,6 +108,16 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public static AssemblyReferenceManager Instance { get { return _Instance; } }
 		public ISolutionElement ParentSolution { get { return _Solution; } }
 		public void SetParentSolution(ISolutionElement solution) { _Solution = solution; }
+		readonly Dictionary<string, int> _AssemblyModelCookies = new Dictionary<string, int>(StringComparer.OrdinalIgnoreCase);
+		/// <summary>The number that stands for an assembly's model in compact elements (one a name, from 1).</summary>
+		public int GetAssemblyModelCookie(string assemblyName) {
+			lock (_AssemblyModelCookies) {
+				int cookie;
+				if (!_AssemblyModelCookies.TryGetValue(assemblyName ?? string.Empty, out cookie))
+					_AssemblyModelCookies.Add(assemblyName ?? string.Empty, cookie = _AssemblyModelCookies.Count + 1);
+				return cookie;
+			}
+		}
 		public int Version { get; private set; }
 		public void Rebuild() { Version++; }
 		public void Clear() { Version = 0; }
@@ -209,7 +219,9 @@ namespace DevExpress.SolriNex.StructuralParser {
 	}
 
 	/// <summary>A string table shared by the compact elements.</summary>
-	public static class GlobalStringStorage {
+	public class GlobalStringStorage {
+		/// <summary>The string kept for value (one instance for equal strings).</summary>
+		public string InternString(string value) { return Get(value); }
 		static readonly Dictionary<string, string> _Strings = new Dictionary<string, string>();
 		public static string Get(string value) {
 			if (value == null) return null;
@@ -253,20 +265,6 @@ namespace DevExpress.SolriNex.Common {
 	/// <summary>Settings storage of a solution, a project or the add-in.</summary>
 	public interface IDecoupledStorage : IDisposable { }
 
-	/// <summary>The add-in's cache folder, for the structural parser only: stubs/SolriNex's ZenmeRixPaths lacks CacheStorageRoot (internal until it has it).</summary>
-	internal class ZenmeRixPaths {
-		static readonly ZenmeRixPaths _Instance = new ZenmeRixPaths();
-		public static ZenmeRixPaths GetInstance() { return _Instance; }
-		/// <summary>Where solution caches go; the ZENMERIX_CACHE variable points it elsewhere.</summary>
-		public string CacheStorageRoot {
-			get {
-				string root = Environment.GetEnvironmentVariable("ZENMERIX_CACHE");
-				if (string.IsNullOrEmpty(root))
-					root = Path.Combine(Path.GetTempPath(), "ZenmeRix", "Cache");
-				return root;
-			}
-		}
-	}
 }
 
 namespace DevExpress.SolriNex.Text {
@@ -278,17 +276,6 @@ namespace DevExpress.SolriNex.Text {
 		}
 		public string Text { get; private set; }
 		public int Start { get; private set; }
-	}
-}
-
-namespace DevExpress.ZenmeRix.MetaData {
-	/// <summary>For the structural parser only: 026's ScopeManager lacks ClearAll (internal until it has it).</summary>
-	internal static class ScopeManager {
-		public static event EventHandler Cleared;
-		public static void ClearAll() {
-			if (Cleared != null)
-				Cleared(null, EventArgs.Empty);
-		}
 	}
 }
 
@@ -340,13 +327,23 @@ namespace DevExpress.SolriNex.StructuralParser {
 	}
 
 	[Serializable]
-	public class TypeReferenceExpressionCollection : List<TypeReferenceExpression>, ITypeReferenceExpressionCollection {
-		public new void Add(TypeReferenceExpression type) { base.Add(type); }
+	public class TypeReferenceExpressionCollection : NodeList, ITypeReferenceExpressionCollection, IEnumerable<TypeReferenceExpression> {
+		public void Add(TypeReferenceExpression type) { base.Add(type); }
 		public void Add(IElement type) { base.Add((TypeReferenceExpression)type); }
+		public new TypeReferenceExpression this[int index] {
+			get { return (TypeReferenceExpression)base[index]; }
+			set { base[index] = value; }
+		}
 		ITypeReferenceExpression ITypeReferenceExpressionCollection.this[int index] { get { return this[index]; } }
+		IEnumerator<TypeReferenceExpression> IEnumerable<TypeReferenceExpression>.GetEnumerator() {
+			foreach (object type in (IEnumerable)this)
+				yield return (TypeReferenceExpression)type;
+		}
 	}
 	[Serializable]
-	public class TypeParameterCollection : NodeList { }
+	public class TypeParameterCollection : NodeList, ITypeParameterCollection {
+		ITypeParameter ITypeParameterCollection.this[int index] { get { return (ITypeParameter)this[index]; } }
+	}
 	/// <summary>Elements generated together (a declaration with its dependencies), as the nodes of one container.</summary>
 	[Serializable]
 	public class ElementList : LanguageElement {

@@ -41,7 +41,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public static bool IsMethod(IElement element) { return element is IMethodElement && !(element.Parent is IPropertyElement || element.Parent is IEventElement); }
 		public static bool IsProperty(IElement element) { return element is IPropertyElement; }
 		public static bool IsEvent(IElement element) { return element is IEventElement || element != null && element.ElementType == LanguageElementType.Event; }
-		public static bool IsField(IElement element) { return element is IFieldElement; }
+		public static bool IsField(IElement element) { return element is IFieldElement && ((IFieldElement)element).IsField; }
 		public static bool IsLocal(IElement element) { return element is ILocalDeclaration && !(element is IParameterElement); }
 		public static bool IsMember(IElement element) {
 			return element is IMemberElement && !(element is ILocalDeclaration) && !(element.Parent is IPropertyElement || element.Parent is IEventElement);
@@ -123,7 +123,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 				foreach (IElement sibling in scope.AllChildren) {
 					if (sibling == child)
 						break;
-					if (sibling is IBaseVariable && sibling.Name == name && !(sibling is IFieldElement))
+					if (sibling is IBaseVariable && sibling.Name == name && !ElementFilters.IsField(sibling))
 						return sibling;
 				}
 				IWithParameters withParameters = scope as IWithParameters;

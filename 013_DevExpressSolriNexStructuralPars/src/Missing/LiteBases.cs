@@ -12,7 +12,6 @@ namespace DevExpress.SolriNex.StructuralParser {
 	public abstract class LiteExpression : LiteSolidElement, IExpression {
 		protected LiteExpression() { }
 		protected LiteExpression(string name) : base(name) { }
-		IExpression IExpression.Clone() { return (IExpression)Clone(); }
 		/// <summary>This expression's own part of a dotted signature: its name, with type arguments where it has them.</summary>
 		public virtual string GetSignaturePart() { return Name; }
 		public bool IsIdenticalTo(IExpression expression) { return IsIdenticalTo((IElement)expression); }
@@ -50,6 +49,17 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public bool IsPartial { get { return _IsPartial; } set { _IsPartial = value; } }
 		bool Get(int bit) { return LiteElementHelper.BitIsSet(_Modifiers, bit); }
 		void Set(int bit, bool value) { LiteElementHelper.ChangeBit(ref _Modifiers, bit, value); }
+		void IMemberElementModifier.SetVisibility(MemberVisibility visibility) { Visibility = visibility; }
+		void IMemberElementModifier.SetIsStatic(bool value) { IsStatic = value; }
+		void IMemberElementModifier.SetIsAbstract(bool value) { IsAbstract = value; }
+		void IMemberElementModifier.SetIsVirtual(bool value) { IsVirtual = value; }
+		void IMemberElementModifier.SetIsOverride(bool value) { IsOverride = value; }
+		void IMemberElementModifier.SetIsSealed(bool value) { IsSealed = value; }
+		void IMemberElementModifier.SetIsExtern(bool value) { IsExtern = value; }
+		void IMemberElementModifier.SetIsReadOnly(bool value) { IsReadOnly = value; }
+		/// <summary>Compact elements from source keep no attributes.</summary>
+		void IHasAttributesModifier.AddAttribute(IAttributeElement attribute) { }
+		void IHasAttributesModifier.RemoveAttribute(IAttributeElement attribute) { }
 
 		public IAttributeElementCollection Attributes { get { return EmptyLiteElements.EmptyIAttributeElementCollection; } }
 		public ITypeReferenceExpression MemberTypeReference {
@@ -475,22 +485,38 @@ namespace DevExpress.SolriNex.StructuralParser {
 	/// <summary>A type's members (a node list: the type's member and nested-type lists are written and read as node lists).</summary>
 	[Serializable]
 	public class LiteMemberElementCollection : NodeList, IMemberElementCollection, ISerializableCollection {
-		public CollectionType CollectionType { get { return CollectionType.Element; } }
+		public override CollectionType CollectionType { get { return CollectionType.Member; } }
 		IMemberElement IMemberElementCollection.this[int index] { get { return (IMemberElement)this[index]; } }
 	}
 	[Serializable]
-	public class LiteTypeParameterCollection : List<ITypeParameter>, ITypeParameterCollection, ISerializableCollection {
-		public CollectionType CollectionType { get { return CollectionType.Element; } }
+	public class LiteTypeParameterCollection : NodeList, ITypeParameterCollection, IEnumerable<ITypeParameter> {
+		public override CollectionType CollectionType { get { return CollectionType.TypeParameter; } }
+		public new ITypeParameter this[int index] {
+			get { return (ITypeParameter)base[index]; }
+			set { base[index] = value; }
+		}
+		IEnumerator<ITypeParameter> IEnumerable<ITypeParameter>.GetEnumerator() {
+			foreach (object type in (IEnumerable)this)
+				yield return (ITypeParameter)type;
+		}
 	}
 	[Serializable]
 	public class LiteTypeParameterConstraintCollection : List<ITypeParameterConstraint>, ITypeParameterConstraintCollection, ISerializableCollection {
-		public CollectionType CollectionType { get { return CollectionType.Element; } }
+		public CollectionType CollectionType { get { return CollectionType.TypeParameterConstraint; } }
 	}
 	[Serializable]
-	internal class LiteParameterElementCollection : List<IParameterElement>, IParameterElementCollection, ISerializableCollection {
-		public CollectionType CollectionType { get { return CollectionType.Element; } }
-		public int IndexOf(IElement element) { return base.IndexOf(element as IParameterElement); }
-		public bool Contains(IElement element) { return base.Contains(element as IParameterElement); }
+	internal class LiteParameterElementCollection : NodeList, IParameterElementCollection, IEnumerable<IParameterElement> {
+		public override CollectionType CollectionType { get { return CollectionType.Parameter; } }
+		public new IParameterElement this[int index] {
+			get { return (IParameterElement)base[index]; }
+			set { base[index] = value; }
+		}
+		public int IndexOf(IElement element) { return base.IndexOf(element); }
+		public bool Contains(IElement element) { return base.Contains(element); }
+		IEnumerator<IParameterElement> IEnumerable<IParameterElement>.GetEnumerator() {
+			foreach (object parameter in (IEnumerable)this)
+				yield return (IParameterElement)parameter;
+		}
 	}
 	[Serializable]
 	public class LiteTypeElementCollection : List<ITypeElement>, ITypeElementCollection, ISerializableCollection {

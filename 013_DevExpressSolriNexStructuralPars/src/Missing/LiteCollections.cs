@@ -19,12 +19,13 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public static readonly ITypeParameterCollection EmptyITypeParameterCollection = new LiteTypeParameterCollection();
 		public static readonly ITypeParameterConstraintCollection EmptyITypeParameterConstraintCollection = new LiteTypeParameterConstraintCollection();
 		public static readonly IExpressionCollection EmptyIExpressionCollection = new LiteExpressionCollection();
+		public static readonly ISourceFileCollection EmptyISourceFileCollection = new ElementCollection<ISourceFile>(new ArrayList());
 		public static readonly IAttributeElementCollection EmptyIAttributeElementCollection = new ElementCollection<IAttributeElement>(new ArrayList());
 	}
 }
 namespace DevExpress.SolriNex.StructuralParser {
 	public class LiteExpressionCollection : List<IExpression>, IExpressionCollection, ISerializableCollection {
-		public CollectionType CollectionType { get { return CollectionType.Element; } }
+		public CollectionType CollectionType { get { return CollectionType.Expression; } }
 		public LiteExpressionCollection() { }
 		public LiteExpressionCollection(IEnumerable<IExpression> expressions) : base(expressions) { }
 		public void AddRange(ITypeReferenceExpressionCollection types) {
@@ -37,9 +38,22 @@ namespace DevExpress.SolriNex.StructuralParser {
 }
 
 namespace DevExpress.SolriNex.StructuralParser {
-	public class LiteTypeReferenceExpressionCollection : List<ITypeReferenceExpression>, ITypeReferenceExpressionCollection, ISerializableCollection {
-		public CollectionType CollectionType { get { return CollectionType.Element; } }
+	/// <summary>Type references (a node list: the metadata converter builds type arguments as node lists).</summary>
+	[System.Serializable]
+	public class LiteTypeReferenceExpressionCollection : NodeList, ITypeReferenceExpressionCollection, IEnumerable<ITypeReferenceExpression> {
+		public override CollectionType CollectionType { get { return CollectionType.TypeReferenceExpression; } }
 		public LiteTypeReferenceExpressionCollection() { }
-		public LiteTypeReferenceExpressionCollection(IEnumerable<ITypeReferenceExpression> types) : base(types) { }
+		public LiteTypeReferenceExpressionCollection(IEnumerable<ITypeReferenceExpression> types) {
+			foreach (ITypeReferenceExpression type in types)
+				Add(type);
+		}
+		public new ITypeReferenceExpression this[int index] {
+			get { return (ITypeReferenceExpression)base[index]; }
+			set { base[index] = value; }
+		}
+		IEnumerator<ITypeReferenceExpression> IEnumerable<ITypeReferenceExpression>.GetEnumerator() {
+			foreach (object type in (IEnumerable)this)
+				yield return (ITypeReferenceExpression)type;
+		}
 	}
 }

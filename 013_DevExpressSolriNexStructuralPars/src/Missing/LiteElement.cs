@@ -177,6 +177,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		}
 		public LiteElement Clone() { return Clone(new ElementCloneOptions()); }
 		IElement IElement.Clone() { return Clone(); }
+		IElement IElement.Clone(ElementCloneOptions options) { return Clone(options); }
 		protected virtual void CloneDataFrom(LiteElement source, ElementCloneOptions options) {
 			if (source == null) return;
 			_Name = source._Name;
@@ -242,6 +243,15 @@ namespace DevExpress.SolriNex.StructuralParser {
 		}
 		public static void Write(BinaryWriter writer, ISerializableCollection elements) {
 			ICollection collection = elements as ICollection;
+			if (collection == null || collection.Count == 0) {
+				// no elements: none are read back (a metadata element's collection stays unset)
+				writer.Write(0);
+				return;
+			}
+			if (LiteMetaDataCollections.HoldsMetaDataElements(collection)) {
+				LiteMetaDataCollections.Write(writer, elements);
+				return;
+			}
 			writer.Write(collection == null ? -1 : collection.Count);
 			if (collection != null)
 				foreach (object element in collection)
@@ -255,7 +265,14 @@ namespace DevExpress.SolriNex.StructuralParser {
 			return element;
 		}
 		protected void ReadMemberElements<T>(ref T elements, BinaryReader reader) where T : class, ISerializableCollection, new() { ReadElements(ref elements, reader, FirstSourceFile); }
-		protected void ReadElements<T>(ref T elements, BinaryReader reader) where T : class, ISerializableCollection, new() { ReadElements(ref elements, reader, FirstSourceFile); }
+		protected virtual void ReadElements<T>(ref T elements, BinaryReader reader) where T : class, ISerializableCollection, new() { ReadElements(ref elements, reader, FirstSourceFile); }
+		/// <summary>The element with its kind and name before its data (as the metadata elements are read back).</summary>
+		public void Write(BinaryWriter writer) {
+			WriteElementType(this, writer);
+			writer.Write(Name ?? string.Empty);
+			WriteData(writer);
+		}
+		protected static string ReadElementName(BinaryReader reader) { return reader.ReadString(); }
 		/// <summary>Reads what Write(writer, collection) wrote: the count (-1 for none), then each element.</summary>
 		protected void ReadElements<T>(ref T elements, BinaryReader reader, ISourceFile file) where T : class, ISerializableCollection, new() {
 			int count = reader.ReadInt32();

@@ -208,7 +208,8 @@ namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication.Normaliz
 				if (variable is IParameterElement || NormalizationUtils.IsDetailDeclaration(variable))
 					continue;
 				IEnumerator<IElement> references = variablesCache.GetReferences(variable).GetEnumerator();
-				if (references.MoveNext() || !HasNoEffect(variable.Expression))
+				IVariableElement local = variable as IVariableElement;
+				if (references.MoveNext() || !HasNoEffect(local == null ? null : local.Expression))
 					continue;
 				variablesCache.RemoveDeclaration(variable, true);
 				NormalizationUtils.RemoveChildElement(variable);

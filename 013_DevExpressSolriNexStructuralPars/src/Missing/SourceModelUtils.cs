@@ -22,6 +22,11 @@ namespace DevExpress.SolriNex.StructuralParser {
 	}
 
 	public static class SourceModelUtils {
+		/// <summary>The name without its metadata arity marks (List`1 gives List, Dictionary`2.KeyCollection gives Dictionary.KeyCollection).</summary>
+		public static string RemoveSignaturePart(string name) {
+			if (string.IsNullOrEmpty(name) || name.IndexOf('`') < 0) return name;
+			return System.Text.RegularExpressions.Regex.Replace(name, "`[0-9]+", string.Empty);
+		}
 		/// <summary>The element type of an array, pointer or nullable type reference.</summary>
 		public static ITypeReferenceExpression GetInnerType(ITypeReferenceExpression type) { return type == null ? null : type.BaseType; }
 		/// <summary>Whether start's Basic file turns Option Explicit off (names may be used undeclared).</summary>
@@ -226,6 +231,68 @@ namespace DevExpress.SolriNex.StructuralParser {
 	}
 
 	public static class LiteModelUtils {
+		/// <summary>The namespace element of the full name among the collector's namespace trees, made (with its parents) when missing.</summary>
+		internal static LiteMetaDataNamespaceElement RequestMetaDataNamespace(LiteElementCollection collector, string fullName) {
+			string[] parts = string.IsNullOrEmpty(fullName) ? new[] { string.Empty } : fullName.Split('.');
+			LiteMetaDataNamespaceElement result = null;
+			foreach (string part in parts) {
+				IEnumerable children = result == null ? (IEnumerable)collector : result.Namespaces;
+				LiteMetaDataNamespaceElement found = null;
+				foreach (object child in children)
+					if (child is LiteMetaDataNamespaceElement && ((LiteMetaDataNamespaceElement)child).Name == part)
+						found = (LiteMetaDataNamespaceElement)child;
+				if (found == null) {
+					found = new LiteMetaDataNamespaceElement(part);
+					if (result == null)
+						collector.Add(found);
+					else
+						result.AddChild(found);
+				}
+				result = found;
+			}
+			return result;
+		}
+		/// <summary>The namespace element of the full name in the collector's namespace trees, or null.</summary>
+		static INamespaceElement FindNamespace(IEnumerable elements, string fullName) {
+			foreach (object element in elements) {
+				INamespaceElement space = element as INamespaceElement;
+				if (space == null)
+					continue;
+				if ((space.FullName ?? string.Empty) == (fullName ?? string.Empty))
+					return space;
+				INamespaceElement nested = FindNamespace(space.Namespaces, fullName);
+				if (nested != null)
+					return nested;
+			}
+			return null;
+		}
+		/// <summary>Puts a type built from metadata into its namespace among the collector's namespaces (the namespace must be there).</summary>
+		internal static void PlaceElementToCollector(IElementCollection collector, string nameSpace, LiteElement element) {
+			LiteElement space = FindNamespace(collector, nameSpace) as LiteElement;
+			if (space != null)
+				space.AddChild(element);
+		}
+		/// <summary>The type of the full name in the collector's namespaces (nested types included), or null.</summary>
+		internal static IElement FindElementByFullName(IElementCollection collector, string fullName, bool searchNestedTypes) {
+			foreach (IElement element in collector) {
+				IElement found = FindTypeByFullName(element, fullName, searchNestedTypes);
+				if (found != null)
+					return found;
+			}
+			return null;
+		}
+		static IElement FindTypeByFullName(IElement scope, string fullName, bool searchNestedTypes) {
+			if (scope is ITypeElement && scope.FullName == fullName)
+				return scope;
+			if (!(scope is INamespaceElement) && !(searchNestedTypes && scope is ITypeElement))
+				return null;
+			foreach (IElement child in scope.AllChildren) {
+				IElement found = FindTypeByFullName(child, fullName, searchNestedTypes);
+				if (found != null)
+					return found;
+			}
+			return null;
+		}
 		/// <summary>Whether the names match, compared as the first element's language does (case-insensitive in Basic).</summary>
 		public static bool NamesMatch(IElement first, IElement second) {
 			return NamesMatch(first, second, first == null || ParserServices.IsCaseSensitiveLanguage(first));

@@ -301,7 +301,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 			IAttributeElement attribute = assignment == null ? null : assignment.Parent as IAttributeElement;
 			if (attribute == null || assignment.LeftSide != expr)
 				return null;
-			ITypeElement type = (ResolveType(attribute.Type) ?? FindType(attribute, attribute.Name + "Attribute") ?? FindType(attribute, attribute.Name)) as ITypeElement;
+			ITypeElement type = (FindType(attribute, attribute.Name + "Attribute") ?? FindType(attribute, attribute.Name)) as ITypeElement;
 			return type == null ? null : FindMember(type, expr.Name, -1);
 		}
 		/// <summary>A variable declared by an enclosing using statement.</summary>
@@ -678,7 +678,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 			IMemberElement member = element as IMemberElement;
 			if (member != null && member.MemberTypeReference != null)
 				return ResolveType(member.MemberTypeReference);
-			IBaseVariable variable = element as IBaseVariable;
+			IVariableElement variable = element as IVariableElement;
 			if (variable != null && variable.Expression != null)
 				return ResolveExpression(variable.Expression);
 			return null;

@@ -302,7 +302,7 @@ namespace DevExpress.ZenmeRix.MetaData.Internal.Info {
 			}
 		}
 		public IMetaDataInfo Parent { get { return MetaDataResolver.GetInfo(Scope, m_Row.Parent, null); } }
-		public IMethodInfo Constructor {
+		public IMethodInfo Method {
 			get {
 				IMetaDataInfo constructor = MetaDataResolver.GetInfo(Scope, m_Row.Type, null);
 				IMemberRefInfo memberRef = constructor as IMemberRefInfo;

@@ -38,7 +38,7 @@ namespace DevExpress.ZenmeRix.MetaData {
 	}
 	public interface ICustomAttributeInfo : IAttributeInfo, IModuleItem {
 		IMetaDataInfo Parent { get; }
-		IMethodInfo Constructor { get; }
+		IMethodInfo Method { get; }
 		CustomAttributeArgument[] NamedArguments { get; }
 	}
 	public interface IGenericResolver {

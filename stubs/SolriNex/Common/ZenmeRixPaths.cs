@@ -37,6 +37,13 @@ namespace DevExpress.SolriNex.Common {
 		}
 
 		public string RegistryRoot { get { return STR_RegistryRoot; } }
+		/// <summary>Where the add-in keeps its caches (parsed solutions, duplicate code): CacheStorageRoot, else the ZENMERIX_CACHE variable, else a temporary folder.</summary>
+		public string CacheStorageRoot {
+			get {
+				string root = ReadValue("CacheStorageRoot") as string ?? Environment.GetEnvironmentVariable("ZENMERIX_CACHE");
+				return string.IsNullOrEmpty(root) ? Path.Combine(Path.GetTempPath(), "ZenmeRix", "Cache") : root;
+			}
+		}
 		public bool LoadManually { get { return ReadFlag("LoadManually"); } }
 		public bool IsFullProductsInstalled() {
 			return ReadFlag("FullProductsInstalled");
