@@ -74,6 +74,7 @@ namespace DevExpress.ZenmeRix.Controls.Utils {
 		public Color BackColor2 { get { return backColor2; } set { backColor2 = value; OnChanged(); } }
 		public Color BorderColor { get { return borderColor; } set { borderColor = value; options.UseBorderColor = !value.IsEmpty; OnChanged(); } }
 		public Image Image { get { return image; } set { image = value; options.UseImage = value != null; OnChanged(); } }
+		public ContentAlignment ImageAlign { get; set; }
 		public TextOptions TextOptions { get { return textOptions; } }
 		public AppearanceOptions Options { get { return options; } }
 		public virtual void Assign(AppearanceObject source) {

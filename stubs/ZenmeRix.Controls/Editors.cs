@@ -298,6 +298,19 @@ namespace DevExpress.ZenmeRix.Controls.Utils.CodedUISupport {
 	}
 }
 namespace DevExpress.ZenmeRix.Controls.XtraEditors {
+	public enum LabelAutoSizeMode { Default, None, Horizontal, Vertical }
+	// Where the label's text is drawn: after the image, as wide as the text measures.
+	public class LabelControlViewInfo {
+		readonly LabelControl owner;
+		public LabelControlViewInfo(LabelControl owner) { this.owner = owner; }
+		public Rectangle TextRect {
+			get {
+				int left = owner.Appearance.Image != null && owner.ImageAlignToText != ImageAlignToText.None ? owner.Appearance.Image.Width + 2 : 0;
+				Size size = TextRenderer.MeasureText(owner.Text ?? string.Empty, owner.Appearance.Font);
+				return new Rectangle(left, 0, Math.Min(size.Width, Math.Max(0, owner.Width - left)), Math.Min(size.Height, owner.Height));
+			}
+		}
+	}
 	public enum ImageAlignToText { None, LeftTop, LeftCenter, LeftBottom, RightTop, RightCenter, RightBottom, TopLeft, TopCenter, TopRight, BottomLeft, BottomCenter, BottomRight }
 	// A label drawn from its appearance: the image beside the text as ImageAlignToText says.
 	public class LabelControl : Control {
@@ -308,6 +321,8 @@ namespace DevExpress.ZenmeRix.Controls.XtraEditors {
 		}
 		public AppearanceObject Appearance { get { return appearance; } }
 		public ImageAlignToText ImageAlignToText { get; set; }
+		public LabelAutoSizeMode AutoSizeMode { get; set; }
+		public LabelControlViewInfo ViewInfo { get { return new LabelControlViewInfo(this); } }
 		protected override Size DefaultSize { get { return new Size(75, 14); } }
 		// The y of the text's baseline inside the label.
 		public int GetTextBaselineY() {
