@@ -120,3 +120,17 @@ namespace DevExpress.SolriNex.Diagnostics.Wizards {
 		protected override Color Color { get { return Color.FromArgb(0x80, 0x80, 0x00); } }
 	}
 }
+
+namespace DevExpress.SolriNex.Diagnostics.Interop {
+	public sealed class Log : LogBase<Log> {
+		protected override string Category { get { return "Interop"; } }
+		protected override Color Color { get { return Color.FromArgb(0x80, 0x00, 0x80); } }
+	}
+}
+
+namespace DevExpress.SolriNex.Diagnostics.ToolWindows {
+	public sealed class Log : LogBase<Log> {
+		protected override string Category { get { return "ToolWindows"; } }
+		protected override Color Color { get { return Color.FromArgb(0x00, 0x80, 0x80); } }
+	}
+}
