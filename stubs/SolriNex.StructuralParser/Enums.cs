@@ -167,6 +167,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 		XmlDocComment,
 		Yield,
 		YieldBreak,
+		/// <summary>A file element, as the user controls name the source file's type.</summary>
+		File = SourceFile,
 	}
 	public enum BinaryOperatorType {
 		None, Add, Subtract, Multiply, Divide, Modulus, IntegerDivision, ShiftLeft, ShiftRight, BitwiseAnd, BitwiseOr, ExclusiveOr,
