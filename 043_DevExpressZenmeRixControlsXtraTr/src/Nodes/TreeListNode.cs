@@ -19,6 +19,7 @@ namespace DevExpress.ZenmeRix.Controls.XtraTreeList.Nodes {
 		public TreeListNode ParentNode { get { return Owner == null ? null : Owner.ParentNode; } }
 		public TreeListNodes Nodes { get { return nodes; } }
 		public object Tag { get; set; }
+		public int StateImageIndex { get; set; } = -1;
 		public int Level { get { return ParentNode == null ? 0 : ParentNode.Level + 1; } }
 		public bool HasChildren { get { return hasChildren || nodes.Count > 0; } set { hasChildren = value; } }
 		public bool Visible {
