@@ -24,6 +24,17 @@ namespace DevExpress.SolriNex.Core {
 	public interface IFilterableDescription {
 	}
 	public interface IFontAndColorSetting {
+		System.Drawing.Color ForegroundColor { get; }
+		System.Drawing.Color BackgroundColor { get; }
+		bool IsBold { get; }
+	}
+	/// <summary>A font with its text and background colours.</summary>
+	public interface IFontSettingsProvider {
+		System.Drawing.Color ForegroundColor { get; }
+		System.Drawing.Color BackgroundColor { get; }
+		string FontName { get; }
+		float FontSize { get; }
+		System.Drawing.Font Font { get; }
 	}
 	public interface IColorSamplePreviewProvider {
 	}

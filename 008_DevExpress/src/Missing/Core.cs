@@ -368,8 +368,11 @@ namespace DevExpress.SolriNex.Core {
 				_Edited = value;
 				if (ParentGroup != null)
 					ParentGroup.ItemChanged(this);
+				if (Changed != null)
+					Changed(this, EventArgs.Empty);
 			}
 		}
+		public event EventHandler Changed;
 		Color ReadStored() {
 			if (ParentGroup == null || string.IsNullOrEmpty(ParentGroup.Name))
 				return DefaultColor;
@@ -419,7 +422,47 @@ namespace DevExpress.SolriNex.Core {
 	}
 
 	/// <summary>A page of the options dialog; its type has the static GetCategory and GetPageName.</summary>
+	/// <summary>A page of the options dialog: the dialog raises its events as it prepares, commits, cancels or restores the page.</summary>
 	public class OptionsPage : System.Windows.Forms.UserControl {
+		public delegate void CommitChangesEventHandler(object sender, CommitChangesEventArgs ea);
+		public delegate void PreparePageEventHandler(object sender, OptionsPageStorageEventArgs ea);
+		public delegate void RestoreDefaultsEventHandler(object sender, OptionsPageEventArgs ea);
+		public delegate void CancelChangesEventHandler(object sender, OptionsPageStorageEventArgs ea);
+		public event CommitChangesEventHandler CommitChanges;
+		public event PreparePageEventHandler PreparePage;
+		public event RestoreDefaultsEventHandler RestoreDefaults;
+		public event CancelChangesEventHandler CancelChanges;
+		public void OnPreparePage(DecoupledStorage storage) {
+			if (PreparePage != null)
+				PreparePage(this, new OptionsPageStorageEventArgs(this, storage));
+		}
+		public void OnCommitChanges(DecoupledStorage storage) {
+			if (CommitChanges != null)
+				CommitChanges(this, new CommitChangesEventArgs(this, storage));
+		}
+		public void OnCancelChanges(DecoupledStorage storage) {
+			if (CancelChanges != null)
+				CancelChanges(this, new OptionsPageStorageEventArgs(this, storage));
+		}
+		public void OnRestoreDefaults() {
+			if (RestoreDefaults != null)
+				RestoreDefaults(this, new OptionsPageEventArgs(this));
+		}
+	}
+	public class OptionsPageEventArgs : EventArgs {
+		public OptionsPageEventArgs(OptionsPage page) {
+			Page = page;
+		}
+		public OptionsPage Page { get; private set; }
+	}
+	public class OptionsPageStorageEventArgs : OptionsPageEventArgs {
+		public OptionsPageStorageEventArgs(OptionsPage page, DecoupledStorage storage) : base(page) {
+			Storage = storage;
+		}
+		public DecoupledStorage Storage { get; private set; }
+	}
+	public class CommitChangesEventArgs : OptionsPageStorageEventArgs {
+		public CommitChangesEventArgs(OptionsPage page, DecoupledStorage storage) : base(page, storage) { }
 	}
 	/// <summary>The page shown instead of a page that could not be created: what went wrong.</summary>
 	public class ExceptionDetailsOptionsPage : OptionsPage {

@@ -45,6 +45,34 @@ namespace DevExpress.ZenmeRix.TextBuffers {
 		public abstract string GetLineText(int line);
 		public abstract string GetLines(int start, int end);
 	}
+	/// <summary>The lines of a file as they stand on disk (1-based lines; a range joined with line breaks).</summary>
+	public class FileLineReader : LineReaderBase {
+		readonly string[] _Lines;
+		public FileLineReader(string fileName) {
+			_Lines = File.Exists(fileName) ? File.ReadAllText(fileName).Replace("\r\n", "\n").Split('\n') : new string[0];
+		}
+		public override string GetLineText(int line) {
+			return line >= 1 && line <= _Lines.Length ? _Lines[line - 1] : string.Empty;
+		}
+		public override string GetLines(int start, int end) {
+			List<string> lines = new List<string>();
+			for (int line = Math.Max(start, 1); line <= end && line <= _Lines.Length; line++)
+				lines.Add(_Lines[line - 1]);
+			return string.Join("\r\n", lines.ToArray());
+		}
+	}
+	public static class LineReaderFactory {
+		/// <summary>A reader of the file's open buffer in the host, else of the file on disk.</summary>
+		public static LineReaderBase CreateLineTextHelper(SourceFile file) {
+			if (file == null)
+				return null;
+			ITextBufferService buffers = DevExpress.SolriNex.Core.SolriNex.TextBuffers;
+			ITextBuffer buffer = DevExpress.SolriNex.Core.SolriNex.Initialized ? buffers[file.FilePath] : null;
+			if (buffer != null)
+				return new TextBufferLineReader(buffers, buffer);
+			return new FileLineReader(file.FilePath);
+		}
+	}
 	public interface IUndoRedoAction {
 		string Description { get; }
 		/// <summary>The action's place in its undo manager's history.</summary>

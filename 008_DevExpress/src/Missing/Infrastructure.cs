@@ -182,6 +182,28 @@ namespace DevExpress.SolriNex.Core {
 			Add("Number", Color.Black, Color.White, false);
 			Add("Identifier", Color.Black, Color.White, false);
 			Add("Line Numbers", Color.FromArgb(0x2B, 0x91, 0xAF), Color.White, false);
+			Add("Preprocessor Keyword", Color.Blue, Color.White, false);
+			Add("XML Doc Comment", Color.Green, Color.White, false);
+			Add("XML Doc Tag", Color.Gray, Color.White, false);
+			Add("User Types", Color.FromArgb(0x2B, 0x91, 0xAF), Color.White, false);
+			Add("User Types(Delegates)", Color.FromArgb(0x2B, 0x91, 0xAF), Color.White, false);
+			Add("User Types(Interfaces)", Color.FromArgb(0x2B, 0x91, 0xAF), Color.White, false);
+			Add("User Types(Enums)", Color.FromArgb(0x2B, 0x91, 0xAF), Color.White, false);
+			Add("User Types(Value types)", Color.FromArgb(0x2B, 0x91, 0xAF), Color.White, false);
+			Add("HTML Element Name", Color.Maroon, Color.White, false);
+			Add("HTML Tag Delimiter", Color.Blue, Color.White, false);
+			Add("HTML Attribute Name", Color.Red, Color.White, false);
+			Add("HTML Attribute Value", Color.Blue, Color.White, false);
+			Add("HTML String", Color.Blue, Color.White, false);
+			Add("HTML Comment", Color.Green, Color.White, false);
+			Add("HTML Server-Side Script", Color.Black, Color.Yellow, false);
+			Add("HTML Entity", Color.Red, Color.White, false);
+			Add("CSS Selector", Color.Maroon, Color.White, false);
+			Add("CSS Property Name", Color.Red, Color.White, false);
+			Add("CSS Property Value", Color.Blue, Color.White, false);
+			Add("CSS String Value", Color.FromArgb(0xA3, 0x15, 0x15), Color.White, false);
+			Add("CSS Comment", Color.Green, Color.White, false);
+			Add("CSS Keyword", Color.Blue, Color.White, false);
 		}
 		static void Add(string name, Color foreground, Color background, bool bold) {
 			_Settings[name] = new FontAndColorSetting(name, foreground, background, bold);

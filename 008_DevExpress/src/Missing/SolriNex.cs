@@ -313,15 +313,62 @@ namespace DevExpress.SolriNex.Core {
 		}
 		/// <summary>The editor's Plain Text colours (Fonts and Colors, Text Editor category).</summary>
 		public FontAndColorSetting PlainText {
+			get { return GetEditorSetting("Plain Text"); }
+		}
+		FontAndColorCategories _Categories;
+		FontAndColorCategory EditorCategory {
 			get {
 				if (_Categories == null)
 					_Categories = new FontAndColorCategories();
-				FontAndColorCategory editor = _Categories["Text Editor"];
-				FontAndColorSetting result = editor == null ? null : editor["Plain Text"];
-				return result ?? DefaultFontAndColorSettings.ByName("Plain Text");
+				return _Categories["Text Editor"];
 			}
 		}
-		FontAndColorCategories _Categories;
+		/// <summary>An item of the editor's Fonts and Colors (Text Editor category), else its default.</summary>
+		public FontAndColorSetting GetEditorSetting(string name) {
+			FontAndColorCategory editor = EditorCategory;
+			FontAndColorSetting result = editor == null ? null : editor[name];
+			return result ?? DefaultFontAndColorSettings.ByName(name);
+		}
+		public FontAndColorSetting Keyword { get { return GetEditorSetting("Keyword"); } }
+		public FontAndColorSetting Identifier { get { return GetEditorSetting("Identifier"); } }
+		public FontAndColorSetting PreprocessorKeyword { get { return GetEditorSetting("Preprocessor Keyword"); } }
+		public FontAndColorSetting Operator { get { return GetEditorSetting("Operator"); } }
+		public FontAndColorSetting String { get { return GetEditorSetting("String"); } }
+		public FontAndColorSetting Number { get { return GetEditorSetting("Number"); } }
+		public FontAndColorSetting Comment { get { return GetEditorSetting("Comment"); } }
+		public FontAndColorSetting XMLDocComment { get { return GetEditorSetting("XML Doc Comment"); } }
+		public FontAndColorSetting XMLTag { get { return GetEditorSetting("XML Doc Tag"); } }
+		public FontAndColorSetting HTMLElementName { get { return GetEditorSetting("HTML Element Name"); } }
+		public FontAndColorSetting HTMLTagDelimiter { get { return GetEditorSetting("HTML Tag Delimiter"); } }
+		public FontAndColorSetting HTMLAttributeName { get { return GetEditorSetting("HTML Attribute Name"); } }
+		public FontAndColorSetting HTMLAttributeValue { get { return GetEditorSetting("HTML Attribute Value"); } }
+		public FontAndColorSetting HTMLString { get { return GetEditorSetting("HTML String"); } }
+		public FontAndColorSetting HTMLComment { get { return GetEditorSetting("HTML Comment"); } }
+		public FontAndColorSetting HTMLServerSideScript { get { return GetEditorSetting("HTML Server-Side Script"); } }
+		public FontAndColorSetting HTMLOperator { get { return GetEditorSetting("HTML Operator"); } }
+		public FontAndColorSetting HTMLEntity { get { return GetEditorSetting("HTML Entity"); } }
+		public FontAndColorSetting UserTypes { get { return GetEditorSetting("User Types"); } }
+		public FontAndColorSetting UserTypesDelegates { get { return GetEditorSetting("User Types(Delegates)"); } }
+		public FontAndColorSetting UserTypesInterfaces { get { return GetEditorSetting("User Types(Interfaces)"); } }
+		public FontAndColorSetting UserTypesEnums { get { return GetEditorSetting("User Types(Enums)"); } }
+		public FontAndColorSetting UserTypesValueTypes { get { return GetEditorSetting("User Types(Value types)"); } }
+		public FontAndColorSetting CSSSelector { get { return GetEditorSetting("CSS Selector"); } }
+		public FontAndColorSetting CSSPropertyName { get { return GetEditorSetting("CSS Property Name"); } }
+		public FontAndColorSetting CSSPropertyValue { get { return GetEditorSetting("CSS Property Value"); } }
+		public FontAndColorSetting CSSStringValue { get { return GetEditorSetting("CSS String Value"); } }
+		public FontAndColorSetting CSSComment { get { return GetEditorSetting("CSS Comment"); } }
+		public FontAndColorSetting CSSKeyword { get { return GetEditorSetting("CSS Keyword"); } }
+		/// <summary>The editor's background: Plain Text's.</summary>
+		public System.Drawing.Color BackgroundColor { get { return PlainText.BackgroundColor; } }
+		/// <summary>The editor's font (Text Editor category), Courier New 10 without one.</summary>
+		public System.Drawing.Font Font {
+			get {
+				FontAndColorCategory editor = EditorCategory;
+				if (editor == null || string.IsNullOrEmpty(editor.FontName) || editor.FontSize <= 0)
+					return new System.Drawing.Font("Courier New", 10f);
+				return new System.Drawing.Font(editor.FontName, editor.FontSize);
+			}
+		}
 	}
 	public class WindowServices {
 		public bool IsCodeWindow(EnvDTE.Window window) {
@@ -494,6 +541,27 @@ namespace DevExpress.SolriNex.Core {
 				foreach (ColorSetting setting in group)
 					storage.WriteColor(group.Name, setting.Name, setting.Color);
 			}
+		}
+		/// <summary>The named colour of the named group; none when either is unknown.</summary>
+		public ColorSetting GetColorSetting(string groupName, string settingName) {
+			ColorSettingGroup group = GetColorSettingGroup(groupName);
+			return group == null ? null : group[settingName];
+		}
+		/// <summary>Writes one colour of a group to the options storage.</summary>
+		public void Save(ColorSetting setting) {
+			if (setting == null || setting.ParentGroup == null)
+				return;
+			using (DecoupledStorage storage = SolriNex.Options.GetStorage("Color", setting.ParentGroup.Name))
+				storage.WriteColor(setting.ParentGroup.Name, setting.Name, setting.Color);
+		}
+		/// <summary>Mixes two colours: percentOfFirst percent of the first, the rest of the second (alpha included).</summary>
+		public System.Drawing.Color Blend(System.Drawing.Color first, System.Drawing.Color second, byte percentOfFirst) {
+			int percent = Math.Min((int)percentOfFirst, 100);
+			return System.Drawing.Color.FromArgb(
+				(first.A * percent + second.A * (100 - percent)) / 100,
+				(first.R * percent + second.R * (100 - percent)) / 100,
+				(first.G * percent + second.G * (100 - percent)) / 100,
+				(first.B * percent + second.B * (100 - percent)) / 100);
 		}
 	}
 	public class RefactoringServices {
