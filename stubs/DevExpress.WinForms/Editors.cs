@@ -441,6 +441,21 @@ namespace DevExpress.XtraEditors
             }
             return true;
         }
+        // On close Windows Forms validates the focused control only; Mono's close validates every child, whose
+        // bindings then write their values back and leave unchanged rows modified.
+        bool closing;
+        protected override void WndProc(ref Message m)
+        {
+            if (m.Msg != 0x0010) { base.WndProc(ref m); return; }
+            closing = true;
+            try { base.WndProc(ref m); } finally { closing = false; }
+        }
+        public override bool ValidateChildren()
+        {
+            if (!closing) return base.ValidateChildren();
+            closing = false;
+            return Validate();
+        }
     }
 
     public static class XtraMessageBox

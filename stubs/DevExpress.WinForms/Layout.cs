@@ -241,7 +241,7 @@ namespace DevExpress.XtraLayout
             {
                 Frames.Clear();
                 root.Arrange(this, Point.Empty, true);
-                foreach (var h in hiddenItems) foreach (var c in h.AllControls()) c.Visible = false;
+                foreach (var h in hiddenItems) h.Arrange(this, Point.Empty, false);
             }
             finally { ResumeLayout(false); Arranging = false; }
             Invalidate();
@@ -261,7 +261,7 @@ namespace DevExpress.XtraLayout
         }
         public void HideItem(BaseLayoutItem item) { item.Visibility = LayoutVisibility.Never; }
         public void HideToCustomization(BaseLayoutItem item) { HideItem(item); }
-        // Layout files keep each item's location, size and visibility by name.
+        // Layout files keep each item's group (Parent; empty: the hidden items), location, size and visibility by name.
         public void SaveLayoutToXml(string path) { Save().Save(path); }
         public void SaveLayoutToStream(Stream stream) { Save().Save(stream); }
         public void RestoreLayoutFromXml(string path) { if (File.Exists(path)) Restore(XElement.Load(path)); }
@@ -288,7 +288,11 @@ namespace DevExpress.XtraLayout
             return new XElement("Layout", AllItems().Where(i => !string.IsNullOrEmpty(i.Name)).Select(i => new XElement("Item",
                 new XAttribute("Name", i.Name), new XAttribute("X", i.Location.X), new XAttribute("Y", i.Location.Y),
                 new XAttribute("Width", i.Size.Width), new XAttribute("Height", i.Size.Height), new XAttribute("Visibility", i.Visibility),
-                new XAttribute("Text", i.Text))));
+                new XAttribute("Text", i.Text), new XAttribute("Parent", ParentName(i)))));
+        }
+        string ParentName(BaseLayoutItem i)
+        {
+            return hiddenItems.Contains(i) || i.Parent == null ? "" : i.Parent.Name ?? "";
         }
         void Restore(XElement layout)
         {
@@ -300,6 +304,15 @@ namespace DevExpress.XtraLayout
                 {
                     BaseLayoutItem i;
                     if (!byName.TryGetValue((string)e.Attribute("Name") ?? "", out i)) continue;
+                    var parent = (string)e.Attribute("Parent");
+                    BaseLayoutItem group;
+                    if (parent != null && i != root && parent != ParentName(i))
+                    {
+                        if (i.Parent != null) i.Parent.Items.Remove(i);
+                        hiddenItems.Remove(i);
+                        if (parent.Length > 0 && byName.TryGetValue(parent, out group) && group is LayoutControlGroup) ((LayoutControlGroup)group).Items.Add(i);
+                        else { i.Parent = null; hiddenItems.Add(i); }
+                    }
                     i.Location = new Point((int)e.Attribute("X"), (int)e.Attribute("Y"));
                     i.Size = new Size((int)e.Attribute("Width"), (int)e.Attribute("Height"));
                     LayoutVisibility v;
