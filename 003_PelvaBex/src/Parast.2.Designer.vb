@@ -376,8 +376,8 @@ Partial Class Parast
         '
         'ΚινήσειςΕιδώνBindingSource
         '
-        Me.ΚινήσειςΕιδώνBindingSource.DataMember = "Παραστατικά_ΚινήσειςΕιδών"
         Me.ΚινήσειςΕιδώνBindingSource.DataSource = Me.ΠαραστατικάBindingSource
+        Me.ΚινήσειςΕιδώνBindingSource.DataMember = "Παραστατικά_ΚινήσειςΕιδών"
         '
         'ΚωδικόςΕίδουςTextEdit
         '

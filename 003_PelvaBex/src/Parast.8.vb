@@ -69,9 +69,9 @@ Partial Public Class Parast
         ' The sign of Ποσότητα picks the side. +1 gives debit 1 and credit 0, -1 gives debit 0 and
         ' credit 1, and 0 gives 0 on both.
         If CL_ParastParamsEpir.Ποσότητα > 0 Then i_ΣυντΧρεώσηςΠοσότητας = CL_ParastParamsEpir.Ποσότητα
-        ' The row is written only when its value differs, so rows that already hold the
-        ' coefficient are left untouched.
-        If ΚινήσειςΕιδώνBindingSource(i)("ΣυντΧρεώσηςΠοσότητας") <> i_ΣυντΧρεώσηςΠοσότητας Then
+        ' The row is written only when its value differs (or is empty, as on a new line), so rows
+        ' that already hold the coefficient are left untouched.
+        If IsDBNull(ΚινήσειςΕιδώνBindingSource(i)("ΣυντΧρεώσηςΠοσότητας")) OrElse ΚινήσειςΕιδώνBindingSource(i)("ΣυντΧρεώσηςΠοσότητας") <> i_ΣυντΧρεώσηςΠοσότητας Then
           ΚινήσειςΕιδώνBindingSource(i)("ΣυντΧρεώσηςΠοσότητας") = i_ΣυντΧρεώσηςΠοσότητας
         End If
       Catch ex As Exception
@@ -82,7 +82,7 @@ Partial Public Class Parast
       Try
         i_ΣυντΠίστωσηςΠοσότητας = 0
         If CL_ParastParamsEpir.Ποσότητα < 0 Then i_ΣυντΠίστωσηςΠοσότητας = Math.Abs(CL_ParastParamsEpir.Ποσότητα)
-        If ΚινήσειςΕιδώνBindingSource(i)("ΣυντΠίστωσηςΠοσότητας") <> i_ΣυντΠίστωσηςΠοσότητας Then
+        If IsDBNull(ΚινήσειςΕιδώνBindingSource(i)("ΣυντΠίστωσηςΠοσότητας")) OrElse ΚινήσειςΕιδώνBindingSource(i)("ΣυντΠίστωσηςΠοσότητας") <> i_ΣυντΠίστωσηςΠοσότητας Then
           ΚινήσειςΕιδώνBindingSource(i)("ΣυντΠίστωσηςΠοσότητας") = i_ΣυντΠίστωσηςΠοσότητας
         End If
       Catch ex As Exception
@@ -92,7 +92,7 @@ Partial Public Class Parast
       'Πωλήσεων Αποθέματος Ποσότητα Παραγγελιών - Συντελεστής Ποσότητας Παραγγελιών
       Try
         i_ΣυντΠοσότΠαραγγΠωλ = CL_ParastParamsEpir.ΑποθήκηςΠωλήσεωνΠοσότηταΠαραγγελιών
-        If ΚινήσειςΕιδώνBindingSource(i)("ΣυντΠοσότΠαραγγΠωλ") <> i_ΣυντΠοσότΠαραγγΠωλ Then
+        If IsDBNull(ΚινήσειςΕιδώνBindingSource(i)("ΣυντΠοσότΠαραγγΠωλ")) OrElse ΚινήσειςΕιδώνBindingSource(i)("ΣυντΠοσότΠαραγγΠωλ") <> i_ΣυντΠοσότΠαραγγΠωλ Then
           ΚινήσειςΕιδώνBindingSource(i)("ΣυντΠοσότΠαραγγΠωλ") = i_ΣυντΠοσότΠαραγγΠωλ
         End If
       Catch ex As Exception
@@ -102,7 +102,7 @@ Partial Public Class Parast
       'Αγορών Αποθέματος Ποσότητα Παραγγελιών - Συντελεστής Ποσότητας Παραγγελιών
       Try
         i_ΣυντΠοσότΠαραγγΑγο = CL_ParastParamsEpir.ΑποθήκηςΑγορώνΠοσότηταΠαραγγελιών
-        If ΚινήσειςΕιδώνBindingSource(i)("ΣυντΠοσότΠαραγγΑγο") <> i_ΣυντΠοσότΠαραγγΑγο Then
+        If IsDBNull(ΚινήσειςΕιδώνBindingSource(i)("ΣυντΠοσότΠαραγγΑγο")) OrElse ΚινήσειςΕιδώνBindingSource(i)("ΣυντΠοσότΠαραγγΑγο") <> i_ΣυντΠοσότΠαραγγΑγο Then
           ΚινήσειςΕιδώνBindingSource(i)("ΣυντΠοσότΠαραγγΑγο") = i_ΣυντΠοσότΠαραγγΑγο
         End If
       Catch ex As Exception

@@ -1,0 +1,94 @@
+Imports DevExpress.XtraEditors
+Imports DevExpress.XtraGrid
+Imports DevExpress.XtraGrid.Views.Grid
+Imports PelvaBex
+
+Public Class ΦόρμαΠαραστατικού
+    Inherits Βάση
+
+    Private Shared Function Γραμμές(φόρμα As Form) As GridView
+        Return DirectCast(Στοιχείο(Of GridControl)(φόρμα, "ΚινήσειςΕιδώνGridControl").MainView, GridView)
+    End Function
+
+    <Fact>
+    Public Sub ΝέοΠαραστατικόΜεΓραμμήΑποθηκεύεται()
+        Δεκαδικά()
+        Dim τύπος = ΤύποςΠαραστατικού("30.01 Πωλήσεις", "ΤΠ", -1, 1, 0)
+        Dim πελάτης = ΣυναλλασσόμενοςΜε("Πελάτης " & Αριθμός)
+        Dim είδος = ΕίδοςΜε("ΚΔ" & Αριθμός, "Βίδα " & Αριθμός, 10D)
+        Dim id = Guid.NewGuid()
+
+        Using φόρμα As New Parast(Σύνδεση, id, Parast.νεαΜεταβοληΠροβολη.νεαΕγγραφη)
+            φόρμα.Show()
+            Γράψε(φόρμα, "ΚωδικόςΠαραστατικούGUIDLookUpEdit", τύπος)
+            Assert.Equal("ΤΠ000001", Στοιχείο(Of TextEdit)(φόρμα, "ΠαραστατικόTextEdit").Text)
+
+            ' The party: its name is typed and searched, and the one found is picked from the list.
+            ΌτανΑνοίξει(Of FensaRo.f_GridViewDialog)(Sub(δ) δ.DialogResult = DialogResult.OK)
+            Dim επωνυμία = Στοιχείο(Of ButtonEdit)(φόρμα, "ΕπωνυμιαButtonEdit")
+            Assert.True(επωνυμία.Visible)
+            Γράψε(φόρμα, "ΕπωνυμιαButtonEdit", "Πελάτης " & Αριθμός)
+            επωνυμία.PerformClick(επωνυμία.Properties.Buttons(0))
+
+            ' A line: the item's code, the quantity and the price.
+            Dim γραμμές = ΦόρμαΠαραστατικού.Γραμμές(φόρμα)
+            γραμμές.AddNewRow()
+            Κελί(γραμμές, "ΚωδικόςΕίδους", "ΚΔ" & Αριθμός)
+            Assert.Equal("Βίδα " & Αριθμός, γραμμές.GetFocusedRowCellValue("ΠεριγραφήΕίδους"))
+            Κελί(γραμμές, "Ποσότητα", 3D)
+            Κελί(γραμμές, "Τιμή", 10D)
+            Assert.Equal(37.2D, CDec(γραμμές.GetFocusedRowCellValue("ΤελικήΑξία")))
+            Assert.True(γραμμές.UpdateCurrentRow())
+
+            Κουμπί(φόρμα, "ΑποθήκευσηToolStripButton").PerformClick()
+        End Using
+
+        Assert.Empty(Μηνύματα)
+        Assert.Equal("ΤΠ000001", Εκτέλεσε("SELECT Παραστατικό FROM Παραστατικά WHERE id = @p0", id))
+        Assert.Equal(πελάτης, Εκτέλεσε("SELECT ΣυναλλασσόμενοςGUID FROM Παραστατικά WHERE id = @p0", id))
+        Assert.Equal("Οδός 5 Πάτρα", Εκτέλεσε("SELECT ΔιεύθυνσηΠαράδοσης FROM Παραστατικά WHERE id = @p0", id))
+        Assert.Equal(30D, CDec(Εκτέλεσε("SELECT ΚαθαρήΑξία FROM Παραστατικά WHERE id = @p0", id)))
+        Assert.Equal(37.2D, CDec(Εκτέλεσε("SELECT Πληρωτέο FROM Παραστατικά WHERE id = @p0", id)))
+        Assert.Equal(1, CInt(Εκτέλεσε("SELECT ΣυντΧρεώσηςΣυναλ FROM Παραστατικά WHERE id = @p0", id)))
+        Assert.Equal(7.2D, CDec(Εκτέλεσε("SELECT ΑξίαΦΠΑ FROM ΚινήσειςΕιδών WHERE ΠαραστατικόGUID = @p0 AND ΕίδουςGUID = @p1", id, είδος)))
+        Assert.Equal(1, CInt(Εκτέλεσε("SELECT ΣυντΠίστωσηςΠοσότητας FROM ΚινήσειςΕιδών WHERE ΠαραστατικόGUID = @p0", id)))
+        ' A fresh document of the same type opened for the next entry, with the next number.
+        Dim επόμενο = Application.OpenForms.OfType(Of Parast)().Single()
+        Assert.Equal("ΤΠ000002", Στοιχείο(Of TextEdit)(επόμενο, "ΠαραστατικόTextEdit").Text)
+    End Sub
+
+    <Fact>
+    Public Sub ΜεταβολήΑποθηκεύεταιΜεΤηνΕίσπραξή()
+        Δεκαδικά()
+        Dim απόδειξη = ΤύποςΠαραστατικού("38.01 Εισπράξεις", "ΑΠΕ", 0, 0, 1)
+        Dim μετρητά = Γραμμή("ΤρόποιΠληρωμής", "Περιγραφή, ΠαραστατικούΚωδικόςGUID", "Μετρητά " & Αριθμός, απόδειξη)
+        Dim τύπος = ΤύποςΠαραστατικού("30.01 Πωλήσεις", "ΤΠ", -1, 1, 0)
+        Dim πελάτης = ΣυναλλασσόμενοςΜε("Πελάτης " & Αριθμός)
+        Dim είδος = ΕίδοςΜε("ΚΔ" & Αριθμός, "Βίδα " & Αριθμός, 10D)
+        Dim id = ΠαραστατικόΜε(τύπος, 7, πελάτης, είδος, 2D, μετρητά)
+
+        Using φόρμα As New Parast(Σύνδεση, id, Parast.νεαΜεταβοληΠροβολη.γιαΜεταβολη)
+            φόρμα.Show()
+            Assert.Equal("Πελάτης " & Αριθμός, Στοιχείο(Of ButtonEdit)(φόρμα, "ΕπωνυμιαButtonEdit").Text)
+            Dim γραμμές = ΦόρμαΠαραστατικού.Γραμμές(φόρμα)
+            Assert.Equal(1, γραμμές.RowCount)
+            γραμμές.FocusedRowHandle = 0
+            Κελί(γραμμές, "Ποσότητα", 5D)
+            Assert.Equal(62D, CDec(γραμμές.GetFocusedRowCellValue("ΤελικήΑξία")))
+            ' Closing asks whether to save; the user answers yes.
+            Απάντησε(DialogResult.Yes)
+            Κουμπί(φόρμα, "ΈξοδοςToolStripButton1").PerformClick()
+        End Using
+
+        Assert.Equal({"Να αποθηκευτούν οι αλλαγές;"}, Μηνύματα)
+        Assert.Equal(50D, CDec(Εκτέλεσε("SELECT ΚαθαρήΑξία FROM Παραστατικά WHERE id = @p0", id)))
+        Assert.Equal(62D, CDec(Εκτέλεσε("SELECT Πληρωτέο FROM Παραστατικά WHERE id = @p0", id)))
+        Assert.Equal(5D, CDec(Εκτέλεσε("SELECT Ποσότητα FROM ΚινήσειςΕιδών WHERE ΠαραστατικόGUID = @p0", id)))
+        ' The receipt of the cash payment: its own number, the payable amount in one money line, crediting the party.
+        Dim είσπραξη = Εκτέλεσε("SELECT ΣχετικήΕίσπραξηΠληρωμήΠαρGUID FROM Παραστατικά WHERE id = @p0", id)
+        Assert.Equal("ΑΠΕ000001", Εκτέλεσε("SELECT Παραστατικό FROM Παραστατικά WHERE id = @p0 AND ΚωδικόςΠαραστατικούGUID = @p1", είσπραξη, απόδειξη))
+        Assert.Equal(62D, CDec(Εκτέλεσε("SELECT Αξία FROM ΧρήματαΚινήσεις WHERE ΠαραστατικόGUID = @p0", είσπραξη)))
+        Assert.Equal(0D, CDec(Εκτέλεσε("SELECT Υπόλοιπο FROM ΣυναλλΥπόλοιπα WHERE ΣυναλλασσόμενοςGUID = @p0", πελάτης)))
+    End Sub
+
+End Class
