@@ -167,8 +167,9 @@ namespace DevExpress.SolriNex.StructuralParser {
 			}
 		}
 
+		/// <summary>Where the element stands; an element made with only its name's place (as normalization makes declarations) stands there.</summary>
 		public SourceRange Range {
-			get { return _Range; }
+			get { return _Range.IsEmpty ? _NameRange : _Range; }
 		}
 		public void SetRange(SourceRange range) { _Range = range; }
 		public SourceRange NameRange {

@@ -33,12 +33,20 @@ namespace DevExpress.SolriNex.StructuralParser.Tests {
 			List<DuplicateCodeBlock> blocks = cluster.Duplicates.Select(DuplicateCodeBlock.FromDuplicateCodeItem).ToList();
 			ConsolidationResult result = new ConsolidationEngine().Consolidate(blocks, 0);
 			Assert.True(result.CanApply);
-			Assert.Contains(result.AvailablePositions, p => p.DeclarationPos == ConsolidatedDeclarationPosition.NewHelperClass);
+			// the user picks a new helper class: static, so the two fields (Amounts, Lines) come in as a parameter
+			ConsolidationPosition position = result.AvailablePositions.First(p => p.DeclarationPos == ConsolidatedDeclarationPosition.NewHelperClass);
+			bool fieldsConsolidated = false;
+			result.CodeDifferences.ConsolidateFieldReferences(position, ref fieldsConsolidated);
+			Assert.True(fieldsConsolidated);
 			SourceFile file = solution.FindSourceFile(TreeTests.Data("Shop/Invoices.cs"));
-			string code = result.GetDeclarationCode(file, new SourcePoint(1, 1), (TypeDeclaration)blocks[0].OriginalParent.Parent, ConsolidatedDeclarationPosition.NewHelperClass, false);
-			Assert.Contains("public static decimal Total(", code);
-			Assert.Contains("foreach (var l0_2 in", code);
-			Assert.Equal(2, result.CallingSides.Count);
+			string code = result.GetDeclarationCode(file, new SourcePoint(1, 1), (TypeDeclaration)blocks[0].OriginalParent.Parent, position.DeclarationPos, false);
+			Assert.Contains("public static decimal Total(List<decimal> amounts)", code);
+			Assert.Contains("foreach (var l0_2 in amounts)", code);
+			Assert.DoesNotContain("Amounts", code);
+			List<string> calls = result.CallingSides.Select(side => result.GetCallingSideCode(side, side.Reference)).ToList();
+			Assert.Equal(2, calls.Count);
+			Assert.Contains(calls, call => call.EndsWith("Total)»(Amounts);"));
+			Assert.Contains(calls, call => call.EndsWith("Total)»(Lines);"));
 		}
 
 		const string Code = @"

@@ -121,7 +121,20 @@ namespace DevExpress.SolriNex.StructuralParser {
 			return generic >= 0 ? name.Substring(0, generic) : name;
 		}
 		/// <summary>The type a (possibly qualified) name stands for at start: a type parameter, a nested type, or a visible or fully named type.</summary>
-		public ITypeElement FindType(IElement start, string name) {
+		public ITypeElement FindType(IElement start, string name) { return FindType(start, name, TypeArity(name)); }
+		/// <summary>The number of type arguments a written name has (List&lt;int&gt;: 1, Dictionary&lt;string, List&lt;int&gt;&gt;: 2).</summary>
+		static int TypeArity(string name) {
+			int generic = name == null ? -1 : name.IndexOf('<');
+			if (generic < 0)
+				return 0;
+			int depth = 0, result = 1;
+			for (int i = generic + 1; i < name.Length; i++)
+				if (name[i] == '<') depth++;
+				else if (name[i] == '>') depth--;
+				else if (name[i] == ',' && depth == 0) result++;
+			return result;
+		}
+		ITypeElement FindType(IElement start, string name, int arity) {
 			if (string.IsNullOrEmpty(name))
 				return null;
 			name = WithoutTypeArguments(name);
@@ -146,7 +159,14 @@ namespace DevExpress.SolriNex.StructuralParser {
 				else if (type.Name == name && namespaces.Contains(NamespaceOf(type) ?? "\0"))
 					return type;
 			}
-			return byFullName;
+			if (byFullName != null)
+				return byFullName;
+			// a type of a referenced assembly: by its full name, or by its name in a visible namespace
+			List<string> fullNames = new List<string> { name };
+			foreach (string space in namespaces)
+				if (space.Length > 0)
+					fullNames.Add(space + "." + name);
+			return ReferencedAssemblyTypes.Find(start, fullNames, arity);
 		}
 		/// <summary>The namespace of the given full name: one of its declarations, or (when only deeper namespaces are declared, as A for A.B) a namespace element standing for it.</summary>
 		static INamespaceElement FindNamespace(IElement start, string fullName, bool caseSensitive) {
@@ -697,7 +717,9 @@ namespace DevExpress.SolriNex.StructuralParser {
 			IElement alias = FindAlias(element, name);
 			if (alias != null)
 				return AliasTarget((AliasDeclaration)alias) as ITypeElement;
-			return FindType(element, name);
+			int arity = reference == null ? 0 : reference.TypeArguments.Count;
+			ITypeElement type = FindType(element, name, arity);
+			return arity > 0 && type != null && type.InReferencedAssembly ? ReferencedAssemblyTypes.Activate(type, reference) : type;
 		}
 		public IElement ResolveType(IElement start, string fullTypeName) { return FindType(start, fullTypeName); }
 		public IElement ResolveCoreType(IElement start, string fullTypeName) { return FindType(start, fullTypeName); }
