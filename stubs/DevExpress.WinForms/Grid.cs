@@ -512,6 +512,10 @@ namespace DevExpress.XtraGrid.Views.Base
         int lastFocused = GridControl.InvalidRowHandle;
         int columnsUpdate;
         bool syncing, hooked;
+        // The cell whose editor is open and its value then: Mono's DataGridView commits an open editor also unchanged
+        // (when its list resets or the focus moves), which the grid does not post as a change.
+        DataGridViewCell editedCell;
+        object editedValue;
         string activeFilterString = "", findFilterText = "";
         public ColumnView()
         {
@@ -695,6 +699,12 @@ namespace DevExpress.XtraGrid.Views.Base
                 var col = ColumnOf(e.ColumnIndex);
                 if (col == null) return;
                 int h = HandleOfGridRow(e.RowIndex);
+                if (editedCell != null && editedCell.RowIndex == e.RowIndex && editedCell.ColumnIndex == e.ColumnIndex)
+                {
+                    var now = GetRowCellValue(h, col);
+                    if (Equals(now ?? DBNull.Value, editedValue ?? DBNull.Value)) return;
+                    editedValue = now;
+                }
                 if (CellValueChanged != null) CellValueChanged(this, new CellValueChangedEventArgs(h, col, GetRowCellValue(h, col)));
                 UpdateFooter();
             };
@@ -720,8 +730,12 @@ namespace DevExpress.XtraGrid.Views.Base
                 if (ShowingEditor != null) ShowingEditor(this, c);
                 if (!Editable) c.Cancel = true;
                 e.Cancel = c.Cancel;
+                if (e.Cancel) return;
+                editedCell = grid.Rows[e.RowIndex].Cells[e.ColumnIndex];
+                var edited = ColumnOf(e.ColumnIndex);
+                editedValue = edited == null ? null : GetRowCellValue(HandleOfGridRow(e.RowIndex), edited);
             };
-            grid.CellEndEdit += (s, e) => { if (HiddenEditor != null) HiddenEditor(this, EventArgs.Empty); };
+            grid.CellEndEdit += (s, e) => { editedCell = null; if (HiddenEditor != null) HiddenEditor(this, EventArgs.Empty); };
             grid.UserAddedRow += (s, e) =>
             {
                 if (syncing) return;
