@@ -50,12 +50,20 @@ Partial Public MustInherit Class Βάση
     ''' A document type of the group (its description starts with the group's code, e.g. "30.01"), numbered
     ''' by its own counter, that moves stock and the party's balance by the coefficients given.
     ''' </summary>
-    Protected Function ΤύποςΠαραστατικού(ομάδα As String, κωδικός As String, ποσότητα As Integer, χρέωση As Integer, πίστωση As Integer) As Guid
+    Protected Function ΤύποςΠαραστατικού(ομάδα As String, κωδικός As String, ποσότητα As Integer, χρέωση As Integer, πίστωση As Integer,
+                                        Optional id As Guid = Nothing) As Guid
         Dim ομάδαGUID = Γραμμή("ΠαραστατικάΟμάδα", "Περιγραφή", ομάδα & " " & Αριθμός)
         Dim αριθμητής = Γραμμή("Αριθμητές", "Κωδικός, Αριθμός", κωδικός, 0)
         Dim επίδραση = Γραμμή("ΠαραστατικάΠαράμετροιΕπιρεάζουν", "Ποσότητα, ΣυναλλασΧρέωση, ΣυναλλασΠίστωση", ποσότητα, χρέωση, πίστωση)
         Dim τύπος = Γραμμή("ΠαραστατικάΠαράμετροι", "Κωδικός, Περιγραφή, ΑυτόματηΑρίθμηση, ΚωδικόςΑριθμητήGUID, Ανενεργό, ΟμάδαΠαραστατικώνGUID, ΕπιρεάζειGUID, Εκτύπωση, ΚατηγορίαΣυναλλασσομένων",
                            κωδικός, κωδικός & " " & Αριθμός, True, αριθμητής, False, ομάδαGUID, επίδραση, False, ΚατηγορίαΣυναλλασσομένων)
+        If id <> Guid.Empty Then
+            ' A type the code knows by its key.
+            Εκτέλεσε("DELETE FROM ΠαραστατικάΠαράμετροι WHERE id = @p0", id)
+            Εκτέλεσε("UPDATE ΠαραστατικάΠαράμετροι SET id = @p1 WHERE id = @p0", τύπος, id)
+            ΣβήσεΣτοΤέλος("ΠαραστατικάΠαράμετροι", "id", id)
+            τύπος = id
+        End If
         ' The documents of the type and their lines go when the test ends.
         ΣβήσεΣτοΤέλος("Παραστατικά", "ΚωδικόςΠαραστατικούGUID", τύπος)
         ΣτοΤέλος(Sub() Εκτέλεσε("DELETE FROM ΚινήσειςΕιδών WHERE ΠαραστατικόGUID IN (SELECT id FROM Παραστατικά WHERE ΚωδικόςΠαραστατικούGUID = @p0)", τύπος))
