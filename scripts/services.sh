@@ -31,6 +31,17 @@ if [ "${nwind_tables:-0}" = 0 ]; then
   dotnet stubs/SqlServer/bin/Debug/net10.0/SqlServer.dll --load 036_DevExpressXpfDemoBaseWeb/src/App_Data/NWind.sql --database NWind
 fi
 
+# --- GSIS stand-in (stubs/Gsis): the tax registry's RgWsPublic SOAP service (lookup by VAT number) on 127.0.0.1,
+# answering from stubs/Gsis/Records.xml; 005's setting RgWsPublicUrl is pointed at GSIS_RGWSPUBLIC_URL.
+gsis_port=${GSIS_PORT:-8096}
+export GSIS_RGWSPUBLIC_URL="http://127.0.0.1:$gsis_port/webtax2/wsgsis/RgWsPublic/RgWsPublicPort"
+if ! (exec 3<>"/dev/tcp/127.0.0.1/$gsis_port") 2>/dev/null; then
+  gsis_dll=stubs/Gsis/bin/Debug/net10.0/Gsis.dll
+  [ -f "$gsis_dll" ] || dotnet build stubs/Gsis/Gsis.csproj -nologo -nr:false -v q -clp:ErrorsOnly
+  nohup dotnet "$gsis_dll" --port "$gsis_port" >/tmp/gsis-stand-in.log 2>&1 &
+  for _ in $(seq 1 30); do (exec 3<>"/dev/tcp/127.0.0.1/$gsis_port") 2>/dev/null && break; sleep 0.5; done
+fi
+
 # --- 006's mail, update and publishing hosts on 127.0.0.1, from Debian packages: an SMTP sink on port 587 (the port
 # 006's e_mail sends to; python3-aiosmtpd) that keeps each message in a Maildir, and the update site: one folder
 # served by python3's http.server (downloads) and by python3-pyftpdlib (publishing, with the user and password the

@@ -1,135 +1,201 @@
 Imports DevExpress.XtraEditors
 
 ''' <summary>
-''' The card of a transacting party over SynalClass: its main fields, a suggested code (a code ending
-''' in "?"), the duplicate-code check and saving. ΣυναλGUID_fromPublic is the id of the saved party.
+''' The card of a transacting party (edit, or a new party with the next code). Base class XtraForm comes
+''' from the designer-generated partial declaration.
 ''' </summary>
 Public Class Synal
-    Inherits XtraForm
-
-    Private ReadOnly _connStr As String
-    Private ReadOnly _id As Guid
-    Private ReadOnly _νέο As Boolean
-    Private cl_Synal As SynalClass
+    Private ΣυναλλασσόμενουGUID As Guid
+    Private ΝέοςΣυναλλασσόμενος As Boolean
+    ' Set once the party is stored: closing then returns OK.
+    Private Αποθηκεύτηκε As Boolean = False
+    ''' <summary>The id of the stored party, which 003 puts on its document (Guid.Empty until then).</summary>
     Public ΣυναλGUID_fromPublic As Guid = Guid.Empty
 
-    Private ReadOnly Πίνακας As New TableLayoutPanel With {.Dock = DockStyle.Fill, .ColumnCount = 2, .AutoScroll = True, .Padding = New Padding(8)}
-    Friend WithEvents ΚωδικόςTextEdit As New TextEdit
-    Friend WithEvents ΕπωνυμίαTextEdit As New TextEdit
-    Friend WithEvents ΕπάγγελμαTextEdit As New TextEdit
-    Friend WithEvents ΑΦΜTextEdit As New TextEdit
-    Friend WithEvents ΔΟΥTextEdit As New TextEdit
-    Friend WithEvents ΔιεύθυνσηTextEdit As New TextEdit
-    Friend WithEvents ΠόληTextEdit As New TextEdit
-    Friend WithEvents ΤΚTextEdit As New TextEdit
-    Friend WithEvents ΤηλέφωνοTextEdit As New TextEdit
-    Friend WithEvents emailTextEdit As New TextEdit
-    Friend WithEvents ΚατηγορίαLookUpEdit As New LookUpEdit
-    Friend WithEvents ΑνενεργόςCheckEdit As New CheckEdit
-    Friend WithEvents ΑποθήκευσηSimpleButton As New SimpleButton With {.Text = "Αποθήκευση"}
-    Friend WithEvents ΈξοδοςSimpleButton As New SimpleButton With {.Text = "Έξοδος", .DialogResult = DialogResult.Cancel}
+    Sub New(ByVal Evteno2ConnString As String, ByVal Συναλλασσόμενου_GUID As Guid, ByVal Νέος As Boolean)
+        InitializeComponent()
 
-    Public Sub New(ByVal connStr As String, ByVal id As Guid, ByVal νέο As Boolean)
-        _connStr = connStr
-        _id = id
-        _νέο = νέο
-        My.Settings("evteno2ConnectionString") = connStr
-        Text = If(νέο, "Νέος συναλλασσόμενος", "Συναλλασσόμενος")
-        ClientSize = New Size(520, 420)
-        StartPosition = FormStartPosition.CenterParent
-        Πίνακας.ColumnStyles.Add(New ColumnStyle(SizeType.Absolute, 120))
-        Πίνακας.ColumnStyles.Add(New ColumnStyle(SizeType.Percent, 100))
-        ΑνενεργόςCheckEdit.Properties.Caption = "Ανενεργός"
-        Γραμμή("Κωδικός", ΚωδικόςTextEdit) : Γραμμή("Επωνυμία", ΕπωνυμίαTextEdit) : Γραμμή("Επάγγελμα", ΕπάγγελμαTextEdit)
-        Γραμμή("ΑΦΜ", ΑΦΜTextEdit) : Γραμμή("ΔΟΥ", ΔΟΥTextEdit) : Γραμμή("Διεύθυνση", ΔιεύθυνσηTextEdit)
-        Γραμμή("Πόλη", ΠόληTextEdit) : Γραμμή("ΤΚ", ΤΚTextEdit) : Γραμμή("Τηλέφωνο", ΤηλέφωνοTextEdit)
-        Γραμμή("e-mail", emailTextEdit) : Γραμμή("Κατηγορία", ΚατηγορίαLookUpEdit) : Γραμμή("", ΑνενεργόςCheckEdit)
-        Dim κουμπιά As New FlowLayoutPanel With {.Dock = DockStyle.Bottom, .FlowDirection = FlowDirection.RightToLeft, .Height = 36}
-        κουμπιά.Controls.AddRange(New Control() {ΈξοδοςSimpleButton, ΑποθήκευσηSimpleButton})
-        Controls.Add(Πίνακας)
-        Controls.Add(κουμπιά)
-        CancelButton = ΈξοδοςSimpleButton
-    End Sub
+        ΣυναλλασσόμενουGUID = Συναλλασσόμενου_GUID
+        ΝέοςΣυναλλασσόμενος = Νέος
 
-    Private Sub Γραμμή(ByVal ετικέτα As String, ByVal επεξεργαστής As Control)
-        επεξεργαστής.Dock = DockStyle.Fill
-        Πίνακας.Controls.Add(New Label With {.Text = ετικέτα, .AutoSize = True, .Anchor = AnchorStyles.Left})
-        Πίνακας.Controls.Add(επεξεργαστής)
+        My.Settings("evteno2ConnectionString") = Evteno2ConnString
+        Using icon As New FensaRo.icons
+            ΈξοδοςToolStripButton.Image = icon._exitImage16
+            ΑποθήκευσηToolStripButton.Image = icon._okImage16
+            ΔιαγραφήToolStripButton.Image = icon._deleteImage16
+        End Using
     End Sub
 
     Private Sub Synal_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try
-            Dim κατηγορίες As New evteno2DataSet.ΣυναλΚατηγορίεςDataTable
-            Using ta As New evteno2DataSetTableAdapters.ΣυναλΚατηγορίεςTableAdapter
-                ta.Fill(κατηγορίες)
-            End Using
-            ΚατηγορίαLookUpEdit.Properties.DataSource = κατηγορίες
-            ΚατηγορίαLookUpEdit.Properties.ValueMember = "id"
-            ΚατηγορίαLookUpEdit.Properties.DisplayMember = "Περιγραφή"
-            cl_Synal = New SynalClass(_connStr, _id)
-            If _νέο Then
-                cl_Synal.ΝεαΕγγραφηΕναρξη()
-                cl_Synal.id = _id
-                ΚωδικόςTextEdit.EditValue = "?"
+            Me.ΣυναλΚατηγορίεςTableAdapter.Fill(Me.Evteno2DataSet.ΣυναλΚατηγορίες)
+            Me.ΣυναλλΟμάδαTableAdapter.Fill(Me.Evteno2DataSet.ΣυναλλΟμάδα)
+            Me.ΣυναλΚατΦΠΑTableAdapter.Fill(Me.Evteno2DataSet.ΣυναλΚατΦΠΑ)
+            Me.ΤρόποιΠληρωμήςTableAdapter.Fill(Me.Evteno2DataSet.ΤρόποιΠληρωμής)
+            If ΝέοςΣυναλλασσόμενος Then
+                ΝέαΕγγραφή()
             Else
-                ΚωδικόςTextEdit.EditValue = cl_Synal.Κωδικός
-                ΕπωνυμίαTextEdit.EditValue = cl_Synal.Επωνυμία
-                ΕπάγγελμαTextEdit.EditValue = cl_Synal.Επάγγελμα
-                ΑΦΜTextEdit.EditValue = cl_Synal.ΑΦΜ
-                ΔΟΥTextEdit.EditValue = cl_Synal.ΔΟΥ
-                ΔιεύθυνσηTextEdit.EditValue = cl_Synal.Διεύθυνση
-                ΠόληTextEdit.EditValue = cl_Synal.Πόλη
-                ΤΚTextEdit.EditValue = cl_Synal.ΤΚ
-                ΤηλέφωνοTextEdit.EditValue = cl_Synal.Τηλέφωνο
-                emailTextEdit.EditValue = cl_Synal.email
-                ΚατηγορίαLookUpEdit.EditValue = cl_Synal.ΚατηγορίαGUID
-                ΑνενεργόςCheckEdit.Checked = cl_Synal.Ανενεργός
+                Me.ΣυναλλασσόμενοιTableAdapter.FillBy_id(Me.Evteno2DataSet.Συναλλασσόμενοι, ΣυναλλασσόμενουGUID)
             End If
+            ΔιαγραφήToolStripButton.Enabled = Not ΝέοςΣυναλλασσόμενος
+            ΦέρεΥπόλοιπο()
         Catch ex As Exception
-            MessageBox.Show(ex.Message, "Συναλλασσόμενος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MsgBox(ex.ToString)
         End Try
     End Sub
 
-    Private Sub ΑποθήκευσηSimpleButton_Click(sender As Object, e As EventArgs) Handles ΑποθήκευσηSimpleButton.Click
-        If Αποθηκευση() Then
-            DialogResult = DialogResult.OK
-            Close()
-        End If
+    Private Sub ΝέαΕγγραφή()
+        Dim ΝέοςΚωδικός As String
+        Using utils As New SynalClassUtils(My.Settings.evteno2ConnectionString)
+            ΝέοςΚωδικός = utils.ΠροτασηΚωδικου("?")
+        End Using
+        Me.ΣυναλλασσόμενοιBindingSource.AddNew()
+        ' The key is the Guid the caller passed in, so that it can find the party once it is stored.
+        Me.ΣυναλλασσόμενοιBindingSource.Current("id") = ΣυναλλασσόμενουGUID
+        Me.ΣυναλλασσόμενοιBindingSource.Current("Κωδικός") = ΝέοςΚωδικός
+        Me.ΣυναλλασσόμενοιBindingSource.Current("Επωνυμία") = ""
+        Me.ΣυναλλασσόμενοιBindingSource.Current("Ανενεργός") = False
+        Me.ΣυναλλασσόμενοιBindingSource.EndEdit()
+    End Sub
+
+    Private Sub ΦέρεΥπόλοιπο()
+        Using utils As New SynalClassUtils(My.Settings.evteno2ConnectionString)
+            ΥπόλοιποTextEdit.EditValue = utils.Υπολοιπο(ΣυναλλασσόμενουGUID)
+        End Using
+    End Sub
+
+    ' A code typed with "?" (for example "ΠΕΛ?") becomes the next free code of that prefix.
+    Private Sub ΚωδικόςTextEdit_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles ΚωδικόςTextEdit.Validating
+        Dim κωδικός As String = Convert.ToString(ΚωδικόςTextEdit.EditValue)
+        If Not κωδικός.EndsWith("?") Then Exit Sub
+        Using utils As New SynalClassUtils(My.Settings.evteno2ConnectionString)
+            ΚωδικόςTextEdit.EditValue = utils.ΠροτασηΚωδικου(κωδικός)
+        End Using
     End Sub
 
     ''' <summary>
-    ''' Code and name are required; a code ending in "?" becomes the next free code of its prefix, and a
-    ''' code another party has is refused.
+    ''' The button of the ΑΦΜ field asks the tax registry (ΓΓΠΣ) for that ΑΦΜ and fills name, main activity,
+    ''' tax office and address from its answer; an answer with an error shows the registry's message.
     ''' </summary>
-    Private Function Αποθηκευση() As Boolean
-        If cl_Synal Is Nothing Then Return False
-        Dim κωδικός As String = Convert.ToString(ΚωδικόςTextEdit.EditValue).Trim
-        If κωδικός = "" OrElse Convert.ToString(ΕπωνυμίαTextEdit.EditValue).Trim = "" Then
-            MessageBox.Show("Ο κωδικός και η επωνυμία είναι υποχρεωτικά.", "Έλεγχος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Return False
-        End If
-        Using utils As New SynalClassUtils(_connStr, True)
-            κωδικός = utils.ΠροτασηΚωδικου(κωδικός)
-            If utils(κωδικός, _id) Then
-                MessageBox.Show(String.Format("Ο κωδικός {0} υπάρχει ήδη.", κωδικός), "Έλεγχος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                Return False
-            End If
+    Private Sub ΑΦΜButtonEdit_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles ΑΦΜButtonEdit.ButtonClick
+        Me.Validate()
+        Dim afm As String = Convert.ToString(ΑΦΜButtonEdit.EditValue).Trim
+        If afm = "" OrElse Me.ΣυναλλασσόμενοιBindingSource.Current Is Nothing Then Exit Sub
+        Dim ds As DataSet
+        Using utils As New SynalClassUtils(My.Settings.evteno2ConnectionString)
+            ds = utils.ΓΓΠΣσεDataset(afm)
         End Using
-        cl_Synal.Κωδικός = κωδικός
-        cl_Synal.Επωνυμία = Convert.ToString(ΕπωνυμίαTextEdit.EditValue)
-        cl_Synal.Επάγγελμα = Convert.ToString(ΕπάγγελμαTextEdit.EditValue)
-        cl_Synal.ΑΦΜ = Convert.ToString(ΑΦΜTextEdit.EditValue)
-        cl_Synal.ΔΟΥ = Convert.ToString(ΔΟΥTextEdit.EditValue)
-        cl_Synal.Διεύθυνση = Convert.ToString(ΔιεύθυνσηTextEdit.EditValue)
-        cl_Synal.Πόλη = Convert.ToString(ΠόληTextEdit.EditValue)
-        cl_Synal.ΤΚ = Convert.ToString(ΤΚTextEdit.EditValue)
-        cl_Synal.Τηλέφωνο = Convert.ToString(ΤηλέφωνοTextEdit.EditValue)
-        cl_Synal.email = Convert.ToString(emailTextEdit.EditValue)
-        If TypeOf ΚατηγορίαLookUpEdit.EditValue Is Guid Then cl_Synal.ΚατηγορίαGUID = CType(ΚατηγορίαLookUpEdit.EditValue, Guid)
-        cl_Synal.Ανενεργός = ΑνενεργόςCheckEdit.Checked
-        If _νέο AndAlso cl_Synal.ΠληθοςΕγγραφων = 0 AndAlso Not cl_Synal.ΝεαΕγγραφηΤελος() Then Return False
-        If Not cl_Synal.Αποθηκευση() Then Return False
-        ΣυναλGUID_fromPublic = _id
+        ' A failed call has already told the user why and gives no record.
+        If Not ds.Tables.Contains("RgWsPublicBasicRt_out") Then Exit Sub
+        Dim λάθος As String = ΤιμήΑπάντησης(ds, "pErrorRec_out", "errorDescr")
+        If λάθος <> "" Then
+            MessageBox.Show(λάθος, "ΓΓΠΣ", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
+        ΓράψεΣτοΠεδίο("Επωνυμία", ΤιμήΑπάντησης(ds, "RgWsPublicBasicRt_out", "onomasia"))
+        ΓράψεΣτοΠεδίο("ΔΟΥ", ΤιμήΑπάντησης(ds, "RgWsPublicBasicRt_out", "doyDescr"))
+        ΓράψεΣτοΠεδίο("Διεύθυνση", Trim(ΤιμήΑπάντησης(ds, "RgWsPublicBasicRt_out", "postalAddress") & " " & ΤιμήΑπάντησης(ds, "RgWsPublicBasicRt_out", "postalAddressNo")))
+        ΓράψεΣτοΠεδίο("ΤΚ", ΤιμήΑπάντησης(ds, "RgWsPublicBasicRt_out", "postalZipCode"))
+        ΓράψεΣτοΠεδίο("Πόλη", ΤιμήΑπάντησης(ds, "RgWsPublicBasicRt_out", "postalAreaDescription"))
+        ' The main activity (kind 1) is the profession.
+        If ds.Tables.Contains("RgWsPublicFirmActRtUser") Then
+            For Each δραστηριότητα As DataRow In ds.Tables("RgWsPublicFirmActRtUser").Rows
+                If Convert.ToString(δραστηριότητα("firmActKind")) = "1" Then ΓράψεΣτοΠεδίο("Επάγγελμα", Convert.ToString(δραστηριότητα("firmActDescr")))
+            Next
+        End If
+        Me.ΣυναλλασσόμενοιBindingSource.ResetBindings(False)
+    End Sub
+
+    Private Shared Function ΤιμήΑπάντησης(ds As DataSet, πίνακας As String, στήλη As String) As String
+        If Not ds.Tables.Contains(πίνακας) OrElse Not ds.Tables(πίνακας).Columns.Contains(στήλη) OrElse ds.Tables(πίνακας).Rows.Count = 0 Then Return ""
+        Return Convert.ToString(ds.Tables(πίνακας).Rows(0)(στήλη)).Trim
+    End Function
+
+    ' The registry's texts can be longer than the card's fields.
+    Private Sub ΓράψεΣτοΠεδίο(στήλη As String, τιμή As String)
+        Dim μήκος As Integer = Me.Evteno2DataSet.Συναλλασσόμενοι.Columns(στήλη).MaxLength
+        If μήκος > 0 AndAlso τιμή.Length > μήκος Then τιμή = τιμή.Substring(0, μήκος)
+        Me.ΣυναλλασσόμενοιBindingSource.Current(στήλη) = τιμή
+    End Sub
+
+    Private Function Αποθηκευση() As Boolean
+        Try
+            Me.Validate()
+            Me.ΣυναλλασσόμενοιBindingSource.EndEdit()
+            If Me.ΣυναλλασσόμενοιBindingSource.Current Is Nothing Then Return False
+            Dim κωδικός As String = Convert.ToString(Me.ΣυναλλασσόμενοιBindingSource.Current("Κωδικός"))
+            Using utils As New SynalClassUtils(My.Settings.evteno2ConnectionString)
+                If utils(κωδικός, ΣυναλλασσόμενουGUID) Then
+                    MessageBox.Show("Ο κωδικός υπάρχει ήδη σε άλλο συναλλασσόμενο.", "Έλεγχος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Return False
+                End If
+            End Using
+            Me.ΣυναλλασσόμενοιTableAdapter.Update(Me.Evteno2DataSet.Συναλλασσόμενοι)
+            Αποθηκεύτηκε = True
+            ΝέοςΣυναλλασσόμενος = False
+            ΣυναλGUID_fromPublic = ΣυναλλασσόμενουGUID
+            ΔιαγραφήToolStripButton.Enabled = True
+            ΦέρεΥπόλοιπο()
+            Return True
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Returns True when the form may close: no changes, the user declined to save, or the save
+    ''' succeeded.
+    ''' </summary>
+    Private Function Εξοδος() As Boolean
+        Me.Validate()
+        Me.ΣυναλλασσόμενοιBindingSource.EndEdit()
+        If Me.Evteno2DataSet.HasChanges Then
+            If FensaRo.μηνυματα.ναΑποθηκευτουνΟιΑλλαγες("Να αποθηκευτούν οι αλλαγές;", "Αποθήκευση") Then
+                Return Αποθηκευση()
+            End If
+        End If
         Return True
     End Function
+
+    Private Sub Κλείσιμο()
+        If Αποθηκεύτηκε Then
+            Me.DialogResult = Windows.Forms.DialogResult.OK
+        Else
+            Me.DialogResult = Windows.Forms.DialogResult.Cancel
+        End If
+    End Sub
+
+    Private Sub Synal_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+        If e.KeyData = Keys.Escape AndAlso Εξοδος() Then Κλείσιμο()
+    End Sub
+
+    Private Sub ΈξοδοςToolStripButton_Click(sender As Object, e As EventArgs) Handles ΈξοδοςToolStripButton.Click
+        If Εξοδος() Then Κλείσιμο()
+    End Sub
+
+    Private Sub ΑποθήκευσηToolStripButton_Click(sender As Object, e As EventArgs) Handles ΑποθήκευσηToolStripButton.Click
+        If Αποθηκευση() Then Κλείσιμο()
+    End Sub
+
+    ' A party that takes part in documents stays.
+    Private Sub ΔιαγραφήToolStripButton_Click(sender As Object, e As EventArgs) Handles ΔιαγραφήToolStripButton.Click
+        If MessageBox.Show("Να διαγραφεί ο συναλλασσόμενος;", "Διαγραφή", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> Windows.Forms.DialogResult.Yes Then Exit Sub
+        Try
+            Using q As New evteno2DataSetTableAdapters.ΣυναλλασσόμενοιQueriesTableAdapter
+                If CInt(q.ScalarQuery_ΠλήθοςΣυμμετοχήςΣεΠαραστατικά(ΣυναλλασσόμενουGUID)) > 0 Then
+                    MessageBox.Show("Ο συναλλασσόμενος έχει παραστατικά και δεν διαγράφεται.", "Διαγραφή", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Exit Sub
+                End If
+            End Using
+            Me.ΣυναλλασσόμενοιTableAdapter.DeleteQuery_id(ΣυναλλασσόμενουGUID)
+            Me.Evteno2DataSet.Συναλλασσόμενοι.AcceptChanges()
+            Αποθηκεύτηκε = False
+            ΣυναλGUID_fromPublic = Guid.Empty
+            Κλείσιμο()
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
+    End Sub
+
 End Class

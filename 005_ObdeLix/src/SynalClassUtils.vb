@@ -261,7 +261,7 @@ Public Class SynalClassUtils
             byteArray = System.Text.Encoding.UTF8.GetBytes(sxetiko)
 
             Dim myReq As Net.WebRequest 'Start a secure web request
-             myReq = Net.WebRequest.Create("https://www1.gsis.gr/webtax2/wsgsis/RgWsPublic/RgWsPublicPort")
+             myReq = Net.WebRequest.Create(My.Settings.RgWsPublicUrl)
 
             myReq.ContentType = "text/xml; charset=utf-8"
             myReq.ContentLength = byteArray.Length
@@ -284,6 +284,7 @@ Public Class SynalClassUtils
             Dim reqReader As IO.StreamReader
             reqReader = New IO.StreamReader(stream)
             Dim xmlString As String = reqReader.ReadToEnd()
+            reqResponse.Close() ' frees the connection (Mono keeps two to a host, each until its response closes)
 
             Dim dir As String = String.Format("{0}\ggps", My.Application.Info.DirectoryPath)
             If Not IO.Directory.Exists(dir) Then

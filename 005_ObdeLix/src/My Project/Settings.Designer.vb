@@ -52,6 +52,15 @@ Namespace My
                 Return CType(Me("evteno2ConnectionString"),String)
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://www1.gsis.gr/webtax2/wsgsis/RgWsPublic/RgWsPublicPort")>  _
+        Public ReadOnly Property RgWsPublicUrl() As String
+            Get
+                Return CType(Me("RgWsPublicUrl"),String)
+            End Get
+        End Property
     End Class
 
     <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _
