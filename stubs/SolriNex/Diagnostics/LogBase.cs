@@ -57,6 +57,7 @@ namespace DevExpress.SolriNex.Diagnostics {
 	public class ImageTypeClass {
 		public static readonly ImageTypeClass Success = new ImageTypeClass("Success");
 		public static readonly ImageTypeClass Failure = new ImageTypeClass("Failure");
+		public static readonly ImageTypeClass Window = new ImageTypeClass("Window");
 
 		readonly string _Name;
 		public ImageTypeClass() : this("Info") { }

@@ -30,6 +30,22 @@ namespace DevExpress.SolriNex.Win32 {
 		}
 	}
 	public static class NativeMethods {
+		static readonly Color[] _SystemColors = new Color[] {
+			SystemColors.ScrollBar, SystemColors.Desktop, SystemColors.ActiveCaption, SystemColors.InactiveCaption,
+			SystemColors.Menu, SystemColors.Window, SystemColors.WindowFrame, SystemColors.MenuText,
+			SystemColors.WindowText, SystemColors.ActiveCaptionText, SystemColors.ActiveBorder, SystemColors.InactiveBorder,
+			SystemColors.AppWorkspace, SystemColors.Highlight, SystemColors.HighlightText, SystemColors.Control,
+			SystemColors.ControlDark, SystemColors.GrayText, SystemColors.ControlText, SystemColors.InactiveCaptionText,
+			SystemColors.ControlLightLight, SystemColors.ControlDarkDark, SystemColors.ControlLight, SystemColors.InfoText,
+			SystemColors.Info, SystemColors.Control, SystemColors.HotTrack, SystemColors.GradientActiveCaption,
+			SystemColors.GradientInactiveCaption, SystemColors.MenuHighlight, SystemColors.MenuBar
+		};
+		/// <summary>The host's system colour of the index (COLOR_*), as GetSysColor gives it (0x00BBGGRR).</summary>
+		public static uint GetSysColor(int index) {
+			if (index < 0 || index >= _SystemColors.Length)
+				return 0;
+			return (uint)ColorTranslator.ToWin32(_SystemColors[index]);
+		}
 		public const int SRCCOPY = 0x00CC0020;
 		[DllImport("user32.dll", EntryPoint = "GetWindowRect")]
 		static extern bool GetWindowRectCore(IntPtr hWnd, out RECT rect);
@@ -80,6 +96,15 @@ namespace DevExpress.SolriNex.Win32 {
 }
 
 namespace DevExpress.ZenmeRix.Utils {
+	/// <summary>Whether a number is the value of a member of the enum T.</summary>
+	public static class EnumEx<T> where T : struct {
+		public static bool IsDefined(int value) {
+			foreach (object member in Enum.GetValues(typeof(T)))
+				if (Convert.ToInt64(member) == value)
+					return true;
+			return false;
+		}
+	}
 	public static class Unmanaged {
 		/// <summary>A Win32 BOOL: any value but 0 is true.</summary>
 		public static bool Int32ToBool(int value) { return value != 0; }

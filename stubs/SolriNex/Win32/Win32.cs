@@ -12,7 +12,7 @@ namespace DevExpress.SolriNex.Win32 {
 		/// <summary>The window's rectangle in screen coordinates.</summary>
 		public RECT WindowRect { get { return NativeMethods.GetWindowRect(this); } }
 		public HDC GetWindowDC() { return new HDC(NativeMethods.GetWindowDC(_Handle)); }
-		public static explicit operator HWND(IntPtr handle) { return new HWND(handle); }
+		public static implicit operator HWND(IntPtr handle) { return new HWND(handle); }
 		public static explicit operator IntPtr(HWND window) { return window._Handle; }
 	}
 	/// <summary>The same checks under the name the font-and-colour code uses, and the throw of a failure.</summary>
