@@ -511,6 +511,82 @@ namespace DevExpress.SolriNex.Core {
 			else if (point.Line > BottomLine)
 				VerticalScrollPosition = point.Line - VisibleLineCount;
 		}
+
+		// The view's geometry: a grid of the editor font's cells, VisibleColumnCount wide, placed at the host's main
+		// window (no editor window is shown here).
+		public const int VisibleColumnCount = 120;
+		readonly List<object> _Adornments = new List<object>();
+		System.Drawing.Size _Cell;
+		System.Drawing.Size Cell {
+			get {
+				if (_Cell.IsEmpty)
+					using (System.Drawing.Font font = SolriNex.VSSettings.Font)
+						_Cell = new System.Drawing.Size(System.Windows.Forms.TextRenderer.MeasureText("M", font, System.Drawing.Size.Empty, System.Windows.Forms.TextFormatFlags.NoPadding).Width, font.Height);
+				return _Cell;
+			}
+		}
+		public int LineHeight { get { return Cell.Height; } }
+		public int ColumnWidth { get { return Cell.Width; } }
+		/// <summary>The first pixel column in sight.</summary>
+		public int HorizontalScrollPosition { get; set; }
+		public TextViewLines Lines { get { return new TextViewLines(this); } }
+		public int Width { get { return VisibleColumnCount * ColumnWidth; } }
+		public int Height { get { return VisibleLineCount * LineHeight; } }
+		/// <summary>The view on the screen: at the host's main window.</summary>
+		public System.Drawing.Rectangle Bounds {
+			get {
+				System.Drawing.Point origin = System.Drawing.Point.Empty;
+				System.Windows.Forms.IWin32Window ide = SolriNex.IDE;
+				System.Windows.Forms.Control window = ide == null ? null : System.Windows.Forms.Control.FromHandle(ide.Handle);
+				if (window != null)
+					origin = window.PointToScreen(System.Drawing.Point.Empty);
+				return new System.Drawing.Rectangle(origin, new System.Drawing.Size(Width, Height));
+			}
+		}
+		public bool IsDisposed { get { return false; } }
+		public bool IsDisposing { get { return false; } }
+		public int LengthOfLine(int line) {
+			return _TextDocument.GetLine(line).Length;
+		}
+		/// <summary>The client point of a line and offset: its cell's top-left corner.</summary>
+		public System.Drawing.Point GetPoint(SourcePoint point) {
+			return new System.Drawing.Point((point.Offset - 1) * ColumnWidth - HorizontalScrollPosition, (point.Line - TopLine) * LineHeight);
+		}
+		public System.Drawing.Point ToScreenPoint(System.Drawing.Point clientPoint) {
+			System.Drawing.Point origin = Bounds.Location;
+			return new System.Drawing.Point(clientPoint.X + origin.X, clientPoint.Y + origin.Y);
+		}
+		public System.Drawing.Point ToClientPoint(System.Drawing.Point screenPoint) {
+			System.Drawing.Point origin = Bounds.Location;
+			return new System.Drawing.Point(screenPoint.X - origin.X, screenPoint.Y - origin.Y);
+		}
+		/// <summary>Scrolls so that the range is in sight: its end, then its start.</summary>
+		public void ShowText(SourceRange range) {
+			MakeVisible(range.End);
+			MakeVisible(range.Start);
+		}
+		/// <summary>Asks for the view to be painted again; the view paints no window here, so nothing waits for it.</summary>
+		public void Invalidate() {
+		}
+		public void AddAdornment(string layer, object adornment) {
+			if (adornment != null && !_Adornments.Contains(adornment))
+				_Adornments.Add(adornment);
+		}
+		public void RemoveAdornment(object adornment) {
+			_Adornments.Remove(adornment);
+		}
+		public object[] Adornments { get { return _Adornments.ToArray(); } }
+	}
+	/// <summary>The lines of a view (no outlining: no line lies in a collapsed region).</summary>
+	public class TextViewLines {
+		readonly TextView _View;
+		internal TextViewLines(TextView view) {
+			_View = view;
+		}
+		public int Count { get { return _View.TextDocument.LineCount; } }
+		public bool InCollapsedRegion(int line) {
+			return false;
+		}
 	}
 	public class Caret {
 		readonly TextView _View;

@@ -32,7 +32,15 @@ namespace DevExpress.SolriNex.Core {
 	}
 	public class CacheElementUpdateEventArgs : EventArgs {
 	}
+	/// <summary>The size of a shortcuts-hint row's icon, which a plug-in may set.</summary>
 	public class CalcIconSizeEventArgs : EventArgs {
+		public CalcIconSizeEventArgs(ShortcutsHintRow row) {
+			Row = row;
+		}
+		public ShortcutsHintRow Row { get; private set; }
+		public int IconWidth { get; set; }
+		public int IconHeight { get; set; }
+		public bool Handled { get; set; }
 	}
 	public class CalcRowSizeEventArgs : EventArgs {
 	}
@@ -202,7 +210,17 @@ namespace DevExpress.SolriNex.Core {
 		public int EndOffset { get; private set; }
 		public SourceRange ModifiedRange { get; private set; }
 	}
+	/// <summary>A shortcuts-hint row's icon is drawn; a plug-in that draws it sets Handled.</summary>
 	public class DrawIconEventArgs : EventArgs {
+		public DrawIconEventArgs(ShortcutsHintRow row, System.Drawing.Graphics graphics, System.Drawing.Point location) {
+			Row = row;
+			Gr = graphics;
+			Location = location;
+		}
+		public ShortcutsHintRow Row { get; private set; }
+		public System.Drawing.Graphics Gr { get; private set; }
+		public System.Drawing.Point Location { get; private set; }
+		public bool Handled { get; set; }
 	}
 	public class DrawRowEventArgs : EventArgs {
 	}
@@ -224,7 +242,15 @@ namespace DevExpress.SolriNex.Core {
 	}
 	public class EditorMouseEventArgs : EditorEventArgs {
 	}
+	/// <summary>A view is being painted: the view and the graphics it paints with.</summary>
 	public class EditorPaintEventArgs : EditorEventArgs {
+		public EditorPaintEventArgs() { }
+		public EditorPaintEventArgs(TextView view, System.Drawing.Graphics graphics) {
+			TextView = view;
+			Graphics = graphics;
+		}
+		public TextView TextView { get; private set; }
+		public System.Drawing.Graphics Graphics { get; private set; }
 	}
 	public class EditorSetCursorEventArgs : EditorEventArgs {
 	}

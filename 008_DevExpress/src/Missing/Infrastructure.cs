@@ -40,6 +40,10 @@ namespace DevExpress.SolriNex.Core {
 	/// <summary>Element-tree members the core calls (arrays of ranges, ranges bound to a document's text, 013's services).</summary>
 	public static class CoreTreeMembers {
 		static readonly Dictionary<SourceRange, DevExpress.SolriNex.Core.Replacement.BindedRange> _Bindings = new Dictionary<SourceRange, DevExpress.SolriNex.Core.Replacement.BindedRange>();
+		extension(SourceRange range) {
+			/// <summary>The number of lines the range spans.</summary>
+			public int Height { get { return range.End.Line - range.Start.Line + 1; } }
+		}
 		/// <summary>A range that follows the document's text as it is edited, until its binding is removed.</summary>
 		extension(ref SourceRange range) {
 			public void BindToCode(TextDocument document) {
@@ -225,24 +229,6 @@ namespace DevExpress.SolriNex.Core {
 		}
 	}
 
-	/// <summary>The host's system colours by their index (COLOR_*), as GetSysColor gives them (0x00BBGGRR).</summary>
-	public static class NativeMethods {
-		static readonly Color[] _SystemColors = new Color[] {
-			SystemColors.ScrollBar, SystemColors.Desktop, SystemColors.ActiveCaption, SystemColors.InactiveCaption,
-			SystemColors.Menu, SystemColors.Window, SystemColors.WindowFrame, SystemColors.MenuText,
-			SystemColors.WindowText, SystemColors.ActiveCaptionText, SystemColors.ActiveBorder, SystemColors.InactiveBorder,
-			SystemColors.AppWorkspace, SystemColors.Highlight, SystemColors.HighlightText, SystemColors.Control,
-			SystemColors.ControlDark, SystemColors.GrayText, SystemColors.ControlText, SystemColors.InactiveCaptionText,
-			SystemColors.ControlLightLight, SystemColors.ControlDarkDark, SystemColors.ControlLight, SystemColors.InfoText,
-			SystemColors.Info, SystemColors.Control, SystemColors.HotTrack, SystemColors.GradientActiveCaption,
-			SystemColors.GradientInactiveCaption, SystemColors.MenuHighlight, SystemColors.MenuBar
-		};
-		public static uint GetSysColor(int index) {
-			if (index < 0 || index >= _SystemColors.Length)
-				return 0;
-			return (uint)ColorTranslator.ToWin32(_SystemColors[index]);
-		}
-	}
 
 	/// <summary>The host's commands by name: DTE.Commands gives each command's group and id.</summary>
 	public static class VsCmdNameMapping {

@@ -48,6 +48,10 @@ namespace DevExpress.SolriNex.Core {
 		static readonly CriteriaServices _Criteria = new CriteriaServices();
 		static readonly KeyServices _Key = new KeyServices();
 		static readonly UndoMonitor _UndoMonitor = new UndoMonitor();
+		static readonly ToolWindowsServices _ToolWindows = new ToolWindowsServices();
+		static readonly EditPointServices _EditPoints = new EditPointServices();
+		static readonly GraphicsServices _Graphics = new GraphicsServices();
+		static readonly TextClassificationServices _TextClassification = new TextClassificationServices();
 
 		/// <summary>
 		/// Set by the loader as it loads and unloads the add-in.
@@ -109,6 +113,10 @@ namespace DevExpress.SolriNex.Core {
 		public static ProjectServices Project { get { return _Project; } }
 		public static CriteriaServices Criteria { get { return _Criteria; } }
 		public static KeyServices Key { get { return _Key; } }
+		public static ToolWindowsServices ToolWindows { get { return _ToolWindows; } }
+		public static EditPointServices EditPoints { get { return _EditPoints; } }
+		public static GraphicsServices Graphics { get { return _Graphics; } }
+		public static TextClassificationServices TextClassification { get { return _TextClassification; } }
 		internal static UndoMonitor UndoMonitor { get { return _UndoMonitor; } }
 
 		/// <summary>The services in the order the loader initializes them.</summary>
@@ -179,6 +187,12 @@ namespace DevExpress.SolriNex.Core {
 		public char TextCommandEnd { get { return '»'; } }
 	}
 	public class StrUtilServices {
+		/// <summary>The number of lines of a text: its line breaks plus one.</summary>
+		public int CountLines(string text) {
+			if (string.IsNullOrEmpty(text))
+				return 0;
+			return text.Replace("\r\n", "\n").Split('\n').Length;
+		}
 		public bool CharIn(char c, string chars) {
 			return chars != null && chars.IndexOf(c) >= 0;
 		}
@@ -690,6 +704,9 @@ namespace DevExpress.SolriNex.Core {
 	}
 	/// <summary>The colours of the hints (shortcut hints) that the hint appearances set.</summary>
 	public class HintSettings {
+		public string KeyFontName { get; set; } = "Tahoma";
+		public float KeyFontSize { get; set; } = 8.25f;
+		public System.Drawing.FontStyle KeyFontStyle { get; set; } = System.Drawing.FontStyle.Regular;
 		public System.Drawing.Color TitleBackgroundColor { get; set; }
 		public System.Drawing.Color LegendBackgroundColor { get; set; }
 		public System.Drawing.Color DataBackgroundColor { get; set; }
@@ -715,6 +732,12 @@ namespace DevExpress.SolriNex.Core {
 	public class HintsServices {
 		readonly HintSettings _Settings = new HintSettings();
 		public HintSettings Settings { get { return _Settings; } }
+		/// <summary>The shortcuts hint on screen, if any.</summary>
+		public ShortcutsHint ActiveShortcutsHint { get; internal set; }
+		public void HideShortcutsHint() {
+			if (ActiveShortcutsHint != null)
+				ActiveShortcutsHint.Hide();
+		}
 	}
 	public enum LinkedIdentifierListOptions { None, AllowsOne }
 	public interface ILinkedIdentifierList {

@@ -25,7 +25,8 @@ namespace DevExpress.SolriNex.Core
 	{
 		Smooth,
 		Fast,
-		None
+		None,
+		Medium
 	}
 	public enum AtStartUp
 	{
@@ -340,7 +341,9 @@ namespace DevExpress.SolriNex.Core
 	{
 		None,
 		Commit,
-		Cancel
+		Cancel,
+		AltClick,
+		ClickLeft
 	}
 
 }

@@ -116,7 +116,7 @@ namespace DevExpress.SolriNex.Core
         /// Deletes as many characters to the left of the caret as the name has, which assumes the
         /// typed text has the same length as the template name.
         /// </summary>
-        public void DeleteTemplateChars(EditPoint caret)
+        public void DeleteTemplateChars(EnvDTE.EditPoint caret)
         {
             SolriNex.Documents.DeleteCharsLeft(caret, _Name.Length);
         }
