@@ -1525,7 +1525,7 @@ namespace DevExpress.SolriNex.PlugInCore
 			row.Behavior = _AcceptAllBehavior;
 			row.Icon = BehaviorIcon.ClickLeft;
 			row.RowName = "rowAcceptAll";
-			row.RowStyle = RowStyle.Separator;
+			row.RowStyle = DevExpress.SolriNex.Core.RowStyle.Separator;
 			return row;
 		}
 		private ShortcutsHintRow GetFocusPreviousHintRow()
@@ -1575,7 +1575,7 @@ namespace DevExpress.SolriNex.PlugInCore
             row.Behavior = "";
             row.Icon = BehaviorIcon.ClickLeft;
             row.RowName = "rowProgressBar";
-            row.RowStyle = RowStyle.ProgressBar;
+            row.RowStyle = DevExpress.SolriNex.Core.RowStyle.ProgressBar;
             return row;
         }
 		private void ActivateCallReplacementHint()
@@ -1769,7 +1769,7 @@ namespace DevExpress.SolriNex.PlugInCore
 		}
 		private bool RestoreSuspendPoints()
 		{
-			if (_ActiveDocument == null || _SuspendStartPoint == null || _SuspendStartPoint == null) return false;
+			if (_ActiveDocument == null || _SuspendStartPoint == null || _SuspendEndPoint == null) return false;
 			// A wrong position stays wrong. The range is emptied so the resumed UI shows the
 			// wrong-location hint again.
 			if (_PositionIsWrong)

@@ -6,6 +6,8 @@ using System.ComponentModel;
 
 namespace DevExpress.SolriNex.Library
 {
+    using SolriNex = DevExpress.SolriNex.Core.SolriNex;
+
     /// <summary>
     /// Argument object handed to Navigate and Apply handlers; carries the selected submenu item
     /// through to the ApplyContentEventArgs base.
