@@ -8,8 +8,6 @@ namespace DevExpress.SolriNex.Core {
 	/// <summary>The items of a member's popup menu that plug-ins add.</summary>
 	public class MenuItemCollection : List<object> {
 	}
-	public class VsCommonBar {
-	}
 	public class OfficvalteVel {
 	}
 	public class OfficeButton : OfficvalteVel {

@@ -3,5 +3,8 @@ namespace DevExpress.SolriNex.Debugger {
 	/// Hears the debugger events that an InternalDebuggerManager reports.
 	/// </summary>
 	public interface IInteralDebuggerEventLisener {
+		void OnCurrentFrameChange(InternalDebuggerProperties properties);
+		void OnCurrentStatementChange(InternalDebuggerProperties properties);
+		void OnSetNextStatement(InternalDebuggerProperties properties);
 	}
 }

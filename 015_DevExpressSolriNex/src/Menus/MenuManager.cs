@@ -10,14 +10,32 @@ namespace DevExpress.SolriNex.Menus {
 		readonly List<MenuObject> _Objects = new List<MenuObject>();
 
 		protected internal abstract void Initialize(EnvDTE.DTE applicationObject);
+		/// <summary>The wrapper of a host control by its kind (button, combo box, popup, other).</summary>
+		public abstract IMenuControl CreatvalteVel(object ctrl);
+		/// <summary>The wrapper of a host bar.</summary>
+		public abstract MenuBar GetBar(object bar);
+		/// <summary>The wrapper already registered for a host control, else a new one.</summary>
+		public abstract IMenuControl GetControl(object ctrl);
+		public abstract MenuBarFinder GetMenuBarFinder();
+		public abstract MenuBars Bars { get; }
+		/// <summary>The host's main menu bar.</summary>
+		public MenuBar MainMenuBar {
+			get {
+				MenuBarFinder finder = GetMenuBarFinder();
+				return finder == null ? null : finder.GetMenuBar(VsCommonBar.MainMenu);
+			}
+		}
 		/// <summary>A control on the bar that runs the host's command; a host version's manager creates it (none here).</summary>
 		public virtual IMenuControl CreatvalteVelForCommand(EnvDTE.Command command, MenuBar bar, int index) {
 			return null;
 		}
+		protected internal virtual void ShutDown() {
+			ClearAll();
+		}
 		/// <summary>
 		/// Cleans up every registered object that is still alive and forgets them all.
 		/// </summary>
-		protected internal virtual void ShutDown() {
+		public void ClearAll() {
 			MenuObject[] objects;
 			lock (_Objects) {
 				objects = _Objects.ToArray();
@@ -37,6 +55,17 @@ namespace DevExpress.SolriNex.Menus {
 			lock (_Objects)
 				_Objects.Remove(menuObject);
 		}
+		/// <summary>The registered control wrapper of the host control with that InstanceId, or null.</summary>
+		protected MenuObject FindObject(int instanceId) {
+			lock (_Objects) {
+				foreach (MenuObject menuObject in _Objects) {
+					MenuControl control = menuObject as MenuControl;
+					if (control != null && control.InstanceId == instanceId)
+						return control;
+				}
+			}
+			return null;
+		}
 	}
 
 	/// <summary>
@@ -45,5 +74,10 @@ namespace DevExpress.SolriNex.Menus {
 	public class DefaultMenuManager : MenuManager {
 		protected internal override void Initialize(EnvDTE.DTE applicationObject) {
 		}
+		public override IMenuControl CreatvalteVel(object ctrl) { return null; }
+		public override MenuBar GetBar(object bar) { return null; }
+		public override IMenuControl GetControl(object ctrl) { return null; }
+		public override MenuBarFinder GetMenuBarFinder() { return null; }
+		public override MenuBars Bars { get { return null; } }
 	}
 }

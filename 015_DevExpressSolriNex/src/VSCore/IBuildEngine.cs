@@ -19,5 +19,21 @@ namespace DevExpress.SolriNex.VSCore {
 	/// The host's extension manager, as a host version's assembly wraps it.
 	/// </summary>
 	public interface IExtensionManager {
+		bool IsExtensionInstalled(string name, string identifier, string author);
+		bool IsExtensionEnabled(string name, string identifier, string author);
+		bool IsExtensionInstalled(string identifier);
+		bool IsExtensionEnabled(string identifier);
+		DevExpress.SolriNex.Common.IVsixPluginExtensionService GetVsixPluginExtensionService();
+	}
+}
+
+namespace DevExpress.SolriNex.Common {
+	/// <summary>What a VSIX extension exports (MEF) to name its folder as one that holds plug-ins.</summary>
+	public interface IVsixPluginExtension {
+	}
+	/// <summary>The plug-in assemblies of the installed VSIX extensions.</summary>
+	public interface IVsixPluginExtensionService {
+		IEnumerable<string> GetVsixPluginPaths();
+		IEnumerable<string> GetVsixSystemPluginPaths();
 	}
 }

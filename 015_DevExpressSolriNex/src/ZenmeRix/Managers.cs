@@ -51,10 +51,44 @@ namespace DevExpress.ZenmeRix.VCProjectInfo {
 
 namespace DevExpress.ZenmeRix.WebProjectInfo {
 	public abstract class WebProjectManager {
+		public abstract WebProjectInfo CreateProjectInfo(EnvDTE.Project project);
+		public abstract bool IsWebProject(EnvDTE.Project project);
+	}
+	/// <summary>A web-site project's assembly references, as the host version's manager reads them.</summary>
+	public abstract class WebProjectInfo {
+		readonly EnvDTE.Project _Project;
+		protected WebProjectInfo(EnvDTE.Project project) {
+			_Project = project;
+		}
+		public EnvDTE.Project Project { get { return _Project; } }
+		public abstract WebSiteReferenceInfo[] GetAssemblyReferences();
+		/// <summary>Path or strong name of each reference, with the referenced project's file name or empty.</summary>
+		public abstract System.Collections.Specialized.NameValueCollection GetReferences();
+		public abstract string[] AssemblyReferences { get; }
+	}
+	/// <summary>One assembly reference of a web site, copied when it is read.</summary>
+	public class WebSiteReferenceInfo {
+		public EnvDTE.Project Project { get; set; }
+		public EnvDTE.Project ReferencedProject { get; set; }
+		public string StrongName { get; set; }
+		public string Name { get; set; }
+		public string FullPath { get; set; }
+	}
+	/// <summary>Hears the references a web site gains and loses.</summary>
+	public interface IWebSiteProjectEngineEventsListener {
+		void ReferenceAdded(WebSiteReferenceInfo reference);
+		void ReferenceRemoved(WebSiteReferenceInfo reference);
 	}
 }
 
 namespace DevExpress.ZenmeRix.TextViews {
+	/// <summary>Makes the add-in's text view of a host editor view, as the host version's editor needs.</summary>
 	public abstract class TextViewManager {
+		public abstract object CreateTextView(Microsoft.VisualStudio.TextManager.Interop.IVsTextView view);
+		public virtual void Start() {
+		}
+		public virtual void Stop() {
+		}
+		public abstract bool ImeCompositionActive { get; }
 	}
 }

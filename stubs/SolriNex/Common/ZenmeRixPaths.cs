@@ -49,17 +49,21 @@ namespace DevExpress.SolriNex.Common {
 			return ReadFlag("FullProductsInstalled");
 		}
 		/// <summary>
-		/// The UI contexts (GUID strings) whose activation loads the add-in: a multi-string value.
+		/// The UI contexts (GUID strings) whose activation loads the add-in: a multi-string value, else the
+		/// installed products' contexts as the provider set at the start gives them.
 		/// </summary>
 		public string[] GetAutoLoadContexts() {
-			return ReadValue("AutoLoadContexts") as string[];
+			string[] contexts = ReadValue("AutoLoadContexts") as string[];
+			if (contexts == null && _DXInfoProvider != null)
+				contexts = _DXInfoProvider.GetAutoLoadContexts();
+			return contexts;
 		}
 		/// <summary>
 		/// The install folder of a product: the folder of the provider set when the add-in was started, where
 		/// the products' files lie side by side; null before that.
 		/// </summary>
 		public string GetInstallPath(string productName) {
-			return _DXInfoProvider == null ? null : _DXInfoProvider.InstallPath;
+			return _DXInfoProvider == null ? null : _DXInfoProvider.GetInstallPath(productName);
 		}
 		public string PlugInsPath {
 			get {
