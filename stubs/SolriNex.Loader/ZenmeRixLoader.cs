@@ -135,6 +135,9 @@ namespace DevExpress.ZenmeRix.Loader {
 		}
 		public PlugInExtension[] Extensions { get { return _Extensions.ToArray(); } }
 		public EnvDTE.AddIn AddInInstance { get; internal set; }
+		public void UnloadCore(Extensibility.ext_DisconnectMode mode) {
+			ZenmeRixLoader.Unload();
+		}
 		internal void Clear() {
 			_Items.Clear();
 			_Extensions.Clear();

@@ -89,6 +89,10 @@ namespace DevExpress.SolriNex.Core {
 		public TransparentBitmap(System.Drawing.Color transparentColor) {
 			TransparentColor = transparentColor;
 		}
+		public TransparentBitmap(System.Drawing.Bitmap bitmap, System.Drawing.Color transparentColor) {
+			Bitmap = bitmap;
+			TransparentColor = transparentColor;
+		}
 		public System.Drawing.Bitmap Bitmap { get; set; }
 		public System.Drawing.Color TransparentColor { get; set; }
 		public bool IsEmptyBitmap { get { return Bitmap == null || Bitmap.Width == 0 || Bitmap.Height == 0; } }

@@ -705,6 +705,10 @@ namespace DevExpress.SolriNex.Core {
 	/// folder or the plug-ins folder).
 	/// </summary>
 	public static class ProductManager {
+		/// <summary>The products' modules the add-in knows; none are listed here.</summary>
+		public static ProductModule[] ProductModules { get { return new ProductModule[0]; } }
+		/// <summary>Whether the product keeps the add-in's menu hidden unless a setting shows it.</summary>
+		public static bool HidesMenu { get { return false; } }
 		public static bool CanLoadExtension(Assembly callingAssembly, object extension, string name) {
 			if (callingAssembly == null || extension == null)
 				return false;

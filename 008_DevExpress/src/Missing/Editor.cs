@@ -418,9 +418,23 @@ namespace DevExpress.SolriNex.Core {
 		}
 	}
 
+	/// <summary>The language support a document's text is parsed with, known by its language ID.</summary>
+	public class LanguageExtensionBase {
+		public LanguageExtensionBase(string languageID) {
+			LanguageID = languageID;
+		}
+		public string LanguageID { get; private set; }
+	}
 	public class TextDocument : Document {
 		TextView _ActiveView;
 		internal TextDocument(EnvDTE.Document document) : base(document) { }
+		/// <summary>The language support of the document's file kind; null for a kind the parser has none for.</summary>
+		public LanguageExtensionBase LanguageExtension {
+			get {
+				string languageID = ParserServices.LanguageService.GetLanguageID(Path.GetExtension(FullName));
+				return string.IsNullOrEmpty(languageID) ? null : new LanguageExtensionBase(languageID);
+			}
+		}
 		public TextBuffer TextBuffer { get { return SolriNex.TextBuffers.Get(EnvDTEDocument); } }
 		public int LineCount { get { return TextBuffer.LineCount; } }
 		public string GetLine(int line) {

@@ -80,6 +80,12 @@ namespace DevExpress.SolriNex.Core {
 		}
 		public LanguageElement Element { get; private set; }
 		public MenuItemCollection MenuItems { get { return _MenuItems; } }
+		/// <summary>The items plug-ins added for the member.</summary>
+		public MenuItemCollection MemberItems { get { return _MenuItems; } }
+		public void ClearValues() {
+			Element = null;
+			_MenuItems.Clear();
+		}
 	}
 	public class UndoRedoActionExecutingEventArgs : EventArgs {
 		public UndoRedoActionExecutingEventArgs(TextBufferUndoManager undoManager, IUndoRedoAction[] actions) { UndoManager = undoManager; Actions = actions; }

@@ -66,6 +66,14 @@ namespace DevExpress.SolriNex.Core {
 			public int Count { get { return ranges == null ? 0 : ranges.Length; } }
 		}
 
+		/// <summary>The tree's script blocks are HTML tags (an HtmlScriptDefinition); their code is the inner range.</summary>
+		extension(LanguageElementType) {
+			public static LanguageElementType HtmlScriptDefinition { get { return LanguageElementType.HtmlTag; } }
+		}
+		extension(HtmlScriptDefinition script) {
+			public SourceRange InnerRange { get { return script.CodeRange; } }
+		}
+
 		/// <summary>Registrations of the core's services with the structural parser.</summary>
 		extension(ParserServices) {
 			public static ISolutionService SolutionService { get { return _SolutionService; } }

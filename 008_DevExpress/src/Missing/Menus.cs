@@ -8,12 +8,90 @@ namespace DevExpress.SolriNex.Core {
 	/// <summary>The items of a member's popup menu that plug-ins add.</summary>
 	public class MenuItemCollection : List<object> {
 	}
+	/// <summary>The older wrapper of a menu control (before DevExpress.SolriNex.Menus), kept for plug-ins that use it.</summary>
 	public class OfficvalteVel {
+		readonly DevExpress.SolriNex.Menus.IMenuControl _Control;
+		internal OfficvalteVel(DevExpress.SolriNex.Menus.IMenuControl control) {
+			_Control = control;
+		}
+		public DevExpress.SolriNex.Menus.IMenuControl Control { get { return _Control; } }
+		/// <summary>The older wrapper that fits the control's kind; null for none.</summary>
+		internal static OfficvalteVel Wrap(DevExpress.SolriNex.Menus.IMenuControl control) {
+			if (control == null)
+				return null;
+			if (control is DevExpress.SolriNex.Menus.IMenuPopup)
+				return new OfficePopup((DevExpress.SolriNex.Menus.IMenuPopup)control);
+			if (control is DevExpress.SolriNex.Menus.IMenuComboBox)
+				return new OfficeComboBox((DevExpress.SolriNex.Menus.IMenuComboBox)control);
+			if (control is DevExpress.SolriNex.Menus.IMenuButton)
+				return new OfficeButton((DevExpress.SolriNex.Menus.IMenuButton)control);
+			return new OfficvalteVel(control);
+		}
+		internal static DevExpress.SolriNex.Menus.ControlType ToControlType(OfficvalteVelType type) {
+			switch (type) {
+				case OfficvalteVelType.Popup: return DevExpress.SolriNex.Menus.ControlType.Popup;
+				case OfficvalteVelType.ComboBox: return DevExpress.SolriNex.Menus.ControlType.ComboBox;
+			}
+			return DevExpress.SolriNex.Menus.ControlType.Button;
+		}
 	}
 	public class OfficeButton : OfficvalteVel {
+		internal OfficeButton(DevExpress.SolriNex.Menus.IMenuButton button) : base(button) {
+		}
+		public DevExpress.SolriNex.Menus.IMenuButton Button { get { return (DevExpress.SolriNex.Menus.IMenuButton)Control; } }
 	}
-	public class OfficeBar {
+	/// <summary>The older wrapper of a bar; positions are 0-based, -1 or past the end appends.</summary>
+	public class OfficeBar : IOfficeContainer {
+		readonly DevExpress.SolriNex.Menus.MenuBar _Bar;
+		public OfficeBar(DevExpress.SolriNex.Menus.MenuBar bar) {
+			_Bar = bar;
+		}
+		public DevExpress.SolriNex.Menus.MenuBar Bar { get { return _Bar; } }
+		public OfficvalteVel Add(OfficvalteVelType aType, int aPosition) {
+			DevExpress.SolriNex.Menus.ControlType type = OfficvalteVel.ToControlType(aType);
+			if (aPosition < 0 || aPosition >= _Bar.Count)
+				return OfficvalteVel.Wrap(_Bar.Add(type));
+			return OfficvalteVel.Wrap(_Bar.Insert(aPosition, type));
+		}
+		public OfficvalteVel Add(OfficvalteVelType aType) {
+			return Add(aType, -1);
+		}
+		public OfficeButton AddButton() {
+			return OfficvalteVel.Wrap(_Bar.AddButton()) as OfficeButton;
+		}
+		public OfficeComboBox AddComboBox() {
+			return OfficvalteVel.Wrap(_Bar.AddComboBox()) as OfficeComboBox;
+		}
+		public OfficvalteVel AddDropDown() {
+			return OfficvalteVel.Wrap(_Bar.AddDropdown());
+		}
+		public OfficvalteVel AddEdit() {
+			return OfficvalteVel.Wrap(_Bar.AddEdit());
+		}
+		public OfficePopup AddPopup() {
+			return OfficvalteVel.Wrap(_Bar.AddPopup()) as OfficePopup;
+		}
+		/// <summary>The first control of the kind with the caption, in nested popups too.</summary>
+		public OfficvalteVel Find(string caption, OfficvalteVelType type) {
+			return OfficvalteVel.Wrap(_Bar.FindByCaption(OfficvalteVel.ToControlType(type), caption, true));
+		}
+		public OfficvalteVel Find(string caption) {
+			return OfficvalteVel.Wrap(_Bar.FindByCaption(caption, true));
+		}
+		public int Count { get { return _Bar.Count; } }
+		public OfficvalteVel this[int index] { get { return OfficvalteVel.Wrap(_Bar[index]); } }
 	}
 	public interface IOfficeContainer {
+	}
+	/// <summary>Orders the toolbar's items by their index.</summary>
+	public class ToolbarActionComparer : IComparer<ToolbarAction> {
+		public int Compare(ToolbarAction x, ToolbarAction y) {
+			return x.Index.CompareTo(y.Index);
+		}
+	}
+	/// <summary>A state the core cannot go on from.</summary>
+	public class SolriNexInternalException : Exception {
+		public SolriNexInternalException(string message) : base(message) {
+		}
 	}
 }

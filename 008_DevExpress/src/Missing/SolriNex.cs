@@ -52,6 +52,8 @@ namespace DevExpress.SolriNex.Core {
 		static readonly EditPointServices _EditPoints = new EditPointServices();
 		static readonly GraphicsServices _Graphics = new GraphicsServices();
 		static readonly TextClassificationServices _TextClassification = new TextClassificationServices();
+		static readonly MenuServices _Menus = new MenuServices();
+		static readonly TextViewServices _TextViews = new TextViewServices();
 
 		/// <summary>
 		/// Set by the loader as it loads and unloads the add-in.
@@ -118,11 +120,19 @@ namespace DevExpress.SolriNex.Core {
 		public static GraphicsServices Graphics { get { return _Graphics; } }
 		public static TextClassificationServices TextClassification { get { return _TextClassification; } }
 		internal static UndoMonitor UndoMonitor { get { return _UndoMonitor; } }
+		public static MenuServices Menus { get { return _Menus; } }
+		public static TextViewServices TextViews { get { return _TextViews; } }
+		/// <summary>The actions registered as the add-in's commands.</summary>
+		public static Action[] Actions { get { return _Command.Actions; } }
+		/// <summary>Opens the address in the host's web browser.</summary>
+		public static void ShowURL(string url) {
+			ApplicationObject.ItemOperations.Navigate(url, EnvDTE.vsNavigateOptions.vsNavigateOptionsDefault);
+		}
 
 		/// <summary>The services in the order the loader initializes them.</summary>
 		internal static IService[] Services {
 			get {
-				return new IService[] { _Interfaces, _Synchronization, _PlugInExtensions, _Solution, _Navigation, _Strings, _States, _DynamicLists, _Wizards, _Debugger };
+				return new IService[] { _Interfaces, _Synchronization, _PlugInExtensions, _Solution, _Navigation, _Strings, _States, _DynamicLists, _Wizards, _Debugger, _Menus };
 			}
 		}
 
@@ -169,6 +179,8 @@ namespace DevExpress.SolriNex.Core {
 		void RegisterPlugInExtension(PlugInExtension extension);
 		/// <summary>The add-in as the host knows it: the commands of the actions are the host's commands of it.</summary>
 		EnvDTE.AddIn AddInInstance { get; }
+		/// <summary>Unloads the core and its plug-ins; the add-in stays in the host.</summary>
+		void UnloadCore(Extensibility.ext_DisconnectMode mode);
 	}
 
 	public class TextCommandServices {
@@ -384,7 +396,12 @@ namespace DevExpress.SolriNex.Core {
 			}
 		}
 	}
+	public class TextViewServices {
+		/// <summary>The active document's active view.</summary>
+		public TextView Active { get { return SolriNex.Documents.ActiveTextView; } }
+	}
 	public class WindowServices {
+		public EnvDTE.Window Active { get { return SolriNex.ApplicationObject == null ? null : SolriNex.ApplicationObject.ActiveWindow; } }
 		public bool IsCodeWindow(EnvDTE.Window window) {
 			return window != null && window.Document != null && window.Document.Object("TextDocument") != null;
 		}
@@ -493,6 +510,7 @@ namespace DevExpress.SolriNex.Core {
 				document.FileNode.ToString();
 		}
 		/// <summary>The element at the caret of the active view.</summary>
+		public LanguageElement Active { get { return ActiveElement; } }
 		LanguageElement ActiveElement {
 			get {
 				TextDocument document = SolriNex.Documents.ActiveTextDocument;
@@ -533,6 +551,7 @@ namespace DevExpress.SolriNex.Core {
 		}
 		public bool IsCSharp { get { return string.Equals(Active, "CSharp", StringComparison.OrdinalIgnoreCase); } }
 		public bool IsBasic { get { return string.Equals(Active, "Basic", StringComparison.OrdinalIgnoreCase); } }
+		public bool IsXAML { get { return string.Equals(Active, "XAML", StringComparison.OrdinalIgnoreCase); } }
 		public bool IsComment(CaretLocation location) {
 			return location == CaretLocation.InSingleLineComment || location == CaretLocation.InDocComment || location == CaretLocation.InEmbeddedComment1 || location == CaretLocation.InEmbeddedComment2;
 		}

@@ -140,6 +140,10 @@ namespace DevExpress.SolriNex.Core {
 		public void WriteString(string section, string key, string value) {
 			Write(section, key, value ?? string.Empty);
 		}
+		public bool ValueExists(string section, string key) {
+			string value;
+			return TryRead(section, key, out value);
+		}
 		public bool ReadBoolean(string section, string key, bool defaultValue) {
 			string value;
 			bool result;
