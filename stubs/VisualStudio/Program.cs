@@ -16,12 +16,19 @@ namespace VisualStudio {
 
 		static int Main(string[] args) {
 			if (args.Length == 0) {
-				Console.Error.WriteLine("usage: VisualStudio.exe <solution folder> [load | context <guid> | schemes | scheme [<name>] | toolbox | about] ...");
+				Console.Error.WriteLine("usage: VisualStudio.exe [--version 9.0|10.0|11.0] <solution folder> [load | context <guid> | schemes | scheme [<name>] | toolbox | about | menus | click <caption>] ...");
 				return 2;
 			}
 			Trace.Listeners.Add(new ConsoleTraceListener());
-			VisualStudioHost host = new VisualStudioHost(args[0]);
-			Console.WriteLine("Solution {0}: {1} project(s)", host.DTE.Solution.FullName, host.DTE.Solution.Count);
+			string version = VisualStudioHost.DefaultVersion;
+			if (args.Length > 2 && args[0] == "--version") {
+				version = args[1];
+				string[] rest = new string[args.Length - 2];
+				Array.Copy(args, 2, rest, 0, rest.Length);
+				args = rest;
+			}
+			VisualStudioHost host = new VisualStudioHost(args[0], version);
+			Console.WriteLine("Visual Studio {0}, solution {1}: {2} project(s)", host.Version, host.DTE.Solution.FullName, host.DTE.Solution.Count);
 			string packagePath = Path.Combine(Path.GetDirectoryName(typeof(Program).Assembly.Location), PackageAssembly);
 			Console.WriteLine("SetSite: 0x{0:x8}", host.CreatePackage(packagePath, PackageGuid));
 			host.StartupComplete();
@@ -52,6 +59,17 @@ namespace VisualStudio {
 							foreach (ToolboxItem item in host.Toolbox.GetToolboxItems(category))
 								Console.WriteLine("Toolbox [{0}] {1}", category, item.TypeName);
 						break;
+					case "menus":
+						PrintBar(host.DTE.HostCommandBars.Find("MenuBar"), "");
+						break;
+					case "click":
+						Automation.HostControl control = host.DTE.HostCommandBars.Find("MenuBar").FindControl(args[++i]);
+						if (control == null)
+							Console.WriteLine("No menu item \"{0}\"", args[i]);
+						else
+							control.Execute();
+						host.UIThread.DoEvents();
+						break;
 					case "about":
 						IVsInstalledProduct product = (IVsInstalledProduct)host.Package;
 						string name, id;
@@ -72,8 +90,18 @@ namespace VisualStudio {
 		static void PrintState() {
 			Console.WriteLine("Add-in: {0}, {1} plug-in(s)", DevExpress.SolriNex.Core.SolriNex.State, DevExpress.ZenmeRix.Loader.ZenmeRixLoader.PlugIns.Count);
 		}
+		/// <summary>The visible items of a bar, a popup's items indented under it.</summary>
+		static void PrintBar(Automation.HostCommandBar bar, string indent) {
+			foreach (Automation.HostControl control in bar.Controls.List) {
+				if (!control.Visible)
+					continue;
+				Console.WriteLine("Menu {0}{1}{2}", indent, control.BeginGroup ? "- " : "", control.Caption);
+				if (control.Bar != null && indent.Length < 8)
+					PrintBar(control.Bar, indent + "  ");
+			}
+		}
 		static bool IsCommand(string arg) {
-			return arg == "load" || arg == "context" || arg == "schemes" || arg == "scheme" || arg == "toolbox" || arg == "about";
+			return arg == "menus" || arg == "click" || arg == "load" || arg == "context" || arg == "schemes" || arg == "scheme" || arg == "toolbox" || arg == "about";
 		}
 	}
 }

@@ -13,9 +13,9 @@ using Microsoft.VisualStudio.Shell.Interop;
 namespace VisualStudio {
 	public sealed class VisualStudioHost {
 		/// <summary>
-		/// The host reports itself as Visual Studio 2010.
+		/// The version the host reports unless it is told another: Visual Studio 2010.
 		/// </summary>
-		public const string Version = "10.0";
+		public const string DefaultVersion = "10.0";
 		const int VariantSize = 24;
 
 		readonly UIThread _UIThread = new UIThread();
@@ -24,16 +24,27 @@ namespace VisualStudio {
 		readonly Toolbox _Toolbox = new Toolbox();
 		readonly Automation.Dte _DTE;
 		readonly ServiceProvider _Services = new ServiceProvider();
+		readonly SolutionBuildManager _SolutionBuildManager = new SolutionBuildManager();
+		readonly Debugger _Debugger = new Debugger();
 		IVsPackage _Package;
 
-		public VisualStudioHost(string solutionFolder) {
+		public VisualStudioHost(string solutionFolder) : this(solutionFolder, DefaultVersion) {
+		}
+		/// <summary>A host that reports the version given: "9.0" (2008), "10.0" (2010) or "11.0" (2012).</summary>
+		public VisualStudioHost(string solutionFolder, string version) {
 			SynchronizationContext.SetSynchronizationContext(_UIThread);
-			_DTE = new Automation.Dte(Version, solutionFolder);
+			_DTE = new Automation.Dte(version, solutionFolder, _Services);
 			_Services.Add(typeof(SVsShell), _Shell);
 			_Services.Add(typeof(SVsShellMonitorSelection), _MonitorSelection);
 			_Services.Add(typeof(SDTE), _DTE);
 			_Services.Add(typeof(IToolboxService), _Toolbox);
+			_Services.Add(typeof(SVsSolutionBuildManager), _SolutionBuildManager.Proxy);
+			_Services.Add(typeof(SVsShellDebugger), _Debugger.Proxy);
 		}
+		public string Version { get { return _DTE.Version; } }
+		public SolutionBuildManager SolutionBuildManager { get { return _SolutionBuildManager; } }
+		public Debugger Debugger { get { return _Debugger; } }
+		public ServiceProvider Services { get { return _Services; } }
 
 		public UIThread UIThread { get { return _UIThread; } }
 		public Shell Shell { get { return _Shell; } }

@@ -505,6 +505,8 @@ namespace DevExpress.SolriNex.Core {
 			_Selection = new TextViewSelection(this);
 		}
 		public TextDocument TextDocument { get { return _TextDocument; } }
+		/// <summary>The view of the host's active document.</summary>
+		public bool IsActive { get { return SolriNex.Documents.ActiveTextView == this; } }
 		public Caret Caret { get { return _Caret; } }
 		public TextViewSelection Selection { get { return _Selection; } }
 		public int VisibleLineCount { get { return DefaultVisibleLineCount; } }

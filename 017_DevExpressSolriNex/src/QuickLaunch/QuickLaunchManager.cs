@@ -8,6 +8,7 @@ using System.Runtime.InteropServices;
 using IServiceProvider = Microsoft.VisualStudio.OLE.Interop.IServiceProvider;
 using Microsoft.VisualStudio.Shell.Interop;
 using Microsoft.VisualStudio.Shell;
+using Microsoft.VisualStudio;
 
 namespace DevExpress.SolriNex.QuickLaunch
 {

@@ -10,3 +10,21 @@ namespace DevExpress.Common.Utils {
 		}
 	}
 }
+
+namespace DevExpress.SolriNex.Common {
+	public static class PathConstants {
+		/// <summary>The products the add-in's installs are named by (their extensions' names).</summary>
+		public static readonly System.Collections.Generic.List<string> ProductsNames = new System.Collections.Generic.List<string> { "ZenmeRix", "SolriNex" };
+	}
+}
+
+namespace DevExpress.ZenmeRix.IO {
+	public static class FileUtilities {
+		/// <summary>Writes the stream's whole content to the file, replacing it.</summary>
+		public static void WriteFile(string fileName, System.IO.Stream stream) {
+			stream.Position = 0;
+			using (System.IO.FileStream file = new System.IO.FileStream(fileName, System.IO.FileMode.Create, System.IO.FileAccess.Write))
+				stream.CopyTo(file);
+		}
+	}
+}

@@ -52,6 +52,15 @@ namespace DevExpress.ZenmeRix.Interop {
 				Marshal.Release(unknown);
 			}
 		}
+		/// <summary>The service registered under a service id, when it is of the type; else null.</summary>
+		public static object Query(Type type, Guid service) {
+			object result = Query<object>(service);
+			return result != null && type != null && type.IsInstanceOfType(result) ? result : null;
+		}
+		/// <summary>The host's automation object.</summary>
+		public static EnvDTE.DTE DTE {
+			get { return Query<SDTE, EnvDTE.DTE>(); }
+		}
 		public static IVsMonitorSelection VsShellMonitorSelection {
 			get { return Query<SVsShellMonitorSelection, IVsMonitorSelection>(); }
 		}

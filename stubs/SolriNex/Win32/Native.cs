@@ -29,7 +29,7 @@ namespace DevExpress.SolriNex.Win32 {
 			return NativeMethods.BitBlt(_Handle, dest.X, dest.Y, dest.Width, dest.Height, source._Handle, sourceLocation.X, sourceLocation.Y, NativeMethods.SRCCOPY);
 		}
 	}
-	public static class NativeMethods {
+	public static partial class NativeMethods {
 		static readonly Color[] _SystemColors = new Color[] {
 			SystemColors.ScrollBar, SystemColors.Desktop, SystemColors.ActiveCaption, SystemColors.InactiveCaption,
 			SystemColors.Menu, SystemColors.Window, SystemColors.WindowFrame, SystemColors.MenuText,

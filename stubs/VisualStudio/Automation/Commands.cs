@@ -114,5 +114,13 @@ namespace VisualStudio.Automation {
 		public void Delete() {
 			_Commands.Remove(this);
 		}
+		/// <summary>A button of the command on the bar at the 1-based place: clicking it runs the command.</summary>
+		public object AddControl(object Owner, int Position) {
+			HostCommandBar bar = (HostCommandBar)HostObject.Of(Owner);
+			HostControl control = bar.Controls.Add(Microsoft.VisualStudio.CommandBars.MsoControlType.msoControlButton, Position - 1);
+			control.Caption = _ButtonText;
+			control.SetValue("OnAction", _Name);
+			return control.Proxy;
+		}
 	}
 }

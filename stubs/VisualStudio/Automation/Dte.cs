@@ -4,15 +4,18 @@ using System.IO;
 using EnvDTE;
 
 namespace VisualStudio.Automation {
-	public sealed partial class Dte : DTE {
+	public sealed partial class Dte : DTE, EnvDTE80.DTE2, Microsoft.VisualStudio.OLE.Interop.IServiceProvider {
 		readonly string _Version;
 		readonly MainWindow _MainWindow;
 		readonly SolutionFolder _Solution;
 		readonly DocumentList _Documents;
 		readonly HostEvents _Events;
 
-		public Dte(string version, string solutionFolder) {
+		readonly Microsoft.VisualStudio.OLE.Interop.IServiceProvider _Services;
+
+		public Dte(string version, string solutionFolder, Microsoft.VisualStudio.OLE.Interop.IServiceProvider services) {
 			_Version = version;
+			_Services = services;
 			_MainWindow = new MainWindow(this);
 			_Events = new HostEvents(this);
 			_Documents = new DocumentList(this);
@@ -22,6 +25,10 @@ namespace VisualStudio.Automation {
 		}
 
 		public string Version { get { return _Version; } }
+		/// <summary>The shell's services, as the DTE gives them to one who asks it as a service provider.</summary>
+		public int QueryService(ref Guid guidService, ref Guid riid, out IntPtr ppvObject) {
+			return _Services.QueryService(ref guidService, ref riid, out ppvObject);
+		}
 		public string Name { get { return "Microsoft Visual Studio"; } }
 		public string FullName { get { return typeof(Dte).Assembly.Location; } }
 		public string FileName { get { return Path.GetFileName(FullName); } }
@@ -35,6 +42,17 @@ namespace VisualStudio.Automation {
 		public DTE DTE { get { return this; } }
 		public DTE Application { get { return this; } }
 		public vsIDEMode Mode { get { return vsIDEMode.vsIDEModeDesign; } }
+		HostCommandBars _CommandBars;
+		public object CommandBars {
+			get {
+				if (_CommandBars == null)
+					_CommandBars = new HostCommandBars(this);
+				return _CommandBars.Proxy;
+			}
+		}
+		public HostCommandBars HostCommandBars { get { CommandBars.ToString(); return _CommandBars; } }
+		/// <summary>The active document's window, else the main window.</summary>
+		public Window ActiveWindow { get { return ActiveDocument != null ? ActiveDocument.ActiveWindow : _MainWindow; } }
 		public Window OpenFile(string ViewKind, string FileName) {
 			return ((OpenDocument)_Documents.Open(FileName, "Auto", false)).ActiveWindow;
 		}

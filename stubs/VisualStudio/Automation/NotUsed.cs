@@ -3,10 +3,8 @@ using System;
 
 namespace VisualStudio.Automation {
 	public sealed partial class Dte {
-		object global::EnvDTE.DTE.CommandBars { get { throw new NotImplementedException(); } }
 		global::EnvDTE.Windows global::EnvDTE.DTE.Windows { get { throw new NotImplementedException(); } }
 		global::EnvDTE.AddIns global::EnvDTE.DTE.AddIns { get { throw new NotImplementedException(); } }
-		global::EnvDTE.Window global::EnvDTE.DTE.ActiveWindow { get { throw new NotImplementedException(); } }
 		global::EnvDTE.vsDisplay global::EnvDTE.DTE.DisplayMode { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
 		global::EnvDTE.SelectedItems global::EnvDTE.DTE.SelectedItems { get { throw new NotImplementedException(); } }
 		string global::EnvDTE.DTE.CommandLineArguments { get { throw new NotImplementedException(); } }
@@ -32,6 +30,35 @@ namespace VisualStudio.Automation {
 		global::EnvDTE.Properties global::EnvDTE.DTE.get_Properties(string Category, string Page) { throw new NotImplementedException(); }
 		global::EnvDTE.wizardResult global::EnvDTE.DTE.LaunchWizard(string VSZFile, ref object[] ContextParams) { throw new NotImplementedException(); }
 		string global::EnvDTE.DTE.SatelliteDllPath(string Path, string Name) { throw new NotImplementedException(); }
+		global::EnvDTE.Windows global::EnvDTE80.DTE2.Windows { get { throw new NotImplementedException(); } }
+		global::EnvDTE.AddIns global::EnvDTE80.DTE2.AddIns { get { throw new NotImplementedException(); } }
+		global::EnvDTE.vsDisplay global::EnvDTE80.DTE2.DisplayMode { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
+		global::EnvDTE.SelectedItems global::EnvDTE80.DTE2.SelectedItems { get { throw new NotImplementedException(); } }
+		string global::EnvDTE80.DTE2.CommandLineArguments { get { throw new NotImplementedException(); } }
+		int global::EnvDTE80.DTE2.LocaleID { get { throw new NotImplementedException(); } }
+		global::EnvDTE.WindowConfigurations global::EnvDTE80.DTE2.WindowConfigurations { get { throw new NotImplementedException(); } }
+		global::EnvDTE.Globals global::EnvDTE80.DTE2.Globals { get { throw new NotImplementedException(); } }
+		global::EnvDTE.StatusBar global::EnvDTE80.DTE2.StatusBar { get { throw new NotImplementedException(); } }
+		bool global::EnvDTE80.DTE2.UserControl { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
+		global::EnvDTE.ObjectExtenders global::EnvDTE80.DTE2.ObjectExtenders { get { throw new NotImplementedException(); } }
+		global::EnvDTE.Find global::EnvDTE80.DTE2.Find { get { throw new NotImplementedException(); } }
+		global::EnvDTE.ItemOperations global::EnvDTE80.DTE2.ItemOperations { get { throw new NotImplementedException(); } }
+		global::EnvDTE.UndoContext global::EnvDTE80.DTE2.UndoContext { get { throw new NotImplementedException(); } }
+		global::EnvDTE.Macros global::EnvDTE80.DTE2.Macros { get { throw new NotImplementedException(); } }
+		object global::EnvDTE80.DTE2.ActiveSolutionProjects { get { throw new NotImplementedException(); } }
+		global::EnvDTE.DTE global::EnvDTE80.DTE2.MacrosIDE { get { throw new NotImplementedException(); } }
+		string global::EnvDTE80.DTE2.RegistryRoot { get { throw new NotImplementedException(); } }
+		global::EnvDTE.ContextAttributes global::EnvDTE80.DTE2.ContextAttributes { get { throw new NotImplementedException(); } }
+		global::EnvDTE.SourceControl global::EnvDTE80.DTE2.SourceControl { get { throw new NotImplementedException(); } }
+		bool global::EnvDTE80.DTE2.SuppressUI { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
+		global::EnvDTE.Debugger global::EnvDTE80.DTE2.Debugger { get { throw new NotImplementedException(); } }
+		string global::EnvDTE80.DTE2.Edition { get { throw new NotImplementedException(); } }
+		object global::EnvDTE80.DTE2.GetObject(string Name) { throw new NotImplementedException(); }
+		global::EnvDTE.Properties global::EnvDTE80.DTE2.get_Properties(string Category, string Page) { throw new NotImplementedException(); }
+		global::EnvDTE.wizardResult global::EnvDTE80.DTE2.LaunchWizard(string VSZFile, ref object[] ContextParams) { throw new NotImplementedException(); }
+		string global::EnvDTE80.DTE2.SatelliteDllPath(string Path, string Name) { throw new NotImplementedException(); }
+		global::EnvDTE80.ToolWindows global::EnvDTE80.DTE2.ToolWindows { get { throw new NotImplementedException(); } }
+		uint global::EnvDTE80.DTE2.GetThemeColor(global::EnvDTE80.vsThemeColors Element) { throw new NotImplementedException(); }
 	}
 	public sealed partial class MainWindow {
 		global::EnvDTE.Windows global::EnvDTE.Window.Collection { get { throw new NotImplementedException(); } }
@@ -244,6 +271,5 @@ namespace VisualStudio.Automation {
 		void global::EnvDTE.Commands.RemoveCommandBar(object CommandBar) { throw new NotImplementedException(); }
 	}
 	public sealed partial class HostCommand {
-		object global::EnvDTE.Command.AddControl(object Owner, int Position) { throw new NotImplementedException(); }
 	}
 }

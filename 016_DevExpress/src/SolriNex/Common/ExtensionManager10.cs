@@ -249,7 +249,8 @@ namespace DevExpress.SolriNex.Common {
 				}
 				catch (Exception e) {
 					LogBase<Log>.SendException(e);
-					return null;
+					// Empty, as when there is no extension manager: GetExtension enumerates it.
+					return new List<VsInstalledExtension>();
 				}
 			}
 		}

@@ -432,8 +432,8 @@ namespace DevExpress.SolriNex.Menus {
     /// </summary>
     private MenuBar GetMenuBar(string name) {
       foreach(IMenuControl MenuControl in DevExpress.SolriNex.Core.SolriNex.Menus.Main) {
-        if(MenuControl is MenuPopup) {
-          MenuPopup About = (MenuPopup)MenuControl;
+        if(MenuControl is IMenuPopup) {
+          IMenuPopup About = (IMenuPopup)MenuControl;
           if(About.Bar.Name == name)
             return About.Bar;
         }
@@ -449,15 +449,14 @@ namespace DevExpress.SolriNex.Menus {
     #endregion
     #region Protected Methods
     protected override MenuBar GetMainMenu() {
-      // "MenuBar" is the host's name for the main menu bar. Note that the result of the host
-      // CommandBars lookup is cast to MenuBar with as.
-      return CommandBars["MenuBar"] as MenuBar;
+      // "MenuBar" is the host's name for the main menu bar.
+      return Manager.Menus.GetBar(CommandBars["MenuBar"]);
     }
     protected override MenuBar GetFileMenu() {
       MenuBar Result = null;
       foreach(IMenuControl MenuControl in DevExpress.SolriNex.Core.SolriNex.Menus.Main) {
-        if(MenuControl is MenuPopup) {
-          MenuPopup File = (MenuPopup)MenuControl;
+        if(MenuControl is IMenuPopup) {
+          IMenuPopup File = (IMenuPopup)MenuControl;
           if(File.Bar.Name == "File") {
             Result = File.Bar;
             break;
@@ -472,8 +471,8 @@ namespace DevExpress.SolriNex.Menus {
     protected override MenuBar GetDebugMenu() {
       MenuBar Result = null;
       foreach(IMenuControl MenuControl in DevExpress.SolriNex.Core.SolriNex.Menus.Main) {
-        if(MenuControl is MenuPopup) {
-          MenuPopup Debug = (MenuPopup)MenuControl;
+        if(MenuControl is IMenuPopup) {
+          IMenuPopup Debug = (IMenuPopup)MenuControl;
           if(Debug.Bar.Name == "Debug") {
             Result = Debug.Bar;
             break;
@@ -485,8 +484,8 @@ namespace DevExpress.SolriNex.Menus {
     protected override MenuBar GetToolsMenu() {
       MenuBar Result = null;
       foreach(IMenuControl MenuControl in DevExpress.SolriNex.Core.SolriNex.Menus.Main) {
-        if(MenuControl is MenuPopup) {
-          MenuPopup Tools = (MenuPopup)MenuControl;
+        if(MenuControl is IMenuPopup) {
+          IMenuPopup Tools = (IMenuPopup)MenuControl;
           if(Tools.Bar.Name == "Tools") {
             Result = Tools.Bar;
             break;
@@ -547,7 +546,13 @@ namespace DevExpress.SolriNex.Menus {
       SourceFile SourceFile = Source.FileNode;
       if(SourceFile == null)
         return DotNetLanguageType.Unknown;
-      return SourceFile.AspPageLanguage;
+      // The element tree gives the Page directive's language as written there.
+      switch((SourceFile.AspPageLanguage ?? string.Empty).ToLowerInvariant()) {
+        case "c#": case "cs": case "csharp": return DotNetLanguageType.CSharp;
+        case "vb": case "visualbasic": return DotNetLanguageType.Basic;
+        case "vj#": case "j#": return DotNetLanguageType.Java;
+      }
+      return DotNetLanguageType.Unknown;
     }
     private bool IsVbPage() {
       return GetPageLanguage() == DotNetLanguageType.Basic;

@@ -6,6 +6,8 @@ using Microsoft.VisualBasic;
 using DevExpress.SolriNex.Core;
 using DevExpress.SolriNex.StructuralParser;
 using Microsoft.VisualBasic.QuickFixes;
+using LanguageService = Microsoft.VisualBasic.LanguageService;
+using SourceFile = Microsoft.VisualBasic.SourceFile;
 using DevExpress.SolriNex.SmartTags;
 
 namespace DevExpress.SolriNex.Core.SmartTags {

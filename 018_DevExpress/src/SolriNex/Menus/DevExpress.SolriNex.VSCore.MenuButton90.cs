@@ -150,9 +150,9 @@ namespace DevExpress.SolriNex.Menus
                             color = Color.Magenta;
                         }
                         byte color2 = this.GetSimilarColor(image.Palette, color);
-                        // The pixel address is computed from Scan0 as a 32-bit integer, one byte
-                        // per pixel: row j times Stride plus column i.
-                        IntPtr ptr = new IntPtr((data.Scan0.ToInt32() + (j * data.Stride)) + i);
+                        // The pixel address is computed from Scan0, one byte per pixel: row j
+                        // times Stride plus column i.
+                        IntPtr ptr = new IntPtr((data.Scan0.ToInt64() + (j * data.Stride)) + i);
                         byte[] destination = new byte[] { color2 };
                         Marshal.Copy(destination, 0, ptr, 1);
                     }

@@ -9,6 +9,8 @@ using DevExpress.SolriNex.Diagnostics.Core;
 
 using Microsoft.VisualBasic;
 using VB = Microsoft.VisualBasic.QuickFixes;
+using LanguageService = Microsoft.VisualBasic.LanguageService;
+using SourceFile = Microsoft.VisualBasic.SourceFile;
 
 namespace DevExpress.SolriNex.Core.SmartTags {
 	/// <summary>

@@ -1,0 +1,27 @@
+namespace DevExpress.SolriNex.Menus
+{
+    public partial class MenuButton90
+    {
+        /// <summary>
+        /// The host's click event is subscribed once, when the first handler comes.
+        /// </summary>
+        private void HookClickIfNeeded()
+        {
+            if (_ClickHooked || _Click == null)
+                return;
+            Button.Click += ehClick;
+            _ClickHooked = true;
+        }
+
+        /// <summary>
+        /// Unsubscribed when no handler is left.
+        /// </summary>
+        private void UnhookClickIfNeeded()
+        {
+            if (!_ClickHooked || _Click != null)
+                return;
+            Button.Click -= ehClick;
+            _ClickHooked = false;
+        }
+    }
+}
