@@ -47,7 +47,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 
 	/// <summary>A declaration with a visibility and modifiers.</summary>
 	[Serializable]
-	public class AccessSpecifiedElement : CodeElement, IMemberElement, IMemberElementModifier, IGenericElementModifier {
+	public class AccessSpecifiedElement : DelimiterCapableBlock, IMemberElement, IMemberElementModifier, IGenericElementModifier {
 		public AccessSpecifiedElement() { }
 		public AccessSpecifiedElement(LanguageElementType elementType, string name) : base(elementType, name) { }
 		public MemberVisibility Visibility { get; set; }
