@@ -6,7 +6,7 @@ using System.IO;
 using System.Threading;
 
 namespace DevExpress.SolriNex.StructuralParser {
-	public enum VisualStudioVersion { Unknown, Vs80, VS2005 = Vs80, Vs90, VS2008 = Vs90, Vs100, VisualStudio2010 = Vs100, Vs110, Vs120, Vs140, Vs150, Vs160, Vs170 }
+	public enum VisualStudioVersion { Unknown, VS2002, VS2003, Vs80, VS2005 = Vs80, Vs90, VS2008 = Vs90, vs2008 = Vs90, Vs100, VS2010 = Vs100, vs2010 = Vs100, VisualStudio2010 = Vs100, Vs110, VS2012 = Vs110, Vs120, Vs140, Vs150, Vs160, Vs170 }
 
 	public interface ITabSettings {
 		int TabSize { get; }

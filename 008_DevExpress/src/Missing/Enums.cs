@@ -21,7 +21,6 @@ namespace DevExpress.SolriNex.Core {
 	public enum OfficvalteVelType { Button, Popup, ComboBox }
 	public enum ToolbalTarget { All, Editor }
 	public enum ExclusiveAvailabilityBehavior { ApplyProvider }
-	public enum VisualStudioVersion { Unknown, VS2002, VS2003, VS2005, VS2008, vs2008 = VS2008, VS2010, vs2010 = VS2010, VisualStudio2010 = VS2010, VS2012 }
 }
 
 namespace DevExpress.SolriNex.Core.Testing {

@@ -316,7 +316,7 @@ namespace DevExpress.SolriNex.Core {
 namespace DevExpress.SolriNex.Common {
 	/// <summary>The version of the host the add-in runs in.</summary>
 	public static class VisualStudioManager {
-		public static DevExpress.SolriNex.Core.VisualStudioVersion Version { get { return DevExpress.SolriNex.Core.SolriNex.VSSettings.Version; } }
+		public static VisualStudioVersion Version { get { return DevExpress.SolriNex.Core.SolriNex.VSSettings.Version; } }
 	}
 }
 

@@ -1,4 +1,6 @@
 // Framework namespaces that the files import and whose types they do not use (or not yet).
+// The host versions are the element tree's (one type for the core and the tree).
+global using VisualStudioVersion = DevExpress.SolriNex.StructuralParser.VisualStudioVersion;
 namespace DevExpress.SolriNex.Core.Events { }
 namespace DevExpress.SolriNex.Core.Res { }
 namespace DevExpress.SolriNex.Core.Native { }
