@@ -48,7 +48,9 @@ namespace DevExpress.SolriNex.Core {
 	}
 	public interface IMultiDocumentLinkedIdentifierContainter {
 	}
+	/// <summary>Told where the host's smart tag is drawn now (Empty when none is).</summary>
 	public interface IVSSmartTagListener {
+		void VSSmartTagPositionChanged(DevExpress.ZenmeRix.Platform.Drawing.Rect rect);
 	}
 	/// <summary>An item of a smart tag's menu: it may hold sub-items, found by name.</summary>
 	public interface ISmartTagItem {

@@ -48,8 +48,8 @@ namespace DevExpress.SolriNex.Core {
 	public delegate void UndoRedoActionExecutingEventHandler(UndoRedoActionExecutingEventArgs ea);
 	public delegate void UndoRedoActionExecutedEventHandler(UndoRedoActionExecutedEventArgs ea);
 	public delegate void UndoRedoActionCancelledEventHandler(UndoRedoActionCancelledEventArgs ea);
-	public delegate void EditorSizeChangedEventHandler(EditorSizeChangedEventArgs ea);
-	public delegate void EditorZoomLevelChangedEventHandler(EditorZoomLevelChangedEventArgs ea);
+	public delegate void EditorSizeChangedEventHandler(EditorEventArgs ea);
+	public delegate void EditorZoomLevelChangedEventHandler(EditorEventArgs ea);
 	public delegate void VsTextEditPaneEventHandler(IntPtr handle);
 
 	/// <summary>The kinds of change a text editor line event reports (vsTextChanged values).</summary>

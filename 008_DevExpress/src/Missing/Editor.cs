@@ -144,6 +144,7 @@ namespace DevExpress.SolriNex.Core {
 			SourceRange result = new SourceRange(range.Top, EndOf(range.Top, text ?? string.Empty));
 			if (withUndo)
 				_UndoManager.Add(new TextBufferUndoManager.Edit(result, oldText, text ?? string.Empty));
+			TextDocument.OnBufferEdited(_Document, range, result);
 			SolriNex.UndoMonitor.TextBufferChanged(this);
 			return result;
 		}
@@ -425,8 +426,7 @@ namespace DevExpress.SolriNex.Core {
 		}
 		public string LanguageID { get; private set; }
 	}
-	public class TextDocument : Document {
-		TextView _ActiveView;
+	public partial class TextDocument : Document {
 		internal TextDocument(EnvDTE.Document document) : base(document) { }
 		/// <summary>The language support of the document's file kind; null for a kind the parser has none for.</summary>
 		public LanguageExtensionBase LanguageExtension {
@@ -457,7 +457,7 @@ namespace DevExpress.SolriNex.Core {
 			}
 		}
 		/// <summary>The document's file in the solution's tree (a file of its own when no project holds it), as it was last parsed.</summary>
-		public IElement FileNodeWithoutParse {
+		public LanguageElement FileNodeWithoutParse {
 			get {
 				SolutionElement solution = SolriNex.Source.ActiveSolution;
 				SourceFile result = solution == null ? null : solution.FindSourceFile(FullName);
@@ -479,131 +479,8 @@ namespace DevExpress.SolriNex.Core {
 					buffer.SetText(new SourceRange(line, trimmed.Length + 1, line, text.Length + 1), string.Empty);
 			}
 		}
-		public TextView ActiveView {
-			get {
-				if (_ActiveView == null)
-					_ActiveView = new TextView(this);
-				return _ActiveView;
-			}
-		}
-		public TextView[] GetTextViews() {
-			return new TextView[] { ActiveView };
-		}
 	}
 
-	/// <summary>The view of a text document: caret, selection and the lines in sight (no window is shown here).</summary>
-	public class TextView {
-		public const int DefaultVisibleLineCount = 40;
-		readonly TextDocument _TextDocument;
-		readonly Caret _Caret;
-		readonly TextViewSelection _Selection;
-		int _TopLine = 1;
-
-		internal TextView(TextDocument document) {
-			_TextDocument = document;
-			_Caret = new Caret(this);
-			_Selection = new TextViewSelection(this);
-		}
-		public TextDocument TextDocument { get { return _TextDocument; } }
-		/// <summary>The view of the host's active document.</summary>
-		public bool IsActive { get { return SolriNex.Documents.ActiveTextView == this; } }
-		public Caret Caret { get { return _Caret; } }
-		public TextViewSelection Selection { get { return _Selection; } }
-		public int VisibleLineCount { get { return DefaultVisibleLineCount; } }
-		public int TopLine { get { return _TopLine; } }
-		public int BottomLine { get { return _TopLine + VisibleLineCount - 1; } }
-		/// <summary>The first line in sight, counted from 0.</summary>
-		public int VerticalScrollPosition {
-			get { return _TopLine - 1; }
-			set { _TopLine = Math.Max(1, Math.Min(value + 1, Math.Max(1, _TextDocument.LineCount))); }
-		}
-		public bool LineOffsetIsVisible(SourcePoint point) {
-			return point.Line >= TopLine && point.Line <= BottomLine;
-		}
-		/// <summary>Scrolls so that the point's line is in sight, at the nearest edge.</summary>
-		public void MakeVisible(SourcePoint point) {
-			if (point.Line < TopLine)
-				VerticalScrollPosition = point.Line - 1;
-			else if (point.Line > BottomLine)
-				VerticalScrollPosition = point.Line - VisibleLineCount;
-		}
-
-		// The view's geometry: a grid of the editor font's cells, VisibleColumnCount wide, placed at the host's main
-		// window (no editor window is shown here).
-		public const int VisibleColumnCount = 120;
-		readonly List<object> _Adornments = new List<object>();
-		System.Drawing.Size _Cell;
-		System.Drawing.Size Cell {
-			get {
-				if (_Cell.IsEmpty)
-					using (System.Drawing.Font font = SolriNex.VSSettings.Font)
-						_Cell = new System.Drawing.Size(System.Windows.Forms.TextRenderer.MeasureText("M", font, System.Drawing.Size.Empty, System.Windows.Forms.TextFormatFlags.NoPadding).Width, font.Height);
-				return _Cell;
-			}
-		}
-		public int LineHeight { get { return Cell.Height; } }
-		public int ColumnWidth { get { return Cell.Width; } }
-		/// <summary>The first pixel column in sight.</summary>
-		public int HorizontalScrollPosition { get; set; }
-		public TextViewLines Lines { get { return new TextViewLines(this); } }
-		public int Width { get { return VisibleColumnCount * ColumnWidth; } }
-		public int Height { get { return VisibleLineCount * LineHeight; } }
-		/// <summary>The view on the screen: at the host's main window.</summary>
-		public System.Drawing.Rectangle Bounds {
-			get {
-				System.Drawing.Point origin = System.Drawing.Point.Empty;
-				System.Windows.Forms.IWin32Window ide = SolriNex.IDE;
-				System.Windows.Forms.Control window = ide == null ? null : System.Windows.Forms.Control.FromHandle(ide.Handle);
-				if (window != null)
-					origin = window.PointToScreen(System.Drawing.Point.Empty);
-				return new System.Drawing.Rectangle(origin, new System.Drawing.Size(Width, Height));
-			}
-		}
-		public bool IsDisposed { get { return false; } }
-		public bool IsDisposing { get { return false; } }
-		public int LengthOfLine(int line) {
-			return _TextDocument.GetLine(line).Length;
-		}
-		/// <summary>The client point of a line and offset: its cell's top-left corner.</summary>
-		public System.Drawing.Point GetPoint(SourcePoint point) {
-			return new System.Drawing.Point((point.Offset - 1) * ColumnWidth - HorizontalScrollPosition, (point.Line - TopLine) * LineHeight);
-		}
-		public System.Drawing.Point ToScreenPoint(System.Drawing.Point clientPoint) {
-			System.Drawing.Point origin = Bounds.Location;
-			return new System.Drawing.Point(clientPoint.X + origin.X, clientPoint.Y + origin.Y);
-		}
-		public System.Drawing.Point ToClientPoint(System.Drawing.Point screenPoint) {
-			System.Drawing.Point origin = Bounds.Location;
-			return new System.Drawing.Point(screenPoint.X - origin.X, screenPoint.Y - origin.Y);
-		}
-		/// <summary>Scrolls so that the range is in sight: its end, then its start.</summary>
-		public void ShowText(SourceRange range) {
-			MakeVisible(range.End);
-			MakeVisible(range.Start);
-		}
-		/// <summary>Asks for the view to be painted again; the view paints no window here, so nothing waits for it.</summary>
-		public void Invalidate() {
-		}
-		public void AddAdornment(string layer, object adornment) {
-			if (adornment != null && !_Adornments.Contains(adornment))
-				_Adornments.Add(adornment);
-		}
-		public void RemoveAdornment(object adornment) {
-			_Adornments.Remove(adornment);
-		}
-		public object[] Adornments { get { return _Adornments.ToArray(); } }
-	}
-	/// <summary>The lines of a view (no outlining: no line lies in a collapsed region).</summary>
-	public class TextViewLines {
-		readonly TextView _View;
-		internal TextViewLines(TextView view) {
-			_View = view;
-		}
-		public int Count { get { return _View.TextDocument.LineCount; } }
-		public bool InCollapsedRegion(int line) {
-			return false;
-		}
-	}
 	public class Caret {
 		readonly TextView _View;
 		SourcePoint _Position = new SourcePoint(1, 1);

@@ -15,6 +15,10 @@ namespace DevExpress.SolriNex.Core {
 	public class ContentServices {
 		public static IContentService Engine { get; set; }
 		public ContentProvider LastExecutedProvider { get; set; }
+		/// <summary>The content engine's code preview window; null without an engine.</summary>
+		public object GetCodePreviewWindowInstance(TextView view, DevExpress.SolriNex.StructuralParser.SourcePoint location, bool moveByHalfLineUp, bool showAtTop) {
+			return Engine == null ? null : Engine.GetCodePreviewWindowInstance(view, location, moveByHalfLineUp, showAtTop);
+		}
 	}
 	public static class DecompilerServices {
 		public static IDecompilerEngine Engine { get; set; }

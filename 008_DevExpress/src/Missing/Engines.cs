@@ -17,6 +17,8 @@ namespace DevExpress.SolriNex.Core {
 	public interface IColorSchemesEngine {
 	}
 	public interface IContentService {
+		/// <summary>A code preview window at the point of the view (half a line up when asked).</summary>
+		object GetCodePreviewWindowInstance(TextView view, DevExpress.SolriNex.StructuralParser.SourcePoint location, bool moveByHalfLineUp, bool showAtTop);
 	}
 	public interface ICriteriaEngine {
 	}
@@ -120,6 +122,12 @@ namespace DevExpress.ZenmeRix.XPO {
 }
 
 namespace DevExpress.SolriNex.Common {
+	/// <summary>A floating window that shows code a change will insert, beside the place it goes.</summary>
 	public interface ICodePreviewWindow {
+		void AddCode(string code);
+		void ShowPreview();
+		void HidePreview();
+		/// <summary>Moves the window off the ranges whose marks it would cover.</summary>
+		void CorrectLocation(IEnumerable<DevExpress.SolriNex.StructuralParser.SourceRange> ranges);
 	}
 }

@@ -13,6 +13,8 @@ namespace DevExpress.SolriNex.Core {
 	public class AfterCommandExecuteEventArgs : EventArgs {
 	}
 	public class AfterParseEventArgs : EventArgs {
+		public AfterParseEventArgs(string fileName) { FileName = fileName; }
+		public string FileName { get; private set; }
 	}
 	public class AfterTemplateExpandEventArgs : EventArgs {
 	}
@@ -45,6 +47,9 @@ namespace DevExpress.SolriNex.Core {
 	public class CalcRowSizeEventArgs : EventArgs {
 	}
 	public class CaretMovedEventArgs : EventArgs {
+		public CaretMovedEventArgs(CaretPosition oldPosition, CaretPosition newPosition) { OldPosition = oldPosition; NewPosition = newPosition; }
+		public CaretPosition OldPosition { get; private set; }
+		public CaretPosition NewPosition { get; private set; }
 	}
 	public class CheckActionAvailabilityEventArgs : EventArgs {
 		readonly ParameterCollection _Parameters = new ParameterCollection();
@@ -165,11 +170,23 @@ namespace DevExpress.SolriNex.Core {
 		public string Description { get; private set; }
 		public EnvDTE.dbgExceptionAction ExceptionAction { get; set; }
 	}
+	/// <summary>A plug-in adds the adornments of the issue to Adornments.</summary>
 	public class DecorateCodeIssueEventArgs : EventArgs {
+		public DecorateCodeIssueEventArgs(TextDocument document, CodeIssue issue) { Document = document; Issue = issue; Adornments = new DevExpress.ZenmeRix.Adornments.AdornmentSet(); }
+		public TextDocument Document { get; private set; }
+		public CodeIssue Issue { get; private set; }
+		public DevExpress.ZenmeRix.Adornments.AdornmentSet Adornments { get; private set; }
 	}
 	public class DecorateEditorEventArgs : EventArgs {
+		public DecorateEditorEventArgs(TextDocument document) { Document = document; Adornments = new DevExpress.ZenmeRix.Adornments.AdornmentSet(); }
+		public TextDocument Document { get; private set; }
+		public DevExpress.ZenmeRix.Adornments.AdornmentSet Adornments { get; private set; }
 	}
 	public class DecorateLanguageElementEventArgs : EventArgs {
+		public DecorateLanguageElementEventArgs(TextDocument document, LanguageElement element) { Document = document; LanguageElement = element; Adornments = new DevExpress.ZenmeRix.Adornments.AdornmentSet(); }
+		public TextDocument Document { get; private set; }
+		public LanguageElement LanguageElement { get; private set; }
+		public DevExpress.ZenmeRix.Adornments.AdornmentSet Adornments { get; private set; }
 	}
 	public class DelegateMethodGeneratedEventArgs : EventArgs {
 	}
@@ -226,7 +243,11 @@ namespace DevExpress.SolriNex.Core {
 	}
 	public class EditPointEventArgs : EventArgs {
 	}
+	/// <summary>The view an editor event is about; raisers fill one instance, raise it and clear it again.</summary>
 	public class EditorEventArgs : EventArgs {
+		public void SetValues(TextView textView) { TextView = textView; }
+		public virtual void ClearValues() { TextView = null; }
+		public TextView TextView { get; private set; }
 	}
 	public class EditorCharacterCancelledEventArgs : EditorEventArgs {
 	}
@@ -239,18 +260,40 @@ namespace DevExpress.SolriNex.Core {
 	public class EditorIdleEventArgs : EventArgs {
 	}
 	public class EditorMappingChangedEventArgs : EventArgs {
+		public EditorMappingChangedEventArgs(TextView textView) { TextView = textView; }
+		public TextView TextView { get; private set; }
 	}
 	public class EditorMouseEventArgs : EditorEventArgs {
 	}
-	/// <summary>A view is being painted: the view and the graphics it paints with.</summary>
+	/// <summary>The mouse rests over a place of the view's text.</summary>
+	public class EditorMouseHoverEventArgs : EditorMouseEventArgs {
+		public void SetValues(TextView textView, SourcePoint position) {
+			SetValues(textView);
+			Position = position;
+		}
+		public override void ClearValues() {
+			base.ClearValues();
+			Position = SourcePoint.Empty;
+		}
+		public SourcePoint Position { get; private set; }
+	}
+	/// <summary>The view paints: its graphics and the rectangle being painted.</summary>
 	public class EditorPaintEventArgs : EditorEventArgs {
 		public EditorPaintEventArgs() { }
-		public EditorPaintEventArgs(TextView view, System.Drawing.Graphics graphics) {
-			TextView = view;
+		public EditorPaintEventArgs(TextView view, System.Drawing.Graphics graphics) { SetValues(view, graphics, System.Drawing.Rectangle.Empty); }
+		public EditorPaintEventArgs(TextView textView, System.Drawing.Graphics graphics, System.Drawing.Rectangle paintRect) { SetValues(textView, graphics, paintRect); }
+		public void SetValues(TextView textView, System.Drawing.Graphics graphics, System.Drawing.Rectangle paintRect) {
+			SetValues(textView);
 			Graphics = graphics;
+			PaintRect = paintRect;
 		}
-		public TextView TextView { get; private set; }
 		public System.Drawing.Graphics Graphics { get; private set; }
+		public System.Drawing.Rectangle PaintRect { get; private set; }
+	}
+	/// <summary>The view asks its layers which parts of it they draw on.</summary>
+	public class EditorValidateClipRegionEventArgs : EditorEventArgs, DevExpress.ZenmeRix.Platform.Drawing.IClipRegionValidator {
+		public EditorValidateClipRegionEventArgs(TextView textView, System.Drawing.Region clipRegion) { SetValues(textView); ClipRegion = clipRegion; }
+		public System.Drawing.Region ClipRegion { get; private set; }
 	}
 	public class EditorSetCursorEventArgs : EditorEventArgs {
 	}
@@ -287,7 +330,15 @@ namespace DevExpress.SolriNex.Core {
 		/// <summary>Set by a handler when the language is supported.</summary>
 		public bool Handled { get; set; }
 	}
+	/// <summary>A linked identifier (a range edited with its links) of a document.</summary>
+	public class LinkedIdentifier {
+		public LinkedIdentifier(TextDocument textDocument, SourceRange range) { TextDocument = textDocument; Range = range; }
+		public TextDocument TextDocument { get; private set; }
+		public SourceRange Range { get; private set; }
+	}
 	public class LinkedIdentifierEventArgs : EventArgs {
+		public LinkedIdentifierEventArgs(LinkedIdentifier linkedIdentifier) { LinkedIdentifier = linkedIdentifier; }
+		public LinkedIdentifier LinkedIdentifier { get; private set; }
 	}
 	public class ProjectItemsChangedEventArgs : EventArgs {
 	}

@@ -63,15 +63,6 @@ namespace DevExpress.SolriNex.Core {
 		public EditorScrolledEventArgs(TextView textView) { TextView = textView; }
 		public TextView TextView { get; private set; }
 	}
-	public class EditorSizeChangedEventArgs : EventArgs {
-		public EditorSizeChangedEventArgs(TextView textView) { TextView = textView; }
-		public TextView TextView { get; private set; }
-	}
-	public class EditorZoomLevelChangedEventArgs : EventArgs {
-		public EditorZoomLevelChangedEventArgs(TextView textView, double zoomLevel) { TextView = textView; ZoomLevel = zoomLevel; }
-		public TextView TextView { get; private set; }
-		public double ZoomLevel { get; private set; }
-	}
 	public class PopupMemberMenuEventArgs : EventArgs {
 		readonly MenuItemCollection _MenuItems = new MenuItemCollection();
 		public void SetValues(LanguageElement element) {

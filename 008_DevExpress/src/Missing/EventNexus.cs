@@ -150,6 +150,9 @@ namespace DevExpress.SolriNex.Core
 		public static event TextChangedEventHandler TextChanged { add { AddHandler(SolriNexEventKey.TextChanged, value); } remove { RemoveHandler(SolriNexEventKey.TextChanged, value); } }
 		public static event HookWindowEventHandler HookWindowCreate { add { AddHandler(SolriNexEventKey.HookWindowCreate, value); } remove { RemoveHandler(SolriNexEventKey.HookWindowCreate, value); } }
 		public static event LinkedIdentifierEventHandler LinkedIdentifierDispose { add { AddHandler(SolriNexEventKey.LinkedIdentifierDispose, value); } remove { RemoveHandler(SolriNexEventKey.LinkedIdentifierDispose, value); } }
+		public static event DecorateLanguageElementEventHandler DecorateLanguageElement { add { AddHandler(EventKey.DecorateLanguageElement, value); } remove { RemoveHandler(EventKey.DecorateLanguageElement, value); } }
+		public static event DecorateCodeIssueEventHandler DecorateCodeIssue { add { AddHandler(EventKey.DecorateCodeIssue, value); } remove { RemoveHandler(EventKey.DecorateCodeIssue, value); } }
+		public static event DecorateEditorEventHandler DecorateEditor { add { AddHandler(EventKey.DecorateEditor, value); } remove { RemoveHandler(EventKey.DecorateEditor, value); } }
 		public static event RegionsCollapsedEventHandler RegionsCollapsed { add { AddHandler(SolriNexEventKey.RegionsCollapsed, value); } remove { RemoveHandler(SolriNexEventKey.RegionsCollapsed, value); } }
 		public static event RegionsExpandedEventHandler RegionsExpanded { add { AddHandler(SolriNexEventKey.RegionsExpanded, value); } remove { RemoveHandler(SolriNexEventKey.RegionsExpanded, value); } }
 		public static event HintsAppearanceChangedEventHandler HintsAppearanceChanged { add { AddHandler(SolriNexEventKey.HintsAppearanceChanged, value); } remove { RemoveHandler(SolriNexEventKey.HintsAppearanceChanged, value); } }
@@ -199,6 +202,9 @@ namespace DevExpress.SolriNex.Core
 		public static void OnTextChanged(TextChangedEventArgs ea) { FireHandler(SolriNexEventKey.TextChanged, ea); }
 		public static void OnHookWindowCreate(HookWindowEventArgs ea) { FireHandler(SolriNexEventKey.HookWindowCreate, ea); }
 		public static void OnLinkedIdentifierDispose(LinkedIdentifierEventArgs ea) { FireHandler(SolriNexEventKey.LinkedIdentifierDispose, ea); }
+		public static void OnDecorateLanguageElement(DecorateLanguageElementEventArgs ea) { FireHandler(EventKey.DecorateLanguageElement, null, ea); }
+		public static void OnDecorateCodeIssue(DecorateCodeIssueEventArgs ea) { FireHandler(EventKey.DecorateCodeIssue, null, ea); }
+		public static void OnDecorateEditor(DecorateEditorEventArgs ea) { FireHandler(EventKey.DecorateEditor, null, ea); }
 		public static void OnRegionsCollapsed(RegionsCollapsedEventArgs ea) { FireHandler(SolriNexEventKey.RegionsCollapsed, ea); }
 		public static void OnRegionsExpanded(RegionsExpandedEventArgs ea) { FireHandler(SolriNexEventKey.RegionsExpanded, ea); }
 		public static void OnHintsAppearanceChanged(HintsAppearanceChangedEventArgs ea) { FireHandler(SolriNexEventKey.HintsAppearanceChanged, ea); }
@@ -212,9 +218,9 @@ namespace DevExpress.SolriNex.Core
 		public static void OnRedoActionExecuting(UndoRedoActionExecutingEventArgs ea) { FireHandler(SolriNexEventKey.RedoActionExecuting, ea); }
 		public static void OnRedoActionExecuted(UndoRedoActionExecutedEventArgs ea) { FireHandler(SolriNexEventKey.RedoActionExecuted, ea); }
 		public static void OnRedoActionCancelled(UndoRedoActionCancelledEventArgs ea) { FireHandler(SolriNexEventKey.RedoActionCancelled, ea); }
-		public static void OnEditorSizeChanged(EditorSizeChangedEventArgs ea) { FireHandler(SolriNexEventKey.EditorSizeChanged, ea); }
+		public static void OnEditorSizeChanged(EditorEventArgs ea) { FireHandler(SolriNexEventKey.EditorSizeChanged, ea); }
 		public static void OnEditorMouseHover(EditorMouseEventArgs ea) { FireHandler(SolriNexEventKey.EditorMouseHover, ea); }
-		public static void OnEditorZoomLevelChanged(EditorZoomLevelChangedEventArgs ea) { FireHandler(SolriNexEventKey.EditorZoomLevelChanged, ea); }
+		public static void OnEditorZoomLevelChanged(EditorEventArgs ea) { FireHandler(SolriNexEventKey.EditorZoomLevelChanged, ea); }
 		public static void OnVsTextEditPaneCreate(IntPtr handle) { FireHandler(SolriNexEventKey.VsTextEditPaneCreate, handle); }
 		public static void OnVsTextEditPaneBeforeDestroy(IntPtr handle) { FireHandler(SolriNexEventKey.VsTextEditPaneBeforeDestroy, handle); }
 		public static void OnVsTextEditPaneDestroy(IntPtr handle) { FireHandler(SolriNexEventKey.VsTextEditPaneDestroy, handle); }

@@ -216,6 +216,7 @@ namespace DevExpress.SolriNex.Core {
 			Add("CSS String Value", Color.FromArgb(0xA3, 0x15, 0x15), Color.White, false);
 			Add("CSS Comment", Color.Green, Color.White, false);
 			Add("CSS Keyword", Color.Blue, Color.White, false);
+			Add("Indicator Margin", Color.Black, Color.FromArgb(0xF0, 0xF0, 0xF0), false);
 		}
 		static void Add(string name, Color foreground, Color background, bool bold) {
 			_Settings[name] = new FontAndColorSetting(name, foreground, background, bold);

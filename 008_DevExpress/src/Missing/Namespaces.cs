@@ -17,3 +17,4 @@ namespace DevExpress.Utils { }
 namespace DevExpress.SolriNex.Interop.Extensibility { }
 namespace DevExpress.ZenmeRix.Adornments { }
 namespace DevExpress.ZenmeRix.Parser.CachedDOM.Imported { }
+namespace DevExpress.SolriNex.StructuralParser.C { }

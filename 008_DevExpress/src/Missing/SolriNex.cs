@@ -11,7 +11,7 @@ using DevExpress.SolriNex.StructuralParser;
 using DevExpress.ZenmeRix.Undo;
 
 namespace DevExpress.SolriNex.Core {
-	public static class SolriNex {
+	public static partial class SolriNex {
 		static SolriNexState _State = SolriNexState.Unloaded;
 		// First: the other services' fields are initialized from these.
 		static readonly ConstantServices _Constants = new ConstantServices();
@@ -395,6 +395,10 @@ namespace DevExpress.SolriNex.Core {
 				return new System.Drawing.Font(editor.FontName, editor.FontSize);
 			}
 		}
+		/// <summary>The editor's selected text colours.</summary>
+		public FontAndColorSetting SelectedText { get { return GetEditorSetting("Selected Text"); } }
+		/// <summary>The colours of the editor's indicator margin (the strip left of the text).</summary>
+		public FontAndColorSetting IndicatorMargin { get { return GetEditorSetting("Indicator Margin"); } }
 	}
 	public class TextViewServices {
 		/// <summary>The active document's active view.</summary>
@@ -432,7 +436,7 @@ namespace DevExpress.SolriNex.Core {
 		public bool IsIdleTimerEnabled { get { return _DisableCount == 0; } }
 	}
 	/// <summary>The host's open documents as the core's documents.</summary>
-	public class DocumentServices {
+	public partial class DocumentServices {
 		readonly Dictionary<EnvDTE.Document, Document> _Documents = new Dictionary<EnvDTE.Document, Document>();
 		internal Document Get(EnvDTE.Document document) {
 			if (document == null)
@@ -480,7 +484,7 @@ namespace DevExpress.SolriNex.Core {
 		}
 	}
 	/// <summary>The parsed solution: built from the host's solution when first asked for, rebuilt when it changes.</summary>
-	public class SourceServices {
+	public partial class SourceServices {
 		SolutionElement _ActiveSolution;
 		string _SolutionName;
 		public SolutionElement ActiveSolution {

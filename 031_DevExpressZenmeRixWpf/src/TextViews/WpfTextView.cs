@@ -21,6 +21,7 @@ using System.Windows.Media;
 using System.Windows.Media.Imaging;
 using Image = DevExpress.ZenmeRix.Platform.Drawing.Image;
 using Point = DevExpress.ZenmeRix.Platform.Drawing.Point;
+using DefGuidList = Microsoft.VisualStudio.Editor.DefGuidList;
 
 namespace DevExpress.ZenmeRix.Wpf.TextViews {
     /// <summary>

@@ -8,6 +8,15 @@ namespace DevExpress.ZenmeRix.Platform.Drawing {
 			_Value = value;
 		}
 		public double Value { get { return _Value; } }
+		public static implicit operator double(Coordinate coordinate) {
+			return coordinate._Value;
+		}
+		public static implicit operator Coordinate(double value) {
+			return new Coordinate(value);
+		}
+		public override string ToString() {
+			return _Value.ToString();
+		}
 	}
 
 	public struct Point {
@@ -18,10 +27,8 @@ namespace DevExpress.ZenmeRix.Platform.Drawing {
 			_X = x;
 			_Y = y;
 		}
-		public Point(Coordinate x, Coordinate y) : this(x.Value, y.Value) {
-		}
-		public double X { get { return _X; } set { _X = value; } }
-		public double Y { get { return _Y; } set { _Y = value; } }
+		public Coordinate X { get { return _X; } set { _X = value; } }
+		public Coordinate Y { get { return _Y; } set { _Y = value; } }
 		public bool IsZero { get { return _X == 0 && _Y == 0; } }
 		public Point Offset(double dx, double dy) {
 			return new Point(_X + dx, _Y + dy);
