@@ -53,7 +53,6 @@ namespace DevExpress.SolriNex.Core {
 		static readonly GraphicsServices _Graphics = new GraphicsServices();
 		static readonly TextClassificationServices _TextClassification = new TextClassificationServices();
 		static readonly MenuServices _Menus = new MenuServices();
-		static readonly TextViewServices _TextViews = new TextViewServices();
 
 		/// <summary>
 		/// Set by the loader as it loads and unloads the add-in.
@@ -121,7 +120,6 @@ namespace DevExpress.SolriNex.Core {
 		public static TextClassificationServices TextClassification { get { return _TextClassification; } }
 		internal static UndoMonitor UndoMonitor { get { return _UndoMonitor; } }
 		public static MenuServices Menus { get { return _Menus; } }
-		public static TextViewServices TextViews { get { return _TextViews; } }
 		/// <summary>The actions registered as the add-in's commands.</summary>
 		public static Action[] Actions { get { return _Command.Actions; } }
 		/// <summary>Opens the address in the host's web browser.</summary>
@@ -399,10 +397,6 @@ namespace DevExpress.SolriNex.Core {
 		public FontAndColorSetting SelectedText { get { return GetEditorSetting("Selected Text"); } }
 		/// <summary>The colours of the editor's indicator margin (the strip left of the text).</summary>
 		public FontAndColorSetting IndicatorMargin { get { return GetEditorSetting("Indicator Margin"); } }
-	}
-	public class TextViewServices {
-		/// <summary>The active document's active view.</summary>
-		public TextView Active { get { return SolriNex.Documents.ActiveTextView; } }
 	}
 	public class WindowServices {
 		public EnvDTE.Window Active { get { return SolriNex.ApplicationObject == null ? null : SolriNex.ApplicationObject.ActiveWindow; } }
