@@ -782,7 +782,9 @@ CREATE TABLE [dbo].[ΧρήματαΚινήσεις] (
 	[Αξία] decimal(30,6) NULL,
 	[LastUpdate] datetime NULL DEFAULT (getdate()),
 	[ΧρΛογαριασμόςGUID] uniqueidentifier NULL,
-	[ΧρΛογαριασμόςΑπόGUID] uniqueidentifier NULL
+	[ΧρΛογαριασμόςΑπόGUID] uniqueidentifier NULL,
+	[ΑνεξόφλητηΑξία] decimal(30,6) NULL,
+	[Σχόλιο] nvarchar(max) NULL
 )
 GO
 
