@@ -525,7 +525,6 @@ namespace DevExpress.XtraEditors
         protected RepositoryItem properties;
         object editValue;
         object oldEditValue;
-        bool editValueIsDbNull; // the empty value came as DBNull (an empty field of the data source)
         bool updating;
         public BaseEdit()
         {
@@ -564,24 +563,24 @@ namespace DevExpress.XtraEditors
         // Sets the value; returns False when a handler of EditValueChanging cancelled it.
         internal bool SetEditValue(object value, bool updateDisplay)
         {
-            bool dbNull = value == DBNull.Value;
-            if (dbNull) value = null;
+            if (value == DBNull.Value) value = null;
             if (RepositoryItemLookUpEditBase.SameValue(editValue, value) && (editValue == null) == (value == null) && (editValue == null || editValue.GetType() == value.GetType()))
             {
-                if (value == null) editValueIsDbNull = dbNull;
                 if (updateDisplay) UpdateDisplay();
                 return true;
             }
-            // The changing event shows an editor's empty field as DBNull, as its data source holds it.
-            var e = new ChangingEventArgs(editValue ?? (editValueIsDbNull ? DBNull.Value : null), value);
-            if (!updating)
+            // A value that the bound field already holds comes from the data source: no edit, so no changing event.
+            // The changing event shows the empty value of an editor bound to data as DBNull, as the data source holds it.
+            object field;
+            bool bound = TryGetBoundValue(out field);
+            var e = new ChangingEventArgs(editValue ?? (bound ? DBNull.Value : null), value);
+            if (!updating && !(bound && RepositoryItemLookUpEditBase.SameValue(field, value)))
             {
                 if (EditValueChanging != null) EditValueChanging(this, e);
                 properties.RaiseEditValueChanging(this, e);
                 if (e.Cancel) { UpdateDisplay(); return false; }
             }
             oldEditValue = editValue;
-            editValueIsDbNull = dbNull || e.NewValue == DBNull.Value;
             editValue = e.NewValue == DBNull.Value ? null : e.NewValue;
             if (updateDisplay) UpdateDisplay();
             if (!updating)
@@ -597,6 +596,22 @@ namespace DevExpress.XtraEditors
             properties.RaiseEditValueChanged(this, EventArgs.Empty);
             if (Modified != null) Modified(this, EventArgs.Empty);
             WriteBoundValue();
+        }
+        // The value of the field that the EditValue binding shows (in its current row); False when there is none.
+        bool TryGetBoundValue(out object field)
+        {
+            field = null;
+            foreach (Binding b in DataBindings)
+            {
+                if (b.PropertyName != "EditValue" || b.BindingManagerBase == null) continue;
+                object row;
+                try { row = b.BindingManagerBase.Count > 0 ? b.BindingManagerBase.Current : null; } catch (IndexOutOfRangeException) { row = null; }
+                var p = row == null ? null : TypeDescriptor.GetProperties(row).Find(b.BindingMemberInfo.BindingField, true);
+                if (p == null) continue;
+                field = p.GetValue(row);
+                return true;
+            }
+            return false;
         }
         // Windows Forms writes an edited value to its data source when the binding manager ends the edit; Mono's
         // CurrencyManager.EndCurrentEdit does not, so a changed value is written here (only when it differs).
