@@ -597,6 +597,22 @@ namespace DevExpress.XtraEditors
             if (Modified != null) Modified(this, EventArgs.Empty);
             WriteBoundValue();
         }
+        // Windows Forms pulls a bound value on validation only when the control changed it; Mono's binding writes it
+        // always, which leaves an unchanged row modified. A value the field already holds is not written again.
+        protected override void OnValidating(CancelEventArgs e)
+        {
+            object field;
+            var held = TryGetBoundValue(out field) && RepositoryItemLookUpEditBase.SameValue(field, editValue)
+                ? DataBindings.Cast<Binding>().Where(b => b.PropertyName == "EditValue" && b.DataSourceUpdateMode == DataSourceUpdateMode.OnValidation).ToList()
+                : new List<Binding>();
+            foreach (var b in held) b.DataSourceUpdateMode = DataSourceUpdateMode.Never;
+            try { base.OnValidating(e); }
+            finally
+            {
+                foreach (var b in held) b.DataSourceUpdateMode = DataSourceUpdateMode.OnValidation;
+                if (held.Count > 0) WriteBoundValue(); // a value that a Validating handler set is written
+            }
+        }
         // The value of the field that the EditValue binding shows (in its current row); False when there is none.
         bool TryGetBoundValue(out object field)
         {
