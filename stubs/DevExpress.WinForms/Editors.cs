@@ -642,6 +642,22 @@ namespace DevExpress.XtraEditors
                 if (p != null && !RepositoryItemLookUpEditBase.SameValue(p.GetValue(row), editValue)) b.WriteValue();
             }
         }
+        // A grid cell's in-place editor: it edits with the column's own repository item, so that a press on one of
+        // its buttons raises that item's events, as the grid's editors do.
+        internal static BaseEdit CreateInplaceEditor(RepositoryItem item, object value)
+        {
+            var editor = item.CreateEditor();
+            editor.properties = item;
+            item.OwnerEdit = editor;
+            editor.OnPropertiesChanged();
+            editor.SetEditValueSilently(value);
+            return editor;
+        }
+        internal static void ReleaseInplaceEditor(BaseEdit editor)
+        {
+            if (editor.properties.OwnerEdit == editor) editor.properties.OwnerEdit = null;
+            editor.Dispose();
+        }
         internal void SetEditValueSilently(object value) { updating = true; try { SetEditValue(value, true); } finally { updating = false; } }
         protected internal virtual void UpdateDisplay() { }
         protected internal virtual void OnPropertiesChanged() { UpdateDisplay(); }

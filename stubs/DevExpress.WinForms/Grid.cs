@@ -734,8 +734,15 @@ namespace DevExpress.XtraGrid.Views.Base
                 editedCell = grid.Rows[e.RowIndex].Cells[e.ColumnIndex];
                 var edited = ColumnOf(e.ColumnIndex);
                 editedValue = edited == null ? null : GetRowCellValue(HandleOfGridRow(e.RowIndex), edited);
+                if (edited != null && edited.ColumnEdit is RepositoryItemButtonEdit)
+                    activeEditor = BaseEdit.CreateInplaceEditor(edited.ColumnEdit, editedValue);
             };
-            grid.CellEndEdit += (s, e) => { editedCell = null; if (HiddenEditor != null) HiddenEditor(this, EventArgs.Empty); };
+            grid.CellEndEdit += (s, e) =>
+            {
+                editedCell = null;
+                if (activeEditor != null) { BaseEdit.ReleaseInplaceEditor(activeEditor); activeEditor = null; }
+                if (HiddenEditor != null) HiddenEditor(this, EventArgs.Empty);
+            };
             grid.UserAddedRow += (s, e) =>
             {
                 if (syncing) return;
@@ -1026,6 +1033,9 @@ namespace DevExpress.XtraGrid.Views.Base
         public bool PostEditor() { var g = Grid; return g == null || g.EndEdit(); }
         public void CloseEditor() { PostEditor(); }
         public void HideEditor() { var g = Grid; if (g != null) g.CancelEdit(); }
+        // The focused cell's in-place editor (of a column with a button editor) while the cell is edited.
+        public BaseEdit ActiveEditor { get { return activeEditor; } }
+        BaseEdit activeEditor;
         public void ShowEditor() { var g = Grid; if (g != null && g.CurrentCell != null) g.BeginEdit(true); if (ShownEditor != null) ShownEditor(this, EventArgs.Empty); }
         public void CancelUpdateCurrentRow() { var g = Grid; if (g != null) g.CancelEdit(); if (source != null) source.CancelEdit(); }
         public void MoveFirst() { FocusedRowHandle = 0; }
