@@ -3,7 +3,7 @@ Imports PelvaBex
 Partial Public Class Par
   Inherits DevExpress.XtraEditors.XtraForm
 
-  Private CL_wait As FensaRo.Wait
+  Private CL_wait As New FensaRo.Wait
   Private CL_Synal As ObdeLix.SynalClass
 
   ''' <summary>

@@ -40,9 +40,30 @@ Public MustInherit Class Βάση
         Καθαρισμός.Add(Sub() Εκτέλεσε(String.Format("DELETE FROM {0} WHERE {1} = @p0", πίνακας, στήλη), τιμή))
     End Sub
 
+    ''' <summary>Sets a column of the application's parameters while the test runs (a row is made when there is none).</summary>
+    Protected Sub ΠαράμετροςΕφαρμογής(στήλη As String, τιμή As Object)
+        If CInt(Εκτέλεσε("SELECT COUNT(*) FROM AppParams")) = 0 Then Γραμμή("AppParams", "Τίτλος1", "Εταιρεία")
+        Dim παλιές As New List(Of Object())
+        Using cn As New SqlConnection(Σύνδεση), cmd As New SqlCommand(String.Format("SELECT id, {0} FROM AppParams", στήλη), cn)
+            cn.Open()
+            Using r = cmd.ExecuteReader()
+                While r.Read()
+                    παλιές.Add({r(0), r(1)})
+                End While
+            End Using
+        End Using
+        Εκτέλεσε(String.Format("UPDATE AppParams SET {0} = @p0", στήλη), τιμή)
+        Καθαρισμός.Add(Sub() παλιές.ForEach(Sub(π) Εκτέλεσε(String.Format("UPDATE AppParams SET {0} = @p1 WHERE id = @p0", στήλη), π(0), π(1))))
+    End Sub
+
     ''' <summary>A customer whose name the search of the document form finds.</summary>
     Protected Function Πελάτης(επωνυμία As String) As Guid
-        Dim κατηγορία As Guid = Γραμμή("ΣυναλΚατηγορίες", "Περιγραφή", "Πελάτες")
+        Return Συναλλασσόμενος(επωνυμία, "Πελάτες")
+    End Function
+
+    ''' <summary>A trader of the category (customers, suppliers) whose name the search of the document form finds.</summary>
+    Protected Function Συναλλασσόμενος(επωνυμία As String, κατηγορίαΠεριγραφή As String) As Guid
+        Dim κατηγορία As Guid = Γραμμή("ΣυναλΚατηγορίες", "Περιγραφή", κατηγορίαΠεριγραφή)
         Dim αναζήτηση As String
         Using φίλτρο As New FensaRo.Φίλτρο(Σύνδεση)
             αναζήτηση = φίλτρο._SearchAny_new(επωνυμία)
@@ -62,6 +83,14 @@ Public MustInherit Class Βάση
                       κωδικός, "Απόδειξη " & κωδικός, ομάδαGUID, επιρεάζει, αριθμητής, False, 0, If(κατάσταση = Guid.Empty, CObj(Nothing), κατάσταση))
     End Function
 
+    ''' <summary>A saved receipt of the type for the customer: one line of the value on the account.</summary>
+    Protected Function Είσπραξη(τύπος As Guid, πελάτης As Guid, λογαριασμός As Guid, αξία As Decimal) As Guid
+        Dim id As Guid = Γραμμή("Παραστατικά", "Παραστατικό, Αριθμός, ΚωδικόςΠαραστατικούGUID, ΣυναλλασσόμενοςGUID, ΗμερομηνίαΠαραστατικού, ΚαθαρήΑξία, Πληρωτέο, ΑξίαΚίνησηςΧρηματ, ΣυντΧρεώσηςΣυναλ, ΣυντΠίστωσηςΣυναλ, ΕίναιΑκυρωμένο",
+                                "ΑΠ" & Αριθμός, 7, τύπος, πελάτης, Date.Today, αξία, αξία, αξία, 0, 1, False)
+        Γραμμή("ΧρήματαΚινήσεις", "ΠαραστατικόGUID, ΧρΛογαριασμόςGUID, Αξία", id, λογαριασμός, αξία)
+        Return id
+    End Function
+
     ''' <summary>Deletes, when the test ends, a document the form saved and its lines.</summary>
     Protected Sub ΣβήσεΠαραστατικό(id As Guid)
         ΣβήσεΣτοΤέλος("Παραστατικά", "id", id)
@@ -78,9 +107,11 @@ Public MustInherit Class Βάση
         End Try
     End Sub
 
-    ''' <summary>A control of a form by its designer name, as a user finds it on the screen.</summary>
+    ''' <summary>A control of a form by its designer name (or its field's), as a user finds it on the screen.</summary>
     Protected Shared Function Στοιχείο(Of T As Control)(φόρμα As Form, όνομα As String) As T
-        Return DirectCast(φόρμα.Controls.Find(όνομα, True).Single(), T)
+        Dim βρέθηκαν = φόρμα.Controls.Find(όνομα, True)
+        If βρέθηκαν.Length = 1 Then Return DirectCast(βρέθηκαν(0), T)
+        Return DirectCast(φόρμα.GetType().GetProperty(όνομα, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(φόρμα), T)
     End Function
 
     ''' <summary>The user clicks into an editor of the form and enters a value.</summary>
@@ -93,6 +124,11 @@ Public MustInherit Class Βάση
     ''' <summary>Presses a key in a control, through its own key handlers.</summary>
     Protected Shared Sub Πάτα(στοιχείο As Control, πλήκτρο As Keys)
         GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(στοιχείο, {New KeyEventArgs(πλήκτρο)})
+    End Sub
+
+    ''' <summary>Clicks a control of the form, through its own click handlers.</summary>
+    Protected Shared Sub Κλικ(στοιχείο As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(στοιχείο, {EventArgs.Empty})
     End Sub
 
     ''' <summary>A toolbar button of a form by its designer name.</summary>

@@ -8,40 +8,112 @@ Public Class ΕισπράξειςΠληρωμές
 
     ''' <summary>
     ''' A new receipt: the user picks its type (its number and name follow), finds the customer by name, enters a
-    ''' line on a cash account and saves; the document and its line are stored, and the next new receipt opens.
+    ''' line on a cash account and saves; the document and its line are stored, and the next new receipt of the type
+    ''' opens in the same main window with the next number.
     ''' </summary>
     <Fact>
     Public Sub ΝέαΕίσπραξηΜεΓραμμήΛογαριασμούΑποθηκεύεται()
+        ΠαράμετροςΕφαρμογής("ΔεκαδικάΠοσοτήτων", 2)
         Dim τύπος As Guid = ΤύποςΠαραστατικού("310 Εισπράξεις " & Αριθμός, "ΑΠ" & Αριθμός, 1, Guid.Empty)
         Dim πελάτηςGUID As Guid = Πελάτης("Πελάτης " & Αριθμός)
         Dim ταμείο As Guid = Γραμμή("ΧρήματαΛογαριασμοί", "Περιγραφή, Ανενεργός", "Ταμείο " & Αριθμός, False)
         Dim id As Guid = Guid.NewGuid()
         ΣβήσεΠαραστατικό(id)
 
-        Dim φόρμα As New Par(Σύνδεση, id, True, "310 Εισπράξεις " & Αριθμός & "%")
-        φόρμα.Show()
-        Γράψε(φόρμα, "ΚωδικόςΠαραστατικούGUIDLookUpEdit", τύπος)
-        Dim πελάτηςΠεδίο = Στοιχείο(Of ButtonEdit)(φόρμα, "ΣυναλλασσόμενοςΕπωνυμίαButtonEdit")
-        Γράψε(φόρμα, πελάτηςΠεδίο.Name, "Πελάτης " & Αριθμός)
-        Πάτα(πελάτηςΠεδίο, Keys.Enter)
-        Dim γραμμές = DirectCast(Στοιχείο(Of GridControl)(φόρμα, "ΧρήματαΚινήσειςGridControl").MainView, GridView)
-        γραμμές.AddNewRow()
-        γραμμές.SetFocusedRowCellValue("ΧρΛογαριασμόςGUID", ταμείο)
-        γραμμές.SetFocusedRowCellValue("Αξία", 150D)
-        Assert.True(γραμμές.UpdateCurrentRow())
-        Κουμπί(φόρμα, "ΑποθήκευσηToolStripButton").PerformClick()
-        Console.WriteLine(String.Join(vbLf, Χρήστης.Μηνύματα))
+        Using κύρια As New Form With {.IsMdiContainer = True}
+            κύρια.Show()
+            Dim φόρμα As New Par(Σύνδεση, id, True, "310 Εισπράξεις " & Αριθμός & "%")
+            φόρμα.MdiParent = κύρια
+            φόρμα.Show()
+            Γράψε(φόρμα, "ΚωδικόςΠαραστατικούGUIDLookUpEdit", τύπος)
+            Dim πελάτηςΠεδίο = Στοιχείο(Of ButtonEdit)(φόρμα, "ΣυναλλασσόμενοςΕπωνυμίαButtonEdit")
+            Γράψε(φόρμα, πελάτηςΠεδίο.Name, "Πελάτης " & Αριθμός)
+            Πάτα(πελάτηςΠεδίο, Keys.Enter)
+            Dim γραμμές = DirectCast(Στοιχείο(Of GridControl)(φόρμα, "ΧρήματαΚινήσειςGridControl").MainView, GridView)
+            γραμμές.AddNewRow()
+            γραμμές.SetFocusedRowCellValue("ΧρΛογαριασμόςGUID", ταμείο)
+            γραμμές.SetFocusedRowCellValue("Αξία", 150D)
+            Assert.True(γραμμές.UpdateCurrentRow())
+            Κουμπί(φόρμα, "ΑποθήκευσηToolStripButton").PerformClick()
 
-        Assert.True(φόρμα.IsDisposed)
+            Assert.True(φόρμα.IsDisposed)
+            Dim επόμενη = κύρια.MdiChildren.OfType(Of Par)().Single()
+            Assert.Equal(τύπος, CType(Στοιχείο(Of LookUpEdit)(επόμενη, "ΚωδικόςΠαραστατικούGUIDLookUpEdit").EditValue, Guid))
+            Assert.Equal("ΑΠ" & Αριθμός & "000043", Στοιχείο(Of TextEdit)(επόμενη, "ΠαραστατικόTextEdit").Text)
+            επόμενη.Close()
+        End Using
         Assert.Equal("ΑΠ" & Αριθμός & "000042", CStr(Εκτέλεσε("SELECT Παραστατικό FROM Παραστατικά WHERE id = @p0", id)))
         Assert.Equal(πελάτηςGUID, CType(Εκτέλεσε("SELECT ΣυναλλασσόμενοςGUID FROM Παραστατικά WHERE id = @p0", id), Guid))
         Assert.Equal(150D, CDec(Εκτέλεσε("SELECT Πληρωτέο FROM Παραστατικά WHERE id = @p0", id)))
         Assert.Equal(150D, CDec(Εκτέλεσε("SELECT ΑξίαΚίνησηςΧρηματ FROM Παραστατικά WHERE id = @p0", id)))
         Assert.Equal(1, CInt(Εκτέλεσε("SELECT ΣυντΠίστωσηςΣυναλ FROM Παραστατικά WHERE id = @p0", id)))
         Assert.Equal(150D, CDec(Εκτέλεσε("SELECT Αξία FROM ΧρήματαΚινήσεις WHERE ΠαραστατικόGUID = @p0 AND ΧρΛογαριασμόςGUID = @p1", id, ταμείο)))
-        Dim επόμενη = Application.OpenForms.OfType(Of Par)().Single()
-        Assert.Equal(τύπος, CType(Στοιχείο(Of LookUpEdit)(επόμενη, "ΚωδικόςΠαραστατικούGUIDLookUpEdit").EditValue, Guid))
-        επόμενη.Close()
+    End Sub
+
+    ''' <summary>
+    ''' In a saved receipt the user opens the customer's card (a dialog, under the wait window) and then the
+    ''' customer's statement in the same main window, which lists the receipt as a credit.
+    ''' </summary>
+    <Fact>
+    Public Sub ΚαρτέλαΚαιΚινήσειςΣυναλλασσόμενουΑπόΤηνΕίσπραξη()
+        ΠαράμετροςΕφαρμογής("ΔεκαδικάΠοσοτήτων", 2)
+        Dim τύπος As Guid = ΤύποςΠαραστατικού("310 Εισπράξεις " & Αριθμός, "ΑΠ" & Αριθμός, 1, Guid.Empty)
+        Dim πελάτηςGUID As Guid = Πελάτης("Πελάτης " & Αριθμός)
+        Dim ταμείο As Guid = Γραμμή("ΧρήματαΛογαριασμοί", "Περιγραφή, Ανενεργός", "Ταμείο " & Αριθμός, False)
+        Dim id As Guid = Είσπραξη(τύπος, πελάτηςGUID, ταμείο, 80D)
+        Dim επωνυμία As String = Nothing, αναμονή As Boolean
+        Χρήστης.Όταν(Of ObdeLix.Synal)(Sub(κάρτα)
+                                          επωνυμία = Στοιχείο(Of TextEdit)(κάρτα, "ΕπωνυμίαTextEdit").Text
+                                          αναμονή = Application.OpenForms.OfType(Of DevExpress.XtraWaitForm.WaitForm)().Any()
+                                          κάρτα.Close()
+                                      End Sub)
+
+        Dim κινήσεις As GridView
+        Using κύρια As New Form With {.IsMdiContainer = True}
+            κύρια.Show()
+            Dim φόρμα As New Par(Σύνδεση, id, False)
+            φόρμα.MdiParent = κύρια
+            φόρμα.Show()
+            Assert.Equal("Πελάτης " & Αριθμός, Στοιχείο(Of ButtonEdit)(φόρμα, "ΣυναλλασσόμενοςΕπωνυμίαButtonEdit").Text)
+            Κλικ(Στοιχείο(Of PictureEdit)(φόρμα, "ΓενικάΣτοιχείαPictureEdit"))
+            Κλικ(Στοιχείο(Of PictureEdit)(φόρμα, "ΟικονομικάΣτοιχείαPictureEdit"))
+            Dim καρτέλα = κύρια.MdiChildren.OfType(Of ObdeLix.SynalKinisi)().Single()
+            κινήσεις = DirectCast(Στοιχείο(Of GridControl)(καρτέλα, "ΚίνησηGridControl").MainView, GridView)
+        End Using
+
+        Assert.Equal("Πελάτης " & Αριθμός, επωνυμία)
+        Assert.True(αναμονή)
+        Assert.False(Application.OpenForms.OfType(Of DevExpress.XtraWaitForm.WaitForm)().Any())
+        Assert.Equal(1, κινήσεις.RowCount)
+        Assert.Equal("ΑΠ" & Αριθμός, CStr(κινήσεις.GetRowCellValue(0, "Παραστατικό")))
+        Assert.Equal(80D, CDec(κινήσεις.GetRowCellValue(0, "Πίστωση")))
+    End Sub
+
+    ''' <summary>
+    ''' A receipt that another document names as its settlement is not changed: the user's save is refused with
+    ''' the other document's name, and the stored line keeps its value.
+    ''' </summary>
+    <Fact>
+    Public Sub ΣυνδεδεμένηΕίσπραξηΔενΑλλάζει()
+        ΠαράμετροςΕφαρμογής("ΔεκαδικάΠοσοτήτων", 2)
+        Dim τύπος As Guid = ΤύποςΠαραστατικού("310 Εισπράξεις " & Αριθμός, "ΑΠ" & Αριθμός, 1, Guid.Empty)
+        Dim πελάτηςGUID As Guid = Πελάτης("Πελάτης " & Αριθμός)
+        Dim ταμείο As Guid = Γραμμή("ΧρήματαΛογαριασμοί", "Περιγραφή, Ανενεργός", "Ταμείο " & Αριθμός, False)
+        Dim id As Guid = Είσπραξη(τύπος, πελάτηςGUID, ταμείο, 80D)
+        Γραμμή("Παραστατικά", "Παραστατικό, ΗμερομηνίαΠαραστατικού, ΣχετικήΕίσπραξηΠληρωμήΠαρGUID", "ΤΔΑ" & Αριθμός, New Date(2025, 2, 3), id)
+
+        Using φόρμα As New Par(Σύνδεση, id, False)
+            φόρμα.Show()
+            Dim γραμμές = DirectCast(Στοιχείο(Of GridControl)(φόρμα, "ΧρήματαΚινήσειςGridControl").MainView, GridView)
+            γραμμές.FocusedRowHandle = 0
+            γραμμές.SetFocusedRowCellValue("Αξία", 95D)
+            Assert.True(γραμμές.UpdateCurrentRow())
+            Κουμπί(φόρμα, "ΑποθήκευσηToolStripButton").PerformClick()
+        End Using
+
+        Assert.Contains(Χρήστης.Μηνύματα, Function(μ) μ.StartsWith("Δεν επιτρέπονται αλλαγές") AndAlso μ.Contains("ΤΔΑ" & Αριθμός))
+        Assert.Equal(80D, CDec(Εκτέλεσε("SELECT Αξία FROM ΧρήματαΚινήσεις WHERE ΠαραστατικόGUID = @p0", id)))
+        Assert.Equal(80D, CDec(Εκτέλεσε("SELECT Πληρωτέο FROM Παραστατικά WHERE id = @p0", id)))
     End Sub
 
 End Class
