@@ -1,4 +1,5 @@
 using DevExpress.SolriNex.StructuralParser;
+using DevExpress.SolriNex.Text;
 using DevExpress.ZenmeRix.Decompiler.Pdb;
 using DevExpress.ZenmeRix.MetaData;
 using System.Collections.Generic;

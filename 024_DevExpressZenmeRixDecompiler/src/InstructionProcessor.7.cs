@@ -2,6 +2,7 @@ using System;
 using System.Collections;
 using System.Collections.Generic;
 using System.Windows.Forms;
+using Label = DevExpress.SolriNex.StructuralParser.Label;
 using DevExpress.SolriNex.StructuralParser;
 using DevExpress.SolriNex.StructuralParser.CodeAnalysis.ControlFlow;
 using DevExpress.SolriNex.StructuralParser.Parsers;

@@ -5,7 +5,6 @@ namespace DevExpress.ZenmeRix.Decompiler {
 		static BinaryOperatorType GetBinaryOperatorType(RelationalOperator relationalOperator) {
 			switch(relationalOperator) {
 				case RelationalOperator.Equal:
-				case RelationalOperator.ValueEquality:
 					return BinaryOperatorType.Equal;
 				case RelationalOperator.Inequality:
 					return BinaryOperatorType.NotEqual;

@@ -5,7 +5,7 @@ using DevExpress.ZenmeRix.MetaData;
 using DevExpress.SolriNex.StructuralParser;
 
 namespace DevExpress.ZenmeRix.Decompiler {
-    class SwitchOptimizer : Optimizer {
+    partial class SwitchOptimizer : Optimizer {
         private AssignmentExpression _StrNullCheckingAssignment;
 
         public SwitchOptimizer(DeclarationCache cache)

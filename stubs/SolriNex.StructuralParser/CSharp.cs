@@ -1,4 +1,4 @@
-// Stand-in for the add-in's C# language helpers: the overloadable operators, their method names and the expressions they make.
+// Stand-in for the add-in's C# (and Basic) language helpers: the overloadable operators, their method names and the expressions they make; the built-in type names.
 using System;
 
 namespace DevExpress.SolriNex.StructuralParser {
@@ -10,6 +10,11 @@ namespace DevExpress.SolriNex.StructuralParser {
 }
 
 namespace DevExpress.SolriNex.StructuralParser.CSharp {
+	/// <summary>The C# tokens' names of the built-in types (System.Int32: int).</summary>
+	public class CSharp20Tokens {
+		public static readonly CSharp20Tokens Instance = new CSharp20Tokens();
+		public string GetSimpleTypeName(string fullTypeName) { return new LanguageService().GetSimpleTypeName(fullTypeName); }
+	}
 	public static class CSharpOperatorHelper {
 		static readonly string[] _Names = {
 			"op_Addition", "+", "op_Subtraction", "-", "op_Multiply", "*", "op_Division", "/", "op_Modulus", "%", "op_BitwiseAnd", "&",
@@ -78,6 +83,23 @@ namespace DevExpress.SolriNex.StructuralParser.CSharp {
 				case OperatorType.ShiftRight: return BinaryOperatorType.ShiftRight;
 			}
 			return BinaryOperatorType.None;
+		}
+	}
+}
+
+namespace DevExpress.SolriNex.StructuralParser.VB {
+	/// <summary>The Basic keywords' names of the built-in types (System.Int32: Integer).</summary>
+	public class VB90Tokens {
+		public static readonly VB90Tokens Instance = new VB90Tokens();
+		static readonly System.Collections.Generic.Dictionary<string, string> _Names = new System.Collections.Generic.Dictionary<string, string> {
+			{ "System.Boolean", "Boolean" }, { "System.Byte", "Byte" }, { "System.SByte", "SByte" }, { "System.Char", "Char" }, { "System.Int16", "Short" },
+			{ "System.UInt16", "UShort" }, { "System.Int32", "Integer" }, { "System.UInt32", "UInteger" }, { "System.Int64", "Long" }, { "System.UInt64", "ULong" },
+			{ "System.Single", "Single" }, { "System.Double", "Double" }, { "System.Decimal", "Decimal" }, { "System.String", "String" }, { "System.Object", "Object" },
+			{ "System.DateTime", "Date" }
+		};
+		public string GetSimpleTypeName(string fullTypeName) {
+			string result;
+			return fullTypeName != null && _Names.TryGetValue(fullTypeName, out result) ? result : fullTypeName;
 		}
 	}
 }

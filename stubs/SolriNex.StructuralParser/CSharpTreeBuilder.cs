@@ -158,17 +158,17 @@ namespace DevExpress.SolriNex.StructuralParser {
 				if (propertySyntax != null) {
 					prop.SetNameRange(RangeOf(propertySyntax.Identifier));
 					if (propertySyntax.ExpressionBody != null) {
-						Method getter = Place(new Method("get"), propertySyntax.ExpressionBody);
+						Method getter = Place(new Get(), propertySyntax.ExpressionBody);
 						AddBody(getter, null, propertySyntax.ExpressionBody);
 						prop.AddNode(getter);
-						prop.Getter = getter;
+						prop.Getter = (PropertyAccessor)getter;
 					}
 					prop.IsAutoImplemented = property.AccessorList != null && property.AccessorList.Accessors.All(a => a.Body == null && a.ExpressionBody == null);
 				}
 				AddAccessors(prop, property.AccessorList);
 				foreach (LanguageElement node in prop.Nodes) {
-					if (node.Name == "get") prop.Getter = (Method)node;
-					else if (node.Name == "set") prop.Setter = (Method)node;
+					if (node.Name == "get") prop.Getter = (PropertyAccessor)node;
+					else if (node.Name == "set") prop.Setter = (PropertyAccessor)node;
 				}
 				return prop;
 			}
@@ -314,7 +314,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 		void AddAccessors(Member owner, AccessorListSyntax accessors) {
 			if (accessors == null) return;
 			foreach (AccessorDeclarationSyntax accessor in accessors.Accessors) {
-				Method result = Place(new Method(accessor.Keyword.Text), accessor);
+				string keyword = accessor.Keyword.Text;
+				Method result = Place(keyword == "get" ? new Get() : keyword == "set" ? new Set() : keyword == "add" ? new EventAdd() : keyword == "remove" ? new EventRemove() : new PropertyAccessor(keyword), accessor);
 				result.Visibility = owner.Visibility;
 				result.IsStatic = owner.IsStatic;
 				AddBody(result, accessor.Body, accessor.ExpressionBody);

@@ -351,8 +351,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 				case BinaryOperatorType.BitwiseAnd: return "&";
 				case BinaryOperatorType.BitwiseOr: return "|";
 				case BinaryOperatorType.ExclusiveOr: return "^";
-				case BinaryOperatorType.BooleanAnd: case BinaryOperatorType.LogicalAnd: return "&&";
-				case BinaryOperatorType.BooleanOr: case BinaryOperatorType.LogicalOr: return "||";
+				case BinaryOperatorType.BooleanAnd: return "&&";
+				case BinaryOperatorType.BooleanOr: return "||";
 				case BinaryOperatorType.Equality: return "==";
 				case BinaryOperatorType.Inequality: return "!=";
 				case BinaryOperatorType.LessThan: return "<";
@@ -388,10 +388,10 @@ namespace DevExpress.SolriNex.StructuralParser {
 					return "new " + Expr(creation.Qualifier) + "(" + Arguments(creation.Arguments) + ")";
 				case MethodCallExpression call:
 					return Expr(call.Qualifier) + "(" + Arguments(call.Arguments) + ")";
-				case BinaryOperatorExpression binary:
-					return Expr(binary.LeftSide) + " " + BinaryOperator(binary) + " " + Expr(binary.RightSide);
 				case AssignmentExpression assignment:
 					return Expr(assignment.LeftSide) + " " + AssignmentOperator(assignment.AssignmentOperator) + " " + Expr(assignment.RightSide);
+				case BinaryOperatorExpression binary:
+					return Expr(binary.LeftSide) + " " + BinaryOperator(binary) + " " + Expr(binary.RightSide);
 				case UnaryOperatorExpression unary:
 					return unary.ElementType == LanguageElementType.PostfixUnaryOperatorExpression ? Expr(unary.Expression) + unary.Name : unary.Name + Expr(unary.Expression);
 				case ParenthesizedExpression parenthesized:

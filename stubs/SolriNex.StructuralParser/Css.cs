@@ -31,7 +31,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		ICssSelector ICssSelector.ChildSelector { get { return ChildSelector; } }
 		/// <summary>The selector text it was read from (for a top selector).</summary>
 		public string SelectorText { get; set; }
-		public override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
+		protected override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
 			base.CloneDataFrom(source, options);
 			CssSelector selector = source as CssSelector;
 			if (selector != null) {

@@ -111,7 +111,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 						yield return node;
 			}
 		}
-		public override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
+		protected override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
 			base.CloneDataFrom(source, options);
 			TypeDeclaration type = source as TypeDeclaration;
 			if (type == null) return;
@@ -212,12 +212,18 @@ namespace DevExpress.SolriNex.StructuralParser {
 	public class Set : PropertyAccessor {
 		public Set() : base("set") { }
 	}
+	/// <summary>An accessor of an event (add, remove).</summary>
 	[Serializable]
-	public class EventAdd : PropertyAccessor {
+	public class EventAccessor : PropertyAccessor {
+		public EventAccessor() { }
+		public EventAccessor(string name) : base(name) { }
+	}
+	[Serializable]
+	public class EventAdd : EventAccessor {
 		public EventAdd() : base("add") { }
 	}
 	[Serializable]
-	public class EventRemove : PropertyAccessor {
+	public class EventRemove : EventAccessor {
 		public EventRemove() : base("remove") { }
 	}
 	[Serializable]
@@ -238,6 +244,9 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public TypeParameter() : base(LanguageElementType.TypeParameter, string.Empty) { }
 		public TypeParameter(string name) : base(LanguageElementType.TypeParameter, name) { }
 		public TypeParameterDirection Direction { get; set; }
+		/// <summary>The type the parameter stands for in an activated generic (null in the template).</summary>
+		public TypeReferenceExpression ActivatedType { get; set; }
+		ITypeReferenceExpression ITypeParameter.ActivatedType { get { return ActivatedType; } }
 		TypeParameterConstraintCollection _Constraints = new TypeParameterConstraintCollection();
 		public TypeParameterConstraintCollection Constraints {
 			get { return _Constraints; }
@@ -275,7 +284,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 
 	/// <summary>A member with a parameter list (detail nodes).</summary>
 	[Serializable]
-	public class MemberWithParameters : Member, IWithParametersModifier {
+	public class MemberWithParameters : Member, IWithParametersModifier, IHasParameters {
 		public MemberWithParameters() { }
 		public MemberWithParameters(LanguageElementType elementType, string name) : base(elementType, name) { }
 		/// <summary>The parameters (detail nodes), in order; adding to the collection adds a parameter.</summary>
@@ -332,6 +341,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 		bool _IsClassOperator;
 		public bool IsClassOperator { get { return MethodType == MethodTypeEnum.Operator || _IsClassOperator; } }
 		public bool IsImplicitCast { get; set; }
+		/// <summary>Declared unsafe (it works with pointers).</summary>
+		public bool IsUnsafe { get; set; }
 		public bool IsExplicitCast { get; set; }
 		/// <summary>The operator a class operator method overloads (op_Addition: +).</summary>
 		public OperatorType OverloadsOperator { get; set; }
@@ -370,13 +381,14 @@ namespace DevExpress.SolriNex.StructuralParser {
 				return Name + "(" + string.Join(",", types) + ")";
 			}
 		}
-		public override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
+		protected override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
 			base.CloneDataFrom(source, options);
 			Method method = source as Method;
 			if (method == null) return;
 			MethodType = method.MethodType;
 			_IsClassOperator = method._IsClassOperator;
 			IsImplicitCast = method.IsImplicitCast;
+			IsUnsafe = method.IsUnsafe;
 			IsExplicitCast = method.IsExplicitCast;
 			OverloadsOperator = method.OverloadsOperator;
 		}
@@ -405,24 +417,24 @@ namespace DevExpress.SolriNex.StructuralParser {
 		IMethodElement IPropertyElement.SetMethod { get { return SetMethod; } }
 		public bool IsIndexed { get { return Parameters.Count > 0; } }
 		public bool IsAutoImplemented { get; set; }
-		public Method Getter { get; set; }
-		public Method Setter { get; set; }
-		public override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
+		public PropertyAccessor Getter { get; set; }
+		public PropertyAccessor Setter { get; set; }
+		protected override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
 			base.CloneDataFrom(source, options);
 			Property property = source as Property;
 			if (property == null) return;
 			IsAutoImplemented = property.IsAutoImplemented;
 			foreach (LanguageElement node in Nodes) {
-				if (node.Name == "get") Getter = node as Method;
-				else if (node.Name == "set") Setter = node as Method;
+				if (node.Name == "get") Getter = node as PropertyAccessor;
+				else if (node.Name == "set") Setter = node as PropertyAccessor;
 			}
 		}
 		IParameterElementCollection IWithParameters.Parameters { get { return Parameters; } }
 		IMethodElement IPropertyElement.Getter { get { return Getter; } }
 		IMethodElement IPropertyElement.Setter { get { return Setter; } }
-		void IPropertyElementModifier.SetGetMethod(IMethodElement method) { Getter = SetAccessor(Getter, method as Method); }
-		void IPropertyElementModifier.SetSetMethod(IMethodElement method) { Setter = SetAccessor(Setter, method as Method); }
-		Method SetAccessor(Method old, Method accessor) {
+		void IPropertyElementModifier.SetGetMethod(IMethodElement method) { Getter = SetAccessor(Getter, method as PropertyAccessor); }
+		void IPropertyElementModifier.SetSetMethod(IMethodElement method) { Setter = SetAccessor(Setter, method as PropertyAccessor); }
+		PropertyAccessor SetAccessor(PropertyAccessor old, PropertyAccessor accessor) {
 			if (old != null) RemoveNode(old);
 			if (accessor != null) AddNode(accessor);
 			return accessor;
@@ -435,6 +447,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public Event(string name) : base(LanguageElementType.Event, name) { }
 		public Method AddMethod { get; set; }
 		public Method RemoveMethod { get; set; }
+		public EventAccessor Adder { get { return AddMethod as EventAccessor; } }
+		public EventAccessor Remover { get { return RemoveMethod as EventAccessor; } }
 		IMethodElement IEventElement.AddMethod { get { return AddMethod; } }
 		IMethodElement IEventElement.RemoveMethod { get { return RemoveMethod; } }
 		void IEventElementModifier.SetAddMethod(IMethodElement method) { AddMethod = SetAccessor(AddMethod, method as Method); }
@@ -475,7 +489,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 				AddDetailNode(expression);
 		}
 		public TypeReferenceExpression Type { get { return MemberTypeReference; } }
-		public override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
+		protected override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
 			base.CloneDataFrom(source, options);
 			BaseVariable variable = source as BaseVariable;
 			if (variable == null) return;
@@ -559,7 +573,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public bool IsOutParam { get { return Direction == ArgumentDirection.Out; } }
 		public override bool IsImplicit { get { return MemberTypeReference == null; } }
 		public Expression DefaultValue { get { return Expression; } }
-		public override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
+		protected override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
 			base.CloneDataFrom(source, options);
 			Param parameter = source as Param;
 			if (parameter == null) return;
@@ -622,7 +636,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 				if (value != null) value.Parent = this;
 			}
 		}
-		public override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
+		protected override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
 			base.CloneDataFrom(source, options);
 			Attribute attribute = source as Attribute;
 			if (attribute == null) return;

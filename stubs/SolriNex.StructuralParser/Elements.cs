@@ -38,7 +38,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public SnippetCodeElement() { }
 		public SnippetCodeElement(string code) : base(LanguageElementType.Unknown, string.Empty) { Code = code; }
 		public string Code { get; set; }
-		public override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
+		protected override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
 			base.CloneDataFrom(source, options);
 			SnippetCodeElement snippet = source as SnippetCodeElement;
 			if (snippet != null) Code = snippet.Code;
@@ -130,7 +130,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 			attribute.Parent = this;
 			Attributes.Add(attribute);
 		}
-		public override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
+		protected override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
 			base.CloneDataFrom(source, options);
 			AccessSpecifiedElement member = source as AccessSpecifiedElement;
 			if (member == null) return;

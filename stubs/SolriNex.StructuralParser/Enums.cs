@@ -169,21 +169,46 @@ namespace DevExpress.SolriNex.StructuralParser {
 		YieldBreak,
 		/// <summary>A file element, as the user controls name the source file's type.</summary>
 		File = SourceFile,
+		RelationalOperation, LogicalInversion, AddressOfExpression, EndRegion, TypeDeclarationExpression, ElseClause, ElseIfClause,
+		FlowBreak,
+		// the decompiler's names of kinds above
+		Assignment = AssignmentStatement, Case = CaseStatement, DoWhile = DoStatement, InvocationExpression = MethodCallExpression,
+		PostIncrementExpression = PostfixUnaryOperatorExpression, PostDecrementExpression = PostfixUnaryOperatorExpression,
+		FieldReference = ElementReferenceExpression,
 	}
 	public enum BinaryOperatorType {
 		None, Add, Subtract, Multiply, Divide, Modulus, IntegerDivision, ShiftLeft, ShiftRight, BitwiseAnd, BitwiseOr, ExclusiveOr,
-		BooleanAnd, BooleanOr, LogicalOr, LogicalAnd, Equality, Inequality, LessThan, LessOrEqual, Greater, GreaterOrEqual,
-		Coalescing, Concatenation
+		BooleanAnd, BooleanOr, Equality, Inequality, LessThan, LessOrEqual, Greater, GreaterOrEqual,
+		Coalescing, Concatenation,
+		// other names of the same operators
+		LogicalAnd = BooleanAnd, LogicalOr = BooleanOr, Undefined = None, Addition = Add, Subtraction = Subtract,
+		Equal = Equality, AreEqual = Equality, NotEqual = Inequality, GreaterThan = Greater, GreaterThanOrEqual = GreaterOrEqual,
+		LessThanOrEqual = LessOrEqual
 	}
+	/// <summary>The operator of a logical operation (&amp;&amp;, ||).</summary>
+	public enum LogicalOperator { None, And, Or }
 	public enum AssignmentOperatorType {
 		None, Assign, PlusEquals, MinusEquals, StarEquals, SlashEquals, PercentEquals, BitwiseAndEquals, BitwiseOrEquals,
-		XorEquals, ShiftLeftEquals, ShiftRightEquals, BackSlashEquals, CaretEquals, ConcatEquals, CoalesceEquals
+		XorEquals, ShiftLeftEquals, ShiftRightEquals, BackSlashEquals, CaretEquals, ConcatEquals, CoalesceEquals,
+		Add = PlusEquals, Subtract = MinusEquals
 	}
-	public enum UnaryOperatorType { None, UnaryPlus, UnaryNegation, Increment, Decrement, LogicalNot, BitwiseNot, Dereference, AddressOf }
-	public enum RelationalOperator { None, EqualityCheck, InequalityCheck, LessThan, LessOrEqual, GreaterThan, GreaterOrEqual, IdentityEquality, IdentityInequality }
+	public enum UnaryOperatorType {
+		None, UnaryPlus, UnaryNegation, Increment, Decrement, LogicalNot, BitwiseNot, Dereference, AddressOf,
+		Minus = UnaryNegation, BinaryNot = BitwiseNot, PointerDereference = Dereference, Pointer = AddressOf
+	}
+	public enum RelationalOperator {
+		None, EqualityCheck, InequalityCheck, LessThan, LessOrEqual, GreaterThan, GreaterOrEqual, IdentityEquality, IdentityInequality,
+		/// <summary>A test that is true when its operand is not (Basic's If Not x, the decompiler's negated switch test).</summary>
+		NegateResult,
+		// other names of the same operators
+		Equal = EqualityCheck, Equality = EqualityCheck, ValueEqual = EqualityCheck, ValueEquality = EqualityCheck,
+		NotEqual = InequalityCheck, Inequality = InequalityCheck, Less = LessThan, LessEqual = LessOrEqual, LessThanOrEqual = LessOrEqual,
+		Greater = GreaterThan, GreaterEqual = GreaterOrEqual, GreaterThanOrEqual = GreaterOrEqual
+	}
 	public enum PrimitiveType {
 		Undefined, Void, Null, Bool, Boolean = Bool, Byte, Sbyte, Char, Short, Ushort, Int, Int32 = Int, Uint, Long, Ulong, Float, Single = Float,
-		Double, Decimal, String, DateTime, Object
+		Double, Decimal, String, DateTime, Object,
+		Character = Char, Integer = Int
 	}
 	public enum MemberVisibility {
 		Unknown, None, Private, Protected, Internal, ProtectedInternal, ProtectedOrInternal = ProtectedInternal, ProtectedAssembly,
@@ -193,7 +218,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 	public enum AttributeTargetType { Unspecified, Assembly, Module, Type, Method, Field, Property, Event, Param, Return }
 	public enum TypeReferenceType { None, Normal = None, Array, Pointer, Nullable }
 	public enum TypeParameterDirection { None, In, Out, Contravariant = In, Covariant = Out }
-	public enum ParserLanguageID { None, CSharp, Basic, JavaScript, Html, Xml, Css, Xaml }
+	public enum ParserLanguageID { None, CSharp, Basic, JavaScript, Html, Xml, Css, Xaml, Unknown = None, VB = Basic }
 	[Flags]
 	public enum ParsingMode { None = 0, BindComments = 1, SaveUserFormat = 2 }
 	public enum SourceFileBuildAction { None, Build, Compile = Build, Content, EmbeddedResource, Page }

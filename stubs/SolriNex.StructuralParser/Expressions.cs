@@ -8,6 +8,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 	[Serializable]
 	public class Statement : CodeElement, IStatement {
 		public Statement() : base(LanguageElementType.Statement, string.Empty) { }
+		/// <summary>The expression the statement was made of (an assignment statement of its assignment expression).</summary>
+		public Expression SourceExpression { get; set; }
 		public Statement(LanguageElementType elementType) : base(elementType, string.Empty) { }
 		public Statement(LanguageElementType elementType, string name) : base(elementType, name) { }
 		public bool HasDelimitedBlock { get; set; }
@@ -27,6 +29,13 @@ namespace DevExpress.SolriNex.StructuralParser {
 			LeftSide = leftSide;
 			RightSide = rightSide;
 		}
+		/// <summary>The statement of an assignment expression (left = right;).</summary>
+		public static Assignment FromAssignmentExpression(AssignmentExpression expression) {
+			if (expression == null) return null;
+			Assignment result = new Assignment(expression.LeftSide, expression.RightSide) { AssignmentOperator = expression.AssignmentOperator };
+			result.SourceExpression = expression;
+			return result;
+		}
 		public AssignmentOperatorType AssignmentOperator { get; set; } = AssignmentOperatorType.Assign;
 		public Expression LeftSide {
 			get { return DetailNodeCount > 0 ? (Expression)DetailNodes[0] : null; }
@@ -41,7 +50,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 				DetailNodes.Add(new Expression(LanguageElementType.EmptyArgumentExpression));
 			DetailNodes[index] = value ?? new Expression(LanguageElementType.EmptyArgumentExpression);
 		}
-		public override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
+		protected override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
 			base.CloneDataFrom(source, options);
 			Assignment assignment = source as Assignment;
 			if (assignment != null) AssignmentOperator = assignment.AssignmentOperator;
@@ -153,7 +162,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 			argument.Parent = this;
 			TypeArguments.Add(argument);
 		}
-		public override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
+		protected override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
 			base.CloneDataFrom(source, options);
 			ReferenceExpressionBase reference = source as ReferenceExpressionBase;
 			if (reference == null) return;
@@ -167,6 +176,16 @@ namespace DevExpress.SolriNex.StructuralParser {
 	}
 	[Serializable]
 	public class ElementReferenceExpression : ReferenceExpressionBase, IElementReferenceExpression, IGenericExpression {
+		/// <summary>The same reference as a qualified one (its qualifier kept).</summary>
+		public QualifiedElementReference CreateQualifiedElementReference() {
+			QualifiedElementReference result = new QualifiedElementReference(Qualifier == null ? null : (Expression)Qualifier.Clone(), Name, Range);
+			foreach (TypeReferenceExpression argument in TypeArguments)
+				result.AddTypeArgument((TypeReferenceExpression)argument.Clone());
+			return result;
+		}
+		/// <summary>The reference is an argument passed ref (out).</summary>
+		public bool InsideRefArgumentDirection { get { return Parent is ArgumentDirectionExpression && ((ArgumentDirectionExpression)Parent).Direction == ArgumentDirection.Ref; } }
+		public bool InsideOutArgumentDirection { get { return Parent is ArgumentDirectionExpression && ((ArgumentDirectionExpression)Parent).Direction == ArgumentDirection.Out; } }
 		public ElementReferenceExpression() : base(LanguageElementType.ElementReferenceExpression, string.Empty) { }
 		public ElementReferenceExpression(string name) : base(LanguageElementType.ElementReferenceExpression, name) { }
 		public ElementReferenceExpression(string name, SourceRange range) : this(name) { SetRange(range); }
@@ -216,6 +235,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public bool IsDynamic { get; set; }
 		public bool IsArrayType { get { return TypeReferenceType == TypeReferenceType.Array; } }
 		public bool IsPointer { get { return TypeReferenceType == TypeReferenceType.Pointer; } }
+		public bool IsPointerType { get { return IsPointer; } }
 		public bool IsNullable {
 			get { return TypeReferenceType == TypeReferenceType.Nullable; }
 			set {
@@ -251,7 +271,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 				return name;
 			}
 		}
-		public override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
+		protected override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
 			base.CloneDataFrom(source, options);
 			TypeReferenceExpression type = source as TypeReferenceExpression;
 			if (type == null) return;
@@ -308,6 +328,20 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public ObjectCreationExpression(TypeReferenceExpression type) : this() { Qualifier = type; }
 		/// <summary>The created type.</summary>
 		public TypeReferenceExpression ObjectType { get { return Qualifier as TypeReferenceExpression; } }
+		/// <summary>{ Member = value, ... } after the arguments.</summary>
+		public ObjectInitializerExpression ObjectInitializer {
+			get {
+				foreach (object detail in DetailNodes)
+					if (detail is ObjectInitializerExpression)
+						return (ObjectInitializerExpression)detail;
+				return null;
+			}
+			set {
+				ObjectInitializerExpression old = ObjectInitializer;
+				if (old != null) RemoveDetailNode(old);
+				if (value != null) AddDetailNode(value);
+			}
+		}
 		ITypeReferenceExpression IObjectCreationExpression.ObjectType { get { return ObjectType; } }
 		IExpressionCollection IObjectCreationExpression.Arguments { get { return Arguments; } }
 	}
@@ -320,11 +354,12 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public object PrimitiveValue { get; set; }
 		public bool IsVerbatimString { get; set; }
 		public object Value { get { return PrimitiveValue; } }
+		public bool IsNullLiteral { get { return PrimitiveType == PrimitiveType.Null; } }
 		public override bool IsIdenticalTo(IElement element) {
 			PrimitiveExpression other = element as PrimitiveExpression;
 			return other != null && other.PrimitiveType == PrimitiveType && Equals(other.PrimitiveValue, PrimitiveValue);
 		}
-		public override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
+		protected override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
 			base.CloneDataFrom(source, options);
 			PrimitiveExpression primitive = source as PrimitiveExpression;
 			if (primitive == null) return;
@@ -356,7 +391,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 			BinaryOperatorExpression other = element as BinaryOperatorExpression;
 			return other != null && other.BinaryOperator == BinaryOperator && base.IsIdenticalTo(element);
 		}
-		public override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
+		protected override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
 			base.CloneDataFrom(source, options);
 			BinaryOperatorExpression binary = source as BinaryOperatorExpression;
 			if (binary != null) BinaryOperator = binary.BinaryOperator;
@@ -367,16 +402,19 @@ namespace DevExpress.SolriNex.StructuralParser {
 	[Serializable]
 	public class LogicalOperation : BinaryOperatorExpression, ILogicalOperationExpression {
 		public LogicalOperation() : base(LanguageElementType.LogicalOperation) { }
-		public BinaryOperatorType LogicalOperator { get { return BinaryOperator; } }
+		public LogicalOperator LogicalOperator { get { return BinaryOperator == BinaryOperatorType.BooleanOr ? LogicalOperator.Or : BinaryOperator == BinaryOperatorType.BooleanAnd ? LogicalOperator.And : LogicalOperator.None; } }
 		public LogicalOperation(Expression leftSide, BinaryOperatorType binaryOperator, Expression rightSide) : this() {
 			LeftSide = leftSide;
 			BinaryOperator = binaryOperator;
 			RightSide = rightSide;
+			Name = binaryOperator == BinaryOperatorType.BooleanOr ? "||" : "&&";
 		}
+		public LogicalOperation(Expression leftSide, LogicalOperator logicalOperator, Expression rightSide)
+			: this(leftSide, logicalOperator == StructuralParser.LogicalOperator.Or ? BinaryOperatorType.BooleanOr : BinaryOperatorType.BooleanAnd, rightSide) { }
 	}
 	[Serializable]
 	public class RelationalOperation : BinaryOperatorExpression, IRelationalOperationExpression {
-		public RelationalOperation() : base(LanguageElementType.BinaryOperatorExpression) { }
+		public RelationalOperation() : base(LanguageElementType.RelationalOperation) { }
 		public RelationalOperation(Expression leftSide, RelationalOperator relationalOperator, Expression rightSide) : this() {
 			LeftSide = leftSide;
 			RelationalOperator = relationalOperator;
@@ -387,7 +425,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 			RelationalOperation other = element as RelationalOperation;
 			return other != null && other.RelationalOperator == RelationalOperator && base.IsIdenticalTo(element);
 		}
-		public override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
+		protected override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
 			base.CloneDataFrom(source, options);
 			RelationalOperation relational = source as RelationalOperation;
 			if (relational != null) RelationalOperator = relational.RelationalOperator;
@@ -396,6 +434,9 @@ namespace DevExpress.SolriNex.StructuralParser {
 	[Serializable]
 	public class UnaryOperatorExpression : Expression, IUnaryOperatorExpression {
 		public UnaryOperatorExpression() : base(LanguageElementType.UnaryOperatorExpression) { }
+		public UnaryOperatorExpression(Expression expression) : this() { Expression = expression; }
+		/// <summary>Written after its operand (x++).</summary>
+		public bool IsPostOperator { get { return ElementType == LanguageElementType.PostfixUnaryOperatorExpression; } }
 		public UnaryOperatorExpression(LanguageElementType elementType, UnaryOperatorType unaryOperator, Expression expression) : base(elementType) {
 			UnaryOperator = unaryOperator;
 			Expression = expression;
@@ -409,7 +450,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 			UnaryOperatorExpression other = element as UnaryOperatorExpression;
 			return other != null && other.UnaryOperator == UnaryOperator && base.IsIdenticalTo(element);
 		}
-		public override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
+		protected override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
 			base.CloneDataFrom(source, options);
 			UnaryOperatorExpression unary = source as UnaryOperatorExpression;
 			if (unary != null) UnaryOperator = unary.UnaryOperator;
@@ -417,23 +458,33 @@ namespace DevExpress.SolriNex.StructuralParser {
 		IExpression IUnaryOperatorExpression.Expression { get { return Expression; } }
 	}
 	[Serializable]
-	public class AssignmentExpression : Expression, IAssignmentExpression {
+	public class AssignmentExpression : BinaryOperatorExpression, IAssignmentExpression {
 		public AssignmentExpression() : base(LanguageElementType.AssignmentExpression) { }
 		public AssignmentExpression(Expression leftSide, AssignmentOperatorType assignmentOperator, Expression rightSide) : this() {
 			LeftSide = leftSide;
 			AssignmentOperator = assignmentOperator;
 			RightSide = rightSide;
 		}
+		/// <summary>left op right with the operator as written ("=", "+=", ...).</summary>
+		public AssignmentExpression(Expression leftSide, string assignmentOperator, Expression rightSide)
+			: this(leftSide, AssignmentOperatorOf(assignmentOperator), rightSide) { }
+		static AssignmentOperatorType AssignmentOperatorOf(string text) {
+			switch (text) {
+				case "+=": return AssignmentOperatorType.PlusEquals;
+				case "-=": return AssignmentOperatorType.MinusEquals;
+				case "*=": return AssignmentOperatorType.StarEquals;
+				case "/=": return AssignmentOperatorType.SlashEquals;
+				case "%=": return AssignmentOperatorType.PercentEquals;
+				case "&=": return AssignmentOperatorType.BitwiseAndEquals;
+				case "|=": return AssignmentOperatorType.BitwiseOrEquals;
+				case "^=": return AssignmentOperatorType.XorEquals;
+				case "<<=": return AssignmentOperatorType.ShiftLeftEquals;
+				case ">>=": return AssignmentOperatorType.ShiftRightEquals;
+			}
+			return AssignmentOperatorType.Assign;
+		}
 		public AssignmentOperatorType AssignmentOperator { get; set; } = AssignmentOperatorType.Assign;
-		public Expression LeftSide {
-			get { return Operand(0); }
-			set { SetOperand(0, value); }
-		}
-		public Expression RightSide {
-			get { return Operand(1); }
-			set { SetOperand(1, value); }
-		}
-		public override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
+		protected override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
 			base.CloneDataFrom(source, options);
 			AssignmentExpression assignment = source as AssignmentExpression;
 			if (assignment != null) AssignmentOperator = assignment.AssignmentOperator;
@@ -454,10 +505,12 @@ namespace DevExpress.SolriNex.StructuralParser {
 	[Serializable]
 	public class ThisReferenceExpression : Expression, IThisReferenceExpression {
 		public ThisReferenceExpression() : base(LanguageElementType.ThisReferenceExpression, "this") { }
+		public ThisReferenceExpression(string name) : base(LanguageElementType.ThisReferenceExpression, name) { }
 	}
 	[Serializable]
 	public class BaseReferenceExpression : Expression, IBaseReferenceExpression {
 		public BaseReferenceExpression() : base(LanguageElementType.BaseReferenceExpression, "base") { }
+		public BaseReferenceExpression(string name, SourceRange range) : base(LanguageElementType.BaseReferenceExpression, name) { SetRange(range); }
 	}
 }
 
@@ -479,6 +532,10 @@ namespace DevExpress.SolriNex.StructuralParser {
 	[Serializable]
 	public class ConditionalTypeCast : BinaryOperatorExpression, IConditionalTypeCast {
 		public ConditionalTypeCast() : base(LanguageElementType.TypeOfExpression) { Name = "as"; }
+		public ConditionalTypeCast(Expression leftSide, Expression rightSide) : this() {
+			LeftSide = leftSide;
+			RightSide = rightSide;
+		}
 	}
 	/// <summary>default(Type).</summary>
 	[Serializable]
@@ -508,5 +565,92 @@ namespace DevExpress.SolriNex.StructuralParser {
 	public class UnaryDecrement : UnaryOperatorExpression, IUnaryDecrementExpression {
 		public UnaryDecrement() : base(LanguageElementType.PostfixUnaryOperatorExpression, UnaryOperatorType.Decrement, null) { Name = "--"; }
 		public UnaryDecrement(Expression expression, bool isPostfix) : base(isPostfix ? LanguageElementType.PostfixUnaryOperatorExpression : LanguageElementType.PrefixUnaryOperatorExpression, UnaryOperatorType.Decrement, expression) { Name = "--"; }
+	}
+
+	/// <summary>An element with a parameter list.</summary>
+	public interface IHasParameters : IElement {
+		LanguageElementCollection Parameters { get; }
+	}
+	/// <summary>&amp;expression (the address of a variable; a managed reference the decompiler reads through).</summary>
+	[Serializable]
+	public class AddressOfExpression : UnaryOperatorExpression {
+		public AddressOfExpression() : base(LanguageElementType.AddressOfExpression, UnaryOperatorType.AddressOf, null) { Name = "&"; }
+		public AddressOfExpression(Expression expression) : this() { Expression = expression; }
+	}
+	/// <summary>A Basic conversion by a function of its own (CInt(x), CStr(x) ...).</summary>
+	[Serializable]
+	public class CastTargetExpression : TypeCastExpression {
+		public CastTargetExpression() { }
+		public CastTargetExpression(TypeReferenceExpression type, Expression target) : base(type, target) { }
+		public string CastKeyword { get; set; }
+		protected override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
+			base.CloneDataFrom(source, options);
+			CastTargetExpression cast = source as CastTargetExpression;
+			if (cast != null) CastKeyword = cast.CastKeyword;
+		}
+	}
+	/// <summary>CType(target, Type) of Basic.</summary>
+	[Serializable]
+	public class CTypeExpression : TypeCastExpression {
+		public CTypeExpression() { }
+		public CTypeExpression(TypeReferenceExpression type, Expression target) : base(type, target) { }
+	}
+	/// <summary>condition ? whenTrue : whenFalse.</summary>
+	[Serializable]
+	public class ConditionalExpression : Expression {
+		public ConditionalExpression() : base(LanguageElementType.ConditionalExpression) { }
+		public ConditionalExpression(Expression condition, Expression whenTrue, Expression whenFalse) : this() {
+			SetOperand(0, condition);
+			SetOperand(1, whenTrue);
+			SetOperand(2, whenFalse);
+		}
+		public Expression Condition { get { return Operand(0); } }
+		public Expression TrueExpression { get { return Operand(1); } }
+		public Expression FalseExpression { get { return Operand(2); } }
+	}
+	/// <summary>left ?? right.</summary>
+	[Serializable]
+	public class NullCoalescingExpression : BinaryOperatorExpression {
+		public NullCoalescingExpression() : base(LanguageElementType.BinaryOperatorExpression) { BinaryOperator = BinaryOperatorType.Coalescing; Name = "??"; }
+		public NullCoalescingExpression(Expression leftSide, Expression rightSide) : this() {
+			LeftSide = leftSide;
+			RightSide = rightSide;
+		}
+	}
+	/// <summary>sizeof(Type).</summary>
+	[Serializable]
+	public class SizeOfExpression : Expression {
+		public SizeOfExpression() : base(LanguageElementType.SimpleExpression, "sizeof") { }
+		public SizeOfExpression(TypeReferenceExpression type) : this() { SetOperand(0, type); }
+		public TypeReferenceExpression TypeReference { get { return Operand(0) as TypeReferenceExpression; } }
+	}
+	/// <summary>typeof(Type).</summary>
+	[Serializable]
+	public class TypeOfExpression : Expression {
+		public TypeOfExpression() : base(LanguageElementType.TypeOfExpression, "typeof") { }
+		public TypeOfExpression(Expression type) : this() { SetOperand(0, type); }
+	}
+	/// <summary>left Is right of Basic (the same object).</summary>
+	[Serializable]
+	public class Is : BinaryOperatorExpression {
+		public Is() : base(LanguageElementType.BinaryOperatorExpression) { BinaryOperator = BinaryOperatorType.Equality; Name = "Is"; }
+		public Is(Expression leftSide, Expression rightSide) : this() {
+			LeftSide = leftSide;
+			RightSide = rightSide;
+		}
+	}
+	/// <summary>expression is Type.</summary>
+	[Serializable]
+	public class TypeCheck : BinaryOperatorExpression {
+		public TypeCheck() : base(LanguageElementType.TypeOfExpression) { Name = "is"; }
+		public TypeCheck(Expression leftSide, Expression rightSide) : this() {
+			LeftSide = leftSide;
+			RightSide = rightSide;
+		}
+	}
+	/// <summary>A lambda of Basic (Function(x) ...).</summary>
+	[Serializable]
+	public class LambdaFunctionExpression : AnonymousMethodExpression {
+		public LambdaFunctionExpression() { SetElementType(LanguageElementType.LambdaExpression); }
 	}
 }

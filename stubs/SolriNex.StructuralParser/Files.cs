@@ -13,7 +13,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public PathElement(LanguageElementType elementType, string name) : base(elementType, name) { }
 		public string FilePath { get { return _FilePath; } }
 		public void SetFilePath(string path) { _FilePath = path ?? string.Empty; }
-		public override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
+		protected override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
 			base.CloneDataFrom(source, options);
 			PathElement path = source as PathElement;
 			if (path != null) _FilePath = path._FilePath;

@@ -164,6 +164,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 	public interface IDelegateElement : ITypeElement, IWithParameters { }
 	public interface ITypeParameter : ITypeElement {
 		TypeParameterDirection Direction { get; }
+		/// <summary>The type the parameter stands for in an activated generic (null in the template).</summary>
+		ITypeReferenceExpression ActivatedType { get; }
 		ITypeParameterConstraintCollection Constraints { get; }
 	}
 	public interface ITypeParameterConstraint : IElement { }
@@ -293,7 +295,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		BinaryOperatorType BinaryOperator { get; }
 	}
 	public interface ILogicalOperationExpression : IBinaryOperatorExpression {
-		BinaryOperatorType LogicalOperator { get; }
+		LogicalOperator LogicalOperator { get; }
 	}
 	public interface IRelationalOperationExpression : IBinaryOperatorExpression {
 		RelationalOperator RelationalOperator { get; }

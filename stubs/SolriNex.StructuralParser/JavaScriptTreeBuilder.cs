@@ -12,7 +12,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public SourceRange CodeRange { get; set; }
 	}
 	[Serializable]
-	public class AnonymousMethodExpression : Expression, IAnonymousMethodExpression {
+	public class AnonymousMethodExpression : Expression, IAnonymousMethodExpression, IHasParameters {
 		public AnonymousMethodExpression() : base(LanguageElementType.AnonymousMethodExpression) { }
 		public LanguageElementCollection Parameters {
 			get {
@@ -39,12 +39,20 @@ namespace DevExpress.SolriNex.StructuralParser {
 	[Serializable]
 	public class ObjectInitializerExpression : Expression, IObjectInitializerExpression {
 		public ObjectInitializerExpression() : base(LanguageElementType.NewExpression, string.Empty) { }
+		public void AddInitializer(Expression initializer) { AddDetailNode(initializer); }
+		public void AddInitializers(System.Collections.IEnumerable initializers) {
+			if (initializers != null)
+				foreach (Expression initializer in initializers)
+					AddInitializer(initializer);
+		}
 	}
 	/// <summary>name: value inside an object initializer.</summary>
 	[Serializable]
 	public class MemberInitializerExpression : Expression, IMemberInitializerExpression {
 		public MemberInitializerExpression() : base(LanguageElementType.Initializer, string.Empty) { }
 		public MemberInitializerExpression(string name) : base(LanguageElementType.Initializer, name) { }
+		/// <summary>name = value (the value a detail node).</summary>
+		public MemberInitializerExpression(string name, Expression value) : this(name) { if (value != null) AddDetailNode(value); }
 	}
 
 	public class JavaScriptTreeBuilder {

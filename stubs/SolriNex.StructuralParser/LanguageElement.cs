@@ -26,7 +26,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		}
 		public virtual BaseElement Clone() { return Clone(new ElementCloneOptions()); }
 		public abstract BaseElement Clone(ElementCloneOptions options);
-		public virtual void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
+		protected virtual void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
 			if (source != null)
 				_InternalName = source._InternalName;
 		}
@@ -137,6 +137,17 @@ namespace DevExpress.SolriNex.StructuralParser {
 			if (_Nodes != null)
 				_Nodes.Clear();
 		}
+		/// <summary>Removes the given nodes.</summary>
+		public void RemoveNodes(IEnumerable nodes) {
+			if (nodes == null || _Nodes == null) return;
+			foreach (object node in new ArrayList(nodes is ICollection ? (ICollection)nodes : new List<object>(System.Linq.Enumerable.Cast<object>(nodes))))
+				_Nodes.Remove(node);
+		}
+		/// <summary>Made by a tool rather than written (parentheses the decompiler puts around an operand).</summary>
+		public bool IsFakeNode { get; set; }
+		/// <summary>The first detail node, else the first node.</summary>
+		public LanguageElement FirstChild { get { return DetailNodeCount > 0 ? (LanguageElement)_DetailNodes[0] : NodeCount > 0 ? (LanguageElement)_Nodes[0] : null; } }
+		public LanguageElement FirstDetail { get { return DetailNodeCount > 0 ? (LanguageElement)_DetailNodes[0] : null; } }
 		/// <summary>Puts newNode where oldNode is, in whichever list holds it.</summary>
 		public void ReplaceNode(LanguageElement oldNode, LanguageElement newNode) {
 			if (oldNode == null) return;
@@ -342,7 +353,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public new LanguageElement Clone() { return (LanguageElement)Clone(new ElementCloneOptions()); }
 		IElement IElement.Clone(ElementCloneOptions options) { return (IElement)Clone(options); }
 		/// <summary>Copies the data and clones the children of source below this element.</summary>
-		public override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
+		protected override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
 			base.CloneDataFrom(source, options);
 			LanguageElement element = source as LanguageElement;
 			if (element == null) return;
@@ -359,6 +370,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 				foreach (LanguageElement child in element._Nodes)
 					AddNode((LanguageElement)child.Clone(options));
 			IsFake = element.IsFake;
+			IsFakeNode = element.IsFakeNode;
 		}
 
 		public virtual bool IsIdenticalTo(IElement element) {
@@ -634,16 +646,56 @@ namespace DevExpress.SolriNex.StructuralParser {
 				element.Parent = _Owner;
 		}
 		public LanguageElement Owner { get { return _Owner; } }
+		/// <summary>Puts newElement where oldElement is (a null newElement removes it).</summary>
+		public void Replace(object oldElement, object newElement) {
+			int index = IndexOf(oldElement);
+			if (index < 0) return;
+			if (newElement == null) RemoveAt(index);
+			else this[index] = newElement;
+		}
 	}
 
 	[Serializable]
-	public class LanguageElementCollection : List<LanguageElement>, IParameterElementCollection, IExpressionCollection {
+	public class LanguageElementCollection : NodeList, IParameterElementCollection, IExpressionCollection, IEnumerable<LanguageElement> {
 		public void Add(LanguageElementCollection elements) {
 			if (elements != null)
 				AddRange(elements);
 		}
 		public LanguageElementCollection() { }
-		public LanguageElementCollection(IEnumerable<LanguageElement> elements) : base(elements) { }
+		public LanguageElementCollection(IEnumerable<LanguageElement> elements) {
+			foreach (LanguageElement element in elements)
+				base.Add(element);
+		}
+		/// <summary>An empty collection (a new one each time).</summary>
+		public static LanguageElementCollection Empty { get { return new LanguageElementCollection(); } }
+		/// <summary>The nodes of a node list as a collection of their own.</summary>
+		public static LanguageElementCollection FromNodeList(NodeList nodes) {
+			LanguageElementCollection result = new LanguageElementCollection();
+			if (nodes != null)
+				foreach (LanguageElement node in nodes)
+					result.Add(node);
+			return result;
+		}
+		/// <summary>Removes the elements from index on.</summary>
+		public void RemoveFrom(int index) {
+			if (index >= 0 && index < Count)
+				RemoveRange(index, Count - index);
+		}
+		public new LanguageElement this[int index] {
+			get { return (LanguageElement)base[index]; }
+			set { base[index] = value; }
+		}
+		public LanguageElement Find(Predicate<LanguageElement> match) {
+			foreach (LanguageElement element in this)
+				if (match(element))
+					return element;
+			return null;
+		}
+		public List<LanguageElement> ToList() { return new List<LanguageElement>(this); }
+		IEnumerator<LanguageElement> IEnumerable<LanguageElement>.GetEnumerator() {
+			foreach (object element in (IEnumerable)this)
+				yield return (LanguageElement)element;
+		}
 		[NonSerialized]
 		LanguageElement _ParametersOwner;
 		/// <summary>A collection of a member's parameters: adding a parameter adds it to the member.</summary>
@@ -652,21 +704,21 @@ namespace DevExpress.SolriNex.StructuralParser {
 			result._ParametersOwner = owner;
 			return result;
 		}
-		public new void Add(LanguageElement element) {
-			base.Add(element);
+		public int Add(LanguageElement element) {
+			int result = base.Add(element);
 			if (_ParametersOwner != null && element != null)
 				_ParametersOwner.AddDetailNode(element);
+			return result;
 		}
-		public new int IndexOf(LanguageElement element) { return base.IndexOf(element); }
-		public int IndexOf(IElement element) { return base.IndexOf(element as LanguageElement); }
-		public new bool Contains(LanguageElement element) { return base.Contains(element); }
-		public bool Contains(IElement element) { return base.Contains(element as LanguageElement); }
+		public int IndexOf(IElement element) { return base.IndexOf(element); }
+		public bool Contains(IElement element) { return base.Contains(element); }
 		IParameterElement IParameterElementCollection.this[int index] { get { return (IParameterElement)this[index]; } }
 		IExpression IExpressionCollection.this[int index] { get { return (IExpression)this[index]; } }
 		public void AddRange(IEnumerable elements) {
 			foreach (object element in elements)
 				Add((LanguageElement)element);
 		}
+		public override void AddRange(ICollection elements) { AddRange((IEnumerable)elements); }
 		/// <summary>The range from the first element's start to the last one's end.</summary>
 		public SourceRange GetRange() {
 			SourceRange result = SourceRange.Empty;

@@ -21,7 +21,9 @@ namespace DevExpress.SolriNex.StructuralParser {
 		ITypeReferenceExpression ObjectType { get; }
 		IExpressionCollection Arguments { get; }
 	}
-	public interface IArrayCreateExpression : IExpression { }
+	public interface IArrayCreateExpression : IExpression {
+		IExpressionCollection Dimensions { get; }
+	}
 	public interface IArrayInitializerExpression : IExpression { }
 	public interface IMethodCallExpression : IExpression, IWithArguments { }
 
@@ -56,7 +58,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 	/// <summary>!expression.</summary>
 	[Serializable]
 	public class LogicalInversion : UnaryOperatorExpression, ILogicalInversionExpression {
-		public LogicalInversion() : base(LanguageElementType.PrefixUnaryOperatorExpression, UnaryOperatorType.LogicalNot, null) { Name = "!"; }
+		public LogicalInversion() : base(LanguageElementType.LogicalInversion, UnaryOperatorType.LogicalNot, null) { Name = "!"; }
 		public LogicalInversion(Expression expression) : this() { Expression = expression; }
 	}
 	[Serializable]
@@ -67,6 +69,22 @@ namespace DevExpress.SolriNex.StructuralParser {
 			if (DetailNodeCount == 0) SetOperand(0, null);
 			AddDetailNode(argument);
 		}
+		public void AddArguments(IEnumerable arguments) {
+			if (arguments != null)
+				foreach (Expression argument in arguments)
+					AddArgument(argument);
+		}
+		/// <summary>The indexes (the detail nodes after the indexed expression).</summary>
+		public ExpressionCollection Arguments {
+			get {
+				ExpressionCollection result = new ExpressionCollection();
+				for (int i = 1; i < DetailNodeCount; i++)
+					result.Add((Expression)DetailNodes[i]);
+				return result;
+			}
+		}
+		/// <summary>The indexed expression.</summary>
+		public Expression Qualifier { get { return Source; } }
 		/// <summary>The indexed expression (first detail node).</summary>
 		public Expression Source { get { return Operand(0); } }
 		IExpression IWithSource.Source { get { return Source; } }
@@ -74,10 +92,65 @@ namespace DevExpress.SolriNex.StructuralParser {
 	[Serializable]
 	public class ArrayCreateExpression : Expression, IArrayCreateExpression {
 		public ArrayCreateExpression() : base(LanguageElementType.ArrayCreateExpression) { }
+		/// <summary>new Type[dimension, ...] (the element type first, then the sizes).</summary>
+		public ArrayCreateExpression(TypeReferenceExpression type, IEnumerable dimensions) : this() {
+			if (type != null) AddDetailNode(type);
+			if (dimensions != null)
+				foreach (Expression dimension in dimensions) {
+					dimension.Text = "dimension";
+					AddDetailNode(dimension);
+				}
+		}
+		public ArrayCreateExpression(TypeReferenceExpression type, Expression dimension) : this(type, dimension == null ? null : new[] { dimension }) { }
+		public TypeReferenceExpression Type { get { return DetailNodeCount > 0 ? DetailNodes[0] as TypeReferenceExpression : null; } }
+		public ExpressionCollection Dimensions {
+			get {
+				ExpressionCollection result = new ExpressionCollection();
+				foreach (LanguageElement detail in DetailNodes)
+					if (detail.Text == "dimension")
+						result.Add((Expression)detail);
+				return result;
+			}
+		}
+		public ArrayInitializerExpression Initializer {
+			get {
+				foreach (object detail in DetailNodes)
+					if (detail is ArrayInitializerExpression)
+						return (ArrayInitializerExpression)detail;
+				return null;
+			}
+			set {
+				ArrayInitializerExpression old = Initializer;
+				if (old != null) RemoveDetailNode(old);
+				if (value != null) AddDetailNode(value);
+			}
+		}
+		/// <summary>stackalloc Type[size] (not new).</summary>
+		public bool IsStackAlloc { get; set; }
+		protected override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
+			base.CloneDataFrom(source, options);
+			ArrayCreateExpression array = source as ArrayCreateExpression;
+			if (array != null) IsStackAlloc = array.IsStackAlloc;
+		}
+		IExpressionCollection IArrayCreateExpression.Dimensions { get { return Dimensions; } }
 	}
 	[Serializable]
 	public class ArrayInitializerExpression : Expression, IArrayInitializerExpression {
 		public ArrayInitializerExpression() : base(LanguageElementType.ArrayInitializationListExpression) { }
+		public ArrayInitializerExpression(IEnumerable initializers) : this() {
+			if (initializers != null)
+				foreach (Expression initializer in initializers)
+					AddInitializer(initializer);
+		}
+		public void AddInitializer(Expression initializer) { AddDetailNode(initializer); }
+		public ExpressionCollection Initializers {
+			get {
+				ExpressionCollection result = new ExpressionCollection();
+				foreach (object detail in DetailNodes)
+					result.Add((Expression)detail);
+				return result;
+			}
+		}
 	}
 
 	/// <summary>Whether a file's editor holds changes not saved to disk.</summary>
@@ -105,7 +178,13 @@ namespace DevExpress.SolriNex.StructuralParser {
 	public class ConstructorInitializer : MethodCallExpression {
 		public ConstructorInitializer() { SetElementType(LanguageElementType.ConstructorInitializer); }
 		public ConstructorInitializer(string target) : this() { Name = target; }
+		/// <summary>Whose constructor it calls: this(...) or base(...).</summary>
+		public InitializerTarget Target {
+			get { return Name == "this" ? InitializerTarget.This : InitializerTarget.Base; }
+			set { Name = value == InitializerTarget.This ? "this" : "base"; }
+		}
 	}
+	public enum InitializerTarget { Base, This }
 	/// <summary>A /// comment.</summary>
 	[Serializable]
 	public class XmlDocComment : Comment {

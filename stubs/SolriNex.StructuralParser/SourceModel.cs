@@ -313,6 +313,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public MethodCall(MethodCallExpression call) : this() {
 			if (call != null) AddDetailNode(call);
 		}
+		/// <summary>A call of the called reference, with no arguments yet.</summary>
+		public MethodCall(Expression qualifier) : this(qualifier as MethodCallExpression ?? new MethodCallExpression(qualifier)) { }
 		IExpression ICallStatement.CalledExpression { get { return Call; } }
 		public MethodCallExpression Call {
 			get {

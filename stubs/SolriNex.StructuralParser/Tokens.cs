@@ -5,7 +5,7 @@ using System.Collections;
 using System.Collections.Generic;
 using DevExpress.SolriNex.StructuralParser;
 using CS = Microsoft.CodeAnalysis.CSharp;
-using VB = Microsoft.CodeAnalysis.VisualBasic;
+using VBasic = Microsoft.CodeAnalysis.VisualBasic;
 using Microsoft.CodeAnalysis;
 
 namespace DevExpress.SolriNex.Text {
@@ -51,6 +51,26 @@ namespace DevExpress.SolriNex.Text {
 namespace DevExpress.SolriNex.StructuralParser {
 	using DevExpress.SolriNex.Text;
 
+	/// <summary>The tokens of a text in one language and the category of each (Keyword, Identifier, ...).</summary>
+	public interface ITokenCategoryHelper {
+		TokenCollection GetTokens(string text);
+		string GetTokenCategory(Token token);
+	}
+	public static class TokenCategoryHelperFactory {
+		public static ITokenCategoryHelper CreateHelper(ParserLanguageID language) {
+			return new TokenCategoryHelper(language == ParserLanguageID.Basic ? LanguageService.Basic : LanguageService.CSharp);
+		}
+		class TokenCategoryHelper : ITokenCategoryHelper {
+			readonly string _Language;
+			public TokenCategoryHelper(string language) { _Language = language; }
+			public TokenCollection GetTokens(string text) { return new LanguageService().GetTokens(text, _Language) ?? new TokenCollection(); }
+			public string GetTokenCategory(Token token) {
+				CategorizedToken categorized = token as CategorizedToken;
+				return categorized == null ? TokenCategory.PlainText : categorized.Category;
+			}
+		}
+	}
+
 	public static class LanguageServiceTokens {
 		/// <summary>The tokens of a C# or Basic text, comments and directives included; none for other languages.</summary>
 		public static TokenCollection GetTokens(this ILanguageService service, string text, string languageID) {
@@ -61,7 +81,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 			if (language == LanguageService.CSharp)
 				tokens = CS.SyntaxFactory.ParseTokens(text);
 			else if (language == LanguageService.Basic)
-				tokens = VB.SyntaxFactory.ParseTokens(text);
+				tokens = VBasic.SyntaxFactory.ParseTokens(text);
 			else
 				return null;
 			TokenLines lines = new TokenLines(text);
@@ -82,7 +102,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 				result.Add(lines.Create(trivia.Span.Start, trivia.Span.End, trivia.RawKind, trivia.ToString(), category));
 		}
 		static string GetCategory(SyntaxTrivia trivia) {
-			string kind = trivia.Language == LanguageNames.CSharp ? ((CS.SyntaxKind)trivia.RawKind).ToString() : ((VB.SyntaxKind)trivia.RawKind).ToString();
+			string kind = trivia.Language == LanguageNames.CSharp ? ((CS.SyntaxKind)trivia.RawKind).ToString() : ((VBasic.SyntaxKind)trivia.RawKind).ToString();
 			if (kind.Contains("DocumentationComment"))
 				return TokenCategory.XMLDocComment;
 			if (kind.Contains("Comment"))
@@ -92,10 +112,10 @@ namespace DevExpress.SolriNex.StructuralParser {
 			return null;
 		}
 		static string GetCategory(SyntaxToken token) {
-			bool isKeyword = token.Language == LanguageNames.CSharp ? CS.SyntaxFacts.IsKeywordKind((CS.SyntaxKind)token.RawKind) : VB.SyntaxFacts.IsKeywordKind((VB.SyntaxKind)token.RawKind);
+			bool isKeyword = token.Language == LanguageNames.CSharp ? CS.SyntaxFacts.IsKeywordKind((CS.SyntaxKind)token.RawKind) : VBasic.SyntaxFacts.IsKeywordKind((VBasic.SyntaxKind)token.RawKind);
 			if (isKeyword)
 				return TokenCategory.Keyword;
-			string kind = token.Language == LanguageNames.CSharp ? ((CS.SyntaxKind)token.RawKind).ToString() : ((VB.SyntaxKind)token.RawKind).ToString();
+			string kind = token.Language == LanguageNames.CSharp ? ((CS.SyntaxKind)token.RawKind).ToString() : ((VBasic.SyntaxKind)token.RawKind).ToString();
 			if (kind == "IdentifierToken")
 				return TokenCategory.Identifier;
 			if (kind.Contains("String") || kind.Contains("Character") || kind.Contains("Char"))

@@ -528,6 +528,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public LiteMetaDataTypeParameterElement() { IsTypeParameter = true; }
 		public LiteMetaDataTypeParameterElement(string name) : base(name) { IsTypeParameter = true; }
 		public TypeParameterDirection Direction { get { return _Direction; } }
+		/// <summary>The type the parameter stands for in an activated generic (null in the template).</summary>
+		public ITypeReferenceExpression ActivatedType { get; set; }
 		public ITypeParameterConstraintCollection Constraints { get { return (ITypeParameterConstraintCollection)_Constraints ?? EmptyLiteElements.EmptyITypeParameterConstraintCollection; } }
 		public void SetDirection(TypeParameterDirection direction) { _Direction = direction; }
 		public void AddConstraint(ITypeParameterConstraint constraint) {

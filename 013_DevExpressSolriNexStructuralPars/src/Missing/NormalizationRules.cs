@@ -64,12 +64,12 @@ namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication.Normaliz
 	public class ReverseIfElseNormalizationRule : NormalizationRule {
 		public override bool Supports(IElement element) {
 			If ifStatement = element as If;
-			return ifStatement != null && ifStatement.Else != null && NormalizationUtils.IsLogicalInversion(ifStatement.Condition);
+			return ifStatement != null && ifStatement.Else != null && NormalizationUtils.IsLogicalInversion(ifStatement.Condition as Expression);
 		}
 		public override IElement Execute(IElement element) {
 			If ifStatement = (If)element;
 			Else elseStatement = ifStatement.Else;
-			Expression condition = ifStatement.Condition;
+			Expression condition = ifStatement.Condition as Expression;
 			IExpression inverted = NormalizationUtils.InvertExpression(condition, Normalizer);
 			Expression newCondition = NormalizationUtils.ConvertToLanguageElement(inverted) as Expression;
 			if (newCondition == null)

@@ -93,8 +93,12 @@ namespace DevExpress.SolriNex.StructuralParser {
 				return type;
 			ITypeElement result = lite.Clone(new ElementCloneOptions { KeepAccessSpecifierTemplate = true }) as ITypeElement;
 			((LiteElement)result).SetParent(lite.Parent);
-			for (int i = 0; i < result.TypeParameters.Count; i++)
+			for (int i = 0; i < result.TypeParameters.Count; i++) {
 				((IElementModifier)result.TypeParameters[i]).SetName(reference.TypeArguments[i].FullSignature);
+				LiteMetaDataTypeParameterElement parameter = result.TypeParameters[i] as LiteMetaDataTypeParameterElement;
+				if (parameter != null)
+					parameter.ActivatedType = reference.TypeArguments[i];
+			}
 			return result;
 		}
 	}

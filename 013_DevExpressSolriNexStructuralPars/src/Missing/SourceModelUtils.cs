@@ -23,6 +23,13 @@ namespace DevExpress.SolriNex.StructuralParser {
 
 	public static class SourceModelUtils {
 		/// <summary>The name without its metadata arity marks (List`1 gives List, Dictionary`2.KeyCollection gives Dictionary.KeyCollection).</summary>
+		/// <summary>The element's parents, the nearest first.</summary>
+		public static List<IElement> GetParents(IElement element) {
+			List<IElement> result = new List<IElement>();
+			for (IElement parent = element == null ? null : element.Parent; parent != null; parent = parent.Parent)
+				result.Add(parent);
+			return result;
+		}
 		public static string RemoveSignaturePart(string name) {
 			if (string.IsNullOrEmpty(name) || name.IndexOf('`') < 0) return name;
 			return System.Text.RegularExpressions.Regex.Replace(name, "`[0-9]+", string.Empty);
@@ -300,6 +307,22 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public static bool NamesMatch(IElement first, IElement second, bool caseSensitive) {
 			if (first == null || second == null) return false;
 			return string.Equals(first.Name, second.Name, caseSensitive ? StringComparison.Ordinal : StringComparison.OrdinalIgnoreCase);
+		}
+		/// <summary>The elements of the list with the name (compared as the flag says).</summary>
+		public static IElementCollection FindElements(IElementCollection elements, string name, bool caseSensitive) {
+			IElementCollection result = new IElementCollection();
+			if (elements != null)
+				foreach (IElement element in elements)
+					if (element != null && string.Equals(element.Name, name, caseSensitive ? StringComparison.Ordinal : StringComparison.OrdinalIgnoreCase))
+						result.Add(element);
+			return result;
+		}
+		/// <summary>True for declarations of one kind, name and signature (overloads told apart by their parameters' types).</summary>
+		public static bool DeclarationsMatch(ISourceTreeResolver resolver, IElement first, IElement second) {
+			if (first == null || second == null) return false;
+			if (first == second) return true;
+			if (first.ElementType != second.ElementType || !NamesMatch(first, second)) return false;
+			return !(first is IWithParameters && second is IWithParameters) || SignatureHelper.SignaturesMatch(resolver, (IWithParameters)first, (IWithParameters)second);
 		}
 		/// <summary>True for the same declaration, or for members of one name and signature in types of one full name (a declaration and its copy).</summary>
 		public static bool ExtensiveDeclarationsMatch(ISourceTreeResolver resolver, IElement first, IElement second) {

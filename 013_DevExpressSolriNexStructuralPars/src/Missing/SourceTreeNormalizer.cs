@@ -39,11 +39,19 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public VariablesCache RequestVariablesCache(IElement element) {
 			return _ResolverProvider == null ? null : _ResolverProvider.RequestVariablesCache(element);
 		}
+		/// <summary>The declaration the expression refers to.</summary>
+		public IElement GetFirstDeclaration(IExpression expression) {
+			return _ResolverProvider == null ? null : _ResolverProvider.GetFirstDeclaration(expression);
+		}
+		/// <summary>The references to the variable in the scope.</summary>
+		public IEnumerable<IElement> GetReferences(IElement scope, IBaseVariable variable) {
+			return _ResolverProvider == null ? null : _ResolverProvider.GetReferences(scope, variable);
+		}
 		public IElement GetFirstReference(IElement scope, IBaseVariable variable) {
 			return _ResolverProvider == null ? null : _ResolverProvider.GetFirstReference(scope, variable);
 		}
 		/// <summary>A copy of element that keeps element's parent, so the copy still resolves in its place.</summary>
-		public IElement CloneElement(IElement element) {
+		public virtual IElement CloneElement(IElement element) {
 			LanguageElement source = element == null ? null : element.ToLanguageElement();
 			if (source == null)
 				return null;
@@ -51,6 +59,9 @@ namespace DevExpress.SolriNex.StructuralParser {
 			clone.SetParent(source.Parent);
 			return clone;
 		}
+
+		/// <summary>The copy of the tree that the rules rewrite.</summary>
+		protected virtual IElement CloneElementBeforeTranslate(IElement element) { return CloneElement(element); }
 
 		/// <summary>
 		/// Normalizes a copy of element: the original's variables are registered in the context first, then each rule
@@ -60,7 +71,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 			if (element == null)
 				return null;
 			_Context.RegisterOriginalScope(element, _ResolverProvider);
-			IElement result = CloneElement(element);
+			IElement result = CloneElementBeforeTranslate(element);
 			foreach (INormalizationRule rule in _Rules)
 				result = Apply(rule, result) ?? result;
 			return result;

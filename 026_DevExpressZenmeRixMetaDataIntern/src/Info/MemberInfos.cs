@@ -35,7 +35,7 @@ namespace DevExpress.ZenmeRix.MetaData.Internal.Info {
 				return m_Signature;
 			}
 		}
-		IMetaDataSignature IFieldInfo.Signature { get { return Signature; } }
+		IFieldSignature IFieldInfo.Signature { get { return Signature; } }
 		public override string Name { get { return m_Row.Name; } }
 		public override void BuildDisplayText(StringBuilder builder, DisplayTextOptions options) {
 			builder.Append(Name);

@@ -109,7 +109,7 @@ namespace DevExpress.ZenmeRix.MetaData {
 	public interface ITypeInfoProxyElement {
 		ITypeInfo RealType { get; }
 	}
-	public interface IArrayTypeInfo {
+	public interface IArrayTypeInfo : ITypeInfo {
 		int Rank { get; }
 		int[] Sizes { get; }
 		int[] LoBounds { get; }
@@ -133,7 +133,7 @@ namespace DevExpress.ZenmeRix.MetaData {
 		bool IsInitOnly { get; }
 		bool IsLiteral { get; }
 		object Value { get; }
-		IMetaDataSignature Signature { get; }
+		IFieldSignature Signature { get; }
 	}
 	public interface IMethodInfo : IMemberInfo, IGenericsSupporter, IGenericResolver {
 		byte[] MethodBody { get; }
@@ -296,6 +296,9 @@ namespace DevExpress.ZenmeRix.MetaData {
 }
 namespace DevExpress.ZenmeRix.MetaData.Signatures {
 	public interface IMetaDataSignature : IDisplayableItem {
+	}
+	public interface IFieldSignature : IMetaDataSignature {
+		ITypeInfo Type { get; }
 	}
 	public interface IParameterSignature : IMetaDataSignature {
 		ITypeInfo Type { get; }

@@ -191,7 +191,7 @@ namespace DevExpress.ZenmeRix.MetaData.Internal.Signatures {
 	/// <summary>
 	/// FieldSig: FIELD, custom modifiers, type.
 	/// </summary>
-	internal class FieldSig : SignatureElement {
+	internal class FieldSig : SignatureElement, IFieldSignature {
 		CustomModifierInfo[] m_Modifiers;
 		TypeElement m_Type;
 		public FieldSig(IMetaDataScopeItem owner, SignatureParser parser) : base(owner, parser) {
