@@ -7,6 +7,7 @@ using System.Timers;
 using System.Windows.Media;
 using DevExpress.SolriNex.Core;
 using Graph = System.Windows.Media;
+using Action = System.Action;
 using Graph3d = System.Windows.Media.Media3D;
 
 namespace DevExpress.SolriNex.WPFUserControls {
@@ -241,7 +242,7 @@ namespace DevExpress.SolriNex.WPFUserControls {
         }
 
         public void ShowHint() {
-            EditorHintManager.Instance.ShowHint(this, EditorHintShowOptions.None);
+            EditorHintManager.Instance.ShowHint(this, EditorHintShowOptions.Always);
         }
 
         public void CloseHint() {

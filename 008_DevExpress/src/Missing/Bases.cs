@@ -148,16 +148,19 @@ namespace DevExpress.SolriNex.Core {
 }
 
 namespace DevExpress.ZenmeRix.Achievements {
-	/// <summary>One entry of the achievements' CategoryInfo file: an "item" element holding its values.</summary>
+	/// <summary>One entry of the achievements' Categories file: an "item" element holding its name and its image (PNG bytes, base64).</summary>
 	public class CategoryInfo : IReadWriteItem {
+		public CategoryInfo() { }
+		public CategoryInfo(string name, byte[] image) {
+			Name = name;
+			Image = image;
+		}
 		public string Name { get; set; }
-		public string DisplayName { get; set; }
-		public string Description { get; set; }
+		public byte[] Image { get; set; }
 		public void Write(System.Xml.XmlWriter writer) {
 			writer.WriteStartElement("item");
 			ReadWriteUtils.WriteValue(writer, "Name", Name);
-			ReadWriteUtils.WriteValue(writer, "DisplayName", DisplayName);
-			ReadWriteUtils.WriteValue(writer, "Description", Description);
+			ReadWriteUtils.WriteValue(writer, "Image", Image == null ? string.Empty : System.Convert.ToBase64String(Image));
 			writer.WriteEndElement();
 		}
 		/// <summary>Moves to the next item; false at the end of the file.</summary>
@@ -168,8 +171,8 @@ namespace DevExpress.ZenmeRix.Achievements {
 				return false;
 			Name = value;
 			textReader.MoveToContent();
-			DisplayName = ReadWriteUtils.ReadValue<string>(textReader, "DisplayName");
-			Description = ReadWriteUtils.ReadValue<string>(textReader, "Description");
+			string image = ReadWriteUtils.ReadValue<string>(textReader, "Image");
+			Image = string.IsNullOrEmpty(image) ? null : System.Convert.FromBase64String(image);
 			return true;
 		}
 	}
@@ -198,27 +201,26 @@ namespace DevExpress.ZenmeRix.Achievements {
 			return true;
 		}
 	}
-	/// <summary>One entry of the achievements' LevelInfo file: an "item" element holding its values.</summary>
-	public class LevelInfo : IReadWriteItem {
-		public string Name { get; set; }
-		public int Points { get; set; }
-		public void Write(System.Xml.XmlWriter writer) {
-			writer.WriteStartElement("item");
-			ReadWriteUtils.WriteValue(writer, "Name", Name);
-			ReadWriteUtils.WriteValue(writer, "Points", Points);
-			writer.WriteEndElement();
+	/// <summary>One entry of the achievements' Levels file: a level's name and its image, as a category's.</summary>
+	public class LevelInfo : CategoryInfo {
+		public LevelInfo() { }
+		public LevelInfo(string name, byte[] image) : base(name, image) { }
+	}
+	/// <summary>A stop of an achievement badge's gradient: its offset and colour (ARGB).</summary>
+	public class GradientStopInfo {
+		public GradientStopInfo(double offset, int color) {
+			Offset = offset;
+			Color = color;
 		}
-		/// <summary>Moves to the next item; false at the end of the file.</summary>
-		public bool Read(System.Xml.XmlReader reader) {
-			System.Xml.XmlTextReader textReader = (System.Xml.XmlTextReader)reader;
-			string value;
-			if (!ReadWriteUtils.SkipAndReadValue(textReader, "Name", out value))
-				return false;
-			Name = value;
-			textReader.MoveToContent();
-			Points = ReadWriteUtils.ReadValue<int>(textReader, "Points");
-			return true;
-		}
+		public double Offset { get; private set; }
+		public int Color { get; private set; }
+	}
+	/// <summary>How an achievement's badge is drawn: the hue of its colours and its gradient brush.</summary>
+	public class AchievementInfo {
+		public int Hue { get; set; }
+		public bool BrushIsRadial { get; set; }
+		public PointInfo GradientOrigin { get; set; }
+		public IList<GradientStopInfo> GradientStops { get; set; }
 	}
 }
 

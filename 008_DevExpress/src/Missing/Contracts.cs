@@ -66,7 +66,9 @@ namespace DevExpress.SolriNex.Core {
 }
 
 namespace DevExpress.ZenmeRix.Achievements {
+	/// <summary>An achievement (or its tile) that shows how far it has come.</summary>
 	public interface IHasProgress {
+		double ProgressPercent { get; }
 	}
 	/// <summary>An item that an ItemsStorer writes to and reads from its XML file.</summary>
 	public interface IReadWriteItem {
