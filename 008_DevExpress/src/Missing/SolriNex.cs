@@ -625,16 +625,32 @@ namespace DevExpress.SolriNex.Core {
 			_Actions[action.ActionName] = action;
 			action.Registered = true;
 			ILoaderEngine loader = SolriNex.LoaderEngine;
-			if (!action.RegisterInVS || loader == null || loader.AddInInstance == null || SolriNex.ApplicationObject == null)
+			EnvDTE.Command command = null;
+			if (action.RegisterInVS && loader != null && loader.AddInInstance != null && SolriNex.ApplicationObject != null) {
+				EnvDTE.Commands commands = SolriNex.ApplicationObject.Commands;
+				string fullName = loader.AddInInstance.ProgID + "." + action.ActionName;
+				foreach (EnvDTE.Command existing in commands)
+					if (existing.Name == fullName)
+						return;
+				object[] contexts = new object[0];
+				command = commands.AddNamedCommand(loader.AddInInstance, action.ActionName, action.ButtonText, action.Description, true, 0, ref contexts,
+					(int)(EnvDTE.vsCommandStatus.vsCommandStatusSupported | EnvDTE.vsCommandStatus.vsCommandStatusEnabled));
+			}
+			AddMenuButton(action, command);
+		}
+		/// <summary>
+		/// The action's button in the menu it names (ParentMenu, else CommonMenu): Position 1 is the first
+		/// place, 0 the end, a negative one counts from the end.
+		/// </summary>
+		void AddMenuButton(Action action, EnvDTE.Command command) {
+			if (!action.RegisterMenuButton || (string.IsNullOrEmpty(action.ParentMenu) && action.CommonMenu == DevExpress.SolriNex.Menus.VsCommonBar.None))
 				return;
-			EnvDTE.Commands commands = SolriNex.ApplicationObject.Commands;
-			string fullName = loader.AddInInstance.ProgID + "." + action.ActionName;
-			foreach (EnvDTE.Command command in commands)
-				if (command.Name == fullName)
-					return;
-			object[] contexts = new object[0];
-			commands.AddNamedCommand(loader.AddInInstance, action.ActionName, action.ButtonText, action.Description, true, 0, ref contexts,
-				(int)(EnvDTE.vsCommandStatus.vsCommandStatusSupported | EnvDTE.vsCommandStatus.vsCommandStatusEnabled));
+			DevExpress.SolriNex.Menus.MenuBars bars = SolriNex.Menus.Bars;
+			DevExpress.SolriNex.Menus.MenuBar bar = bars == null ? null : !string.IsNullOrEmpty(action.ParentMenu) ? bars[action.ParentMenu] : bars[action.CommonMenu];
+			if (bar == null)
+				return;
+			int index = action.Position > 0 ? action.Position - 1 : bar.Count + action.Position;
+			action.CreateMenuButton(command, bar, Math.Max(0, Math.Min(index, bar.Count)));
 		}
 		public void Unregister(Action action) {
 			if (action != null && action.ActionName != null && _Actions.ContainsKey(action.ActionName) && _Actions[action.ActionName] == action) {
