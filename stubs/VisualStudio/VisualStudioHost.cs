@@ -40,6 +40,9 @@ namespace VisualStudio {
 			_Services.Add(typeof(IToolboxService), _Toolbox);
 			_Services.Add(typeof(SVsSolutionBuildManager), _SolutionBuildManager.Proxy);
 			_Services.Add(typeof(SVsShellDebugger), _Debugger.Proxy);
+			// The user sets the next statement while debugging (Debug.SetNextStatement, 258 of the standard group).
+			((Automation.HostCommands)_DTE.Commands).AddBuiltIn("Debug.SetNextStatement", 258, _Debugger.SetNextStatement);
+			Microsoft.VisualBasic.LanguageService.Start();
 		}
 		public string Version { get { return _DTE.Version; } }
 		public SolutionBuildManager SolutionBuildManager { get { return _SolutionBuildManager; } }

@@ -242,7 +242,7 @@ namespace VisualStudio.Automation {
 		public HostCommandBarControls(HostCommandBar bar) : base(typeof(CommandBarControls)) {
 			_Bar = bar;
 		}
-		internal List<HostControl> List { get { return _List; } }
+		public List<HostControl> List { get { return _List; } }
 		internal HostControl AddPopup(string caption, string barName) {
 			HostControl popup = Add(MsoControlType.msoControlPopup, _List.Count);
 			popup.Caption = caption;

@@ -26,10 +26,17 @@ namespace VisualStudio.Automation {
 				throw new COMException("Command \"" + CommandName + "\" is not valid.", unchecked((int)0x80004005));
 			if (!command.IsAvailable)
 				throw new COMException("Command \"" + CommandName + "\" is not available.", unchecked((int)0x80004005));
-			object variantIn = string.IsNullOrEmpty(CommandArgs) ? null : CommandArgs;
-			object variantOut = null;
-			bool handled = false;
-			command.Target.Exec(CommandName, vsCommandExecOption.vsCommandExecOptionDoDefault, ref variantIn, ref variantOut, ref handled);
+			if (!HostEvents.OnCommandExecuting(command.Guid, command.ID))
+				return;
+			if (command.Target == null)
+				command.RunBuiltIn();
+			else {
+				object variantIn = string.IsNullOrEmpty(CommandArgs) ? null : CommandArgs;
+				object variantOut = null;
+				bool handled = false;
+				command.Target.Exec(CommandName, vsCommandExecOption.vsCommandExecOptionDoDefault, ref variantIn, ref variantOut, ref handled);
+			}
+			HostEvents.OnCommandExecuted(command.Guid, command.ID);
 		}
 	}
 
@@ -40,6 +47,12 @@ namespace VisualStudio.Automation {
 
 		public HostCommands(Dte dte) {
 			_DTE = dte;
+		}
+		/// <summary>A command of the shell itself (the standard command group), which the shell runs.</summary>
+		public HostCommand AddBuiltIn(string name, int id, System.Action run) {
+			HostCommand command = new HostCommand(this, name, name, null, id, run);
+			_Commands.Add(command);
+			return command;
 		}
 		public DTE DTE { get { return _DTE; } }
 		public DTE Parent { get { return _DTE; } }
@@ -68,6 +81,9 @@ namespace VisualStudio.Automation {
 		public Command Item(object index, int ID) {
 			if (index is int)
 				return _Commands[(int)index - 1];
+			foreach (HostCommand candidate in _Commands)
+				if (string.Equals(candidate.Guid, index as string, StringComparison.OrdinalIgnoreCase) && candidate.ID == ID)
+					return candidate;
 			HostCommand command = Find(index as string);
 			if (command == null)
 				throw new ArgumentException("No such command", "index");
@@ -85,6 +101,9 @@ namespace VisualStudio.Automation {
 		readonly IDTCommandTarget _Target;
 		readonly int _ID;
 		object[] _Bindings = new object[0];
+		readonly System.Action _Run;
+		/// <summary>The shell's standard command group, of its own commands.</summary>
+		const string StandardGroup = "{5EFC7975-14BC-11CF-9B2B-00AA00573819}";
 
 		public HostCommand(HostCommands commands, string name, string buttonText, IDTCommandTarget target, int id) {
 			_Commands = commands;
@@ -93,10 +112,18 @@ namespace VisualStudio.Automation {
 			_Target = target;
 			_ID = id;
 		}
+		internal HostCommand(HostCommands commands, string name, string buttonText, IDTCommandTarget target, int id, System.Action run)
+			: this(commands, name, buttonText, target, id) {
+			_Run = run;
+		}
+		internal void RunBuiltIn() {
+			if (_Run != null)
+				_Run();
+		}
 		internal IDTCommandTarget Target { get { return _Target; } }
 		public string Name { get { return _Name; } }
 		public string LocalizedName { get { return _ButtonText; } }
-		public string Guid { get { return "{1E58696E-C90F-11D2-AAB2-00C04F688DDE}"; } }
+		public string Guid { get { return _Target == null ? StandardGroup : "{1E58696E-C90F-11D2-AAB2-00C04F688DDE}"; } }
 		public int ID { get { return _ID; } }
 		public DTE DTE { get { return _Commands.DTE; } }
 		public Commands Collection { get { return _Commands; } }
@@ -106,6 +133,8 @@ namespace VisualStudio.Automation {
 		public bool IsAvailable {
 			get {
 				vsCommandStatus status = vsCommandStatus.vsCommandStatusSupported | vsCommandStatus.vsCommandStatusEnabled;
+				if (_Target == null)
+					return true;
 				object text = null;
 				_Target.QueryStatus(_Name, vsCommandStatusTextWanted.vsCommandStatusTextWantedNone, ref status, ref text);
 				return (status & vsCommandStatus.vsCommandStatusSupported) != 0 && (status & vsCommandStatus.vsCommandStatusEnabled) != 0;

@@ -8,6 +8,7 @@ namespace VisualStudio.Automation {
 		readonly Dte _DTE;
 		readonly SolutionEventSource _Solution = new SolutionEventSource();
 		readonly List<DocumentEventSource> _DocumentEvents = new List<DocumentEventSource>();
+		readonly List<CommandEventSource> _CommandEvents = new List<CommandEventSource>();
 
 		public HostEvents(Dte dte) {
 			_DTE = dte;
@@ -21,6 +22,23 @@ namespace VisualStudio.Automation {
 			DocumentEventSource source = new DocumentEventSource(Document);
 			_DocumentEvents.Add(source);
 			return source;
+		}
+		/// <summary>Events of one command (its group and id), or of all commands when the group is null.</summary>
+		public CommandEvents get_CommandEvents(string Guid, int ID) {
+			CommandEventSource source = new CommandEventSource(Guid, ID);
+			_CommandEvents.Add(source);
+			return source;
+		}
+		/// <summary>Before a command runs: false when a handler cancelled it.</summary>
+		internal bool OnCommandExecuting(string guid, int id) {
+			bool cancel = false;
+			foreach (CommandEventSource source in _CommandEvents.ToArray())
+				source.OnBeforeExecute(guid, id, ref cancel);
+			return !cancel;
+		}
+		internal void OnCommandExecuted(string guid, int id) {
+			foreach (CommandEventSource source in _CommandEvents.ToArray())
+				source.OnAfterExecute(guid, id);
 		}
 		internal void OnDocumentOpening(string path, bool readOnly) {
 			foreach (DocumentEventSource source in _DocumentEvents.ToArray())
@@ -94,5 +112,28 @@ namespace VisualStudio.Automation {
 		event _dispDocumentEvents_DocumentOpenedEventHandler _dispDocumentEvents_Event.DocumentOpened { add { _Opened += value; } remove { _Opened -= value; } }
 		event _dispDocumentEvents_DocumentClosingEventHandler _dispDocumentEvents_Event.DocumentClosing { add { _Closing += value; } remove { _Closing -= value; } }
 		event _dispDocumentEvents_DocumentSavedEventHandler _dispDocumentEvents_Event.DocumentSaved { add { _Saved += value; } remove { _Saved -= value; } }
+	}
+
+	public sealed class CommandEventSource : CommandEvents {
+		readonly string _Guid;
+		readonly int _ID;
+		public event _dispCommandEvents_BeforeExecuteEventHandler BeforeExecute;
+		public event _dispCommandEvents_AfterExecuteEventHandler AfterExecute;
+
+		public CommandEventSource(string guid, int id) {
+			_Guid = guid;
+			_ID = id;
+		}
+		bool Fits(string guid, int id) {
+			return string.IsNullOrEmpty(_Guid) || (string.Equals(_Guid, guid, System.StringComparison.OrdinalIgnoreCase) && _ID == id);
+		}
+		internal void OnBeforeExecute(string guid, int id, ref bool cancel) {
+			if (BeforeExecute != null && Fits(guid, id))
+				BeforeExecute(guid, id, null, null, ref cancel);
+		}
+		internal void OnAfterExecute(string guid, int id) {
+			if (AfterExecute != null && Fits(guid, id))
+				AfterExecute(guid, id, null, null);
+		}
 	}
 }

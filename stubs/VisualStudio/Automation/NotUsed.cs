@@ -246,7 +246,6 @@ namespace VisualStudio.Automation {
 		global::EnvDTE.ProjectItemsEvents global::EnvDTE.Events.MiscFilesEvents { get { throw new NotImplementedException(); } }
 		global::EnvDTE.DebuggerEvents global::EnvDTE.Events.DebuggerEvents { get { throw new NotImplementedException(); } }
 		global::EnvDTE.CommandBarEvents global::EnvDTE.Events.get_CommandBarEvents(object CommandBarControl) { throw new NotImplementedException(); }
-		global::EnvDTE.CommandEvents global::EnvDTE.Events.get_CommandEvents(string Guid, int ID) { throw new NotImplementedException(); }
 		global::EnvDTE.WindowEvents global::EnvDTE.Events.get_WindowEvents(global::EnvDTE.Window WindowFilter) { throw new NotImplementedException(); }
 		global::EnvDTE.OutputWindowEvents global::EnvDTE.Events.get_OutputWindowEvents(string Pane) { throw new NotImplementedException(); }
 		global::EnvDTE.TaskListEvents global::EnvDTE.Events.get_TaskListEvents(string Filter) { throw new NotImplementedException(); }

@@ -1,0 +1,26 @@
+using System.Collections.Generic;
+using DevExpress.SolriNex.Core;
+using Xunit;
+
+namespace DevExpress.SolriNex.VSCore90.Tests {
+	public class SolutionTests {
+		[Fact]
+		public void ASolutionBuildIsToldToTheCoreAsItStartsAndEnds() {
+			using (AddIn addIn = new AddIn()) {
+				List<string> heard = new List<string>();
+				SolutionBuildStartingEventHandler starting = delegate { heard.Add("starting"); };
+				SolutionBuildDoneEventHandler done = delegate { heard.Add("done"); };
+				EventNexus.SolutionBuildStarting += starting;
+				EventNexus.SolutionBuildDone += done;
+				try {
+					addIn.Host.SolutionBuildManager.Build(() => { heard.Add("build"); return true; });
+				}
+				finally {
+					EventNexus.SolutionBuildStarting -= starting;
+					EventNexus.SolutionBuildDone -= done;
+				}
+				Assert.Equal(new[] { "starting", "build", "done" }, heard);
+			}
+		}
+	}
+}
