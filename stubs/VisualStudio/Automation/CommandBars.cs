@@ -23,6 +23,7 @@ namespace VisualStudio.Automation {
 			_Types = castTypes;
 		}
 		public object Proxy { get { return GetTransparentProxy(); } }
+		internal IEnumerable<KeyValuePair<string, object>> Values { get { return new List<KeyValuePair<string, object>>(_Values); } }
 		internal void SetValue(string name, object value) {
 			_Values[name] = value;
 		}
@@ -305,6 +306,20 @@ namespace VisualStudio.Automation {
 			if (CastType(kind) == typeof(CommandBarPopup))
 				_PopupBar = new HostCommandBar(parent.Bars, string.Empty, MsoBarPosition.msoBarPopup, MsoBarType.msoBarTypePopup, this);
 		}
+		/// <summary>A copy of the control: its values, items and popup's controls, under a new InstanceId.</summary>
+		HostControl(HostCommandBar parent, MsoControlType kind, HostControl original) : this(parent, kind) {
+			foreach (KeyValuePair<string, object> value in original.Values)
+				if (value.Key != "InstanceId")
+					this[value.Key] = value.Value;
+			_Items.AddRange(original._Items);
+			if (_PopupBar != null) {
+				foreach (KeyValuePair<string, object> value in original._PopupBar.Values)
+					if (value.Key != "InstanceId" && value.Key != "Id")
+						_PopupBar.SetValue(value.Key, value.Value);
+				foreach (HostControl control in original._PopupBar.Controls.List)
+					_PopupBar.Controls.Insert(new HostControl(_PopupBar, control._Kind, control), _PopupBar.Controls.List.Count);
+			}
+		}
 		static Type CastType(MsoControlType kind) {
 			switch (kind) {
 				case MsoControlType.msoControlButton: return typeof(CommandBarButton);
@@ -387,14 +402,17 @@ namespace VisualStudio.Automation {
 					_Parent = null;
 					return true;
 				case "Move":
+					// The moved control is a new one (its copy, with a new InstanceId and no handlers); this one goes.
 					HostCommandBar target = args[0] == null || args[0] == Type.Missing ? _Parent : (HostCommandBar)Of(args[0]);
 					int before = args[1] is int ? (int)args[1] : target.Controls.List.Count + 1;
 					int at = before - 1;
 					if (target == _Parent && Index - 1 < at)
 						at--;
+					HostControl moved = new HostControl(target, _Kind, this);
 					_Parent.Controls.List.Remove(this);
-					target.Controls.Insert(this, at);
-					result = Proxy;
+					_Parent = null;
+					target.Controls.Insert(moved, at);
+					result = moved.Proxy;
 					return true;
 				case "add_Click":
 					_Click = Delegate.Combine(_Click, (Delegate)args[0]);

@@ -97,6 +97,10 @@ namespace VisualStudio.Automation {
 					case ".cs": return "CSharp";
 					case ".vb": return "Basic";
 					case ".xml": case ".csproj": case ".vbproj": return "XML";
+					case ".css": return "CSS";
+					case ".xaml": return "XAML";
+					case ".js": return "JScript";
+					case ".htm": case ".html": case ".aspx": case ".ascx": return "HTML";
 					default: return "Plain Text";
 				}
 			}

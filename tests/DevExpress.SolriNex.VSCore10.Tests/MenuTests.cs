@@ -1,0 +1,43 @@
+using DevExpress.SolriNex.Menus;
+using DevExpress.SolriNex.VSCore;
+using VisualStudio.Automation;
+using Xunit;
+
+namespace DevExpress.SolriNex.VSCore10.Tests {
+	public class MenuTests {
+		[Fact]
+		public void TheFinderGivesTheMainMenuAndTheContextMenuOfTheActiveEditor() {
+			using (AddIn addIn = new AddIn("A.cs", "class A { }\n", "B.css", "a { color: red; }\n", "C.xaml", "<Grid />\n")) {
+				Assert.IsType<MenuManager10>(Manager.Menus);
+				Assert.Equal("MenuBar", Manager.Menus.MainMenuBar.Name);
+				Assert.Equal("Tools", Manager.Menus.Bars[VsCommonBar.Tools].Name);
+
+				addIn.Open("A.cs");
+				Assert.Equal("Code Window", Manager.Menus.Bars[VsCommonBar.EditorContext].Name);
+				addIn.Open("B.css");
+				Assert.Equal("CSSSource", Manager.Menus.Bars[VsCommonBar.EditorContext].Name);
+				addIn.Open("C.xaml");
+				Assert.Equal("XAML Editor", Manager.Menus.Bars[VsCommonBar.EditorContext].Name);
+			}
+		}
+
+		[Fact]
+		public void APopupMovedToAnotherBarKeepsItsButtonsClicks() {
+			using (AddIn addIn = new AddIn()) {
+				IMenuPopup popup = Manager.Menus.Bars["Standard"].AddPopup();
+				popup.Caption = "&Sort";
+				IMenuButton button = popup.AddButton();
+				button.Caption = "&Ascending";
+				int clicks = 0;
+				button.Click += delegate { clicks++; };
+
+				popup.MoveTo(Manager.Menus.Bars["Code Window"], 0);
+				HostControl moved = addIn.Host.DTE.HostCommandBars.Find("Code Window").FindControl("&Ascending");
+				moved.Execute();
+
+				Assert.Equal(1, clicks);
+				Assert.Empty(addIn.Host.DTE.HostCommandBars.Find("Standard").Controls.List);
+			}
+		}
+	}
+}
