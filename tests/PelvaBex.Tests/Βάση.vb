@@ -81,9 +81,28 @@ Partial Public MustInherit Class Βάση
         γραμμές.SetFocusedRowCellValue(πεδίο, τιμή)
     End Sub
 
+    ''' <summary>The user opens a control's context menu and clicks one of its items (also in a submenu).</summary>
+    Protected Shared Sub Μενού(φόρμα As Form, όνομα As String, επιλογή As String)
+        Dim c = Στοιχείο(Of Control)(φόρμα, όνομα)
+        Dim μενού = c.ContextMenuStrip
+        μενού.Show(c, New Drawing.Point(10, 10))
+        Dim κλικ = ΌλαΤαΣτοιχεία(μενού.Items).Single(Function(σ) σ.Name = επιλογή)
+        μενού.Close()
+        κλικ.PerformClick()
+    End Sub
+
+    ''' <summary>The user clicks a control (a picture, a label).</summary>
+    Protected Shared Sub Κλικ(c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
     ''' <summary>A toolbar button of a form by its designer name.</summary>
-    Protected Shared Function Κουμπί(φόρμα As Form, όνομα As String) As ToolStripButton
-        Return ΌλαΤαΣτοιχεία(φόρμα).OfType(Of ToolStrip)().Select(Function(μ) μ.Items(όνομα)).OfType(Of ToolStripButton)().Single()
+    Protected Shared Function Κουμπί(φόρμα As Form, όνομα As String) As ToolStripItem
+        Return ΌλαΤαΣτοιχεία(φόρμα).OfType(Of ToolStrip)().Select(Function(μ) μ.Items(όνομα)).Where(Function(κ) κ IsNot Nothing).Single()
+    End Function
+
+    Private Shared Function ΌλαΤαΣτοιχεία(επιλογές As ToolStripItemCollection) As IEnumerable(Of ToolStripItem)
+        Return επιλογές.Cast(Of ToolStripItem)().SelectMany(Function(σ) {σ}.Concat(If(TypeOf σ Is ToolStripMenuItem, ΌλαΤαΣτοιχεία(DirectCast(σ, ToolStripMenuItem).DropDownItems), {})))
     End Function
 
     Private Shared Function ΌλαΤαΣτοιχεία(γονέας As Control) As IEnumerable(Of Control)
@@ -118,7 +137,18 @@ Partial Public MustInherit Class Βάση
                 If διάλογος.Value IsNot Nothing AndAlso φόρμα.Modal Then
                     φόρμα.Tag = Χρονόμετρο
                     Διάλογοι.Remove(διάλογος)
-                    διάλογος.Value.Invoke(φόρμα)
+                    ' After the tick: Mono's timer does not tick again while its handler runs, and the user's
+                    ' action may bring up a message box of its own.
+                    Dim δ = φόρμα
+                    φόρμα.BeginInvoke(Sub()
+                                          Try
+                                              διάλογος.Value.Invoke(δ)
+                                          Catch ex As Exception
+                                              ' A failed action closes its dialog, so that the test fails instead of waiting.
+                                              Μηνύματα.Add(ex.ToString())
+                                              δ.Close()
+                                          End Try
+                                      End Sub)
                 End If
             End If
         Next

@@ -91,4 +91,108 @@ Public Class ΦόρμαΠαραστατικού
         Assert.Equal(0D, CDec(Εκτέλεσε("SELECT Υπόλοιπο FROM ΣυναλλΥπόλοιπα WHERE ΣυναλλασσόμενοςGUID = @p0", πελάτης)))
     End Sub
 
+    <Fact>
+    Public Sub ΠροβολήΧωρίςΟικονομικάΣτοιχεία()
+        Dim τύπος = ΤύποςΠαραστατικού("30.01 Πωλήσεις", "ΤΠ", -1, 1, 0)
+        Dim id = ΠαραστατικόΜε(τύπος, 3, ΣυναλλασσόμενοςΜε("Πελάτης " & Αριθμός), ΕίδοςΜε("ΚΔ" & Αριθμός, "Βίδα", 10D), 2D)
+
+        Using φόρμα As New Parast(Σύνδεση, id, Parast.νεαΜεταβοληΠροβολη.προβοληΚαιΧωριςΟικονομικαΣτοιχεια)
+            φόρμα.Show()
+            Assert.Equal("ΤΠ000003", φόρμα.Text)
+            Assert.Equal(1, ΦόρμαΠαραστατικού.Γραμμές(φόρμα).RowCount)
+            ' No line menu, and the party's ledger is refused.
+            Assert.Null(Στοιχείο(Of GridControl)(φόρμα, "ΚινήσειςΕιδώνGridControl").ContextMenuStrip)
+            Κλικ(Στοιχείο(Of PictureEdit)(φόρμα, "ΟικονομικάΣτοιχείαPictureEdit"))
+            ' A change is not offered for saving on close.
+            ΦόρμαΠαραστατικού.Γραμμές(φόρμα).SetRowCellValue(0, "Σχόλιο", "αλλαγή")
+            Κουμπί(φόρμα, "ΈξοδοςToolStripButton1").PerformClick()
+        End Using
+
+        Assert.Equal({"Δεν επιτρέπεται η πρόσβαση"}, Μηνύματα)
+        Assert.Equal(DBNull.Value, Εκτέλεσε("SELECT Σχόλιο FROM ΚινήσειςΕιδών WHERE ΠαραστατικόGUID = @p0", id))
+    End Sub
+
+    <Fact>
+    Public Sub ΝέοςΣυναλλασσόμενοςΚαιΗΚαρτέλαΤου()
+        Dim τύπος = ΤύποςΠαραστατικού("30.01 Πωλήσεις", "ΤΠ", -1, 1, 0)
+        Dim νέος As Guid
+
+        Using φόρμα As New Parast(Σύνδεση, Guid.NewGuid(), Parast.νεαΜεταβοληΠροβολη.νεαΕγγραφη)
+            φόρμα.Show()
+            Γράψε(φόρμα, "ΚωδικόςΠαραστατικούGUIDLookUpEdit", τύπος)
+            ' The "new" button of the party opens the party card for a new party; the user fills it in and saves.
+            ΌτανΑνοίξει(Of ObdeLix.Synal)(Sub(κ)
+                                              Πεδίο(κ, "Κωδικός").EditValue = "ΣΝ" & Αριθμός
+                                              Πεδίο(κ, "Επωνυμία").EditValue = "Νέος πελάτης " & Αριθμός
+                                              ΚουμπίΜε(κ, "Αποθήκευση").PerformClick()
+                                          End Sub)
+            Dim επωνυμία = Στοιχείο(Of ButtonEdit)(φόρμα, "ΕπωνυμιαButtonEdit")
+            επωνυμία.PerformClick(επωνυμία.Properties.Buttons(1))
+            νέος = φόρμα._ΣυναλλασσόμενοςGUID
+            ΣβήσεΣτοΤέλος("Συναλλασσόμενοι", "id", νέος)
+            Assert.Equal("Νέος πελάτης " & Αριθμός, επωνυμία.Text)
+
+            ' The card of the document's party opens with its data.
+            Dim κάρτα As String = Nothing
+            ΌτανΑνοίξει(Of ObdeLix.Synal)(Sub(κ)
+                                              κάρτα = Πεδίο(κ, "Επωνυμία").Text
+                                              κ.Close()
+                                          End Sub)
+            Κλικ(Στοιχείο(Of PictureEdit)(φόρμα, "ΓενικάΣτοιχείαPictureEdit"))
+            Assert.Equal("Νέος πελάτης " & Αριθμός, κάρτα)
+        End Using
+
+        Assert.Empty(Μηνύματα)
+        Assert.Equal("ΣΝ" & Αριθμός, Εκτέλεσε("SELECT Κωδικός FROM Συναλλασσόμενοι WHERE id = @p0", νέος))
+    End Sub
+
+    <Fact>
+    Public Sub ΕκτύπωσηΤουΠαραστατικού()
+        Dim spool = IO.Path.Combine(IO.Path.GetTempPath(), "pelvabex-" & Αριθμός)
+        IO.Directory.CreateDirectory(spool)
+        Environment.SetEnvironmentVariable("PRINT_SPOOL", spool)
+        ΣτοΤέλος(Sub() IO.Directory.Delete(spool, True))
+        Dim τύπος = ΤύποςΠαραστατικού("30.01 Πωλήσεις", "ΤΠ", -1, 1, 0)
+        ΣβήσεΣτοΤέλος("ΠαραστατικάΠαράμετροιΛεπτΕκτ", "ΠαραστατικάΠαράμετροιGUID", τύπος)
+        Εκτέλεσε("INSERT INTO ΠαραστατικάΠαράμετροιΛεπτΕκτ (ΠαραστατικάΠαράμετροιGUID, τίτλοςΑντιγράφου, ΑντίγραφοΛεκτικό, ΦόρμαΕκτύπωσης, Εκτυπωτής, Σειρά, ΣεΕκτυπωτή, ΝαΕκτυπωθεί, ΣεEmail, ΣεPdf) " &
+                 "VALUES (@p0, 'ΠΡΩΤΟΤΥΠΟ', 'ΠΡΩΤΟΤΥΠΟ', 'Τιμολόγιο', 'Laser', 1, 1, 1, 0, 0)", τύπος)
+        Dim id = ΠαραστατικόΜε(τύπος, 4, ΣυναλλασσόμενοςΜε("Πελάτης " & Αριθμός), ΕίδοςΜε("ΚΔ" & Αριθμός, "Καρέκλα " & Αριθμός, 10D), 2D)
+
+        Using φόρμα As New Parast(Σύνδεση, id, Parast.νεαΜεταβοληΠροβολη.γιαΜεταβολη)
+            φόρμα.Show()
+            ΌτανΑνοίξει(Of FensaRo.RepX_ΕρώτΕκύπΠαρ)(Sub(δ) DirectCast(δ.Controls.Find("εκτύπωσηSimpleButton", True).Single(), Button).PerformClick())
+            Κουμπί(φόρμα, "ΕκτύπωσηToolStripButton").PerformClick()
+        End Using
+
+        Dim εκτύπωση = IO.Directory.GetFiles(spool, "Laser-*.pdf").Single()
+        Dim κείμενο = ΚείμενοPDF(εκτύπωση)
+        Assert.Contains("Παραστατικό: ΤΠ000004", κείμενο)
+        Assert.Contains("ΠεριγραφήΕίδους: Καρέκλα " & Αριθμός, κείμενο)
+        Assert.True(CBool(Εκτέλεσε("SELECT Εκτυπωμένο FROM Παραστατικά WHERE id = @p0", id)))
+    End Sub
+
+    ''' <summary>The editor beside a caption of the party card.</summary>
+    Private Shared Function Πεδίο(κάρτα As Form, ετικέτα As String) As BaseEdit
+        Dim λεζάντα = ΌλαΤα(κάρτα).OfType(Of Label)().First(Function(l) l.Text = ετικέτα)
+        ' Each caption is followed by its editor.
+        Return DirectCast(λεζάντα.Parent.Controls(λεζάντα.Parent.Controls.IndexOf(λεζάντα) + 1), BaseEdit)
+    End Function
+
+    Private Shared Function ΚουμπίΜε(φόρμα As Form, κείμενο As String) As Button
+        Return ΌλαΤα(φόρμα).OfType(Of Button)().First(Function(b) b.Text = κείμενο)
+    End Function
+
+    Private Shared Function ΌλαΤα(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(ΌλαΤα(x)))
+    End Function
+
+    Private Shared Function ΚείμενοPDF(αρχείο As String) As String
+        Dim psi As New ProcessStartInfo("pdftotext", "-layout """ & αρχείο & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = Text.Encoding.UTF8}
+        Using p = Process.Start(psi)
+            Dim s = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            Return s
+        End Using
+    End Function
+
 End Class
