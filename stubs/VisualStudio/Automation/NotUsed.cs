@@ -144,7 +144,6 @@ namespace VisualStudio.Automation {
 	public sealed partial class ProjectFile {
 		bool global::EnvDTE.Project.IsDirty { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
 		global::EnvDTE.Properties global::EnvDTE.Project.Properties { get { throw new NotImplementedException(); } }
-		object global::EnvDTE.Project.Object { get { throw new NotImplementedException(); } }
 		object global::EnvDTE.Project.ExtenderNames { get { throw new NotImplementedException(); } }
 		string global::EnvDTE.Project.ExtenderCATID { get { throw new NotImplementedException(); } }
 		bool global::EnvDTE.Project.Saved { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
@@ -156,10 +155,7 @@ namespace VisualStudio.Automation {
 		object global::EnvDTE.Project.get_Extender(string ExtenderName) { throw new NotImplementedException(); }
 		void global::EnvDTE.Project.Save(string FileName) { throw new NotImplementedException(); }
 		void global::EnvDTE.Project.Delete() { throw new NotImplementedException(); }
-		global::EnvDTE.ProjectItem global::EnvDTE.ProjectItems.AddFromFile(string FileName) { throw new NotImplementedException(); }
 		global::EnvDTE.ProjectItem global::EnvDTE.ProjectItems.AddFromTemplate(string FileName, string Name) { throw new NotImplementedException(); }
-		global::EnvDTE.ProjectItem global::EnvDTE.ProjectItems.AddFromDirectory(string Directory) { throw new NotImplementedException(); }
-		global::EnvDTE.ProjectItem global::EnvDTE.ProjectItems.AddFolder(string Name, string Kind) { throw new NotImplementedException(); }
 		global::EnvDTE.ProjectItem global::EnvDTE.ProjectItems.AddFromFileCopy(string FilePath) { throw new NotImplementedException(); }
 	}
 	public sealed partial class ProjectFileItem {
@@ -171,17 +167,11 @@ namespace VisualStudio.Automation {
 		bool global::EnvDTE.ProjectItem.Saved { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
 		global::EnvDTE.ConfigurationManager global::EnvDTE.ProjectItem.ConfigurationManager { get { throw new NotImplementedException(); } }
 		global::EnvDTE.FileCodeModel global::EnvDTE.ProjectItem.FileCodeModel { get { throw new NotImplementedException(); } }
-		global::EnvDTE.Project global::EnvDTE.ProjectItem.SubProject { get { throw new NotImplementedException(); } }
 		bool global::EnvDTE.ProjectItem.SaveAs(string NewFileName) { throw new NotImplementedException(); }
-		void global::EnvDTE.ProjectItem.Remove() { throw new NotImplementedException(); }
 		void global::EnvDTE.ProjectItem.ExpandView() { throw new NotImplementedException(); }
 		object global::EnvDTE.ProjectItem.get_Extender(string ExtenderName) { throw new NotImplementedException(); }
 		void global::EnvDTE.ProjectItem.Save(string FileName) { throw new NotImplementedException(); }
-		void global::EnvDTE.ProjectItem.Delete() { throw new NotImplementedException(); }
-		global::EnvDTE.ProjectItem global::EnvDTE.ProjectItems.AddFromFile(string FileName) { throw new NotImplementedException(); }
 		global::EnvDTE.ProjectItem global::EnvDTE.ProjectItems.AddFromTemplate(string FileName, string Name) { throw new NotImplementedException(); }
-		global::EnvDTE.ProjectItem global::EnvDTE.ProjectItems.AddFromDirectory(string Directory) { throw new NotImplementedException(); }
-		global::EnvDTE.ProjectItem global::EnvDTE.ProjectItems.AddFolder(string Name, string Kind) { throw new NotImplementedException(); }
 		global::EnvDTE.ProjectItem global::EnvDTE.ProjectItems.AddFromFileCopy(string FilePath) { throw new NotImplementedException(); }
 	}
 	public sealed partial class DocumentList {
@@ -270,5 +260,37 @@ namespace VisualStudio.Automation {
 		void global::EnvDTE.Commands.RemoveCommandBar(object CommandBar) { throw new NotImplementedException(); }
 	}
 	public sealed partial class HostCommand {
+	}
+}
+namespace VisualStudio.Automation {
+	public sealed partial class ProjectReferences {
+		global::VSLangProj.Reference global::VSLangProj.References.AddActiveX(string bstrTypeLibGuid, int lMajorVer, int lMinorVer, int lLocaleId, string bstrWrapperTool) { throw new NotImplementedException(); }
+		global::EnvDTE.ProjectItem global::VSLangProj.VSProject.AddWebReference(string bstrUrl) { throw new NotImplementedException(); }
+		global::VSLangProj.BuildManager global::VSLangProj.VSProject.BuildManager { get { throw new NotImplementedException(); } }
+		void global::VSLangProj.VSProject.CopyProject(string bstrDestFolder, string bstrDestUNCPath, global::VSLangProj.prjCopyProjectOption copyProjectOption, string bstrUsername, string bstrPassword) { throw new NotImplementedException(); }
+		global::EnvDTE.ProjectItem global::VSLangProj.VSProject.CreateWebReferencesFolder() { throw new NotImplementedException(); }
+		global::VSLangProj.VSProjectEvents global::VSLangProj.VSProject.Events { get { throw new NotImplementedException(); } }
+		void global::VSLangProj.VSProject.Exec(global::VSLangProj.prjExecCommand command, int bSuppressUI, object varIn, out object pVarOut) { throw new NotImplementedException(); }
+		void global::VSLangProj.VSProject.GenerateKeyPairFiles(string strPublicPrivateFile, string strPublicOnlyFile) { throw new NotImplementedException(); }
+		string global::VSLangProj.VSProject.GetUniqueFilename(object pDispatch, string bstrRoot, string bstrDesiredExt) { throw new NotImplementedException(); }
+		global::VSLangProj.Imports global::VSLangProj.VSProject.Imports { get { throw new NotImplementedException(); } }
+		void global::VSLangProj.VSProject.Refresh() { throw new NotImplementedException(); }
+		string global::VSLangProj.VSProject.TemplatePath { get { throw new NotImplementedException(); } }
+		global::EnvDTE.ProjectItem global::VSLangProj.VSProject.WebReferencesFolder { get { throw new NotImplementedException(); } }
+		bool global::VSLangProj.VSProject.WorkOffline { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
+	}
+	public sealed partial class ProjectReference {
+		int global::VSLangProj.Reference.BuildNumber { get { throw new NotImplementedException(); } }
+		string global::VSLangProj.Reference.Culture { get { throw new NotImplementedException(); } }
+		string global::VSLangProj.Reference.Description { get { throw new NotImplementedException(); } }
+		object global::VSLangProj.Reference.get_Extender(string ExtenderName) { throw new NotImplementedException(); }
+		string global::VSLangProj.Reference.ExtenderCATID { get { throw new NotImplementedException(); } }
+		object global::VSLangProj.Reference.ExtenderNames { get { throw new NotImplementedException(); } }
+		int global::VSLangProj.Reference.MajorVersion { get { throw new NotImplementedException(); } }
+		int global::VSLangProj.Reference.MinorVersion { get { throw new NotImplementedException(); } }
+		string global::VSLangProj.Reference.PublicKeyToken { get { throw new NotImplementedException(); } }
+		int global::VSLangProj.Reference.RevisionNumber { get { throw new NotImplementedException(); } }
+		bool global::VSLangProj.Reference.StrongName { get { throw new NotImplementedException(); } }
+		string global::VSLangProj.Reference.Version { get { throw new NotImplementedException(); } }
 	}
 }

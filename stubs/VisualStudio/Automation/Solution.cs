@@ -95,6 +95,7 @@ namespace VisualStudio.Automation {
 		readonly SolutionFolder _Solution;
 		readonly string _FullName;
 		readonly List<ProjectFileItem> _Items = new List<ProjectFileItem>();
+		readonly XmlDocument _Document = new XmlDocument();
 
 		/// <summary>
 		/// The items are the files the project file includes by name (Compile, Content, None, ...), or, for a
@@ -104,7 +105,7 @@ namespace VisualStudio.Automation {
 			_Solution = solution;
 			_FullName = fullName;
 			string folder = Path.GetDirectoryName(fullName);
-			XmlDocument document = new XmlDocument();
+			XmlDocument document = _Document;
 			document.Load(fullName);
 			List<string> files = new List<string>();
 			foreach (XmlElement item in document.SelectNodes("//*[local-name()='ItemGroup']/*[@Include]")) {
@@ -157,22 +158,22 @@ namespace VisualStudio.Automation {
 
 	public sealed partial class ProjectFileItem : ProjectItem, ProjectItems {
 		readonly ProjectFile _Project;
-		readonly string _FullPath;
+		string _FullPath;
 
 		public ProjectFileItem(ProjectFile project, string fullPath) {
 			_Project = project;
 			_FullPath = fullPath;
 		}
 		internal string FullPath { get { return _FullPath; } }
-		public string Name { get { return Path.GetFileName(_FullPath); } set { throw new NotSupportedException(); } }
+		public string Name { get { return Path.GetFileName(_FullPath.TrimEnd(Path.DirectorySeparatorChar)); } set { Rename(value); } }
 		public short FileCount { get { return 1; } }
 		public string get_FileNames(short index) {
 			return _FullPath;
 		}
 		/// <summary>
-		/// The kind GUID of a physical file.
+		/// The kind GUID of a physical file or folder.
 		/// </summary>
-		public string Kind { get { return "{6BB5F8EE-4483-11D3-8BCF-00C04F8EC28C}"; } }
+		public string Kind { get { return IsFolder ? EnvDTE.Constants.vsProjectItemKindPhysicalFolder : "{6BB5F8EE-4483-11D3-8BCF-00C04F8EC28C}"; } }
 		public DTE DTE { get { return _Project.DTE; } }
 		public Project ContainingProject { get { return _Project; } }
 		public ProjectItems Collection { get { return _Project; } }
@@ -185,12 +186,17 @@ namespace VisualStudio.Automation {
 		public Window Open(string ViewKind) {
 			return ((OpenDocument)((Dte)DTE).DocumentList.Open(_FullPath, ViewKind, false)).ActiveWindow;
 		}
-		public int Count { get { return 0; } }
+		public int Count { get { return _Items.Count; } }
 		public ProjectItem Item(object index) {
-			throw new ArgumentException("A file has no items", "index");
+			if (index is int)
+				return _Items[(int)index - 1];
+			foreach (ProjectFileItem item in _Items)
+				if (item.Name == (string)index)
+					return item;
+			throw new ArgumentException("No such item", "index");
 		}
 		public IEnumerator GetEnumerator() {
-			return new ProjectItem[0].GetEnumerator();
+			return _Items.GetEnumerator();
 		}
 	}
 }
