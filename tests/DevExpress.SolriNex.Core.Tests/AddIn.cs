@@ -4,6 +4,7 @@ using System.ComponentModel;
 using System.IO;
 using DevExpress.SolriNex.Common;
 using DevExpress.SolriNex.Core;
+using DevExpress.SolriNex.Core.CodeCleanup.OrganizeMembers;
 using DevExpress.SolriNex.StructuralParser;
 using Microsoft.Win32;
 using VisualStudio;
@@ -19,6 +20,18 @@ namespace DevExpress.SolriNex.Core.Tests {
 			Add(new GreetingStringProvider(_Components) { ProviderName = "Greeting" });
 			Add(new TypesDynamicListProvider(_Components) { ProviderName = "Types" });
 			Add(new TodoIssueProvider(_Components) { ProviderName = "Todo" });
+			Add(new ModeStateProvider(_Components) { ProviderName = "Insert" });
+			Add(new ModeStateProvider(_Components) { ProviderName = "Overwrite" });
+			Add(new UpperCaseRefactoring(_Components) { ProviderName = "Upper Case" });
+			Add(new FirstMethodNavigation(_Components) { ProviderName = "First Method" });
+			OrganizeMemberProvider organizer = new OrganizeMemberProvider(_Components) { ProviderName = "Members" };
+			organizer.GetSortingRules += delegate(object sender, GetSortingRulesEventArgs ea) {
+				ea.AddRule(new FieldsFirstRule { Enabled = true });
+				ea.AddRule(new ByNameRule { Enabled = true });
+			};
+			Add(organizer);
+			StatusBar = new StatusBarEngine();
+			SolriNex.Interfaces.RegisterStatusBarEngine(StatusBar);
 			Action greet = new Action(_Components);
 			((ISupportInitialize)greet).BeginInit();
 			greet.ActionName = "InsertGreeting";
@@ -37,7 +50,10 @@ namespace DevExpress.SolriNex.Core.Tests {
 		}
 		public void FinalizePlugIn() {
 			_Components.Dispose();
+			SolriNex.Interfaces.UnregisterStatusBarEngine();
 		}
+		/// <summary>The engine this plug-in gives the core.</summary>
+		public static StatusBarEngine StatusBar;
 	}
 	public class GreetingStringProvider : StringProviderBase {
 		public GreetingStringProvider(IContainer container) {

@@ -1,0 +1,106 @@
+using System;
+using System.Collections.Generic;
+using System.ComponentModel;
+using System.Drawing;
+using DevExpress.SolriNex.Core.CodeCleanup.OrganizeMembers;
+using DevExpress.SolriNex.StructuralParser;
+using DevExpress.ZenmeRix.StatusBar;
+
+namespace DevExpress.SolriNex.Core.Tests {
+	/// <summary>A state a plug-in pushes while its mode is on.</summary>
+	public class ModeStateProvider : StateProviderBase {
+		public ModeStateProvider(IContainer container) {
+			container.Add(this);
+		}
+		protected override string ExtensionCategory { get { return StateServices.ExtensionCategory; } }
+		public override bool IsLanguageSupported(string languageID) { return true; }
+		protected override void RegisterState() { }
+		public override bool IsActive { get { return SolriNex.States.IsActive(this); } }
+		public override void Activate() { SolriNex.States.ActivateState(this); }
+		public override void Deactivate() { SolriNex.States.DeactivateState(this); }
+		public override void Suspend() { }
+		public override void Resume() { }
+		public override ContextProviderBase StateContext { get { return null; } }
+	}
+
+	/// <summary>A refactoring available while a document is open; it turns itself on once set up.</summary>
+	public class UpperCaseRefactoring : RefactoringProviderBase {
+		public UpperCaseRefactoring(IContainer container) {
+			container.Add(this);
+		}
+		protected override string ExtensionCategory { get { return "Refactoring"; } }
+		public override bool IsLanguageSupported(string languageID) { return true; }
+		protected override void InitializeExtension() {
+			Activate();
+		}
+		protected override void Dispose(bool disposing) {
+			Deactivate();
+			base.Dispose(disposing);
+		}
+		public override RefactoringAvailability GetAvailability() {
+			return SolriNex.Documents.ActiveTextDocument == null ? RefactoringAvailability.NotAvailable : RefactoringAvailability.Available;
+		}
+		public override void Execute() {
+			TextBuffer buffer = (TextBuffer)SolriNex.TextBuffers.Active;
+			buffer.SetText(new SourceRange(1, 1, buffer.LineCount, buffer.GetLineLength(buffer.LineCount) + 1), buffer.Text.ToUpperInvariant());
+		}
+		public override void Cancel() { }
+		public override void ShowRefactoringPreview(Rectangle menuRect) { }
+		public override void ShowRefactoringPreview(Rectangle menuRect, out Rectangle[] previewRectangles, out HintSurface hintLegend) {
+			previewRectangles = new Rectangle[0];
+			hintLegend = null;
+		}
+		public override void HideRefactoringPreview(Rectangle menuRect) { }
+	}
+
+	/// <summary>Goes to the declaration a plug-in picked: the first method of the file it names.</summary>
+	public class FirstMethodNavigation : NavigationProviderBase {
+		public FirstMethodNavigation(IContainer container) {
+			container.Add(this);
+			Apply += delegate {
+				SourceFile file = SolriNex.Source.ActiveSolution.FindSourceFile(Target);
+				SolriNex.Source.ActiveSolution.CompleteElementIfNeeded(file);
+				foreach (LanguageElement element in file.AllDescendants())
+					if (element is Method) {
+						SolriNex.Navigation.Navigate(element);
+						return;
+					}
+			};
+		}
+		public string Target { get; set; }
+		protected override string ExtensionCategory { get { return NavigationServices.ExtensionName; } }
+	}
+
+	/// <summary>Members by name, and fields before the rest (the rule a code cleanup sorts a type's members by).</summary>
+	public class ByNameRule : SortingRule {
+		protected override bool CanCompare(LanguageElement element) { return element is Member; }
+		protected override int CompareInternal(LanguageElement x, LanguageElement y) { return string.CompareOrdinal(x.Name, y.Name); }
+		public override string Name { get { return "By name"; } }
+		public override List<CriteriaScope> Scopes { get { return new List<CriteriaScope> { CriteriaScope.Type }; } }
+	}
+	public class FieldsFirstRule : SortingRule {
+		protected override bool CanCompare(LanguageElement element) { return element is BaseVariable; }
+		protected override int CompareInternal(LanguageElement x, LanguageElement y) { return 0; }
+		public override string Name { get { return "Fields first"; } }
+		public override List<CriteriaScope> Scopes { get { return new List<CriteriaScope> { CriteriaScope.Type }; } }
+	}
+
+	/// <summary>A status bar as the engine that shows it: sectors by name.</summary>
+	public class StatusBarEngine : IStatusBarEngine {
+		class Sector : IStatusBarSector {
+			public string Name { get; set; }
+		}
+		public readonly List<IStatusBarSector> Sectors = new List<IStatusBarSector>();
+		public IStatusBarSector AddSector(string name) {
+			Sector result = new Sector { Name = name };
+			Sectors.Add(result);
+			return result;
+		}
+		public IStatusBarSector AddSectorWithIcon(string name, object icon, object hintContent) { return AddSector(name); }
+		public IStatusBarSector AddSectorWithIcon(string name, object icon, object hintContent, bool useHintSettings) { return AddSector(name); }
+		public void RemoveSector(string name) { Sectors.Remove(FindSector(name)); }
+		public void RemoveSector(IStatusBarSector sector) { Sectors.Remove(sector); }
+		public IStatusBarSector FindSector(string name) { return Sectors.Find(delegate(IStatusBarSector sector) { return sector.Name == name; }); }
+		public IStatusBarSector FindSectorOrCreate(string name) { return FindSector(name) ?? AddSector(name); }
+	}
+}
