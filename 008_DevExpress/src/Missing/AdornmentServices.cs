@@ -5,6 +5,7 @@ using System;
 using System.Collections.Generic;
 using DevExpress.SolriNex.StructuralParser;
 using DevExpress.ZenmeRix.Adornments;
+using DevExpress.ZenmeRix.Margins;
 
 namespace DevExpress.SolriNex.Core {
 	public static partial class SolriNex {
@@ -101,6 +102,16 @@ namespace DevExpress.SolriNex.Core {
 			}
 			return result.ToArray();
 		}
+	}
+
+	public static partial class EventNexus {
+		public static event EditorPaintEventHandler EditorPaint { add { AddHandler(SolriNexEventKey.EditorPaint, value); } remove { RemoveHandler(SolriNexEventKey.EditorPaint, value); } }
+		public static event EditorPaintEventHandler EditorPaintBackground { add { AddHandler(SolriNexEventKey.EditorPaintBackground, value); } remove { RemoveHandler(SolriNexEventKey.EditorPaintBackground, value); } }
+		public static void OnEditorPaint(EditorPaintEventArgs ea) { FireHandler(SolriNexEventKey.EditorPaint, ea); }
+		public static void OnEditorPaintBackground(EditorPaintEventArgs ea) { FireHandler(SolriNexEventKey.EditorPaintBackground, ea); }
+		public static void OnVsTextEditPaneCreate(DevExpress.SolriNex.Win32.HWND handle) { OnVsTextEditPaneCreate(handle.Handle); }
+		public static void OnVsTextEditPaneBeforeDestroy(DevExpress.SolriNex.Win32.HWND handle) { OnVsTextEditPaneBeforeDestroy(handle.Handle); }
+		public static void OnVsTextEditPaneDestroy(DevExpress.SolriNex.Win32.HWND handle) { OnVsTextEditPaneDestroy(handle.Handle); }
 	}
 
 	public partial class DocumentServices {

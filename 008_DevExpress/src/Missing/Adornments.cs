@@ -65,28 +65,6 @@ namespace DevExpress.ZenmeRix.Adornments {
 		AdornmentFactory AdornmentFactory { get; }
 		BindingManager BindingManager { get; }
 	}
-	/// <summary>A part of a margin the margins engine adds beside a view's text.</summary>
-	public interface IComplexMarginPart {
-		System.Drawing.Point ToScreenPoint(System.Drawing.Point point);
-		System.Drawing.Point ToClientPoint(System.Drawing.Point point);
-		object Visual { get; }
-		System.Drawing.Size Size { get; }
-	}
-	public interface IMarginsEngine {
-		IComplexMarginPart AddLeftMargin(TextView view);
-		IComplexMarginPart AddRightMargin(TextView view);
-		IComplexMarginPart AddBottomMargin(TextView view);
-		IComplexMarginPart AddTopMargin(TextView view, int size);
-		void RemoveLeftMargin(TextView view);
-		void RemoveRightMargin(TextView view);
-		void RemoveBottomMargin(TextView view);
-		void RemoveTopMargin(TextView view);
-		bool HasLeftMargin(TextView view);
-		bool HasRightMargin(TextView view);
-		bool HasBottomMargin(TextView view);
-		bool HasTopMargin(TextView view);
-	}
-
 	/// <summary>An adornment of one view, bound to it by its frame and drawn in its layer.</summary>
 	public abstract class TextViewAdornment {
 		public const string DefaultLayerName = "CR_Editor";
@@ -428,6 +406,32 @@ namespace DevExpress.ZenmeRix.Adornments {
 			return DevExpress.SolriNex.Core.SolriNex.Adornments.DecorateEditor(Host.Document);
 		}
 	}
+}
+
+namespace DevExpress.ZenmeRix.Margins {
+	using DevExpress.SolriNex.Core;
+	/// <summary>A part of a margin the margins engine adds beside a view's text.</summary>
+	public interface IComplexMarginPart {
+		System.Drawing.Point ToScreenPoint(System.Drawing.Point point);
+		System.Drawing.Point ToClientPoint(System.Drawing.Point point);
+		object Visual { get; }
+		System.Drawing.Size Size { get; }
+	}
+	public interface IMarginsEngine {
+		IComplexMarginPart AddLeftMargin(TextView view);
+		IComplexMarginPart AddRightMargin(TextView view);
+		IComplexMarginPart AddBottomMargin(TextView view);
+		IComplexMarginPart AddTopMargin(TextView view, int size);
+		void RemoveLeftMargin(TextView view);
+		void RemoveRightMargin(TextView view);
+		void RemoveBottomMargin(TextView view);
+		void RemoveTopMargin(TextView view);
+		bool HasLeftMargin(TextView view);
+		bool HasRightMargin(TextView view);
+		bool HasBottomMargin(TextView view);
+		bool HasTopMargin(TextView view);
+	}
+
 }
 
 namespace DevExpress.SolriNex.Core {

@@ -20,10 +20,17 @@ namespace DevExpress.SolriNex.Core {
 		public TextViewEventArgs(TextView textView) { TextView = textView; }
 		public TextView TextView { get; private set; }
 	}
+	/// <summary>The range a change replaced, with its height in lines.</summary>
+	public struct DeletedRange {
+		public DeletedRange(SourceRange range) : this() { Range = range; }
+		public SourceRange Range { get; private set; }
+		public int Height { get { return Range.IsEmpty ? 0 : Range.LineCount; } }
+	}
 	public class TextChangedEventArgs : EventArgs {
 		public TextChangedEventArgs(TextDocument textDocument, SourceRange range, string oldText, string newText) {
 			TextDocument = textDocument;
 			Range = range;
+			Deletion = new DeletedRange(range);
 			OldText = oldText;
 			NewText = newText;
 		}
@@ -31,6 +38,7 @@ namespace DevExpress.SolriNex.Core {
 		public SourceRange Range { get; private set; }
 		public string OldText { get; private set; }
 		public string NewText { get; private set; }
+		public DeletedRange Deletion { get; private set; }
 	}
 	public class LanguageOptionsChangedEventArgs : EventArgs {
 		public LanguageOptionsChangedEventArgs(string language) { Language = language; }

@@ -14,6 +14,7 @@ using DevExpress.ZenmeRix.Platform.Drawing;
 using DevExpress.ZenmeRix.Platform.Gdi.Drawing;
 using DevExpress.ZenmeRix.Win32;
 using M=System.Threading;
+using Timer = System.Windows.Forms.Timer;
 
 using Point = System.Drawing.Point;
 using Rectangle = System.Drawing.Rectangle;

@@ -87,6 +87,11 @@ namespace DevExpress.ZenmeRix.Gdi.TextViews
                 layer.ValidateClipRegion(validateClipRegionArgs);
         }
 
+        public IEnumerable<GdiLayerBase> Layers
+        {
+            get { return _LayerList.ToArray(); }
+        }
+
         public void Close()
         {
             // Every layer is closed before both collections are emptied; the manager can be reused

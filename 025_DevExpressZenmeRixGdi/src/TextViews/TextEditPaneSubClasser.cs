@@ -4,6 +4,7 @@ using DevExpress.ZenmeRix.Win32.TextEditor;
 using Microsoft.VisualStudio.TextManager.Interop;
 
 namespace DevExpress.ZenmeRix.Gdi.TextViews {
+	using SolriNex = DevExpress.SolriNex.Core.SolriNex;
 	internal sealed class TextEditPaneSubClasser : WindowSubClasser {
 		private const string CLASS_NAME = "VsTextEditPane";
 		/// <summary>

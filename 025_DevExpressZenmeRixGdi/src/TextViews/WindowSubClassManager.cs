@@ -6,6 +6,7 @@ using DevExpress.ZenmeRix.Adornments;
 using DevExpress.ZenmeRix.Gdi.Adornments;
 
 namespace DevExpress.ZenmeRix.Gdi.TextViews {
+	using SolriNex = DevExpress.SolriNex.Core.SolriNex;
 	internal static class WindowSubClassManager {
 		private const string CLS_VsTextEditPane = "VsTextEditPane";
 		private const string CLS_VsEditPane = "VsEditPane";

@@ -4,8 +4,10 @@ using DevExpress.SolriNex.Common;
 using DevExpress.SolriNex.Core;
 using DevExpress.SolriNex.Diagnostics.TextViews;
 using DevExpress.SolriNex.Win32;
+using CharSet = System.Runtime.InteropServices.CharSet;
 
 namespace DevExpress.ZenmeRix.Gdi.TextViews {
+	using SolriNex = DevExpress.SolriNex.Core.SolriNex;
 	/// <summary>
 	/// Replaces a window's procedure so derived classes and event handlers can see messages before
 	/// and after the original procedure runs.

@@ -7,7 +7,7 @@ using System.Windows.Forms;
 
 namespace DevExpress.SolriNex.Win32 {
 	[StructLayout(LayoutKind.Sequential)]
-	public struct RECT {
+	public partial struct RECT {
 		public int Left;
 		public int Top;
 		public int Right;

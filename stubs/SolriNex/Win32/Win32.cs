@@ -2,7 +2,7 @@
 using System;
 
 namespace DevExpress.SolriNex.Win32 {
-	public struct HWND {
+	public partial struct HWND {
 		readonly IntPtr _Handle;
 		public HWND(IntPtr handle) {
 			_Handle = handle;
