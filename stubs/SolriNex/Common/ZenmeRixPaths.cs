@@ -81,6 +81,12 @@ namespace DevExpress.SolriNex.Common {
 			}
 		}
 		/// <summary>
+		/// Where the stand-alone tools keep their settings files: the settings folder.
+		/// </summary>
+		public string SettingsPreferredPath {
+			get { return SettingsPath; }
+		}
+		/// <summary>
 		/// The option scheme in use, stored for the user.
 		/// </summary>
 		public string OptionsSchemeName {
