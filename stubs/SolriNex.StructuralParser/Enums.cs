@@ -218,7 +218,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 	public enum AttributeTargetType { Unspecified, Assembly, Module, Type, Method, Field, Property, Event, Param, Return }
 	public enum TypeReferenceType { None, Normal = None, Array, Pointer, Nullable }
 	public enum TypeParameterDirection { None, In, Out, Contravariant = In, Covariant = Out }
-	public enum ParserLanguageID { None, CSharp, Basic, JavaScript, Html, Xml, Css, Xaml, Unknown = None, VB = Basic }
+	public enum ParserLanguageID { None, CSharp, Basic, JavaScript, Html, Xml, Css, Xaml, MinusMinus, JScriptSharp, Unknown = None, VB = Basic, VisualBasic = Basic, XAML = Xaml }
 	[Flags]
 	public enum ParsingMode { None = 0, BindComments = 1, SaveUserFormat = 2 }
 	public enum SourceFileBuildAction { None, Build, Compile = Build, Content, EmbeddedResource, Page }

@@ -42,67 +42,125 @@ namespace DevExpress.ZenmeRix.Threading {
 		protected override void Execute() { _Action(_Argument); }
 	}
 
+	/// <summary>The queue of a task thread: tasks wait here, in order, until the thread runs them.</summary>
+	public class BackgroundTaskWorker {
+		readonly string _Name;
+		readonly List<BackgroundTaskBase> _Queue = new List<BackgroundTaskBase>();
+		readonly object _QueueLock = new object();
+		public BackgroundTaskWorker(string name) { _Name = name; }
+		public string Name { get { return _Name; } }
+		protected internal object QueueLock { get { return _QueueLock; } }
+		/// <summary>The waiting tasks; read and change it under QueueLock.</summary>
+		protected internal List<BackgroundTaskBase> Queue { get { return _Queue; } }
+		public int Count { get { lock (_QueueLock) return _Queue.Count; } }
+		public void Enqueue(BackgroundTaskBase task) { Insert(_Queue.Count, task, false); }
+		public void EnqueueFirst(BackgroundTaskBase task) { Insert(0, task, false); }
+		/// <summary>Queues the task unless an equal one is waiting already.</summary>
+		public void EnqueueUnique(BackgroundTaskBase task) { Insert(-1, task, true); }
+		void Insert(int index, BackgroundTaskBase task, bool unique) {
+			if (task == null) return;
+			lock (_QueueLock) {
+				if (unique && _Queue.Contains(task)) return;
+				_Queue.Insert(index < 0 ? _Queue.Count : index, task);
+				Monitor.PulseAll(_QueueLock);
+			}
+		}
+		public void RemoveItem(BackgroundTaskBase task) {
+			lock (_QueueLock) _Queue.Remove(task);
+		}
+		public void Clear() {
+			lock (_QueueLock) _Queue.Clear();
+		}
+		/// <summary>Waits for the next task; none once stopping says so.</summary>
+		internal BackgroundTaskBase Dequeue(Func<bool> stopping) {
+			lock (_QueueLock) {
+				while (_Queue.Count == 0 && !stopping())
+					Monitor.Wait(_QueueLock);
+				if (stopping()) return null;
+				BackgroundTaskBase task = _Queue[0];
+				_Queue.RemoveAt(0);
+				return task;
+			}
+		}
+		internal void Wake() {
+			lock (_QueueLock) Monitor.PulseAll(_QueueLock);
+		}
+	}
 	public class BackgroundTaskThread {
 		readonly string _Name;
-		readonly Queue<BackgroundTaskBase> _Queue = new Queue<BackgroundTaskBase>();
-		readonly object _QueueLock = new object();
+		readonly object _StartLock = new object();
+		BackgroundTaskWorker _Worker;
 		Thread _InnerThread;
 		volatile bool _Stopping;
+		int _Processed;
 
 		public BackgroundTaskThread() : this("Background Task Thread") { }
 		public BackgroundTaskThread(string name) { _Name = name; }
 
+		public virtual BackgroundTaskWorker CreateBackgroundTaskWorker(string name) { return new BackgroundTaskWorker(name); }
+		/// <summary>The queue, made when the thread first starts or takes a task.</summary>
+		public BackgroundTaskWorker Worker { get { return _Worker; } }
+		BackgroundTaskWorker EnsureWorker() {
+			lock (_StartLock) {
+				if (_Worker == null) _Worker = CreateBackgroundTaskWorker(_Name);
+				return _Worker;
+			}
+		}
+		public Thread InnerThread { get { return _InnerThread; } }
 		public bool IsWorking { get { return _InnerThread != null && _InnerThread.IsAlive; } }
-		public int ItemCount { get { lock (_QueueLock) return _Queue.Count; } }
+		public int ItemCount { get { return _Worker == null ? 0 : _Worker.Count; } }
+		/// <summary>The part of the tasks queued since the queue was last empty that has run (percent).</summary>
+		public double ProcessProportion {
+			get {
+				int waiting = ItemCount;
+				int total = _Processed + waiting;
+				return total == 0 ? 100 : _Processed * 100.0 / total;
+			}
+		}
 		public void Start() {
-			lock (_QueueLock) {
+			BackgroundTaskWorker worker = EnsureWorker();
+			lock (_StartLock) {
 				if (IsWorking) return;
 				_Stopping = false;
 				_InnerThread = new Thread(Work) { Name = _Name, IsBackground = true };
-				_InnerThread.Start();
+				_InnerThread.Start(worker);
 			}
 		}
 		/// <summary>Stops the worker after the running task; queued tasks are dropped.</summary>
 		public void Stop() {
 			Thread thread;
-			lock (_QueueLock) {
+			lock (_StartLock) {
 				_Stopping = true;
-				_Queue.Clear();
-				Monitor.PulseAll(_QueueLock);
+				if (_Worker != null) {
+					_Worker.Clear();
+					_Worker.Wake();
+				}
 				thread = _InnerThread;
 				_InnerThread = null;
 			}
 			if (thread != null && thread != Thread.CurrentThread)
 				thread.Join();
 		}
-		public void Enqueue(BackgroundTaskBase task) {
-			if (task == null) return;
-			lock (_QueueLock) {
-				_Queue.Enqueue(task);
-				Monitor.PulseAll(_QueueLock);
-			}
-		}
-		void Work() {
+		public void Enqueue(BackgroundTaskBase task) { EnsureWorker().Enqueue(task); }
+		public void EnqueueFirst(BackgroundTaskBase task) { EnsureWorker().EnqueueFirst(task); }
+		public void EnqueueUnique(BackgroundTaskBase task) { EnsureWorker().EnqueueUnique(task); }
+		void Work(object state) {
+			BackgroundTaskWorker worker = (BackgroundTaskWorker)state;
 			while (true) {
-				BackgroundTaskBase task;
-				lock (_QueueLock) {
-					while (_Queue.Count == 0 && !_Stopping)
-						Monitor.Wait(_QueueLock);
-					if (_Stopping) return;
-					task = _Queue.Dequeue();
-				}
+				BackgroundTaskBase task = worker.Dequeue(() => _Stopping);
+				if (task == null) return;
 				try {
 					task.Run();
 				} catch (Exception e) {
 					OnTaskException(task, e);
 				}
+				_Processed = worker.Count == 0 ? 0 : _Processed + 1;
 			}
 		}
 		protected virtual void OnTaskException(BackgroundTaskBase task, Exception e) {
 			System.Diagnostics.Trace.WriteLine(_Name + ": " + e);
 		}
 	}
-
 	public class BackgroundTaskService {
 		readonly object _SyncRoot = new object();
 		BackgroundTaskThread _Thread;
@@ -132,6 +190,18 @@ namespace DevExpress.ZenmeRix.Threading {
 		public void EnqueueTask(BackgroundTaskBase task) {
 			if (_Thread != null) _Thread.Enqueue(task);
 		}
+		/// <summary>Drops the waiting tasks.</summary>
+		public void Clear() {
+			if (_Thread != null && _Thread.Worker != null) _Thread.Worker.Clear();
+		}
+		/// <summary>Queues the task before the waiting ones.</summary>
+		public void EnqueueFirst(BackgroundTaskBase task) {
+			if (_Thread != null) _Thread.EnqueueFirst(task);
+		}
+		/// <summary>Queues the task unless an equal one waits already.</summary>
+		public void EnqueueUniqueTask(BackgroundTaskBase task) {
+			if (_Thread != null) _Thread.EnqueueUnique(task);
+		}
 		public void EnqueueTask(Action<int> action, int argument) {
 			EnqueueTask(new ActionTask(action, argument));
 		}
@@ -147,6 +217,10 @@ namespace DevExpress.ZenmeRix.Win32 {
 	/// <summary>Measures elapsed time; Stop gives the seconds since the start.</summary>
 	public class HighResolutionTimer {
 		readonly System.Diagnostics.Stopwatch _Watch = new System.Diagnostics.Stopwatch();
+		public HighResolutionTimer() { }
+		public HighResolutionTimer(bool start) {
+			if (start) _Watch.Start();
+		}
 		public static HighResolutionTimer StartNew() {
 			HighResolutionTimer timer = new HighResolutionTimer();
 			timer._Watch.Start();
