@@ -8,6 +8,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 	public enum ScopeReferencesFlags {
 		None = 0,
 		ResolveLocals = 1,
-		ResolveTypes = 2
+		ResolveTypes = 2,
+		ResolveDirectoryReferences = 4
 	}
 }

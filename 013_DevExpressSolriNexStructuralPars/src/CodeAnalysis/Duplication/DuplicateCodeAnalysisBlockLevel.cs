@@ -15,5 +15,7 @@ namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication {
 		Level8 = 80,
 		Level9 = 90,
 		Level10 = 100,
+		Method = Level4,
+		Class = Level10,
 	}
 }
