@@ -525,6 +525,27 @@ namespace DevExpress.SolriNex.Core {
 			Range = range;
 			Message = message;
 		}
+		public CodeIssue(CodeIssueProvider provider, SourceRange range, CodeIssueType type, string message, object data) : this(provider, type, range, message) {
+			Data = data;
+		}
+		/// <summary>What the provider keeps with the issue (the cluster of a duplicate, ...).</summary>
+		public object Data { get; set; }
+		/// <summary>The range painted for the issue when it differs from Range.</summary>
+		public SourceRange HighlightRange { get; set; }
+		/// <summary>The editor's marker of the issue, if one is shown.</summary>
+		[field: NonSerialized]
+		public ITextMarker Marker { get; set; }
+		/// <summary>Takes the range the issue's marker has now (the text may have moved since it was found).</summary>
+		public void UpdateRangeFromMarker() {
+			if (Marker != null && !Marker.IsReleased)
+				Range = Marker.Range;
+		}
+		/// <summary>Other places that belong to the issue; none of its own.</summary>
+		public virtual IEnumerable<CodeIssueRelatedLocation> GetRelatedLocations() {
+			yield break;
+		}
+		public virtual bool CanReportIssue { get { return false; } }
+		public virtual void ReportIssue() { }
 		/// <summary>The provider that found it; after a cache is read it is found again by its name.</summary>
 		public CodeIssueProvider Provider {
 			get {
@@ -570,6 +591,16 @@ namespace DevExpress.SolriNex.Core {
 			return true;
 		}
 		public event CheckCodeIssuesEventHandler CheckCodeIssues;
+		/// <summary>Whether the provider checks files of the language: while it is on, for every language it supports.</summary>
+		public virtual bool IsLanguageEnabled(string languageID) {
+			return Enabled && IsLanguageSupported(languageID);
+		}
+		/// <summary>Runs the provider over the arguments' scope and gives the issues it added.</summary>
+		public IEnumerable<CodeIssue> GetCodeIssues(CheckCodeIssuesEventArgs ea) {
+			int start = ea.Issues.Count;
+			RaiseCheckCodeIssues(ea);
+			return ea.Issues.GetRange(start, ea.Issues.Count - start);
+		}
 		/// <summary>Runs the provider over a scope: its handlers add the issues they find to the arguments.</summary>
 		public virtual void RaiseCheckCodeIssues(CheckCodeIssuesEventArgs ea) {
 			if (CheckCodeIssues != null)

@@ -427,6 +427,15 @@ namespace DevExpress.SolriNex.Core {
 		public string LanguageID { get; private set; }
 	}
 	public partial class TextDocument : Document {
+		int _Analyses;
+		/// <summary>Whether code issues of the document are being worked out (BeginAnalysis .. EndAnalysis).</summary>
+		public bool IsAnalyzing { get { return _Analyses > 0; } }
+		public void BeginAnalysis() {
+			System.Threading.Interlocked.Increment(ref _Analyses);
+		}
+		public void EndAnalysis() {
+			System.Threading.Interlocked.Decrement(ref _Analyses);
+		}
 		internal TextDocument(EnvDTE.Document document) : base(document) { }
 		/// <summary>The language support of the document's file kind; null for a kind the parser has none for.</summary>
 		public LanguageExtensionBase LanguageExtension {

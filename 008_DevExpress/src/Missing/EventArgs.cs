@@ -12,10 +12,19 @@ namespace DevExpress.SolriNex.Core {
 	}
 	public class AfterCommandExecuteEventArgs : EventArgs {
 	}
+	/// <summary>A file was parsed: whole, or only the range under a parent element.</summary>
 	public class AfterParseEventArgs : EventArgs {
+		public AfterParseEventArgs() { }
 		public AfterParseEventArgs(string fileName) { FileName = fileName; }
+		public AfterParseEventArgs(ParseType parseType, LanguageElement parent) {
+			ParseType = parseType;
+			Parent = parent;
+		}
 		public string FileName { get; private set; }
+		public ParseType ParseType { get; private set; }
+		public LanguageElement Parent { get; private set; }
 	}
+	public enum ParseType { Full, Ranged }
 	public class AfterTemplateExpandEventArgs : EventArgs {
 	}
 	public class AfterTextExpansionEventArgs : EventArgs {

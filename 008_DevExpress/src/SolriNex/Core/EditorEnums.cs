@@ -165,7 +165,9 @@ namespace DevExpress.SolriNex.Core
   public enum ChangeDescriptorType
   {
     DeletedMember,
-    NewMember
+    NewMember,
+    Remove = DeletedMember,
+    Add = NewMember
   }
   public enum ClipboardOperation
   {
