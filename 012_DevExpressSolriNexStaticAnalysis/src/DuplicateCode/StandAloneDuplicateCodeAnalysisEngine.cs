@@ -27,6 +27,7 @@ using DevExpress.ZenmeRix.Threading;
 
 #endregion Using Directives
 
+using VisualStudioVersion = DevExpress.SolriNex.StructuralParser.VisualStudioVersion;
 namespace DevExpress.SolriNex.StaticAnalysisTools.DuplicateCode
 {
     /// <summary>

@@ -14,6 +14,7 @@ using DevExpress.ZenmeRix.Parser.CSharp;
 using DevExpress.ZenmeRix.Parser;
 using DevExpress.ZenmeRix.StandAlone;
 
+using VisualStudioVersion = DevExpress.SolriNex.StructuralParser.VisualStudioVersion;
 namespace DevExpress.SolriNex.StaticAnalysisTools.StandAlone
 {
     public interface ICodeIssueProvidersLoader
@@ -114,7 +115,7 @@ namespace DevExpress.SolriNex.StaticAnalysisTools.StandAlone
                 if (environment == null || environment.DuplicateCodeIssueProvider == null)
                     return;
                 DuplicateCodeSettingsProvider settingsProvider =
-                    DuplicateCodeEngine.GetSettingsProvider() as DuplicateCodeSettingsProvider;
+                    StructuralParser.CodeAnalysis.Duplication.DuplicateCodeEngine.GetSettingsProvider() as DuplicateCodeSettingsProvider;
                 if (settingsProvider == null)
                     return;
                 DuplicateCodeCodeIssueCollection items =
