@@ -25,9 +25,9 @@ namespace VisualStudio.Automation {
 
 		/// <summary>The path as the project file names it: relative to the project's folder, with backslashes.</summary>
 		internal string Relative(string path) {
-			string folder = Folder + Path.DirectorySeparatorChar;
-			string result = path.StartsWith(folder, StringComparison.Ordinal) ? path.Substring(folder.Length) : path;
-			return result.Replace(Path.DirectorySeparatorChar, '\\');
+			Uri folder = new Uri(Folder + Path.DirectorySeparatorChar);
+			string result = Uri.UnescapeDataString(folder.MakeRelativeUri(new Uri(path)).ToString());
+			return result.Replace('/', '\\');
 		}
 		internal XmlElement FindElement(string path) {
 			string include = Relative(path);
