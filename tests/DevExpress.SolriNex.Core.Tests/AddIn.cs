@@ -117,8 +117,10 @@ namespace DevExpress.SolriNex.Core.Tests {
 		public AddIn(params string[] files) {
 			Registry.CurrentUser.DeleteSubKeyTree(RegistryRoot, false);
 			Directory.CreateDirectory(Folder);
-			for (int i = 0; i + 1 < files.Length; i += 2)
-				File.WriteAllText(Path.Combine(Folder, files[i]), files[i + 1]);
+			for (int i = 0; i + 1 < files.Length; i += 2) {
+				Directory.CreateDirectory(Path.GetDirectoryName(PathOf(files[i])));
+				File.WriteAllText(PathOf(files[i]), files[i + 1]);
+			}
 			using (RegistryKey key = Registry.CurrentUser.CreateSubKey(RegistryRoot)) {
 				key.SetValue("PlugInsPath", Path.GetDirectoryName(typeof(AddIn).Assembly.Location));
 				key.SetValue("SettingsPath", Path.Combine(Folder, "Settings"));
@@ -128,7 +130,7 @@ namespace DevExpress.SolriNex.Core.Tests {
 			Host.StartupComplete();
 		}
 		public string PathOf(string file) {
-			return Path.Combine(Folder, file);
+			return Path.Combine(Folder, file.Replace('/', Path.DirectorySeparatorChar));
 		}
 		public EnvDTE.Document Open(string file) {
 			return Host.DTE.Documents.Open(PathOf(file), "Auto", false);

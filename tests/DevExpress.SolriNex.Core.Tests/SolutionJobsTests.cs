@@ -1,0 +1,72 @@
+using System;
+using System.IO;
+using DevExpress.Refactor.Core;
+using DevExpress.SolriNex.Interop.OLE.Helpers;
+using Xunit;
+using Facade = DevExpress.SolriNex.Core.SolriNex;
+
+namespace DevExpress.SolriNex.Core.Tests {
+	public class SolutionJobsTests {
+		const string ProjectNamingA = "<Project Sdk=\"Microsoft.NET.Sdk\">\n  <ItemGroup>\n    <Compile Include=\"A.cs\" />\n  </ItemGroup>\n</Project>\n";
+		const string Project = "<Project Sdk=\"Microsoft.NET.Sdk\" />\n";
+
+		static AddIn TwoProjects() {
+			return new AddIn("Demo/Demo.csproj", ProjectNamingA, "Demo/A.cs", "class A { }\n", "Demo/B.cs", "class B { }\n", "Lib/Lib.csproj", Project, "Lib/L.cs", "class L { }\n");
+		}
+
+		[Fact]
+		public void FilesFoldersAndReferencesAreAddedRenamedAndRemovedInTheHostsProjects() {
+			using (AddIn addIn = TwoProjects()) {
+				SolutionServices solution = Facade.Solution;
+				EnvDTE.Project demo = solution.FindEnvDTEProject("Demo");
+				Assert.Null(solution.FindProjectItemByPath(demo, addIn.PathOf("Demo/B.cs")));
+
+				solution.AddFileToProject("Demo", addIn.PathOf("Demo/B.cs"));
+				solution.RenameFileInProject("Demo", addIn.PathOf("Demo/B.cs"), "C.cs");
+				solution.AddDirectoryToProject("Demo", addIn.PathOf("Demo/Sub/"));
+				solution.ExcludeFileFromProject("Demo", addIn.PathOf("Demo/C.cs"));
+				solution.RemoveFileFromProject("Demo", addIn.PathOf("Demo/A.cs"));
+				Reference reference = solution.AddProjectReference("Demo", "Lib");
+
+				Assert.False(File.Exists(addIn.PathOf("Demo/B.cs")));
+				Assert.True(File.Exists(addIn.PathOf("Demo/C.cs")));
+				Assert.Null(solution.FindProjectItemByPath(demo, addIn.PathOf("Demo/C.cs")));
+				Assert.False(File.Exists(addIn.PathOf("Demo/A.cs")));
+				Assert.True(solution.ProjectDirectoryIsExist("Demo", addIn.PathOf("Demo/Sub")));
+				Assert.Equal("Lib", reference.Name);
+				Assert.False(reference.CopyLocal);
+				string projectFile = File.ReadAllText(addIn.PathOf("Demo/Demo.csproj"));
+				Assert.DoesNotContain("A.cs", projectFile);
+				Assert.DoesNotContain("C.cs", projectFile);
+				Assert.Contains("<Folder Include=\"Sub\\\" />", projectFile);
+				Assert.Contains("<ProjectReference Include=\"..\\Lib\\Lib.csproj\">", projectFile);
+			}
+		}
+
+		[Fact]
+		public void UndoUnitsOfProjectChangesUndoThemAndGiveTheirRedo() {
+			using (AddIn addIn = TwoProjects()) {
+				SolutionServices solution = Facade.Solution;
+				EnvDTE.Project demo = solution.FindEnvDTEProject("Demo");
+				solution.RenameFileInProject("Demo", addIn.PathOf("Demo/A.cs"), "Renamed.cs");
+				solution.AddProjectReference("Demo", "Lib");
+
+				UndoUnit undoRename = new RenamedFileInProjectUndoUnit("Demo", addIn.PathOf("Demo/A.cs"), "Renamed.cs");
+				Assert.Equal("Renamed A.cs to Renamed.cs in Demo project", undoRename.Text);
+				UndoUnit redoRename = undoRename.Do();
+				UndoUnit redoReference = new AddedProjectReferenceUndoUnit("Demo", "Lib").Do();
+
+				Assert.NotNull(solution.FindProjectItemByPath(demo, addIn.PathOf("Demo/A.cs")));
+				Assert.False(File.Exists(addIn.PathOf("Demo/Renamed.cs")));
+				Assert.DoesNotContain("Lib.csproj", File.ReadAllText(addIn.PathOf("Demo/Demo.csproj")));
+				Assert.Equal("Renamed Renamed.cs to A.cs in Demo project", redoRename.Text);
+
+				redoRename.Do();
+				redoReference.Do();
+
+				Assert.True(File.Exists(addIn.PathOf("Demo/Renamed.cs")));
+				Assert.Contains("Lib.csproj", File.ReadAllText(addIn.PathOf("Demo/Demo.csproj")));
+			}
+		}
+	}
+}
