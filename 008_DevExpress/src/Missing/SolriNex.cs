@@ -53,6 +53,7 @@ namespace DevExpress.SolriNex.Core {
 		static readonly GraphicsServices _Graphics = new GraphicsServices();
 		static readonly TextClassificationServices _TextClassification = new TextClassificationServices();
 		static readonly MenuServices _Menus = new MenuServices();
+		static readonly QuickLaunch.QuickLaunchIntegrationService _QuickLaunchIntegration = new QuickLaunch.QuickLaunchIntegrationService();
 
 		/// <summary>
 		/// Set by the loader as it loads and unloads the add-in.
@@ -130,7 +131,7 @@ namespace DevExpress.SolriNex.Core {
 		/// <summary>The services in the order the loader initializes them.</summary>
 		internal static IService[] Services {
 			get {
-				return new IService[] { _Interfaces, _Synchronization, _PlugInExtensions, _Solution, _Navigation, _Strings, _States, _DynamicLists, _Wizards, _Debugger, _Menus };
+				return new IService[] { _Interfaces, _Synchronization, _PlugInExtensions, _Solution, _Navigation, _Strings, _States, _DynamicLists, _Wizards, _Debugger, _Menus, _QuickLaunchIntegration };
 			}
 		}
 
