@@ -26,6 +26,8 @@ namespace VisualStudio {
 		readonly ServiceProvider _Services = new ServiceProvider();
 		readonly SolutionBuildManager _SolutionBuildManager = new SolutionBuildManager();
 		readonly Debugger _Debugger = new Debugger();
+		/// <summary>The shell's global search lives as long as its process (it outlives a package's manager).</summary>
+		static readonly GlobalSearch _GlobalSearch = new GlobalSearch();
 		IVsPackage _Package;
 
 		public VisualStudioHost(string solutionFolder) : this(solutionFolder, DefaultVersion) {
@@ -40,6 +42,9 @@ namespace VisualStudio {
 			_Services.Add(typeof(IToolboxService), _Toolbox);
 			_Services.Add(typeof(SVsSolutionBuildManager), _SolutionBuildManager.Proxy);
 			_Services.Add(typeof(SVsShellDebugger), _Debugger.Proxy);
+			// Quick Launch came with Visual Studio 2012.
+			if (version != "9.0" && version != "10.0")
+				_Services.Add(typeof(SVsGlobalSearch), _GlobalSearch.Proxy);
 			// The user sets the next statement while debugging (Debug.SetNextStatement, 258 of the standard group).
 			((Automation.HostCommands)_DTE.Commands).AddBuiltIn("Debug.SetNextStatement", 258, _Debugger.SetNextStatement);
 			Microsoft.VisualBasic.LanguageService.Start();
@@ -47,6 +52,7 @@ namespace VisualStudio {
 		public string Version { get { return _DTE.Version; } }
 		public SolutionBuildManager SolutionBuildManager { get { return _SolutionBuildManager; } }
 		public Debugger Debugger { get { return _Debugger; } }
+		public GlobalSearch GlobalSearch { get { return _GlobalSearch; } }
 		public ServiceProvider Services { get { return _Services; } }
 
 		public UIThread UIThread { get { return _UIThread; } }

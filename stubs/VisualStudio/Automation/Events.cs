@@ -125,7 +125,8 @@ namespace VisualStudio.Automation {
 			_ID = id;
 		}
 		bool Fits(string guid, int id) {
-			return string.IsNullOrEmpty(_Guid) || (string.Equals(_Guid, guid, System.StringComparison.OrdinalIgnoreCase) && _ID == id);
+			// No group (or the empty one) is every command.
+			return string.IsNullOrEmpty(_Guid) || new System.Guid(_Guid) == System.Guid.Empty || (string.Equals(_Guid, guid, System.StringComparison.OrdinalIgnoreCase) && _ID == id);
 		}
 		internal void OnBeforeExecute(string guid, int id, ref bool cancel) {
 			if (BeforeExecute != null && Fits(guid, id))
