@@ -122,20 +122,21 @@ Public Class ΦόρμαΠαραστατικού
             Γράψε(φόρμα, "ΚωδικόςΠαραστατικούGUIDLookUpEdit", τύπος)
             ' The "new" button of the party opens the party card for a new party; the user fills it in and saves.
             ΌτανΑνοίξει(Of ObdeLix.Synal)(Sub(κ)
-                                              Πεδίο(κ, "Κωδικός").EditValue = "ΣΝ" & Αριθμός
-                                              Πεδίο(κ, "Επωνυμία").EditValue = "Νέος πελάτης " & Αριθμός
-                                              ΚουμπίΜε(κ, "Αποθήκευση").PerformClick()
+                                              Γράψε(κ, "ΚωδικόςTextEdit", "ΣΝ" & Αριθμός)
+                                              Γράψε(κ, "ΕπωνυμίαTextEdit", "Νέος πελάτης " & Αριθμός)
+                                              Κουμπί(κ, "ΑποθήκευσηToolStripButton").PerformClick()
                                           End Sub)
             Dim επωνυμία = Στοιχείο(Of ButtonEdit)(φόρμα, "ΕπωνυμιαButtonEdit")
             επωνυμία.PerformClick(επωνυμία.Properties.Buttons(1))
             νέος = φόρμα._ΣυναλλασσόμενοςGUID
             ΣβήσεΣτοΤέλος("Συναλλασσόμενοι", "id", νέος)
+            Assert.True(Μηνύματα.Count = 0, String.Join(vbLf, Μηνύματα))
             Assert.Equal("Νέος πελάτης " & Αριθμός, επωνυμία.Text)
 
             ' The card of the document's party opens with its data.
             Dim κάρτα As String = Nothing
             ΌτανΑνοίξει(Of ObdeLix.Synal)(Sub(κ)
-                                              κάρτα = Πεδίο(κ, "Επωνυμία").Text
+                                              κάρτα = Στοιχείο(Of TextEdit)(κ, "ΕπωνυμίαTextEdit").Text
                                               κ.Close()
                                           End Sub)
             Κλικ(Στοιχείο(Of PictureEdit)(φόρμα, "ΓενικάΣτοιχείαPictureEdit"))
@@ -170,21 +171,6 @@ Public Class ΦόρμαΠαραστατικού
         Assert.Contains("ΠεριγραφήΕίδους: Καρέκλα " & Αριθμός, κείμενο)
         Assert.True(CBool(Εκτέλεσε("SELECT Εκτυπωμένο FROM Παραστατικά WHERE id = @p0", id)))
     End Sub
-
-    ''' <summary>The editor beside a caption of the party card.</summary>
-    Private Shared Function Πεδίο(κάρτα As Form, ετικέτα As String) As BaseEdit
-        Dim λεζάντα = ΌλαΤα(κάρτα).OfType(Of Label)().First(Function(l) l.Text = ετικέτα)
-        ' Each caption is followed by its editor.
-        Return DirectCast(λεζάντα.Parent.Controls(λεζάντα.Parent.Controls.IndexOf(λεζάντα) + 1), BaseEdit)
-    End Function
-
-    Private Shared Function ΚουμπίΜε(φόρμα As Form, κείμενο As String) As Button
-        Return ΌλαΤα(φόρμα).OfType(Of Button)().First(Function(b) b.Text = κείμενο)
-    End Function
-
-    Private Shared Function ΌλαΤα(c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(ΌλαΤα(x)))
-    End Function
 
     Private Shared Function ΚείμενοPDF(αρχείο As String) As String
         Dim psi As New ProcessStartInfo("pdftotext", "-layout """ & αρχείο & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = Text.Encoding.UTF8}
