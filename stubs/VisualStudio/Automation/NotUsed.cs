@@ -28,7 +28,6 @@ namespace VisualStudio.Automation {
 		string global::EnvDTE.DTE.Edition { get { throw new NotImplementedException(); } }
 		object global::EnvDTE.DTE.GetObject(string Name) { throw new NotImplementedException(); }
 		global::EnvDTE.Properties global::EnvDTE.DTE.get_Properties(string Category, string Page) { throw new NotImplementedException(); }
-		global::EnvDTE.wizardResult global::EnvDTE.DTE.LaunchWizard(string VSZFile, ref object[] ContextParams) { throw new NotImplementedException(); }
 		string global::EnvDTE.DTE.SatelliteDllPath(string Path, string Name) { throw new NotImplementedException(); }
 		global::EnvDTE.Windows global::EnvDTE80.DTE2.Windows { get { throw new NotImplementedException(); } }
 		global::EnvDTE.AddIns global::EnvDTE80.DTE2.AddIns { get { throw new NotImplementedException(); } }
@@ -55,7 +54,6 @@ namespace VisualStudio.Automation {
 		string global::EnvDTE80.DTE2.Edition { get { throw new NotImplementedException(); } }
 		object global::EnvDTE80.DTE2.GetObject(string Name) { throw new NotImplementedException(); }
 		global::EnvDTE.Properties global::EnvDTE80.DTE2.get_Properties(string Category, string Page) { throw new NotImplementedException(); }
-		global::EnvDTE.wizardResult global::EnvDTE80.DTE2.LaunchWizard(string VSZFile, ref object[] ContextParams) { throw new NotImplementedException(); }
 		string global::EnvDTE80.DTE2.SatelliteDllPath(string Path, string Name) { throw new NotImplementedException(); }
 		global::EnvDTE80.ToolWindows global::EnvDTE80.DTE2.ToolWindows { get { throw new NotImplementedException(); } }
 		uint global::EnvDTE80.DTE2.GetThemeColor(global::EnvDTE80.vsThemeColors Element) { throw new NotImplementedException(); }
