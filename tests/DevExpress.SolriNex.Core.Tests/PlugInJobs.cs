@@ -104,3 +104,17 @@ namespace DevExpress.SolriNex.Core.Tests {
 		public IStatusBarSector FindSectorOrCreate(string name) { return FindSector(name) ?? AddSector(name); }
 	}
 }
+
+namespace DevExpress.SolriNex.Core.Tests {
+	/// <summary>An add-item wizard: writes a class named by its first parameter at the item's place and adds it to the project.</summary>
+	public class ClassItemWizard : EnvDTE.IDTWizard {
+		public static object[] LastContext;
+		public void Execute(object Application, IntPtr hwndOwner, ref object[] ContextParams, ref object[] CustomParams, ref EnvDTE.wizardResult retval) {
+			LastContext = ContextParams;
+			string location = (string)ContextParams[3];
+			System.IO.File.WriteAllText(location, "class " + CustomParams[0] + " {\n\tint Count = " + CustomParams[1] + ";\n}\n");
+			((EnvDTE.ProjectItems)ContextParams[2]).AddFromFile(location);
+			retval = EnvDTE.wizardResult.wizardResultSuccess;
+		}
+	}
+}

@@ -68,5 +68,21 @@ namespace DevExpress.SolriNex.Core.Tests {
 				Assert.Contains("Lib.csproj", File.ReadAllText(addIn.PathOf("Demo/Demo.csproj")));
 			}
 		}
+	
+		[Fact]
+		public void AnAddItemWizardRunsWithTheItemsContextAndTheParametersAddedToACopyOfItsFile() {
+			using (AddIn addIn = TwoProjects()) {
+				string vsz = addIn.PathOf("ClassItem.vsz");
+				File.WriteAllText(vsz, "VSWIZARD 7.0\nWizard=DevExpress.SolriNex.Core.Tests.ClassItemWizard\n");
+				EnvDTE.Project demo = Facade.Solution.FindEnvDTEProject("Demo");
+
+				Facade.Wizards.LaunchAddItemWizard(vsz, demo, addIn.PathOf("Demo/Greeter.cs"), new object[] { "Greeter", 2 });
+
+				Assert.Equal("class Greeter {\n\tint Count = 2;\n}\n", File.ReadAllText(addIn.PathOf("Demo/Greeter.cs")));
+				Assert.NotNull(Facade.Solution.FindProjectItemByPath(demo, addIn.PathOf("Demo/Greeter.cs")));
+				Assert.Equal(new object[] { "{0F90E1D1-4999-11D1-B6D1-00A0C90F2744}", "Demo", demo.ProjectItems, addIn.PathOf("Demo/Greeter.cs"), "Greeter", "", false }, ClassItemWizard.LastContext);
+				Assert.Equal("VSWIZARD 7.0\nWizard=DevExpress.SolriNex.Core.Tests.ClassItemWizard\n", File.ReadAllText(vsz));
+			}
+		}
 	}
 }
