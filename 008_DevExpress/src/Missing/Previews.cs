@@ -53,6 +53,10 @@ namespace DevExpress.ZenmeRix.Adornments {
 		protected static double LineHeight(ElementFrameGeometry geometry) {
 			return geometry.StartRect.Height;
 		}
+		/// <summary>The end point as drawn: marks draw from their location (the start point) as the origin.</summary>
+		protected static Point End(ElementFrameGeometry geometry) {
+			return new Point(geometry.End.X - geometry.Start.X, geometry.End.Y - geometry.Start.Y);
+		}
 	}
 	/// <summary>The adornment of a view that a document adornment makes: it draws its owner's mark.</summary>
 	public class CodeViewAdornment : VisualObjectAdornment {
@@ -72,39 +76,39 @@ namespace DevExpress.ZenmeRix.Adornments {
 	/// <summary>A line through the middle of the text a change replaces.</summary>
 	public class StrikeThroughMark : DocumentRangeAdornment {
 		protected internal override void Render(IDrawingSurface surface, ElementFrameGeometry geometry) {
-			double y = geometry.Location.Y + LineHeight(geometry) / 2;
-			surface.DrawLine(FillColor, new DoubleProperty(2), new Point(geometry.Location.X, y), new Point(geometry.EndLocation.X, geometry.EndLocation.Y + LineHeight(geometry) / 2));
+			double middle = LineHeight(geometry) / 2;
+			Point end = End(geometry);
+			surface.DrawLine(FillColor, new DoubleProperty(2), new Point(0, middle), new Point(end.X, end.Y + middle));
 		}
 	}
 	/// <summary>A line under the range.</summary>
 	public class Underline : DocumentRangeAdornment {
 		protected internal override void Render(IDrawingSurface surface, ElementFrameGeometry geometry) {
 			double bottom = LineHeight(geometry) - 1;
-			surface.DrawLine(FillColor, new Point(geometry.Location.X, geometry.Location.Y + bottom), new Point(geometry.EndLocation.X, geometry.EndLocation.Y + bottom));
+			Point end = End(geometry);
+			surface.DrawLine(FillColor, new Point(0, bottom), new Point(end.X, end.Y + bottom));
 		}
 	}
 	/// <summary>A fill over the range, as a highlighter's stroke.</summary>
 	public class BrushStrokeHighlighter : DocumentRangeAdornment {
 		protected internal override void Render(IDrawingSurface surface, ElementFrameGeometry geometry) {
-			Rect bounds = new Rect(geometry.Location.X, geometry.Location.Y, Math.Max(1, geometry.EndLocation.X - geometry.Location.X), geometry.EndLocation.Y + LineHeight(geometry) - geometry.Location.Y);
-			surface.DrawRectangle(FillColor, FillColor, bounds);
+			Point end = End(geometry);
+			surface.DrawRectangle(FillColor, FillColor, new Rect(0, 0, Math.Max(1, end.X), end.Y + LineHeight(geometry)));
 		}
 	}
 	/// <summary>A caret-like triangle under the point where code is inserted.</summary>
 	public class InsertSymbol : DocumentRangeAdornment {
 		protected internal override void Render(IDrawingSurface surface, ElementFrameGeometry geometry) {
-			double x = geometry.Location.X;
-			double y = geometry.Location.Y + LineHeight(geometry);
+			double y = LineHeight(geometry);
 			double side = Math.Max(3, LineHeight(geometry) / 4);
-			surface.DrawPolygon(FillColor, FillColor, new Point[] { new Point(x, y - side), new Point(x - side, y), new Point(x + side, y) });
+			surface.DrawPolygon(FillColor, FillColor, new Point[] { new Point(0, y - side), new Point(-side, y), new Point(side, y) });
 		}
 	}
 	/// <summary>An arrow at the point, turned by its angle.</summary>
 	public abstract class PointArrow : DocumentRangeAdornment {
 		protected abstract double Angle { get; }
 		protected void DrawArrow(IDrawingSurface surface, ElementFrameGeometry geometry, double angle) {
-			Point start = new Point(geometry.Location.X, geometry.Location.Y + LineHeight(geometry) / 2);
-			surface.DrawArrow(FillColor, OutlineColor, 1, 1, new ConvertablePointProperty(start), LineHeight(geometry) / 2, angle);
+			surface.DrawArrow(FillColor, OutlineColor, 1, 1, new ConvertablePointProperty(new Point(0, LineHeight(geometry) / 2)), LineHeight(geometry) / 2, angle);
 		}
 		protected internal override void Render(IDrawingSurface surface, ElementFrameGeometry geometry) {
 			DrawArrow(surface, geometry, Angle);
@@ -132,9 +136,10 @@ namespace DevExpress.ZenmeRix.Adornments {
 		protected internal override void Render(IDrawingSurface surface, ElementFrameGeometry geometry) {
 			double middle = LineHeight(geometry) / 2;
 			double bulge = Math.Max(8, 2 * geometry.StartRect.Width) * (Mirror ? 1 : -1);
-			double x = Mirror ? Math.Max(geometry.Bounds.Right, geometry.EndLocation.X) : geometry.Location.X;
-			Point top = new Point(x, geometry.Location.Y + middle);
-			Point bottom = new Point(x, geometry.EndLocation.Y + middle);
+			Point end = End(geometry);
+			double x = Mirror ? Math.Max(geometry.Bounds.Width, end.X) : 0;
+			Point top = new Point(x, middle);
+			Point bottom = new Point(x, end.Y + middle);
 			Point[] points = Direction == CurvedCodeArrowDirection.Down
 				? new Point[] { top, new Point(x + bulge, top.Y), new Point(x + bulge, bottom.Y), bottom }
 				: new Point[] { bottom, new Point(x + bulge, bottom.Y), new Point(x + bulge, top.Y), top };
@@ -187,11 +192,12 @@ namespace DevExpress.ZenmeRix.Platform.Adornments {
 		}
 		protected internal override void Render(IDrawingSurface surface, ElementFrameGeometry geometry) {
 			double middle = LineHeight(geometry) / 2;
-			Point from = new Point(geometry.Location.X, geometry.Location.Y + middle);
-			Point to = new Point(geometry.EndLocation.X, geometry.EndLocation.Y + middle);
+			Point to = End(geometry);
 			double bulge = -Math.Max(8, 2 * geometry.StartRect.Width);
-			surface.DrawBezierLineWithArrowCap(FillColor, new Point[] { from, new Point(Math.Min(from.X, to.X) + bulge, from.Y), new Point(Math.Min(from.X, to.X) + bulge, to.Y), to });
+			double x = Math.Min(0, to.X) + bulge;
+			surface.DrawBezierLineWithArrowCap(FillColor, new Point[] { new Point(0, middle), new Point(x, middle), new Point(x, to.Y + middle), new Point(to.X, to.Y + middle) });
 		}
+
 	}
 }
 

@@ -148,9 +148,11 @@ namespace DevExpress.SolriNex.Core {
 				service.LoaderEngineRegistered();
 			_UndoMonitor.InitializeMonitor(InitializeCause.Connect);
 			EventNexus.StartVSEvents(applicationObject);
+			_TextViews.Start();
 		}
 		/// <summary>Called by the loader as the add-in unloads: the reverse of Initialize.</summary>
 		internal static void Finalize(FinalizeCause cause) {
+			_TextViews.Stop();
 			EventNexus.StopVSEvents();
 			_UndoMonitor.FinalizeMonitor(cause);
 			IService[] services = Services;

@@ -587,6 +587,32 @@ namespace DevExpress.SolriNex.Core {
 	/// <summary>The views of the host's editor windows, made by the host version's text-view manager.</summary>
 	public class TextViewServices {
 		readonly List<TextView> _Views = new List<TextView>();
+		DevExpress.ZenmeRix.TextViews.TextViewManager _Manager;
+		/// <summary>The host version's text-view manager; none for a core that runs outside the host's VSCore layer.</summary>
+		DevExpress.ZenmeRix.TextViews.TextViewManager Manager {
+			get {
+				if (_Manager == null) {
+					try {
+						_Manager = DevExpress.SolriNex.VSCore.Manager.TextViewManager;
+					}
+					catch (InvalidOperationException) {
+					}
+				}
+				return _Manager;
+			}
+		}
+		/// <summary>Called as the core starts: the host version's editor starts making views (its window hooks).</summary>
+		internal void Start() {
+			if (Manager != null)
+				Manager.Start();
+		}
+		internal void Stop() {
+			foreach (TextView view in _Views.ToArray())
+				Remove(view);
+			if (_Manager != null)
+				_Manager.Stop();
+			_Manager = null;
+		}
 		/// <summary>The active document's active view.</summary>
 		public TextView Active { get { return SolriNex.Documents.ActiveTextView; } }
 		public TextView[] All { get { return _Views.ToArray(); } }
@@ -614,7 +640,9 @@ namespace DevExpress.SolriNex.Core {
 			TextView view = Find(vsTextView);
 			if (view != null)
 				return view;
-			view = DevExpress.SolriNex.VSCore.Manager.TextViewManager.CreateTextView(vsTextView) as TextView;
+			if (Manager == null)
+				return null;
+			view = Manager.CreateTextView(vsTextView) as TextView;
 			if (view == null)
 				return null;
 			_Views.Add(view);

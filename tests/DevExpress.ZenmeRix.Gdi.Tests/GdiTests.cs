@@ -1,0 +1,68 @@
+using System;
+using System.Drawing;
+using System.IO;
+using DevExpress.SolriNex.Core;
+using DevExpress.SolriNex.StructuralParser;
+using DevExpress.ZenmeRix.Gdi.TextViews;
+using Microsoft.Win32;
+using VisualStudio;
+using Xunit;
+using SolriNexFacade = DevExpress.SolriNex.Core.SolriNex;
+
+namespace DevExpress.ZenmeRix.Gdi.Tests {
+	/// <summary>The add-in started in the host stand-in as Visual Studio 2008 (which loads the GDI editor's VSCore90).</summary>
+	public sealed class AddIn : IDisposable {
+		const string RegistryRoot = @"SOFTWARE\Developer Express\SolriNex for VS";
+		static readonly Guid PackageGuid = new Guid("BD359A86-BF88-4c4e-A7D2-6CDDA36C3B79");
+		public readonly string Folder = Path.Combine(Path.GetTempPath(), "gdi-" + Guid.NewGuid().ToString("N"));
+		public readonly VisualStudioHost Host;
+		public AddIn(string file, string text) {
+			Registry.CurrentUser.DeleteSubKeyTree(RegistryRoot, false);
+			Directory.CreateDirectory(Path.Combine(Folder, "PlugIns"));
+			File.WriteAllText(Path.Combine(Folder, file), text);
+			using (RegistryKey key = Registry.CurrentUser.CreateSubKey(RegistryRoot)) {
+				key.SetValue("PlugInsPath", Path.Combine(Folder, "PlugIns"));
+				key.SetValue("SettingsPath", Path.Combine(Folder, "Settings"));
+			}
+			Host = new VisualStudioHost(Folder, "9.0");
+			Host.CreatePackage(typeof(DevExpress.ZenmeRix.Shell.Package).Assembly.Location, PackageGuid);
+			Host.StartupComplete();
+			Host.DTE.Documents.Open(Path.Combine(Folder, file), "Auto", false);
+		}
+		public void Dispose() {
+			Host.Close();
+			Registry.CurrentUser.DeleteSubKeyTree(RegistryRoot, false);
+			Directory.Delete(Folder, true);
+		}
+	}
+
+	public class GdiTests {
+		const string Code = "class A {\n    int x = 1;\n}\n";
+
+		static bool IsRed(Color color) {
+			return color.R > 150 && color.G < 90 && color.B < 90;
+		}
+		[Fact]
+		public void APreviewOfAChangeStrikesItsTextThroughInTheClassicEditorsWindow() {
+			using (AddIn addIn = new AddIn("A.cs", Code))
+			using (EditorWindow window = new EditorWindow(3)) {
+				TextView view = SolriNexFacade.TextViews.CreateNewTextView(window);
+				Assert.IsType<GdiTextView>(view);
+				Assert.Same(view, SolriNexFacade.Documents.ActiveTextView);
+				PreviewPainter preview = new PreviewPainter();
+				preview.AddPreviewForChange(view, new SourceRange(2, 5, 2, 8), string.Empty);
+				preview.ShowPreview(view);
+				using (Bitmap bitmap = window.Paint()) {
+					// "int" (line 2, offsets 5 to 8) lies at x 32..56, y 16..32: the line goes through its middle.
+					Assert.True(IsRed(bitmap.GetPixel(40, 24)));
+					Assert.True(IsRed(bitmap.GetPixel(52, 24)));
+					Assert.False(IsRed(bitmap.GetPixel(40, 40)));
+					Assert.False(IsRed(bitmap.GetPixel(70, 24)));
+				}
+				preview.HidePreviewItems(view);
+				using (Bitmap bitmap = window.Paint())
+					Assert.False(IsRed(bitmap.GetPixel(40, 24)));
+			}
+		}
+	}
+}
