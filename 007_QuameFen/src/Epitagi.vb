@@ -84,11 +84,12 @@ Public Class Επιταγή
                 ΗμερομηνίαΛήξηςDateEdit.EditValue = Date.Today
                 ΑξίαSpinEdit.EditValue = 0D
             Else
+                ' The record gives an empty field as Guid.Empty or Date's empty value: the editors stay empty.
                 ΑριθμόςTextEdit.EditValue = cl_Χρήματα.Αριθμός
-                ΤράπεζαLookUpEdit.EditValue = cl_Χρήματα.ΤράπεζαςGUID
-                ΕίδοςLookUpEdit.EditValue = cl_Χρήματα.ΧρήματαΕίδοςGUID
-                ΗμερομηνίαΕκδοσηςDateEdit.EditValue = cl_Χρήματα.ΗμερομηνίαΕκδοσης
-                ΗμερομηνίαΛήξηςDateEdit.EditValue = cl_Χρήματα.ΗμερομηνίαΛήξης
+                If cl_Χρήματα.ΤράπεζαςGUID <> Guid.Empty Then ΤράπεζαLookUpEdit.EditValue = cl_Χρήματα.ΤράπεζαςGUID
+                If cl_Χρήματα.ΧρήματαΕίδοςGUID <> Guid.Empty Then ΕίδοςLookUpEdit.EditValue = cl_Χρήματα.ΧρήματαΕίδοςGUID
+                If cl_Χρήματα.ΗμερομηνίαΕκδοσης <> Nothing Then ΗμερομηνίαΕκδοσηςDateEdit.EditValue = cl_Χρήματα.ΗμερομηνίαΕκδοσης
+                If cl_Χρήματα.ΗμερομηνίαΛήξης <> Nothing Then ΗμερομηνίαΛήξηςDateEdit.EditValue = cl_Χρήματα.ΗμερομηνίαΛήξης
                 ΑξίαSpinEdit.EditValue = cl_Χρήματα.Αξία
                 ΣτοιχείαΕκδότηMemoEdit.EditValue = cl_Χρήματα.ΣτοιχείαΕκδότη
             End If

@@ -110,4 +110,64 @@ Public Class Αξιόγραφα
         Assert.Equal(1, CInt(Εκτέλεσε("SELECT ΣυντΧρεώσηςΣυναλ FROM Παραστατικά WHERE id = @p0", id)))
     End Sub
 
+    ''' <summary>
+    ''' In a saved receipt whose line holds a cheque, the line's value is locked and only "Μεταβολή" is offered: the
+    ''' user changes the cheque's value in its editor, and the line and the saved receipt follow it.
+    ''' </summary>
+    <Fact>
+    Public Sub ΜεταβολήΕπιταγήςΓραμμής()
+        ΠαράμετροςΕφαρμογής("ΔεκαδικάΠοσοτήτων", 2)
+        Dim τύπος As Guid = ΤύποςΠαραστατικού("310 Εισπράξεις " & Αριθμός, "ΑΠ" & Αριθμός, 1, Guid.Empty)
+        Dim πελάτηςGUID As Guid = Πελάτης("Πελάτης " & Αριθμός)
+        Dim ταμείο As Guid = Γραμμή("ΧρήματαΛογαριασμοί", "Περιγραφή, Ανενεργός", "Ταμείο " & Αριθμός, False)
+        Dim id As Guid = Είσπραξη(τύπος, πελάτηςGUID, ταμείο, 210D)
+        Dim επιταγή As Guid = Γραμμή("Χρήματα", "Αριθμός, ΗμερομηνίαΛήξης, Αξία, ΕκδότηςGUID", "ΕΠ" & Αριθμός, New Date(2031, 1, 15), 210D, πελάτηςGUID)
+        Εκτέλεσε("UPDATE ΧρήματαΚινήσεις SET ΧρήματαGUID = @p1 WHERE ΠαραστατικόGUID = @p0", id, επιταγή)
+        Χρήστης.Όταν(Of Επιταγή)(Sub(φόρμαΕπιταγής)
+                                     Γράψε(φόρμαΕπιταγής, "ΑξίαSpinEdit", 260D)
+                                     Στοιχείο(Of SimpleButton)(φόρμαΕπιταγής, "ΑποθήκευσηSimpleButton").PerformClick()
+                                 End Sub)
+
+        Using φόρμα As New Par(Σύνδεση, id, False)
+            φόρμα.Show()
+            Dim γραμμές = DirectCast(Στοιχείο(Of GridControl)(φόρμα, "ΧρήματαΚινήσειςGridControl").MainView, GridView)
+            γραμμές.FocusedRowHandle = 0
+            Assert.False(γραμμές.Columns("Αξία").OptionsColumn.AllowEdit)
+            γραμμές.FocusedColumn = γραμμές.Columns.ColumnByName("colΧρήματαGUID")
+            γραμμές.ShowEditor()
+            Dim κουμπιά = ΌλαΤαΣτοιχεία(γραμμές.ActiveEditor).OfType(Of Button)().Select(Function(κ) κ.Text).ToList()
+            Assert.Contains("Μεταβολή", κουμπιά)
+            Assert.DoesNotContain("Νέο", κουμπιά)
+            Assert.DoesNotContain("Λίστα", κουμπιά)
+            ΚουμπίΚελιού(γραμμές, "colΧρήματαGUID", "Μεταβολή")
+            Assert.Equal(260D, CDec(γραμμές.GetFocusedRowCellValue("Αξία")))
+            Κουμπί(φόρμα, "ΑποθήκευσηToolStripButton").PerformClick()
+        End Using
+
+        Assert.Equal(260.0F, CSng(Εκτέλεσε("SELECT Αξία FROM Χρήματα WHERE id = @p0", επιταγή)))
+        Assert.Equal(260D, CDec(Εκτέλεσε("SELECT Αξία FROM ΧρήματαΚινήσεις WHERE ΠαραστατικόGUID = @p0 AND ΧρήματαGUID = @p1", id, επιταγή)))
+        Assert.Equal(260D, CDec(Εκτέλεσε("SELECT Πληρωτέο FROM Παραστατικά WHERE id = @p0", id)))
+    End Sub
+
+    ''' <summary>A new cheque needs the state that the document's type gives its cheques: without one it is refused.</summary>
+    <Fact>
+    Public Sub ΝέαΕπιταγήΧωρίςΚατάστασηΣτονΤύπο()
+        ΠαράμετροςΕφαρμογής("ΔεκαδικάΠοσοτήτων", 2)
+        Dim τύπος As Guid = ΤύποςΠαραστατικού("310 Εισπράξεις " & Αριθμός, "ΑΠ" & Αριθμός, 1, Guid.Empty)
+        Πελάτης("Πελάτης " & Αριθμός)
+        Dim id As Guid = Guid.NewGuid()
+        ΣβήσεΠαραστατικό(id)
+
+        Using φόρμα As New Par(Σύνδεση, id, True, "310 Εισπράξεις " & Αριθμός & "%")
+            φόρμα.Show()
+            Γράψε(φόρμα, "ΚωδικόςΠαραστατικούGUIDLookUpEdit", τύπος)
+            Dim γραμμές = DirectCast(Στοιχείο(Of GridControl)(φόρμα, "ΧρήματαΚινήσειςGridControl").MainView, GridView)
+            γραμμές.AddNewRow()
+            ΚουμπίΚελιού(γραμμές, "colΧρήματαGUID", "Νέο")
+            Assert.False(Application.OpenForms.OfType(Of Επιταγή)().Any())
+        End Using
+
+        Assert.Contains("Στην παραμετροποίηση του παραστατικού δεν υπάρχει ρύθμιση για την κατάσταση αξιογράφων", Χρήστης.Μηνύματα)
+    End Sub
+
 End Class

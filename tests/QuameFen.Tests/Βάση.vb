@@ -150,7 +150,7 @@ Public NotInheritable Class Χρήστης
     Implements IDisposable
 
     Private ReadOnly χρονόμετρο As New Timer With {.Interval = 50}
-    Private ReadOnly τέλος As Date = Date.Now.AddSeconds(60)
+    Private ReadOnly τέλος As Date = Date.Now.AddSeconds(30)
     Private ReadOnly ενέργειες As New List(Of KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)))
     Private ReadOnly σφάλματα As New List(Of String)
     Public ReadOnly Μηνύματα As New List(Of String)
@@ -172,8 +172,12 @@ Public NotInheritable Class Χρήστης
 
     Private Sub Κοίτα(sender As Object, e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If Not f.Visible OrElse f.Tag Is Me Then Continue For
-            If ΕίναιΜήνυμα(f) Then
+            If Not f.Visible Then Continue For
+            If Date.Now > τέλος Then
+                If f.Modal Then f.Close()
+            ElseIf f.Tag Is Me Then
+                Continue For
+            ElseIf ΕίναιΜήνυμα(f) Then
                 f.Tag = Me
                 Dim κείμενο = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
                 Μηνύματα.Add(If(κείμενο Is Nothing, f.Text, CStr(κείμενο.GetValue(f))))
@@ -181,8 +185,6 @@ Public NotInheritable Class Χρήστης
                 Dim κουμπί = If(κουμπιά.FirstOrDefault(Function(b) b.Text.Replace("&", "") = Απάντηση.ToString()),
                                 κουμπιά.FirstOrDefault(Function(b) b.Text.Replace("&", "") = DialogResult.OK.ToString()))
                 If κουμπί IsNot Nothing Then κουμπί.PerformClick() Else f.Close()
-            ElseIf Date.Now > τέλος Then
-                If f.Modal Then f.Close()
             Else
                 Dim i = ενέργειες.FindIndex(Function(x) x.Key(f))
                 If i < 0 Then Continue For
