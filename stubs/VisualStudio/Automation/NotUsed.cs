@@ -27,7 +27,6 @@ namespace VisualStudio.Automation {
 		global::EnvDTE.Debugger global::EnvDTE.DTE.Debugger { get { throw new NotImplementedException(); } }
 		string global::EnvDTE.DTE.Edition { get { throw new NotImplementedException(); } }
 		object global::EnvDTE.DTE.GetObject(string Name) { throw new NotImplementedException(); }
-		global::EnvDTE.Properties global::EnvDTE.DTE.get_Properties(string Category, string Page) { throw new NotImplementedException(); }
 		string global::EnvDTE.DTE.SatelliteDllPath(string Path, string Name) { throw new NotImplementedException(); }
 		global::EnvDTE.Windows global::EnvDTE80.DTE2.Windows { get { throw new NotImplementedException(); } }
 		global::EnvDTE.AddIns global::EnvDTE80.DTE2.AddIns { get { throw new NotImplementedException(); } }
@@ -53,7 +52,6 @@ namespace VisualStudio.Automation {
 		global::EnvDTE.Debugger global::EnvDTE80.DTE2.Debugger { get { throw new NotImplementedException(); } }
 		string global::EnvDTE80.DTE2.Edition { get { throw new NotImplementedException(); } }
 		object global::EnvDTE80.DTE2.GetObject(string Name) { throw new NotImplementedException(); }
-		global::EnvDTE.Properties global::EnvDTE80.DTE2.get_Properties(string Category, string Page) { throw new NotImplementedException(); }
 		string global::EnvDTE80.DTE2.SatelliteDllPath(string Path, string Name) { throw new NotImplementedException(); }
 		global::EnvDTE80.ToolWindows global::EnvDTE80.DTE2.ToolWindows { get { throw new NotImplementedException(); } }
 		uint global::EnvDTE80.DTE2.GetThemeColor(global::EnvDTE80.vsThemeColors Element) { throw new NotImplementedException(); }
@@ -290,5 +288,13 @@ namespace VisualStudio.Automation {
 		int global::VSLangProj.Reference.RevisionNumber { get { throw new NotImplementedException(); } }
 		bool global::VSLangProj.Reference.StrongName { get { throw new NotImplementedException(); } }
 		string global::VSLangProj.Reference.Version { get { throw new NotImplementedException(); } }
+	}
+}
+namespace VisualStudio.Automation {
+	public sealed partial class OptionsProperty {
+		object global::EnvDTE.Property.get_IndexedValue(object Index1, object Index2, object Index3, object Index4) { throw new NotImplementedException(); }
+		void global::EnvDTE.Property.set_IndexedValue(object Index1, object Index2, object Index3, object Index4, object Val) { throw new NotImplementedException(); }
+		short global::EnvDTE.Property.NumIndices { get { throw new NotImplementedException(); } }
+		object global::EnvDTE.Property.Object { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
 	}
 }
