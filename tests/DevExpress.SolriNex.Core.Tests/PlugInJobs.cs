@@ -118,3 +118,17 @@ namespace DevExpress.SolriNex.Core.Tests {
 		}
 	}
 }
+
+namespace DevExpress.SolriNex.Core.Tests {
+	/// <summary>A plug-in's options page: its greeting, kept in the page's storage.</summary>
+	[UserLevel(UserLevel.Advanced)]
+	public class GreetingOptionsPage : OptionsPage {
+		public static string GetCategory() { return "Editor"; }
+		public static string GetPageName() { return "Greeting"; }
+		public string Greeting { get; set; }
+		public GreetingOptionsPage() {
+			PreparePage += delegate(object sender, OptionsPageStorageEventArgs ea) { Greeting = ea.Storage.ReadString("Greeting", "Text", "Hello"); };
+			CommitChanges += delegate(object sender, CommitChangesEventArgs ea) { ea.Storage.WriteString("Greeting", "Text", Greeting); };
+		}
+	}
+}

@@ -316,6 +316,15 @@ namespace DevExpress.SolriNex.Core {
 		public bool VersionAtLeast(VisualStudioVersion version) {
 			return Version >= version;
 		}
+		EnvironmentSettings _Environment;
+		/// <summary>The host's Environment option pages.</summary>
+		public EnvironmentSettings Environment {
+			get {
+				if (_Environment == null)
+					_Environment = new EnvironmentSettings();
+				return _Environment;
+			}
+		}
 		public bool IsDarkThemeEnabled() {
 			return false;
 		}
