@@ -64,5 +64,24 @@ namespace DevExpress.ZenmeRix.Gdi.Tests {
 					Assert.False(IsRed(bitmap.GetPixel(40, 24)));
 			}
 		}
+			[Fact]
+		public void AnAdornmentBoundToARangeFollowsItsTextPastAnEditAbove() {
+			using (AddIn addIn = new AddIn("A.cs", Code))
+			using (EditorWindow window = new EditorWindow(4)) {
+				TextView view = SolriNexFacade.TextViews.CreateNewTextView(window);
+				PreviewPainter preview = new PreviewPainter();
+				preview.AddPreviewForChange(view, new SourceRange(2, 5, 2, 8), string.Empty);
+				preview.ShowPreview(view);
+				using (Bitmap bitmap = window.Paint())
+					Assert.True(IsRed(bitmap.GetPixel(40, 24)));
+				// A line inserted above moves "int" to line 3 (y 32..48); the binding's range follows it.
+				view.TextDocument.TextBuffer.SetText(new SourceRange(1, 1, 1, 1), "// note\n");
+				view.InvalidateAllData();
+				using (Bitmap bitmap = window.Paint()) {
+					Assert.True(IsRed(bitmap.GetPixel(40, 40)));
+					Assert.False(IsRed(bitmap.GetPixel(40, 24)));
+				}
+			}
+		}
 	}
 }
