@@ -12,6 +12,9 @@ namespace VisualStudio {
 		public void Add(Type serviceType, object service) {
 			_Services[serviceType.GUID] = service;
 		}
+		public void Add(Guid serviceId, object service) {
+			_Services[serviceId] = service;
+		}
 		public int QueryService(ref Guid guidService, ref Guid riid, out IntPtr ppvObject) {
 			object service;
 			if (!_Services.TryGetValue(guidService, out service)) {

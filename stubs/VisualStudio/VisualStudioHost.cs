@@ -2,6 +2,7 @@
 // it creates and sites a package, reports startup complete, raises UI-context changes and runs commands.
 using System;
 using System.ComponentModel.Design;
+using System.IO;
 using System.Drawing.Design;
 using System.Reflection;
 using System.Runtime.InteropServices;
@@ -26,6 +27,12 @@ namespace VisualStudio {
 		readonly ServiceProvider _Services = new ServiceProvider();
 		readonly SolutionBuildManager _SolutionBuildManager = new SolutionBuildManager();
 		readonly Debugger _Debugger = new Debugger();
+		/// <summary>
+		/// The Extension Manager and the component model, like the global services that hold them, live as long as
+		/// the process; each host points them at its version's Extensions folder.
+		/// </summary>
+		static readonly Microsoft.VisualStudio.ExtensionManager.ExtensionManagerService _Extensions = new Microsoft.VisualStudio.ExtensionManager.ExtensionManagerService(null);
+		static readonly ComponentModel _ComponentModel = new ComponentModel(_Extensions);
 		/// <summary>The shell's global search lives as long as its process (it outlives a package's manager).</summary>
 		static readonly GlobalSearch _GlobalSearch = new GlobalSearch();
 		IVsPackage _Package;
@@ -42,6 +49,15 @@ namespace VisualStudio {
 			_Services.Add(typeof(IToolboxService), _Toolbox);
 			_Services.Add(typeof(SVsSolutionBuildManager), _SolutionBuildManager.Proxy);
 			_Services.Add(typeof(SVsShellDebugger), _Debugger.Proxy);
+			// The Extension Manager (SVsExtensionManager) and MEF's component model came with Visual Studio 2010.
+			_Extensions.Folder = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "Microsoft", "VisualStudio", version, "Extensions");
+			if (version != "9.0") {
+				_Services.Add(new Guid("316F4DE6-3CA4-4f0d-B003-962D28F65238"), _Extensions);
+				_Services.Add(typeof(Microsoft.VisualStudio.ComponentModelHost.SComponentModel), _ComponentModel.Proxy);
+			}
+			_Services.Add(typeof(SVsActivityLog), new ActivityLog().Proxy);
+			// The shell's services are the global ones (ServiceProvider.GlobalProvider).
+			Microsoft.VisualStudio.Shell.ServiceProvider.CreateFromSetSite(_Services);
 			// Quick Launch came with Visual Studio 2012.
 			if (version != "9.0" && version != "10.0")
 				_Services.Add(typeof(SVsGlobalSearch), _GlobalSearch.Proxy);
@@ -52,6 +68,8 @@ namespace VisualStudio {
 		public string Version { get { return _DTE.Version; } }
 		public SolutionBuildManager SolutionBuildManager { get { return _SolutionBuildManager; } }
 		public Debugger Debugger { get { return _Debugger; } }
+		/// <summary>The Extension Manager; its folder is the user's Extensions folder of the version unless set.</summary>
+		public Microsoft.VisualStudio.ExtensionManager.ExtensionManagerService Extensions { get { return _Extensions; } }
 		public GlobalSearch GlobalSearch { get { return _GlobalSearch; } }
 		public ServiceProvider Services { get { return _Services; } }
 

@@ -13,7 +13,13 @@ namespace DevExpress.SolriNex.VSCore10.Tests {
 		public readonly string Folder = Path.Combine(Path.GetTempPath(), "vscore10-" + Guid.NewGuid().ToString("N"));
 		public VisualStudioHost Host;
 
-		public AddIn(params string[] files) {
+		public AddIn(params string[] files) : this(files, null) {
+		}
+		/// <summary>The host's Extension Manager reads the extensions folder given.</summary>
+		public static AddIn WithExtensions(string extensionsFolder) {
+			return new AddIn(new string[0], extensionsFolder);
+		}
+		AddIn(string[] files, string extensionsFolder) {
 			Registry.CurrentUser.DeleteSubKeyTree(RegistryRoot, false);
 			Directory.CreateDirectory(Folder);
 			for (int i = 0; i + 1 < files.Length; i += 2)
@@ -21,6 +27,8 @@ namespace DevExpress.SolriNex.VSCore10.Tests {
 			using (RegistryKey key = Registry.CurrentUser.CreateSubKey(RegistryRoot))
 				key.SetValue("SettingsPath", Path.Combine(Folder, "Settings"));
 			Host = new VisualStudioHost(Folder, "10.0");
+			if (extensionsFolder != null)
+				Host.Extensions.Folder = extensionsFolder;
 			Host.CreatePackage(typeof(DevExpress.ZenmeRix.Shell.Package).Assembly.Location, PackageGuid);
 			Host.StartupComplete();
 		}

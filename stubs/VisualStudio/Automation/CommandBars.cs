@@ -38,6 +38,8 @@ namespace VisualStudio.Automation {
 					return true;
 			return fromType.IsAssignableFrom(GetProxiedType());
 		}
+		/// <summary>The member being called.</summary>
+		protected MethodInfo Method { get; private set; }
 		/// <summary>A member this object answers itself: true with its result.</summary>
 		protected abstract bool Call(string name, object[] args, out object result);
 
@@ -46,6 +48,7 @@ namespace VisualStudio.Automation {
 			MethodInfo method = (MethodInfo)call.MethodBase;
 			object[] args = call.Args;
 			object result;
+			Method = method;
 			try {
 				if (!Call(call.MethodName, args, out result))
 					result = Default(call.MethodName, args, method);
