@@ -30,6 +30,7 @@ namespace DevExpress.SolriNex.Core.Tests {
 				ea.AddRule(new ByNameRule { Enabled = true });
 			};
 			Add(organizer);
+			Add(new FileSharingProvider(_Components) { ProviderName = "File" });
 			StatusBar = new StatusBarEngine();
 			SolriNex.Interfaces.RegisterStatusBarEngine(StatusBar);
 			Action greet = new Action(_Components);

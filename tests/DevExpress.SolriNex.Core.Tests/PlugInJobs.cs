@@ -132,3 +132,34 @@ namespace DevExpress.SolriNex.Core.Tests {
 		}
 	}
 }
+
+namespace DevExpress.SolriNex.Core.Tests {
+	using DevExpress.SolriNex.Core.Sharing;
+	/// <summary>A sign-in: a token, valid when it is not empty.</summary>
+	public class TokenInfo : AuthorizationInfo {
+		readonly Dictionary<string, string> _Parameters = new Dictionary<string, string>();
+		public override void AssignParameter(string name, string value) { _Parameters[name] = value; }
+		public override Dictionary<string, string> GetParameters() { return _Parameters; }
+		public override bool IsValid { get { return _Parameters.ContainsKey("Token") && _Parameters["Token"].Length > 0; } }
+	}
+	/// <summary>The sign-in control: once shown it signs in with the token it is given.</summary>
+	public class TokenAuthorizationControl : AuthorizationControl {
+		public string Token { get; set; }
+		public override void Activate() {
+			TokenInfo info = new TokenInfo();
+			info.AssignParameter("Token", Token ?? string.Empty);
+			OnAuthenticated(info);
+		}
+	}
+	/// <summary>Shares messages to a file once signed in.</summary>
+	public class FileSharingProvider : SharingProvider {
+		public string Token;
+		public FileSharingProvider(IContainer container) : base(container) {
+			ObtainAuthorizationControl += delegate(object sender, AuthorizationControlEventArgs ea) { ea.Control = new TokenAuthorizationControl(); };
+			ProcessAuthorization += delegate(object sender, ProcessAuthorizationEventArgs ea) { Token = ea.Info.GetParameters()["Token"]; };
+			CheckAuthorization += delegate(object sender, CheckSharingAuthorizationEventArgs ea) { ea.Handled = Token != null; };
+			PostMessage += delegate(object sender, PostSharingMessageEventArgs ea) { System.IO.File.AppendAllText(Target, Token + ": " + ea.Message + "\n"); };
+		}
+		public string Target { get; set; }
+	}
+}

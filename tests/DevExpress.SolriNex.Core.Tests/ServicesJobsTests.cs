@@ -3,7 +3,7 @@ using Xunit;
 using Facade = DevExpress.SolriNex.Core.SolriNex;
 
 namespace DevExpress.SolriNex.Core.Tests {
-	public class OptionsJobsTests {
+	public class ServicesJobsTests {
 		const string ClassA = "class A {\n\tvoid M() { }\n}\n";
 
 		[Fact]
@@ -40,6 +40,43 @@ namespace DevExpress.SolriNex.Core.Tests {
 				using (DecoupledStorage storage = type.GetStorage())
 					reopened.OnPreparePage(storage);
 				Assert.Equal("Hi", reopened.Greeting);
+			}
+		}
+	
+		[Fact]
+		public void ASharingProviderPostsOnceItsSignInControlHasAuthorizedIt() {
+			using (AddIn addIn = new AddIn("A.cs", ClassA)) {
+				Sharing.SharingProvider provider = new Sharing.SharingServices().FindProvider("File");
+				((FileSharingProvider)provider).Target = addIn.PathOf("Shared.txt");
+				Assert.False(provider.IsAuthorized);
+				TokenAuthorizationControl control = (TokenAuthorizationControl)provider.GetAutorizationControl();
+				control.Authenticated += delegate(object sender, Sharing.AuthorizationEventArgs ea) { provider.Authorize(ea.Info); };
+
+				control.Activate();
+				control.Token = "t-1";
+				control.Activate();
+				provider.Post("Hello");
+
+				Assert.True(provider.IsAuthorized);
+				Assert.Equal("t-1: Hello\n", System.IO.File.ReadAllText(addIn.PathOf("Shared.txt")));
+			}
+		}
+	
+		[Fact]
+		public void SmallServicesCountLinesBoundIdentifiersAndRunWorkForAnotherThread() {
+			using (AddIn addIn = new AddIn("A.cs", ClassA)) {
+				int start, end;
+				new DefaultLinkClient().GetValidTextBounds("this.Count", out start, out end);
+				object result = null;
+				System.Threading.Thread worker = new System.Threading.Thread(delegate() {
+					result = Facade.Synchronization.Invoke(new Func<string, int>(DocumentStatistics.LineCount), ClassA);
+				});
+				worker.Start();
+				worker.Join();
+
+				Assert.Equal(4, result);
+				Assert.Equal(0, DocumentStatistics.LineCount(string.Empty));
+				Assert.Equal(new int[] { 5, 9 }, new int[] { start, end });
 			}
 		}
 	}
