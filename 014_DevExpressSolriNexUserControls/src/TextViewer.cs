@@ -25,7 +25,7 @@ public class TextViewer : DevExpress.ZenmeRix.Controls.XtraEditors.XtraUserContr
     protected static StringFormat _StringFormat;
     protected static float _SpaceWidth = 12;
 
-    string _Text;
+    string _Text = string.Empty;
 
     DevExpress.ZenmeRix.Controls.XtraEditors.PanelControl pnlScrollbarSpacer;
     protected DevExpress.ZenmeRix.Controls.XtraEditors.HScrollBar hScrollBar;
