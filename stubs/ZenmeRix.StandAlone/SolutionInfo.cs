@@ -54,6 +54,10 @@ namespace DevExpress.ZenmeRix.StandAlone {
 			if (progress != null)
 				progress.Stop();
 			_Solution = solution;
+			// The loaded solution is the parser services' active one, as the host's solution is in the IDE.
+			SourceModelService service = ParserServices.SourceModelService as SourceModelService;
+			if (service != null)
+				service.SetActiveSolution(solution);
 			return solution;
 		}
 		static IEnumerable<string> GetSourceFiles(string projectPath) {

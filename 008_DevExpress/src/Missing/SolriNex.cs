@@ -497,7 +497,7 @@ namespace DevExpress.SolriNex.Core {
 			get {
 				EnvDTE.DTE dte = SolriNex.ApplicationObject;
 				if (dte == null || dte.Solution == null || !dte.Solution.IsOpen)
-					return _ActiveSolution;
+					return _ActiveSolution ?? (ParserServices.SourceModelService == null ? null : ParserServices.SourceModelService.ActiveSolution);
 				if (_ActiveSolution == null || _SolutionName != dte.Solution.FullName) {
 					SolutionElement solution = new SolutionElement(dte.Solution.FullName);
 					foreach (EnvDTE.Project project in dte.Solution.Projects)

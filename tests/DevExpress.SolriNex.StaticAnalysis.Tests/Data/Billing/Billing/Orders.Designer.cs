@@ -1,0 +1,4 @@
+namespace Billing {
+	partial class Orders {
+	}
+}
