@@ -597,6 +597,24 @@ namespace DevExpress.XtraEditors
             if (Modified != null) Modified(this, EventArgs.Empty);
             WriteBoundValue();
         }
+        // Windows Forms shows a change of the current row's field in the controls bound to it (the currency manager
+        // pushes the row when its list reports the item changed); Mono's does not, so an editor reads its bound value.
+        readonly HashSet<IBindingList> watchedLists = new HashSet<IBindingList>();
+        protected override void OnBindingContextChanged(EventArgs e)
+        {
+            base.OnBindingContextChanged(e);
+            foreach (Binding b in DataBindings)
+            {
+                var cm = b.BindingManagerBase as CurrencyManager;
+                var list = cm == null ? null : cm.List as IBindingList;
+                if (b.PropertyName != "EditValue" || list == null || !watchedLists.Add(list)) continue;
+                list.ListChanged += (s, a) =>
+                {
+                    if (a.ListChangedType != ListChangedType.ItemChanged || a.NewIndex != cm.Position) return;
+                    foreach (Binding d in DataBindings) if (d.PropertyName == "EditValue" && d.BindingManagerBase == cm && d.IsBinding) d.ReadValue();
+                };
+            }
+        }
         // Windows Forms pulls a bound value on validation only when the control changed it; Mono's binding writes it
         // always, which leaves an unchanged row modified. A value the field already holds is not written again.
         protected override void OnValidating(CancelEventArgs e)
