@@ -73,14 +73,15 @@ Public MustInherit Class Βάση
 
     ''' <summary>
     ''' A document type of the group (e.g. "310 Εισπράξεις ..."), numbered by its own counter from 41, that credits
-    ''' (or charges) the trader; new securities of its documents take the state given.
+    ''' (or charges) the trader; new securities of its documents take the state given; its form of money documents
+    ''' (ΦόρμαΧρηματοοικονομικών) is 0 unless given.
     ''' </summary>
-    Protected Function ΤύποςΠαραστατικού(ομάδα As String, κωδικός As String, πίστωση As Integer, κατάσταση As Guid) As Guid
+    Protected Function ΤύποςΠαραστατικού(ομάδα As String, κωδικός As String, πίστωση As Integer, κατάσταση As Guid, Optional φόρμα As Integer = 0) As Guid
         Dim ομάδαGUID As Guid = Γραμμή("ΠαραστατικάΟμάδα", "Περιγραφή", ομάδα)
         Dim αριθμητής As Guid = Γραμμή("Αριθμητές", "Κωδικός, Αριθμός", κωδικός, 41)
         Dim επιρεάζει As Guid = Γραμμή("ΠαραστατικάΠαράμετροιΕπιρεάζουν", "Περιγραφή, ΣυναλλασΧρέωση, ΣυναλλασΠίστωση", κωδικός, 1 - πίστωση, πίστωση)
         Return Γραμμή("ΠαραστατικάΠαράμετροι", "Κωδικός, Περιγραφή, ΟμάδαΠαραστατικώνGUID, ΕπιρεάζειGUID, ΚωδικόςΑριθμητήGUID, Ανενεργό, ΦόρμαΧρηματοοικονομικών, ΧρήματαΚαταστάσεις",
-                      κωδικός, "Απόδειξη " & κωδικός, ομάδαGUID, επιρεάζει, αριθμητής, False, 0, If(κατάσταση = Guid.Empty, CObj(Nothing), κατάσταση))
+                      κωδικός, "Απόδειξη " & κωδικός, ομάδαGUID, επιρεάζει, αριθμητής, False, φόρμα, If(κατάσταση = Guid.Empty, CObj(Nothing), κατάσταση))
     End Function
 
     ''' <summary>A saved receipt of the type for the customer: one line of the value on the account.</summary>

@@ -116,4 +116,29 @@ Public Class ΕισπράξειςΠληρωμές
         Assert.Equal(80D, CDec(Εκτέλεσε("SELECT Πληρωτέο FROM Παραστατικά WHERE id = @p0", id)))
     End Sub
 
+    ''' <summary>
+    ''' A type whose form of money documents is 1 hides the trader and the balance; going back to a type of form 0
+    ''' shows them again.
+    ''' </summary>
+    <Fact>
+    Public Sub ΤύποςΧωρίςΣυναλλασσόμενοΚρύβειΣυναλλασσόμενοΚαιΥπόλοιπο()
+        ΠαράμετροςΕφαρμογής("ΔεκαδικάΠοσοτήτων", 2)
+        Dim είσπραξη As Guid = ΤύποςΠαραστατικού("310 Εισπράξεις " & Αριθμός, "ΑΠ" & Αριθμός, 1, Guid.Empty)
+        Dim μεταφορά As Guid = ΤύποςΠαραστατικού("310 Εισπράξεις " & Αριθμός, "ΜΤ" & Αριθμός, 1, Guid.Empty, 1)
+
+        Using φόρμα As New Par(Σύνδεση, Guid.NewGuid(), True, "310 Εισπράξεις " & Αριθμός & "%")
+            φόρμα.Show()
+            Dim συναλλασσόμενος = Στοιχείο(Of ButtonEdit)(φόρμα, "ΣυναλλασσόμενοςΕπωνυμίαButtonEdit")
+            Dim υπόλοιπο = Στοιχείο(Of TextEdit)(φόρμα, "ΥπόλοιποTextEdit")
+            Γράψε(φόρμα, "ΚωδικόςΠαραστατικούGUIDLookUpEdit", μεταφορά)
+            Assert.False(συναλλασσόμενος.Visible)
+            Assert.False(υπόλοιπο.Visible)
+            Assert.Equal("ΜΤ" & Αριθμός & "000042", Στοιχείο(Of TextEdit)(φόρμα, "ΠαραστατικόTextEdit").Text)
+            Γράψε(φόρμα, "ΚωδικόςΠαραστατικούGUIDLookUpEdit", είσπραξη)
+            Assert.True(συναλλασσόμενος.Visible)
+            Assert.True(υπόλοιπο.Visible)
+            Assert.Equal("ΑΠ" & Αριθμός & "000042", Στοιχείο(Of TextEdit)(φόρμα, "ΠαραστατικόTextEdit").Text)
+        End Using
+    End Sub
+
 End Class
