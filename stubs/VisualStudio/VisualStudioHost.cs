@@ -71,6 +71,10 @@ namespace VisualStudio {
 		/// <summary>The Extension Manager; its folder is the user's Extensions folder of the version unless set.</summary>
 		public Microsoft.VisualStudio.ExtensionManager.ExtensionManagerService Extensions { get { return _Extensions; } }
 		public GlobalSearch GlobalSearch { get { return _GlobalSearch; } }
+		/// <summary>A web site of the folder (a web-site project).</summary>
+		public WebSite OpenWebSite(string folder) {
+			return new WebSite(_DTE, folder);
+		}
 		public ServiceProvider Services { get { return _Services; } }
 
 		public UIThread UIThread { get { return _UIThread; } }
