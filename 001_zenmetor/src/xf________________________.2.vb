@@ -40,7 +40,7 @@ Partial Public Class xf_ΛισταΠαραστατικωνΔιαβιβ
             ' Only the start date is remembered. The end date is always reset to today on Shown.
             Dim yyyy = Year(DateEdit1.EditValue).ToString
             Dim mm = Month(DateEdit1.EditValue).ToString
-            Dim dd = Day(DateEdit1.EditValue).ToString
+            Dim dd = DateAndTime.Day(DateEdit1.EditValue).ToString
             Dim dates = $"{yyyy};{mm};{dd}"
             My.Computer.FileSystem.WriteAllText(My.Application.Info.DirectoryPath & "\dates.txt", dates, False)
         Catch ex As Exception
@@ -363,7 +363,7 @@ Partial Public Class xf_ΛισταΠαραστατικωνΔιαβιβ
         End If
 
         Using frs As New PelvaBex.Parast(My.Settings.Evteno2ConnectionString, λισταΠαραστατικώνGridView.GetFocusedRowCellValue(colπαραστατικούGUID),
-                                         PelvaBex.Parast.νεαΜεταβοληΠροβολη.ΠροβολήΚαρτέλας, Nothing)
+                                         PelvaBex.Parast.νεαΜεταβοληΠροβολη.μονοΠροβολη, Nothing)
 
             Dim newFormUtils As FensaRo.FormUtils = New FensaRo.FormUtils
             newFormUtils.ΣτοΚέντρο(ParentForm, frs, 10)

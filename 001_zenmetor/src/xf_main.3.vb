@@ -153,7 +153,7 @@ Partial Public Class xf_main
 
             'Edw o Kodikas pou ginetai Invoke
 
-            Me.καταγραφηSimpleButton.Invoke(New Ενημερωση(AddressOf _enimerosi), sq, _KindOfJob, ακόμα, parastatikoGUID_STRING)
+            Me.καταγραφηSimpleButton.Invoke(New Ενημερωση(Sub() _enimerosi(sq, _KindOfJob, ακόμα, parastatikoGUID_STRING)))
 
         Catch ex As Exception
             MsgBox(ex.ToString)

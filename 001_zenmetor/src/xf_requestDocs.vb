@@ -225,7 +225,7 @@ Public Class xf_requestDocs
                 Dim aadeUserID As String = objΣύνδεση._Χρήστης_ΓιαGET_κανονικοςΗΓιαTest.ToString
                 Dim subscriptionKey As String = objΣύνδεση._Κωδικός_ΓιαGET_κανονικοςΗΓιαTest.ToString
 
-                response_uriGET = objΣύνδεση.get_urlGET_RequestTransmittedDocs(Me._αποΜΑΡΚκαιΜετα).ToString
+                response_uriGET = objΣύνδεση.urlGET_RequestTransmittedDocs(Me._αποΜΑΡΚκαιΜετα).ToString
 
                 client.Headers.Add("aade-user-id", aadeUserID)
                 client.Headers.Add("Ocp-Apim-Subscription-Key", subscriptionKey)
@@ -261,7 +261,7 @@ Public Class xf_requestDocs
                 Dim aadeUserID As String = objΣύνδεση._Χρήστης_ΓιαGET_κανονικοςΗΓιαTest.ToString
                 Dim subscriptionKey As String = objΣύνδεση._Κωδικός_ΓιαGET_κανονικοςΗΓιαTest.ToString
 
-                response_uriGET = objΣύνδεση.get_urlGET_RequestDocs(Me._αποΜΑΡΚκαιΜετα).ToString
+                response_uriGET = objΣύνδεση.urlGET_RequestDocs(Me._αποΜΑΡΚκαιΜετα).ToString
 
                 client.Headers.Add("aade-user-id", aadeUserID)
                 client.Headers.Add("Ocp-Apim-Subscription-Key", subscriptionKey)

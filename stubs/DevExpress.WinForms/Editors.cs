@@ -456,6 +456,14 @@ namespace DevExpress.XtraEditors
             closing = false;
             return Validate();
         }
+        // Mono recreates a shown window when ShowInTaskbar changes, and calls other threads marshal to it (Invoke) in the
+        // meantime are lost; once the window exists the value is only kept (Xvfb has no task bar to show it in).
+        bool showInTaskbar = true;
+        public new bool ShowInTaskbar
+        {
+            get { return showInTaskbar; }
+            set { showInTaskbar = value; if (!IsHandleCreated) base.ShowInTaskbar = value; }
+        }
     }
 
     public static class XtraMessageBox

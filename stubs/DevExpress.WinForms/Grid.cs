@@ -288,6 +288,7 @@ namespace DevExpress.XtraGrid.Columns
         public bool ShowInCustomizationForm { get; set; } = true;
         public bool TabStop { get; set; } = true;
         public bool AllowIncrementalSearch { get; set; } = true;
+        public DefaultBoolean AllowMerge { get; set; }
         void Changed() { if (Owner != null) Owner.Changed(); }
     }
 
@@ -1170,6 +1171,7 @@ namespace DevExpress.XtraGrid.Views.Grid
         public bool EnableAppearanceEvenRow { get; set; }
         public bool EnableAppearanceOddRow { get; set; }
         public bool ShowPreview { get; set; }
+        public bool AutoCalcPreviewLineCount { get; set; }
         public bool ShowHorzLines { get; set; } = true;
         public bool ShowVertLines { get; set; } = true;
         public bool RowAutoHeight { get; set; }

@@ -161,7 +161,7 @@ namespace DevExpress.XtraNavBar
                 {
                     if (!l.Item.Visible) continue;
                     l.Item.NavBar = this;
-                    var link = new LinkLabel { Text = l.Caption, Width = w, Height = 22, Padding = new Padding(12, 3, 0, 0), Tag = l, Enabled = l.Item.Enabled };
+                    var link = new LinkLabel { Text = l.Caption, Width = w - 12, Height = 22, Margin = new Padding(15, 3, 3, 0), Tag = l, Enabled = l.Item.Enabled };
                     l.Item.Appearance.ApplyTo(link);
                     var captured = l;
                     link.LinkClicked += (s, e) => PerformClick(captured);

@@ -440,7 +440,7 @@ Module εντολεςΔιαβιβασης
             Using sf = New myDATA.Σύνδεση.Σύνδεση
                 STR_VAT_id_AA = sf._Χρήστης_ΓιαGET_κανονικοςΗΓιαTest.ToString
                 STR_kwdikos_aa = sf._Κωδικός_ΓιαGET_κανονικοςΗΓιαTest.ToString
-                ΑΑΔΕINV_GETinvURL = sf.get_urlGET_RequestTransmittedDocs(_αποΜΑΡΚκαιΜετα).ToString
+                ΑΑΔΕINV_GETinvURL = sf.urlGET_RequestTransmittedDocs(_αποΜΑΡΚκαιΜετα).ToString
             End Using
 
             wClient.Headers.Add("aade-user-id", STR_VAT_id_AA)
@@ -475,9 +475,9 @@ Module εντολεςΔιαβιβασης
                 Do
                     Dim STR_VAT_id_AA = sf._Χρήστης_ΓιαGET_κανονικοςΗΓιαTest.ToString
                     Dim STR_kwdikos_aa = sf._Κωδικός_ΓιαGET_κανονικοςΗΓιαTest.ToString
-                    Dim ΑΑΔΕINV_GETinvURL = sf.get_urlGET_RequestTransmittedDocs(tmpLASTmark).ToString
+                    Dim ΑΑΔΕINV_GETinvURL = sf.urlGET_RequestTransmittedDocs(tmpLASTmark).ToString
                     If partitionKEY <> Nothing Then
-                        ΑΑΔΕINV_GETinvURL = sf.get_urlGET_RequestTransmittedDocs(tmpLASTmark).ToString
+                        ΑΑΔΕINV_GETinvURL = sf.urlGET_RequestTransmittedDocs(tmpLASTmark).ToString
                         ΑΑΔΕINV_GETinvURL &= $"&{partitionKEY}&{rowKEY}"
                     End If
 
