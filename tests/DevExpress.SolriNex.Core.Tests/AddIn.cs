@@ -31,6 +31,11 @@ namespace DevExpress.SolriNex.Core.Tests {
 			};
 			Add(organizer);
 			Add(new FileSharingProvider(_Components) { ProviderName = "File" });
+			ColorSettingGroupProvider colors = new ColorSettingGroupProvider(_Components) { Name = "Greeting" };
+			((ISupportInitialize)colors).BeginInit();
+			colors.Items.Add(new ColorSetting { Name = "Text", DefaultColor = System.Drawing.Color.Red });
+			colors.Items.Add(new ColorSetting { Name = "Back", DefaultColor = System.Drawing.Color.Black });
+			((ISupportInitialize)colors).EndInit();
 			StatusBar = new StatusBarEngine();
 			SolriNex.Interfaces.RegisterStatusBarEngine(StatusBar);
 			Action greet = new Action(_Components);

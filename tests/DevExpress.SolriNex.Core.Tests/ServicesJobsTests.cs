@@ -1,4 +1,5 @@
 using System;
+using System.Collections.Generic;
 using Xunit;
 using Facade = DevExpress.SolriNex.Core.SolriNex;
 
@@ -77,6 +78,35 @@ namespace DevExpress.SolriNex.Core.Tests {
 				Assert.Equal(4, result);
 				Assert.Equal(0, DocumentStatistics.LineCount(string.Empty));
 				Assert.Equal(new int[] { 5, 9 }, new int[] { start, end });
+			}
+		}
+	
+		[Fact]
+		public void APlugInsColoursAreFoundByNameChangedInOneBatchAndKeptOnceCommitted() {
+			using (AddIn addIn = new AddIn("A.cs", ClassA)) {
+				ColorSettingGroup group = Facade.Color.GetColorSettingGroup("greeting");
+				List<string> changes = new List<string>();
+				ColorSettingsChangedEventHandler handler = delegate(ColorSettingsChangedEventArgs ea) {
+					changes.Add(string.Join(",", new List<ColorSetting>(ea.Group.ChangedItems).ConvertAll(delegate(ColorSetting setting) { return setting.Name; }).ToArray()));
+				};
+				EventNexus.ColorSettingsChanged += handler;
+				try {
+					Assert.Equal(System.Drawing.Color.Red, group["Text"].Color);
+					group.BeginChange();
+					group["Text"].Color = System.Drawing.Color.Blue;
+					group["Back"].Color = System.Drawing.Color.White;
+					Assert.Empty(changes);
+					group.EndChange();
+				}
+				finally {
+					EventNexus.ColorSettingsChanged -= handler;
+				}
+				group.CommitChanges();
+				group.ClearCachedValues();
+
+				Assert.Equal(new string[] { "Text,Back" }, changes.ToArray());
+				Assert.Equal(System.Drawing.Color.Blue.ToArgb(), group["Text"].Color.ToArgb());
+				Assert.Equal(System.Drawing.Color.Black, group["Back"].DefaultColor);
 			}
 		}
 	}

@@ -572,10 +572,15 @@ namespace DevExpress.SolriNex.Core {
 	public class ColorServices {
 		public static IColorSchemesEngine Engine { get; set; }
 		readonly Dictionary<string, ColorSettingGroup> _Groups = new Dictionary<string, ColorSettingGroup>(StringComparer.OrdinalIgnoreCase);
+		/// <summary>A group kept here, else the one a plug-in registered under that name.</summary>
 		public ColorSettingGroup GetColorSettingGroup(string name) {
 			ColorSettingGroup result;
-			_Groups.TryGetValue(name, out result);
-			return result;
+			if (_Groups.TryGetValue(name, out result))
+				return result;
+			foreach (PlugInExtension extension in SolriNex.PlugInExtensions["Color"])
+				if (string.Equals(extension.Name, name, StringComparison.OrdinalIgnoreCase))
+					return extension as ColorSettingGroup;
+			return null;
 		}
 		/// <summary>Keeps the group and writes its colours to the options storage (Color/name).</summary>
 		public void Save(ColorSettingGroup group) {
