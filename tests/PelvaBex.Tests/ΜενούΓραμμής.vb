@@ -87,4 +87,70 @@ Public Class ΜενούΓραμμής
         Assert.False(CBool(Εκτέλεσε("SELECT ΣεΕκκρεμότητα FROM Παραστατικά WHERE id = @p0", παραγγελία)))
     End Sub
 
+    <Fact>
+    Public Sub ΝέοΕίδοςΜπαίνειΣεΓραμμήΚαιΓραμμήΔιαγράφεται()
+        Δεκαδικά()
+        Dim πωλήσεις = ΤύποςΠαραστατικού("30.01 Πωλήσεις", "ΤΠ", -1, 1, 0)
+        Dim id = ΠαραστατικόΜε(πωλήσεις, 1, ΣυναλλασσόμενοςΜε("Πελάτης " & Αριθμός), ΕίδοςΜε("ΚΔ" & Αριθμός, "Βίδα " & Αριθμός, 10D), 2D)
+        Dim νέο As Guid
+
+        Using φόρμα As New Parast(Σύνδεση, id, Parast.νεαΜεταβοληΠροβολη.γιαΜεταβολη)
+            φόρμα.Show()
+            Dim γραμμές = ΜενούΓραμμής.Γραμμές(φόρμα)
+            ' A new item from the line menu: its card opens, the user names it and saves; it comes in a new line.
+            ΌτανΑνοίξει(Of TortaVex.Eidos)(Sub(κ)
+                                               Γράψε(κ, "ΚωδικόςTextEdit", "ΝΕ" & Αριθμός)
+                                               Γράψε(κ, "ΠεριγραφήTextEdit", "Παξιμάδι " & Αριθμός)
+                                               Κουμπί(κ, "ΑποθήκευσηToolStripButton").PerformClick()
+                                           End Sub)
+            Μενού(φόρμα, "ΚινήσειςΕιδώνGridControl", "νεοΕιδοςToolStripMenuItem")
+            νέο = CType(γραμμές.GetFocusedRowCellValue("ΕίδουςGUID"), Guid)
+            ΣβήσεΣτοΤέλος("ΕίδηΕναλλΜΜ", "idΕίδους", νέο)
+            ΣβήσεΣτοΤέλος("Είδη", "id", νέο)
+            Assert.Equal("Παξιμάδι " & Αριθμός, γραμμές.GetFocusedRowCellValue("ΠεριγραφήΕίδους"))
+            Assert.True(γραμμές.UpdateCurrentRow())
+            Assert.Equal(2, γραμμές.RowCount)
+            ' The first line is deleted; the other becomes the first.
+            γραμμές.FocusedRowHandle = 0
+            Μενού(φόρμα, "ΚινήσειςΕιδώνGridControl", "διαγραφήΓραμμήςToolStripMenuItem")
+            Assert.Equal(1, γραμμές.RowCount)
+            Κουμπί(φόρμα, "ΑποθήκευσηToolStripButton").PerformClick()
+        End Using
+
+        Assert.Empty(Μηνύματα)
+        Assert.Equal(νέο, Εκτέλεσε("SELECT ΕίδουςGUID FROM ΚινήσειςΕιδών WHERE ΠαραστατικόGUID = @p0", id))
+        Assert.Equal(1, CInt(Εκτέλεσε("SELECT Σειρά FROM ΚινήσειςΕιδών WHERE ΠαραστατικόGUID = @p0", id)))
+    End Sub
+
+    <Fact>
+    Public Sub ΚινήσειςΚαιΜετασχηματισμοίΤουΕίδους()
+        Dim παραγγελίες = ΤύποςΠαραστατικού("20.01 Παραγγελίες", "ΠΑ", 0, 0, 0)
+        Dim πωλήσεις = ΤύποςΠαραστατικού("30.01 Πωλήσεις", "ΤΠ", -1, 1, 0)
+        Dim πελάτης = ΣυναλλασσόμενοςΜε("Πελάτης " & Αριθμός)
+        Dim είδος = ΕίδοςΜε("ΚΔ" & Αριθμός, "Βίδα " & Αριθμός, 10D)
+        Dim παραγγελία = ΠαραστατικόΜε(παραγγελίες, 1, πελάτης, είδος, 4D)
+        Dim τιμολόγιο = ΠαραστατικόΜε(πωλήσεις, 5, πελάτης, είδος, 4D)
+        ΣβήσεΣτοΤέλος("ΚινήσειςΕιδώνΜετασχηματισμοί", "ΝέουΠαραστατικούGUID", τιμολόγιο)
+        Γραμμή("ΚινήσειςΕιδώνΜετασχηματισμοί", "ΑπόΚινήσειςΕιδώνGUID, ΣεΚινήσειςΕιδώνGUID, ΝέουΠαραστατικούGUID, Ποσότητα, ΠοσότηταΠροσωρινή",
+               Εκτέλεσε("SELECT id FROM ΚινήσειςΕιδών WHERE ΠαραστατικόGUID = @p0", παραγγελία),
+               Εκτέλεσε("SELECT id FROM ΚινήσειςΕιδών WHERE ΠαραστατικόGUID = @p0", τιμολόγιο), τιμολόγιο, 4, 4)
+
+        Using φόρμα As New Parast(Σύνδεση, παραγγελία, Parast.νεαΜεταβοληΠροβολη.γιαΜεταβολη)
+            φόρμα.Show()
+            ΜενούΓραμμής.Γραμμές(φόρμα).FocusedRowHandle = 0
+            ' Where the order line went: the invoice that carried it out.
+            Dim παραστατικά As New List(Of Object)
+            ΌτανΑνοίξει(Of f_GridView)(Sub(δ)
+                                           Dim λίστα = DirectCast(Στοιχείο(Of GridControl)(δ, "GridControl1").MainView, GridView)
+                                           παραστατικά.AddRange(Enumerable.Range(0, λίστα.RowCount).Select(Function(i) λίστα.GetRowCellValue(i, "Παραστατικό")))
+                                           δ.Close()
+                                       End Sub)
+            Μενού(φόρμα, "ΚινήσειςΕιδώνGridControl", "ΣεToolStripMenuItem")
+            Assert.Equal({CObj("ΤΠ000005")}, παραστατικά)
+            ' The item's movements open beside the document.
+            Μενού(φόρμα, "ΚινήσειςΕιδώνGridControl", "κινησηΕιδουςToolStripMenuItem")
+            Assert.Equal("ΚΔ" & Αριθμός, Application.OpenForms.OfType(Of TortaVex.EidosKinisi)().Single().Text)
+        End Using
+    End Sub
+
 End Class

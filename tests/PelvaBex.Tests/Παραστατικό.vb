@@ -35,6 +35,7 @@ Public Class ΦόρμαΠαραστατικού
             γραμμές.AddNewRow()
             Κελί(γραμμές, "ΚωδικόςΕίδους", "ΚΔ" & Αριθμός)
             Assert.Equal("Βίδα " & Αριθμός, γραμμές.GetFocusedRowCellValue("ΠεριγραφήΕίδους"))
+            Assert.Equal("Τεμ", γραμμές.GetFocusedRowCellValue("ΠεριγραφήΜονΜέτρησης"))
             Κελί(γραμμές, "Ποσότητα", 3D)
             Κελί(γραμμές, "Τιμή", 10D)
             Assert.Equal(37.2D, CDec(γραμμές.GetFocusedRowCellValue("ΤελικήΑξία")))
@@ -180,5 +181,34 @@ Public Class ΦόρμαΠαραστατικού
             Return s
         End Using
     End Function
+
+    ''' <summary>A line's price by the document's group: sales take the item's wholesale price, purchases the last purchase from the supplier.</summary>
+    <Fact>
+    Public Sub ΤιμήΓραμμήςΑπόΤηνΟμάδα()
+        Δεκαδικά()
+        Dim πωλήσεις = ΤύποςΠαραστατικού("30.01 Πωλήσεις", "ΤΠ", -1, 1, 0)
+        Dim αγορές = ΤύποςΠαραστατικού("40.01 Αγορές", "ΤΑ", 1, 0, 1)
+        Dim πελάτης = ΣυναλλασσόμενοςΜε("Πελάτης " & Αριθμός)
+        Dim προμηθευτής = ΣυναλλασσόμενοςΜε("Προμηθευτής " & Αριθμός)
+        Dim άλλο = ΕίδοςΜε("ΑΛ" & Αριθμός, "Ροδέλα " & Αριθμός, 1D)
+        ΕίδοςΜε("ΚΔ" & Αριθμός, "Βίδα " & Αριθμός, 12D)
+        Dim προηγούμενη = ΠαραστατικόΜε(αγορές, 1, προμηθευτής, ΕίδοςΜε("ΠΧ" & Αριθμός, "Πείρος " & Αριθμός, 9D), 5D)
+        Εκτέλεσε("UPDATE ΚινήσειςΕιδών SET Τιμή = 7.5, ΠοσοστόΕκπτωσης = 2 WHERE ΠαραστατικόGUID = @p0", προηγούμενη)
+        Dim Γραμμή_ = Function(παραστατικό As Guid, κωδικός As String) As GridView
+                          Dim φόρμα As New Parast(Σύνδεση, παραστατικό, Parast.νεαΜεταβοληΠροβολη.γιαΜεταβολη)
+                          φόρμα.Show()
+                          Dim γραμμές = ΦόρμαΠαραστατικού.Γραμμές(φόρμα)
+                          γραμμές.AddNewRow()
+                          Κελί(γραμμές, "ΚωδικόςΕίδους", κωδικός)
+                          Return γραμμές
+                      End Function
+
+        Dim πώληση = Γραμμή_(ΠαραστατικόΜε(πωλήσεις, 1, πελάτης, άλλο, 1D), "ΚΔ" & Αριθμός)
+        Assert.Equal(12D, CDec(πώληση.GetFocusedRowCellValue("Τιμή")))
+        Dim αγορά = Γραμμή_(ΠαραστατικόΜε(αγορές, 2, προμηθευτής, άλλο, 1D), "ΠΧ" & Αριθμός)
+        Assert.Equal(7.5D, CDec(αγορά.GetFocusedRowCellValue("Τιμή")))
+        Assert.Equal(2D, CDec(αγορά.GetFocusedRowCellValue("ΠοσοστόΕκπτωσης")))
+        Assert.Empty(Μηνύματα)
+    End Sub
 
 End Class
