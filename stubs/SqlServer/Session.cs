@@ -509,6 +509,9 @@ namespace SqlServerStandIn
 		/// <summary>Runs a query and sends its rows with T-SQL column metadata.</summary>
 		void Query(string sql, List<OutColumn> outColumns)
 		{
+			// The catalog is taken before the reader opens: reloading it (after another session's DDL) needs the
+			// connection, which the open reader holds ("A command is already in progress").
+			var cat = Cat;
 			using (var cmd = Command(sql))
 			using (var r = cmd.ExecuteReader(FmtOnly ? CommandBehavior.SchemaOnly : CommandBehavior.Default))
 			{
@@ -528,11 +531,11 @@ namespace SqlServerStandIn
 						attnum = (short)ft.GetProperty("ColumnAttributeNumber", BindingFlags.Instance | BindingFlags.Public | BindingFlags.NonPublic).GetValue(fd);
 					}
 					string name = r.GetName(i);
-					if (Cat.PgToTsql.TryGetValue(name, out var tsqlName) || Names.Long.TryGetValue(name, out tsqlName)) name = tsqlName;
+					if (cat.PgToTsql.TryGetValue(name, out var tsqlName) || Names.Long.TryGetValue(name, out tsqlName)) name = tsqlName;
 					var col = new TdsColumn { Name = name, Type = TType.FromPg(typeOid, typmod), Nullable = true, Updatable = 0 };
 					if (name.StartsWith("__col", StringComparison.Ordinal)) col.Name = "";
 					if (name.StartsWith("__hidden_", StringComparison.Ordinal)) { col.Name = name.Substring(9); col.Hidden = true; }
-					if (tableOid != 0 && Cat.ByOid.TryGetValue(tableOid, out var table))
+					if (tableOid != 0 && cat.ByOid.TryGetValue(tableOid, out var table))
 					{
 						var def = table.Columns.FirstOrDefault(c => c.AttNum == attnum);
 						if (def != null)
