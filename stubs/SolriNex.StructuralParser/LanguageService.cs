@@ -27,7 +27,6 @@ namespace DevExpress.SolriNex.StructuralParser {
 		Expression ParseTypeReferenceExpression(string code, int line, int offset, string language);
 		string GenerateElement(LanguageElement element);
 		string GenerateElement(LanguageElement element, string language);
-		string GenerateElement(IEnumerable<LanguageElement> elements);
 		string GenerateExpressionCode(Expression expression);
 		ParserBase GetParserFromFileExt(string extension);
 	}
