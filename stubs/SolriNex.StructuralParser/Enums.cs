@@ -206,7 +206,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		Greater = GreaterThan, GreaterEqual = GreaterOrEqual, GreaterThanOrEqual = GreaterOrEqual
 	}
 	public enum PrimitiveType {
-		Undefined, Void, Null, Bool, Boolean = Bool, Byte, Sbyte, Char, Short, Ushort, Int, Int32 = Int, Uint, Long, Ulong, Float, Single = Float,
+		Undefined, Unknown = Undefined, Void, Null, Bool, Boolean = Bool, Byte, Sbyte, Char, Short, Ushort, Int, Int32 = Int, Uint, Long, Ulong, Float, Single = Float,
 		Double, Decimal, String, DateTime, Object,
 		Character = Char, Integer = Int
 	}

@@ -11,6 +11,10 @@ namespace DevExpress.SolriNex.StructuralParser {
 	public class SourceStringReader : ISourceReader {
 		string _Text;
 		public SourceStringReader(string text) { _Text = text ?? string.Empty; }
+		/// <summary>A text that starts at line, offset of its file.</summary>
+		public SourceStringReader(string text, int line, int offset) : this(text) { Line = line; Offset = offset; }
+		public int Line { get; private set; } = 1;
+		public int Offset { get; private set; } = 1;
 		public string ReadToEnd() { return _Text; }
 		public bool IsDisposing { get { return false; } }
 		public bool IsDisposed { get; private set; }
