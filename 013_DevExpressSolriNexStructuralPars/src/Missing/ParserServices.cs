@@ -14,6 +14,14 @@ namespace DevExpress.SolriNex.StructuralParser {
 			};
 		}
 
+		/// <summary>The Visual Basic language version (8 to 11) of a Visual Studio version's VB parser.</summary>
+		public static int GetParserVersion(VisualStudioVersion version) {
+			if (version <= VisualStudioVersion.Vs80)
+				return 8;
+			if (version == VisualStudioVersion.Vs90)
+				return 9;
+			return version == VisualStudioVersion.Vs100 ? 10 : 11;
+		}
 		/// <summary>The resolver the tree's elements use; a plain SourceTreeResolver unless one is registered.</summary>
 		public static ISourceTreeResolver SourceTreeResolver {
 			get {
