@@ -12,6 +12,8 @@ namespace DevExpress.ZenmeRix.StandAlone {
  using DevExpress.SolriNex.StructuralParser.CSharp;
  using DevExpress.SolriNex.StructuralParser.VB;
  using Expression = DevExpress.SolriNex.StructuralParser.Expression;
+ using DevExpress.SolriNex.Text;
+ using Language = DevExpress.SolriNex.Core.Language;
 
 	//==============================================================================
 	//Test interface

@@ -538,7 +538,35 @@ namespace DevExpress.SolriNex.Core {
 		public EnvDTE.VirtualPoint BottomPoint { get { return _Selection.BottomPoint; } }
 	}
 
+	/// <summary>The language IDs by their names ("CSharp", "Basic", "HTML", ...) and back.</summary>
 	public class Language {
+		static readonly string[] _Names = { string.Empty, "CSharp", "Basic", "HTML", "F#", "Xaml", "Cpp", "CppMe", "JavaScript", "XML" };
+		public static string ToString(LanguageID id) {
+			int index = (int)id;
+			return index >= 0 && index < _Names.Length ? _Names[index] : string.Empty;
+		}
+		/// <summary>The ID of a language name (any case); None for a name of no language here.</summary>
+		public static LanguageID FromString(string language) {
+			if (string.Equals(language, "InternalHTML", StringComparison.OrdinalIgnoreCase))
+				return LanguageID.Html;
+			for (int i = 1; i < _Names.Length; i++)
+				if (string.Equals(_Names[i], language, StringComparison.OrdinalIgnoreCase))
+					return (LanguageID)i;
+			return LanguageID.None;
+		}
+		/// <summary>The language of a parser language.</summary>
+		public static LanguageID FromParser(ParserLanguageID id) {
+			return FromString(id.ToString());
+		}
+	}
+	/// <summary>Where the editor puts braces, for the host's version (read from its settings when it is given).</summary>
+	public class BraceSettings {
+		public BraceSettings(VisualStudioVersion version, EnvDTE._DTE dte) {
+			Version = version;
+			DTE = dte;
+		}
+		public VisualStudioVersion Version { get; private set; }
+		public EnvDTE._DTE DTE { get; private set; }
 	}
 	public class Tile {
 		public Tile(object owner, System.Drawing.Rectangle bounds, object obj) {
