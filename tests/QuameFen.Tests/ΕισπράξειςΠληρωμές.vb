@@ -141,4 +141,30 @@ Public Class ΕισπράξειςΠληρωμές
         End Using
     End Sub
 
+    ''' <summary>In a saved receipt the user deletes one of its two lines (after the question) and saves: the total follows.</summary>
+    <Fact>
+    Public Sub ΔιαγραφήΓραμμήςΕίσπραξης()
+        ΠαράμετροςΕφαρμογής("ΔεκαδικάΠοσοτήτων", 2)
+        Dim τύπος As Guid = ΤύποςΠαραστατικού("310 Εισπράξεις " & Αριθμός, "ΑΠ" & Αριθμός, 1, Guid.Empty)
+        Dim πελάτηςGUID As Guid = Πελάτης("Πελάτης " & Αριθμός)
+        Dim ταμείο As Guid = Γραμμή("ΧρήματαΛογαριασμοί", "Περιγραφή, Ανενεργός", "Ταμείο " & Αριθμός, False)
+        Dim τράπεζα As Guid = Γραμμή("ΧρήματαΛογαριασμοί", "Περιγραφή, Ανενεργός", "Όψεως " & Αριθμός, False)
+        Dim id As Guid = Είσπραξη(τύπος, πελάτηςGUID, ταμείο, 80D)
+        Γραμμή("ΧρήματαΚινήσεις", "ΠαραστατικόGUID, ΧρΛογαριασμόςGUID, Αξία", id, τράπεζα, 45D)
+
+        Using φόρμα As New Par(Σύνδεση, id, False)
+            φόρμα.Show()
+            Dim γραμμές = DirectCast(Στοιχείο(Of GridControl)(φόρμα, "ΧρήματαΚινήσειςGridControl").MainView, GridView)
+            γραμμές.FocusedRowHandle = Enumerable.Range(0, γραμμές.RowCount).Single(Function(i) CType(γραμμές.GetRowCellValue(i, "ΧρΛογαριασμόςGUID"), Guid) = τράπεζα)
+            γραμμές.SelectRow(γραμμές.FocusedRowHandle)
+            Κουμπί(φόρμα, "ΔιαγραφήΓραμμήςToolStripButton").PerformClick()
+            Κουμπί(φόρμα, "ΑποθήκευσηToolStripButton").PerformClick()
+        End Using
+
+        Assert.Contains("Να διαγραφεί;", Χρήστης.Μηνύματα)
+        Assert.Equal(0, CInt(Εκτέλεσε("SELECT COUNT(*) FROM ΧρήματαΚινήσεις WHERE ΠαραστατικόGUID = @p0 AND ΧρΛογαριασμόςGUID = @p1", id, τράπεζα)))
+        Assert.Equal(1, CInt(Εκτέλεσε("SELECT COUNT(*) FROM ΧρήματαΚινήσεις WHERE ΠαραστατικόGUID = @p0", id)))
+        Assert.Equal(80D, CDec(Εκτέλεσε("SELECT Πληρωτέο FROM Παραστατικά WHERE id = @p0", id)))
+    End Sub
+
 End Class
