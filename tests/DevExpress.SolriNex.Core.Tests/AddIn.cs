@@ -31,6 +31,7 @@ namespace DevExpress.SolriNex.Core.Tests {
 			};
 			Add(organizer);
 			Add(new FileSharingProvider(_Components) { ProviderName = "File" });
+			Add(new FactTestProvider(_Components) { ProviderName = "Facts" });
 			ColorSettingGroupProvider colors = new ColorSettingGroupProvider(_Components) { Name = "Greeting" };
 			((ISupportInitialize)colors).BeginInit();
 			colors.Items.Add(new ColorSetting { Name = "Text", DefaultColor = System.Drawing.Color.Red });

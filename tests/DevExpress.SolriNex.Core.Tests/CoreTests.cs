@@ -149,5 +149,33 @@ namespace DevExpress.SolriNex.Core.Tests {
 				Directory.Delete(second, true);
 			}
 		}
+	
+		[Fact]
+		public void APlugInsTestProviderFindsTheTestsOfAParsedFileAndTellsWhetherItsFrameworkCanRunThem() {
+			const string Tests = "namespace Demo {\n\tpublic class CalcTests {\n\t\t[Fact]\n\t\tpublic void Adds() { }\n\t\t[Fact(Skip = \"later\")]\n\t\tpublic void Divides() { }\n\t\t[Fact]\n\t\tstatic void Helper() { }\n\t\tpublic void NotATest() { }\n\t}\n\tpublic class Calc { public void Adds() { } }\n}\n";
+			using (AddIn addIn = new AddIn("Demo.csproj", "<Project Sdk=\"Microsoft.NET.Sdk\" />\n", "CalcTests.cs", Tests)) {
+				UnitTestProvider provider = (UnitTestProvider)Assert.Single(Facade.PlugInExtensions["UnitTestProvider"]);
+				SourceFile file = Facade.Source.ActiveSolution.FindSourceFile(addIn.PathOf("CalcTests.cs"));
+				Facade.Source.ActiveSolution.CompleteElementIfNeeded(file);
+				SourceTreeResolver resolver = new SourceTreeResolver();
+				TestMethodCollection tests = new TestMethodCollection();
+
+				foreach (LanguageElement element in file.AllDescendants()) {
+					TypeDeclaration type = element as TypeDeclaration;
+					if (type == null || !provider.TypeIsTestFixture(type, resolver))
+						continue;
+					foreach (LanguageElement member in type.Nodes)
+						if (member is Method && provider.QualifiesAsTestMethod((Method)member))
+							provider.AddTestMethodIfPossible((Method)member, type, file, tests, resolver);
+				}
+
+				Assert.Equal(new string[] { "Demo.CalcTests.Adds", "Demo.CalcTests.Divides" }, tests.ConvertAll(delegate(TestMethod test) { return test.FullName; }).ToArray());
+				Assert.Equal(TestStatus.Ignored, tests[1].Status);
+				Assert.Equal(new SourceRange(4, 15, 4, 19), tests[0].NameRange);
+				Assert.Equal("Facts", tests[0].ProviderName);
+				Assert.True(provider.CheckCanExecute(provider.GetFrameworkPath()));
+				Assert.False(provider.CheckCanExecute(addIn.Folder));
+			}
+		}
 	}
 }

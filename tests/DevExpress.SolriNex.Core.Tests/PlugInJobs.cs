@@ -163,3 +163,38 @@ namespace DevExpress.SolriNex.Core.Tests {
 		public string Target { get; set; }
 	}
 }
+
+namespace DevExpress.SolriNex.Core.Tests {
+	using DevExpress.SolriNex.Core.Testing;
+	/// <summary>A test framework's provider: [Fact] methods are tests, Skip ignores them; it runs where xunit.core is.</summary>
+	public class FactTestProvider : UnitTestProvider {
+		static bool HasAttribute(IElement element, string name, out IAttributeElement found) {
+			found = null;
+			IHasAttributes owner = element as IHasAttributes;
+			if (owner != null)
+				foreach (IAttributeElement attribute in owner.Attributes)
+					if (attribute.Name == name) {
+						found = attribute;
+						return true;
+					}
+			return false;
+		}
+		public FactTestProvider(IContainer container) {
+			container.Add(this);
+			IsTestFixture += delegate(object sender, IsTestFixtureEventArgs ea) {
+				IAttributeElement attribute;
+				foreach (IElement member in ea.Type.AllChildren)
+					if (HasAttribute(member, "Fact", out attribute))
+						ea.TypeIsTestFixture = true;
+			};
+			CheckTestMethod += delegate(object sender, AddTestMethodEventArgs ea) {
+				IAttributeElement attribute;
+				ea.IsTestMethod = HasAttribute(ea.Method, "Fact", out attribute);
+				ea.IsIgnored = ea.IsTestMethod && attribute.Args.Count > 0;
+			};
+			FindFrameworkPath += delegate { return System.IO.Path.GetDirectoryName(typeof(Xunit.FactAttribute).Assembly.Location); };
+			CanExecute += delegate(CanExecuteEventArgs ea) { return ea.CheckFrameworkAssemblies(2, 4, true, "xunit.core"); };
+			ExecuteTestsHandler = delegate { };
+		}
+	}
+}
