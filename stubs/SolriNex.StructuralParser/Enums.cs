@@ -171,6 +171,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 		File = SourceFile,
 		RelationalOperation, LogicalInversion, AddressOfExpression, EndRegion, TypeDeclarationExpression, ElseClause, ElseIfClause,
 		FlowBreak,
+		// kinds of C++/CLI types and of constructors and destructors, which the builders here do not make
+		ManagedClass, ManagedStruct, InterfaceClass, InterfaceStruct, Constructor, Destructor,
 		// the decompiler's names of kinds above
 		Assignment = AssignmentStatement, Case = CaseStatement, DoWhile = DoStatement, InvocationExpression = MethodCallExpression,
 		PostIncrementExpression = PostfixUnaryOperatorExpression, PostDecrementExpression = PostfixUnaryOperatorExpression,
