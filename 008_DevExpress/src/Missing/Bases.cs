@@ -141,7 +141,17 @@ namespace DevExpress.SolriNex.Core {
 		}
 	}
 
+	public enum CodeDifferenceType { Any, Added, Deleted, Modified, Moved }
+	/// <summary>A difference between two parses of a file: what changed, the element it concerns and (when modified) the new element.</summary>
 	public class CodeDifference {
+		public CodeDifference(CodeDifferenceType difference, DevExpress.SolriNex.StructuralParser.IElement element, DevExpress.SolriNex.StructuralParser.IElement newElement) {
+			Difference = difference;
+			Element = element;
+			NewElement = newElement;
+		}
+		public CodeDifferenceType Difference { get; private set; }
+		public DevExpress.SolriNex.StructuralParser.IElement Element { get; private set; }
+		public DevExpress.SolriNex.StructuralParser.IElement NewElement { get; private set; }
 	}
 	public class ProductModule {
 	}
