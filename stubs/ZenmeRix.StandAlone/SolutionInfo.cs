@@ -89,22 +89,16 @@ namespace DevExpress.ZenmeRix.StandAlone {
 namespace DevExpress.ZenmeRix.StandAlone.CodeAnalysis { class NamespacePlaceholder { } }
 
 namespace DevExpress.ZenmeRix.StandAlone {
-	/// <summary>The language IDs the parsers are registered under.</summary>
-	public static class LanguageID {
-		public const string CSharp = LanguageService.CSharp;
-		public const string Basic = LanguageService.Basic;
-		public const string JavaScript = LanguageService.JavaScript;
-	}
 	/// <summary>Registers a language's parser for the version of the host the code is written for: the parser services parse that language.</summary>
 	public class ParserServicesManager {
 		static readonly ParserServicesManager _Instance = new ParserServicesManager();
-		readonly Dictionary<string, VisualStudioVersion> _Languages = new Dictionary<string, VisualStudioVersion>(StringComparer.OrdinalIgnoreCase);
+		readonly Dictionary<LanguageID, VisualStudioVersion> _Languages = new Dictionary<LanguageID, VisualStudioVersion>();
 		public static ParserServicesManager Instance { get { return _Instance; } }
-		public void Register(string languageID, VisualStudioVersion version) {
+		public void Register(LanguageID languageID, VisualStudioVersion version) {
 			_Languages[languageID] = version;
-			ParserServices.ActiveLanguage = languageID;
+			ParserServices.ActiveLanguage = languageID.ToString();
 		}
-		public bool IsRegistered(string languageID) {
+		public bool IsRegistered(LanguageID languageID) {
 			return _Languages.ContainsKey(languageID);
 		}
 		/// <summary>Takes back the registrations; the parser services go back to C#.</summary>
