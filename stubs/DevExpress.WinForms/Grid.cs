@@ -252,7 +252,7 @@ namespace DevExpress.XtraGrid
             base.InsertItem(index, item);
             if (Owner != null && Owner.View != null) Owner.View.Invalidate();
         }
-        public void AddRange(GridColumnSummaryItem[] items) { foreach (var i in items) Add(i); }
+        public void AddRange(GridSummaryItem[] items) { foreach (var i in items) Add(i as GridColumnSummaryItem ?? new GridColumnSummaryItem(i.SummaryType, i.FieldName, i.DisplayFormat, i.Tag)); }
         public GridColumnSummaryItem Add(SummaryItemType summaryType, string fieldName, string displayFormat) { var i = new GridColumnSummaryItem(summaryType, fieldName, displayFormat); Add(i); return i; }
         public GridColumnSummaryItem Add(SummaryItemType summaryType) { var i = new GridColumnSummaryItem(summaryType, Owner == null ? "" : Owner.FieldName, ""); Add(i); return i; }
         public GridColumnSummaryItem Item(int index) { return this[index]; }
