@@ -84,5 +84,31 @@ namespace DevExpress.SolriNex.Core.Tests {
 				Assert.Equal("VSWIZARD 7.0\nWizard=DevExpress.SolriNex.Core.Tests.ClassItemWizard\n", File.ReadAllText(vsz));
 			}
 		}
+	
+		[Fact]
+		[TestSolution("TestData.Calc", "Calc.sln")]
+		[TestFile("TestData.Calc", "Calc.cs")]
+		public void AnEmbeddedTestSolutionIsWrittenOutForTheHostToOpenAndRemovedAfterwards() {
+			System.Reflection.MethodBase test = System.Reflection.MethodBase.GetCurrentMethod();
+			string solution = TestUtils.PrepareTestSolution(test);
+			try {
+				VisualStudio.VisualStudioHost host = new VisualStudio.VisualStudioHost(solution);
+				EnvDTE.Project project = host.DTE.Solution.Projects.Item(1);
+				EnvDTE.ProjectItem util = project.ProjectItems.Item(2);
+				TestFile file = (TestFile)TestUtils.GetTestFilesList(test)[0];
+				file.SetUp(test.ReflectedType.Assembly);
+
+				Assert.Equal("Calc", project.Name);
+				Assert.Equal("Util.cs", util.Name);
+				Assert.Contains("return a + b;", File.ReadAllText(util.get_FileNames(1)));
+				Assert.Contains("Util.Sum(a, b)", File.ReadAllText(file.FilePath));
+				file.TearDown();
+				Assert.False(File.Exists(file.FilePath));
+			}
+			finally {
+				TestUtils.CleanUpTestSolution(test);
+			}
+			Assert.False(File.Exists(solution));
+		}
 	}
 }

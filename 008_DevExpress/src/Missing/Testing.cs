@@ -255,7 +255,8 @@ namespace DevExpress.SolriNex.Core {
 		public string SolutionName { get; private set; }
 	}
 	public class TestSolution {
-		public static readonly string[] DefaultExtensions = new string[] { "sln", "csproj", "vbproj", "cs", "vb", "resx", "config", "xml", "txt" };
+		/// <summary>The extensions of a solution's files, with their dots, as TestUtils.IsExtension matches them.</summary>
+		public static readonly string[] DefaultExtensions = new string[] { ".sln", ".csproj", ".vbproj", ".cs", ".vb", ".resx", ".config", ".xml", ".txt" };
 		public TestSolution(string location, string solutionName) {
 			Location = location;
 			SolutionName = solutionName;
