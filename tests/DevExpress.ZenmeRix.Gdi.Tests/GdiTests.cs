@@ -83,5 +83,34 @@ namespace DevExpress.ZenmeRix.Gdi.Tests {
 				}
 			}
 		}
+			[Fact]
+		public void ATopMarginMovesTheTextPaneDownByItsSizeAndBackWhenRemoved() {
+			using (AddIn addIn = new AddIn("A.cs", Code))
+			using (EditorWindow window = new EditorWindow(3)) {
+				TextView view = SolriNexFacade.TextViews.CreateNewTextView(window);
+				DevExpress.ZenmeRix.Margins.IMarginsEngine margins = SolriNexFacade.Margins.Engine;
+				Assert.NotNull(margins.AddTopMargin(view, 20));
+				Assert.True(margins.HasTopMargin(view));
+				Assert.Equal(new Rectangle(0, 21, 380, 159), window.TextPane.Bounds);
+				Assert.Same(margins.AddTopMargin(view, 30), margins.AddTopMargin(view, 20));
+				margins.RemoveTopMargin(view);
+				Assert.False(margins.HasTopMargin(view));
+				Assert.Equal(0, window.TextPane.Top);
+			}
+		}
+		[Fact]
+		public void PaintingSettingsAreWrittenToTheirStorageAndReadBack() {
+			using (AddIn addIn = new AddIn("A.cs", Code)) {
+				PaintingEventsSettings settings = new PaintingEventsSettings();
+				settings.ResetToDefaults();
+				settings.EnableEditorPaintForeground = false;
+				settings.SaveSettings(new DecoupledStorage(@"Editor\Painting", "GDI Compatibility"));
+				PaintingEventsSettings read = new PaintingEventsSettings();
+				read.LoadSettings();
+				Assert.False(read.EnableEditorPaintForeground);
+				Assert.True(read.EnableEditorPaintBackground);
+				Assert.False(read.EnableEditorPaintLanguageElement);
+			}
+		}
 	}
 }
