@@ -167,8 +167,6 @@ namespace DevExpress.SolriNex.StructuralParser {
 		XmlDocComment,
 		Yield,
 		YieldBreak,
-		/// <summary>A file element, as the user controls name the source file's type.</summary>
-		File = SourceFile,
 		RelationalOperation, LogicalInversion, AddressOfExpression, EndRegion, TypeDeclarationExpression, ElseClause, ElseIfClause,
 		FlowBreak,
 		// kinds of C++/CLI types and of constructors and destructors, which the builders here do not make
@@ -177,6 +175,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 		Assignment = AssignmentStatement, Case = CaseStatement, DoWhile = DoStatement, InvocationExpression = MethodCallExpression,
 		PostIncrementExpression = PostfixUnaryOperatorExpression, PostDecrementExpression = PostfixUnaryOperatorExpression,
 		FieldReference = ElementReferenceExpression,
+		// the user controls' name of the source file's kind
+		File = SourceFile,
 	}
 	public enum BinaryOperatorType {
 		None, Add, Subtract, Multiply, Divide, Modulus, IntegerDivision, ShiftLeft, ShiftRight, BitwiseAnd, BitwiseOr, ExclusiveOr,
