@@ -1,5 +1,5 @@
+Imports System.Data.SqlClient
 Imports System.Xml.Serialization
-Imports FensaRo
 Imports zenmetor.ΑΑΔΕ.myDATA
 Imports zenmetor.ΑΑΔΕ.myDATA.ResponseClassesFromMyDATA
 
@@ -19,17 +19,31 @@ Module προετοιμασια
 
     Private Const ns As String = "http://www.aade.gr/myDATA/invoice/v1.0"
 
+    ''' <summary>The rows of a query whose values @p0, @p1... are given.</summary>
+    Private Function Ερώτημα(sql As String, ParamArray τιμές() As Object) As DataTable
+        Using cn As New SqlConnection(My.Settings.Evteno2ConnectionString), da As New SqlDataAdapter(sql, cn)
+            For i = 0 To τιμές.Length - 1
+                da.SelectCommand.Parameters.AddWithValue("@p" & i, If(τιμές(i), DBNull.Value))
+            Next
+            Dim dt As New DataTable
+            da.Fill(dt)
+            Return dt
+        End Using
+    End Function
+
+    Private Function Κλειδί(ΠαραστατικόGUID As Object) As Guid
+        Return New Guid(ΠαραστατικόGUID.ToString)
+    End Function
+
     ''' <summary>The action the document's series is mapped to.</summary>
     Public Function τοΠεδιο_ΠαραστατικαΠαραμετροιΑΑΔΕΕνέργεια_γραφει(ΠαραστατικόGUID As Object) As ΑΑΔΕ_ενεργεια
-        Dim sql = String.Format("SELECT ISNULL(ΠαραστατικάΠαράμετροι.ΑΑΔΕΕνέργεια, '') FROM Παραστατικά INNER JOIN ΠαραστατικάΠαράμετροι " &
-                                "ON Παραστατικά.ΚωδικόςΠαραστατικούGUID = ΠαραστατικάΠαράμετροι.id WHERE Παραστατικά.id = '{0}'", ΠαραστατικόGUID.ToString.Replace("'", "''"))
-        Using x As New MdlExecuteSQL(My.Settings.Evteno2ConnectionString)
-            Select Case CStr(x.SQLExecuteFromStringReturnFirstValueOrError(sql, False, ""))
-                Case "Διαβίβαση" : Return ΑΑΔΕ_ενεργεια.Διαβιβαση
-                Case "Λήψη" : Return ΑΑΔΕ_ενεργεια.Ληψη
-                Case Else : Return ΑΑΔΕ_ενεργεια.Καμία
-            End Select
-        End Using
+        Dim dt = Ερώτημα("SELECT ISNULL(ΠαραστατικάΠαράμετροι.ΑΑΔΕΕνέργεια, '') FROM Παραστατικά INNER JOIN ΠαραστατικάΠαράμετροι " &
+                         "ON Παραστατικά.ΚωδικόςΠαραστατικούGUID = ΠαραστατικάΠαράμετροι.id WHERE Παραστατικά.id = @p0", Κλειδί(ΠαραστατικόGUID))
+        Select Case If(dt.Rows.Count = 0, "", dt.Rows(0)(0).ToString)
+            Case "Διαβίβαση" : Return ΑΑΔΕ_ενεργεια.Διαβιβαση
+            Case "Λήψη" : Return ΑΑΔΕ_ενεργεια.Ληψη
+            Case Else : Return ΑΑΔΕ_ενεργεια.Καμία
+        End Select
     End Function
 
     ''' <summary>
@@ -49,13 +63,11 @@ Module προετοιμασια
         ΕΝΤΟΛΕΣ.χαρακτηρισμων.χαρακτηρισμων.αυτοματηΔημιουργιαΧαρακτηρισμωνΕνοςΠαραστατικου(ΠαραστατικόGUID)
         Dim sql As String = <a>SELECT COUNT(*) FROM Παραστατικά
                                INNER JOIN ΠαραστατικάΠαράμετροι ON Παραστατικά.ΚωδικόςΠαραστατικούGUID = ΠαραστατικάΠαράμετροι.id
-                               WHERE Παραστατικά.id = '{0}' AND (ISNULL(ΠαραστατικάΠαράμετροι.ΑΑΔΕκωδικόςΕίδουςΠαραστατικού, '') = ''
+                               WHERE Παραστατικά.id = @p0 AND (ISNULL(ΠαραστατικάΠαράμετροι.ΑΑΔΕκωδικόςΕίδουςΠαραστατικού, '') = ''
                                   OR EXISTS (SELECT ΑΑΔΕ_ΠαραστατικώνΧαρακτηρισμοί.id FROM ΑΑΔΕ_ΠαραστατικώνΧαρακτηρισμοί
                                              WHERE ΑΑΔΕ_ΠαραστατικώνΧαρακτηρισμοί.ΠαραστατικόGUID = Παραστατικά.id
                                                AND ISNULL(ΑΑΔΕ_ΠαραστατικώνΧαρακτηρισμοί.ΑΑΔΕΚωδικόςΧαρακτηρισμούΕσόδωνΕξόδων, '') = ''))</a>.Value
-        Using x As New MdlExecuteSQL(My.Settings.Evteno2ConnectionString)
-            Return x.SQLExecuteFromStringReturnFirstNumericlValueOrZero(String.Format(sql, ΠαραστατικόGUID.ToString.Replace("'", "''")), False) = 0
-        End Using
+        Return CInt(Ερώτημα(sql, Κλειδί(ΠαραστατικόGUID)).Rows(0)(0)) = 0
     End Function
 
     ''' <summary>
@@ -65,7 +77,7 @@ Module προετοιμασια
     ''' Withholdings, fees, stamp duty and other taxes are not filled in.
     ''' </summary>
     Public Function GetCl_invoices(ΠαραστατικόGUID As Object) As invoicesXMLType
-        Dim id = ΠαραστατικόGUID.ToString.Replace("'", "''")
+        Dim id = Κλειδί(ΠαραστατικόGUID)
         Dim κεφαλίδα As String = <a>SELECT Παραστατικά.Αριθμός, Παραστατικά.ΗμερομηνίαΠαραστατικού, Παραστατικά.Πληρωτέο,
                                      ISNULL(ΠαραστατικάΠαράμετροι.ΓΓΠΣΣειράΘεώρησης, ΠαραστατικάΠαράμετροι.Κωδικός) AS Σειρά,
                                      ΠαραστατικάΠαράμετροι.ΑΑΔΕκωδικόςΕίδουςΠαραστατικού, ΠαραστατικάΠαράμετροι.ΑΑΔΕΚωδικόςΥποκαταστήματος,
@@ -75,7 +87,7 @@ Module προετοιμασια
                                   INNER JOIN ΠαραστατικάΠαράμετροι ON Παραστατικά.ΚωδικόςΠαραστατικούGUID = ΠαραστατικάΠαράμετροι.id
                                   LEFT OUTER JOIN Συναλλασσόμενοι ON Παραστατικά.ΣυναλλασσόμενοςGUID = Συναλλασσόμενοι.id
                                   LEFT OUTER JOIN ΤρόποιΠληρωμής ON Παραστατικά.ΤρόποςΠληρωμήςGUID = ΤρόποιΠληρωμής.id
-                                  WHERE Παραστατικά.id = '{0}'</a>.Value
+                                  WHERE Παραστατικά.id = @p0</a>.Value
         Dim γραμμές As String = <a>SELECT ΚινήσειςΕιδών.Ποσότητα, ΚινήσειςΕιδών.Αξία, ΚινήσειςΕιδών.ΑξίαΦΠΑ, ΕίδηΚατΦΠΑ.ΑΑΔΕΚατηγορίαΦΠΑ,
                                     ΕίδηΚλάσηΦΠΑ.ΑΑΔΕΚωδικόςΑιτίαςΕξαίρεσηςΦΠΑ, ΕίδηΜονΜέτρ.ΑΑΔΕΕίδοςΠοσότητας,
                                     ΑΑΔΕ_ΠαραστατικώνΧαρακτηρισμοί.ΑΑΔΕΚωδικόςΧαρακτηρισμούΕσόδωνΕξόδων AS Κατηγορία,
@@ -87,13 +99,11 @@ Module προετοιμασια
                                  LEFT OUTER JOIN ΕίδηΜονΜέτρ ON ΚινήσειςΕιδών.ΜονάδαΜέτρησηςGUID = ΕίδηΜονΜέτρ.id
                                  LEFT OUTER JOIN ΑΑΔΕ_ΠαραστατικώνΧαρακτηρισμοί ON ΑΑΔΕ_ΠαραστατικώνΧαρακτηρισμοί.ΠαραστατικόGUID = ΚινήσειςΕιδών.ΠαραστατικόGUID
                                                   AND ΑΑΔΕ_ΠαραστατικώνΧαρακτηρισμοί.ειδώνΛογιστικήΟμάδαGUID = Είδη.ΕιδώνΛογιστικήΟμάδαGUID
-                                 WHERE ΚινήσειςΕιδών.ΠαραστατικόGUID = '{0}' AND ISNULL(ΚινήσειςΕιδών.Ακυρωμένο, 0) = 0
+                                 WHERE ΚινήσειςΕιδών.ΠαραστατικόGUID = @p0 AND ISNULL(ΚινήσειςΕιδών.Ακυρωμένο, 0) = 0
                                  ORDER BY ΚινήσειςΕιδών.Σειρά</a>.Value
         Dim h As DataRow, ls As DataTable
-        Using x As New MdlExecuteSQL(My.Settings.Evteno2ConnectionString)
-            h = x.SelectRows_ToDataset_ΜεΕνανΠίνακα(String.Format(κεφαλίδα, id)).Tables(0).Rows(0)
-            ls = x.SelectRows_ToDataset_ΜεΕνανΠίνακα(String.Format(γραμμές, id)).Tables(0)
-        End Using
+        h = Ερώτημα(κεφαλίδα, id).Rows(0)
+        ls = Ερώτημα(γραμμές, id)
 
         Dim inv As New AadeBookInvoiceType
         inv.issuer = New PartyType With {.vatNumber = Κείμενο(h("ΑΦΜΕκδότη")), .country = CountryType.GR, .branch = CInt(Val(Κείμενο(h("ΑΑΔΕΚωδικόςΥποκαταστήματος"))))}

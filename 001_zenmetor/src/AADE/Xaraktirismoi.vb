@@ -1,3 +1,4 @@
+Imports System.Data.SqlClient
 Imports FensaRo
 
 Namespace ΑΑΔΕ.ΕΝΤΟΛΕΣ.χαρακτηρισμων
@@ -27,19 +28,19 @@ Module συνδυασμων
         Dim sql As String = <a>SELECT Παραστατικά.id
                                FROM Παραστατικά
                                INNER JOIN ΠαραστατικάΠαράμετροι ON Παραστατικά.ΚωδικόςΠαραστατικούGUID = ΠαραστατικάΠαράμετροι.id
-                               WHERE Παραστατικά.ΗμερομηνίαΠαραστατικού BETWEEN '{0}' AND '{1}'
+                               WHERE Παραστατικά.ΗμερομηνίαΠαραστατικού >= @από AND Παραστατικά.ΗμερομηνίαΠαραστατικού &lt; @έως
                                  AND ISNULL(ΠαραστατικάΠαράμετροι.ΑΑΔΕΕνέργεια, '') = 'Διαβίβαση'
                                  AND NOT EXISTS (SELECT ΑΑΔΕ_ΠαραστατικώνΧαρακτηρισμοί.id FROM ΑΑΔΕ_ΠαραστατικώνΧαρακτηρισμοί
                                                  WHERE ΑΑΔΕ_ΠαραστατικώνΧαρακτηρισμοί.ΠαραστατικόGUID = Παραστατικά.id)</a>.Value
-        sql = String.Format(sql, από.Date.ToString("yyyy-MM-ddTHH:mm:ss"), έως.Date.AddDays(1).AddSeconds(-1).ToString("yyyy-MM-ddTHH:mm:ss"))
         Try
-            Using x As New MdlExecuteSQL(My.Settings.Evteno2ConnectionString)
-                Using ds = x.SelectRows_ToDataset_ΜεΕνανΠίνακα(sql)
-                    If ds Is Nothing Then Exit Sub
-                    For Each r As DataRow In ds.Tables(0).Rows
-                        χαρακτηρισμων.χαρακτηρισμων.αυτοματηΔημιουργιαΧαρακτηρισμωνΕνοςΠαραστατικου(r("id"))
-                    Next
-                End Using
+            Using cn As New SqlConnection(My.Settings.Evteno2ConnectionString), da As New SqlDataAdapter(sql, cn)
+                da.SelectCommand.Parameters.AddWithValue("@από", από.Date)
+                da.SelectCommand.Parameters.AddWithValue("@έως", έως.Date.AddDays(1))
+                Dim dt As New DataTable
+                da.Fill(dt)
+                For Each r As DataRow In dt.Rows
+                    χαρακτηρισμων.χαρακτηρισμων.αυτοματηΔημιουργιαΧαρακτηρισμωνΕνοςΠαραστατικου(r("id"))
+                Next
             End Using
         Catch ex As Exception
             MsgBox(ex.ToString)
