@@ -112,5 +112,30 @@ namespace DevExpress.ZenmeRix.Gdi.Tests {
 				Assert.False(read.EnableEditorPaintLanguageElement);
 			}
 		}
+			[Fact]
+		public void APlugInDecoratesTheMethodsInSightWhenTheViewIsActivated() {
+			DecorateLanguageElementEventHandler decorate = delegate(object sender, DecorateLanguageElementEventArgs ea) {
+				if (ea.LanguageElement is Method)
+					ea.Adornments.Add(new DevExpress.ZenmeRix.Adornments.Underline { Range = ea.LanguageElement.NameRange, FillColor = DevExpress.ZenmeRix.Platform.Drawing.Color.FromArgb(255, 0, 0, 255) });
+			};
+			EventNexus.DecorateLanguageElement += decorate;
+			try {
+				using (AddIn addIn = new AddIn("A.cs", "class A {\n    int F() { return 1; }\n}\n"))
+				using (EditorWindow window = new EditorWindow(3)) {
+					TextView view = SolriNexFacade.TextViews.CreateNewTextView(window);
+					Assert.NotNull(view.TextDocument.FileNode);
+					view.Activate();
+					using (Bitmap bitmap = window.Paint()) {
+						// F (line 2, offset 9) is the cell at x 64..72 of y 16..32; its underline is the cell's last row.
+						Color under = bitmap.GetPixel(68, 31);
+						Assert.True(under.B > 150 && under.R < 90, under.ToString());
+						Assert.False(bitmap.GetPixel(84, 31).B > 150 && bitmap.GetPixel(84, 31).R < 90);
+					}
+				}
+			}
+			finally {
+				EventNexus.DecorateLanguageElement -= decorate;
+			}
+		}
 	}
 }
