@@ -163,6 +163,20 @@ namespace DevExpress.SolriNex.StaticAnalysis.Tests {
 		}
 
 		[Fact]
+		public void RemovedClustersNameTheirFilesOnce() {
+			using (ToolSettings settings = new ToolSettings()) {
+				DuplicateCodeEngine.RegisterSettingsProvider(new DuplicateCodeSettingsProvider { Level = DuplicateCodeAnalysisBlockLevel.Level1 });
+				SolutionElement solution = new DevExpress.ZenmeRix.StandAlone.FileSolutionInfo(Data("Billing/Billing.sln")).Load(null);
+				DuplicateCodeCluster cluster = new DuplicateCodeSearcher().FindDuplicateCodeInsideSolution(solution, null).Clusters.Single();
+				DuplicateCodeItemsRemovedEventArgs removed = new DuplicateCodeItemsRemovedEventArgs();
+				removed.RegisterRemovedCluster(cluster);
+				removed.RegisterRemovedItem(new RemovedDuplicateCodeItem { Cluster = cluster, Item = cluster.Duplicates.First() });
+
+				Assert.Equal(cluster.Duplicates.Select(d => d.FilePath.ToLower()).OrderBy(f => f), removed.GetAffectedFiles().OrderBy(f => f));
+			}
+		}
+
+		[Fact]
 		public void DiagnosticsLogWritesItsLines() {
 			CodeIssuesDiskLog.Start();
 			CodeIssuesDiskLog.SendLine("Checking {0}...", "Orders.cs");

@@ -120,6 +120,29 @@ namespace DevExpress.SolriNex.UserControls.Tests {
 			}
 		}
 
+		class HoverLink : DoubleLineLink {
+			public void MoveMouseTo(int x, int y) { OnMouseMove(new MouseEventArgs(MouseButtons.None, 0, x, y, 0)); }
+		}
+		[Fact]
+		public void LinkIsUnderlinedTwiceWhileThePointerIsOverItsText() {
+			using (HoverLink link = new HoverLink { Text = "Options", Size = new Size(200, 20) }) {
+				Func<Bitmap, int> underlines = bitmap => Enumerable.Range(0, bitmap.Height).Count(y => bitmap.GetPixel(link.ViewInfo.TextRect.Left + 1, y).ToArgb() == link.ForeColor.ToArgb());
+				link.MoveMouseTo(5, 5);
+				Assert.True(link.Selected);
+				using (Bitmap selected = new Bitmap(200, 20)) {
+					link.DrawToBitmap(selected, new Rectangle(0, 0, 200, 20));
+					Assert.Equal(link.SelectedForeColor.ToArgb(), link.ForeColor.ToArgb());
+					Assert.Equal(2, underlines(selected));
+				}
+				link.MoveMouseTo(190, 5);
+				Assert.False(link.Selected);
+				using (Bitmap plain = new Bitmap(200, 20)) {
+					link.DrawToBitmap(plain, new Rectangle(0, 0, 200, 20));
+					Assert.Equal(1, underlines(plain));
+				}
+			}
+		}
+
 		class OrderTag : AbstractTreeListNodeTag {
 			public OrderTag(TreeListNode node) : base(node) { }
 			public override int StateImageIndex { get { return 3; } }
