@@ -248,13 +248,13 @@ namespace DevExpress.ZenmeRix.Decompiler {
       if(assignment != null) {
         TypeCastExpression castExp = assignment.Expression as TypeCastExpression;
         if(castExp != null)
-          variableReference = castExp.NodeCount == 1 ? castExp.Nodes[0] as ElementReferenceExpression : null;
+          variableReference = castExp.Target as ElementReferenceExpression;
         else
           variableReference = assignment.Expression as ElementReferenceExpression;
       }
-      // The first child of the reference is taken as the enumerator reference and must resolve to
-      // the using variable.
-      ElementReferenceExpression usingIterator = variableReference != null && variableReference.NodeCount > 0 ? variableReference.Nodes[0] as ElementReferenceExpression : null;
+      // The qualifier of the reference (e.Current) is taken as the enumerator reference and must
+      // resolve to the using variable.
+      ElementReferenceExpression usingIterator = variableReference != null ? variableReference.Qualifier as ElementReferenceExpression : null;
       if(usingIterator == null || Cache.GetDeclaration(usingIterator) != usingDeclaration)
         return false;
       foreachIterator = assignment.LeftSide as ElementReferenceExpression;
@@ -329,7 +329,7 @@ namespace DevExpress.ZenmeRix.Decompiler {
         return false;
       // The dispose call must be qualified and named Dispose; the qualifier must resolve to the
       // tracked declaration.
-      MethodReferenceExpression disposeMethodRef = methodCall.Nodes[0] as MethodReferenceExpression;
+      MethodReferenceExpression disposeMethodRef = methodCall.Qualifier as MethodReferenceExpression;
       if(disposeMethodRef == null || disposeMethodRef.Qualifier == null)
         return false;
       return disposeMethodRef.Name == "Dispose" && Cache.GetDeclaration(disposeMethodRef.Qualifier) == varDeclaration;
@@ -370,7 +370,7 @@ namespace DevExpress.ZenmeRix.Decompiler {
               // into the lock; otherwise the node two places before the try is removed instead.
               MethodCall methodCall = tryNode.Nodes[0] as MethodCall;
               int offSet = 0;
-              if(methodCall != null && (methodCall.Nodes[0] as MethodReferenceExpression).Name == "Enter")
+              if(methodCall != null && methodCall.Qualifier is MethodReferenceExpression && methodCall.Qualifier.Name == "Enter")
                 offSet++;
               else
                 nodes.RemoveAt(tryIndex - 2);

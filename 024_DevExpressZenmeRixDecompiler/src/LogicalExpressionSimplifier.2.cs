@@ -1,3 +1,4 @@
+using System.Collections.Generic;
 using DevExpress.SolriNex.StructuralParser;
 
 namespace DevExpress.ZenmeRix.Decompiler {
@@ -50,6 +51,37 @@ namespace DevExpress.ZenmeRix.Decompiler {
 			BinaryOperatorExpression binary = (BinaryOperatorExpression)current;
 			leftOperand = binary.LeftSide;
 			rightOperand = binary.RightSide;
+		}
+			static bool IsBooleanPrimitive(Expression expression, out bool value) {
+			PrimitiveExpression primitive = OptimizeHelper.ExtractFromParens(expression) as PrimitiveExpression;
+			value = false;
+			if(primitive == null || primitive.PrimitiveType != PrimitiveType.Boolean || !(primitive.PrimitiveValue is bool))
+				return false;
+			value = (bool)primitive.PrimitiveValue;
+			return true;
+		}
+		/// <summary>
+		/// The symbol of true or false: the one a constant of the expression already has, else a new one (a constant a
+		/// rule makes is a symbol too, so that the symbols are read back at the end as for any other leaf). The
+		/// symbols of true and false are kept apart, neither is the other's negation, so that a negated constant
+		/// is replaced by the other one.
+		/// </summary>
+		internal Expression GetConstant(bool value) {
+			bool symbolValue;
+			foreach(KeyValuePair<string, Expression> pair in Mnemonics)
+				if(IsBooleanPrimitive(pair.Value, out symbolValue) && symbolValue == value)
+					return new ElementReferenceExpression(pair.Key);
+			string name = GetNextMnemonicName();
+			Mnemonics.Add(name, new PrimitiveExpression(value ? "true" : "false") { PrimitiveType = PrimitiveType.Boolean, PrimitiveValue = value });
+			return new ElementReferenceExpression(name);
+		}
+		/// <summary>Whether the expression is a constant or a symbol that stands for one, and which.</summary>
+		internal bool IsConstant(Expression expression, out bool value) {
+			if(IsBooleanPrimitive(expression, out value))
+				return true;
+			ElementReferenceExpression symbol = OptimizeHelper.ExtractFromParens(expression) as ElementReferenceExpression;
+			Expression constant;
+			return symbol != null && symbol.Qualifier == null && Mnemonics.TryGetValue(symbol.Name, out constant) && IsBooleanPrimitive(constant, out value);
 		}
 	}
 }

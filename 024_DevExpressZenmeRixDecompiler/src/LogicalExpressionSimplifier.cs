@@ -349,7 +349,9 @@ namespace DevExpress.ZenmeRix.Decompiler {
 				// Each pass applies at most one rule and then restarts from the top, because a
 				// rewrite can change nodes that were already visited; the loop ends only when a
 				// full pass changes nothing.
-				while(simplifier.ApplyRules(newRoot.Nodes))
+				// The wrapped expression is the root's first child (read again each pass, as a rule
+				// may have replaced it).
+				while(simplifier.ApplyRules(newRoot.FirstChild as Expression))
 					;
 				simplifier.ReplaceMnemonics(newRoot);
 			} finally {

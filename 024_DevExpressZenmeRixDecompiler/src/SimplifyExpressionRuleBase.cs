@@ -83,16 +83,13 @@ namespace DevExpress.ZenmeRix.Decompiler {
 				return false;
 			return Simplifier.Replace(chain.Parent, chain, other);
 		}
-		protected static PrimitiveExpression GetBooleanExpression(bool value) {
-			return new PrimitiveExpression(value.ToString()) { PrimitiveType = PrimitiveType.Boolean, PrimitiveValue = value };
+		/// <summary>The symbol of a constant (the simplifier works on symbols; they are read back as what they stand for).</summary>
+		protected Expression GetBooleanExpression(bool value) {
+			return Simplifier.GetConstant(value);
 		}
-		protected static bool IsBoolean(Expression expression, out bool value) {
-			PrimitiveExpression primitive = OptimizeHelper.ExtractFromParens(expression) as PrimitiveExpression;
-			value = false;
-			if(primitive == null || primitive.PrimitiveType != PrimitiveType.Boolean || !(primitive.PrimitiveValue is bool))
-				return false;
-			value = (bool)primitive.PrimitiveValue;
-			return true;
+		/// <summary>Whether the expression is true or false: a constant, or a symbol standing for one.</summary>
+		protected bool IsBoolean(Expression expression, out bool value) {
+			return Simplifier.IsConstant(expression, out value);
 		}
 	}
 }

@@ -128,15 +128,33 @@ namespace DevExpress.ZenmeRix.MetaData {
 		/// Types match by full name; generic parameters by position, and generic instances by
 		/// definition and arguments.
 		/// </summary>
+		/// <summary>
+		/// 0: no generic parameter; 1: a type's (!0); 2: a method's (!!0); 3: one of either kind (a
+		/// parameter whose owner is not known here, as in a reference's signature read outside a
+		/// generic method).
+		/// </summary>
+		static int GenericParameterKind(ITypeInfo type) {
+			if (type is Internal.Signatures.GenericMVarTypeElement)
+				return 2;
+			if (type is Internal.Signatures.GenericVarTypeElement)
+				return 1;
+			if (type is Internal.Signatures.DefaultGenericParamInfo || type.IsGenericParameter)
+				return 3;
+			return 0;
+		}
 		public static bool TypesAreEqual(ITypeInfo first, ITypeInfo second) {
 			if (first == null || second == null)
 				return first == second;
-			if (first.IsGenericParameter || second.IsGenericParameter)
-				return first.IsGenericParameter && second.IsGenericParameter && first.GenericParameterIndex == second.GenericParameterIndex;
+			// the shape first: a reference, pointer or array of a generic parameter is no generic parameter itself
 			if (first.IsByRef != second.IsByRef || first.IsPointer != second.IsPointer || first.IsArray != second.IsArray)
 				return false;
 			if (first.HasElementType && second.HasElementType)
 				return TypesAreEqual(first.ElementType, second.ElementType);
+			int firstKind = GenericParameterKind(first);
+			int secondKind = GenericParameterKind(second);
+			if (firstKind != 0 || secondKind != 0)
+				return firstKind != 0 && secondKind != 0 && (firstKind == secondKind || firstKind == 3 || secondKind == 3) &&
+					first.GenericParameterIndex == second.GenericParameterIndex;
 			ITypeInfo[] firstArguments = first.IsGeneric && !first.IsGenericDefinition ? first.GenericArguments : null;
 			ITypeInfo[] secondArguments = second.IsGeneric && !second.IsGenericDefinition ? second.GenericArguments : null;
 			if (firstArguments != null && secondArguments != null && firstArguments.Length == secondArguments.Length) {

@@ -664,15 +664,21 @@ namespace DevExpress.SolriNex.StructuralParser {
 					return result;
 				}
 				case ArrayCreationExpressionSyntax arrayCreation: {
-					Expression result = new Expression(LanguageElementType.ArrayCreateExpression, arrayCreation.Type.ElementType.ToString());
-					result.AddDetailNode(BuildType(arrayCreation.Type));
+					// new T[size] { ... }: the element type, the sizes written, the elements
+					List<Expression> sizes = new List<Expression>();
+					foreach (ArrayRankSpecifierSyntax rank in arrayCreation.Type.RankSpecifiers.Take(1))
+						foreach (ExpressionSyntax size in rank.Sizes)
+							if (!(size is OmittedArraySizeExpressionSyntax))
+								sizes.Add(BuildExpression(size));
+					TypeSyntax elementType = arrayCreation.Type.RankSpecifiers.Count > 1 ? SyntaxFactory.ArrayType(arrayCreation.Type.ElementType, SyntaxFactory.List(arrayCreation.Type.RankSpecifiers.Skip(1))) : arrayCreation.Type.ElementType;
+					ArrayCreateExpression result = new ArrayCreateExpression(BuildType(elementType), sizes) { Name = arrayCreation.Type.ElementType.ToString() };
 					if (arrayCreation.Initializer != null)
-						result.AddDetailNode(BuildInitializer(arrayCreation.Initializer));
+						result.Initializer = BuildInitializer(arrayCreation.Initializer);
 					return result;
 				}
 				case ImplicitArrayCreationExpressionSyntax implicitArray: {
-					Expression result = new Expression(LanguageElementType.ArrayCreateExpression);
-					result.AddDetailNode(BuildInitializer(implicitArray.Initializer));
+					ArrayCreateExpression result = new ArrayCreateExpression();
+					result.Initializer = BuildInitializer(implicitArray.Initializer);
 					return result;
 				}
 				case InitializerExpressionSyntax initializer:
@@ -758,8 +764,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 			ArgumentDirection direction = argument.RefKindKeyword.IsKind(SyntaxKind.OutKeyword) ? ArgumentDirection.Out : argument.RefKindKeyword.IsKind(SyntaxKind.RefKeyword) ? ArgumentDirection.Ref : ArgumentDirection.In;
 			return Place(new ArgumentDirectionExpression(direction, value), argument);
 		}
-		Expression BuildInitializer(InitializerExpressionSyntax initializer) {
-			Expression result = Place(new Expression(LanguageElementType.ArrayInitializationListExpression), initializer);
+		ArrayInitializerExpression BuildInitializer(InitializerExpressionSyntax initializer) {
+			ArrayInitializerExpression result = Place(new ArrayInitializerExpression(), initializer);
 			foreach (ExpressionSyntax item in initializer.Expressions)
 				result.AddDetailNode(BuildExpression(item));
 			return result;

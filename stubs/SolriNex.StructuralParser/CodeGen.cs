@@ -199,13 +199,20 @@ namespace DevExpress.SolriNex.StructuralParser {
 		void Embedded(Statement statement) {
 			Line("{");
 			_Indent++;
+			// an if's else and a try's catch and finally written inside it follow its block (the decompiler puts them after it, as siblings)
 			foreach (LanguageElement node in statement.Nodes)
-				if (!(node.ElementType == LanguageElementType.ElseStatement || node.ElementType == LanguageElementType.IfElseIfStatement || node.ElementType == LanguageElementType.CatchStatement || (node.Name == "finally" && statement.ElementType == LanguageElementType.TryStatement)))
+				if (!(statement.ElementType == LanguageElementType.IfStatement && (node.ElementType == LanguageElementType.ElseStatement || node.ElementType == LanguageElementType.IfElseIfStatement) ||
+					statement.ElementType == LanguageElementType.TryStatement && (node.ElementType == LanguageElementType.CatchStatement || node.Name == "finally")))
 					Write(node);
 			_Indent--;
 			Line("}");
 		}
 		void WriteStatement(Statement statement) {
+			MethodCall call = statement as MethodCall;
+			if (call != null) {
+				Line(Expr(call.Qualifier) + "(" + Arguments(call.Arguments) + ");");
+				return;
+			}
 			switch (statement.ElementType) {
 				case LanguageElementType.IfStatement:
 				case LanguageElementType.IfElseStatement:
@@ -227,9 +234,11 @@ namespace DevExpress.SolriNex.StructuralParser {
 					Line("while (" + Expr(Detail(statement, 0)) + ");");
 					return;
 				case LanguageElementType.ForEachStatement: {
-					Variable variable = statement.DetailNodes[0] as Variable;
-					string type = variable.IsImplicitlyTyped || variable.MemberTypeReference == null ? "var" : TypeName(variable.MemberTypeReference);
-					Line("foreach (" + type + " " + variable.Name + " in " + Expr(Detail(statement, 1)) + ")");
+					ForEach loop = (ForEach)statement;
+					Variable variable = loop.LoopVariable as Variable;
+					// a loop over a local declared before it names the local
+					string type = variable == null ? string.Empty : variable.IsImplicitlyTyped || variable.MemberTypeReference == null ? "var " : TypeName(variable.MemberTypeReference) + " ";
+					Line("foreach (" + type + (variable != null ? variable.Name : Expr(Detail(statement, 0))) + " in " + Expr(loop.Expression) + ")");
 					Embedded(statement);
 					return;
 				}
@@ -277,8 +286,13 @@ namespace DevExpress.SolriNex.StructuralParser {
 					Line("switch (" + Expr(Detail(statement, 0)) + ")");
 					Line("{");
 					foreach (Statement section in statement.Nodes) {
+						Case decompiled = section as Case;
+						if (decompiled != null && !(section.FirstDetail is CaseClause))
+							// a section made with its value (case value:) or as default:
+							Line(decompiled.IsDefault || decompiled.Expression == null ? "default:" : "case " + Expr(decompiled.Expression) + ":");
 						foreach (LanguageElement clause in section.DetailNodes)
-							Line(clause.DetailNodeCount > 0 ? "case " + Expr(Detail(clause, 0)) + ":" : "default:");
+							if (clause is CaseClause)
+								Line(clause.DetailNodeCount > 0 ? "case " + Expr(Detail(clause, 0)) + ":" : "default:");
 						_Indent++;
 						foreach (LanguageElement node in section.Nodes)
 							Write(node);
@@ -300,6 +314,40 @@ namespace DevExpress.SolriNex.StructuralParser {
 						}
 					}
 					return;
+				// the statements the decompiler puts after an if or a try, and its jumps
+				case LanguageElementType.ElseStatement:
+					Line("else");
+					Embedded(statement);
+					return;
+				case LanguageElementType.CatchStatement: {
+					Catch handler = (Catch)statement;
+					BaseVariable exception = handler.ExceptionVariable;
+					Line(exception != null ? "catch (" + TypeName(exception.MemberTypeReference) + (string.IsNullOrEmpty(exception.Name) ? string.Empty : " " + exception.Name) + ")" :
+						handler.Exception != null ? "catch (" + Expr(handler.Exception) + ")" : "catch");
+					Embedded(statement);
+					return;
+				}
+				case LanguageElementType.Finally:
+					Line("finally");
+					Embedded(statement);
+					return;
+				case LanguageElementType.Label:
+					Line(statement.Name + ":");
+					return;
+				case LanguageElementType.Goto:
+					Line("goto " + ((Goto)statement).Label + ";");
+					return;
+				case LanguageElementType.Fixed: {
+					List<string> pinned = new List<string>();
+					foreach (LanguageElement detail in statement.DetailNodes) {
+						BaseVariable variable = detail as BaseVariable;
+						if (variable != null)
+							pinned.Add((pinned.Count == 0 ? TypeName(variable.MemberTypeReference) + " " : string.Empty) + variable.Name + (variable.Expression != null ? " = " + Expr(variable.Expression) : string.Empty));
+					}
+					Line("fixed (" + string.Join(", ", pinned) + ")");
+					Embedded(statement);
+					return;
+				}
 				case LanguageElementType.Block:
 				case LanguageElementType.CheckedStatement:
 				case LanguageElementType.UncheckedStatement:
@@ -308,6 +356,11 @@ namespace DevExpress.SolriNex.StructuralParser {
 						Line(statement.ElementType == LanguageElementType.CheckedStatement ? "checked" : statement.ElementType == LanguageElementType.UncheckedStatement ? "unchecked" : "unsafe");
 					Embedded(statement);
 					return;
+			}
+			// a statement of an expression (x++;, a call)
+			if (statement.NodeCount == 0 && statement.DetailNodeCount == 1 && Detail(statement, 0) != null) {
+				Line(Expr(Detail(statement, 0)) + ";");
+				return;
 			}
 			Line(statement.Name);
 		}
@@ -381,11 +434,22 @@ namespace DevExpress.SolriNex.StructuralParser {
 			if (expression == null) return string.Empty;
 			switch (expression) {
 				case TypeReferenceExpression type: return type.FullName;
-				case PrimitiveExpression primitive: return primitive.Name;
+				case PrimitiveExpression primitive:
+					// a null made without its text (the decompiler's ldnull)
+					return primitive.IsNullLiteral && string.IsNullOrEmpty(primitive.Name) ? (_Basic ? "Nothing" : "null") : primitive.Name;
 				case ReferenceExpressionBase reference:
 					return (reference.Qualifier != null ? Expr(reference.Qualifier) + "." : string.Empty) + reference.Name + TypeArguments(reference);
-				case ObjectCreationExpression creation:
-					return "new " + Expr(creation.Qualifier) + "(" + Arguments(creation.Arguments) + ")";
+				case ObjectCreationExpression creation: {
+					string text = "new " + Expr(creation.Qualifier) + "(" + Arguments(creation.Arguments) + ")";
+					// the members the decompiler sets as the object is made: { Name = value, ... }
+					if (creation.ObjectInitializer != null) {
+						List<string> members = new List<string>();
+						foreach (LanguageElement member in creation.ObjectInitializer.DetailNodes)
+							members.Add(member is MemberInitializerExpression ? member.Name + " = " + Expr(Detail(member, 0)) : Expr(member as Expression));
+						text += " { " + string.Join(", ", members) + " }";
+					}
+					return text;
+				}
 				case MethodCallExpression call:
 					return Expr(call.Qualifier) + "(" + Arguments(call.Arguments) + ")";
 				case AssignmentExpression assignment:
@@ -418,9 +482,17 @@ namespace DevExpress.SolriNex.StructuralParser {
 					return "{ " + Arguments(items) + " }";
 				}
 				case LanguageElementType.ArrayCreateExpression: {
-					TypeReferenceExpression type = Detail(expression, 0) as TypeReferenceExpression;
-					Expression initializer = type != null ? Detail(expression, 1) : Detail(expression, 0);
-					return "new " + (type != null ? type.FullName : "[]") + (initializer != null ? " " + Expr(initializer) : string.Empty);
+					ArrayCreateExpression creation = expression as ArrayCreateExpression;
+					if (creation != null) {
+						// new T[size], new T[] { ... }, new[] { ... }
+						List<Expression> sizes = new List<Expression>();
+						foreach (Expression size in creation.Dimensions) sizes.Add(size);
+						string type = creation.Type != null ? creation.Type.FullName : string.Empty;
+						return creation.Initializer != null ? "new " + type + "[] " + Expr(creation.Initializer) : "new " + type + "[" + Arguments(sizes) + "]";
+					}
+					TypeReferenceExpression typeReference = Detail(expression, 0) as TypeReferenceExpression;
+					Expression initializer = typeReference != null ? Detail(expression, 1) : Detail(expression, 0);
+					return "new " + (typeReference != null ? typeReference.FullName : "[]") + (initializer != null ? " " + Expr(initializer) : string.Empty);
 				}
 				case LanguageElementType.LambdaExpression:
 				case LanguageElementType.AnonymousMethodExpression: {

@@ -82,6 +82,11 @@ namespace DevExpress.SolriNex.StructuralParser {
 			}
 		}
 		public void SetMemberTypeReference(TypeReferenceExpression type) { MemberTypeReference = type; }
+		protected override bool ReplaceOwnedChild(LanguageElement oldNode, LanguageElement newNode) {
+			if (oldNode == null || oldNode != _MemberTypeReference) return false;
+			MemberTypeReference = newNode as TypeReferenceExpression;
+			return true;
+		}
 		public string MemberType {
 			get { return MemberTypeReference == null ? string.Empty : MemberTypeReference.FullName; }
 			set { MemberTypeReference = string.IsNullOrEmpty(value) ? null : new TypeReferenceExpression(value); }

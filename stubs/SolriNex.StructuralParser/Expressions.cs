@@ -307,11 +307,13 @@ namespace DevExpress.SolriNex.StructuralParser {
 			get { return Operand(0); }
 			set { SetOperand(0, value); }
 		}
+		/// <summary>The details after the called reference (an object creation's { ... } initializer is none of them).</summary>
 		public ExpressionCollection Arguments {
 			get {
 				ExpressionCollection result = new ExpressionCollection();
 				for (int i = 1; i < DetailNodeCount; i++)
-					result.Add((Expression)DetailNodes[i]);
+					if (!(DetailNodes[i] is ObjectInitializerExpression))
+						result.Add((Expression)DetailNodes[i]);
 				return result;
 			}
 		}
@@ -319,7 +321,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 			if (DetailNodeCount == 0) SetOperand(0, null);
 			DetailNodes.Add(argument);
 		}
-		public int ArgumentsCount { get { return Math.Max(0, DetailNodeCount - 1); } }
+		public int ArgumentsCount { get { return Arguments.Count; } }
 		IExpressionCollection IWithArguments.Args { get { return Arguments; } }
 	}
 	[Serializable]
@@ -439,7 +441,9 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public bool IsPostOperator { get { return ElementType == LanguageElementType.PostfixUnaryOperatorExpression; } }
 		public UnaryOperatorExpression(LanguageElementType elementType, UnaryOperatorType unaryOperator, Expression expression) : base(elementType) {
 			UnaryOperator = unaryOperator;
-			Expression = expression;
+			// none yet leaves no placeholder (a copy's operand comes first among its details)
+			if (expression != null)
+				Expression = expression;
 		}
 		public UnaryOperatorType UnaryOperator { get; set; }
 		public Expression Expression {

@@ -35,15 +35,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 	/// <summary>Kinds that stand for the same statement (Return and ReturnStatement, For and ForStatement ...).</summary>
 	public static class LanguageElementTypes {
 		public static LanguageElementType Normalize(LanguageElementType type) {
-			switch (type) {
-				case LanguageElementType.ReturnStatement: return LanguageElementType.Return;
-				case LanguageElementType.ForStatement: return LanguageElementType.For;
-				case LanguageElementType.ForEachStatement: return LanguageElementType.ForEach;
-				case LanguageElementType.DoStatement: return LanguageElementType.Do;
-				case LanguageElementType.IfStatement: return LanguageElementType.If;
-				case LanguageElementType.CatchStatement: return LanguageElementType.Catch;
-				case LanguageElementType.ElseStatement: return LanguageElementType.Else;
-			}
+			// the short and long names are one kind now
 			return type;
 		}
 		public static bool SameKind(LanguageElementType first, LanguageElementType second) { return Normalize(first) == Normalize(second); }
@@ -109,7 +101,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 				AddNode(node);
 		}
 		public void AddDetailNode(LanguageElement node) {
-			if (node == null) return;
+			// a node stands once among the details (an initialized variable made with its value and then given it again keeps one)
+			if (node == null || DetailNodes.Contains(node)) return;
 			DetailNodes.Add(node);
 		}
 		public void InsertNode(int index, LanguageElement node) {
@@ -143,14 +136,15 @@ namespace DevExpress.SolriNex.StructuralParser {
 			foreach (object node in new ArrayList(nodes is ICollection ? (ICollection)nodes : new List<object>(System.Linq.Enumerable.Cast<object>(nodes))))
 				_Nodes.Remove(node);
 		}
-		/// <summary>Made by a tool rather than written (parentheses the decompiler puts around an operand).</summary>
-		public bool IsFakeNode { get; set; }
+		/// <summary>Made by a tool rather than written (the flag SetFakeFlag sets: parentheses the decompiler puts around an operand, its block markers, a page's generated class).</summary>
+		public bool IsFakeNode { get { return IsFake; } set { IsFake = value; } }
 		/// <summary>The first detail node, else the first node.</summary>
 		public LanguageElement FirstChild { get { return DetailNodeCount > 0 ? (LanguageElement)_DetailNodes[0] : NodeCount > 0 ? (LanguageElement)_Nodes[0] : null; } }
 		public LanguageElement FirstDetail { get { return DetailNodeCount > 0 ? (LanguageElement)_DetailNodes[0] : null; } }
 		/// <summary>Puts newNode where oldNode is, in whichever list holds it.</summary>
 		public void ReplaceNode(LanguageElement oldNode, LanguageElement newNode) {
 			if (oldNode == null) return;
+			if (ReplaceOwnedChild(oldNode, newNode)) return;
 			NodeList list = _Nodes != null && _Nodes.Contains(oldNode) ? _Nodes : _DetailNodes;
 			if (list == null) return;
 			int index = list.IndexOf(oldNode);
@@ -161,6 +155,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 			}
 			list[index] = newNode;
 		}
+		/// <summary>Puts newNode in the place of a child the element holds apart from its nodes (a member's type); false when oldNode is none of them.</summary>
+		protected virtual bool ReplaceOwnedChild(LanguageElement oldNode, LanguageElement newNode) { return false; }
 		public LanguageElement PreviousSibling {
 			get {
 				if (_Parent == null) return null;
@@ -346,7 +342,11 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public void SetFakeFlag(bool value) { IsFake = value; }
 		public LanguageElement GetFirstCodeChild() { return NodeCount == 0 ? null : (LanguageElement)Nodes[0]; }
 		public override BaseElement Clone(ElementCloneOptions options) {
-			LanguageElement clone = (LanguageElement)Activator.CreateInstance(GetType());
+			// a kind of element made outside the tree that has no copy of its own (no constructor without arguments) is copied as the nearest kind that has one
+			Type type = GetType();
+			while (type.GetConstructor(System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.Public | System.Reflection.BindingFlags.NonPublic, null, Type.EmptyTypes, null) == null && type.BaseType != null)
+				type = type.BaseType;
+			LanguageElement clone = (LanguageElement)Activator.CreateInstance(type, true);
 			clone.CloneDataFrom(this, options);
 			return clone;
 		}
@@ -370,7 +370,6 @@ namespace DevExpress.SolriNex.StructuralParser {
 				foreach (LanguageElement child in element._Nodes)
 					AddNode((LanguageElement)child.Clone(options));
 			IsFake = element.IsFake;
-			IsFakeNode = element.IsFakeNode;
 		}
 
 		public virtual bool IsIdenticalTo(IElement element) {

@@ -64,6 +64,10 @@ namespace DevExpress.SolriNex.StructuralParser {
 				return;
 			foreach (IElement child in element.AllChildren)
 				Collect(child, filter, result);
+			// a member's type as written is its child too (kept apart from its nodes here)
+			AccessSpecifiedElement member = element as AccessSpecifiedElement;
+			if (member != null && member.MemberTypeReference != null)
+				Collect(member.MemberTypeReference, filter, result);
 		}
 	}
 
@@ -306,37 +310,54 @@ namespace DevExpress.SolriNex.StructuralParser {
 	public interface IWhileStatement : IStatement { }
 	public interface IDoStatement : IStatement { }
 
-	/// <summary>A call used as a statement.</summary>
+	/// <summary>A call used as a statement: the called reference and the arguments are its own detail nodes (their parent is the statement).</summary>
 	[Serializable]
 	public class MethodCall : Statement, IWithArguments, ICallStatement, IHasArguments, IHasQualifier {
 		public MethodCall() : base(LanguageElementType.ExpressionStatement) { }
+		/// <summary>The statement of a call expression: it takes the call's reference and arguments.</summary>
 		public MethodCall(MethodCallExpression call) : this() {
-			if (call != null) AddDetailNode(call);
+			if (call == null) return;
+			foreach (LanguageElement detail in new List<LanguageElement>(System.Linq.Enumerable.Cast<LanguageElement>(call.DetailNodes)))
+				AddDetailNode(detail);
+			Name = call.Name;
 		}
 		/// <summary>A call of the called reference, with no arguments yet.</summary>
-		public MethodCall(Expression qualifier) : this(qualifier as MethodCallExpression ?? new MethodCallExpression(qualifier)) { }
-		IExpression ICallStatement.CalledExpression { get { return Call; } }
-		public MethodCallExpression Call {
-			get {
-				if (DetailNodeCount == 0)
-					AddDetailNode(new MethodCallExpression());
-				return (MethodCallExpression)DetailNodes[0];
+		public MethodCall(Expression qualifier) : this() {
+			if (qualifier is MethodCallExpression) {
+				foreach (LanguageElement detail in new List<LanguageElement>(System.Linq.Enumerable.Cast<LanguageElement>(qualifier.DetailNodes)))
+					AddDetailNode(detail);
+			} else
+				Qualifier = qualifier;
+		}
+		IExpression ICallStatement.CalledExpression { get { return Qualifier; } }
+		/// <summary>The called reference (the first detail node); the arguments follow it.</summary>
+		public Expression Qualifier {
+			get { return DetailNodeCount > 0 ? DetailNodes[0] as Expression : null; }
+			set {
+				Expression qualifier = value ?? new Expression(LanguageElementType.EmptyArgumentExpression);
+				if (DetailNodeCount == 0) AddDetailNode(qualifier);
+				else DetailNodes[0] = qualifier;
 			}
 		}
-		/// <summary>The called reference.</summary>
-		public Expression Qualifier {
-			get { return Call.Qualifier; }
-			set { Call.Qualifier = value; }
+		public void AddArgument(Expression argument) {
+			if (DetailNodeCount == 0) Qualifier = null;
+			DetailNodes.Add(argument);
 		}
-		public void AddArgument(Expression argument) { Call.AddArgument(argument); }
-		public int ArgumentsCount { get { return Call.ArgumentsCount; } }
+		public int ArgumentsCount { get { return Math.Max(0, DetailNodeCount - 1); } }
 		public static MethodCall FromMethodCallExpression(MethodCallExpression call) {
 			if (call == null) return null;
 			MethodCall result = new MethodCall(call);
 			result.SetRange(call.Range);
 			return result;
 		}
-		public ExpressionCollection Arguments { get { return Call == null ? new ExpressionCollection() : Call.Arguments; } }
+		public ExpressionCollection Arguments {
+			get {
+				ExpressionCollection result = new ExpressionCollection();
+				for (int i = 1; i < DetailNodeCount; i++)
+					result.Add((Expression)DetailNodes[i]);
+				return result;
+			}
+		}
 		IExpressionCollection IWithArguments.Args { get { return Arguments; } }
 	}
 }

@@ -137,9 +137,10 @@ namespace DevExpress.SolriNex.StructuralParser {
 	public class ForEach : HeaderStatement, IForEachStatement {
 		public ForEach() : base(LanguageElementType.ForEachStatement, "foreach") { }
 		public BaseVariable LoopVariable { get { return HeaderVariables().Count > 0 ? (BaseVariable)HeaderVariables()[0] : null; } }
+		/// <summary>The collection: the header expression after the loop variable (a declared variable, or a reference to a local declared before, as the decompiler makes it).</summary>
 		public Expression Expression {
-			get { return Header(0); }
-			set { SetHeader(0, value); }
+			get { return Header(LoopVariable != null ? 0 : 1); }
+			set { SetHeader(LoopVariable != null ? 0 : 1, value); }
 		}
 		IBaseVariable IForEachStatement.LoopVariable { get { return LoopVariable; } }
 		IExpression IForEachStatement.Expression { get { return Expression; } }
@@ -229,7 +230,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 	}
 	[Serializable]
 	public class Finally : Statement, IFinallyStatement {
-		public Finally() : base(LanguageElementType.Statement, "finally") { }
+		public Finally() : base(LanguageElementType.Finally, "finally") { }
 	}
 	[Serializable]
 	public class UsingStatement : HeaderStatement, IUsingStatement {

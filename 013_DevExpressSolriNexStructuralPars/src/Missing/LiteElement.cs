@@ -71,7 +71,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 		// location
 		public virtual ISourceFile FirstFile { get { return _Parent == null ? null : _Parent.FirstFile; } }
 		public ISourceFile FirstSourceFile { get { return FirstFile; } }
-		public virtual IAssemblyModel AssemblyModel { get { return null; } }
+		/// <summary>The model of the assembly the element is read from: its namespace's (a source element has none).</summary>
+		public virtual IAssemblyModel AssemblyModel { get { return _Parent == null ? null : _Parent.AssemblyModel; } }
 		public virtual ISourceFileCollection Files {
 			get {
 				ISourceFile file = FirstFile;
@@ -416,6 +417,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 			if (element == null) return null;
 			LanguageElement languageElement = element as LanguageElement;
 			if (languageElement != null) return languageElement;
+			LiteConvertedElement fromFull = element as LiteConvertedElement;
+			if (fromFull != null && fromFull.Source != null) return fromFull.Source;
 			LanguageElement result = new LanguageElement(element.ElementType, element.Name);
 			ConvertLocation(result, element);
 			IElementCollection code = element.CodeChildren;
@@ -435,7 +438,15 @@ namespace DevExpress.SolriNex.StructuralParser {
 
 	/// <summary>Converts full tree elements to compact ones (statements become fake statements holding their children).</summary>
 	public class LiteConverter {
-		public LiteElement ConvertElement(LanguageElement element) { return ConvertElementToStatement(element); }
+		/// <summary>A compact element of the element's kind and name, over the compact forms of its statements; it keeps the element it was made of, which it gives back as its full form.</summary>
+		public LiteElement ConvertElement(LanguageElement element) {
+			if (element == null) return null;
+			LiteConvertedElement result = new LiteConvertedElement(element);
+			result.AddLocation(element.FileNode, element.Range, element.NameRange);
+			foreach (LanguageElement child in element.Nodes)
+				result.AddChild(ConvertElementToStatement(child));
+			return result;
+		}
 		public LiteElement ConvertElementToStatement(LanguageElement element) {
 			if (element == null) return null;
 			LiteFakeStatement result = new LiteFakeStatement();
@@ -445,5 +456,30 @@ namespace DevExpress.SolriNex.StructuralParser {
 				result.AddChild(ConvertElementToStatement(child));
 			return result;
 		}
+	}
+
+	/// <summary>A compact element converted from a full one (a member a decompiler made): its kind, name and statements.</summary>
+	[Serializable]
+	internal class LiteConvertedElement : LiteSolidElement {
+		readonly LanguageElementType _ElementType;
+		readonly IElementCollection _Children = new IElementCollection();
+		[NonSerialized]
+		readonly LanguageElement _Source;
+		public LiteConvertedElement(LanguageElement source) : base(source.Name) {
+			_Source = source;
+			_ElementType = source.ElementType;
+		}
+		public LanguageElement Source { get { return _Source; } }
+		public override LanguageElementType ElementType { get { return _ElementType; } }
+		public override void AddChild(LiteElement element) {
+			if (element == null) return;
+			_Children.Add(element);
+			element.SetParent(this);
+		}
+		protected override IEnumerable<IElement> GetAllChildren() {
+			foreach (IElement child in _Children)
+				yield return child;
+		}
+		public override IElementCollection CodeChildren { get { return _Children; } }
 	}
 }

@@ -9,6 +9,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 	internal static class ReferencedAssemblyTypes {
 		class AssemblyTypes {
 			public IMetaDataScope Scope;
+			/// <summary>The assembly its elements come from (their file, as a decompiler asks for it).</summary>
+			public MetaDataAssemblyModel Model;
 			public readonly LiteElementCollection Namespaces = new LiteElementCollection();
 			public readonly Dictionary<string, ITypeElement> Types = new Dictionary<string, ITypeElement>();
 		}
@@ -30,6 +32,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 				AssemblyTypes result;
 				if (!_Assemblies.TryGetValue(path, out result)) {
 					result = new AssemblyTypes { Scope = ScopeManager.FromFile(path, ScopeOptions.None) };
+					result.Model = new MetaDataAssemblyModel(new AssemblyReference(Path.GetFileNameWithoutExtension(path)) { FilePath = path });
 					_Assemblies.Add(path, result);
 				}
 				return result;
@@ -64,6 +67,11 @@ namespace DevExpress.SolriNex.StructuralParser {
 		static ITypeElement Build(AssemblyTypes assembly, ITypeInfo info) {
 			LiteMetaDataConverter converter = new LiteMetaDataConverter();
 			LiteModelUtils.RequestMetaDataNamespace(assembly.Namespaces, Outermost(info).Namespace);
+			foreach (object item in assembly.Namespaces) {
+				LiteMetaDataNamespaceElement root = item as LiteMetaDataNamespaceElement;
+				if (root != null && root.AssemblyModel == null)
+					root.SetAssemblyModel(assembly.Model);
+			}
 			ITypeElement type = converter.BuildType(assembly.Namespaces, info);
 			LiteMetaDataTypeElement element = type as LiteMetaDataTypeElement;
 			if (element != null) {

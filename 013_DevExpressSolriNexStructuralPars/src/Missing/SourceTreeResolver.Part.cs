@@ -312,8 +312,10 @@ namespace DevExpress.SolriNex.StructuralParser {
 		}
 		/// <summary>A reference that is called (its parent call's qualifier) may mean a method rather than an implicit variable.</summary>
 		bool CheckImplicitVariableReferenceForPossibleMethod(IExpression expr) {
-			MethodCallExpression call = expr == null ? null : expr.Parent as MethodCallExpression;
-			return call != null && call.Qualifier == expr;
+			LanguageElement parent = expr == null ? null : ((LanguageElement)expr.ToLanguageElement()).Parent;
+			MethodCallExpression call = parent as MethodCallExpression;
+			MethodCall statement = parent as MethodCall;
+			return call != null && call.Qualifier == expr || statement != null && statement.Qualifier == expr;
 		}
 		/// <summary>The name of a named attribute argument (Name = value): the attribute class's field or property.</summary>
 		IElement FindParameterForAttributeVariableInitializer(IExpression expr) {
@@ -464,7 +466,11 @@ namespace DevExpress.SolriNex.StructuralParser {
 		/// <summary>The arguments of the call the reference is the called part of.</summary>
 		static IExpressionCollection GetArguments(IElement reference) {
 			MethodCallExpression call = reference == null ? null : reference.Parent as MethodCallExpression;
-			return call != null && call.Qualifier == reference ? ((IWithArguments)call).Args : null;
+			if (call != null)
+				return call.Qualifier == reference ? ((IWithArguments)call).Args : null;
+			// a call made a statement holds its reference and arguments itself
+			MethodCall statement = reference == null ? null : reference.Parent as MethodCall;
+			return statement != null && statement.Qualifier == reference ? ((IWithArguments)statement).Args : null;
 		}
 		static string GetSimpleName(IExpression expression) {
 			return expression == null ? string.Empty : expression.Name;
