@@ -161,14 +161,14 @@ namespace DevExpress.SolriNex.StructuralParser {
 						Method getter = Place(new Get(), propertySyntax.ExpressionBody);
 						AddBody(getter, null, propertySyntax.ExpressionBody);
 						prop.AddNode(getter);
-						prop.Getter = (PropertyAccessor)getter;
+						prop.Getter = (Get)getter;
 					}
 					prop.IsAutoImplemented = property.AccessorList != null && property.AccessorList.Accessors.All(a => a.Body == null && a.ExpressionBody == null);
 				}
 				AddAccessors(prop, property.AccessorList);
 				foreach (LanguageElement node in prop.Nodes) {
-					if (node.Name == "get") prop.Getter = (PropertyAccessor)node;
-					else if (node.Name == "set") prop.Setter = (PropertyAccessor)node;
+					if (node.Name == "get") prop.Getter = (Get)node;
+					else if (node.Name == "set") prop.Setter = (Set)node;
 				}
 				return prop;
 			}
@@ -316,7 +316,11 @@ namespace DevExpress.SolriNex.StructuralParser {
 			foreach (AccessorDeclarationSyntax accessor in accessors.Accessors) {
 				string keyword = accessor.Keyword.Text;
 				Method result = Place(keyword == "get" ? new Get() : keyword == "set" ? new Set() : keyword == "add" ? new EventAdd() : keyword == "remove" ? new EventRemove() : new PropertyAccessor(keyword), accessor);
-				result.Visibility = owner.Visibility;
+				// an accessor without a modifier of its own has the visibility of its property or event
+				if (accessor.Modifiers.Count > 0)
+					SetModifiers(result, accessor.Modifiers, accessor.AttributeLists);
+				else
+					result.Visibility = owner.Visibility;
 				result.IsStatic = owner.IsStatic;
 				AddBody(result, accessor.Body, accessor.ExpressionBody);
 				owner.AddNode(result);

@@ -417,24 +417,24 @@ namespace DevExpress.SolriNex.StructuralParser {
 		IMethodElement IPropertyElement.SetMethod { get { return SetMethod; } }
 		public bool IsIndexed { get { return Parameters.Count > 0; } }
 		public bool IsAutoImplemented { get; set; }
-		public PropertyAccessor Getter { get; set; }
-		public PropertyAccessor Setter { get; set; }
+		public Get Getter { get; set; }
+		public Set Setter { get; set; }
 		protected override void CloneDataFrom(BaseElement source, ElementCloneOptions options) {
 			base.CloneDataFrom(source, options);
 			Property property = source as Property;
 			if (property == null) return;
 			IsAutoImplemented = property.IsAutoImplemented;
 			foreach (LanguageElement node in Nodes) {
-				if (node.Name == "get") Getter = node as PropertyAccessor;
-				else if (node.Name == "set") Setter = node as PropertyAccessor;
+				if (node.Name == "get") Getter = node as Get;
+				else if (node.Name == "set") Setter = node as Set;
 			}
 		}
 		IParameterElementCollection IWithParameters.Parameters { get { return Parameters; } }
 		IMethodElement IPropertyElement.Getter { get { return Getter; } }
 		IMethodElement IPropertyElement.Setter { get { return Setter; } }
-		void IPropertyElementModifier.SetGetMethod(IMethodElement method) { Getter = SetAccessor(Getter, method as PropertyAccessor); }
-		void IPropertyElementModifier.SetSetMethod(IMethodElement method) { Setter = SetAccessor(Setter, method as PropertyAccessor); }
-		PropertyAccessor SetAccessor(PropertyAccessor old, PropertyAccessor accessor) {
+		void IPropertyElementModifier.SetGetMethod(IMethodElement method) { Getter = SetAccessor(Getter, method as Get); }
+		void IPropertyElementModifier.SetSetMethod(IMethodElement method) { Setter = SetAccessor(Setter, method as Set); }
+		T SetAccessor<T>(T old, T accessor) where T : PropertyAccessor {
 			if (old != null) RemoveNode(old);
 			if (accessor != null) AddNode(accessor);
 			return accessor;

@@ -144,7 +144,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 			if (project == null) return null;
 			ProjectElement result = new ProjectElement(project.Name, project.FullName);
 			result.Kind = project.Kind;
-			result.Language = string.Equals(Path.GetExtension(project.FullName), ".vbproj", StringComparison.OrdinalIgnoreCase) ? ParserLanguageID.Basic : ParserLanguageID.CSharp;
+			result.Language = string.Equals(Path.GetExtension(project.FullName), ".vbproj", StringComparison.OrdinalIgnoreCase) ? "Basic" : "CSharp";
 			if (project.ProjectItems != null)
 				result.AddItems(project.ProjectItems);
 			VSLangProj.VSProject vsProject = project.Object as VSLangProj.VSProject;
@@ -208,8 +208,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 		}
 		public string FullName { get { return FilePath; } }
 		public string RootNamespace { get; set; }
-		public ParserLanguageID Language { get; set; } = ParserLanguageID.CSharp;
-		string IProjectElement.Language { get { return Language.ToString(); } }
+		/// <summary>The project's language as the host names it ("CSharp", "Basic").</summary>
+		public string Language { get; set; } = "CSharp";
 		/// <summary>A web site project (its kind, or a folder opened without a project file).</summary>
 		public bool IsWebSite {
 			get { return string.Equals(Kind, WebSiteKind, StringComparison.OrdinalIgnoreCase) || (!string.IsNullOrEmpty(FilePath) && Directory.Exists(FilePath)); }
@@ -217,13 +217,13 @@ namespace DevExpress.SolriNex.StructuralParser {
 		/// <summary>The project kind of Visual Studio web sites.</summary>
 		public const string WebSiteKind = "{E24C65DC-7377-472b-9ABA-BC803B73C61A}";
 		public ISourceFileCollection GetAllFiles() { return new ElementCollection<ISourceFile>(new List<SourceFile>(AllFiles)); }
-		public bool IsCaseSensitive() { return Language != ParserLanguageID.Basic; }
+		public bool IsCaseSensitive() { return ParserLanguage.FromString(Language) != ParserLanguageID.Basic; }
 		/// <summary>Whether names are case sensitive where element stands (its file's language).</summary>
 		public bool IsCaseSensitive(IElement element) {
 			ISourceFile file = element == null ? null : element.FirstFile;
 			return file == null ? IsCaseSensitive() : SourceFileParser.GetLanguage(file.FilePath) != ParserLanguageID.Basic;
 		}
-		public bool SupportsRootNamespace { get { return Language == ParserLanguageID.Basic; } }
+		public bool SupportsRootNamespace { get { return ParserLanguage.FromString(Language) == ParserLanguageID.Basic; } }
 		/// <summary>Adds the file as a node of the project and loads it.</summary>
 		public SourceFile AddFile(string path) {
 			SourceFile file = new SourceFile(path);

@@ -285,6 +285,9 @@ namespace DevExpress.SolriNex.Diagnostics.Parser {
 		public static void SendException(string message, Exception e) {
 			System.Diagnostics.Trace.WriteLine(message + e);
 		}
+		public static void SendException(Exception e) {
+			System.Diagnostics.Trace.WriteLine(e);
+		}
 		public static void SendError(string message) {
 			System.Diagnostics.Trace.WriteLine(message);
 		}
