@@ -10,6 +10,7 @@ using DevExpress.ZenmeRix.Controls.Utils;
 using DevExpress.ZenmeRix.Controls.XtraTreeList;
 using DevExpress.ZenmeRix.Controls.XtraTreeList.Nodes;
 using DevExpress.ZenmeRix.Platform;
+using Microsoft.Win32;
 using Xunit;
 
 namespace DevExpress.SolriNex.UserControls.Tests {
@@ -117,6 +118,39 @@ namespace DevExpress.SolriNex.UserControls.Tests {
 
 				Assert.Equal(1, changes);
 				Assert.Equal("Red (ARGB: FFFF0000)", swatch.ColorName);
+			}
+		}
+
+		[Fact]
+		public void ColorSettingSwatchEditsItsColourOptionOnTheOptionsPage() {
+			const string RegistryRoot = @"SOFTWARE\Developer Express\SolriNex for VS";
+			string folder = Path.Combine(Path.GetTempPath(), "swatch-" + Guid.NewGuid().ToString("N"));
+			using (RegistryKey key = Registry.CurrentUser.CreateSubKey(RegistryRoot))
+				key.SetValue("SettingsPath", folder);
+			try {
+				DevExpress.SolriNex.Core.SolriNex.Options.ReloadAll();
+				ColorSettingGroup group = new ColorSettingGroup("Review");
+				group.Items.Add(new ColorSetting { Name = "Frame", DefaultColor = Color.Red });
+				DevExpress.SolriNex.Core.SolriNex.Color.Save(group);
+				using (OptionsPage page = new OptionsPage())
+				using (ColorSettingSwatch swatch = new ColorSettingSwatch { BindingGroup = "Review", BindingSetting = "Frame" }) {
+					page.Controls.Add(swatch);
+					swatch.EndInit();
+
+					page.OnPreparePage(null);
+					Assert.Equal(Color.Red, swatch.Color);
+					swatch.Color = Color.Blue;
+					page.OnCommitChanges(null);
+				}
+				ColorSettingGroup read = new ColorSettingGroup("Review");
+				ColorSetting frame = new ColorSetting { Name = "Frame", DefaultColor = Color.Red };
+				read.Items.Add(frame);
+				Assert.Equal(Color.Blue.ToArgb(), frame.Color.ToArgb());
+			}
+			finally {
+				Registry.CurrentUser.DeleteSubKeyTree(RegistryRoot, false);
+				if (Directory.Exists(folder))
+					Directory.Delete(folder, true);
 			}
 		}
 
