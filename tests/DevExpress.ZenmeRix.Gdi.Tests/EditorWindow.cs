@@ -12,7 +12,7 @@ namespace DevExpress.ZenmeRix.Gdi.Tests {
 	public class VsTextEditPane : Control { }
 
 	/// <summary>The host's part: an editor window of a document, with its view (IVsTextView) in cells of 8 x 16 pixels.</summary>
-	public sealed class EditorWindow : IVsTextView, IDisposable {
+	public sealed class EditorWindow : IVsTextView, IVsTextViewEx, IDisposable {
 		public const int ColumnWidth = 8, LineHeight = 16;
 		readonly Form _Form = new Form { ClientSize = new Size(400, 200) };
 		public readonly VsTextEditPane TextPane = new VsTextEditPane { Bounds = new Rectangle(0, 0, 380, 180) };
@@ -54,6 +54,27 @@ namespace DevExpress.ZenmeRix.Gdi.Tests {
 		}
 		public int SetScrollPosition(int iBar, int iFirstVisibleUnit) { if (iBar == 1) _TopLine = iFirstVisibleUnit; return 0; }
 		public int SendExplicitFocus() { TextPane.Focus(); return 0; }
+		/// <summary>Where the editor draws its smart tag now (client coordinates); none while empty.</summary>
+		public Rectangle SmartTag;
+		public int GetSmartTagRect(RECT[] rcSmartTag) {
+			if (SmartTag.IsEmpty)
+				return unchecked((int)0x80004005);
+			rcSmartTag[0] = new RECT { left = SmartTag.Left, top = SmartTag.Top, right = SmartTag.Right, bottom = SmartTag.Bottom };
+			return 0;
+		}
+		public int AppendViewOnlyMarkerTypes(uint iCountViewMarkerOnly, uint[] rgViewMarkerOnly) { throw new NotImplementedException(); }
+		public int GetClusterRange(int iLine, int iDisplayCol, out int picCharacter, out int piStartCol, out int piEndCol) { throw new NotImplementedException(); }
+		public int GetWindowFrame(out object ppFrame) { throw new NotImplementedException(); }
+		public int InvokeInsertionUI(IVsCompletionSet pCompSet, string bstrPrefixText, string bstrCompletionChar, out IVsInsertionUI pInsertionUI) { throw new NotImplementedException(); }
+		public int IsCompletorWindowActive() { throw new NotImplementedException(); }
+		public int IsExpansionUIActive() { throw new NotImplementedException(); }
+		public int IsReadOnly() { throw new NotImplementedException(); }
+		public int PersistOutliningState() { throw new NotImplementedException(); }
+		public int RemoveViewOnlyMarkerTypes(uint iCountViewMarkerOnly, uint[] rgViewMarkerOnly) { throw new NotImplementedException(); }
+		public int SetBackgroundColorIndex(int iBackgroundIndex) { throw new NotImplementedException(); }
+		public int SetHoverWaitTimer() { throw new NotImplementedException(); }
+		public int SetIgnoreMarkerTypes(int iCountMarkerTypes, uint[] rgIgnoreMarkerTypes) { throw new NotImplementedException(); }
+		public int UpdateSmartTagWindow(IVsSmartTagTipWindow pSmartTagWnd, uint dwFlags) { throw new NotImplementedException(); }
 
 		public int AddCommandFilter(IOleCommandTarget pNewCmdTarg, out IOleCommandTarget ppNextCmdTarg) { throw new NotImplementedException(); }
 		public int CenterColumns(int iLine, int iLeftCol, int iColCount) { throw new NotImplementedException(); }

@@ -137,5 +137,33 @@ namespace DevExpress.ZenmeRix.Gdi.Tests {
 				EventNexus.DecorateLanguageElement -= decorate;
 			}
 		}
+			class SmartTagListener : IVSSmartTagListener {
+			public readonly System.Collections.Generic.List<DevExpress.ZenmeRix.Platform.Drawing.Rect> Positions = new System.Collections.Generic.List<DevExpress.ZenmeRix.Platform.Drawing.Rect>();
+			public void VSSmartTagPositionChanged(DevExpress.ZenmeRix.Platform.Drawing.Rect rect) { Positions.Add(rect); }
+		}
+		static void Pump(int milliseconds) {
+			DateTime end = DateTime.Now.AddMilliseconds(milliseconds);
+			while (DateTime.Now < end) {
+				System.Windows.Forms.Application.DoEvents();
+				System.Threading.Thread.Sleep(20);
+			}
+		}
+		[Fact]
+		public void TheSmartTagMonitorTellsItsListenersWhereTheEditorsSmartTagMoved() {
+			using (AddIn addIn = new AddIn("A.cs", Code))
+			using (EditorWindow window = new EditorWindow(3)) {
+				GdiTextView view = (GdiTextView)SolriNexFacade.TextViews.CreateNewTextView(window);
+				SmartTagListener listener = new SmartTagListener();
+				window.SmartTag = new Rectangle(10, 20, 40, 10);
+				view.SmartTagMonitor.RegisterListener(listener);
+				Pump(1000);
+				window.SmartTag = Rectangle.Empty;
+				Pump(1000);
+				view.SmartTagMonitor.Stop();
+				Assert.Equal(2, listener.Positions.Count);
+				Assert.Equal(new DevExpress.ZenmeRix.Platform.Drawing.Rect(10, 20, 40, 10), listener.Positions[0]);
+				Assert.True(listener.Positions[1].IsEmpty);
+			}
+		}
 	}
 }

@@ -47,7 +47,7 @@ namespace DevExpress.ZenmeRix.Gdi.TextViews {
 		}
 		internal GdiTextViewPainter Painter { get { return _Painter; } }
 		/// <summary>Follows where the editor draws its smart tag, for overlays that keep off it.</summary>
-		internal GdiVSSmartTagMonitor SmartTagMonitor {
+		public VSSmartTagMonitor SmartTagMonitor {
 			get {
 				if (_SmartTagMonitor == null)
 					_SmartTagMonitor = new GdiVSSmartTagMonitor(this);
