@@ -53,10 +53,11 @@ namespace DevExpress.ZenmeRix.Threading {
 		/// <summary>The waiting tasks; read and change it under QueueLock.</summary>
 		protected internal List<BackgroundTaskBase> Queue { get { return _Queue; } }
 		public int Count { get { lock (_QueueLock) return _Queue.Count; } }
-		public void Enqueue(BackgroundTaskBase task) { Insert(_Queue.Count, task, false); }
+		public void Enqueue(BackgroundTaskBase task) { Insert(-1, task, false); }
 		public void EnqueueFirst(BackgroundTaskBase task) { Insert(0, task, false); }
 		/// <summary>Queues the task unless an equal one is waiting already.</summary>
 		public void EnqueueUnique(BackgroundTaskBase task) { Insert(-1, task, true); }
+		/// <summary>Puts the task at the index (at the end for -1), under the queue's lock.</summary>
 		void Insert(int index, BackgroundTaskBase task, bool unique) {
 			if (task == null) return;
 			lock (_QueueLock) {
