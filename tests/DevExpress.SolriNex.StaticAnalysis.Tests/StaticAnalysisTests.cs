@@ -146,6 +146,18 @@ namespace DevExpress.SolriNex.StaticAnalysis.Tests {
 				StandAloneDuplicateCodeOptions read = StandAloneDuplicateCodeOptions.LoadOptions();
 				Assert.Equal(DuplicateCodeAnalysisBlockLevel.Level1, read.AnalysisLevel);
 				Assert.True(read.ShowProjects);
+				// the IDE's form of the options, kept in an options page's storage
+				DuplicateCodeOptions ideOptions = read.ToDuplicateCodeOptions();
+				ideOptions.TimeSpan = 5;
+				string page = Path.Combine(settings.Folder, "DuplicateCode.xml");
+				using (DecoupledStorage storage = new DecoupledStorage(page))
+					ideOptions.Save(storage);
+				DuplicateCodeOptions loaded;
+				using (DecoupledStorage storage = new DecoupledStorage(page))
+					loaded = DuplicateCodeOptions.LoadFrom(storage);
+				Assert.Equal(DuplicateCodeAnalysisBlockLevel.Level1, loaded.AnalysisLevel);
+				Assert.True(loaded.ShowProjects);
+				Assert.Equal(5, loaded.TimeSpan);
 			}
 		}
 
