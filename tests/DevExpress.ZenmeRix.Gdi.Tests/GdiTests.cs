@@ -1,6 +1,7 @@
 using System;
 using System.Drawing;
 using System.IO;
+using System.Linq;
 using DevExpress.SolriNex.Core;
 using DevExpress.SolriNex.StructuralParser;
 using DevExpress.ZenmeRix.Gdi.TextViews;
@@ -137,7 +138,29 @@ namespace DevExpress.ZenmeRix.Gdi.Tests {
 				EventNexus.DecorateLanguageElement -= decorate;
 			}
 		}
-			class SmartTagListener : IVSSmartTagListener {
+			[Fact]
+		public void APlugInDecoratesTheRegionsOfTheFileAndNotItsOtherElements() {
+			System.Collections.Generic.List<string> decorated = new System.Collections.Generic.List<string>();
+			DecorateLanguageElementEventHandler decorate = delegate(object sender, DecorateLanguageElementEventArgs ea) {
+				decorated.Add(ea.LanguageElement.GetType().Name + " " + ea.LanguageElement.Name);
+			};
+			EventNexus.DecorateLanguageElement += decorate;
+			try {
+				using (AddIn addIn = new AddIn("A.cs", "class A {\n    #region Fields\n    int x;\n    #endregion\n}\n"))
+				using (EditorWindow window = new EditorWindow(5)) {
+					TextView view = SolriNexFacade.TextViews.CreateNewTextView(window);
+					Assert.NotNull(view.TextDocument.FileNode);
+					view.Activate();
+					// The language-element decorator walks the file's elements; the region decorator the file's regions.
+					Assert.Equal(1, decorated.Count(name => name == "RegionDirective Fields"));
+					Assert.Contains(decorated, name => name.StartsWith("Class "));
+				}
+			}
+			finally {
+				EventNexus.DecorateLanguageElement -= decorate;
+			}
+		}
+		class SmartTagListener : IVSSmartTagListener {
 			public readonly System.Collections.Generic.List<DevExpress.ZenmeRix.Platform.Drawing.Rect> Positions = new System.Collections.Generic.List<DevExpress.ZenmeRix.Platform.Drawing.Rect>();
 			public void VSSmartTagPositionChanged(DevExpress.ZenmeRix.Platform.Drawing.Rect rect) { Positions.Add(rect); }
 		}
