@@ -102,7 +102,17 @@ namespace DevExpress.SolriNex.StructuralParser {
 		/// <summary>True when this type is type or derives from it.</summary>
 		public bool Is(ITypeElement type) { return type != null && (type == this || FullName == type.FullName || DescendsFrom(type)); }
 		public bool Is(string fullTypeName) { return FullName == fullTypeName || DescendsFrom(fullTypeName); }
-		public bool Is(ISourceTreeResolver resolver, string fullTypeName) { return Is(fullTypeName); }
+		/// <summary>True when this type is the named one or derives from it, its ancestors found by the resolver given.</summary>
+		public bool Is(ISourceTreeResolver resolver, string fullTypeName) {
+			if (resolver == null)
+				return Is(fullTypeName);
+			if (FullName == fullTypeName)
+				return true;
+			foreach (ITypeElement type in GetBaseTypes(resolver))
+				if (type.Is(resolver, fullTypeName))
+					return true;
+			return false;
+		}
 		public ITypeReferenceExpression PrimaryAncestor { get { return PrimaryAncestorType; } }
 		public IEnumerable<LanguageElement> AllMembers {
 			get {
