@@ -13,6 +13,7 @@ namespace DevExpress.ZenmeRix.TextBuffers {
 		string FullName { get; }
 		int LineCount { get; }
 		int GetLineLength(int line);
+		string GetLine(int line);
 		string GetText(int startLine, int startOffset, int endLine, int endOffset);
 		string GetText(SourceRange range);
 		/// <summary>Replaces the range with the text; gives the range the text now takes.</summary>

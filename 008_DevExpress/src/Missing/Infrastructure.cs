@@ -91,6 +91,13 @@ namespace DevExpress.SolriNex.Core {
 				_SynchronizationService = null;
 			}
 		}
+		extension(IProjectElement project) {
+			/// <summary>The type or member of the project's files whose full name is the name (a project of source files).</summary>
+			public LanguageElement FindElementByFullName(string fullName) {
+				ProjectElement element = project as ProjectElement;
+				return element == null ? null : element.FindElementByFullName(fullName);
+			}
+		}
 		extension(ProjectElement project) {
 			/// <summary>The type or member of the project's files whose full name (Namespace.Type.Member) is the name.</summary>
 			public LanguageElement FindElementByFullName(string fullName) {

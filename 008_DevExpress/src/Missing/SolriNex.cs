@@ -47,6 +47,7 @@ namespace DevExpress.SolriNex.Core {
 		static readonly ProjectServices _Project = new ProjectServices();
 		static readonly CriteriaServices _Criteria = new CriteriaServices();
 		static readonly KeyServices _Key = new KeyServices();
+		static readonly CodeStyleSettingsServices _CodeStyle = new CodeStyleSettingsServices();
 		static readonly UndoMonitor _UndoMonitor = new UndoMonitor();
 		static readonly ToolWindowsServices _ToolWindows = new ToolWindowsServices();
 		static readonly EditPointServices _EditPoints = new EditPointServices();
@@ -115,6 +116,7 @@ namespace DevExpress.SolriNex.Core {
 		public static ProjectServices Project { get { return _Project; } }
 		public static CriteriaServices Criteria { get { return _Criteria; } }
 		public static KeyServices Key { get { return _Key; } }
+		public static CodeStyleSettingsServices CodeStyle { get { return _CodeStyle; } }
 		public static ToolWindowsServices ToolWindows { get { return _ToolWindows; } }
 		public static EditPointServices EditPoints { get { return _EditPoints; } }
 		public static GraphicsServices Graphics { get { return _Graphics; } }
@@ -286,6 +288,10 @@ namespace DevExpress.SolriNex.Core {
 		public void WriteTextFile(string fileName, string text) {
 			System.IO.File.WriteAllText(fileName, text);
 		}
+		/// <summary>Applies the changes of several files to their buffers in one undo step named by the description.</summary>
+		public FileSourceRangeCollection ApplyChanges(Replacement.FileChangeCollection changes, string description, bool withUndo) {
+			return Replacement.FileChangeExecutor.ApplyChanges(changes, description, withUndo);
+		}
 		/// <summary>Opens the file in the host (once) and makes it the active document.</summary>
 		public void Activate(string fileName) {
 			EnvDTE.DTE dte = SolriNex.ApplicationObject;
@@ -315,6 +321,41 @@ namespace DevExpress.SolriNex.Core {
 		}
 		public bool VersionAtLeast(VisualStudioVersion version) {
 			return Version >= version;
+		}
+		object _PrettyListing;
+		int _PrettyListingSuppressed;
+		/// <summary>Turns the Basic editor's pretty listing (Text Editor, Basic-Specific) off until RestoreVBPrettyListing; calls nest.</summary>
+		public void SuppressVBPrettyListing() {
+			if (_PrettyListingSuppressed++ > 0)
+				return;
+			EnvDTE.Property property = PrettyListing;
+			if (property == null)
+				return;
+			_PrettyListing = property.Value;
+			property.Value = false;
+		}
+		public void RestoreVBPrettyListing() {
+			if (_PrettyListingSuppressed == 0 || --_PrettyListingSuppressed > 0)
+				return;
+			EnvDTE.Property property = PrettyListing;
+			if (property != null && _PrettyListing != null)
+				property.Value = _PrettyListing;
+			_PrettyListing = null;
+		}
+		/// <summary>The host's pretty listing option; none when the host has no Basic editor options.</summary>
+		static EnvDTE.Property PrettyListing {
+			get {
+				EnvDTE.DTE dte = SolriNex.ApplicationObject;
+				if (dte == null)
+					return null;
+				try {
+					EnvDTE.Property property = dte.get_Properties("TextEditor", "Basic-Specific").Item("PrettyListing");
+					return property.Value == null ? null : property;
+				}
+				catch (ArgumentException) {
+					return null;
+				}
+			}
 		}
 		EnvironmentSettings _Environment;
 		/// <summary>The host's Environment option pages.</summary>
@@ -514,6 +555,17 @@ namespace DevExpress.SolriNex.Core {
 			_SolutionName = null;
 		}
 		/// <summary>Parses the active document again when its text is not the one last parsed.</summary>
+		/// <summary>Parses the open documents again from their text.</summary>
+		public void DoParse() {
+			EnvDTE.DTE dte = SolriNex.ApplicationObject;
+			if (dte == null)
+				return;
+			foreach (EnvDTE.Document document in dte.Documents) {
+				TextDocument textDocument = SolriNex.Documents.Get(document) as TextDocument;
+				if (textDocument != null)
+					textDocument.FileNode.ToString();
+			}
+		}
 		public void ParseIfTextChanged() {
 			TextDocument document = SolriNex.Documents.ActiveTextDocument;
 			if (document != null)
@@ -564,6 +616,23 @@ namespace DevExpress.SolriNex.Core {
 		public bool IsXAML { get { return string.Equals(Active, "XAML", StringComparison.OrdinalIgnoreCase); } }
 		public bool IsComment(CaretLocation location) {
 			return location == CaretLocation.InSingleLineComment || location == CaretLocation.InDocComment || location == CaretLocation.InEmbeddedComment1 || location == CaretLocation.InEmbeddedComment2;
+		}
+		/// <summary>The keyword of a visibility in the language ("CSharp", "Basic"); false when it has none.</summary>
+		public bool GetVisibility(MemberVisibility visibility, string language, out string name) {
+			bool basic = string.Equals(language, "Basic", StringComparison.OrdinalIgnoreCase);
+			switch (visibility) {
+				case MemberVisibility.Public: name = basic ? "Public" : "public"; return true;
+				case MemberVisibility.Private: name = basic ? "Private" : "private"; return true;
+				case MemberVisibility.Protected: name = basic ? "Protected" : "protected"; return true;
+				case MemberVisibility.Internal: name = basic ? "Friend" : "internal"; return true;
+				case MemberVisibility.ProtectedInternal: name = basic ? "Protected Friend" : "protected internal"; return true;
+				default: name = string.Empty; return false;
+			}
+		}
+		/// <summary>C# and Basic write a visibility on each declaration; no language here groups declarations in visibility sections.</summary>
+		public bool SupportsVisibilitySections { get { return false; } }
+		public void ChangeElementSectionVisibility(AccessSpecifiedElement element, MemberVisibility visibility) {
+			throw new NotSupportedException("The language has no visibility sections.");
 		}
 		public bool IsString(CaretLocation location) {
 			return location == CaretLocation.InStringQuotes || location == CaretLocation.InCharQuotes;
@@ -900,4 +969,16 @@ namespace DevExpress.SolriNex.Common {
 	/// <summary>What the loader answers to a demand.</summary>
 	[Flags]
 	public enum DemandResult { Loaded = 0, Fail = 1, Failed = Fail, DLM = 2 }
+}
+
+namespace DevExpress.SolriNex.Core {
+	/// <summary>The code style options the core reads: the code style engine's, when a plug-in registered one.</summary>
+	public class CodeStyleSettingsServices {
+		public bool SuppressDefaultAccessModifiers {
+			get {
+				DevExpress.ZenmeRix.CodeStyle.ICodeStyleServices engine = CodeStyleServices.Engine;
+				return engine != null && engine.SuppressDefaultAccessModifiers;
+			}
+		}
+	}
 }
