@@ -78,6 +78,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 			if (del != null) {
 				DelegateDefinition result = Place(new DelegateDefinition(del.Identifier.Text), del);
 				SetModifiers(result, del.Modifiers, del.AttributeLists);
+				SetTopLevelVisibility(result, del);
 				result.SetNameRange(RangeOf(del.Identifier));
 				result.MemberTypeReference = BuildType(del.ReturnType);
 				foreach (ParameterSyntax parameter in del.ParameterList.Parameters)
@@ -209,6 +210,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 			Place(result, type);
 			result.SetNameRange(RangeOf(type.Identifier));
 			SetModifiers(result, type.Modifiers, type.AttributeLists);
+			SetTopLevelVisibility(result, type);
 			if (type.BaseList != null) {
 				bool first = true;
 				foreach (BaseTypeSyntax baseType in type.BaseList.Types) {
@@ -251,6 +253,11 @@ namespace DevExpress.SolriNex.StructuralParser {
 			return simple.Length > 1 && simple[0] == 'I' && char.IsUpper(simple[1]);
 		}
 
+		/// <summary>A type outside any type has no private: written without a modifier, it is internal.</summary>
+		static void SetTopLevelVisibility(AccessSpecifiedElement element, MemberDeclarationSyntax declaration) {
+			if (!(declaration.Parent is BaseTypeDeclarationSyntax) && !declaration.Modifiers.Any(m => m.IsKind(SyntaxKind.PrivateKeyword)) && element.Visibility == MemberVisibility.Private)
+				element.Visibility = MemberVisibility.Internal;
+		}
 		void SetModifiers(AccessSpecifiedElement element, SyntaxTokenList modifiers, SyntaxList<AttributeListSyntax> attributes) {
 			bool isPublic = false, isProtected = false, isInternal = false, isPrivate = false;
 			foreach (SyntaxToken modifier in modifiers) {
@@ -362,7 +369,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 			result.SetNameRange(RangeOf(variable.Identifier));
 			result.IsConst = isConst;
 			result.IsImplicitlyTyped = type.IsVar;
-			result.Visibility = MemberVisibility.Local;
+			// a local is private to its block
+			result.Visibility = MemberVisibility.Private;
 			if (!type.IsVar)
 				result.MemberTypeReference = BuildType(type);
 			if (variable.Initializer != null)
