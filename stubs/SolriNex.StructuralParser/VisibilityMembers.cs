@@ -41,10 +41,10 @@ namespace DevExpress.SolriNex.StructuralParser {
 					return basic && !(element is BaseVariable) ? MemberVisibility.Public : MemberVisibility.Private;
 				return MemberVisibility.Internal;
 			}
-			/// <summary>Interface and enumeration members, destructors and static constructors keep their visibility.</summary>
+			/// <summary>Interface and enumeration members, destructors, static constructors, locals and parameters keep their visibility.</summary>
 			public bool VisibilityIsFixed {
 				get {
-					if (element.Parent is Interface || element.Parent is Enumeration)
+					if (element.Parent is Interface || element.Parent is Enumeration || element is ILocalDeclaration && !(element.Parent is TypeDeclaration))
 						return true;
 					Method method = element as Method;
 					return method != null && (method.IsDestructor || method.IsConstructor && method.IsStatic);
