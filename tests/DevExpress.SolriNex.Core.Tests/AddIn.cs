@@ -20,6 +20,7 @@ namespace DevExpress.SolriNex.Core.Tests {
 			Add(new GreetingStringProvider(_Components) { ProviderName = "Greeting" });
 			Add(new TypesDynamicListProvider(_Components) { ProviderName = "Types" });
 			Add(new TodoIssueProvider(_Components) { ProviderName = "Todo" });
+			Add(new DeadCodeIssueProvider(_Components) { ProviderName = "Dead Code" });
 			Add(new ModeStateProvider(_Components) { ProviderName = "Insert" });
 			Add(new ModeStateProvider(_Components) { ProviderName = "Overwrite" });
 			Add(new UpperCaseRefactoring(_Components) { ProviderName = "Upper Case" });

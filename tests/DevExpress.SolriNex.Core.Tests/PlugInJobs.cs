@@ -198,3 +198,16 @@ namespace DevExpress.SolriNex.Core.Tests {
 		}
 	}
 }
+
+namespace DevExpress.SolriNex.Core.Tests {
+	/// <summary>Reports dead code: unused locals, parameters and private fields, and unused private members.</summary>
+	public class DeadCodeIssueProvider : CodeIssueProvider {
+		public DeadCodeIssueProvider(IContainer container) {
+			container.Add(this);
+			CheckCodeIssues += delegate(object sender, CheckCodeIssuesEventArgs ea) {
+				new UnusedLocalIssueSearcher().CheckCodeIssues(ea);
+				new UnusedPrivateMethodIssueSearcher().CheckCodeIssues(ea);
+			};
+		}
+	}
+}

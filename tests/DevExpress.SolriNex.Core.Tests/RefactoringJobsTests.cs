@@ -35,5 +35,24 @@ namespace DevExpress.SolriNex.Core.Tests {
 				Assert.Equal("Change Visibility to private", buffer.UndoManager.GetUndoActions(1)[0].Description);
 			}
 		}
+	
+		[Fact]
+		public void DeadCodeIsFoundInRealSource() {
+			const string Calc = "class Calc {\n\tint _unused;\n\tint _used;\n\tpublic int Add(int a, int b) {\n\t\tint temp = 0;\n\t\tforeach (int i in new int[0]) { }\n\t\treturn a + _used + Twice(b, 1);\n\t}\n\tint Twice(int x, int y) { return x * 2; }\n\tvoid Never() { Never(); }\n\tpublic override string ToString() { return Format(); }\n\tstring Format() { return \"Calc\"; }\n}\n";
+			using (AddIn addIn = new AddIn("Demo.csproj", Project, "Calc.cs", Calc)) {
+				CodeIssueProvider provider = (CodeIssueProvider)Assert.Single(Facade.PlugInExtensions.Find("CodeIssue", "Dead Code"));
+				SourceFile file = Facade.Source.ActiveSolution.FindSourceFile(addIn.PathOf("Calc.cs"));
+				Facade.Source.ActiveSolution.CompleteElementIfNeeded(file);
+				CheckCodeIssuesEventArgs ea = new CheckCodeIssuesEventArgs(provider, file);
+
+				provider.RaiseCheckCodeIssues(ea);
+
+				string[] lines = Calc.Split('\n');
+				List<string> found = ea.Issues.ConvertAll(delegate(CodeIssue issue) {
+					return issue.Type + " " + issue.Message + ": " + lines[issue.Range.Start.Line - 1].Substring(issue.Range.Start.Offset - 1, issue.Range.End.Offset - issue.Range.Start.Offset);
+				});
+				Assert.Equal(new string[] { "DeadCode Unused declaration: _unused", "DeadCode Unused declaration: temp", "DeadCode Unused parameter: y", "DeadCode Unused member: Never" }, found.ToArray());
+			}
+		}
 	}
 }

@@ -44,6 +44,15 @@ namespace DevExpress.SolriNex.Core {
 	/// <summary>A searcher that a code-issue provider runs over a scope; it adds the issues it finds to the event's arguments.</summary>
 	public abstract class BaseCodeIssueSearcher {
 		public abstract void CheckCodeIssues(CheckCodeIssuesEventArgs ea);
+		/// <summary>A member declared [DllImport]: its signature is the native function's.</summary>
+		protected bool HasDllImportAttribute(DevExpress.SolriNex.StructuralParser.IMemberElement member) {
+			if (member == null || member.Attributes == null)
+				return false;
+			foreach (DevExpress.SolriNex.StructuralParser.IElement attribute in member.Attributes)
+				if (attribute.Name == "DllImport" || attribute.Name == "DllImportAttribute" || attribute.Name.EndsWith(".DllImport", StringComparison.Ordinal) || attribute.Name.EndsWith(".DllImportAttribute", StringComparison.Ordinal))
+					return true;
+			return false;
+		}
 	}
 	/// <summary>Where the smart tags look: the view, the caret and the selection, as last updated.</summary>
 	public class SmartTagContext {
