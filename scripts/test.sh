@@ -10,6 +10,8 @@ fi
 . scripts/services.sh
 packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')
 runner="$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
+# A home of the run's own: Mono keeps the user's registry under $HOME/.mono, which the add-in's tests write.
+export HOME=$(mktemp -d)
 passed=0; failed=0
 for proj in tests/*/*.csproj tests/*/*.vbproj; do
   [ -f "$proj" ] || continue
