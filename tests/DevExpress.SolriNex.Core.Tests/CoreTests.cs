@@ -177,5 +177,23 @@ namespace DevExpress.SolriNex.Core.Tests {
 				Assert.False(provider.CheckCanExecute(addIn.Folder));
 			}
 		}
+	
+		[Fact]
+		public void AnExtensionKnownByItsProxyTakesItsPlaceWhenItRegistersAndKeepsItsProperties() {
+			using (AddIn addIn = new AddIn("A.cs", ClassA)) {
+				PropertyStore properties = new PropertyStore();
+				properties.Add("Kind", "greeting");
+				Facade.PlugInExtensions.RegisterProxy("Late", "String", "Late", string.Empty, properties);
+
+				GreetingStringProvider late = new GreetingStringProvider(new System.ComponentModel.Container()) { ProviderName = "Late" };
+				((System.ComponentModel.ISupportInitialize)late).BeginInit();
+				((System.ComponentModel.ISupportInitialize)late).EndInit();
+
+				Assert.Contains(late, Facade.PlugInExtensions["String"]);
+				Assert.Same(late, Facade.PlugInExtensions.Find("String", new PropertyValue("Kind", "greet"), true));
+				Assert.Equal(new PlugInExtension[] { late }, Facade.PlugInExtensions.Find("String", "Late", "CSharp"));
+				Assert.Equal("Hello, you", Facade.Strings.Expand("«?Late(you)»"));
+			}
+		}
 	}
 }
