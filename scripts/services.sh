@@ -42,6 +42,17 @@ if ! (exec 3<>"/dev/tcp/127.0.0.1/$gsis_port") 2>/dev/null; then
   for _ in $(seq 1 30); do (exec 3<>"/dev/tcp/127.0.0.1/$gsis_port") 2>/dev/null && break; sleep 0.5; done
 fi
 
+# --- myDATA stand-in (stubs/MyData): AADE's myDATA REST service on 127.0.0.1 (users in stubs/MyData/Users.xml, what it
+# is sent kept in /tmp/mydata-stand-in); 001's settings myDATAUrl and myDATAUrlTest are pointed at MYDATA_URL and MYDATA_TEST_URL.
+mydata_port=${MYDATA_PORT:-8097}
+export MYDATA_URL="http://127.0.0.1:$mydata_port/myDATA/" MYDATA_TEST_URL="http://127.0.0.1:$mydata_port/"
+if ! (exec 3<>"/dev/tcp/127.0.0.1/$mydata_port") 2>/dev/null; then
+  mydata_dll=stubs/MyData/bin/Debug/net10.0/MyData.dll
+  [ -f "$mydata_dll" ] || dotnet build stubs/MyData/MyData.csproj -nologo -nr:false -v q -clp:ErrorsOnly
+  nohup dotnet "$mydata_dll" --port "$mydata_port" >/tmp/mydata-stand-in.log 2>&1 &
+  for _ in $(seq 1 30); do (exec 3<>"/dev/tcp/127.0.0.1/$mydata_port") 2>/dev/null && break; sleep 0.5; done
+fi
+
 # --- 006's mail, update and publishing hosts on 127.0.0.1, from Debian packages: an SMTP sink on port 587 (the port
 # 006's e_mail sends to; python3-aiosmtpd) that keeps each message in a Maildir, and the update site: one folder
 # served by python3's http.server (downloads) and by python3-pyftpdlib (publishing, with the user and password the

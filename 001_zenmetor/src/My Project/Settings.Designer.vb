@@ -52,6 +52,24 @@ Namespace My
                 Return CType(Me("Evteno2ConnectionString"),String)
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://mydatapi.aade.gr/myDATA/")>  _
+        Public ReadOnly Property myDATAUrl() As String
+            Get
+                Return CType(Me("myDATAUrl"),String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://mydataapidev.aade.gr/")>  _
+        Public ReadOnly Property myDATAUrlTest() As String
+            Get
+                Return CType(Me("myDATAUrlTest"),String)
+            End Get
+        End Property
     End Class
 
     <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _

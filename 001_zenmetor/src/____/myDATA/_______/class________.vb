@@ -85,9 +85,9 @@ Public Class Σύνδεση
     ReadOnly Property urlPOST_SendInvoices As String
         Get
             If _POSTTest Then
-                Return "https://mydataapidev.aade.gr/SendInvoices?"
+                Return My.Settings.myDATAUrlTest & "SendInvoices?"
             Else
-                Return "https://mydatapi.aade.gr/myDATA/SendInvoices?"
+                Return My.Settings.myDATAUrl & "SendInvoices?"
             End If
         End Get
     End Property
@@ -95,9 +95,9 @@ Public Class Σύνδεση
     Default ReadOnly Property urlPOST_CancelInvoice(mark As String) As String
         Get
             If _POSTTest Then
-                Return "https://mydataapidev.aade.gr/CancelInvoice?mark=" & mark
+                Return My.Settings.myDATAUrlTest & "CancelInvoice?mark=" & mark
             Else
-                Return "https://mydatapi.aade.gr/myDATA/CancelInvoice?mark=" & mark
+                Return My.Settings.myDATAUrl & "CancelInvoice?mark=" & mark
             End If
         End Get
     End Property
@@ -106,9 +106,9 @@ Public Class Σύνδεση
     ReadOnly Property urlGET_RequestDocs(αποΜΑΡΚκαιΜετα As String) As String
         Get
             If _GETTest Then
-                Return "https://mydataapidev.aade.gr/RequestDocs?mark=" & αποΜΑΡΚκαιΜετα
+                Return My.Settings.myDATAUrlTest & "RequestDocs?mark=" & αποΜΑΡΚκαιΜετα
             Else
-                Return "https://mydatapi.aade.gr/myDATA/RequestDocs?mark=" & αποΜΑΡΚκαιΜετα
+                Return My.Settings.myDATAUrl & "RequestDocs?mark=" & αποΜΑΡΚκαιΜετα
 
             End If
         End Get
@@ -117,9 +117,9 @@ Public Class Σύνδεση
     ReadOnly Property urlGET_RequestTransmittedDocs(αποΜΑΡΚκαιΜετα As String) As String
         Get
             If _GETTest Then
-                Return "https://mydataapidev.aade.gr/RequestTransmittedDocs?mark=" & αποΜΑΡΚκαιΜετα
+                Return My.Settings.myDATAUrlTest & "RequestTransmittedDocs?mark=" & αποΜΑΡΚκαιΜετα
             Else
-                Return "https://mydatapi.aade.gr/myDATA/RequestTransmittedDocs?mark=" & αποΜΑΡΚκαιΜετα
+                Return My.Settings.myDATAUrl & "RequestTransmittedDocs?mark=" & αποΜΑΡΚκαιΜετα
 
             End If
         End Get
