@@ -35,7 +35,7 @@ namespace VisualStudio {
 		static readonly ComponentModel _ComponentModel = new ComponentModel(_Extensions);
 		/// <summary>The shell's global search lives as long as its process (it outlives a package's manager).</summary>
 		static readonly GlobalSearch _GlobalSearch = new GlobalSearch();
-		IVsPackage _Package;
+		readonly System.Collections.Generic.List<IVsPackage> _Packages = new System.Collections.Generic.List<IVsPackage>();
 
 		public VisualStudioHost(string solutionFolder) : this(solutionFolder, DefaultVersion) {
 		}
@@ -82,19 +82,21 @@ namespace VisualStudio {
 		public MonitorSelection MonitorSelection { get { return _MonitorSelection; } }
 		public Toolbox Toolbox { get { return _Toolbox; } }
 		public Automation.Dte DTE { get { return _DTE; } }
-		public IVsPackage Package { get { return _Package; } }
+		/// <summary>The package created last.</summary>
+		public IVsPackage Package { get { return _Packages.Count == 0 ? null : _Packages[_Packages.Count - 1]; } }
 
 		/// <summary>
 		/// Creates the package class of the assembly that carries the package's GUID, as the shell does from
-		/// the package's registration, and sites it.
+		/// the package's registration, and sites it. The shell keeps each package it creates.
 		/// </summary>
 		public int CreatePackage(string assemblyPath, Guid packageGuid) {
 			Assembly assembly = Assembly.LoadFrom(assemblyPath);
 			foreach (Type type in assembly.GetExportedTypes()) {
 				if (type.GUID != packageGuid || !typeof(IVsPackage).IsAssignableFrom(type))
 					continue;
-				_Package = (IVsPackage)Activator.CreateInstance(type);
-				return _Package.SetSite(_Services);
+				IVsPackage package = (IVsPackage)Activator.CreateInstance(type);
+				_Packages.Add(package);
+				return package.SetSite(_Services);
 			}
 			throw new TypeLoadException(string.Format("No package {0:B} in {1}", packageGuid, assemblyPath));
 		}
@@ -128,7 +130,7 @@ namespace VisualStudio {
 					for (int i = 0; i < VariantSize; i++)
 						Marshal.WriteByte(pvaOut, i, 0);
 				}
-				int hr = ((IOleCommandTarget)_Package).Exec(ref commandGroup, commandId, 0, pvaIn, pvaOut);
+				int hr = ((IOleCommandTarget)Package).Exec(ref commandGroup, commandId, 0, pvaIn, pvaOut);
 				if (readOutput)
 					output = Marshal.GetObjectForNativeVariant(pvaOut);
 				_UIThread.DoEvents();
@@ -146,17 +148,30 @@ namespace VisualStudio {
 		/// </summary>
 		public int QueryStatus(Guid commandGroup, uint commandId, out uint commandFlags) {
 			OLECMD[] commands = new OLECMD[] { new OLECMD { cmdID = commandId } };
-			int hr = ((IOleCommandTarget)_Package).QueryStatus(ref commandGroup, 1, commands, IntPtr.Zero);
+			int hr = ((IOleCommandTarget)Package).QueryStatus(ref commandGroup, 1, commands, IntPtr.Zero);
 			commandFlags = commands[0].cmdf;
 			return hr;
 		}
+		/// <summary>Each package puts its defaults (its toolbox items) back; the first failure, else S_OK.</summary>
 		public int ResetDefaults() {
-			return _Package.ResetDefaults(0);
+			int result = 0;
+			foreach (IVsPackage package in _Packages) {
+				int hr = package.ResetDefaults(0);
+				if (result == 0)
+					result = hr;
+			}
+			return result;
 		}
+		/// <summary>Closes the packages, the last created first; the first failure, else S_OK.</summary>
 		public int Close() {
-			int hr = _Package.Close();
+			int result = 0;
+			for (int i = _Packages.Count - 1; i >= 0; i--) {
+				int hr = _Packages[i].Close();
+				if (result == 0)
+					result = hr;
+			}
 			_UIThread.DoEvents();
-			return hr;
+			return result;
 		}
 	}
 }

@@ -1,6 +1,9 @@
 using System;
 using System.Drawing;
+using System.Drawing.Design;
 using System.IO;
+using System.Linq;
+using DevExpress.SolriNex.Core;
 using DevExpress.SolriNex.Shell;
 using DevExpress.SolriNex.StructuralParser;
 using DevExpress.SolriNex.TextMarkers;
@@ -8,6 +11,7 @@ using Microsoft.VisualStudio.Shell.Interop;
 using Microsoft.VisualStudio.TextManager.Interop;
 using VisualStudio;
 using Xunit;
+using Facade = DevExpress.SolriNex.Core.SolriNex;
 
 namespace DevExpress.SolriNex.Library.Tests {
 	public class LibraryTests {
@@ -85,6 +89,33 @@ namespace DevExpress.SolriNex.Library.Tests {
 			IVsPackageDefinedTextMarkerType none;
 			Assert.Equal(E_INVALIDARG, provider.GetTextMarkerType(ref unknown, out none));
 			Assert.Null(none);
+		}
+
+		[Fact]
+		public void ResetDefaultsPutsTheNavigationProviderInTheToolbox() {
+			using (AddIn addIn = new AddIn("Orders.cs", "class Orders { }\n")) {
+				Assert.Equal(S_OK, addIn.Host.CreatePackage(typeof(Package).Assembly.Location, PackageGuid));
+
+				Assert.Equal(S_OK, addIn.Host.ResetDefaults());
+				Assert.Equal(new[] { "DevExpress.SolriNex.Library.NavigationProvider" }, addIn.Host.Toolbox.GetToolboxItems("ZenmeRix: Extensions & Providers").Cast<ToolboxItem>().Select(item => item.TypeName));
+			}
+		}
+
+		[Fact]
+		public void ANavigationProvidersMenuItemForTheCaretsReferenceGoesToItsDeclaration() {
+			using (AddIn addIn = new AddIn("Orders.cs", "class Orders {\n\tint Sum(int a, int b) { return a + b; }\n\tint Total() { return Sum(1, 2); }\n}\n")) {
+				TextView view = Facade.Documents.ActiveTextView;
+				view.Caret.MoveTo(new SourcePoint(3, 25));
+
+				Facade.SmartTags.ShowSmartTag();
+
+				ISmartTagItem item = Assert.Single(NavigationPlugIn.SmartTags.Items);
+				Assert.Equal("Sum", item.Caption);
+				NavigationPlugIn.SmartTags.Click(item);
+				Assert.Equal(new SourcePoint(2, 6), view.Caret.SourcePoint);
+				Assert.Same(Facade.Navigation.Get("Declaration"), Facade.Navigation.LastExecutedProvider);
+				Assert.Same(item, Facade.Navigation.Get("Declaration").GetSelectedSubMenuItem());
+			}
 		}
 
 		[Fact]

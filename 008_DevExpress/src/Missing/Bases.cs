@@ -5,12 +5,12 @@ using System.Collections.Generic;
 using System.ComponentModel;
 
 namespace DevExpress.SolriNex.Core {
-	public abstract class ContentProvider : ProviderBase {
+	public abstract partial class ContentProvider : ProviderBase {
 		protected ContentProvider(IContainer container) : base(container) { }
 		protected ContentProvider() { }
 		/// <summary>Plug-ins handle CheckAvailability to tell whether the provider applies where the caret is.</summary>
 		public event EventHandler<CheckContentAvailabilityEventArgs> CheckAvailability;
-		public event EventHandler Apply;
+		public event ApplyContentEventHandler Apply;
 		public override bool IsLanguageSupported(string languageID) {
 			return true;
 		}
@@ -28,10 +28,10 @@ namespace DevExpress.SolriNex.Core {
 				return ea.Available;
 			}
 		}
-		/// <summary>Runs the provider; it reports itself as the last executed one.</summary>
+		/// <summary>Runs the provider: its Apply handlers get the menu item selected in it.</summary>
 		public virtual void Execute() {
 			if (Apply != null)
-				Apply(this, EventArgs.Empty);
+				Apply(this, GetApplyEventArgs());
 		}
 		public int CompareTo(object obj) {
 			ContentProvider other = obj as ContentProvider;

@@ -52,11 +52,23 @@ namespace DevExpress.SolriNex.Core {
 	public interface IVSSmartTagListener {
 		void VSSmartTagPositionChanged(DevExpress.ZenmeRix.Platform.Drawing.Rect rect);
 	}
-	/// <summary>An item of a smart tag's menu: it may hold sub-items, found by name.</summary>
+	/// <summary>An item of a smart tag's menu: it may hold sub-items, found by name; the menu selects, runs and previews it.</summary>
 	public interface ISmartTagItem {
 		string Name { get; }
+		string Caption { get; }
+		string HintCaption { get; }
+		string HintText { get; }
+		bool HasSubMenuItems { get; }
+		SmartTagItemType ItemType { get; }
 		SmartTagProviderBase Provider { get; set; }
+		string GetContextString();
+		ISmartTagItem[] GetSubMenuItems();
 		ISmartTagItem GetSubMenuItem(string name);
+		void SelectMenuItem(ISmartTagItem item);
+		void Execute();
+		void ShowPreview(System.Drawing.Rectangle rectangle);
+		void ShowPreview(System.Drawing.Rectangle rectangle, out System.Drawing.Rectangle[] rectangles, out HintSurface legend);
+		void HidePreview(System.Drawing.Rectangle rectangle);
 	}
 	public interface ISmartTagManager {
 	}

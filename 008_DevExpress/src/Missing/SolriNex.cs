@@ -614,6 +614,12 @@ namespace DevExpress.SolriNex.Core {
 		public bool IsCSharp { get { return string.Equals(Active, "CSharp", StringComparison.OrdinalIgnoreCase); } }
 		public bool IsBasic { get { return string.Equals(Active, "Basic", StringComparison.OrdinalIgnoreCase); } }
 		public bool IsXAML { get { return string.Equals(Active, "XAML", StringComparison.OrdinalIgnoreCase); } }
+		/// <summary>The file extensions of the active language, separated by ';'.</summary>
+		public string SupportedFileExtensions { get { return ParserServices.LanguageService.GetSupportedFileExtensions(Active); } }
+		/// <summary>The element's code in the active language.</summary>
+		public string GenerateElement(LanguageElement element) {
+			return ParserServices.LanguageService.GenerateElement(element, Active);
+		}
 		public bool IsComment(CaretLocation location) {
 			return location == CaretLocation.InSingleLineComment || location == CaretLocation.InDocComment || location == CaretLocation.InEmbeddedComment1 || location == CaretLocation.InEmbeddedComment2;
 		}

@@ -25,7 +25,7 @@ namespace DevExpress.SolriNex.Library
             LanguageElement generatedPreviewElement = element.ToLanguageElement();
             // Falls back to building a language element when the element has none of its own.
             if (generatedPreviewElement == null)
-                generatedPreviewElement = ElementConverter.Build(element);
+                generatedPreviewElement = LanguageElementConverter.ConvertElement(element);
             string content = SolriNex.Language.GenerateElement(generatedPreviewElement);
             string tempPath = Path.GetTempPath();
             // Only the first entry of the semicolon-separated extension list is used, e.g.
