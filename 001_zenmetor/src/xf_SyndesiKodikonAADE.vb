@@ -26,6 +26,7 @@ Public Class xf_ΣύνδεσηΚωδικώνΑΑΔΕ
         _γέμισε = γέμισε : _αποθήκευσε = αποθήκευσε
         Text = τίτλος
         ClientSize = New Size(760, 480)
+        GridControl1.Name = "GridControl1" : GridView1.Name = "GridView1" : αποθηκευσηSimpleButton.Name = "αποθηκευσηSimpleButton"
         GridControl1.Dock = DockStyle.Fill
         GridControl1.MainView = GridView1
         GridControl1.ViewCollection.Add(GridView1)

@@ -19,7 +19,7 @@ Partial Class xf_συνδυασμοιΛογιστικωνΟμαδων
     Inherits DevExpress.XtraEditors.XtraForm
 
 #Region "Private Sub xf_συνδυασμοιΛογιστικωνΟμαδων_Load(sender As System.Object, e As System.EventArgs)"
-    Private Sub xf_συνδυασμοιΛογιστικωνΟμαδων_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub xf_συνδυασμοιΛογιστικωνΟμαδων_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' Tab headers are hidden, so the page changes only in code. A double-click opens the
         ' detail page and SimpleButton1 returns to the grid.
         XtraTabControl1.ShowTabHeader = DevExpress.Utils.DefaultBoolean.False

@@ -68,6 +68,11 @@ Public MustInherit Class ΤοΠρόγραμμα
                                      End Sub))
     End Sub
 
+    ''' <summary>The user clicks a button of a window (a question it asks is answered with Απάντησε).</summary>
+    Protected Sub Πάτα(φόρμα As Form, όνομα As String)
+        φόρμα.BeginInvoke(New Action(Sub() Στοιχείο(Of Control)(φόρμα, όνομα).GetType().GetMethod("PerformClick").Invoke(Στοιχείο(Of Control)(φόρμα, όνομα), Nothing)))
+    End Sub
+
     ''' <summary>An open window of the program, by type, once it shows.</summary>
     Protected Function Παράθυρο(τύπος As Type, Optional δευτερόλεπτα As Integer = 60) As Form
         Return Περίμενε(Function() Στο(Function() Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) τύπος.IsInstanceOfType(f) AndAlso f.Visible)), δευτερόλεπτα)
@@ -85,7 +90,9 @@ Public MustInherit Class ΤοΠρόγραμμα
         Return Περίμενε(Function() Στο(Function()
                                            For Each φόρμα As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                                If φόρμα.Modal AndAlso φόρμα.GetType().Name.Contains("MessageBox") Then
-                                                   Dim κείμενο = String.Join(" ", φόρμα.Controls.Cast(Of Control)().Select(Function(c) c.Text)) & " " & φόρμα.Text
+                                                   ' Mono's message box paints its text, which it keeps in a field.
+                                                   Dim πεδίο = φόρμα.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                                   Dim κείμενο = φόρμα.Text & ": " & If(πεδίο Is Nothing, "", CStr(πεδίο.GetValue(φόρμα)))
                                                    φόρμα.DialogResult = απάντηση
                                                    Return κείμενο
                                                End If
