@@ -171,6 +171,7 @@ namespace VisualStudio {
 					result = hr;
 			}
 			_UIThread.DoEvents();
+			_DTE.HostMainWindow.Close();
 			return result;
 		}
 	}

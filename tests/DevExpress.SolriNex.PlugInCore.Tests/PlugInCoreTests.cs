@@ -166,5 +166,36 @@ namespace DevExpress.SolriNex.PlugInCore.Tests {
 				Assert.False(panel.Visible);
 			}
 		}
+
+		[Fact]
+		public void ASuspendedReviewResumesAtItsRangeMovedByTheEditsMeanwhile() {
+			using (AddIn addIn = new AddIn("class Orders {\n\tint Total() { return Sum(1, 2); }\n}\n"))
+			using (TextChangeSelectorUI ui = new TextChangeSelectorUI()) {
+				TextView view = Facade.Documents.ActiveTextView;
+				ui.Suspended += delegate { ui.Suspend(); };
+				ui.Resumed += delegate { ui.Resume(); };
+				ui.UpdateUI(view, 1, 3, new SourceRange(2, 23, 2, 32), "Add(1, 2)", false);
+				TextChangvalteVelPanel panel = Application.OpenForms.OfType<TextChangvalteVelPanel>().Single(p => p.Visible);
+
+				panel.PerformClick(ControlButton.Suspend);
+
+				Assert.False(panel.Visible);
+				Assert.DoesNotContain(view.Adornments, a => a is StrikeThrough);
+				// the resume dialog stands at the top right of the host's main window
+				Form mainWindow = (Form)Control.FromHandle(Facade.IDE.Handle);
+				Assert.Same(addIn.Host.DTE.HostMainWindow.Form, mainWindow);
+				ResumeDialog dialog = Application.OpenForms.OfType<ResumeDialog>().Single(d => d.Visible);
+				Assert.Equal(new Point(mainWindow.Bounds.Right - 10 - dialog.Width, mainWindow.Bounds.Top + 30), dialog.Location);
+
+				// the user edits inside the replaced text meanwhile: its end moves, its start stays
+				Facade.TextBuffers.Active.SetText(new SourceRange(2, 28, 2, 28), "0");
+				dialog.OnResumed();
+
+				Assert.Equal(new SourceRange(2, 23, 2, 33), ui.Range);
+				Assert.Contains(view.Adornments, a => a is StrikeThrough && ((StrikeThrough)a).Range == ui.Range);
+				Assert.True(dialog.IsDisposed || !dialog.Visible);
+				ui.HideUI();
+			}
+		}
 	}
 }

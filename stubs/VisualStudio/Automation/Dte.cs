@@ -33,6 +33,7 @@ namespace VisualStudio.Automation {
 		public string FullName { get { return typeof(Dte).Assembly.Location; } }
 		public string FileName { get { return Path.GetFileName(FullName); } }
 		public Window MainWindow { get { return _MainWindow; } }
+		public MainWindow HostMainWindow { get { return _MainWindow; } }
 		public Solution Solution { get { return _Solution; } }
 		public Documents Documents { get { return _Documents; } }
 		public Document ActiveDocument { get { return _Documents.Active; } }
@@ -66,14 +67,30 @@ namespace VisualStudio.Automation {
 	}
 
 	/// <summary>
-	/// The IDE's main window; there is no window on screen, so its handle is none.
+	/// The IDE's main window: a Windows Forms window on screen, made when it is first asked for.
 	/// </summary>
 	public sealed partial class MainWindow : Window {
 		readonly Dte _DTE;
+		System.Windows.Forms.Form _Form;
 		public MainWindow(Dte dte) {
 			_DTE = dte;
 		}
-		public IntPtr HWnd { get { return IntPtr.Zero; } }
+		public System.Windows.Forms.Form Form {
+			get {
+				if (_Form == null) {
+					_Form = new System.Windows.Forms.Form { Text = _DTE.Name, StartPosition = System.Windows.Forms.FormStartPosition.Manual, Bounds = new System.Drawing.Rectangle(0, 0, 1024, 768) };
+					_Form.Show();
+				}
+				return _Form;
+			}
+		}
+		public IntPtr HWnd { get { return Form.Handle; } }
+		/// <summary>The shell closes its window as it shuts down.</summary>
+		internal void Close() {
+			if (_Form != null)
+				_Form.Dispose();
+			_Form = null;
+		}
 		public vsWindowType Type { get { return vsWindowType.vsWindowTypeMainWindow; } }
 		public DTE DTE { get { return _DTE; } }
 		public Document Document { get { return null; } }
