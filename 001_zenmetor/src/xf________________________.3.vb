@@ -86,6 +86,11 @@ Partial Public Class xf_ΛισταΠαραστατικωνΔιαβιβ
     Private Sub ελεγχοςΓιαΕλλειψεις_Click(sender As Object, e As EventArgs) Handles ελεγχοςΓιαΕλλειψειςSimpleButton.Click
         xf_main.ελεγχοςΒασης(True, False)
         ελεγχοςΓιαΕλλειψεις()
+        ' The button stays enabled while the range has gaps: they are listed.
+        If ελεγχοςΓιαΕλλειψειςSimpleButton.Enabled Then
+            Dim λάθη As New xf_ΛισταΠαραστατικωνΔιαβιβΛαθηΠαραμετροποιησης(DateEdit1.EditValue, _date2)
+            ΑΑΔΕ.βοηθηματα.φορμες.φορμες.ανοιξεΗφερεΜπροσταΤηνΦορμα(λάθη, λάθη.Text, Me.MdiParent)
+        End If
     End Sub
 
     Private Sub MARKToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MARKToolStripMenuItem.Click
