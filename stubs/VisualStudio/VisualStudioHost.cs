@@ -10,6 +10,7 @@ using System.Threading;
 using EnvDTE;
 using Microsoft.VisualStudio.OLE.Interop;
 using Microsoft.VisualStudio.Shell.Interop;
+using Microsoft.VisualStudio.TextManager.Interop;
 
 namespace VisualStudio {
 	public sealed class VisualStudioHost {
@@ -56,6 +57,11 @@ namespace VisualStudio {
 				_Services.Add(typeof(Microsoft.VisualStudio.ComponentModelHost.SComponentModel), _ComponentModel.Proxy);
 			}
 			_Services.Add(typeof(SVsActivityLog), new ActivityLog().Proxy);
+			// The editor: its marker types are those the registrations beside the host list.
+			_DTE.TextManager = new TextManager(_Services, Path.GetDirectoryName(typeof(VisualStudioHost).Assembly.Location));
+			_Services.Add(typeof(SVsTextManager), _DTE.TextManager.Proxy);
+			_Services.Add(typeof(SVsRunningDocumentTable), new RunningDocumentTable(_DTE).Proxy);
+			_Services.Add(typeof(SProfferService), new ProfferService(_Services).Proxy);
 			// The shell's services are the global ones (ServiceProvider.GlobalProvider).
 			Microsoft.VisualStudio.Shell.ServiceProvider.CreateFromSetSite(_Services);
 			// Quick Launch came with Visual Studio 2012.

@@ -1,4 +1,5 @@
 using System;
+using System.Collections.Generic;
 using System.Drawing;
 using System.Drawing.Design;
 using System.IO;
@@ -115,6 +116,43 @@ namespace DevExpress.SolriNex.Library.Tests {
 				Assert.Equal(new SourcePoint(2, 6), view.Caret.SourcePoint);
 				Assert.Same(Facade.Navigation.Get("Declaration"), Facade.Navigation.LastExecutedProvider);
 				Assert.Same(item, Facade.Navigation.Get("Declaration").GetSelectedSubMenuItem());
+			}
+		}
+
+		[Fact]
+		public void AMarkerOfEachTypeMarksADocumentsRangeInTheEditorAndFollowsItsText() {
+			using (AddIn addIn = new AddIn("Orders.cs", "class Orders {\n\tint Total() { return Sum(1, 2); }\n}\n")) {
+				Assert.Equal(S_OK, addIn.Host.CreatePackage(typeof(Package).Assembly.Location, PackageGuid));
+				DevExpress.SolriNex.Core.TextDocument document = Facade.Documents.ActiveTextDocument;
+				SourceRange call = new SourceRange(2, 23, 2, 32);
+				Dictionary<TextMarkerType, string> names = new Dictionary<TextMarkerType, string>();
+
+				foreach (TextMarkerType type in Enum.GetValues(typeof(TextMarkerType))) {
+					ITextMarker marker = TextMarkerFactory.CreateTextMarker(type, document, call);
+					Assert.False(marker.IsReleased);
+					Assert.Equal(call, marker.Range);
+					names[type] = marker.GetDisplayName();
+					marker.Release();
+					Assert.True(marker.IsReleased);
+				}
+				Assert.Equal("CR - Error", names[TextMarkerType.OnTheFlyError]);
+				Assert.Equal("Dead Code", names[TextMarkerType.DeadCode]);
+				Assert.Equal(8, names.Values.Distinct().Count());
+
+				// the editor's marker keeps its text as a line is put above it; it hides and shows again
+				ITextMarker duplicate = TextMarkerFactory.CreateTextMarker(TextMarkerType.DuplicateCode, document, call);
+				IVsTextLineMarker lineMarker = (IVsTextLineMarker)duplicate.MarkerObject;
+				Facade.TextBuffers.Active.SetText(new SourceRange(1, 1, 1, 1), "// totals\n");
+				Assert.Equal(new SourceRange(3, 23, 3, 32), duplicate.Range);
+				uint style;
+				duplicate.Hide();
+				lineMarker.GetVisualStyle(out style);
+				Assert.Equal(0x18u | 128u, style);
+				duplicate.Show();
+				lineMarker.GetVisualStyle(out style);
+				Assert.Equal(0x18u, style);
+				// a document the editor has not opened has no buffer to mark
+				Assert.Null(VsUtils.FindTextBuffer(addIn.PathOf("Customers.cs")));
 			}
 		}
 

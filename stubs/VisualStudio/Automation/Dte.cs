@@ -25,6 +25,8 @@ namespace VisualStudio.Automation {
 		}
 
 		public string Version { get { return _Version; } }
+		/// <summary>The editor's text manager, whose marker types the documents' buffers use.</summary>
+		public TextManager TextManager { get; internal set; }
 		/// <summary>The shell's services, as the DTE gives them to one who asks it as a service provider.</summary>
 		public int QueryService(ref Guid guidService, ref Guid riid, out IntPtr ppvObject) {
 			return _Services.QueryService(ref guidService, ref riid, out ppvObject);

@@ -18,6 +18,15 @@ namespace VisualStudio.Automation {
 			_Text = fileText.Replace("\r\n", "\n");
 		}
 		public OpenDocument Document { get { return _Document; } }
+		TextLines _Lines;
+		/// <summary>The buffer as the editor's text lines.</summary>
+		public TextLines Lines {
+			get {
+				if (_Lines == null)
+					_Lines = new TextLines(this, ((Dte)_Document.DTE).TextManager);
+				return _Lines;
+			}
+		}
 		public bool Changed { get; set; }
 		public int Length { get { return _Text.Length; } }
 		/// <summary>

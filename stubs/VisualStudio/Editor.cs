@@ -1,0 +1,213 @@
+// Stand-in of the shell's editor services: the running document table over the open documents, the text manager
+// with the external marker types that the packages' registrations (*.pkgdef beside the host) list, the documents'
+// text buffers (IVsTextLines) with line markers that keep their span as the text changes, and the proffer service.
+using System;
+using System.Collections.Generic;
+using System.IO;
+using System.Reflection;
+using System.Runtime.InteropServices;
+using Microsoft.VisualStudio.Shell.Interop;
+using Microsoft.VisualStudio.TextManager.Interop;
+using VisualStudio.Automation;
+using IOleServiceProvider = Microsoft.VisualStudio.OLE.Interop.IServiceProvider;
+
+namespace VisualStudio {
+	/// <summary>The services a package proffers: the shell hands each on to the package's own service provider.</summary>
+	public sealed class ProfferService : HostObject {
+		readonly ServiceProvider _Services;
+		readonly Dictionary<uint, Guid> _Proffered = new Dictionary<uint, Guid>();
+		uint _LastCookie;
+
+		public ProfferService(ServiceProvider services) : base(typeof(IProfferService)) {
+			_Services = services;
+		}
+		protected override bool Call(string name, object[] args, out object result) {
+			result = 0;
+			switch (name) {
+				case "ProfferService":
+					_Services.Proffer((Guid)args[0], (IOleServiceProvider)args[1]);
+					_Proffered[++_LastCookie] = (Guid)args[0];
+					args[2] = _LastCookie;
+					return true;
+				case "RevokeService":
+					Guid service;
+					if (_Proffered.TryGetValue((uint)args[0], out service))
+						_Services.Revoke(service);
+					_Proffered.Remove((uint)args[0]);
+					return true;
+			}
+			return false;
+		}
+	}
+
+	/// <summary>The text manager: ids of the external marker types, and each type's look from its provider's service.</summary>
+	public sealed class TextManager : HostObject {
+		const int E_FAIL = unchecked((int)0x80004005);
+		readonly ServiceProvider _Services;
+		readonly List<KeyValuePair<Guid, Guid>> _MarkerTypes = new List<KeyValuePair<Guid, Guid>>();
+
+		public TextManager(ServiceProvider services, string registrationFolder) : base(typeof(IVsTextManager)) {
+			_Services = services;
+			foreach (string file in Directory.GetFiles(registrationFolder, "*.pkgdef"))
+				ReadMarkerTypes(file);
+		}
+		/// <summary>The sections "[$RootKey$\Text Editor\External Markers\{type}]" with the value "Service"="{service}".</summary>
+		void ReadMarkerTypes(string pkgdef) {
+			const string Key = "\\Text Editor\\External Markers\\";
+			string markerType = null;
+			foreach (string line in File.ReadAllLines(pkgdef)) {
+				string text = line.Trim();
+				if (text.StartsWith("[")) {
+					int key = text.IndexOf(Key, StringComparison.OrdinalIgnoreCase);
+					markerType = key < 0 ? null : text.Substring(key + Key.Length).TrimEnd(']');
+				}
+				else if (markerType != null && text.StartsWith("\"Service\"=", StringComparison.OrdinalIgnoreCase))
+					_MarkerTypes.Add(new KeyValuePair<Guid, Guid>(new Guid(markerType), new Guid(text.Substring(10).Trim('"'))));
+			}
+		}
+		/// <summary>The external types come after the editor's own marker types.</summary>
+		int IdOf(int index) { return (int)MARKERTYPE.DEF_MARKER_COUNT + index; }
+		internal IVsTextMarkerType GetMarkerType(int id) {
+			int index = id - (int)MARKERTYPE.DEF_MARKER_COUNT;
+			if (index < 0 || index >= _MarkerTypes.Count)
+				return null;
+			Guid markerType = _MarkerTypes[index].Key, service = _MarkerTypes[index].Value;
+			Guid iid = typeof(IVsTextMarkerTypeProvider).GUID;
+			IntPtr unknown;
+			if (_Services.QueryService(ref service, ref iid, out unknown) != 0 || unknown == IntPtr.Zero)
+				return null;
+			IVsTextMarkerTypeProvider provider = (IVsTextMarkerTypeProvider)Marshal.GetObjectForIUnknown(unknown);
+			IVsPackageDefinedTextMarkerType type;
+			if (provider.GetTextMarkerType(ref markerType, out type) != 0 || type == null)
+				return null;
+			return (IVsTextMarkerType)new MarkerType(type).Proxy;
+		}
+		protected override bool Call(string name, object[] args, out object result) {
+			result = 0;
+			switch (name) {
+				case "GetRegisteredMarkerTypeID":
+					int index = _MarkerTypes.FindIndex(delegate(KeyValuePair<Guid, Guid> type) { return type.Key == (Guid)args[0]; });
+					args[1] = index < 0 ? 0 : IdOf(index);
+					result = index < 0 ? E_FAIL : 0;
+					return true;
+				case "GetMarkerTypeInterface":
+					args[1] = GetMarkerType((int)args[0]);
+					result = args[1] == null ? E_FAIL : 0;
+					return true;
+			}
+			return false;
+		}
+	}
+
+	/// <summary>A marker type as the editor sees it: what the package's type and its UI item tell.</summary>
+	public sealed class MarkerType : HostObject {
+		readonly IVsPackageDefinedTextMarkerType _Type;
+		public MarkerType(IVsPackageDefinedTextMarkerType type) : base(typeof(IVsTextMarkerType)) {
+			_Type = type;
+		}
+		protected override bool Call(string name, object[] args, out object result) {
+			result = null;
+			foreach (Type type in new[] { typeof(IVsPackageDefinedTextMarkerType), typeof(IVsMergeableUIItem) }) {
+				MethodInfo method = type.GetMethod(name);
+				if (method != null && type.IsInstanceOfType(_Type)) {
+					result = method.Invoke(_Type, args);
+					return true;
+				}
+			}
+			return false;
+		}
+	}
+
+	/// <summary>The running document table: the open documents, each with its text buffer as its data.</summary>
+	public sealed class RunningDocumentTable : HostObject {
+		const int S_FALSE = 1;
+		readonly Dte _DTE;
+		public RunningDocumentTable(Dte dte) : base(typeof(IVsRunningDocumentTable)) {
+			_DTE = dte;
+		}
+		protected override bool Call(string name, object[] args, out object result) {
+			result = 0;
+			if (name != "FindAndLockDocument")
+				return false;
+			OpenDocument document = _DTE.DocumentList.Find((string)args[1]);
+			args[2] = null;
+			args[3] = uint.MaxValue;
+			args[4] = document == null ? IntPtr.Zero : Marshal.GetIUnknownForObject(document.Buffer.Lines.Proxy);
+			args[5] = document == null ? 0u : (uint)document.GetHashCode();
+			result = document == null ? S_FALSE : 0;
+			return true;
+		}
+	}
+
+	/// <summary>A document's text buffer as the editor's IVsTextLines: it makes line markers over its text.</summary>
+	public sealed class TextLines : HostObject {
+		readonly TextBuffer _Buffer;
+		readonly TextManager _TextManager;
+		public TextLines(TextBuffer buffer, TextManager textManager) : base(typeof(IVsTextLines), typeof(IVsTextBuffer)) {
+			_Buffer = buffer;
+			_TextManager = textManager;
+		}
+		internal TextBuffer Buffer { get { return _Buffer; } }
+		/// <summary>The buffer's offset of a 0-based line and index.</summary>
+		internal BufferPoint PointAt(int line, int index) {
+			return new BufferPoint(_Buffer, _Buffer.OffsetOf(line + 1, index + 1));
+		}
+		protected override bool Call(string name, object[] args, out object result) {
+			result = 0;
+			if (name != "CreateLineMarker")
+				return false;
+			int type = (int)args[0];
+			IVsTextMarkerType markerType = _TextManager.GetMarkerType(type);
+			uint style = 0;
+			if (markerType != null)
+				markerType.GetVisualStyle(out style);
+			LineMarker marker = new LineMarker(this, type, style, PointAt((int)args[1], (int)args[2]), PointAt((int)args[3], (int)args[4]), (IVsTextMarkerClient)args[5]);
+			IVsTextLineMarker[] markers = (IVsTextLineMarker[])args[6];
+			if (markers != null && markers.Length > 0)
+				markers[0] = (IVsTextLineMarker)marker.Proxy;
+			return true;
+		}
+	}
+
+	/// <summary>A line marker: its span moves with the text around it.</summary>
+	public sealed class LineMarker : HostObject {
+		readonly TextLines _Lines;
+		readonly int _Type;
+		readonly BufferPoint _Start, _End;
+		uint _VisualStyle;
+		IVsTextMarkerClient _Client;
+
+		public LineMarker(TextLines lines, int type, uint visualStyle, BufferPoint start, BufferPoint end, IVsTextMarkerClient client) : base(typeof(IVsTextLineMarker), typeof(IVsTextMarker)) {
+			_Lines = lines;
+			_Type = type;
+			_VisualStyle = visualStyle;
+			_Start = start;
+			_End = end;
+			_Client = client;
+		}
+		public bool IsValid { get; private set; } = true;
+		protected override bool Call(string name, object[] args, out object result) {
+			result = 0;
+			switch (name) {
+				case "GetType": if (args.Length == 0) return false; args[0] = _Type; return true;
+				case "GetVisualStyle": args[0] = _VisualStyle; return true;
+				case "SetVisualStyle": _VisualStyle = (uint)args[0]; return true;
+				case "GetLineBuffer": args[0] = _Lines.Proxy; return true;
+				case "UnadviseClient": _Client = null; return true;
+				case "GetCurrentSpan":
+					((TextSpan[])args[0])[0] = new TextSpan { iStartLine = _Start.Line - 1, iStartIndex = _Start.LineCharOffset - 1, iEndLine = _End.Line - 1, iEndIndex = _End.LineCharOffset - 1 };
+					return true;
+				case "ResetSpan":
+					_Start.MoveToPoint(_Lines.PointAt((int)args[0], (int)args[1]));
+					_End.MoveToPoint(_Lines.PointAt((int)args[2], (int)args[3]));
+					return true;
+				case "Invalidate":
+					IsValid = false;
+					if (_Client != null)
+						_Client.MarkerInvalidated();
+					return true;
+			}
+			return false;
+		}
+	}
+}
