@@ -9,17 +9,21 @@ Public Class ΠρόγραμμαΣεΛειτουργία
 
     Public Shared ReadOnly Σύνδεση As String = If(Environment.GetEnvironmentVariable("EVTENO2_CONNECTION_STRING"),
         "Data Source=127.0.0.1,1433;Initial Catalog=evteno2;User ID=sa;Password=evteno2")
-    Public ReadOnly Κύρια As zenmetor.xf_main
-    Private ReadOnly νήμα As Thread
+    Public Property Κύρια As zenmetor.xf_main
+    Private νήμα As Thread
 
     Public Sub New()
         Ρύθμιση("myDATAUrl", If(Environment.GetEnvironmentVariable("MYDATA_URL"), "http://127.0.0.1:8097/myDATA/"))
         Ρύθμιση("myDATAUrlTest", If(Environment.GetEnvironmentVariable("MYDATA_TEST_URL"), "http://127.0.0.1:8097/"))
+        Ξεκίνα()
+    End Sub
+
+    ''' <summary>Starts the program and waits until Load has checked the database and shown the version.</summary>
+    Public Sub Ξεκίνα()
         νήμα = New Thread(Sub() GetType(zenmetor.xf_main).Assembly.EntryPoint.Invoke(Nothing, {New String() {Σύνδεση, "POST"}}))
         νήμα.SetApartmentState(ApartmentState.STA)
         νήμα.IsBackground = True
         νήμα.Start()
-        ' Started once Load has checked the database and shown the version.
         Κύρια = Περίμενε(Function() Application.OpenForms.Cast(Of Form)().OfType(Of zenmetor.xf_main)().FirstOrDefault(
                              Function(f) f.IsHandleCreated AndAlso CBool(f.Invoke(Function() f.Visible AndAlso
                                  CStr(Στοιχείο(Of DevExpress.XtraEditors.ButtonEdit)(f, "εκδοσηButtonEdit").EditValue) Like "Ver.*"))), 180)
@@ -102,7 +106,7 @@ Public Class ΠρόγραμμαΣεΛειτουργία
     End Function
 
     ''' <summary>Τερματισμός would End the process: the sender stops, the window goes (its tray icon with it), the loop ends.</summary>
-    Public Sub Dispose() Implements IDisposable.Dispose
+    Public Sub Σταμάτα()
         If Κύρια Is Nothing Then Return
         Κύρια.Invoke(Sub()
                          Κύρια.GetType().GetProperty("_εναρξηΔιαβιβασης").SetValue(Κύρια, False)
@@ -111,8 +115,13 @@ Public Class ΠρόγραμμαΣεΛειτουργία
                          Application.ExitThread()
                      End Sub)
         νήμα.Join(TimeSpan.FromSeconds(30))
+        Κύρια = Nothing
         GC.Collect()
         GC.WaitForPendingFinalizers()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Σταμάτα()
     End Sub
 End Class
 
