@@ -992,9 +992,14 @@ namespace DevExpress.XtraGrid.Views.Base
         {
             int i = IndexOfHandle(rowHandle);
             if (source == null || i < 0) return;
+            // The other rows keep their selection (the grid would select the row that takes the deleted row's place).
+            var g = Grid;
+            var selected = g == null ? null : g.Rows.Cast<DataGridViewRow>().Where(r => r.Selected && r.Index != i).Select(r => BoundRow(r)).ToList();
             source.RemoveAt(i);
+            if (g != null) foreach (DataGridViewRow r in g.Rows) r.Selected = selected.Contains(BoundRow(r));
             UpdateFooter();
         }
+        static object BoundRow(DataGridViewRow r) { var v = r.DataBoundItem as DataRowView; return v != null ? v.Row : r.DataBoundItem; }
         public void DeleteSelectedRows()
         {
             var rows = GetSelectedRows().OrderByDescending(x => x).ToList();
@@ -1007,7 +1012,8 @@ namespace DevExpress.XtraGrid.Views.Base
             var set = new SortedSet<int>();
             foreach (DataGridViewRow r in g.SelectedRows) if (!r.IsNewRow) set.Add(HandleOfGridRow(r.Index));
             if (set.Count == 0) foreach (DataGridViewCell c in g.SelectedCells) if (c.RowIndex >= 0 && !g.Rows[c.RowIndex].IsNewRow) set.Add(HandleOfGridRow(c.RowIndex));
-            if (set.Count == 0 && FocusedRowHandle != GridControl.InvalidRowHandle) set.Add(FocusedRowHandle);
+            // A view without multiple selection has its focused row as the selected one.
+            if (set.Count == 0 && !g.MultiSelect && FocusedRowHandle != GridControl.InvalidRowHandle) set.Add(FocusedRowHandle);
             return set.ToArray();
         }
         public int SelectedRowsCount { get { return GetSelectedRows().Length; } }
