@@ -80,7 +80,9 @@ Public Class ΠρόγραμμαΣεΛειτουργία
         Dim κουτί = Περίμενε(Function() Application.OpenForms.Cast(Of Form)().ToList().FirstOrDefault(
                                  Function(f) f.GetType().Name.Contains("MessageBox") AndAlso f.Visible), δευτερόλεπτα)
         Return CStr(κουτί.Invoke(Function()
-                                     Dim κείμενο = String.Join(" ", κουτί.Controls.Cast(Of Control)().Select(Function(c) c.Text).Concat({κουτί.Text}))
+                                     ' Mono's message box draws its text, which it keeps in a field of its own.
+                                     Dim κείμενο = String.Join(" ", κουτί.GetType().GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
+                                         Where(Function(f) f.FieldType Is GetType(String)).Select(Function(f) CStr(f.GetValue(κουτί))).Concat({κουτί.Text}))
                                      κουτί.DialogResult = απάντηση
                                      Return κείμενο
                                  End Function))
