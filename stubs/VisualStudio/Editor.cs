@@ -211,3 +211,83 @@ namespace VisualStudio {
 		}
 	}
 }
+
+namespace VisualStudio {
+	// The classic editor's windows, which the add-in knows by their class names (a Windows Forms window's class is
+	// its control's class name): a splitter root holding the edit pane, which holds the text pane and the scrollbars.
+	public class VsSplitterRoot : System.Windows.Forms.Control { }
+	public class VsEditPane : System.Windows.Forms.Control { }
+	public class VsTextEditPane : System.Windows.Forms.Control { }
+
+	/// <summary>
+	/// The editor window of an open document (IVsTextView) in the main window: its text pane shows the buffer's
+	/// lines in cells of the editor font, from its top line and left column.
+	/// </summary>
+	public sealed class EditorWindow : HostObject {
+		const int E_FAIL = unchecked((int)0x80004005);
+		const int TabSize = 4;
+		readonly TextLines _Lines;
+		readonly VsSplitterRoot _Root = new VsSplitterRoot { Dock = System.Windows.Forms.DockStyle.Fill };
+		readonly VsTextEditPane _TextPane = new VsTextEditPane { Font = new System.Drawing.Font(System.Drawing.FontFamily.GenericMonospace, 10) };
+		readonly int _LineHeight, _ColumnWidth;
+		int _TopLine, _LeftColumn;
+
+		public EditorWindow(TextLines lines, System.Windows.Forms.Control mainWindow) : base(typeof(IVsTextView), typeof(IVsTextViewEx)) {
+			_Lines = lines;
+			VsEditPane editPane = new VsEditPane { Dock = System.Windows.Forms.DockStyle.Fill };
+			editPane.Controls.Add(_TextPane);
+			editPane.Controls.Add(new System.Windows.Forms.HScrollBar { Dock = System.Windows.Forms.DockStyle.Bottom });
+			editPane.Controls.Add(new System.Windows.Forms.VScrollBar { Dock = System.Windows.Forms.DockStyle.Right });
+			_TextPane.Dock = System.Windows.Forms.DockStyle.Fill;
+			_Root.Controls.Add(editPane);
+			mainWindow.Controls.Add(_Root);
+			_Root.BringToFront();
+			_LineHeight = _TextPane.Font.Height;
+			_ColumnWidth = System.Windows.Forms.TextRenderer.MeasureText("MMMMMMMMMM", _TextPane.Font, System.Drawing.Size.Empty, System.Windows.Forms.TextFormatFlags.NoPadding).Width / 10;
+		}
+		public System.Windows.Forms.Control TextPane { get { return _TextPane; } }
+		public System.Windows.Forms.Control Root { get { return _Root; } }
+		/// <summary>The display column of a 0-based index of a 0-based line: tabs go to the next multiple of the tab size.</summary>
+		int DisplayColumn(int line, int index) {
+			int start = _Lines.Buffer.OffsetOf(line + 1, 1);
+			string text = _Lines.Buffer.GetText(start, _Lines.Buffer.LineEnd(start));
+			int column = 0;
+			for (int i = 0; i < index; i++)
+				column = i < text.Length && text[i] == '\t' ? (column / TabSize + 1) * TabSize : column + 1;
+			return column;
+		}
+		protected override bool Call(string name, object[] args, out object result) {
+			result = 0;
+			switch (name) {
+				case "GetWindowHandle": result = _TextPane.Handle; return true;
+				case "GetBuffer": args[0] = _Lines.Proxy; return true;
+				case "GetLineHeight": args[0] = _LineHeight; return true;
+				case "SendExplicitFocus": _TextPane.Focus(); return true;
+				case "GetPointOfLineColumn":
+					Microsoft.VisualStudio.OLE.Interop.POINT[] point = (Microsoft.VisualStudio.OLE.Interop.POINT[])args[2];
+					point[0].x = (DisplayColumn((int)args[0], (int)args[1]) - _LeftColumn) * _ColumnWidth;
+					point[0].y = ((int)args[0] - _TopLine) * _LineHeight;
+					return true;
+				case "GetScrollInfo":
+					bool vertical = (int)args[0] == 1;
+					args[1] = 0;
+					args[2] = vertical ? _Lines.Buffer.LineCount - 1 : 255;
+					args[3] = vertical ? _TextPane.ClientSize.Height / _LineHeight : _TextPane.ClientSize.Width / _ColumnWidth;
+					args[4] = vertical ? _TopLine : _LeftColumn;
+					return true;
+				case "SetScrollPosition":
+					if ((int)args[0] == 1)
+						_TopLine = (int)args[1];
+					else
+						_LeftColumn = (int)args[1];
+					_TextPane.Invalidate();
+					return true;
+				case "GetSmartTagRect":
+					// The editor shows no smart tag.
+					result = E_FAIL;
+					return true;
+			}
+			return false;
+		}
+	}
+}

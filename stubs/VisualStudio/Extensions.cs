@@ -25,8 +25,14 @@ namespace VisualStudio {
 						result.Add(export.Value);
 			return result;
 		}
+		/// <summary>The editor's own part: the adapters between its views and the editor's classic interfaces.</summary>
+		readonly EditorAdapters _EditorAdapters = new EditorAdapters();
 		protected override bool Call(string name, object[] args, out object result) {
 			result = null;
+			if (name == "GetService" && Method.GetGenericArguments()[0] == typeof(Microsoft.VisualStudio.Editor.IVsEditorAdaptersFactoryService)) {
+				result = _EditorAdapters.Proxy;
+				return true;
+			}
 			if (name != "GetExtensions")
 				return false;
 			Type type = Method.GetGenericArguments()[0];
@@ -35,6 +41,16 @@ namespace VisualStudio {
 				exports.Add(export);
 			result = exports;
 			return true;
+		}
+	}
+
+	/// <summary>The editor adapters: the host's editor windows are Windows Forms panes, so none has a WPF view.</summary>
+	public sealed class EditorAdapters : HostObject {
+		public EditorAdapters() : base(typeof(Microsoft.VisualStudio.Editor.IVsEditorAdaptersFactoryService)) {
+		}
+		protected override bool Call(string name, object[] args, out object result) {
+			result = null;
+			return name == "GetWpfTextView";
 		}
 	}
 }

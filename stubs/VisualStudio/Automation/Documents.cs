@@ -44,6 +44,7 @@ namespace VisualStudio.Automation {
 		internal void Remove(OpenDocument document) {
 			_DTE.HostEvents.OnDocumentClosing(document);
 			_Documents.Remove(document);
+			((DocumentWindow)document.ActiveWindow).Close();
 			if (_Active == document)
 				_Active = _Documents.Count > 0 ? _Documents[_Documents.Count - 1] : null;
 		}
@@ -142,16 +143,32 @@ namespace VisualStudio.Automation {
 	}
 
 	/// <summary>
-	/// The editor window of an open document; there is no window on screen, so its handle is none.
+	/// The window of an open document: its editor window in the main window, made when it is first asked for.
 	/// </summary>
 	public sealed partial class DocumentWindow : Window {
 		readonly OpenDocument _Document;
+		EditorWindow _Editor;
 		public DocumentWindow(OpenDocument document) {
 			_Document = document;
 		}
 		public Document Document { get { return _Document; } }
 		public DTE DTE { get { return _Document.DTE; } }
-		public IntPtr HWnd { get { return IntPtr.Zero; } }
+		public EditorWindow Editor {
+			get {
+				if (_Editor == null)
+					_Editor = new EditorWindow(_Document.Buffer.Lines, ((Dte)DTE).HostMainWindow.Form);
+				return _Editor;
+			}
+		}
+		/// <summary>The editor's view (IVsTextView) of the document.</summary>
+		public Microsoft.VisualStudio.TextManager.Interop.IVsTextView TextView { get { return (Microsoft.VisualStudio.TextManager.Interop.IVsTextView)Editor.Proxy; } }
+		public IntPtr HWnd { get { return Editor.Root.Handle; } }
+		/// <summary>The window goes as its document closes.</summary>
+		internal void Close() {
+			if (_Editor != null)
+				_Editor.Root.Dispose();
+			_Editor = null;
+		}
 		public vsWindowType Type { get { return vsWindowType.vsWindowTypeDocument; } }
 	}
 }
