@@ -13,6 +13,8 @@ namespace VisualStudio {
 		public SolutionBuildManager() : base(typeof(IVsSolutionBuildManager)) {
 		}
 		public int AdvisedSinkCount { get { return _Sinks.Count; } }
+		/// <summary>The automation model's build events, which hear a build begin and end too.</summary>
+		internal BuildEventSource Events { get; set; }
 		/// <summary>
 		/// A build of the solution as the user starts it: the sinks hear it begin (any may cancel it), then
 		/// that it is done, with whether it succeeded.
@@ -26,7 +28,11 @@ namespace VisualStudio {
 					sink.UpdateSolution_Cancel();
 				return false;
 			}
+			if (Events != null)
+				Events.OnBegin();
 			bool succeeded = buildProjects();
+			if (Events != null)
+				Events.OnDone();
 			foreach (IVsUpdateSolutionEvents sink in new List<IVsUpdateSolutionEvents>(_Sinks.Values))
 				sink.UpdateSolution_Done(succeeded ? 1 : 0, 1, 0);
 			return succeeded;

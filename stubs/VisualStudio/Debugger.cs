@@ -22,7 +22,11 @@ namespace VisualStudio {
 			SetValue("CurrentStack", new DebugObject(typeof(IEnumDebugFrameInfo2), frame).Proxy);
 			foreach (IDebuggerInternalEvents sink in _Sinks.ToArray())
 				sink.OnCurrentStatementChange();
+			if (Events != null)
+				Events.OnBreak();
 		}
+		/// <summary>The automation model's debugger events, which hear the debugger break too.</summary>
+		internal DebuggerEventSource Events { get; set; }
 		public void ChangeFrame(string frame) {
 			SetValue("CurrentStackFrame", new DebugObject(typeof(IDebugStackFrame2), frame).Proxy);
 			foreach (IDebuggerInternalEvents sink in _Sinks.ToArray())

@@ -44,6 +44,8 @@ namespace VisualStudio {
 		public VisualStudioHost(string solutionFolder, string version) {
 			SynchronizationContext.SetSynchronizationContext(_UIThread);
 			_DTE = new Automation.Dte(version, solutionFolder, _Services);
+			_SolutionBuildManager.Events = _DTE.HostEvents.Build;
+			_Debugger.Events = _DTE.HostEvents.Debugger;
 			_Services.Add(typeof(SVsShell), _Shell);
 			_Services.Add(typeof(SVsShellMonitorSelection), _MonitorSelection);
 			_Services.Add(typeof(SDTE), _DTE);
@@ -112,6 +114,7 @@ namespace VisualStudio {
 		public void StartupComplete() {
 			_Shell.SetProperty((int)__VSSPROPID.VSSPROPID_Zombie, false);
 			_UIThread.DoEvents();
+			_DTE.HostEvents.DTE.OnStarted();
 		}
 		public void SetUIContext(Guid context, bool active) {
 			uint cookie;
@@ -170,6 +173,7 @@ namespace VisualStudio {
 		}
 		/// <summary>Closes the packages, the last created first; the first failure, else S_OK.</summary>
 		public int Close() {
+			_DTE.HostEvents.DTE.OnShutdown();
 			int result = 0;
 			for (int i = _Packages.Count - 1; i >= 0; i--) {
 				int hr = _Packages[i].Close();

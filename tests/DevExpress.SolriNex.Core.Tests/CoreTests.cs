@@ -67,6 +67,37 @@ namespace DevExpress.SolriNex.Core.Tests {
 		}
 
 		[Fact]
+		public void TheHostsBuildsDebuggerBreaksWindowsAndEditsReachTheEventHub() {
+			using (AddIn addIn = new AddIn("A.cs", ClassA, "B.cs", "class B { }\n")) {
+				List<string> heard = new List<string>();
+				BuildEventHandler begin = delegate { heard.Add("build begins"); }, done = delegate { heard.Add("build done"); };
+				DebuggerEnterBreakModeHandler breaks = delegate { heard.Add("break"); };
+				WindowActivatedHandler activated = delegate(EnvDTE.Window gotFocus, EnvDTE.Window lostFocus) { heard.Add(gotFocus.Document.Name + " after " + (lostFocus == null ? "none" : lostFocus.Document.Name)); };
+				TextEditorLineChangedHandler changed = delegate(EnvDTE.TextPoint start, EnvDTE.TextPoint end, LineChangedHints hint) { heard.Add("lines " + start.Line + "-" + end.Line); };
+				EventNexus.BuildBegin += begin;
+				EventNexus.BuildDone += done;
+				EventNexus.DebuggerEnterBreakMode += breaks;
+				EventNexus.WindowActivated += activated;
+				EventNexus.TextEditorLineChanged += changed;
+				try {
+					addIn.Open("A.cs");
+					addIn.Open("B.cs");
+					Facade.TextBuffers.Active.SetText(new SourceRange(1, 1, 1, 1), "// B\n");
+					addIn.Host.SolutionBuildManager.Build(() => true);
+					addIn.Host.Debugger.StopAt("B.Run", "Main Thread");
+				}
+				finally {
+					EventNexus.BuildBegin -= begin;
+					EventNexus.BuildDone -= done;
+					EventNexus.DebuggerEnterBreakMode -= breaks;
+					EventNexus.WindowActivated -= activated;
+					EventNexus.TextEditorLineChanged -= changed;
+				}
+				Assert.Equal(new[] { "A.cs after none", "B.cs after A.cs", "lines 1-2", "build begins", "build done", "break" }, heard);
+			}
+		}
+
+		[Fact]
 		public void FileChangesEditTheHostBuffersAndAreUndoneInOneStep() {
 			using (AddIn addIn = new AddIn("A.cs", ClassA)) {
 				EnvDTE.Document document = addIn.Open("A.cs");

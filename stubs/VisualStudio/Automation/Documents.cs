@@ -37,12 +37,17 @@ namespace VisualStudio.Automation {
 				document = new OpenDocument(this, fullPath, ReadOnly);
 				_Documents.Add(document);
 				_DTE.HostEvents.OnDocumentOpened(document);
+				_DTE.HostEvents.Windows.OnCreated(document.ActiveWindow);
 			}
+			OpenDocument previous = _Active;
 			_Active = document;
+			if (previous != document)
+				_DTE.HostEvents.Windows.OnActivated(document.ActiveWindow, previous == null ? null : previous.ActiveWindow);
 			return document;
 		}
 		internal void Remove(OpenDocument document) {
 			_DTE.HostEvents.OnDocumentClosing(document);
+			_DTE.HostEvents.Windows.OnClosing(document.ActiveWindow);
 			_Documents.Remove(document);
 			((DocumentWindow)document.ActiveWindow).Close();
 			if (_Active == document)

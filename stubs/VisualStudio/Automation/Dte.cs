@@ -35,6 +35,8 @@ namespace VisualStudio.Automation {
 		public string FullName { get { return typeof(Dte).Assembly.Location; } }
 		public string FileName { get { return Path.GetFileName(FullName); } }
 		public Window MainWindow { get { return _MainWindow; } }
+		/// <summary>Source control of the solution's files: no provider is installed, so no file is under it.</summary>
+		public SourceControl SourceControl { get { return (SourceControl)new HostSourceControl().Proxy; } }
 		public MainWindow HostMainWindow { get { return _MainWindow; } }
 		public Solution Solution { get { return _Solution; } }
 		public Documents Documents { get { return _Documents; } }
@@ -96,5 +98,16 @@ namespace VisualStudio.Automation {
 		public vsWindowType Type { get { return vsWindowType.vsWindowTypeMainWindow; } }
 		public DTE DTE { get { return _DTE; } }
 		public Document Document { get { return null; } }
+	}
+}
+
+namespace VisualStudio.Automation {
+	public sealed class HostSourceControl : HostObject {
+		public HostSourceControl() : base(typeof(SourceControl)) {
+		}
+		protected override bool Call(string name, object[] args, out object result) {
+			result = false;
+			return name == "IsItemUnderSCC" || name == "IsItemCheckedOut";
+		}
 	}
 }

@@ -22,7 +22,6 @@ namespace VisualStudio.Automation {
 		global::EnvDTE.DTE global::EnvDTE.DTE.MacrosIDE { get { throw new NotImplementedException(); } }
 		string global::EnvDTE.DTE.RegistryRoot { get { throw new NotImplementedException(); } }
 		global::EnvDTE.ContextAttributes global::EnvDTE.DTE.ContextAttributes { get { throw new NotImplementedException(); } }
-		global::EnvDTE.SourceControl global::EnvDTE.DTE.SourceControl { get { throw new NotImplementedException(); } }
 		bool global::EnvDTE.DTE.SuppressUI { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
 		global::EnvDTE.Debugger global::EnvDTE.DTE.Debugger { get { throw new NotImplementedException(); } }
 		string global::EnvDTE.DTE.Edition { get { throw new NotImplementedException(); } }
@@ -47,7 +46,6 @@ namespace VisualStudio.Automation {
 		global::EnvDTE.DTE global::EnvDTE80.DTE2.MacrosIDE { get { throw new NotImplementedException(); } }
 		string global::EnvDTE80.DTE2.RegistryRoot { get { throw new NotImplementedException(); } }
 		global::EnvDTE.ContextAttributes global::EnvDTE80.DTE2.ContextAttributes { get { throw new NotImplementedException(); } }
-		global::EnvDTE.SourceControl global::EnvDTE80.DTE2.SourceControl { get { throw new NotImplementedException(); } }
 		bool global::EnvDTE80.DTE2.SuppressUI { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
 		global::EnvDTE.Debugger global::EnvDTE80.DTE2.Debugger { get { throw new NotImplementedException(); } }
 		string global::EnvDTE80.DTE2.Edition { get { throw new NotImplementedException(); } }
@@ -131,10 +129,8 @@ namespace VisualStudio.Automation {
 		global::EnvDTE.Project global::EnvDTE._Solution.AddFromTemplate(string FileName, string Destination, string ProjectName, bool Exclusive) { throw new NotImplementedException(); }
 		global::EnvDTE.Project global::EnvDTE._Solution.AddFromFile(string FileName, bool Exclusive) { throw new NotImplementedException(); }
 		void global::EnvDTE._Solution.Remove(global::EnvDTE.Project proj) { throw new NotImplementedException(); }
-		string global::EnvDTE._Solution.get_TemplatePath(string ProjectType) { throw new NotImplementedException(); }
 		object global::EnvDTE._Solution.get_Extender(string ExtenderName) { throw new NotImplementedException(); }
 		void global::EnvDTE._Solution.Create(string Destination, string Name) { throw new NotImplementedException(); }
-		string global::EnvDTE._Solution.ProjectItemsTemplatePath(string ProjectKind) { throw new NotImplementedException(); }
 		global::EnvDTE.Properties global::EnvDTE.Projects.Properties { get { throw new NotImplementedException(); } }
 	}
 	public sealed partial class ProjectFile {
@@ -224,26 +220,8 @@ namespace VisualStudio.Automation {
 		global::EnvDTE.CodeElement global::EnvDTE.TextPoint.get_CodeElement(global::EnvDTE.vsCMElement Scope) { throw new NotImplementedException(); }
 	}
 	public sealed partial class HostEvents {
-		global::EnvDTE.SelectionEvents global::EnvDTE.Events.SelectionEvents { get { throw new NotImplementedException(); } }
-		global::EnvDTE.BuildEvents global::EnvDTE.Events.BuildEvents { get { throw new NotImplementedException(); } }
-		global::EnvDTE.FindEvents global::EnvDTE.Events.FindEvents { get { throw new NotImplementedException(); } }
-		global::EnvDTE.DTEEvents global::EnvDTE.Events.DTEEvents { get { throw new NotImplementedException(); } }
-		global::EnvDTE.ProjectItemsEvents global::EnvDTE.Events.SolutionItemsEvents { get { throw new NotImplementedException(); } }
-		global::EnvDTE.ProjectItemsEvents global::EnvDTE.Events.MiscFilesEvents { get { throw new NotImplementedException(); } }
-		global::EnvDTE.DebuggerEvents global::EnvDTE.Events.DebuggerEvents { get { throw new NotImplementedException(); } }
 		global::EnvDTE.CommandBarEvents global::EnvDTE.Events.get_CommandBarEvents(object CommandBarControl) { throw new NotImplementedException(); }
-		global::EnvDTE.WindowEvents global::EnvDTE.Events.get_WindowEvents(global::EnvDTE.Window WindowFilter) { throw new NotImplementedException(); }
-		global::EnvDTE.OutputWindowEvents global::EnvDTE.Events.get_OutputWindowEvents(string Pane) { throw new NotImplementedException(); }
 		global::EnvDTE.TaskListEvents global::EnvDTE.Events.get_TaskListEvents(string Filter) { throw new NotImplementedException(); }
-		global::EnvDTE.TextEditorEvents global::EnvDTE.Events.get_TextEditorEvents(global::EnvDTE.TextDocument TextDocumentFilter) { throw new NotImplementedException(); }
-		object global::EnvDTE.Events.GetObject(string Name) { throw new NotImplementedException(); }
-	}
-	public sealed partial class SolutionEventSource {
-		event global::EnvDTE._dispSolutionEvents_QueryCloseSolutionEventHandler global::EnvDTE._dispSolutionEvents_Event.QueryCloseSolution { add { throw new NotImplementedException(); } remove { throw new NotImplementedException(); } }
-		event global::EnvDTE._dispSolutionEvents_RenamedEventHandler global::EnvDTE._dispSolutionEvents_Event.Renamed { add { throw new NotImplementedException(); } remove { throw new NotImplementedException(); } }
-		event global::EnvDTE._dispSolutionEvents_ProjectAddedEventHandler global::EnvDTE._dispSolutionEvents_Event.ProjectAdded { add { throw new NotImplementedException(); } remove { throw new NotImplementedException(); } }
-		event global::EnvDTE._dispSolutionEvents_ProjectRemovedEventHandler global::EnvDTE._dispSolutionEvents_Event.ProjectRemoved { add { throw new NotImplementedException(); } remove { throw new NotImplementedException(); } }
-		event global::EnvDTE._dispSolutionEvents_ProjectRenamedEventHandler global::EnvDTE._dispSolutionEvents_Event.ProjectRenamed { add { throw new NotImplementedException(); } remove { throw new NotImplementedException(); } }
 	}
 }
 

@@ -99,6 +99,9 @@ namespace VisualStudio.Automation {
 				string extension = System.IO.Path.GetExtension(path).ToLowerInvariant();
 				project.Include(extension == ".cs" || extension == ".vb" ? "Compile" : "None", project.Relative(path));
 			}
+			ProjectItemsEventSource events = ((Dte)project.DTE).HostEvents.ItemsOf(project);
+			if (events != null)
+				events.OnAdded(result);
 			return result;
 		}
 		/// <summary>A folder with what it holds (the folder is made when it is not on disk yet).</summary>
@@ -143,6 +146,9 @@ namespace VisualStudio.Automation {
 				item.Remove();
 			Owner.Remove(this);
 			_Project.Exclude(_Project.FindElement(_FullPath));
+			ProjectItemsEventSource events = ((Dte)DTE).HostEvents.ItemsOf(_Project);
+			if (events != null)
+				events.OnRemoved(this);
 		}
 		/// <summary>Removes the item from the project and deletes its file or folder.</summary>
 		public void Delete() {
@@ -175,6 +181,9 @@ namespace VisualStudio.Automation {
 			_Project.Save();
 			foreach (ProjectFileItem item in _Items)
 				item.Moved(oldPath + System.IO.Path.DirectorySeparatorChar, _FullPath);
+			ProjectItemsEventSource events = ((Dte)DTE).HostEvents.ItemsOf(_Project);
+			if (events != null)
+				events.OnRenamed(this, System.IO.Path.GetFileName(oldPath));
 		}
 		void Moved(string oldFolder, string newFolder) {
 			_FullPath = newFolder + _FullPath.Substring(oldFolder.Length);

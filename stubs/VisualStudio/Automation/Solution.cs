@@ -62,13 +62,29 @@ namespace VisualStudio.Automation {
 			_DTE.HostEvents.Solution.OnOpened();
 		}
 		public void Close(bool SaveFirst) {
-			if (!_IsOpen)
+			if (!_IsOpen || !_DTE.HostEvents.Solution.OnQueryClose())
 				return;
 			_DTE.HostEvents.Solution.OnBeforeClosing();
 			_Projects.Clear();
 			_FullName = string.Empty;
 			_IsOpen = false;
 			_DTE.HostEvents.Solution.OnAfterClosing();
+		}
+		/// <summary>The folder of the host's templates of a language's project items (C# or Visual Basic, the languages it has).</summary>
+		public string ProjectItemsTemplatePath(string ProjectKind) {
+			return TemplateFolder(ProjectKind, "ProjectItems");
+		}
+		public string get_TemplatePath(string ProjectType) {
+			return TemplateFolder(ProjectType, "Projects");
+		}
+		static string TemplateFolder(string projectKind, string templates) {
+			string language;
+			switch (projectKind.ToUpperInvariant()) {
+				case "{FAE04EC0-301F-11D3-BF4B-00C04F79EFBC}": language = "CSharp"; break;
+				case "{F184B08F-C81C-45F6-A57F-5ABD9991F28F}": language = "VB"; break;
+				default: throw new ArgumentException("No such language", "projectKind");
+			}
+			return Path.Combine(Path.GetDirectoryName(typeof(SolutionFolder).Assembly.Location), language + templates) + Path.DirectorySeparatorChar;
 		}
 		public Project Item(object index) {
 			if (index is int)

@@ -49,6 +49,11 @@ namespace VisualStudio.Automation {
 			foreach (BufferPoint point in LivePoints())
 				if (point.Offset > offset)
 					point.Offset += text.Length;
+			OnLineChanged(offset, offset + text.Length);
+		}
+		/// <summary>The text editor's events hear the lines a change went over.</summary>
+		void OnLineChanged(int start, int end) {
+			((Dte)_Document.DTE).HostEvents.TextEditor.OnLineChanged(new BufferPoint(this, start), new BufferPoint(this, end));
 		}
 		internal void Delete(int start, int end) {
 			_Text = _Text.Remove(start, end - start);
@@ -58,6 +63,8 @@ namespace VisualStudio.Automation {
 					point.Offset -= end - start;
 				else if (point.Offset > start)
 					point.Offset = start;
+			if (end > start)
+				OnLineChanged(start, start);
 		}
 		List<BufferPoint> LivePoints() {
 			List<BufferPoint> result = new List<BufferPoint>();
