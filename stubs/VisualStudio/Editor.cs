@@ -40,14 +40,19 @@ namespace VisualStudio {
 		}
 	}
 
-	/// <summary>The text manager: ids of the external marker types, and each type's look from its provider's service.</summary>
+	/// <summary>
+	/// The text manager: ids of the external marker types, and each type's look from its provider's service; it
+	/// provides the defaults of the editor's Fonts and Colors.
+	/// </summary>
 	public sealed class TextManager : HostObject {
 		const int E_FAIL = unchecked((int)0x80004005);
 		readonly ServiceProvider _Services;
+		readonly FontsAndColors _FontsAndColors;
 		readonly List<KeyValuePair<Guid, Guid>> _MarkerTypes = new List<KeyValuePair<Guid, Guid>>();
 
-		public TextManager(ServiceProvider services, string registrationFolder) : base(typeof(IVsTextManager)) {
+		public TextManager(ServiceProvider services, string registrationFolder, FontsAndColors fontsAndColors) : base(typeof(IVsTextManager), typeof(IVsFontAndColorDefaultsProvider)) {
 			_Services = services;
+			_FontsAndColors = fontsAndColors;
 			foreach (string file in Directory.GetFiles(registrationFolder, "*.pkgdef"))
 				ReadMarkerTypes(file);
 		}
@@ -92,6 +97,10 @@ namespace VisualStudio {
 					return true;
 				case "GetMarkerTypeInterface":
 					args[1] = GetMarkerType((int)args[0]);
+					result = args[1] == null ? E_FAIL : 0;
+					return true;
+				case "GetObject":
+					args[1] = _FontsAndColors.GetDefaults((Guid)args[0]);
 					result = args[1] == null ? E_FAIL : 0;
 					return true;
 			}

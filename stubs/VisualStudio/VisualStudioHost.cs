@@ -28,6 +28,7 @@ namespace VisualStudio {
 		readonly ServiceProvider _Services = new ServiceProvider();
 		readonly SolutionBuildManager _SolutionBuildManager = new SolutionBuildManager();
 		readonly Debugger _Debugger = new Debugger();
+		readonly FontsAndColors _FontsAndColors;
 		/// <summary>
 		/// The Extension Manager and the component model, like the global services that hold them, live as long as
 		/// the process; each host points them at its version's Extensions folder.
@@ -59,8 +60,10 @@ namespace VisualStudio {
 				_Services.Add(typeof(Microsoft.VisualStudio.ComponentModelHost.SComponentModel), _ComponentModel.Proxy);
 			}
 			_Services.Add(typeof(SVsActivityLog), new ActivityLog().Proxy);
-			// The editor: its marker types are those the registrations beside the host list.
-			_DTE.TextManager = new TextManager(_Services, Path.GetDirectoryName(typeof(VisualStudioHost).Assembly.Location));
+			// The editor: its marker types are those the registrations beside the host list; its Fonts and Colors.
+			_FontsAndColors = new FontsAndColors(version);
+			_Services.Add(typeof(SVsFontAndColorStorage), _FontsAndColors.Proxy);
+			_DTE.TextManager = new TextManager(_Services, Path.GetDirectoryName(typeof(VisualStudioHost).Assembly.Location), _FontsAndColors);
 			_Services.Add(typeof(SVsTextManager), _DTE.TextManager.Proxy);
 			_Services.Add(typeof(SVsRunningDocumentTable), new RunningDocumentTable(_DTE).Proxy);
 			_Services.Add(typeof(SProfferService), new ProfferService(_Services).Proxy);
@@ -76,6 +79,8 @@ namespace VisualStudio {
 		public string Version { get { return _DTE.Version; } }
 		public SolutionBuildManager SolutionBuildManager { get { return _SolutionBuildManager; } }
 		public Debugger Debugger { get { return _Debugger; } }
+		/// <summary>The shell's Fonts and Colors storage, which the Options dialog's page writes.</summary>
+		public IVsFontAndColorStorage FontAndColorStorage { get { return (IVsFontAndColorStorage)_FontsAndColors.Proxy; } }
 		/// <summary>The Extension Manager; its folder is the user's Extensions folder of the version unless set.</summary>
 		public Microsoft.VisualStudio.ExtensionManager.ExtensionManagerService Extensions { get { return _Extensions; } }
 		public GlobalSearch GlobalSearch { get { return _GlobalSearch; } }

@@ -161,6 +161,7 @@ namespace DevExpress.SolriNex.Core {
 			for (int i = services.Length - 1; i >= 0; i--)
 				services[i].FinalizeService(cause);
 			_Source.Reset();
+			_VSSettings.Reset();
 			_Command.Clear();
 			LoaderEngine = null;
 			ApplicationObject = null;
@@ -393,11 +394,17 @@ namespace DevExpress.SolriNex.Core {
 			get { return GetEditorSetting("Plain Text"); }
 		}
 		FontAndColorCategories _Categories;
+		/// <summary>The host's categories are read again after the core loads next.</summary>
+		internal void Reset() {
+			_Categories = null;
+		}
+		/// <summary>The editor's category, found by its id (Mono's registry gives its key's name in lower case).</summary>
+		static readonly Guid TextEditorCategory = new Guid("A27B4E24-A735-4d1d-B8E7-9716E1E3D8E0");
 		FontAndColorCategory EditorCategory {
 			get {
 				if (_Categories == null)
 					_Categories = new FontAndColorCategories();
-				return _Categories["Text Editor"];
+				return _Categories[TextEditorCategory];
 			}
 		}
 		/// <summary>An item of the editor's Fonts and Colors (Text Editor category), else its default.</summary>
