@@ -1,11 +1,13 @@
 // Stand-in of the shell's editor services: the running document table over the open documents, the text manager
 // with the external marker types that the packages' registrations (*.pkgdef beside the host) list, the documents'
-// text buffers (IVsTextLines) with line markers that keep their span as the text changes, and the proffer service.
+// text buffers (IVsTextLines) with line markers that keep their span as the text changes and their undo stacks, and the
+// proffer service.
 using System;
 using System.Collections.Generic;
 using System.IO;
 using System.Reflection;
 using System.Runtime.InteropServices;
+using Microsoft.VisualStudio.OLE.Interop;
 using Microsoft.VisualStudio.Shell.Interop;
 using Microsoft.VisualStudio.TextManager.Interop;
 using VisualStudio.Automation;
@@ -161,8 +163,21 @@ namespace VisualStudio {
 		internal BufferPoint PointAt(int line, int index) {
 			return new BufferPoint(_Buffer, _Buffer.OffsetOf(line + 1, index + 1));
 		}
+		UndoManager _UndoManager;
+		/// <summary>The buffer's undo stack, which the editor's Undo and Redo commands work.</summary>
+		internal UndoManager UndoManager {
+			get {
+				if (_UndoManager == null)
+					_UndoManager = new UndoManager();
+				return _UndoManager;
+			}
+		}
 		protected override bool Call(string name, object[] args, out object result) {
 			result = 0;
+			if (name == "GetUndoManager") {
+				args[0] = UndoManager.Proxy;
+				return true;
+			}
 			if (name != "CreateLineMarker")
 				return false;
 			int type = (int)args[0];
@@ -175,6 +190,61 @@ namespace VisualStudio {
 			if (markers != null && markers.Length > 0)
 				markers[0] = (IVsTextLineMarker)marker.Proxy;
 			return true;
+		}
+	}
+
+	/// <summary>
+	/// A buffer's undo stack (IOleUndoManager): the units that whoever edits the buffer adds. Undoing a unit does it,
+	/// and what it adds meanwhile is its redo; redoing does it again and it goes back on the undo stack.
+	/// </summary>
+	public sealed class UndoManager : HostObject {
+		readonly List<IOleUndoUnit> _Undo = new List<IOleUndoUnit>(), _Redo = new List<IOleUndoUnit>();
+		bool _Undoing, _Redoing;
+
+		public UndoManager() : base(typeof(IOleUndoManager)) {
+		}
+		public int UndoCount { get { return _Undo.Count; } }
+		public int RedoCount { get { return _Redo.Count; } }
+		/// <summary>Undoes the units down to the one given (the last one when none is), the last added first.</summary>
+		public void UndoTo(IOleUndoUnit unit) {
+			DoTo(_Undo, unit, true);
+		}
+		public void RedoTo(IOleUndoUnit unit) {
+			DoTo(_Redo, unit, false);
+		}
+		void DoTo(List<IOleUndoUnit> stack, IOleUndoUnit last, bool undoing) {
+			IOleUndoUnit unit;
+			do {
+				if (stack.Count == 0)
+					return;
+				unit = stack[stack.Count - 1];
+				stack.RemoveAt(stack.Count - 1);
+				_Undoing = undoing;
+				_Redoing = !undoing;
+				try {
+					unit.Do((IOleUndoManager)Proxy);
+				}
+				finally {
+					_Undoing = _Redoing = false;
+				}
+			} while (last != null && unit != last);
+		}
+		protected override bool Call(string name, object[] args, out object result) {
+			result = null;
+			switch (name) {
+				case "Add":
+					if (_Undoing)
+						_Redo.Add((IOleUndoUnit)args[0]);
+					else {
+						_Undo.Add((IOleUndoUnit)args[0]);
+						if (!_Redoing)
+							_Redo.Clear();
+					}
+					return true;
+				case "UndoTo": UndoTo((IOleUndoUnit)args[0]); return true;
+				case "RedoTo": RedoTo((IOleUndoUnit)args[0]); return true;
+			}
+			return false;
 		}
 	}
 

@@ -74,6 +74,9 @@ namespace VisualStudio {
 				_Services.Add(typeof(SVsGlobalSearch), _GlobalSearch.Proxy);
 			// The user sets the next statement while debugging (Debug.SetNextStatement, 258 of the standard group).
 			((Automation.HostCommands)_DTE.Commands).AddBuiltIn("Debug.SetNextStatement", 258, _Debugger.SetNextStatement);
+			// The editor's Undo and Redo (43 and 29 of the standard group) work the active document's undo stack.
+			((Automation.HostCommands)_DTE.Commands).AddBuiltIn("Edit.Undo", 43, delegate { if (_DTE.DocumentList.Active != null) _DTE.DocumentList.Active.Buffer.Lines.UndoManager.UndoTo(null); });
+			((Automation.HostCommands)_DTE.Commands).AddBuiltIn("Edit.Redo", 29, delegate { if (_DTE.DocumentList.Active != null) _DTE.DocumentList.Active.Buffer.Lines.UndoManager.RedoTo(null); });
 			Microsoft.VisualBasic.LanguageService.Start();
 		}
 		public string Version { get { return _DTE.Version; } }

@@ -1,5 +1,11 @@
 using System;
+using System.Collections.Generic;
 using System.Drawing;
+using System.Reflection;
+using System.Windows.Forms;
+using DevExpress.SolriNex.Core.Replacement;
+using DevExpress.SolriNex.StructuralParser;
+using DevExpress.ZenmeRix.TextBuffers;
 using Microsoft.VisualStudio.Shell.Interop;
 using VisualStudio;
 using Xunit;
@@ -8,6 +14,25 @@ using Facade = DevExpress.SolriNex.Core.SolriNex;
 namespace DevExpress.SolriNex.Core.Tests {
 	public class EditorJobsTests {
 		const string ClassA = "class A {\n\tvoid M() { }\n}\n";
+
+		/// <summary>The user answers the next message box (from a timer, inside the box's own loop); its text is kept.</summary>
+		static Timer Answer(DialogResult answer, List<string> messages) {
+			Timer timer = new Timer { Interval = 50 };
+			timer.Tick += delegate {
+				foreach (Form form in System.Linq.Enumerable.ToArray(System.Linq.Enumerable.Cast<Form>(Application.OpenForms)))
+					if (form.Visible && form.GetType().DeclaringType == typeof(MessageBox)) {
+						timer.Stop();
+						FieldInfo text = form.GetType().GetField("msgbox_text", BindingFlags.Instance | BindingFlags.NonPublic);
+						messages.Add(text == null ? form.Text : (string)text.GetValue(form));
+						form.DialogResult = answer;
+					}
+			};
+			timer.Start();
+			return timer;
+		}
+		static string TextOf(AddIn addIn, string file) {
+			return ((TextBuffer)Facade.TextBuffers[addIn.PathOf(file)]).Text.Replace("\r\n", "\n");
+		}
 
 		[Fact]
 		public void TheEditorsFontsAndColorsAreTheHostsTextEditorCategoryAsTheUserSetIt() {
@@ -32,6 +57,44 @@ namespace DevExpress.SolriNex.Core.Tests {
 				Assert.False(Facade.VSSettings.Comment.IsBold);
 				using (Font font = Facade.VSSettings.Font)
 					Assert.Equal(14, font.SizeInPoints);
+			}
+		}
+
+		[Fact]
+		public void UndoingAChangeOfTwoFilesUnderALaterEditAsksAndThenUndoesItInBoth() {
+			using (AddIn addIn = new AddIn("A.cs", ClassA, "B.cs", "class B : A { }\n")) {
+				addIn.Open("A.cs");
+				addIn.Open("B.cs");
+				FileChangeCollection rename = new FileChangeCollection();
+				rename.Add(new FileChange(addIn.PathOf("A.cs"), new SourceRange(1, 7, 1, 8), "Base"));
+				rename.Add(new FileChange(addIn.PathOf("B.cs"), new SourceRange(1, 11, 1, 12), "Base"));
+				rename.Apply();
+				// B is edited again after the change of both files
+				Facade.TextBuffers[addIn.PathOf("B.cs")].SetText(new SourceRange(1, 1, 1, 1), "// B\n");
+				addIn.Open("A.cs");
+				List<string> messages = new List<string>(), undone = new List<string>();
+				UndoRedoActionExecutedEventHandler handler = delegate(UndoRedoActionExecutedEventArgs ea) { undone.Add(ea.Description); };
+				EventNexus.UndoActionExecuted += handler;
+				try {
+					using (Answer(DialogResult.No, messages))
+						addIn.Host.DTE.ExecuteCommand("Edit.Undo", string.Empty);
+					Assert.Equal("class Base {", TextOf(addIn, "A.cs").Substring(0, 12));
+					Assert.Empty(undone);
+
+					using (Answer(DialogResult.Yes, messages))
+						addIn.Host.DTE.ExecuteCommand("Edit.Undo", string.Empty);
+				}
+				finally {
+					EventNexus.UndoActionExecuted -= handler;
+				}
+				Assert.Equal(2, messages.Count);
+				Assert.Equal("Performing undo may lose changes in some files. Would you like to continue?", messages[1]);
+				Assert.Equal(new[] { "Multi file change" }, undone);
+				Assert.Equal(ClassA, TextOf(addIn, "A.cs"));
+				Assert.Equal("class B : A { }\n", TextOf(addIn, "B.cs"));
+				// the host redoes the change in the active file
+				addIn.Host.DTE.ExecuteCommand("Edit.Redo", string.Empty);
+				Assert.Equal("class Base {", TextOf(addIn, "A.cs").Substring(0, 12));
 			}
 		}
 	}

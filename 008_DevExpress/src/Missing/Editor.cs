@@ -245,6 +245,62 @@ namespace DevExpress.SolriNex.Core {
 			action.Index = _NextIndex++;
 			_Undo.Add(action);
 			_Redo.Clear();
+			if (HostUndoManager != null)
+				HostUndoManager.Add(new HostUndoUnit(this, action));
+		}
+		Microsoft.VisualStudio.OLE.Interop.IOleUndoManager _HostUndoManager;
+		bool _HostUndoManagerFound;
+		/// <summary>The undo stack of the host's buffer of the document, which the host's Undo and Redo commands work.</summary>
+		Microsoft.VisualStudio.OLE.Interop.IOleUndoManager HostUndoManager {
+			get {
+				if (!_HostUndoManagerFound) {
+					_HostUndoManagerFound = true;
+					_HostUndoManager = FindHostUndoManager(_TextBuffer.FullName);
+				}
+				return _HostUndoManager;
+			}
+		}
+		static Microsoft.VisualStudio.OLE.Interop.IOleUndoManager FindHostUndoManager(string fullName) {
+			Microsoft.VisualStudio.Shell.Interop.IVsRunningDocumentTable table = DevExpress.ZenmeRix.Interop.VisualStudioServices.Query<Microsoft.VisualStudio.Shell.Interop.SVsRunningDocumentTable, Microsoft.VisualStudio.Shell.Interop.IVsRunningDocumentTable>();
+			if (table == null)
+				return null;
+			Microsoft.VisualStudio.Shell.Interop.IVsHierarchy hierarchy;
+			uint item, cookie;
+			IntPtr data;
+			if (table.FindAndLockDocument((uint)Microsoft.VisualStudio.Shell.Interop._VSRDTFLAGS.RDT_NoLock, fullName, out hierarchy, out item, out data, out cookie) != 0 || data == IntPtr.Zero)
+				return null;
+			Microsoft.VisualStudio.TextManager.Interop.IVsTextBuffer buffer = System.Runtime.InteropServices.Marshal.GetObjectForIUnknown(data) as Microsoft.VisualStudio.TextManager.Interop.IVsTextBuffer;
+			System.Runtime.InteropServices.Marshal.Release(data);
+			Microsoft.VisualStudio.OLE.Interop.IOleUndoManager result;
+			if (buffer == null || buffer.GetUndoManager(out result) != 0)
+				return null;
+			return result;
+		}
+		/// <summary>An action of the buffer on the host's undo stack: the host undoes and redoes it through this history.</summary>
+		class HostUndoUnit : Microsoft.VisualStudio.OLE.Interop.IOleUndoUnit {
+			readonly TextBufferUndoManager _Owner;
+			readonly Action _Action;
+			public HostUndoUnit(TextBufferUndoManager owner, Action action) {
+				_Owner = owner;
+				_Action = action;
+			}
+			/// <summary>Undoes the action when it is the last done, else redoes it; the host keeps the unit for the way back.</summary>
+			public void Do(Microsoft.VisualStudio.OLE.Interop.IOleUndoManager manager) {
+				if (_Owner._Undo.Count > 0 && _Owner._Undo[_Owner._Undo.Count - 1] == _Action)
+					_Owner.UndoLast();
+				else if (_Owner._Redo.Count > 0 && _Owner._Redo[_Owner._Redo.Count - 1] == _Action)
+					_Owner.RedoLast();
+				manager.Add(this);
+			}
+			public void GetDescription(out string text) {
+				text = _Action.Description;
+			}
+			public void GetUnitType(out Guid clsid, out int id) {
+				clsid = Guid.Empty;
+				id = 0;
+			}
+			public void OnNextAdd() {
+			}
 		}
 		internal void OpenCompound(string description) {
 			if (_Compound == null)
@@ -270,10 +326,16 @@ namespace DevExpress.SolriNex.Core {
 				result[i] = actions[actions.Count - 1 - i];
 			return result;
 		}
-		/// <summary>Reverses the latest action's edits, last edit first.</summary>
+		/// <summary>Reverses the latest action's edits, last edit first (through the host's undo stack when the buffer is the host's).</summary>
 		public void Undo() {
 			if (_Undo.Count == 0)
 				return;
+			if (HostUndoManager != null)
+				HostUndoManager.UndoTo(null);
+			else
+				UndoLast();
+		}
+		void UndoLast() {
 			Action action = _Undo[_Undo.Count - 1];
 			_Undo.RemoveAt(_Undo.Count - 1);
 			for (int i = action.Edits.Count - 1; i >= 0; i--) {
@@ -285,6 +347,12 @@ namespace DevExpress.SolriNex.Core {
 		public void Redo() {
 			if (_Redo.Count == 0)
 				return;
+			if (HostUndoManager != null)
+				HostUndoManager.RedoTo(null);
+			else
+				RedoLast();
+		}
+		void RedoLast() {
 			Action action = _Redo[_Redo.Count - 1];
 			_Redo.RemoveAt(_Redo.Count - 1);
 			foreach (Edit edit in action.Edits)
