@@ -1,6 +1,6 @@
 // Stand-in of the add-in's loader: loading hands the host (DTE) and the loader engine to the core, starts its
-// services and event hub, and creates the plug-ins found in the plug-ins folder; unloading finalizes them and
-// the core. Connect raises the events around both.
+// services and event hub, registers the content engine and creates the plug-ins found in the plug-ins folder;
+// unloading finalizes them and the core. Connect raises the events around both.
 using System;
 using System.Collections.Generic;
 using System.IO;
@@ -17,6 +17,8 @@ namespace DevExpress.ZenmeRix.Loader {
 	public static class ZenmeRixLoader {
 		static readonly List<IPlugIn> _PlugIns = new List<IPlugIn>();
 		static readonly LoaderEngine _Engine = new LoaderEngine();
+		/// <summary>The engine of the add-in's own that stands in for its content plug-in (code previews).</summary>
+		static readonly ContentEngine _Content = new ContentEngine();
 
 		public static IList<IPlugIn> PlugIns { get { return _PlugIns.AsReadOnly(); } }
 		public static LoaderEngine Engine { get { return _Engine; } }
@@ -40,6 +42,7 @@ namespace DevExpress.ZenmeRix.Loader {
 				SynchronizationManager.Initialize();
 				_Engine.AddInInstance = new ZenmeRixAddIn(dte);
 				Facade.Initialize(dte, _Engine);
+				Facade.Interfaces.RegisterContentEngine(_Content);
 			}
 			else
 				Log.SendError("The host gives no automation object (DTE); the core is not started.");
@@ -75,8 +78,10 @@ namespace DevExpress.ZenmeRix.Loader {
 				}
 			}
 			_PlugIns.Clear();
-			if (Facade.Initialized)
+			if (Facade.Initialized) {
+				Facade.Interfaces.UnregisterContentEngine();
 				Facade.Finalize(FinalizeCause.ZenmeRixUnloaded);
+			}
 			_Engine.Clear();
 			Facade.LoadedAsAutoLoadContext = false;
 			Facade.State = SolriNexState.Unloaded;

@@ -10,7 +10,11 @@ namespace DevExpress.SolriNex.StructuralParser {
 	/// <summary>A list of ranges of one file.</summary>
 	public class SourceRangeCollection : List<SourceRange> {
 		public SourceRangeCollection() { }
-		public SourceRangeCollection(IEnumerable<SourceRange> ranges) : base(ranges) { }
+		/// <summary>The ranges given; none for null (the preview painter starts one so).</summary>
+		public SourceRangeCollection(IEnumerable<SourceRange> ranges) {
+			if (ranges != null)
+				AddRange(ranges);
+		}
 	}
 
 	/// <summary>A list of ranges, each with its file.</summary>

@@ -65,6 +65,29 @@ namespace DevExpress.ZenmeRix.Gdi.Tests {
 					Assert.False(IsRed(bitmap.GetPixel(40, 24)));
 			}
 		}
+		[Fact]
+		public void APreviewOfAChangeShowsItsNewTextInACodeWindowBelowItsPlace() {
+			using (AddIn addIn = new AddIn("A.cs", Code))
+			using (EditorWindow window = new EditorWindow(3)) {
+				TextView view = SolriNexFacade.TextViews.CreateNewTextView(window);
+				DevExpress.SolriNex.Core.Replacement.FileChangeCollection changes = new DevExpress.SolriNex.Core.Replacement.FileChangeCollection();
+				changes.Add(new DevExpress.SolriNex.Core.Replacement.FileChange(Path.Combine(addIn.Folder, "A.cs"), new SourceRange(2, 5, 2, 8), " long, "));
+				using (PreviewPainter preview = new PreviewPainter()) {
+					preview.AddPreviewForChanges(view, changes);
+					preview.ShowPreview(view);
+
+					// the content engine the loader registered shows the new text just below the changed line
+					DevExpress.ZenmeRix.Loader.CodePreviewWindow code = Assert.Single(System.Windows.Forms.Application.OpenForms.OfType<DevExpress.ZenmeRix.Loader.CodePreviewWindow>());
+					Assert.True(code.Visible);
+					Assert.Equal("long", code.Code);
+					Assert.Equal(window.TextPane.PointToScreen(new Point(32, 32)), code.Location);
+					using (Bitmap bitmap = window.Paint())
+						Assert.True(IsRed(bitmap.GetPixel(40, 24)));
+					preview.HidePreviewWindows();
+					Assert.False(code.Visible);
+				}
+			}
+		}
 			[Fact]
 		public void AnAdornmentBoundToARangeFollowsItsTextPastAnEditAbove() {
 			using (AddIn addIn = new AddIn("A.cs", Code))
