@@ -12,11 +12,20 @@ using Label = System.Windows.Forms.Label;
 
 namespace DevExpress.ZenmeRix.Loader {
 	public class ContentEngine : IContentService {
+		readonly List<CodePreviewWindow> _Windows = new List<CodePreviewWindow>();
 		/// <summary>A new preview window at the place of the view; none for a view without a window.</summary>
 		public object GetCodePreviewWindowInstance(TextView view, SourcePoint location, bool moveByHalfLineUp, bool showAtTop) {
 			if (view == null || view.Handle == IntPtr.Zero)
 				return null;
-			return new CodePreviewWindow(view, location, moveByHalfLineUp, showAtTop);
+			CodePreviewWindow window = new CodePreviewWindow(view, location, moveByHalfLineUp, showAtTop);
+			_Windows.Add(window);
+			return window;
+		}
+		/// <summary>The engine's windows go as the core unloads.</summary>
+		internal void Close() {
+			foreach (CodePreviewWindow window in _Windows)
+				window.Dispose();
+			_Windows.Clear();
 		}
 	}
 

@@ -80,6 +80,7 @@ namespace DevExpress.ZenmeRix.Loader {
 			_PlugIns.Clear();
 			if (Facade.Initialized) {
 				Facade.Interfaces.UnregisterContentEngine();
+				_Content.Close();
 				Facade.Finalize(FinalizeCause.ZenmeRixUnloaded);
 			}
 			_Engine.Clear();
