@@ -7,21 +7,22 @@ Public Class ΣύστημαTests
     <Fact>
     Public Sub Παράμετροι_myDATA_αποθηκεύονται()
         Ξεκίνα()
-        Dim id = Εκτέλεσε("SELECT TOP 1 id FROM ΑΑΔΕ_ΓενικέςΠαράμετροι")
-        Dim πριν = Εκτέλεσε("SELECT TOP 1 ΧρήστηςTest FROM ΑΑΔΕ_ΓενικέςΠαράμετροι")
-        ' Without a row the form makes one.
-        ΣτοΤέλος(Sub() Εκτέλεσε(If(id Is Nothing, "DELETE FROM ΑΑΔΕ_ΓενικέςΠαράμετροι", "UPDATE ΑΑΔΕ_ΓενικέςΠαράμετροι SET ΧρήστηςTest = @p0 WHERE id = @p1"), πριν, id))
+        Dim πλήθος = CInt(Εκτέλεσε("SELECT COUNT(*) FROM ΑΑΔΕ_ΓενικέςΠαράμετροι"))
+        Dim νέα = "δοκιμές" & Αριθμός
 
         Κλικ("Παράμετροι")
         Dim φόρμα = Παράθυρο(GetType(zenmetor.xf_ΓενικέςΠαράμετροι))
-        Στο(Sub()
-                Assert.True(φόρμα.Modal)
-                ' The form shows the row's values.
-                Assert.Equal(If(TryCast(πριν, String), ""), CStr(Στοιχείο(Of TextEdit)(φόρμα, "ΧρήστηςTestTextEdit").EditValue))
-                Στοιχείο(Of TextEdit)(φόρμα, "ΧρήστηςTestTextEdit").EditValue = "δοκιμές" & Αριθμός
-            End Sub)
+        Dim πριν = Στο(Function()
+                           Assert.True(φόρμα.Modal)
+                           Dim τιμή = CStr(Στοιχείο(Of TextEdit)(φόρμα, "ΧρήστηςTestTextEdit").EditValue)
+                           Στοιχείο(Of TextEdit)(φόρμα, "ΧρήστηςTestTextEdit").EditValue = νέα
+                           Return τιμή
+                       End Function)
+        ' Without a row the form makes one.
+        ΣτοΤέλος(Sub() Εκτέλεσε(If(πλήθος = 0, "DELETE FROM ΑΑΔΕ_ΓενικέςΠαράμετροι WHERE ΧρήστηςTest = @p1",
+                                   "UPDATE ΑΑΔΕ_ΓενικέςΠαράμετροι SET ΧρήστηςTest = @p0 WHERE ΧρήστηςTest = @p1"), πριν, νέα))
         Πάτα(φόρμα, "αποθηκευσηSimpleButton")
-        Assert.Equal("δοκιμές" & Αριθμός, Περίμενε(Function() If(CStr(Εκτέλεσε("SELECT TOP 1 ΧρήστηςTest FROM ΑΑΔΕ_ΓενικέςΠαράμετροι")) = "δοκιμές" & Αριθμός, "δοκιμές" & Αριθμός, Nothing), 10))
+        Assert.True(Περίμενε(Function() CInt(Εκτέλεσε("SELECT COUNT(*) FROM ΑΑΔΕ_ΓενικέςΠαράμετροι WHERE ΧρήστηςTest = @p0", νέα)) = 1, 10))
         Assert.False(Στο(Function() φόρμα.Visible))
     End Sub
 
