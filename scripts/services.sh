@@ -72,3 +72,7 @@ fi
 for port in 587 8808 2121; do
   for _ in $(seq 1 20); do (exec 3<>"/dev/tcp/127.0.0.1/$port") 2>/dev/null && break; sleep 0.25; done
 done
+
+# --- 001's update site (zenmetor's publishing and update check, scripts/start.sh points its settings at it): its
+# folder on 006's FTP host above.
+mkdir -p "$UPDATES_ROOT/httpdocs/Vendor/Applic/prinonia_aade"

@@ -7,13 +7,13 @@ Public Class UpdateProgramm
 
     Private ReadOnly Property _ftpUsername As String
         Get
-            Return "<FTP_USERNAME>"
+            Return My.Settings.UpdatesFtpUserName
         End Get
     End Property
 
     Private ReadOnly Property _ftpPassword As String
         Get
-            Return "<FTP_PASSWORD>"
+            Return My.Settings.UpdatesFtpPassword
         End Get
     End Property
 
@@ -25,7 +25,7 @@ Public Class UpdateProgramm
 
     Private ReadOnly Property _ftpServer As String
         Get
-            Return "ftp://vendor.example"
+            Return My.Settings.UpdatesFtpUrl
         End Get
     End Property
 

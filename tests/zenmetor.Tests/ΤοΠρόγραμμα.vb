@@ -12,7 +12,8 @@ Public MustInherit Class ΤοΠρόγραμμα
 
     Protected Shared ReadOnly Σύνδεση As String = If(Environment.GetEnvironmentVariable("EVTENO2_CONNECTION_STRING"),
         "Data Source=127.0.0.1,1433;Initial Catalog=evteno2;User ID=sa;Password=evteno2")
-    Protected Shared ReadOnly Φάκελος As String = IO.Path.GetDirectoryName(GetType(zenmetor.xf_main).Assembly.Location)
+    ''' <summary>The program's folder (My.Application.Info.DirectoryPath: the process's entry assembly's, here the runner's).</summary>
+    Protected Shared ReadOnly Φάκελος As String = IO.Path.GetDirectoryName(Reflection.Assembly.GetEntryAssembly().Location)
     Protected ReadOnly Αριθμός As String = (Guid.NewGuid().GetHashCode() And &HFFFFFF).ToString("00000000")
     Protected Κύρια As zenmetor.xf_main
     Private πρόγραμμα As Thread
@@ -21,6 +22,10 @@ Public MustInherit Class ΤοΠρόγραμμα
     ''' <summary>Starts the program with the command line (the connection string and POST when none is given).</summary>
     Protected Sub Ξεκίνα(ParamArray γραμμήΕντολών() As String)
         If γραμμήΕντολών.Length = 0 Then γραμμήΕντολών = {Σύνδεση, "POST"}
+        ' The settings the start writes into zenmetor.exe.config: the update site is 006's FTP host.
+        Ρύθμισε("UpdatesFtpUrl", ΔιεύθυνσηFTP)
+        Ρύθμισε("UpdatesFtpUserName", "<FTP_USER>")
+        Ρύθμισε("UpdatesFtpPassword", "<FTP_PASSWORD>")
         πρόγραμμα = New Thread(Sub() GetType(zenmetor.xf_main).Assembly.EntryPoint.Invoke(Nothing, {γραμμήΕντολών}))
         πρόγραμμα.SetApartmentState(ApartmentState.STA)
         πρόγραμμα.IsBackground = True
@@ -32,6 +37,15 @@ Public MustInherit Class ΤοΠρόγραμμα
                               Return If(Στο(f, Function() f.Visible AndAlso CStr(Στοιχείο(Of DevExpress.XtraEditors.ButtonEdit)(f, "εκδοσηButtonEdit").EditValue) Like "Ver.*"), f, Nothing)
                           End Function, 180)
         Assert.NotNull(Κύρια)
+    End Sub
+
+    Protected Shared ReadOnly ΔιεύθυνσηFTP As String = If(Environment.GetEnvironmentVariable("UPDATES_FTP_URL"), "ftp://127.0.0.1:2121/").TrimEnd("/"c)
+    Protected Shared ReadOnly ΦάκελοςFTP As String = If(Environment.GetEnvironmentVariable("UPDATES_ROOT"), "/tmp/fensaro-updates")
+
+    ''' <summary>A setting of the program (My.Settings), as its configuration file gives it.</summary>
+    Protected Shared Sub Ρύθμισε(όνομα As String, τιμή As String)
+        Dim ρυθμίσεις = GetType(zenmetor.xf_main).Assembly.GetType("zenmetor.My.MySettings").GetProperty("Default").GetValue(Nothing)
+        ρυθμίσεις.GetType().GetProperty("Item", {GetType(String)}).SetValue(ρυθμίσεις, τιμή, {όνομα})
     End Sub
 
     ''' <summary>Waits until fn gives something (polled every half second).</summary>

@@ -70,6 +70,32 @@ Namespace My
                 Return CType(Me("myDATAUrlTest"),String)
             End Get
         End Property
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("ftp://vendor.example")>  _
+        Public ReadOnly Property UpdatesFtpUrl() As String
+            Get
+                Return CType(Me("UpdatesFtpUrl"),String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("<FTP_USERNAME>")>  _
+        Public ReadOnly Property UpdatesFtpUserName() As String
+            Get
+                Return CType(Me("UpdatesFtpUserName"),String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("<FTP_PASSWORD>")>  _
+        Public ReadOnly Property UpdatesFtpPassword() As String
+            Get
+                Return CType(Me("UpdatesFtpPassword"),String)
+            End Get
+        End Property
     End Class
 
     <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _
