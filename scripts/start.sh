@@ -11,5 +11,14 @@ export MONO_IOMAP=all
 # The program's myDATA addresses (its configuration's settings myDATAUrl, myDATAUrlTest) are the stand-in's.
 sed -i -e "s#<value>https://mydatapi.aade.gr/myDATA/</value>#<value>$MYDATA_URL</value>#" \
   -e "s#<value>https://mydataapidev.aade.gr/</value>#<value>$MYDATA_TEST_URL</value>#" "$exe.config"
+# The other settings of the program and its parts point at this machine too: every part's connection string at the
+# SQL Server stand-in, 001's update site (UpdatesFtpUrl, its user and password) and 006's (UpdatesHttpUrl,
+# UpdatesFtpUrl) at 006's update hosts, 005's RgWsPublicUrl at the GSIS stand-in.
+sed -i -e "s#connectionString=\"[^\"]*\"#connectionString=\"$EVTENO2_CONNECTION_STRING\"#" \
+  -e "s#<value>ftp://vendor.example</value>#<value>${UPDATES_FTP_URL%/}</value>#" \
+  -e "s#<value>&lt;FTP_USERNAME&gt;</value>#<value>\&lt;FTP_USER\&gt;</value>#" \
+  -e "s#<value>http://www.updates.example/Applic/</value>#<value>$UPDATES_HTTP_URL</value>#" \
+  -e "s#<value>ftp://www.updates.example/httpdocs/Files/Applic/</value>#<value>$UPDATES_FTP_URL</value>#" \
+  -e "s#<value>https://www1.gsis.gr/webtax2/wsgsis/RgWsPublic/RgWsPublicPort</value>#<value>$GSIS_RGWSPUBLIC_URL</value>#" "$exe.config"
 if [ $# -eq 0 ]; then set -- "$EVTENO2_CONNECTION_STRING" POST; fi
 exec xvfb-run -a -s "-screen 0 1280x1024x24" mono "$exe" "$@"
