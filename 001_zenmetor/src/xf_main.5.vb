@@ -18,7 +18,6 @@ Partial Public Class xf_main
     Private Delegate Sub Ενημερωση()
 
     Private _autorunCmd As String = ""
-    Private _ui As Threading.SynchronizationContext
     Private _προειδοποίηση As String = ""
 
     ''' <summary>
@@ -29,7 +28,6 @@ Partial Public Class xf_main
     ''' </summary>
     Private Sub xf_main_LoadExtracted(idΧρήστη As Integer, επιλογήΣύνδεσης As Boolean, autorunCmd As String)
         _autorunCmd = If(autorunCmd, "")
-        _ui = If(Threading.SynchronizationContext.Current, New WindowsFormsSynchronizationContext)
         If επιλογήΣύνδεσης Then
             Using f As New xf_επιλογηΕταιρίας(idΧρήστη)
                 If f.ShowDialog() <> DialogResult.OK Then End
@@ -138,15 +136,14 @@ Partial Public Class xf_main
         Catch ex As Exception
             μήνυμα = "Ο έλεγχος νέας έκδοσης απέτυχε: " & ex.Message
         End Try
-        ' The form's thread is reached through its synchronisation context (its own marshalling window).
-        _ui.Send(Sub(o)
-                     If μήνυμα <> "" Then
-                         ληψηΕκδοσηςTextEdit.EditValue = μήνυμα
-                         ληψηΕκδοσηςTextEdit.Visible = True
-                     End If
-                     Me.Opacity = 1
-                     Me.ShowInTaskbar = True
-                 End Sub, Nothing)
+        Me.Invoke(Sub()
+                      If μήνυμα <> "" Then
+                          ληψηΕκδοσηςTextEdit.EditValue = μήνυμα
+                          ληψηΕκδοσηςTextEdit.Visible = True
+                      End If
+                      Me.Opacity = 1
+                      Me.ShowInTaskbar = True
+                  End Sub)
     End Sub
 
     Private Sub NavBarItemlog_LinkClicked(sender As Object, e As DevExpress.XtraNavBar.NavBarLinkEventArgs) Handles NavBarItemlog.LinkClicked

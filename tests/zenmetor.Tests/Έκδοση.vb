@@ -47,9 +47,13 @@ Public Class ΈκδοσηTests
         λίστα.WriteXml(Path.Combine(Τοποθεσία, "forDownload.xml.deploy"))
         File.WriteAllText(Path.Combine(Τοποθεσία, "zenmetor.upd.exe.deploy"), "updater " & Αριθμός)
         Κλικ("Λήψη νέας έκδοσης")
-        Dim μήνυμα = Περίμενε(Function() Στο(Function() If(Στοιχείο(Of Control)(Κύρια, "ληψηΕκδοσηςTextEdit").Visible, Στοιχείο(Of Control)(Κύρια, "ληψηΕκδοσηςTextEdit").Text, Nothing)), 30)
-        Assert.Contains("νέα έκδοση", μήνυμα)
-        Assert.Equal("updater " & Αριθμός, File.ReadAllText(Path.Combine(Φάκελος, "zenmetor.upd.exe.deploy")))
+        Dim ενημέρωση = Path.Combine(Φάκελος, "zenmetor.upd.exe.deploy")
+        Assert.True(Περίμενε(Function() File.Exists(ενημέρωση), 60))
+        Assert.Equal("updater " & Αριθμός, File.ReadAllText(ενημέρωση))
+        ' The window says so.
+        Dim μήνυμα = Στοιχείο(Of Control)(Κύρια, "ληψηΕκδοσηςTextEdit")
+        Assert.True(Περίμενε(Function() Στο(Function() μήνυμα.Visible), 30))
+        Assert.Contains("νέα έκδοση", Στο(Function() μήνυμα.Text))
     End Sub
 
 End Class
