@@ -19,17 +19,8 @@ Module mdl_Excel
 
         Dim myDataTable As Data.DataTable
         Dim i As Integer
-        Dim myConnection As New System.Data.OleDb.OleDbConnection
 
-        ' Jet 4.0 with "Excel 8.0" reads .xls workbooks. The file name goes into the connection
-        ' string exactly as given.
-        Dim myConnectionString = String.Format("Provider=Microsoft.Jet.OLEDB.4.0;Data Source={0};Extended Properties=Excel 8.0", ΟνομαΑρχείουExcel)
-        myConnection.ConnectionString = myConnectionString
-
-        myConnection.Open()
-        ' The restrictions are catalog, schema, table name and type. "TABLE" keeps only table
-        ' entries, whose names come back as Jet writes them, for example Sheet1$ or 'My Sheet$'.
-        myDataTable = myConnection.GetOleDbSchemaTable(System.Data.OleDb.OleDbSchemaGuid.Tables, New Object() {Nothing, Nothing, Nothing, "TABLE"}) 'Πάρε τις σελίδες
+        myDataTable = ΣχήμαΤουExcel(ΟνομαΑρχείουExcel, Nothing) 'Πάρε τις σελίδες
 
         Dim όνομαΣελίδαςΤουExcel_σαν_TabPage As String = ""
         ' The index i goes on as the tab index. An empty schema table leaves the tab control
@@ -40,8 +31,6 @@ Module mdl_Excel
             ΠρόσθεσεTabPage_ΣανΣελίδαΤουExcel(MyXtraTabControl, ΟνομαΑρχείουExcel, όνομαΣελίδαςΤουExcel_σαν_TabPage, i, MyGridControl)
         Next
 
-
-        myConnection.Close()
     End Sub
     Public Sub ΔιάβασεΜιαΣελίδαΤουExcel_ΚαιΓραψταΣεGridControl(ΑρχείοExcel As String, ΣελίδαExcel As String, MyGridControl As DevExpress.XtraGrid.GridControl) 'διαβασε μια σελιδα εξωτερικού EXCEL
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor ' σε αναμονή
@@ -50,12 +39,7 @@ Module mdl_Excel
 
             ΣελίδαExcel = String.Format("[{0}]", Replace(ΣελίδαExcel, "]", ""))
 
-            Dim myConnection As New System.Data.OleDb.OleDbConnection(String.Format("provider=Microsoft.Jet.OLEDB.4.0;data source={0};Extended Properties=Excel 8.0;", ΑρχείοExcel))
-            Dim myCommand As New System.Data.OleDb.OleDbDataAdapter("select * from " & ΣελίδαExcel, myConnection)
-            myConnection.Open()
-            Dim myDataSet As New Data.DataTable
-
-            myCommand.Fill(myDataSet) ' φερε το Dataset στο datatable
+            Dim myDataSet As Data.DataTable = ΒιβλίοExcel(ΑρχείοExcel).Tables(ΣελίδαExcel.Trim("["c, "]"c)) ' φερε το Dataset στο datatable
 
 
             ' Four empty text columns are added after the sheet's own columns to hold check
@@ -72,8 +56,6 @@ Module mdl_Excel
             myDataSet.AcceptChanges()
 
             MyGridControl.DataSource = myDataSet ' γράψτο στο GridView
-
-            myConnection.Close()
 
         Catch ex As Exception
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default ' επαναφορα
@@ -150,24 +132,15 @@ Module mdl_Excel
         '--------------------------------------------------------------------------------------------------------------------------------
 
         Dim myDataTable As Data.DataTable
-        Dim myConnection As System.Data.OleDb.OleDbConnection
         Dim myList As New List(Of String)
 
-        myConnection = New Data.OleDb.OleDbConnection
-
-        Dim myConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & ΑρχείοExcel & ";Extended Properties=Excel 8.0"
-        myConnection.ConnectionString = myConnectionString
-
-        myConnection.Open()
-        myDataTable = myConnection.GetOleDbSchemaTable(System.Data.OleDb.OleDbSchemaGuid.Columns, New Object() {Nothing, Nothing, ΣελίδαExcel, Nothing}) 'Πάρε τις στήλες
+        myDataTable = ΣχήμαΤουExcel(ΑρχείοExcel, ΣελίδαExcel) 'Πάρε τις στήλες
 
         For i = 0 To myDataTable.Rows.Count - 1
             myList.Add(myDataTable.Rows(i)("Column_Name").ToString) 'παιρνω τα ονοματα όλων των ΣΤΗΛΩΝ του sheet
 
         Next
 
-
-        myConnection.Close()
 
         Return myList
     End Function
@@ -178,16 +151,9 @@ Module mdl_Excel
         '--------------------------------------------------------------------------------------------------------------------------------
 
         Dim myDataTable As Data.DataTable
-        Dim myConnection As System.Data.OleDb.OleDbConnection
         Dim myList As New List(Of String)
 
-        myConnection = New Data.OleDb.OleDbConnection
-
-        Dim myConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & ΑρχείοExcel & ";Extended Properties=Excel 8.0"
-        myConnection.ConnectionString = myConnectionString
-
-        myConnection.Open()
-        myDataTable = myConnection.GetOleDbSchemaTable(System.Data.OleDb.OleDbSchemaGuid.Tables, New Object() {Nothing, Nothing, Nothing, "TABLE"}) 'Πάρε τις σελίδες
+        myDataTable = ΣχήμαΤουExcel(ΑρχείοExcel, Nothing) 'Πάρε τις σελίδες
 
         For i = 0 To myDataTable.Rows.Count - 1
             Dim όνομαΣελίδας As String = myDataTable.Rows(i)("Table_Name").ToString 'παιρνω τα ονοματα όλων των sheets του EXCEL
@@ -196,10 +162,43 @@ Module mdl_Excel
         Next
 
 
-        myConnection.Close()
-
         Return myList
     End Function
 
+    ''' <summary>
+    ''' The workbook's sheets as Jet's Excel driver gave them (Jet is not on this machine; NuGet ExcelDataReader reads it): the first
+    ''' row holds the column names, a "." of a name is "#", a sheet is named like Sheet1$.
+    ''' </summary>
+    Private Function ΒιβλίοExcel(ΑρχείοExcel As String) As Data.DataSet
+        Dim βιβλίο As New Data.DataSet
+        Using ρεύμα = IO.File.Open(ΑρχείοExcel, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite), αναγνώστης = ExcelDataReader.ExcelReaderFactory.CreateReader(ρεύμα)
+            Do
+                Dim σελίδα = βιβλίο.Tables.Add(αναγνώστης.Name & "$")
+                If αναγνώστης.Read() Then
+                    For i = 0 To αναγνώστης.FieldCount - 1
+                        σελίδα.Columns.Add(Convert.ToString(αναγνώστης.GetValue(i)).Replace(".", "#"), GetType(Object))
+                    Next
+                End If
+                While αναγνώστης.Read()
+                    Dim τιμές(σελίδα.Columns.Count - 1) As Object
+                    For i = 0 To τιμές.Length - 1 : τιμές(i) = If(αναγνώστης.GetValue(i), DBNull.Value) : Next
+                    σελίδα.Rows.Add(τιμές)
+                End While
+            Loop While αναγνώστης.NextResult()
+            Return βιβλίο
+        End Using
+    End Function
+
+    ''' <summary>Jet's schema rows: the sheets (Table_Name), or the columns of one sheet (Column_Name).</summary>
+    Private Function ΣχήμαΤουExcel(ΑρχείοExcel As String, ΣελίδαExcel As String) As Data.DataTable
+        Dim σχήμα As New Data.DataTable
+        Dim βιβλίο = ΒιβλίοExcel(ΑρχείοExcel)
+        σχήμα.Columns.Add(If(ΣελίδαExcel Is Nothing, "Table_Name", "Column_Name"))
+        For Each όνομα In If(ΣελίδαExcel Is Nothing, βιβλίο.Tables.Cast(Of Data.DataTable).Select(Function(t) t.TableName),
+                              If(βιβλίο.Tables.Contains(ΣελίδαExcel), βιβλίο.Tables(ΣελίδαExcel).Columns.Cast(Of Data.DataColumn).Select(Function(c) c.ColumnName), {}))
+            σχήμα.Rows.Add(όνομα)
+        Next
+        Return σχήμα
+    End Function
 
 End Module
