@@ -456,6 +456,13 @@ namespace DevExpress.XtraEditors
             closing = false;
             return Validate();
         }
+        // Windows Forms centres a window on the screen before its Load handlers run (they may place it themselves); Mono
+        // centres it after them.
+        protected override void OnLoad(EventArgs e)
+        {
+            if (!IsMdiChild && StartPosition == FormStartPosition.CenterScreen) { CenterToScreen(); StartPosition = FormStartPosition.Manual; }
+            base.OnLoad(e);
+        }
         // Mono recreates a shown window when ShowInTaskbar changes, and calls other threads marshal to it (Invoke) in the
         // meantime are lost; once the window exists the value is only kept (Xvfb has no task bar to show it in).
         bool showInTaskbar = true;
