@@ -20,7 +20,7 @@ Public MustInherit Class ΤοΠρόγραμμα
     Private ReadOnly Καθαρισμός As New List(Of Action)
 
     ''' <summary>Starts the program with the command line (the connection string and POST when none is given).</summary>
-    Protected Sub Ξεκίνα(ParamArray γραμμήΕντολών() As String)
+    Protected Sub Εκκίνηση(ParamArray γραμμήΕντολών() As String)
         If γραμμήΕντολών.Length = 0 Then γραμμήΕντολών = {Σύνδεση, "POST"}
         ' The settings the start writes into zenmetor.exe.config: the update site is 006's FTP host.
         Ρύθμισε("UpdatesFtpUrl", ΔιεύθυνσηFTP)
@@ -30,6 +30,15 @@ Public MustInherit Class ΤοΠρόγραμμα
         πρόγραμμα.SetApartmentState(ApartmentState.STA)
         πρόγραμμα.IsBackground = True
         πρόγραμμα.Start()
+    End Sub
+
+    ''' <summary>Starts the program and waits for its main window.</summary>
+    Protected Sub Ξεκίνα(ParamArray γραμμήΕντολών() As String)
+        Εκκίνηση(γραμμήΕντολών)
+        ΠερίμενεΤηνΚύρια()
+    End Sub
+
+    Protected Sub ΠερίμενεΤηνΚύρια()
         ' Load has chosen the company, checked the database and shown the program's version.
         Κύρια = Περίμενε(Function()
                               Dim f = Application.OpenForms.Cast(Of Form)().OfType(Of zenmetor.xf_main)().FirstOrDefault()
