@@ -1,6 +1,11 @@
 Imports DevExpress.XtraEditors
+Imports DevExpress.XtraGrid
+Imports DevExpress.XtraGrid.Views.Grid
 
-''' <summary>The "Σύστημα" group: general parameters (job 10), the database check (job 11), the action log (job 16).</summary>
+''' <summary>
+''' The "Σύστημα" group: general parameters (job 10), the database check (job 11), the action log (job 16), the transmissions
+''' left without a MARK.
+''' </summary>
 Public Class ΣύστημαTests
     Inherits ΤοΠρόγραμμα
 
@@ -48,6 +53,24 @@ Public Class ΣύστημαTests
         ' Load wrote the start to logCreateInvoice.txt; the window reads it as it grows.
         Assert.Contains("-Εναρξη", Περίμενε(Function() Στο(Function() If(Στοιχείο(Of TextBox)(φόρμα, "TextBox1").Text.Contains("-Εναρξη"), Στοιχείο(Of TextBox)(φόρμα, "TextBox1").Text, Nothing)), 10))
         Στο(Sub() Assert.Equal("Αρχείο καταγραφής ενεργειών", φόρμα.Text))
+    End Sub
+
+    <Fact>
+    Public Sub Αποτυχία_λήψης_MARK_δείχνει_τις_διαβιβάσεις_χωρίς_MARK()
+        Ξεκίνα()
+        Dim παραστατικό = Γραμμή("Παραστατικά", "ΗμερομηνίαΠαραστατικού, Παραστατικό", Date.Today, "ΧΜ-" & Αριθμός)
+        Γραμμή("ΑΑΔΕ_SendInvoicesLogs", "ΠαραστατικόGUID, LastUpdate, εντολή, StatusCode, InvoiceUid", παραστατικό, Date.Now, "POST", "TechnicalError", "UID" & Αριθμός)
+
+        ' "Αποτυχία λήψης MARK" shows when the program runs under the debugger.
+        Κλικ("Αποτυχία λήψης MARK")
+        Dim φόρμα = Παράθυρο(GetType(zenmetor.xf_8))
+        Στο(Sub()
+                Assert.Equal("Αποτυχία λήψης MARK", φόρμα.Text)
+                Dim γραμμές = DirectCast(Στοιχείο(Of GridControl)(φόρμα, "GridControl1").MainView, GridView)
+                Dim θέση = Enumerable.Range(0, γραμμές.RowCount).Single(Function(i) CStr(γραμμές.GetRowCellValue(i, "Παραστατικό")) = "ΧΜ-" & Αριθμός)
+                Assert.Equal("TechnicalError", CStr(γραμμές.GetRowCellValue(θέση, "StatusCode")))
+                Assert.Equal("UID" & Αριθμός, CStr(γραμμές.GetRowCellValue(θέση, "InvoiceUid")))
+            End Sub)
     End Sub
 
 End Class
