@@ -8,22 +8,12 @@ Imports System.Data.SqlClient
 ''' row closes it with OK, for the caller to read the focused row.
 ''' </summary>
 Public Class xf_8
-    Inherits DevExpress.XtraEditors.XtraForm
 
-    Friend WithEvents GridControl1 As DevExpress.XtraGrid.GridControl
-    Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
     Private ReadOnly _πίνακας As String
 
     Public Sub New(πίνακας As String)
+        InitializeComponent()
         _πίνακας = If(πίνακας, "")
-        GridControl1 = New DevExpress.XtraGrid.GridControl With {.Dock = DockStyle.Fill, .Name = "GridControl1"}
-        GridView1 = New DevExpress.XtraGrid.Views.Grid.GridView With {.Name = "GridView1"}
-        GridControl1.MainView = GridView1
-        GridControl1.ViewCollection.Add(GridView1)
-        GridView1.OptionsBehavior.Editable = False
-        Controls.Add(GridControl1)
-        ClientSize = New Size(900, 550)
-        KeyPreview = True
         Text = _πίνακας
     End Sub
 
