@@ -6,51 +6,29 @@ Imports DevExpress.XtraGrid.Columns
 ''' "Συνδέσεις" opens the four kinds below.
 ''' </summary>
 Public Class xf_ΣύνδεσηΚωδικώνΑΑΔΕ
-    Inherits DevExpress.XtraEditors.XtraForm
 
-    Friend WithEvents ΑΑΔΕ_πινακεςDataSet As New ΑΑΔΕ_πινακεςDataSet
-    Friend WithEvents GridControl1 As New DevExpress.XtraGrid.GridControl
-    Friend WithEvents GridView1 As New DevExpress.XtraGrid.Views.Grid.GridView
-    Friend WithEvents αποθηκευσηSimpleButton As New DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents RepositoryItemLookUpEditΚωδικός As New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
     Private ReadOnly _γέμισε As Action(Of ΑΑΔΕ_πινακεςDataSet), _αποθήκευσε As Action(Of ΑΑΔΕ_πινακεςDataSet)
     Private ReadOnly _πίνακας As String, _στήλη As String, _κωδικοί As String, _περιγραφήΚωδικού As String, _στήλες As String()
 
     ''' <summary>For the designer only.</summary>
     Protected Sub New()
+        InitializeComponent()
     End Sub
 
     Protected Sub New(τίτλος As String, πίνακας As String, στήλη As String, κωδικοί As String, περιγραφήΚωδικού As String, στήλες As String(),
                       γέμισε As Action(Of ΑΑΔΕ_πινακεςDataSet), αποθήκευσε As Action(Of ΑΑΔΕ_πινακεςDataSet))
+        InitializeComponent()
         _πίνακας = πίνακας : _στήλη = στήλη : _κωδικοί = κωδικοί : _περιγραφήΚωδικού = περιγραφήΚωδικού : _στήλες = στήλες
         _γέμισε = γέμισε : _αποθήκευσε = αποθήκευσε
         Text = τίτλος
-        ClientSize = New Size(760, 480)
-        GridControl1.Name = "GridControl1" : GridView1.Name = "GridView1" : αποθηκευσηSimpleButton.Name = "αποθηκευσηSimpleButton"
-        GridControl1.Dock = DockStyle.Fill
-        GridControl1.MainView = GridView1
-        GridControl1.ViewCollection.Add(GridView1)
-        GridControl1.RepositoryItems.Add(RepositoryItemLookUpEditΚωδικός)
-        GridView1.OptionsView.ShowGroupPanel = False
-        Dim κάτω As New Panel With {.Dock = DockStyle.Bottom, .Height = 36}
-        αποθηκευσηSimpleButton.Text = "Αποθήκευση"
-        αποθηκευσηSimpleButton.Size = New Size(100, 26)
-        αποθηκευσηSimpleButton.Location = New Point(6, 5)
-        κάτω.Controls.Add(αποθηκευσηSimpleButton)
-        Controls.Add(GridControl1)
-        Controls.Add(κάτω)
     End Sub
 
     Private Sub xf_ΣύνδεσηΚωδικώνΑΑΔΕ_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If _γέμισε Is Nothing Then Exit Sub
         Try
             _γέμισε(ΑΑΔΕ_πινακεςDataSet)
-            With RepositoryItemLookUpEditΚωδικός
-                .DataSource = ΑΑΔΕ_πινακεςDataSet.Tables(_κωδικοί)
-                .ValueMember = "Κωδικός"
-                .DisplayMember = _περιγραφήΚωδικού
-                .NullText = ""
-            End With
+            RepositoryItemLookUpEditΚωδικός.DataSource = ΑΑΔΕ_πινακεςDataSet.Tables(_κωδικοί)
+            RepositoryItemLookUpEditΚωδικός.DisplayMember = _περιγραφήΚωδικού
             GridControl1.DataSource = ΑΑΔΕ_πινακεςDataSet.Tables(_πίνακας)
             For Each σ In _στήλες
                 Dim c As GridColumn = GridView1.Columns.AddVisible(σ)
