@@ -57,6 +57,27 @@ Public Class ΣυνδέσειςTests
     End Sub
 
     <Fact>
+    Public Sub Κατηγορία_ΦΠΑ_παίρνει_την_κατηγορία_ΑΑΔΕ_του_ποσοστού_της()
+        Ξεκίνα()
+        Dim κλάση = Γραμμή("ΕίδηΚλάσηΦΠΑ", "Περιγραφή", "Κανονική " & Αριθμός)
+        Dim συναλλαγή = Γραμμή("ΣυναλΚατΦΠΑ", "Περιγραφή", "Εσωτερικό " & Αριθμός)
+        Dim κατηγορία = Γραμμή("ΕίδηΚατΦΠΑ", "ΣυναλΚατΦΠΑ, ΕίδηΚλάσηΦΠΑ, Ποσοστό", συναλλαγή, κλάση, 24)
+        Dim κωδικός = CStr(Εκτέλεσε("SELECT TOP 1 Κωδικός FROM ΑΑΔΕΚατηγορίαΦΠΑ WHERE ΠοσοστόΦΠΑ = '24'"))
+
+        ' The window fills the empty AADE categories by their rate as it shows; the user saves.
+        Κλικ("Κατηγοριών ΦΠΑ")
+        Dim φόρμα = Παράθυρο(GetType(zenmetor.xf_συνδεσηΦΠΑ))
+        Assert.True(Περίμενε(Function() Στο(Function()
+                                                Dim γραμμές As GridView = Nothing
+                                                Dim θέση = ΘέσηΣτο(φόρμα, "ΕίδηΚατΦΠΑGridControl", κατηγορία, γραμμές)
+                                                Return θέση >= 0 AndAlso CStr(γραμμές.GetRowCellValue(θέση, "ΑΑΔΕΚατηγορίαΦΠΑ")) = κωδικός
+                                            End Function), 20))
+        Πάτα(φόρμα, "αποθηκευσηSimpleButton")
+        Απάντησε(DialogResult.Yes)
+        Assert.Equal(κωδικός, Περίμενε(Function() TryCast(Εκτέλεσε("SELECT ΑΑΔΕΚατηγορίαΦΠΑ FROM ΕίδηΚατΦΠΑ WHERE id = @p0", κατηγορία), String), 10))
+    End Sub
+
+    <Fact>
     Public Sub Συνδυασμός_λογιστικής_ομάδας_προστίθεται()
         Ξεκίνα()
         Dim ομάδα = Γραμμή("ΕιδώνΛογιστικήΟμάδα", "Περιγραφή", "Εμπορεύματα " & Αριθμός)
