@@ -169,8 +169,6 @@ namespace DevExpress.SolriNex.StructuralParser {
 			RemoveNestedTypes(members, _NestedTypeList);
 
 			if (!ProjectSourceModelCache.UseSeparateMembersStorage) {
-				// This path returns without calling RestoreNestedTypes, so after an inline write
-				// _MembersList no longer holds the nested types.
 				LiteElement.Write(writer, _MembersList);
 				RestoreNestedTypes(members, _NestedTypeList);
 				return;
