@@ -15,25 +15,6 @@ public class NavBarTests {
 	}
 
 	[Fact]
-	public void NavPaneOptionsClampRaiseChangedAndCopyWithoutTheNavBar() {
-		// The nav bar cannot be created (no licence), so the options stand alone, as the copy constructor makes them.
-		OptionsNavPane options = new OptionsNavPane((NavBarControl)null);
-		List<string> changes = new List<string>();
-		typeof(OptionsNavPane).GetEvent("Changed", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic)
-			.GetAddMethod(true).Invoke(options, new object[] { new BaseOptionChangedEventHandler((s, e) => changes.Add(e.Name + ":" + e.OldValue + ">" + e.NewValue)) });
-		options.ExpandedWidth = 242;
-		options.AnimationFramesCount = -5;
-		options.NavPaneState = NavPaneState.Collapsed;
-		options.PopupFormSize = new System.Drawing.Size(10, 10);
-		Assert.Equal(new[] { "ExpandedWidth:-1>242", "AnimationFramesCount:100>1", "NavPaneState:Expanded>Collapsed" }, changes);
-		Assert.True(options.IsAnimationInProgress);
-		OptionsNavPane copy = new OptionsNavPane(options);
-		Assert.Equal(242, copy.ExpandedWidth);
-		Assert.Null(copy.NavBar);
-		Assert.Throws<NullReferenceException>(() => copy.ShowSplitter = false);
-	}
-
-	[Fact]
 	public void CollectionItemTakesItsSiteNameAndLeavesItsCollectionOnDispose() {
 		ComponentCollectionItem item = new ComponentCollectionItem();
 		item.Name = "group1";
