@@ -88,7 +88,6 @@ namespace DevExpress.Web.ASPxClasses {
 		protected void ResetControlHierarchy() { ChildControlsCreated = false; }
 		protected virtual bool HasRootTag() { return true; }
 		protected virtual bool HasContent() { return true; }
-		internal void EnsureHierarchy() { EnsureChildControls(); }
 		#endregion
 
 		#region post data and callbacks

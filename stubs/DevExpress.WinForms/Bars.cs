@@ -14,10 +14,6 @@ namespace DevExpress.XtraBars.Docking
     public class DockPanelOptions
     {
         public bool ShowCloseButton { get; set; } = true;
-        public bool ShowAutoHideButton { get; set; } = true;
-        public bool ShowMaximizeButton { get; set; } = true;
-        public bool AllowFloating { get; set; } = true;
-        public bool FloatOnDblClick { get; set; } = true;
     }
 
     public class ControlContainer : Panel
@@ -47,7 +43,6 @@ namespace DevExpress.XtraBars.Docking
         public DockPanelOptions Options { get; } = new DockPanelOptions();
         public Size OriginalSize { get; set; }
         public Size FloatSize { get; set; }
-        public Point FloatLocation { get; set; }
         public ControlContainer ControlContainer { get { return Controls.OfType<ControlContainer>().FirstOrDefault(); } }
         public DockVisibility Visibility { get { return visibility; } set { visibility = value; Visible = value != DockVisibility.Hidden; } }
         public event EventHandler ClosedPanel;
@@ -91,7 +86,6 @@ namespace DevExpress.XtraWaitForm
         }
         public virtual void SetCaption(string text) { caption.Text = text; }
         public virtual void SetDescription(string text) { description.Text = text; }
-        public virtual void ProcessCommand(Enum cmd, object arg) { }
     }
 
     public class ProgressPanel : Control
@@ -113,7 +107,6 @@ namespace DevExpress.XtraSplashScreen
         public SplashScreenManager(Form parentForm, Type splashFormType, bool useFadeIn, bool useFadeOut) { parent = parentForm; formType = splashFormType; }
         public SplashScreenManager(Form parentForm, Type splashFormType, bool useFadeIn, bool useFadeOut, bool allowGlowEffect) : this(parentForm, splashFormType, useFadeIn, useFadeOut) { }
         public bool IsSplashFormVisible { get { return shown != null && !shown.IsDisposed && shown.Visible; } }
-        public Type ActiveSplashFormTypeInfo { get { return formType; } }
         public void ShowWaitForm()
         {
             if (IsSplashFormVisible) return;
@@ -124,7 +117,6 @@ namespace DevExpress.XtraSplashScreen
         }
         public void CloseWaitForm() { if (shown != null) { shown.Close(); shown.Dispose(); shown = null; } }
         public void SetWaitFormCaption(string caption) { var w = shown as DevExpress.XtraWaitForm.WaitForm; if (w != null) { w.SetCaption(caption); Application.DoEvents(); } }
-        public void SetWaitFormDescription(string description) { var w = shown as DevExpress.XtraWaitForm.WaitForm; if (w != null) { w.SetDescription(description); Application.DoEvents(); } }
         static SplashScreenManager defaultManager;
         public static SplashScreenManager Default { get { return defaultManager; } }
         public static void ShowForm(Type type) { defaultManager = new SplashScreenManager(null, type, false, false); defaultManager.ShowWaitForm(); }

@@ -132,7 +132,6 @@ namespace DevExpress.XtraEditors.Controls
     {
         public void AddRange(LookUpColumnInfo[] columns) { foreach (var c in columns) Add(c); }
         public LookUpColumnInfo this[string fieldName] { get { return this.FirstOrDefault(c => string.Equals(c.FieldName, fieldName, StringComparison.OrdinalIgnoreCase)); } }
-        public int VisibleCount { get { return this.Count(c => c.Visible); } }
     }
 
     public class ComboBoxItemCollection : System.Collections.ObjectModel.Collection<object>
@@ -258,7 +257,6 @@ namespace DevExpress.XtraEditors.Repository
         public int DropDownRows { get; set; }
         public bool ShowHeader { get; set; }
         public bool ShowFooter { get; set; }
-        public bool ShowLines { get; set; }
         // Rows of the data source as a list (DataView rows, list items).
         internal IList GetRows()
         {
@@ -295,11 +293,6 @@ namespace DevExpress.XtraEditors.Repository
             foreach (var r in GetRows()) if (SameValue(KeyOf(r), keyValue)) return r;
             return null;
         }
-        public object GetDataSourceValue(string fieldName, int rowIndex)
-        {
-            var rows = GetRows();
-            return rowIndex >= 0 && rowIndex < rows.Count ? GetField(rows[rowIndex], fieldName) : null;
-        }
         public override string GetDisplayText(object value)
         {
             if (value == null || value == DBNull.Value) return NullText ?? "";
@@ -313,7 +306,6 @@ namespace DevExpress.XtraEditors.Repository
     {
         readonly LookUpColumnInfoCollection columns = new LookUpColumnInfoCollection();
         public LookUpColumnInfoCollection Columns { get { return columns; } }
-        public bool AutoSearchColumnIndex { get; set; }
         // Widens the popup to the longest display text.
         public void BestFit()
         {
@@ -386,7 +378,6 @@ namespace DevExpress.XtraEditors.Repository
         public decimal Increment { get; set; }
         public decimal MinValue { get; set; }
         public decimal MaxValue { get; set; }
-        public bool IsFloatValue { get; set; }
         internal override object ParseText(string text, object previous)
         {
             decimal d;
@@ -408,7 +399,6 @@ namespace DevExpress.XtraEditors.Repository
     {
         PictureSizeMode sizeMode;
         public PictureSizeMode SizeMode { get { return sizeMode; } set { sizeMode = value; if (OwnerEdit != null) OwnerEdit.OnPropertiesChanged(); } }
-        public bool ShowMenu { get; set; }
         internal override BaseEdit CreateEditor() { return new PictureEdit(); }
     }
 
@@ -492,7 +482,6 @@ namespace DevExpress.XtraEditors
         public void SetError(Control control, string text) { inner.SetError(control, text); }
         public string GetError(Control control) { return inner.GetError(control); }
         public void ClearErrors() { inner.Clear(); }
-        public bool HasErrors { get { return false; } }
     }
 
     public class LabelControl : Label
@@ -696,7 +685,6 @@ namespace DevExpress.XtraEditors
         protected internal virtual void OnPropertiesChanged() { UpdateDisplay(); }
         public virtual void BeginInit() { }
         public virtual void EndInit() { OnPropertiesChanged(); }
-        public virtual bool DoValidate() { return true; }
         public void SelectAll() { var t = InnerControl as TextBoxBase; if (t != null) t.SelectAll(); }
         public virtual void Reset() { EditValue = null; }
         internal virtual Control InnerControl { get { return null; } }
@@ -873,12 +861,6 @@ namespace DevExpress.XtraEditors
             get { return combo.SelectedIndex - 1; }
             set { if (value >= 0 && value < rows.Count) EditValue = Properties.KeyOf(rows[value]); else EditValue = null; }
         }
-        public object GetColumnValue(string fieldName)
-        {
-            var r = Properties.GetDataSourceRowByKeyValue(EditValue);
-            return r == null ? null : RepositoryItemLookUpEditBase.GetField(r, fieldName);
-        }
-        public object GetSelectedDataRow() { return Properties.GetDataSourceRowByKeyValue(EditValue); }
         void Refill()
         {
             filling = true;
@@ -926,7 +908,6 @@ namespace DevExpress.XtraEditors
         public override string Text { get { return Properties.GetDisplayText(EditValue); } set { } }
         public override void ShowPopup() { combo.DroppedDown = true; }
         public override void ClosePopup() { combo.DroppedDown = false; }
-        public void RefreshEditValue() { Refill(); }
     }
 
     public class ComboBoxEdit : PopupBaseEdit

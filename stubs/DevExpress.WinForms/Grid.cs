@@ -71,21 +71,17 @@ namespace DevExpress.XtraGrid
             }
         }
         public BaseView DefaultView { get { return mainView; } }
-        public BaseView FocusedView { get { return mainView; } set { } }
         public List<BaseView> ViewCollection { get { return viewCollection; } }
         public List<BaseView> Views { get { return viewCollection; } }
         public RepositoryItemCollection RepositoryItems { get { return repositoryItems; } }
         public GridLevelNode LevelTree { get { return levelTree; } }
         public ControlNavigator EmbeddedNavigator { get { return embeddedNavigator; } }
         public bool UseEmbeddedNavigator { get; set; }
-        public bool ShowOnlyPredefinedDetails { get; set; }
         public object StylvalteVeller { get; set; }
         public void BeginInit() { InitCount++; }
         public void EndInit() { if (--InitCount <= 0) { InitCount = 0; Rebind(); } }
         public void BeginUpdate() { InitCount++; }
         public void EndUpdate() { EndInit(); }
-        public void ForceInitialize() { Rebind(); }
-        public void RefreshDataSource() { var v = mainView as ColumnView; if (v != null) v.RefreshData(); }
         internal void Rebind()
         {
             if (InitCount > 0) return;
@@ -93,7 +89,6 @@ namespace DevExpress.XtraGrid
             if (v != null) v.Bind(dataSource, dataMember);
         }
         public void ShowPrintPreview() { if (mainView != null) mainView.ShowPrintPreview(); }
-        public void ShowRibbonPrintPreview() { ShowPrintPreview(); }
         public void Print() { if (mainView != null) mainView.Print(); }
         public void ExportToText(string path) { var v = mainView as ColumnView; if (v != null) File.WriteAllText(path, v.ToText()); }
         public void ExportToCsv(string path) { var v = mainView as ColumnView; if (v != null) File.WriteAllText(path, v.ToText().Replace('\t', ';')); }
@@ -260,7 +255,6 @@ namespace DevExpress.XtraGrid
 
     public class GridGroupSummaryItem : GridSummaryItem
     {
-        public GridColumn ShowInGroupColumnFooter { get; set; }
     }
 
     public class GridGroupSummaryItemCollection : System.Collections.ObjectModel.Collection<GridGroupSummaryItem>
@@ -279,7 +273,6 @@ namespace DevExpress.XtraGrid.Columns
         public bool ReadOnly { get { return readOnly; } set { readOnly = value; Changed(); } }
         public bool AllowFocus { get { return allowFocus; } set { allowFocus = value; Changed(); } }
         public bool AllowSort { get; set; } = true;
-        public DefaultBoolean AllowSortDefault { get; set; }
         public bool AllowMove { get; set; } = true;
         public bool AllowSize { get; set; } = true;
         public bool AllowGroup { get; set; } = true;
@@ -295,7 +288,6 @@ namespace DevExpress.XtraGrid.Columns
     public class OptionsColumnFilter
     {
         public bool AllowFilter { get; set; } = true;
-        public bool AllowAutoFilter { get; set; } = true;
     }
 
     public enum UnboundColumnType { Bound, Integer, Decimal, DateTime, String, Boolean, Object }
@@ -356,11 +348,8 @@ namespace DevExpress.XtraGrid.Columns
         }
         public ColumnSortOrder SortOrder { get { return sortOrder; } set { sortOrder = value; if (View != null) View.ApplySort(); } }
         public int SortIndex { get; set; }
-        public int GroupIndex { get; set; } = -1;
         public ColumnSortMode SortMode { get; set; }
         public ColumnFilterMode FilterMode { get; set; }
-        public UnboundColumnType UnboundType { get; set; }
-        public string UnboundExpression { get; set; }
         public string ToolTip { get; set; }
         public object Tag { get; set; }
         public int ImageIndex { get; set; }
@@ -486,7 +475,6 @@ namespace DevExpress.XtraGrid.Views.Base
         public virtual void Invalidate() { if (Control != null) Control.Grid.Invalidate(); }
         public virtual void ShowPrintPreview() { }
         public virtual void Print() { }
-        public bool IsFocusedView { get { return Control != null && Control.ContainsFocus; } }
         public void Focus() { if (Control != null) Control.Grid.Focus(); }
         public event EventHandler Click;
         public event EventHandler DoubleClick;
@@ -861,7 +849,6 @@ namespace DevExpress.XtraGrid.Views.Base
 
         // The row being added (the new-item row) is not counted until it is committed.
         public int RowCount { get { return List.Count - (IndexOfHandle(GridControl.NewItemRowHandle) >= 0 ? 1 : 0); } }
-        public int DataRowCount { get { return RowCount; } }
         public int FocusedRowHandle
         {
             get
@@ -901,16 +888,7 @@ namespace DevExpress.XtraGrid.Views.Base
         public DataRow GetDataRow(int rowHandle) { var d = GetRow(rowHandle) as DataRowView; return d == null ? null : d.Row; }
         public object GetFocusedRow() { return GetRow(FocusedRowHandle); }
         public DataRow GetFocusedDataRow() { return GetDataRow(FocusedRowHandle); }
-        public int GetDataSourceRowIndex(int rowHandle) { return IndexOfHandle(rowHandle); }
-        public bool IsNewItemRow(int rowHandle) { return rowHandle == GridControl.NewItemRowHandle; }
-        public bool IsValidRowHandle(int rowHandle) { return IndexOfHandle(rowHandle) >= 0; }
-        public bool IsDataRow(int rowHandle) { return rowHandle >= 0 && rowHandle < List.Count; }
 
-        static string FieldOf(object column)
-        {
-            var c = column as GridColumn;
-            return c != null ? c.FieldName : Convert.ToString(column);
-        }
         public object GetRowCellValue(int rowHandle, GridColumn column) { return GetRowCellValue(rowHandle, column == null ? "" : column.FieldName); }
         public object GetRowCellValue(int rowHandle, string fieldName)
         {
@@ -1019,7 +997,6 @@ namespace DevExpress.XtraGrid.Views.Base
         public int SelectedRowsCount { get { return GetSelectedRows().Length; } }
         public bool IsRowSelected(int rowHandle) { return GetSelectedRows().Contains(rowHandle); }
         public void SelectRow(int rowHandle) { var g = Grid; int i = IndexOfHandle(rowHandle); if (g != null && i >= 0 && i < g.Rows.Count) g.Rows[i].Selected = true; }
-        public void UnselectRow(int rowHandle) { var g = Grid; int i = IndexOfHandle(rowHandle); if (g != null && i >= 0 && i < g.Rows.Count) g.Rows[i].Selected = false; }
         public void ClearSelection() { var g = Grid; if (g != null) g.ClearSelection(); }
         public void SelectAll() { var g = Grid; if (g != null) g.SelectAll(); }
         // Commits the editor and the focused row (ValidateRow first); False when the row stays invalid.
@@ -1039,20 +1016,15 @@ namespace DevExpress.XtraGrid.Views.Base
         }
         public bool PostEditor() { var g = Grid; return g == null || g.EndEdit(); }
         public void CloseEditor() { PostEditor(); }
-        public void HideEditor() { var g = Grid; if (g != null) g.CancelEdit(); }
         // The focused cell's in-place editor (of a column with a button editor) while the cell is edited.
         public BaseEdit ActiveEditor { get { return activeEditor; } }
         BaseEdit activeEditor;
         public void ShowEditor() { var g = Grid; if (g != null && g.CurrentCell != null) g.BeginEdit(true); if (ShownEditor != null) ShownEditor(this, EventArgs.Empty); }
-        public void CancelUpdateCurrentRow() { var g = Grid; if (g != null) g.CancelEdit(); if (source != null) source.CancelEdit(); }
         public void MoveFirst() { FocusedRowHandle = 0; }
-        public void MoveLast() { FocusedRowHandle = RowCount - 1; }
         public void MoveNext() { if (FocusedRowHandle >= 0 && FocusedRowHandle < RowCount - 1) FocusedRowHandle = FocusedRowHandle + 1; }
         public void MovePrev() { if (FocusedRowHandle > 0) FocusedRowHandle = FocusedRowHandle - 1; }
         public bool IsLastRow { get { return FocusedRowHandle == RowCount - 1; } }
-        public bool IsFirstRow { get { return FocusedRowHandle == 0; } }
         public void RefreshData() { if (source != null) source.ResetBindings(false); UpdateFooter(); }
-        public void RefreshRow(int rowHandle) { var g = Grid; int i = IndexOfHandle(rowHandle); if (g != null && i >= 0 && i < g.Rows.Count) g.InvalidateRow(i); }
         public void LayoutChanged() { SyncColumns(); }
         public void BestFitColumns() { var g = Grid; if (g != null) g.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.DisplayedCells); }
         internal void BestFitColumn(GridColumn c) { var dc = GridColumnOf(c); if (dc != null) dc.Width = dc.GetPreferredWidth(DataGridViewAutoSizeColumnMode.AllCells, true); }
@@ -1068,8 +1040,6 @@ namespace DevExpress.XtraGrid.Views.Base
         }
         public string ActiveFilterString { get { return activeFilterString; } set { activeFilterString = value ?? ""; ApplyFilter(); } }
         public string FindFilterText { get { return findFilterText; } set { findFilterText = value ?? ""; ApplyFilter(); } }
-        public void ApplyFindFilter(string text) { FindFilterText = text; }
-        public void ClearColumnsFilter() { ActiveFilterString = ""; }
         void ApplyFilter()
         {
             if (source == null || !source.SupportsFiltering) return;
@@ -1182,11 +1152,7 @@ namespace DevExpress.XtraGrid.Views.Grid
         public bool ShowVertLines { get; set; } = true;
         public bool RowAutoHeight { get; set; }
         public bool ShowDetailButtons { get; set; } = true;
-        public bool ShowGroupedColumns { get; set; }
-        public bool ShowBands { get; set; } = true;
         public DefaultBoolean ShowButtonMode { get; set; }
-        public DefaultBoolean WaitAnimationOptions { get; set; }
-        public DefaultBoolean BestFitMaxRowCount { get; set; }
         void Changed() { if (Owner != null) Owner.ApplyOptionsInternal(); }
     }
 
@@ -1199,11 +1165,7 @@ namespace DevExpress.XtraGrid.Views.Grid
         public DefaultBoolean AllowAddRows { get { return allowAddRows ? DefaultBoolean.True : DefaultBoolean.False; } set { allowAddRows = value != DefaultBoolean.False; Changed(); } }
         public DefaultBoolean AllowDeleteRows { get { return allowDeleteRows ? DefaultBoolean.True : DefaultBoolean.False; } set { allowDeleteRows = value != DefaultBoolean.False; Changed(); } }
         public bool AllowIncrementalSearch { get; set; }
-        public bool AutoPopulateColumns { get; set; } = true;
-        public bool FocusLeaveOnTab { get; set; }
         public bool ImmediateUpdateRowPosition { get; set; }
-        public bool AutoSelectAllInEditor { get; set; } = true;
-        public bool AllowFixedGroups { get; set; }
         public EditorShowMode EditorShowMode { get; set; }
         void Changed() { if (Owner != null) Owner.ApplyOptionsInternal(); }
     }
@@ -1218,8 +1180,6 @@ namespace DevExpress.XtraGrid.Views.Grid
         public GridMultiSelectMode MultiSelectMode { get; set; }
         public bool EnableAppearanceFocusedCell { get; set; } = true;
         public bool EnableAppearanceFocusedRow { get; set; } = true;
-        public bool EnableAppearanceHideSelection { get; set; } = true;
-        public bool InvertSelection { get; set; }
     }
     public enum GridMultiSelectMode { RowSelect, CellSelect, CheckBoxRowSelect }
 
@@ -1228,12 +1188,7 @@ namespace DevExpress.XtraGrid.Views.Grid
         public bool AllowGroup { get; set; } = true;
         public bool AllowFilter { get; set; } = true;
         public bool AllowSort { get; set; } = true;
-        public bool AllowColumnMoving { get; set; } = true;
-        public bool AllowColumnResizing { get; set; } = true;
-        public bool AllowQuickHideColumns { get; set; } = true;
         public bool AllowRowSizing { get; set; }
-        public bool AllowChangeColumnParent { get; set; }
-        public bool AllowBandMoving { get; set; } = true;
     }
 
     public class ColumnViewOptionsFind
@@ -1241,14 +1196,9 @@ namespace DevExpress.XtraGrid.Views.Grid
         internal GridView Owner;
         bool alwaysVisible;
         public bool AlwaysVisible { get { return alwaysVisible; } set { alwaysVisible = value; if (Owner != null) Owner.ApplyOptionsInternal(); } }
-        public bool AllowFindPanel { get; set; } = true;
         public bool ShowCloseButton { get; set; } = true;
         public bool ShowFindButton { get; set; } = true;
         public bool ShowClearButton { get; set; } = true;
-        public bool HighlightFindResults { get; set; } = true;
-        public int FindDelay { get; set; }
-        public string FindNullPrompt { get; set; }
-        public string FindFilterColumns { get; set; }
     }
 
     public class GridOptionsMenu
@@ -1256,39 +1206,26 @@ namespace DevExpress.XtraGrid.Views.Grid
         public bool EnableColumnMenu { get; set; } = true;
         public bool EnableFooterMenu { get; set; } = true;
         public bool EnableGroupPanelMenu { get; set; } = true;
-        public bool ShowGroupSummaryEditorItem { get; set; }
-        public bool ShowAutoFilterRowItem { get; set; } = true;
     }
 
     public class GridOptionsPrint
     {
         public bool AutoWidth { get; set; } = true;
-        public bool PrintHeader { get; set; } = true;
-        public bool PrintFooter { get; set; } = true;
-        public bool PrintGroupFooter { get; set; } = true;
         public bool PrintHorzLines { get; set; } = true;
         public bool PrintVertLines { get; set; } = true;
-        public bool PrintFilterInfo { get; set; }
         public bool EnableAppearanceEvenRow { get; set; }
         public bool UsePrintStyles { get; set; } = true;
         public bool ExpandAllDetails { get; set; }
-        public bool PrintDetails { get; set; }
     }
 
     public class GridOptionsNavigation
     {
         public bool EnterMoveNextColumn { get; set; }
-        public bool AutoMoveRowFocus { get; set; }
-        public bool AutoFocusNewRow { get; set; }
-        public bool UseTabKey { get; set; } = true;
     }
 
     public class GridOptionsDetail
     {
         public bool EnableMasterViewMode { get; set; } = true;
-        public bool ShowDetailTabs { get; set; } = true;
-        public bool SmartDetailExpand { get; set; } = true;
-        public bool AllowExpandEmptyDetails { get; set; }
     }
 
     public class GridViewAppearances : IEnumerable<AppearanceObject>
@@ -1307,19 +1244,12 @@ namespace DevExpress.XtraGrid.Views.Grid
         IEnumerator IEnumerable.GetEnumerator() { return GetEnumerator(); }
         public AppearanceObject Row { get; } = new AppearanceObject();
         public AppearanceObject FocusedRow { get; } = new AppearanceObject();
-        public AppearanceObject FocusedCell { get; } = new AppearanceObject();
-        public AppearanceObject SelectedRow { get; } = new AppearanceObject();
         public AppearanceObject HeaderPanel { get; } = new AppearanceObject();
         public AppearanceObject FooterPanel { get; } = new AppearanceObject();
-        public AppearanceObject GroupPanel { get; } = new AppearanceObject();
-        public AppearanceObject GroupRow { get; } = new AppearanceObject();
         public AppearanceObject EvenRow { get; } = new AppearanceObject();
         public AppearanceObject OddRow { get; } = new AppearanceObject();
         public AppearanceObject Preview { get; } = new AppearanceObject();
         public AppearanceObject ViewCaption { get; } = new AppearanceObject();
-        public AppearanceObject BandPanel { get; } = new AppearanceObject();
-        public AppearanceObject TopNewRow { get; } = new AppearanceObject();
-        public AppearanceObject HideSelectionRow { get; } = new AppearanceObject();
         public AppearanceObject Empty { get; } = new AppearanceObject();
     }
 
@@ -1359,14 +1289,6 @@ namespace DevExpress.XtraGrid.Views.Grid
         }
         public int RowHeight { get; set; }
         public GridState State { get { return Grid != null && Grid.IsCurrentCellInEditMode ? GridState.Editing : GridState.Normal; } }
-        public void ShowFindPanel() { if (Control != null) { Control.FindBox.Visible = true; Control.FindBox.Focus(); } }
-        public void HideFindPanel() { if (Control != null) { Control.FindBox.Visible = false; FindFilterText = ""; } }
-        public bool IsFindPanelVisible { get { return Control != null && Control.FindBox.Visible; } }
-        public void ExpandAllGroups() { }
-        public void CollapseAllGroups() { }
-        public void ShowCustomization() { }
-        public void ExportToXls(string path) { File.WriteAllText(path, ToText()); }
-        public void ExportToXlsx(string path) { File.WriteAllText(path, ToText()); }
         internal void ApplyOptionsInternal() { ApplyOptions(); UpdateFooter(); }
         internal override void ApplyOptions()
         {
@@ -1410,7 +1332,6 @@ namespace DevExpress.XtraGrid.Views.Grid.ViewInfo
         public int RowHandle { get; set; }
         public GridColumn Column { get; set; }
         public bool InRow { get { return RowHandle != GridControl.InvalidRowHandle; } }
-        public bool InRowCell { get { return InRow && Column != null; } }
     }
 }
 
@@ -1420,8 +1341,6 @@ namespace DevExpress.XtraGrid.Views.BandedGrid
     {
         public GridBand OwnerBand { get; set; }
         public int RowIndex { get; set; }
-        public int ColIndex { get; set; }
-        public bool AutoFillDown { get; set; }
     }
 
     public class GridBandColumnCollection : System.Collections.ObjectModel.Collection<BandedGridColumn>
@@ -1451,7 +1370,6 @@ namespace DevExpress.XtraGrid.Views.BandedGrid
     public class GridBandCollection : System.Collections.ObjectModel.Collection<GridBand>
     {
         public void AddRange(GridBand[] bands) { foreach (var b in bands) Add(b); }
-        public GridBand AddBand(string caption) { var b = new GridBand { Caption = caption }; Add(b); return b; }
     }
 
     public class BandedGridView : GridView

@@ -51,7 +51,6 @@ namespace DevExpress.XtraLayout
         public void BeginInit() { }
         public void EndInit() { }
         public void HideToCustomization() { Visibility = LayoutVisibility.Never; }
-        public void RestoreFromCustomization() { Visibility = LayoutVisibility.Always; }
         internal LayoutControl Owner { get { var p = Parent; while (p != null && p.Parent != null) p = p.Parent; return p == null ? null : p.LayoutControl; } }
         protected void Changed() { var o = Owner; if (o != null) o.Relayout(); }
         internal abstract IEnumerable<Control> AllControls();
@@ -130,11 +129,9 @@ namespace DevExpress.XtraLayout
         public LayoutItemCollection Items { get { return items; } }
         public bool GroupBordersVisible { get; set; }
         public DefaultBoolean EnableIndentsWithoutBorders { get; set; }
-        public bool ExpandButtonVisible { get; set; }
         public bool AllowDrawBackground { get; set; } = true;
         public bool Expanded { get; set; } = true;
         public LayoutControlItem AddItem(string text, Control control) { var i = new LayoutControlItem { Text = text, Control = control, Name = control == null ? text : control.Name }; items.Add(i); Changed(); return i; }
-        public LayoutControlGroup AddGroup(string text) { var g = new LayoutControlGroup { Text = text }; items.Add(g); return g; }
         internal override IEnumerable<Control> AllControls() { return items.SelectMany(i => i.AllControls()); }
         // Offset of the items' area inside the group: what the group's size leaves around its items.
         internal Point ContentOffset()
@@ -173,7 +170,6 @@ namespace DevExpress.XtraLayout
         // Without headers the pages switch only from code.
         public DefaultBoolean ShowTabHeader { get { return showTabHeader; } set { showTabHeader = value; Changed(); } }
         DefaultBoolean showTabHeader = DefaultBoolean.Default;
-        public LayoutControlGroup AddTabPage(string text) { var g = new LayoutControlGroup { Text = text }; tabPages.Add(g); return g; }
         internal override IEnumerable<Control> AllControls() { return tabPages.SelectMany(i => i.AllControls()); }
         // A tab header strip over the group; only the selected page's items are shown.
         internal override void Arrange(LayoutControl host, Point origin, bool shown)
@@ -263,9 +259,7 @@ namespace DevExpress.XtraLayout
         public void HideToCustomization(BaseLayoutItem item) { HideItem(item); }
         // Layout files keep each item's group (Parent; empty: the hidden items), location, size and visibility by name.
         public void SaveLayoutToXml(string path) { Save().Save(path); }
-        public void SaveLayoutToStream(Stream stream) { Save().Save(stream); }
         public void RestoreLayoutFromXml(string path) { if (File.Exists(path)) Restore(XElement.Load(path)); }
-        public void RestoreLayoutFromStream(Stream stream) { Restore(XElement.Load(stream)); }
         public void SetDefaultLayout() { defaultLayout = Save().ToString(); }
         public void RestoreDefaultLayout() { if (defaultLayout != null) Restore(XElement.Parse(defaultLayout)); }
         IEnumerable<BaseLayoutItem> AllItems()

@@ -37,9 +37,6 @@ namespace DevExpress.XtraNavBar
         public bool Visible { get { return visible; } set { visible = value; Changed(); } }
         public string Hint { get; set; }
         public SuperToolTip SuperTip { get; set; }
-        public Image SmallImage { get; set; }
-        public Image LargeImage { get; set; }
-        public int SmallImageIndex { get; set; }
         readonly AppearanceObject appearance = new AppearanceObject();
         public NavElement() { appearance.Changed += (s, e) => Changed(); }
         public AppearanceObject Appearance { get { return appearance; } }

@@ -25,7 +25,6 @@ namespace DevExpress.XtraTab
     {
         public XtraTabPage() { }
         public XtraTabPage(string text) : base(text) { }
-        public bool PageVisible { get { return Visible; } set { Visible = value; } }
         public Image Image { get; set; }
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public SuperToolTip SuperTip { get; set; }
@@ -57,7 +56,6 @@ namespace DevExpress.XtraTab
         public int SelectedTabPageIndex { get { return SelectedIndex; } set { SelectedIndex = value; } }
         public ClosePageButtonShowMode ClosePageButtonShowMode { get; set; }
         public TabButtonShowMode HeaderButtonsShowMode { get; set; }
-        public TabHeaderLocation HeaderLocation { get; set; }
         // Without tab headers the pages switch only from code.
         public DefaultBoolean ShowTabHeader
         {
@@ -70,7 +68,6 @@ namespace DevExpress.XtraTab
             }
         }
         public event TabPageChangedEventHandler SelectedPageChanged;
-        public event TabPageChangedEventHandler SelectedPageChanging;
         protected override void OnSelectedIndexChanged(EventArgs e)
         {
             base.OnSelectedIndexChanged(e);

@@ -23,9 +23,6 @@ namespace Microsoft.VisualBasic {
 				_Instance = new LanguageService();
 			return _Instance;
 		}
-		public static void Stop() {
-			_Instance = null;
-		}
 		public LanguageServiceHost Host { get { return _Host; } }
 		/// <summary>The fixes offered for an error in a span of a file (0-based lines and columns).</summary>
 		public object[] GetQuickFixes(string fileName, int startLine, int startColumn, int endLine, int endColumn, int errorId) {

@@ -70,7 +70,6 @@ namespace DevExpress.SolriNex.StructuralParser {
 		}
 		public void AddMember(LanguageElement member) { AddNode(member); }
 		public bool IsClass { get { return ElementType == LanguageElementType.Class; } }
-		public bool IsStructure { get { return ElementType == LanguageElementType.Struct; } }
 		public bool IsInterface { get { return ElementType == LanguageElementType.Interface; } }
 		public bool IsEnum { get { return ElementType == LanguageElementType.EnumDeclaration; } }
 		public bool IsDelegate { get { return ElementType == LanguageElementType.Delegate; } }

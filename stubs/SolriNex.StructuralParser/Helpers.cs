@@ -20,10 +20,6 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public IElement Member { get { return _Member; } }
 		/// <summary>The position of element in the member's walk order, or -1.</summary>
 		public int IndexOf(IElement element) { return _Order.IndexOf(element); }
-		public bool IsBefore(IElement first, IElement second) {
-			int firstIndex = IndexOf(first), secondIndex = IndexOf(second);
-			return firstIndex >= 0 && secondIndex >= 0 && firstIndex < secondIndex;
-		}
 		public static IElement GetParentMember(IElement element) {
 			return element == null ? null : element.ParentMethodOrPropertyOrEvent;
 		}

@@ -5,7 +5,6 @@ using System.Collections.Generic;
 
 namespace DevExpress.SolriNex.StructuralParser {
 	public class ElementCloneOptions {
-		public bool CloneComments { get; set; }
 		public bool SaveParent { get; set; }
 		/// <summary>Whether a cloned type keeps its source as its generic template.</summary>
 		public bool KeepAccessSpecifierTemplate { get; set; }

@@ -82,7 +82,6 @@ namespace SqlServerStandIn
 
 		// ---------------------------------------------------------------- names
 
-		static string Unbracket(Identifier id) => id?.Value;
 
 		TableDef FindTable(SchemaObjectName n, bool required = true)
 		{

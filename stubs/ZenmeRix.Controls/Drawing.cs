@@ -41,7 +41,6 @@ namespace DevExpress.ZenmeRix.Controls.Utils.Drawing {
 	public class HeaderObjectInfoArgs : StyleObjectInfoArgs {
 		public string Caption { get; set; }
 		public Rectangle CaptionRect { get; set; }
-		public bool IsTopMost { get; set; }
 	}
 	public class ObjectPainter {
 		public virtual Rectangle CalcObjectMinBounds(ObjectInfoArgs e) { return Rectangle.Empty; }

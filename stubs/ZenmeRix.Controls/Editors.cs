@@ -119,7 +119,6 @@ namespace DevExpress.ZenmeRix.Controls.XtraEditors.Controls {
 		protected List<HookPopup> Popups { get { return popups; } }
 		public int PopupCount { get { return popups.Count; } }
 		public virtual void PopupShowing(Utils.Win.IPopupControl popup) { popups.Add(new HookPopup(popup)); }
-		public virtual void PopupClosed(Utils.Win.IPopupControl popup) { popups.RemoveAll(hook => hook.Popup == popup); }
 		public bool PreFilterMessage(ref Message m) {
 			foreach(HookPopup hook in popups.ToArray())
 				if(hook.PreFilterMessage(ref m)) return true;
@@ -184,7 +183,6 @@ namespace DevExpress.ZenmeRix.Controls.XtraEditors {
 			popupOpen = false;
 			if(Closed != null) Closed(this, new ClosedEventArgs(mode));
 		}
-		public virtual void CancelPopup() { ClosePopup(PopupCloseMode.Cancel); }
 	}
 	public class ComboBoxEdit : PopupBaseEdit {
 		public override string EditorTypeName { get { return "ComboBoxEdit"; } }

@@ -30,7 +30,6 @@ namespace DevExpress.ZenmeRix.Controls.LookAndFeel {
 		public bool UseDefaultLookAndFeel { get { return useDefaultLookAndFeel; } set { useDefaultLookAndFeel = value; OnStyleChanged(); } }
 		public LookAndFeelStyle Style { get { return style; } set { style = value; useDefaultLookAndFeel = false; OnStyleChanged(); } }
 		public string SkinName { get { return skinName; } set { skinName = value; OnStyleChanged(); } }
-		public string ActiveSkinName { get { return ActiveLookAndFeel.skinName; } }
 		public UserLookAndFeel ActiveLookAndFeel {
 			get {
 				if(!UseDefaultLookAndFeel) return this;
@@ -39,7 +38,6 @@ namespace DevExpress.ZenmeRix.Controls.LookAndFeel {
 			}
 		}
 		public ActiveLookAndFeelStyle ActiveStyle { get { return (ActiveLookAndFeelStyle)Enum.Parse(typeof(ActiveLookAndFeelStyle), ActiveLookAndFeel.style.ToString()); } }
-		public void SetSkinStyle(string name) { skinName = name; Style = LookAndFeelStyle.Skin; }
 		public void SetWindowsXPStyle() { Style = LookAndFeelStyle.WindowsXP; }
 		public bool ShouldSerialize() { return !UseDefaultLookAndFeel; }
 		public void Reset() { useDefaultLookAndFeel = true; style = LookAndFeelStyle.Skin; OnStyleChanged(); }
