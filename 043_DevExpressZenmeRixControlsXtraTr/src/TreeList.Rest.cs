@@ -285,10 +285,6 @@ namespace DevExpress.ZenmeRix.Controls.XtraTreeList {
 		void OnErrorInfo_Changed(object sender, EventArgs e) { Invalidate(); }
 		void RefreshCustomizationForm() { if(customizationForm != null) customizationForm.RefreshColumns(); }
 		void DestroyCustomization() { if(customizationForm != null) customizationForm.Dispose(); customizationForm = null; }
-		public void ColumnsCustomization() {
-			if(customizationForm == null) customizationForm = new TreeListCustomizationForm(this);
-			customizationForm.Show();
-		}
 		void DestroyDragArrows() { }
 		void CorrectIndentWidth() { }
 		#endregion
@@ -442,9 +438,6 @@ namespace DevExpress.ZenmeRix.Controls.XtraTreeList {
 			if(lockUnbound == 0) DoSort(owner, false);
 			return node;
 		}
-		public void DeleteNode(TreeListNode node) { if(node != null && node.Owner != null) node.Owner.Remove(node); }
-		public void ExpandAll() { nodesIterator.DoOperation(n => { if(n.HasChildren) n.Expanded = true; }); }
-		public void CollapseAll() { nodesIterator.DoOperation(n => { if(n.HasChildren) n.Expanded = false; }); }
 		#endregion
 		#region interfaces and painting
 		DevExpress.ZenmeRix.Controls.Utils.ToolTipControlInfo DevExpress.ZenmeRix.Controls.Utils.IToolTipControlClient.GetObjectInfo(Point point) {
@@ -484,7 +477,6 @@ namespace DevExpress.ZenmeRix.Controls.XtraTreeList {
 			if(hit.Column != null) FocusedColumn = hit.Column;
 		}
 		#endregion
-		internal void InternalColumnChangedCore(TreeListColumn column) { OnColumnChanged(column); }
 		bool IsUnboundModeCore { get { return data.IsUnboundMode; } }
 	}
 }

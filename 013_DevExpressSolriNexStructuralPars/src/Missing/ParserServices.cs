@@ -48,7 +48,6 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public static IStringService StringService { get; set; } = new StringService();
 		public static IDocumentServices DocumentServices { get; set; }
 		public static bool HasDocumentServices { get { return DocumentServices != null; } }
-		public static IVSSettingsService VSSettingsService { get; set; }
 		/// <summary>The language of the active file (CSharp unless set).</summary>
 		public static string ActiveLanguage { get; set; } = StructuralParser.LanguageService.CSharp;
 		static string LanguageOf(IElement element) {

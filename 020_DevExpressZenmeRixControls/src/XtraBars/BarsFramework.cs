@@ -91,7 +91,6 @@ namespace DevExpress.ZenmeRix.Controls.XtraBars {
 		public Rectangle GlyphBounds { get; set; }
 		public int LayoutVersion { get; private set; }
 		public virtual void LayoutChanged() { LayoutVersion++; }
-		public Rectangle KeyTipBounds { get { return KeyTipItemBounds; } }
 		protected virtual Rectangle KeyTipItemBounds { get { return Bounds; } }
 		public Accessibility.BaseAccessible Accessible { get { return CreateAccessibleInstance(); } }
 		protected virtual Accessibility.BaseAccessible CreateAccessibleInstance() { return new Accessibility.BaseAccessible(); }
@@ -188,10 +187,6 @@ namespace DevExpress.ZenmeRix.Controls.XtraBars.ViewInfo {
 		protected internal virtual bool ShowMenuCaption { get { return false; } }
 		public MenuAppearance Appearance { get { return PopupAppearance; } }
 		public MenuDrawMode ActualDrawMode { get { return DrawMode; } }
-		public Rectangle CalcCaptionBounds(Graphics g, int width) {
-			if(!ShowMenuCaption) return Rectangle.Empty;
-			return new Rectangle(0, 0, width, PopupAppearance.MenuCaption.CalcTextSize(g, MenuCaption, width).ToSize().Height + 4);
-		}
 	}
 }
 namespace DevExpress.ZenmeRix.Controls.XtraBars.Ribbon {

@@ -242,9 +242,6 @@ namespace DevExpress.ZenmeRix.AssemblyParser {
 			TypeDefinitionHandle parent = GetTypeDef(typeRid).GetDeclaringType();
 			return parent.IsNil ? 0 : (uint)MetadataTokens.GetRowNumber(parent);
 		}
-		public List<uint> GetNestedClasses(uint typeRid) {
-			return Rids(GetTypeDef(typeRid).GetNestedTypes(), h => (EntityHandle)h);
-		}
 		static MappingContainer GetMapping(List<uint> rids) {
 			if (rids.Count == 0)
 				return null;

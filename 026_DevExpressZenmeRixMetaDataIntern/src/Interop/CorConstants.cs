@@ -265,7 +265,6 @@ namespace DevExpress.ZenmeRix.MetaData.Interop {
 		public static bool IsMdHideBySig(uint flags) { return (flags & mdHideBySig) != 0; }
 		public static bool IsMdNewSlot(uint flags) { return (flags & mdNewSlot) != 0; }
 		public static bool IsMdAbstract(uint flags) { return (flags & mdAbstract) != 0; }
-		public static bool IsMdSpecialName(uint flags) { return (flags & mdSpecialName) != 0; }
 		public static bool IsMdPinvokeImpl(uint flags) { return (flags & mdPinvokeImpl) != 0; }
 		public static bool IsMdRTSpecialName(uint flags) { return (flags & mdRTSpecialName) != 0; }
 		public static bool IsMdInstanceInitializer(uint flags, string name) {

@@ -87,7 +87,6 @@ namespace DevExpress.ZenmeRix.MetaData.Internal.Signatures {
 			m_Required = parser.ReadValue() == CorElementType.ELEMENT_TYPE_CMOD_REQ;
 			m_Token = parser.ReadToken();
 		}
-		public bool IsRequired { get { return m_Required; } }
 		public ITypeInfo Type { get { return Scope.Module.GetType(m_Token); } }
 		protected override void BuildDisplayText(StringBuilder builder, DisplayTextOptions options) {
 			builder.Append(m_Required ? "modreq(" : "modopt(");
@@ -180,7 +179,6 @@ namespace DevExpress.ZenmeRix.MetaData.Internal.Signatures {
 		public RetTypeElement ReturnType { get { return m_ReturnType; } }
 		IReturnTypeSignature IMethodSignature.ReturnType { get { return m_ReturnType; } }
 		public IParameterSignature[] Parameters { get { return m_Parameters; } }
-		public ParamElement[] VarArgParameters { get { return m_VarArgParameters; } }
 		protected override void BuildDisplayText(StringBuilder builder, DisplayTextOptions options) {
 			BuildList(builder, options, m_Parameters);
 			builder.Append(" : ");
