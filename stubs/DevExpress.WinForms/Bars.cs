@@ -87,12 +87,6 @@ namespace DevExpress.XtraWaitForm
         public virtual void SetCaption(string text) { caption.Text = text; }
         public virtual void SetDescription(string text) { description.Text = text; }
     }
-
-    public class ProgressPanel : Control
-    {
-        public string Caption { get; set; }
-        public string Description { get; set; }
-    }
 }
 
 namespace DevExpress.XtraSplashScreen

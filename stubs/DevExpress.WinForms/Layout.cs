@@ -110,8 +110,6 @@ namespace DevExpress.XtraLayout
         internal override void Arrange(LayoutControl host, Point origin, bool shown) { }
     }
 
-    public class SimpleSeparator : EmptySpaceItem { }
-    public class SplitterItem : EmptySpaceItem { }
 
     public class LayoutItemCollection : System.Collections.ObjectModel.Collection<BaseLayoutItem>
     {

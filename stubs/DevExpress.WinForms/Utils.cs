@@ -105,7 +105,6 @@ namespace DevExpress.Utils
     public class BaseToolTipItem { public string Text { get; set; } }
     public class ToolTipItem : BaseToolTipItem { public int LeftIndent { get; set; } }
     public class ToolTipTitleItem : BaseToolTipItem { }
-    public class ToolTipSeparatorItem : BaseToolTipItem { }
 
     public class ToolTipItemCollection : List<BaseToolTipItem>
     {
