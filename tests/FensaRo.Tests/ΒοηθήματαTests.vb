@@ -41,12 +41,16 @@ Public Class ΒοηθήματαTests
             Assert.Equal(Guid.Empty.ToString, v.Parse_GUIDLIKE_AS_STRING("123"))
             Using m As New MdlExecuteSQL(ConnStr)
                 Dim πίνακας = "Δοκιμή" & Guid.NewGuid.ToString("N").Substring(0, 6)
-                Assert.True(m.CreateNewTable_sql(πίνακας, True, True))
-                Assert.True(m.AddNewColumn(πίνακας, "Ποσό", v._decimal(18, 2)))
-                Assert.True(m.AddNewColumn(πίνακας, "Πότε", v._datetime))
-                Assert.True(m.SQLExecuteFromString(ConnStr, String.Format("INSERT INTO {0} (Ποσό, Πότε) VALUES ({1}, {2})", πίνακας, v.SQL_ToNum(7.456D, 2, 0, "."), v.SQL_Date(d)), False))
-                Assert.Equal(7.46D, m.SQLExecuteFromStringReturnFirstNumericlValueOrZero("SELECT Ποσό FROM " & πίνακας, False))
-                Assert.Equal(d.Date, CDate(m.SQLExecuteFromStringReturnFirstValueOrError("SELECT Πότε FROM " & πίνακας, False, "")))
+                Try
+                    Assert.True(m.CreateNewTable_sql(πίνακας, True, True))
+                    Assert.True(m.AddNewColumn(πίνακας, "Ποσό", v._decimal(18, 2)))
+                    Assert.True(m.AddNewColumn(πίνακας, "Πότε", v._datetime))
+                    Assert.True(m.SQLExecuteFromString(ConnStr, String.Format("INSERT INTO {0} (Ποσό, Πότε) VALUES ({1}, {2})", πίνακας, v.SQL_ToNum(7.456D, 2, 0, "."), v.SQL_Date(d)), False))
+                    Assert.Equal(7.46D, m.SQLExecuteFromStringReturnFirstNumericlValueOrZero("SELECT Ποσό FROM " & πίνακας, False))
+                    Assert.Equal(d.Date, CDate(m.SQLExecuteFromStringReturnFirstValueOrError("SELECT Πότε FROM " & πίνακας, False, "")))
+                Finally
+                    m.SQLExecuteFromString(ConnStr, "DROP TABLE " & πίνακας, False)
+                End Try
             End Using
         End Using
     End Sub
