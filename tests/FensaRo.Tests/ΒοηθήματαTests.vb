@@ -21,7 +21,7 @@ Public Class ΒοηθήματαTests
             Sql("INSERT INTO Συναλλασσόμενοι (id, Κωδικός, Επωνυμία) VALUES (@p0, @p1, @p2)", id, κ, "Ψαράς Θωμάς")
             Assert.Equal(φ._SearchAny_new("Ψαράς Θωμάς"), Sql("SELECT ΕπωνυμίαSearchAny FROM Συναλλασσόμενοι WHERE id = @p0", id))
             Sql("UPDATE Συναλλασσόμενοι SET Επωνυμία = @p1 WHERE id = @p0", id, "Ρήγας Φεραίος")
-            Dim βρέθηκε = Sql(String.Format("SELECT id FROM Συναλλασσόμενοι WHERE ΕπωνυμίαSearchAny LIKE '%{0}%' AND ΚωδικόςSearchAny = '{1}'", φ._SearchAny_new("φερ"), φ._SearchAny_new(κ)))
+            Dim βρέθηκε = Sql("SELECT id FROM Συναλλασσόμενοι WHERE ΕπωνυμίαSearchAny LIKE @p0 AND ΚωδικόςSearchAny = @p1", "%" & φ._SearchAny_new("φερ") & "%", φ._SearchAny_new(κ))
             Assert.Equal(id, βρέθηκε)
         End Using
     End Sub
