@@ -162,7 +162,7 @@ Partial Public Class Parast
     ''' </summary>
     Sub New(ByVal EvtenoConnStr As String, ByVal ΠαραστατικόGUID As Guid, ByVal ΝέοTrue_ΜεταβFalse As Boolean)
 
-        Me.New(EvtenoConnStr, ΠαραστατικόGUID, ΝέοTrue_ΜεταβFalse, Guid.Empty)
+        Me.New(EvtenoConnStr, ΠαραστατικόGUID, If(ΝέοTrue_ΜεταβFalse, νεαΜεταβοληΠροβολη.νεαΕγγραφη, νεαΜεταβοληΠροβολη.γιαΜεταβολη), Guid.Empty)
 
     End Sub
 

@@ -68,7 +68,8 @@ Public Class ΦόρμαΠαραστατικού
         Dim είδος = ΕίδοςΜε("ΚΔ" & Αριθμός, "Βίδα " & Αριθμός, 10D)
         Dim id = ΠαραστατικόΜε(τύπος, 7, πελάτης, είδος, 2D, μετρητά)
 
-        Using φόρμα As New Parast(Σύνδεση, id, Parast.νεαΜεταβοληΠροβολη.γιαΜεταβολη)
+        ' Opened for a change as a caller does with the Boolean constructor (False: not new).
+        Using φόρμα As New Parast(Σύνδεση, id, False)
             φόρμα.Show()
             Assert.Equal("Πελάτης " & Αριθμός, Στοιχείο(Of ButtonEdit)(φόρμα, "ΕπωνυμιαButtonEdit").Text)
             Dim γραμμές = ΦόρμαΠαραστατικού.Γραμμές(φόρμα)
@@ -118,7 +119,8 @@ Public Class ΦόρμαΠαραστατικού
         Dim τύπος = ΤύποςΠαραστατικού("30.01 Πωλήσεις", "ΤΠ", -1, 1, 0)
         Dim νέος As Guid
 
-        Using φόρμα As New Parast(Σύνδεση, Guid.NewGuid(), Parast.νεαΜεταβοληΠροβολη.νεαΕγγραφη)
+        ' A new document through the Boolean constructor (True: new).
+        Using φόρμα As New Parast(Σύνδεση, Guid.NewGuid(), True)
             φόρμα.Show()
             Γράψε(φόρμα, "ΚωδικόςΠαραστατικούGUIDLookUpEdit", τύπος)
             ' The "new" button of the party opens the party card for a new party; the user fills it in and saves.
