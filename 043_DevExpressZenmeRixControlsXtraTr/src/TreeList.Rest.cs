@@ -84,12 +84,10 @@ namespace DevExpress.ZenmeRix.Controls.XtraTreeList {
 		TreeListDragNodesMode dragNodesMode;
 		StyleFormatConditionCollection formatConditionsCore;
 		FilterConditionCollection filterConditionsCore;
-		GestureHelperHolder touchHelperHolder;
 		DevExpress.ZenmeRix.Controls.Utils.Gesture.GestureHelper touchHelper;
 		Message lastKeyboardMessage;
 		TreeListFilterHelper filterHelper;
 		List<TreeListNode> visibleNodes;
-		class GestureHelperHolder { }
 		#region factories
 		protected virtual Painter.TreeListPainter CreatePainterCore() { return new Painter.TreeListPainter(); }
 		protected virtual TreeListViewInfo CreateViewInfo() { return new TreeListViewInfo(this); }
@@ -477,6 +475,5 @@ namespace DevExpress.ZenmeRix.Controls.XtraTreeList {
 			if(hit.Column != null) FocusedColumn = hit.Column;
 		}
 		#endregion
-		bool IsUnboundModeCore { get { return data.IsUnboundMode; } }
 	}
 }

@@ -30,7 +30,6 @@ namespace DevExpress.XtraGrid
     {
         public const int InvalidRowHandle = int.MinValue;
         public const int NewItemRowHandle = int.MinValue + 1;
-        public const int AutoFilterRowHandle = int.MinValue + 2;
         internal readonly DataGridView Grid = new DataGridView();
         internal readonly FlowLayoutPanel Footer = new FlowLayoutPanel { Dock = DockStyle.Bottom, Height = 22, Visible = false, WrapContents = false };
         internal readonly TextBox FindBox = new TextBox { Dock = DockStyle.Top, Visible = false };
@@ -290,7 +289,6 @@ namespace DevExpress.XtraGrid.Columns
         public bool AllowFilter { get; set; } = true;
     }
 
-    public enum UnboundColumnType { Bound, Integer, Decimal, DateTime, String, Boolean, Object }
 
     public class GridColumn : Component
     {
@@ -1281,7 +1279,6 @@ namespace DevExpress.XtraGrid.Views.Grid
         public Rectangle CustomizationFormBounds { get; set; }
         public string PreviewFieldName { get; set; }
         public string ViewCaption { get; set; }
-        public int GroupCount { get { return 0; } }
         public int ColumnPanelRowHeight
         {
             get { return Grid == null ? -1 : Grid.ColumnHeadersHeight; }
@@ -1331,7 +1328,6 @@ namespace DevExpress.XtraGrid.Views.Grid.ViewInfo
     {
         public int RowHandle { get; set; }
         public GridColumn Column { get; set; }
-        public bool InRow { get { return RowHandle != GridControl.InvalidRowHandle; } }
     }
 }
 

@@ -11,7 +11,6 @@ namespace DevExpress.XtraTab
 {
     public enum ClosePageButtonShowMode { Default, InAllTabPageHeaders, InActiveTabPageHeader, InActiveTabPageHeaderAndOnMouseHover, InAllTabPagesAndTabControlHeader, InTabControlHeader }
     public enum TabButtonShowMode { Default, Always, Never, WhenNeeded }
-    public enum TabHeaderLocation { Top, Bottom, Left, Right }
 
     public class TabPageChangedEventArgs : EventArgs
     {

@@ -333,7 +333,6 @@ namespace DevExpress.SolriNex.StructuralParser {
 			foreach (Param parameter in parameters)
 				RemoveDetailNode(parameter);
 		}
-		IParameterElementCollection ParametersOfElement { get { return Parameters; } }
 		void IWithParametersModifier.AddParameter(IParameterElement parameter) { AddParameter(parameter as Param); }
 		void IWithParametersModifier.RemoveParameter(IParameterElement parameter) { RemoveParameter(parameter as Param); }
 		void IWithParametersModifier.InsertParameter(int index, IParameterElement parameter) { InsertParameter(index, parameter as Param); }

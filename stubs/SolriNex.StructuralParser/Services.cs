@@ -11,7 +11,6 @@ namespace DevExpress.SolriNex.StructuralParser {
 	public interface ITabSettings {
 		int TabSize { get; }
 		int IndentSize { get; }
-		bool InsertSpaces { get; }
 	}
 	/// <summary>The text of an open document.</summary>
 	public interface IDocument {

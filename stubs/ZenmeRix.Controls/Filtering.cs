@@ -154,7 +154,6 @@ namespace DevExpress.ZenmeRix.Controls.XtraEditors.Controls {
 namespace DevExpress.ZenmeRix.Controls.XtraEditors.Filtering {
 	using DevExpress.ZenmeRix.Controls.Data.Filtering;
 	public interface IFilteredComponent {
-		CriteriaOperator RowCriteria { get; set; }
 	}
 	public class LocalaizableCriteriaToStringProcessor {
 		public class LocalaizableCriteriaToStringProcessorLocalizerWrapper : ICriteriaToStringOpNamesSource {

@@ -72,10 +72,6 @@ namespace DevExpress.SolriNex.Core {
 			if (!margins.Contains(margin))
 				margins.Add(margin);
 		}
-		public IComplexMarginPart[] GetMargins(TextView view) {
-			List<IComplexMarginPart> margins;
-			return _Margins.TryGetValue(view, out margins) ? margins.ToArray() : new IComplexMarginPart[0];
-		}
 	}
 
 	/// <summary>The code issues the providers find in a document.</summary>

@@ -25,7 +25,6 @@ namespace DevExpress.ZenmeRix.Adornments {
 		/// <summary>Added to every point: where the view's text area lies in what the geometry is drawn on.</summary>
 		public Point Offset { get; set; }
 		public Point Location { get { return new Point(Start.X + Offset.X, Start.Y + Offset.Y); } }
-		public Point EndLocation { get { return new Point(End.X + Offset.X, End.Y + Offset.Y); } }
 		/// <summary>The rectangle that holds both end cells.</summary>
 		public Rect Bounds { get { return StartRect.Combine(EndRect).Offset(Offset); } }
 		public bool IsZero { get { return Start.IsZero && End.IsZero && StartRect == Rect.Zero && EndRect == Rect.Zero; } }
@@ -365,9 +364,6 @@ namespace DevExpress.ZenmeRix.Adornments {
 				if (pair.Value == decorator)
 					owned.Add(pair.Key);
 			RemoveAdornments(owned);
-		}
-		public IEnumerable<ITextViewAdornment> GetAdornments() {
-			return new List<ITextViewAdornment>(_ViewAdornments.Keys);
 		}
 		public void ProcessDecoratorsForView(TextView view) {
 			foreach (AdornmentDecorator decorator in Decorators)

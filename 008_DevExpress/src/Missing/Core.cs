@@ -225,8 +225,6 @@ namespace DevExpress.SolriNex.Core {
 				}
 			return false;
 		}
-		/// <summary>The entries the last match chose, one a variable part.</summary>
-		public DynamicEntry[] MatchedEntries { get { return _Entries.ToArray(); } }
 		readonly Dictionary<string, string> _Variables = new Dictionary<string, string>();
 		readonly List<string> _Namespaces = new List<string>();
 		/// <summary>Each variable's chosen expansion, as the expansion fills it in.</summary>

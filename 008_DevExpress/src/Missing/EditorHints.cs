@@ -29,7 +29,6 @@ namespace DevExpress.SolriNex.Core {
 		IEditorHintContainer _ActiveContainer;
 		object _ActiveTarget;
 		public static EditorHintManager Instance { get { return _Instance; } }
-		public IEditorHintContainer ActiveContainer { get { return _ActiveContainer; } }
 		public bool HintIsActive { get { return _ActiveContainer != null && _ActiveContainer.HintIsActive; } }
 		/// <summary>Shows the container's hint unless the options keep the hint on screen; true when it was shown.</summary>
 		public bool ShowHint(IEditorHintContainer container, EditorHintShowOptions options) {

@@ -78,7 +78,6 @@ namespace DevExpress.SolriNex.Core {
 			_MenuItems.Clear();
 		}
 		public LanguageElement Element { get; private set; }
-		public MenuItemCollection MenuItems { get { return _MenuItems; } }
 		/// <summary>The items plug-ins added for the member.</summary>
 		public MenuItemCollection MemberItems { get { return _MenuItems; } }
 		public void ClearValues() {

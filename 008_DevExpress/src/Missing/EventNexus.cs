@@ -120,8 +120,6 @@ namespace DevExpress.SolriNex.Core
 		public static event DebuggerExceptionNotHandledHandler DebuggerExceptionNotHandled { add { AddHandler(EventKey.DebuggerExceptionNotHandled, value); } remove { RemoveHandler(EventKey.DebuggerExceptionNotHandled, value); } }
 		public static event DebuggerExceptionThrownHandler DebuggerExceptionThrown { add { AddHandler(EventKey.DebuggerExceptionThrown, value); } remove { RemoveHandler(EventKey.DebuggerExceptionThrown, value); } }
 		public static event DefaultHandler SolutionOpened { add { AddHandler(EventKey.SolutionOpened, value); } remove { RemoveHandler(EventKey.SolutionOpened, value); } }
-		public static event DefaultHandler SolutionClosing { add { AddHandler(EventKey.SolutionBeforeClosing, value); } remove { RemoveHandler(EventKey.SolutionBeforeClosing, value); } }
-		public static event DefaultHandler SolutionClosed { add { AddHandler(EventKey.SolutionAfterClosing, value); } remove { RemoveHandler(EventKey.SolutionAfterClosing, value); } }
 		public static event WindowActivatedHandler WindowActivated { add { AddHandler(EventKey.WindowActivated, value); } remove { RemoveHandler(EventKey.WindowActivated, value); } }
 		public static event TextEditorLineChangedHandler TextEditorLineChanged { add { AddHandler(EventKey.TextEditorLineChanged, value); } remove { RemoveHandler(EventKey.TextEditorLineChanged, value); } }
 		public static event CommandExecutingEventHandler CommandExecuting { add { AddHandler(SolriNexEventKey.CommandExecuting, value); } remove { RemoveHandler(SolriNexEventKey.CommandExecuting, value); } }
@@ -184,29 +182,12 @@ namespace DevExpress.SolriNex.Core
 		public static void OnAfterActionExecute(ExecuteEventArgs ea) { FireHandler(SolriNexEventKey.AfterActionExecute, ea); }
 		public static void OnZenmeRixLoaded(ZenmeRixLoadedEventArgs ea) { FireHandler(SolriNexEventKey.ZenmeRixLoaded, ea); }
 		public static void OnZenmeRixUnloading(ZenmeRixUnloadingEventArgs ea) { FireHandler(SolriNexEventKey.ZenmeRixUnloading, ea); }
-		public static void OnSolriNexStateChanged(SolriNexStateChangedEventArgs ea) { FireHandler(SolriNexEventKey.SolriNexStateChanged, ea); }
-		public static void OnCaretMoved(CaretMovedEventArgs ea) { FireHandler(SolriNexEventKey.CaretMoved, ea); }
 		public static void OnSelectionChanged(SelectionChangedEventArgs ea) { FireHandler(SolriNexEventKey.SelectionChanged, ea); }
-		public static void OnBeforeParse(BeforeParseEventArgs ea) { FireHandler(SolriNexEventKey.BeforeParse, ea); }
-		public static void OnAfterParse(AfterParseEventArgs ea) { FireHandler(SolriNexEventKey.AfterParse, ea); }
-		public static void OnEditorIdle(EditorIdleEventArgs ea) { FireHandler(SolriNexEventKey.EditorIdle, ea); }
-		public static void OnEditorFontChanged(EventArgs ea) { FireHandler(SolriNexEventKey.EditorFontChanged, ea); }
-		public static void OnFontAndColorPrefsChanged(EventArgs ea) { FireHandler(SolriNexEventKey.FontAndColorPrefsChanged, ea); }
-		public static void OnLanguageOptionsChanged(LanguageOptionsChangedEventArgs ea) { FireHandler(SolriNexEventKey.LanguageOptionsChanged, ea); }
-		public static void OnKeyPressed(KeyPressedEventArgs ea) { FireHandler(SolriNexEventKey.KeyPressed, ea); }
 		public static void OnEditorPaintForeground(EditorPaintEventArgs ea) { FireHandler(SolriNexEventKey.EditorPaintForeground, ea); }
-		public static void OnEditorScrolled(EditorScrolledEventArgs ea) { FireHandler(SolriNexEventKey.EditorScrolled, ea); }
-		public static void OnEditorMappingChanged(EditorMappingChangedEventArgs ea) { FireHandler(SolriNexEventKey.EditorMappingChanged, ea); }
 		public static void OnTextViewActivated(TextViewEventArgs ea) { FireHandler(SolriNexEventKey.TextViewActivated, ea); }
-		public static void OnPreTextChanged(TextChangedEventArgs ea) { FireHandler(SolriNexEventKey.PreTextChanged, ea); }
-		public static void OnTextChanged(TextChangedEventArgs ea) { FireHandler(SolriNexEventKey.TextChanged, ea); }
-		public static void OnHookWindowCreate(HookWindowEventArgs ea) { FireHandler(SolriNexEventKey.HookWindowCreate, ea); }
-		public static void OnLinkedIdentifierDispose(LinkedIdentifierEventArgs ea) { FireHandler(SolriNexEventKey.LinkedIdentifierDispose, ea); }
 		public static void OnDecorateLanguageElement(DecorateLanguageElementEventArgs ea) { FireHandler(EventKey.DecorateLanguageElement, null, ea); }
 		public static void OnDecorateCodeIssue(DecorateCodeIssueEventArgs ea) { FireHandler(EventKey.DecorateCodeIssue, null, ea); }
 		public static void OnDecorateEditor(DecorateEditorEventArgs ea) { FireHandler(EventKey.DecorateEditor, null, ea); }
-		public static void OnRegionsCollapsed(RegionsCollapsedEventArgs ea) { FireHandler(SolriNexEventKey.RegionsCollapsed, ea); }
-		public static void OnRegionsExpanded(RegionsExpandedEventArgs ea) { FireHandler(SolriNexEventKey.RegionsExpanded, ea); }
 		public static void OnHintsAppearanceChanged(HintsAppearanceChangedEventArgs ea) { FireHandler(SolriNexEventKey.HintsAppearanceChanged, ea); }
 		public static void OnColorSettingsChanged(ColorSettingsChangedEventArgs ea) { FireHandler(SolriNexEventKey.ColorSettingsChanged, ea); }
 		public static void OnDocumentTextSet(DocumentSetTextEventArgs ea) { FireHandler(SolriNexEventKey.DocumentSetText, ea); }

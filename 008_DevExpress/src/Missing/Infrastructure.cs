@@ -309,10 +309,6 @@ namespace DevExpress.SolriNex.Core {
 			using (DecoupledStorage storage = SolriNex.Options.GetStorage("Core", "ProvidersList"))
 				return storage.ReadBoolean(STR_Section, providerName ?? string.Empty, true);
 		}
-		public static void SetNavigationEnabled(string providerName, bool enabled) {
-			using (DecoupledStorage storage = SolriNex.Options.GetStorage("Core", "ProvidersList"))
-				storage.WriteBoolean(STR_Section, providerName ?? string.Empty, enabled);
-		}
 	}
 
 	public static class IssueServices {

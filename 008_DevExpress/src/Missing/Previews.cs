@@ -64,7 +64,6 @@ namespace DevExpress.ZenmeRix.Adornments {
 		public CodeViewAdornment(IElementFrame binding, DocumentRangeAdornment adornment) : base(string.Empty, binding) {
 			_Adornment = adornment;
 		}
-		public DocumentRangeAdornment DocumentAdornment { get { return _Adornment; } }
 		public override void Render(IDrawingSurface surface) {
 			ElementFrameGeometry geometry = CalculateGeometry();
 			if (geometry.IsZero)
@@ -226,7 +225,6 @@ namespace DevExpress.SolriNex.Core {
 				_Shown.Add(adornment);
 			}
 		}
-		public IEnumerable<TextViewAdornment> ShownAdornments { get { return _Shown.ToArray(); } }
 		/// <summary>Takes the previews out of every view and forgets them.</summary>
 		public void Clear() {
 			foreach (TextViewAdornment adornment in _Shown) {

@@ -370,10 +370,6 @@ namespace DevExpress.SolriNex.Core {
 		public bool IsDarkThemeEnabled() {
 			return false;
 		}
-		internal void OnVSThemeChanged() {
-			if (VSThemeChanged != null)
-				VSThemeChanged(this, EventArgs.Empty);
-		}
 		Microsoft.VisualStudio.Shell.Interop.IVsFontAndColorStorage _Storage;
 		/// <summary>Opens the host's font and colour storage on a category; CloseStorage closes it.</summary>
 		public Microsoft.VisualStudio.Shell.Interop.IVsFontAndColorStorage OpenStorage(Guid category) {

@@ -157,14 +157,8 @@ namespace DevExpress.SolriNex.Core {
 			int result;
 			return TryRead(section, key, out value) && int.TryParse(value, NumberStyles.Integer, CultureInfo.InvariantCulture, out result) ? result : defaultValue;
 		}
-		public int ReadInt(string section, string key, int defaultValue) {
-			return ReadInt32(section, key, defaultValue);
-		}
 		public void WriteInt32(string section, string key, int value) {
 			Write(section, key, value.ToString(CultureInfo.InvariantCulture));
-		}
-		public void WriteInt(string section, string key, int value) {
-			WriteInt32(section, key, value);
 		}
 		public double ReadDouble(string section, string key, double defaultValue) {
 			string value;
@@ -207,13 +201,6 @@ namespace DevExpress.SolriNex.Core {
 		public void ClearAll() {
 			_Sections.Clear();
 			_Changed = true;
-		}
-		public void DeleteSection(string section) {
-			if (_Sections.Remove(section ?? string.Empty))
-				_Changed = true;
-		}
-		public string[] GetSections() {
-			return new List<string>(_Sections.Keys).ToArray();
 		}
 	}
 }

@@ -18,7 +18,6 @@ namespace DevExpress.SolriNex.StructuralParser {
 	}
 	/// <summary>How recently and often a cached type's members were used.</summary>
 	public interface IPriority {
-		long LastAccessTime { get; }
 		void UpdatePriority();
 		void ResetToDefault();
 	}

@@ -27,7 +27,6 @@ namespace DevExpress.ZenmeRix.MetaData.Internal {
 		public const uint mdtGenericParam = 0x2a000000;
 		public const uint mdtMethodSpec = 0x2b000000;
 		public const uint mdtGenericParamConstraint = 0x2c000000;
-		public const uint mdtString = 0x70000000;
 	}
 	/// <summary>
 	/// Token helpers. A token is the table number in the top byte and the 1-based rid below it; a
@@ -69,7 +68,6 @@ namespace DevExpress.ZenmeRix.MetaData.Internal {
 		}
 	}
 	public class MdToken : CorTokenType {
-		public const uint tkModule = mdtModule;
 		public const uint tkTypeRef = mdtTypeRef;
 		public const uint tkTypeDef = mdtTypeDef;
 		public const uint tkFieldDef = mdtFieldDef;
@@ -78,27 +76,20 @@ namespace DevExpress.ZenmeRix.MetaData.Internal {
 		public const uint tkInterfaceImpl = mdtInterfaceImpl;
 		public const uint tkMemberRef = mdtMemberRef;
 		public const uint tkCustomAttribute = mdtCustomAttribute;
-		public const uint tkPermission = mdtPermission;
-		public const uint tkSignature = mdtSignature;
 		public const uint tkEvent = mdtEvent;
 		public const uint tkProperty = mdtProperty;
 		public const uint tkModuleRef = mdtModuleRef;
-		public const uint tkTypeSpec = mdtTypeSpec;
-		public const uint tkAssembly = mdtAssembly;
 		public const uint tkAssemblyRef = mdtAssemblyRef;
 		public const uint tkFile = mdtFile;
 		public const uint tkExportedType = mdtExportedType;
 		public const uint tkManifestResource = mdtManifestResource;
 		public const uint tkGenericParam = mdtGenericParam;
-		public const uint tkMethodSpec = mdtMethodSpec;
 		public const uint tkGenericParamConstraint = mdtGenericParamConstraint;
 
 		// Coded index kinds, numbered 65 on in the order ECMA-335 II.24.2.6 lists them.
 		public const uint TypeDefOrRefOrSpecBits = 65;
 		public const uint HasConstantBits = 66;
 		public const uint HasCustomAttributeBits = 67;
-		public const uint HasFieldMarshalBits = 68;
-		public const uint HasDeclSecurityBits = 69;
 		public const uint MemberRefParentBits = 70;
 		public const uint HasSemanticsBits = 71;
 		public const uint MethodDefOrRefBits = 72;
@@ -150,7 +141,6 @@ namespace DevExpress.ZenmeRix.MetaData.Internal {
 		}
 	}
 	public class CorElementType {
-		public const uint ELEMENT_TYPE_END = 0x00;
 		public const uint ELEMENT_TYPE_VOID = 0x01;
 		public const uint ELEMENT_TYPE_BOOLEAN = 0x02;
 		public const uint ELEMENT_TYPE_CHAR = 0x03;
@@ -181,7 +171,6 @@ namespace DevExpress.ZenmeRix.MetaData.Internal {
 		public const uint ELEMENT_TYPE_MVAR = 0x1e;
 		public const uint ELEMENT_TYPE_CMOD_REQ = 0x1f;
 		public const uint ELEMENT_TYPE_CMOD_OPT = 0x20;
-		public const uint ELEMENT_TYPE_INTERNAL = 0x21;
 		public const uint ELEMENT_TYPE_SENTINEL = 0x41;
 		public const uint ELEMENT_TYPE_PINNED = 0x45;
 		public const uint Void = ELEMENT_TYPE_VOID;
@@ -193,18 +182,12 @@ namespace DevExpress.ZenmeRix.MetaData.Interop {
 	using DevExpress.ZenmeRix.MetaData.Internal;
 
 	public class MetaDataTableConstants {
-		public const int GLOBALTABLE_MODULE = 0x00;
 		public const int GLOBALTABLE_TYPEREF = 0x01;
 		public const int GLOBALTABLE_TYPEDEF = 0x02;
 		public const int GLOBALTABLE_FIELD = 0x04;
 		public const int GLOBALTABLE_METHODDEF = 0x06;
-		public const int GLOBALTABLE_PARAM = 0x08;
-		public const int GLOBALTABLE_MEMBERREF = 0x0a;
-		public const int GLOBALTABLE_CUSTOMATTRIBUTE = 0x0c;
 		public const int GLOBALTABLE_EVENT = 0x14;
 		public const int GLOBALTABLE_PROPERTY = 0x17;
-		public const int GLOBALTABLE_TYPESPEC = 0x1b;
-		public const int GLOBALTABLE_ASSEMBLY = 0x20;
 		public const int GLOBALTABLE_COUNT = 0x2d;
 	}
 	public class CorToken : CorElementType {
@@ -217,15 +200,9 @@ namespace DevExpress.ZenmeRix.MetaData.Interop {
 	}
 	public class CorCallingConvention {
 		public const uint IMAGE_CEE_CS_CALLCONV_DEFAULT = 0x0;
-		public const uint IMAGE_CEE_CS_CALLCONV_C = 0x1;
-		public const uint IMAGE_CEE_CS_CALLCONV_STDCALL = 0x2;
-		public const uint IMAGE_CEE_CS_CALLCONV_THISCALL = 0x3;
-		public const uint IMAGE_CEE_CS_CALLCONV_FASTCALL = 0x4;
 		public const uint IMAGE_CEE_CS_CALLCONV_VARARG = 0x5;
 		public const uint IMAGE_CEE_CS_CALLCONV_FIELD = 0x6;
 		public const uint IMAGE_CEE_CS_CALLCONV_LOCAL_SIG = 0x7;
-		public const uint IMAGE_CEE_CS_CALLCONV_PROPERTY = 0x8;
-		public const uint IMAGE_CEE_CS_CALLCONV_GENERICINST = 0xa;
 		public const uint IMAGE_CEE_CS_CALLCONV_MASK = 0x0f;
 		public const uint IMAGE_CEE_CS_CALLCONV_GENERIC = 0x10;
 		public const uint IMAGE_CEE_CS_CALLCONV_HASTHIS = 0x20;
@@ -242,7 +219,6 @@ namespace DevExpress.ZenmeRix.MetaData.Interop {
 		public const uint mdHideBySig = 0x0080;
 		public const uint mdNewSlot = 0x0100;
 		public const uint mdAbstract = 0x0400;
-		public const uint mdSpecialName = 0x0800;
 		public const uint mdPinvokeImpl = 0x2000;
 		public const uint mdRTSpecialName = 0x1000;
 		/// <summary>
@@ -278,7 +254,6 @@ namespace DevExpress.ZenmeRix.MetaData.Interop {
 		public const uint fdStatic = 0x0010;
 		public const uint fdInitOnly = 0x0020;
 		public const uint fdLiteral = 0x0040;
-		public const uint fdHasDefault = 0x8000;
 		public static bool IsFdStatic(uint flags) { return (flags & fdStatic) != 0; }
 		public static bool IsFdInitOnly(uint flags) { return (flags & fdInitOnly) != 0; }
 		public static bool IsFdLiteral(uint flags) { return (flags & fdLiteral) != 0; }

@@ -50,7 +50,5 @@ namespace DevExpress.ZenmeRix.Win32 {
 namespace DevExpress.SolriNex.Win32.Interfaces {
 	/// <summary>The accessibility object of a window (MSAA), as the host's accessibility events hand it on.</summary>
 	public interface IAccessible {
-		string get_accName(object childId);
-		object get_accRole(object childId);
 	}
 }
