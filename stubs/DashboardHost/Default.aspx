@@ -1,3 +1,4 @@
+<%-- The short example's host page (the web host's part for 033): the dashboard viewer over App_Data/Sales.xml. --%>
 <%@ Page Language="C#" Inherits="DashboardHost.DefaultPage" %>
 <%@ Register Assembly="DevExpress.XtraDashboard.Web" Namespace="DevExpress.XtraDashboard.Web" TagPrefix="dx" %>
 <!DOCTYPE html>
