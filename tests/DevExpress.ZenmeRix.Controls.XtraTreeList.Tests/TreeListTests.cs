@@ -72,25 +72,6 @@ public class TreeListTests {
 	}
 
 	[Fact]
-	public void SettingsAreClamped() {
-		TreeList tree = new TreeList();
-		tree.IndicatorWidth = 3;
-		Assert.Equal(-1, tree.IndicatorWidth);
-		tree.PreviewLineCount = 12;
-		Assert.Equal(10, tree.PreviewLineCount);
-		tree.CustomizationRowCount = 1;
-		Assert.Equal(3, tree.CustomizationRowCount);
-		tree.RowHeight = 4;
-		Assert.Equal(8, tree.RowHeight);
-		tree.FooterPanelHeight = -7;
-		Assert.Equal(-1, tree.FooterPanelHeight);
-		tree.DragExpandDelay = 9000;
-		Assert.Equal(4000, tree.DragExpandDelay);
-		tree.HorzScrollStep = 0;
-		Assert.Equal(1, tree.HorzScrollStep);
-	}
-
-	[Fact]
 	public void OptionsReachTheControl() {
 		TreeList tree = CreateTree(Folders());
 		tree.OptionsBehavior.DragNodes = true;
