@@ -1,0 +1,57 @@
+Imports DevExpress.XtraGrid.Views.Grid
+
+''' <summary>Job 6: cancelling a transmitted document by its MARK, from the sent list's menu and from the ERP's queue.</summary>
+Public Class ΑκύρωσηTests
+    Inherits Εταιρεία
+
+    Public Sub New(πρόγραμμα As ΠρόγραμμαΣεΛειτουργία)
+        MyBase.New(πρόγραμμα)
+    End Sub
+
+    Private Sub Ουρά(έγγραφο As Guid, εντολή As String)
+        Εκτέλεσε("INSERT INTO AppDataJobs (id, ΟνομαMaster, IDRowOfMaster, DateTimeIs, IDΠαραστατικό, PCName, KindOfJob) " &
+                 "VALUES (newid(), 'Παραστατικά', @p0, getdate(), @p0, 'ERP', @p1)", έγγραφο, εντολή)
+    End Sub
+
+    <Fact>
+    Public Sub Ακυρώνει_με_το_ΜΑΡΚ_μία_φορά()
+        Dim τιμολόγιο = Παραστατικό(ΣειράΤιμολογίων, 41, Πελάτης, Date.Today, (Εμπόρευμα, 1D, 70D))
+        Dim δεύτερο = Παραστατικό(ΣειράΤιμολογίων, 42, Πελάτης, Date.Today, (Εμπόρευμα, 1D, 80D))
+        Ουρά(τιμολόγιο, "ΑΑΔΕ_POST_Invoice")
+        Ουρά(δεύτερο, "ΑΑΔΕ_POST_Invoice")
+        Dim ΜΑΡΚ = CStr(ΠρόγραμμαΣεΛειτουργία.Περίμενε(Function() Εκτέλεσε("SELECT InvoiceMark FROM ΑΑΔΕ_SendInvoicesLogs WHERE ΠαραστατικόGUID = @p0 AND StatusCode = 'Success'", τιμολόγιο)))
+        ΠρόγραμμαΣεΛειτουργία.Περίμενε(Function() Εκτέλεσε("SELECT InvoiceMark FROM ΑΑΔΕ_SendInvoicesLogs WHERE ΠαραστατικόGUID = @p0 AND StatusCode = 'Success'", δεύτερο))
+
+        ' The sent list: the user picks the invoice and, from its menu, sends its cancellation.
+        Πρόγραμμα.ΠάτησεΣύνδεσμο("Απεσταλμένα")
+        Dim λίστα = Πρόγραμμα.Παράθυρο("Απεσταλμένα")
+        Dim πλέγμα = ΠρόγραμμαΣεΛειτουργία.Πεδίο(Of GridView)(λίστα, "λισταΠαραστατικώνGridView")
+        Dim ακύρωση = ΠρόγραμμαΣεΛειτουργία.Πεδίο(Of ToolStripMenuItem)(λίστα, "ΑποστολήΑκύρωσηςToolStripMenuItem")
+        Dim Ακύρωσε = Sub()
+                          Πρόγραμμα.Στο(Sub()
+                                            Dim θέση = Enumerable.Range(0, πλέγμα.RowCount).First(Function(i) CStr(πλέγμα.GetRowCellValue(i, "InvoiceMark")) = ΜΑΡΚ)
+                                            πλέγμα.ClearSelection()
+                                            πλέγμα.FocusedRowHandle = θέση
+                                            πλέγμα.SelectRow(θέση)
+                                        End Sub)
+                          λίστα.BeginInvoke(New Action(Sub() ακύρωση.PerformClick()))
+                          Assert.Contains("Επιβεβαίωση ακύρωσης", Πρόγραμμα.Απάντησε(DialogResult.OK))
+                      End Sub
+        Ακύρωσε()
+        Assert.Contains("ολοκληρώθηκε", Πρόγραμμα.Απάντησε(DialogResult.OK))
+        Dim ακυρωτικό = CStr(Εκτέλεσε("SELECT cancellationMark FROM ΑΑΔΕ_SendInvoicesLogs WHERE ΠαραστατικόGUID = @p0", τιμολόγιο))
+        Assert.True(Long.Parse(ακυρωτικό) > Long.Parse(ΜΑΡΚ))
+
+        ' Again: the service refuses (already cancelled) and the user reads why; the cancellation MARK stays.
+        Ακύρωσε()
+        Assert.Contains("already cancelled", Πρόγραμμα.Απάντησε(DialogResult.OK))
+        Assert.Contains("ολοκληρώθηκε", Πρόγραμμα.Απάντησε(DialogResult.OK))
+        Assert.Equal(ακυρωτικό, Εκτέλεσε("SELECT cancellationMark FROM ΑΑΔΕ_SendInvoicesLogs WHERE ΠαραστατικόGUID = @p0", τιμολόγιο))
+        Πρόγραμμα.Στο(Sub() λίστα.Close())
+
+        ' The ERP queues the cancellation of the second one; the service sends it.
+        Ουρά(δεύτερο, "ΑΑΔΕ_POST_InvoiceCancel")
+        ΠρόγραμμαΣεΛειτουργία.Περίμενε(Function() Not IsDBNull(Εκτέλεσε("SELECT cancellationMark FROM ΑΑΔΕ_SendInvoicesLogs WHERE ΠαραστατικόGUID = @p0", δεύτερο)))
+        ΠρόγραμμαΣεΛειτουργία.Περίμενε(Function() CInt(Εκτέλεσε("SELECT COUNT(*) FROM AppDataJobs WHERE IDΠαραστατικό = @p0", δεύτερο)) = 0)
+    End Sub
+End Class
