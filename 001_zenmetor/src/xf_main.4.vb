@@ -84,7 +84,7 @@ Partial Public Class xf_main
         End If
 
         Try
-            Dim xf_ΛιστααΤιμολογίωνΔιαφορές = New xf_8("ΑΑΔΕΕίδοςΓραμμής")
+            Dim xf_ΛιστααΤιμολογίωνΔιαφορές = New xf_8("myDATA_allView")
             Using SQL As New MdlExecuteSQL(My.Settings.Evteno2ConnectionString)
 
                 ' Rows come ordered by issueDate and then aa.

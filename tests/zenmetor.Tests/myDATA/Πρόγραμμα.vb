@@ -88,6 +88,16 @@ Public Class ΠρόγραμμαΣεΛειτουργία
                                  End Function))
     End Function
 
+    ''' <summary>The user types into the input box of the title given (Interaction.InputBox) and presses OK.</summary>
+    Public Sub ΓράψεΣτοΠλαίσιο(τίτλος As String, κείμενο As String)
+        Dim πλαίσιο = Περίμενε(Function() Application.OpenForms.Cast(Of Form)().ToList().FirstOrDefault(
+                                   Function(f) f.Text = τίτλος AndAlso f.Visible AndAlso f.Controls.OfType(Of TextBox)().Any()))
+        πλαίσιο.Invoke(Sub()
+                           πλαίσιο.Controls.OfType(Of TextBox)().First().Text = κείμενο
+                           πλαίσιο.Controls.OfType(Of Button)().First(Function(b) b.DialogResult = DialogResult.OK OrElse b.Text = "OK").PerformClick()
+                       End Sub)
+    End Sub
+
     ''' <summary>The user clicks a link of the nav bar (by its caption), on the program's thread without waiting for it.</summary>
     Public Sub ΠάτησεΣύνδεσμο(λεζάντα As String)
         Dim μπάρα = Στο(Function() Στοιχείο(Of DevExpress.XtraNavBar.NavBarControl)(Κύρια, "NavBarControl1"))
