@@ -71,10 +71,10 @@ Public MustInherit Class Εταιρεία
         Return Γραμμή("Συναλλασσόμενοι", "Κωδικός, Επωνυμία, ΑΦΜ, Επάγγελμα", "Σ" & Αριθμός & Right(αφμ, 3), επωνυμία, αφμ, "Εμπόριο")
     End Function
 
-    ''' <summary>A series of documents transmitted to myDATA as the AADE kind given ("" for none: a gap).</summary>
-    Protected Function Σειρά(κωδικός As String, είδος As String, μοντέλο As Guid) As Guid
+    ''' <summary>A series of documents transmitted to myDATA as the AADE kind given ("" for none: a gap), or received ("Λήψη").</summary>
+    Protected Function Σειρά(κωδικός As String, είδος As String, μοντέλο As Guid, Optional ενέργεια As String = "Διαβίβαση") As Guid
         Return Γραμμή("ΠαραστατικάΠαράμετροι", "Κωδικός, Περιγραφή, ΓΓΠΣΣειράΘεώρησης, ΑΑΔΕκωδικόςΕίδουςΠαραστατικού, ΑΑΔΕΕνέργεια, ΜοντέλοΣύνδεσηςΓΛGUID",
-                      κωδικός & Αριθμός, κωδικός & " " & Αριθμός, κωδικός & Αριθμός, είδος, "Διαβίβαση", μοντέλο)
+                      κωδικός & Αριθμός, κωδικός & " " & Αριθμός, κωδικός & Αριθμός, είδος, ενέργεια, μοντέλο)
     End Function
 
     ''' <summary>A combination of accounting group × VAT category × model and its AADE characterisation and taxes.</summary>

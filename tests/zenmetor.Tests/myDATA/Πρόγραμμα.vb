@@ -18,15 +18,22 @@ Public Class ΠρόγραμμαΣεΛειτουργία
         Ξεκίνα()
     End Sub
 
-    ''' <summary>Starts the program and waits until Load has checked the database and shown the version.</summary>
-    Public Sub Ξεκίνα()
-        νήμα = New Thread(Sub() GetType(zenmetor.xf_main).Assembly.EntryPoint.Invoke(Nothing, {New String() {Σύνδεση, "POST"}}))
+    ''' <summary>Starts the program with the command given and waits until Load has checked the database and shown the version.</summary>
+    Public Sub Ξεκίνα(Optional εντολή As String = "POST")
+        νήμα = New Thread(Sub() GetType(zenmetor.xf_main).Assembly.EntryPoint.Invoke(Nothing, {New String() {Σύνδεση, εντολή}}))
         νήμα.SetApartmentState(ApartmentState.STA)
         νήμα.IsBackground = True
         νήμα.Start()
         Κύρια = Περίμενε(Function() Application.OpenForms.Cast(Of Form)().OfType(Of zenmetor.xf_main)().FirstOrDefault(
                              Function(f) f.IsHandleCreated AndAlso CBool(f.Invoke(Function() f.Visible AndAlso
                                  CStr(Στοιχείο(Of DevExpress.XtraEditors.ButtonEdit)(f, "εκδοσηButtonEdit").EditValue) Like "Ver.*"))), 180)
+        ' Mono's WindowsFormsSynchronizationContext posts to one control of the first thread that used it; a run started
+        ' again in this process gets a control of its own thread, as a process of its own would (its workers' ends post).
+        Στο(Sub()
+                Dim έλεγχος As New Control
+                έλεγχος.CreateControl()
+                GetType(WindowsFormsSynchronizationContext).GetField("invoke_control", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)?.SetValue(Nothing, έλεγχος)
+            End Sub)
     End Sub
 
     ''' <summary>A setting of the program (its My.Settings).</summary>
@@ -68,7 +75,8 @@ Public Class ΠρόγραμμαΣεΛειτουργία
         Do
             Dim τιμή = fn()
             If τιμή IsNot Nothing AndAlso Not (TypeOf τιμή Is Boolean AndAlso Not CBool(CObj(τιμή))) Then Return τιμή
-            If Date.Now > έως Then Throw New TimeoutException("Δεν έγινε σε " & δευτερόλεπτα & " δευτερόλεπτα.")
+            If Date.Now > έως Then Throw New TimeoutException("Δεν έγινε σε " & δευτερόλεπτα & " δευτερόλεπτα. Ανοιχτά: " &
+                String.Join(", ", Application.OpenForms.Cast(Of Form)().ToList().Select(Function(f) f.GetType().Name & " '" & f.Text & "'")))
             Thread.Sleep(250)
         Loop
     End Function
@@ -127,6 +135,19 @@ Public Class ΠρόγραμμαΣεΛειτουργία
                          Application.ExitThread()
                      End Sub)
         νήμα.Join(TimeSpan.FromSeconds(30))
+        ' The single-instance listener of the ended run may still take a connection for a while (Mono closes its socket
+        ' late): the next start would hand its command line to it and return. A connection that sends nothing ends it.
+        Dim αγωγός = Environment.UserName & GetType(zenmetor.xf_main).Assembly.ManifestModule.ModuleVersionId.ToString("N").Substring(0, 10)
+        For φορά = 1 To 50
+            Using πελάτης As New IO.Pipes.NamedPipeClientStream(".", αγωγός, IO.Pipes.PipeDirection.Out)
+                Try
+                    πελάτης.Connect(200)
+                Catch ex As Exception When TypeOf ex Is TimeoutException OrElse TypeOf ex Is IO.IOException
+                    Exit For
+                End Try
+            End Using
+            Thread.Sleep(100)
+        Next
         Κύρια = Nothing
         GC.Collect()
         GC.WaitForPendingFinalizers()
