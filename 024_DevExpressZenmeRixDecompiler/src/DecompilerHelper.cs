@@ -91,6 +91,9 @@ namespace DevExpress.ZenmeRix.Decompiler {
 		static bool TypesAreEqual(ITypeInfo firstType, ITypeReferenceExpression secondType) {
 			if(firstType == null || secondType == null)
 				return false;
+			// An array reference resolves to System.Array, so arrays are matched by their element types.
+			if(firstType.IsArray || secondType.IsArrayType)
+				return firstType.IsArray && secondType.IsArrayType && TypesAreEqual(firstType.ElementType, secondType.BaseType);
 			if(!MatchTypes(firstType, secondType))
 				return false;
 			var firstTypeArguments = firstType.GenericArguments;

@@ -134,6 +134,9 @@ namespace DevExpress.ZenmeRix.Decompiler.Tests {
 			Assert.True(DecompilerHelper.MatchTypes(Gauge, (ITypeElement)count.Parent));
 			Assert.False(DecompilerHelper.MatchMethods(Method("Count"), (IMethodElement)count.Parent.Nodes[1]));
 			Assert.False(DecompilerHelper.MatchMethods(Method("Halve"), count));
+			// an array parameter matches by its element type
+			Method[] sums = Parse("namespace DecompilerSample { public class Gauge { public int Sum(int[] values) { return 0; } public int Sum(long[] values) { return 0; } public int Sum(int values) { return 0; } } }").AllDescendants().OfType<Method>().ToArray();
+			Assert.Equal(new[] { true, false, false }, sums.Select(m => DecompilerHelper.MatchInfoAndElement(Method("Sum"), m)).ToArray());
 			Assert.True(DecompilerHelper.MatchInfos(Method("Count"), Type(SamplePath, "DecompilerSample.Gauge").FindMethod(m => m.Name == "Count")));
 			Assert.Same(Method("Sum"), DecompilerHelper.FindMemberInType(Method("Sum"), Gauge));
 			Dictionary<LanguageElement, IMetaDataInfo> map = new Dictionary<LanguageElement, IMetaDataInfo>();
