@@ -28,6 +28,11 @@ namespace DevExpress.ZenmeRix.MetaData.Internal.Tests {
 			ITypeInfo shape = publicScope.Module.GetType("MetaDataSample.Shape");
 			Assert.DoesNotContain(shape.Fields, f => f.Name == "_Name");
 			Assert.Contains(shape.Methods, m => m.Name == "Describe");
+			// from the file's bytes (the scope class is internal: the add-in's own use)
+			Type scopeType = typeof(ScopeManager).Assembly.GetType("DevExpress.ZenmeRix.MetaData.Internal.MetaDataScope");
+			IMetaDataScope fromBytes = (IMetaDataScope)Activator.CreateInstance(scopeType, File.ReadAllBytes(SamplePath).ToList(), null, Full, false);
+			Assert.Equal("MetaDataSample", fromBytes.Assembly.Name);
+			Assert.Contains(fromBytes.Module.GetType("MetaDataSample.Shape").Fields, f => f.Name == "_Name");
 		}
 		[Fact]
 		public void ReadsTheTablesRowByRow() {
