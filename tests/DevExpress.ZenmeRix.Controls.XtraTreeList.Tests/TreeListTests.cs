@@ -72,6 +72,41 @@ public class TreeListTests {
 	}
 
 	[Fact]
+	public void SettingsAreClampedAndTheRowsTakeTheRowHeight() {
+		TreeList tree = CreateTree(Folders());
+		tree.IndicatorWidth = 3;
+		tree.PreviewLineCount = 15;
+		tree.CustomizationRowCount = 1;
+		tree.DragExpandDelay = 5000;
+		tree.HorzScrollStep = 0;
+		tree.FooterPanelHeight = -3;
+		Assert.Equal(new[] { -1, 10, 3, 4000, 1, -1 }, new[] { tree.IndicatorWidth, tree.PreviewLineCount, tree.CustomizationRowCount, tree.DragExpandDelay, tree.HorzScrollStep, tree.FooterPanelHeight });
+		tree.RowHeight = 5;
+		Assert.Equal(8, tree.RowHeight);
+		tree.RowHeight = 30;
+		tree.ViewInfo.Calc(tree.ClientRectangle);
+		Assert.Equal(30, tree.ViewInfo.RowsInfo[tree.Nodes[1]].Bounds.Top - tree.ViewInfo.RowsInfo[tree.Nodes[0]].Bounds.Top);
+	}
+
+	[Fact]
+	public void RefreshingACellTakesItsNewValueAndRepaintsOnlyItsBounds() {
+		DataTable table = Folders();
+		TreeList tree = CreateTree(table);
+		tree.CreateControl();
+		tree.ViewInfo.Calc(tree.ClientRectangle);
+		List<Rectangle> repainted = new List<Rectangle>();
+		tree.Invalidated += (s, e) => repainted.Add(e.InvalidRect);
+		var cell = tree.ViewInfo.RowsInfo[tree.Nodes[1]][tree.Columns["Size"]];
+		table.Rows[3]["Size"] = 7;
+		tree.RefreshCell(tree.Nodes[1], tree.Columns["Size"]);
+		Assert.Equal(7, cell.Value);
+		Assert.Equal(new[] { cell.Bounds }, repainted);
+		repainted.Clear();
+		tree.InvalidateNode(tree.Nodes[0]);
+		Assert.Equal(new[] { tree.ViewInfo.RowsInfo[tree.Nodes[0]].Bounds }, repainted);
+	}
+
+	[Fact]
 	public void OptionsReachTheControl() {
 		TreeList tree = CreateTree(Folders());
 		tree.OptionsBehavior.DragNodes = true;
