@@ -119,10 +119,11 @@ namespace DevExpress.SolriNex.Core
         }
 
         PlugInExtensionCollection coll = this.extensionCache[name];
-        // A null entry gets a new collection here that is never stored back into the cache, so
-        // this add is lost.
         if (coll == null)
+        {
           coll = new PlugInExtensionCollection(name);
+          this.extensionCache[name] = coll;
+        }
         if (!coll.Contains(value))
           coll.AddInternal(value);
       }
