@@ -33,6 +33,10 @@ namespace DevExpress.SolriNex.Core.Tests {
 			Add(organizer);
 			Add(new FileSharingProvider(_Components) { ProviderName = "File" });
 			Add(new FactTestProvider(_Components) { ProviderName = "Facts" });
+			DevExpress.ZenmeRix.Achievements.CriteriaProvider lines = new DevExpress.ZenmeRix.Achievements.CriteriaProvider(_Components) { ProviderName = "Lines" };
+			lines.GetValueFromString += delegate(object sender, DevExpress.ZenmeRix.Achievements.CriteriaValueFromStringEventArgs ea) { ea.Value = int.Parse(ea.StringValue); };
+			lines.CalculatePropress += delegate(object sender, DevExpress.ZenmeRix.Achievements.CriteriaProgressEventArgs ea) { ea.Progress = (int)ea.Value * 100.0 / (int)ea.MaxValue; };
+			Add(lines);
 			ColorSettingGroupProvider colors = new ColorSettingGroupProvider(_Components) { Name = "Greeting" };
 			((ISupportInitialize)colors).BeginInit();
 			colors.Items.Add(new ColorSetting { Name = "Text", DefaultColor = System.Drawing.Color.Red });

@@ -3,6 +3,7 @@ using System.Collections.Generic;
 using DevExpress.SolriNex.Common;
 using DevExpress.SolriNex.Core.CodeCleanup.OrganizeMembers;
 using DevExpress.SolriNex.StructuralParser;
+using DevExpress.ZenmeRix.Achievements;
 using DevExpress.ZenmeRix.StatusBar;
 using Xunit;
 using Facade = DevExpress.SolriNex.Core.SolriNex;
@@ -76,6 +77,41 @@ namespace DevExpress.SolriNex.Core.Tests {
 				insert.Deactivate();
 				Assert.Null(Facade.States.ActiveState);
 				Assert.False(Facade.States.InStack(overwrite));
+			}
+		}
+
+		[Fact]
+		public void AnAchievementIsSteppedUntilAchievedAndKeptAndACriteriaOneIsWorkedOutByThePlugInsCriteria() {
+			using (AddIn addIn = new AddIn("A.cs", ClassA)) {
+				List<string> changed = new List<string>();
+				AchievementChangedEventHandler handler = delegate(AchievementChangedEventArgs ea) { changed.Add(ea.Achievement.Name + " " + ((ProgressAchievement)ea.Achievement).Progress); };
+				ProgressAchievement typist = new ProgressAchievement("Typist", 3);
+				EventNexus.AchievementChanged += handler;
+				try {
+					typist.Step();
+					typist.Step(2);
+					typist.Step();
+				}
+				finally {
+					EventNexus.AchievementChanged -= handler;
+				}
+				typist.RegisterSharing("File");
+				using (DecoupledStorage storage = Facade.Options.GetStorage("Achievements", "Progress"))
+					typist.Save(storage);
+
+				ProgressAchievement reloaded = new ProgressAchievement("Typist", 3);
+				CriteriaAchievement writer = new CriteriaAchievement("Writer", 1, 5) { Criteria = "Lines", CriteriaParameters = new string[] { "20" } };
+				using (DecoupledStorage storage = Facade.Options.GetStorage("Achievements", "Progress")) {
+					reloaded.Load(storage);
+					writer.Load(storage);
+				}
+
+				Assert.Equal(new string[] { "Typist 1", "Typist 3" }, changed.ToArray());
+				Assert.True(reloaded.IsAchieved);
+				Assert.Equal(100, reloaded.ProgressPercent);
+				Assert.True(reloaded.WasSharedOn("File"));
+				Assert.Equal(25, writer.ProgressPercent);
+				Assert.False(writer.IsAchieved);
 			}
 		}
 
