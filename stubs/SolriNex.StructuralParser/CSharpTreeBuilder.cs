@@ -302,7 +302,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 				method.AddParameter(BuildParameter(parameter));
 		}
 		Param BuildParameter(ParameterSyntax parameter) {
-			Param result = Place(new Param(parameter.Identifier.Text), parameter);
+			Param result = Place(parameter.Modifiers.Any(SyntaxKind.ThisKeyword) ? new ExtensionMethodParam(parameter.Identifier.Text) : new Param(parameter.Identifier.Text), parameter);
 			result.SetNameRange(RangeOf(parameter.Identifier));
 			result.MemberTypeReference = parameter.Type == null ? null : BuildType(parameter.Type);
 			foreach (SyntaxToken modifier in parameter.Modifiers) {

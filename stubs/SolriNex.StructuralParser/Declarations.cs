@@ -591,6 +591,12 @@ namespace DevExpress.SolriNex.StructuralParser {
 		}
 		IExpression IParameterElement.DefaultValue { get { return DefaultValue; } }
 	}
+	/// <summary>The first parameter of a C# extension method (this T name).</summary>
+	[Serializable]
+	public class ExtensionMethodParam : Param, IExtensionMethodParam {
+		public ExtensionMethodParam() { IsExtensionParam = true; }
+		public ExtensionMethodParam(string name) : base(name) { IsExtensionParam = true; }
+	}
 
 	/// <summary>A using directive (using System.IO;); with an alias (using IO = System.IO;) it is an alias declaration.</summary>
 	[Serializable]
