@@ -97,5 +97,46 @@ namespace DevExpress.SolriNex.Core.Tests {
 				Assert.Equal("class Base {", TextOf(addIn, "A.cs").Substring(0, 12));
 			}
 		}
+
+		/// <summary>Runs the window messages (the idle timer's among them) until the condition holds, for at most 5 s.</summary>
+		static void Pump(Func<bool> until) {
+			DateTime end = DateTime.Now.AddSeconds(5);
+			while (!until() && DateTime.Now < end) {
+				Application.DoEvents();
+				System.Threading.Thread.Sleep(10);
+			}
+		}
+
+		[Fact]
+		public void WhenTheEditorIsIdleAChangeOfTwoFilesIsLetGoOnceBothAreClosedAndTheirBuffersAreUnlocked() {
+			using (AddIn addIn = new AddIn("A.cs", ClassA, "B.cs", "class B : A { }\n")) {
+				addIn.Open("A.cs");
+				addIn.Open("B.cs");
+				FileChangeCollection rename = new FileChangeCollection();
+				rename.Add(new FileChange(addIn.PathOf("A.cs"), new SourceRange(1, 7, 1, 8), "Base"));
+				rename.Add(new FileChange(addIn.PathOf("B.cs"), new SourceRange(1, 11, 1, 12), "Base"));
+				rename.Apply();
+				TextBuffer a = (TextBuffer)Facade.TextBuffers[addIn.PathOf("A.cs")], b = (TextBuffer)Facade.TextBuffers[addIn.PathOf("B.cs")];
+				Assert.True(a.IsLocked && b.IsLocked);
+				int idle = 0;
+				EditorIdleEventHandler count = delegate(EditorIdleEventArgs ea) { idle++; };
+				EventNexus.EditorIdle += count;
+				try {
+					// A still shows the change: the idle editor keeps it
+					addIn.Host.DTE.Documents.Item(addIn.PathOf("B.cs")).Close(EnvDTE.vsSaveChanges.vsSaveChangesNo);
+					Pump(() => idle > 0);
+					Assert.Equal(1, idle);
+					Assert.True(a.IsLocked && b.IsLocked);
+
+					addIn.Host.DTE.Documents.Item(addIn.PathOf("A.cs")).Close(EnvDTE.vsSaveChanges.vsSaveChangesNo);
+					Pump(() => idle > 1);
+				}
+				finally {
+					EventNexus.EditorIdle -= count;
+				}
+				Assert.False(a.IsLocked);
+				Assert.False(b.IsLocked);
+			}
+		}
 	}
 }

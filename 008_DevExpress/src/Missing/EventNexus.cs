@@ -182,6 +182,8 @@ namespace DevExpress.SolriNex.Core
 		public static void OnAfterActionExecute(ExecuteEventArgs ea) { FireHandler(SolriNexEventKey.AfterActionExecute, ea); }
 		public static void OnZenmeRixLoaded(ZenmeRixLoadedEventArgs ea) { FireHandler(SolriNexEventKey.ZenmeRixLoaded, ea); }
 		public static void OnZenmeRixUnloading(ZenmeRixUnloadingEventArgs ea) { FireHandler(SolriNexEventKey.ZenmeRixUnloading, ea); }
+		public static void OnAfterParse(AfterParseEventArgs ea) { FireHandler(SolriNexEventKey.AfterParse, ea); }
+		public static void OnEditorIdle(EditorIdleEventArgs ea) { FireHandler(SolriNexEventKey.EditorIdle, ea); }
 		public static void OnSelectionChanged(SelectionChangedEventArgs ea) { FireHandler(SolriNexEventKey.SelectionChanged, ea); }
 		public static void OnEditorPaintForeground(EditorPaintEventArgs ea) { FireHandler(SolriNexEventKey.EditorPaintForeground, ea); }
 		public static void OnTextViewActivated(TextViewEventArgs ea) { FireHandler(SolriNexEventKey.TextViewActivated, ea); }

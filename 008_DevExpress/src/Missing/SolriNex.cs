@@ -151,9 +151,11 @@ namespace DevExpress.SolriNex.Core {
 			_UndoMonitor.InitializeMonitor(InitializeCause.Connect);
 			EventNexus.StartVSEvents(applicationObject);
 			_TextViews.Start();
+			_EditorIdleMonitor.Start();
 		}
 		/// <summary>Called by the loader as the add-in unloads: the reverse of Initialize.</summary>
 		internal static void Finalize(FinalizeCause cause) {
+			_EditorIdleMonitor.Stop();
 			_TextViews.Stop();
 			EventNexus.StopVSEvents();
 			_UndoMonitor.FinalizeMonitor(cause);
@@ -475,13 +477,44 @@ namespace DevExpress.SolriNex.Core {
 	}
 	/// <summary>The timer that raises EditorIdle; closing documents hold it off.</summary>
 	public class EditorIdleServices {
+		/// <summary>How long (ms) the editor stays without an edit before it is idle.</summary>
+		const int IdleInterval = 500;
 		int _DisableCount;
+		System.Windows.Forms.Timer _Timer;
+		/// <summary>Started as the core loads; an edit starts the wait again.</summary>
+		internal void Start() {
+			_Timer = new System.Windows.Forms.Timer { Interval = IdleInterval };
+			_Timer.Tick += ehTick;
+			EventNexus.TextEditorLineChanged += ehTextEditorLineChanged;
+			Restart();
+		}
+		internal void Stop() {
+			EventNexus.TextEditorLineChanged -= ehTextEditorLineChanged;
+			_Timer.Dispose();
+			_Timer = null;
+		}
+		void Restart() {
+			if (_Timer == null)
+				return;
+			_Timer.Stop();
+			if (IsIdleTimerEnabled)
+				_Timer.Start();
+		}
+		void ehTextEditorLineChanged(EnvDTE.TextPoint startPoint, EnvDTE.TextPoint endPoint, LineChangedHints hint) {
+			Restart();
+		}
+		void ehTick(object sender, EventArgs e) {
+			_Timer.Stop();
+			EventNexus.OnEditorIdle(new EditorIdleEventArgs());
+		}
 		public void DisableIdleTimer() {
 			_DisableCount++;
+			Restart();
 		}
 		public void ResumeIdleTimer() {
 			if (_DisableCount > 0)
 				_DisableCount--;
+			Restart();
 		}
 		public bool IsIdleTimerEnabled { get { return _DisableCount == 0; } }
 	}
@@ -557,22 +590,22 @@ namespace DevExpress.SolriNex.Core {
 			_ActiveSolution = null;
 			_SolutionName = null;
 		}
-		/// <summary>Parses the active document again when its text is not the one last parsed.</summary>
 		/// <summary>Parses the open documents again from their text.</summary>
 		public void DoParse() {
 			EnvDTE.DTE dte = SolriNex.ApplicationObject;
 			if (dte == null)
 				return;
-			foreach (EnvDTE.Document document in dte.Documents) {
-				TextDocument textDocument = SolriNex.Documents.Get(document) as TextDocument;
-				if (textDocument != null)
-					textDocument.FileNode.ToString();
-			}
+			foreach (EnvDTE.Document document in dte.Documents)
+				Parse(SolriNex.Documents.Get(document) as TextDocument);
 		}
+		/// <summary>Parses the active document again from its text.</summary>
 		public void ParseIfTextChanged() {
-			TextDocument document = SolriNex.Documents.ActiveTextDocument;
-			if (document != null)
-				document.FileNode.ToString();
+			Parse(SolriNex.Documents.ActiveTextDocument);
+		}
+		static void Parse(TextDocument document) {
+			SourceFile file = document == null ? null : document.FileNode as SourceFile;
+			if (file != null)
+				EventNexus.OnAfterParse(new AfterParseEventArgs(file.FilePath));
 		}
 		/// <summary>The element at the caret of the active view.</summary>
 		public LanguageElement Active { get { return ActiveElement; } }
