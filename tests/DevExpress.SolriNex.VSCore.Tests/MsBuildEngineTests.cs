@@ -3,6 +3,7 @@ using System.Collections.Generic;
 using System.IO;
 using System.Reflection;
 using DevExpress.SolriNex.VSCore;
+using VisualStudio;
 using Xunit;
 
 namespace DevExpress.SolriNex.VSCore.Tests {
@@ -29,6 +30,7 @@ namespace DevExpress.SolriNex.VSCore.Tests {
 </Project>
 ";
 		readonly string _Folder = Path.Combine(Path.GetTempPath(), "msbuild-" + Guid.NewGuid().ToString("N"));
+		VisualStudioHost _Host;
 
 		public MsBuildEngineTests() {
 			Directory.CreateDirectory(_Folder);
@@ -38,18 +40,18 @@ namespace DevExpress.SolriNex.VSCore.Tests {
 			File.WriteAllText(Path.Combine(_Folder, "Broken.cs"), "public class Broken {\n");
 		}
 		public void Dispose() {
+			_Host.Close();
 			Directory.Delete(_Folder, true);
-		}
-		/// <summary>
-		/// The built-in engine, which Manager.BuildEngine gives when the host version's assembly has none.
-		/// </summary>
-		static IBuildEngine CreateBuiltInEngine() {
-			return (IBuildEngine)Activator.CreateInstance(typeof(IBuildEngine).Assembly.GetType("DevExpress.SolriNex.VSCore.MsBuildEngine"), true);
 		}
 
 		[Fact]
 		public void ItemsAreAddedAndRemovedAndTheProjectBuilds() {
-			IBuildEngine engine = CreateBuiltInEngine();
+			// Under Visual Studio 2008 the version's assembly has no engine, and Manager gives the built-in one.
+			_Host = new VisualStudioHost(_Folder, "9.0");
+			_Host.CreatePackage(typeof(DevExpress.ZenmeRix.Shell.Package).Assembly.Location, new Guid("BD359A86-BF88-4c4e-A7D2-6CDDA36C3B79"));
+			_Host.StartupComplete();
+			IBuildEngine engine = Manager.BuildEngine;
+			Assert.Equal("DevExpress.SolriNex.VSCore.MsBuildEngine", engine.GetType().FullName);
 			Assert.Null(engine.GetProject(Path.Combine(_Folder, "Missing.csproj")));
 			IBuildProject project = engine.GetProject(Path.Combine(_Folder, "Lib.csproj"));
 			Dictionary<string, string> release = new Dictionary<string, string> { { "Configuration", "Release" } };

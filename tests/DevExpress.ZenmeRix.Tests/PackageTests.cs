@@ -102,7 +102,7 @@ namespace DevExpress.ZenmeRix.Tests {
 		}
 
 		[Fact]
-		public void ResetDefaultsAddsNoItemWhoseAssemblyIsMissing() {
+		public void ResetDefaultsAddsTheItemsOfTheAssembliesBesideThePackage() {
 			_Start.Start();
 
 			Assert.Equal(S_OK, _Start.Host.ResetDefaults());
@@ -111,6 +111,7 @@ namespace DevExpress.ZenmeRix.Tests {
 			// package is skipped, and the others are still tried.
 			foreach (ToolboxItem item in _Start.Host.Toolbox.GetToolboxItems())
 				Assert.True(File.Exists(Path.Combine(Path.GetDirectoryName(typeof(Shell.Package).Assembly.Location), item.AssemblyName.Name + ".dll")));
+			Assert.Contains("DevExpress.SolriNex.UserControls.CodeView", _Start.Host.Toolbox.GetToolboxItems("ZenmeRix").Cast<ToolboxItem>().Select(item => item.TypeName));
 		}
 
 		[Fact]
