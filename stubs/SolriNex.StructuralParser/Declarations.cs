@@ -594,8 +594,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 	/// <summary>The first parameter of a C# extension method (this T name).</summary>
 	[Serializable]
 	public class ExtensionMethodParam : Param, IExtensionMethodParam {
-		public ExtensionMethodParam() { IsExtensionParam = true; }
-		public ExtensionMethodParam(string name) : base(name) { IsExtensionParam = true; }
+		public ExtensionMethodParam() { }
+		public ExtensionMethodParam(string name) : base(name) { }
 	}
 
 	/// <summary>A using directive (using System.IO;); with an alias (using IO = System.IO;) it is an alias declaration.</summary>
