@@ -264,12 +264,20 @@ namespace DevExpress.Data.XtraReports.DataProviders {
 		}
 		public object GetData(string dataMember) {
 			var dataSet = new DataSet();
-			if(string.IsNullOrEmpty(dataMember))
+			// no member: the database's tables with their columns, schema only
+			if(string.IsNullOrEmpty(dataMember)) {
+				foreach(TableInfo info in GetTables())
+					using(SqlDataAdapter adapter = TableAdapter(info.Name))
+						adapter.FillSchema(dataSet, SchemaType.Source, info.Name);
 				return dataSet;
+			}
 			string table = dataMember.Split('.')[0];
-			using(var adapter = new SqlDataAdapter("SELECT * FROM [" + table.Replace("]", "]]") + "]", connectionString))
+			using(SqlDataAdapter adapter = TableAdapter(table))
 				adapter.Fill(dataSet, table);
 			return dataSet;
+		}
+		SqlDataAdapter TableAdapter(string table) {
+			return new SqlDataAdapter("SELECT * FROM [" + table.Replace("]", "]]") + "]", connectionString);
 		}
 	}
 }

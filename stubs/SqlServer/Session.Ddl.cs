@@ -273,18 +273,14 @@ namespace SqlServerStandIn
 			switch (name.ToLowerInvariant())
 			{
 				case "sp_executesql":
-					{
-						var saved = new Dictionary<string, Variable>(variables, StringComparer.OrdinalIgnoreCase);
-						try
-						{
-							variables.Clear();
-							foreach (var (pname, value, t) in args.Skip(2))
-								if (pname != null) variables[pname] = new Variable { Type = t.Lit ? TType.String : t, Value = value };
-							ExecuteBatch(System.Convert.ToString(args[0].Item2));
-						}
-						finally { variables.Clear(); foreach (var kv in saved) variables[kv.Key] = kv.Value; }
-						return;
-					}
+					ExecuteWith(args.Skip(2).Where(a => a.Item1 != null).Select(a => (a.Item1, a.Item2, a.t.Lit ? TType.String : a.t)), System.Convert.ToString(args[0].Item2));
+					return;
+				case "sp_columns_managed":
+					// SqlClient's Columns schema collection: the columns of INFORMATION_SCHEMA.COLUMNS that fit the names given
+					ExecuteWith(new[] { "@Catalog", "@Owner", "@Table", "@Column" }.Select((n, i) => (n, i < args.Count ? args[i].Item2 : null, TType.String)),
+						"SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE (@Catalog IS NULL OR TABLE_CATALOG = @Catalog) AND (@Owner IS NULL OR TABLE_SCHEMA = @Owner)"
+						+ " AND (@Table IS NULL OR TABLE_NAME = @Table) AND (@Column IS NULL OR COLUMN_NAME = @Column) ORDER BY TABLE_NAME, ORDINAL_POSITION");
+					return;
 				case "sp_rename":
 					{
 						var from = System.Convert.ToString(args[0].Item2);
@@ -312,6 +308,19 @@ namespace SqlServerStandIn
 					}
 			}
 			throw new SqlError(2812, $"Could not find stored procedure '{name}'.");
+		}
+
+		/// <summary>Runs a batch with only the variables given, as a procedure's parameters.</summary>
+		void ExecuteWith(IEnumerable<(string name, object value, TType type)> parameters, string batch)
+		{
+			var saved = new Dictionary<string, Variable>(variables, StringComparer.OrdinalIgnoreCase);
+			try
+			{
+				variables.Clear();
+				foreach (var (pname, value, t) in parameters) variables[pname] = new Variable { Type = t, Value = value };
+				ExecuteBatch(batch);
+			}
+			finally { variables.Clear(); foreach (var kv in saved) variables[kv.Key] = kv.Value; }
 		}
 	}
 }

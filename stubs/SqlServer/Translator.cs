@@ -750,7 +750,7 @@ namespace SqlServerStandIn
 						}
 						return a + " " + op + " " + d;
 					}
-				case BooleanIsNullExpression n: return Expr(n.Expression, out _) + (n.IsNot ? " IS NOT NULL" : " IS NULL");
+				case BooleanIsNullExpression n: return Txt(Expr(n.Expression, out var nt), nt) + (n.IsNot ? " IS NOT NULL" : " IS NULL");
 				case LikePredicate l:
 					{
 						var a = Expr(l.FirstExpression, out var ta); var p = Expr(l.SecondExpression, out var tp);

@@ -195,6 +195,18 @@ namespace DevExpress.XtraReports.Service.Tests {
         }
 
         [Fact]
+        public void WizardBrowsesADatabaseThroughTheSqlServer() {
+            string nwind = new System.Data.SqlClient.SqlConnectionStringBuilder(Environment.GetEnvironmentVariable("EVTENO2_CONNECTION_STRING")) { InitialCatalog = "NWind" }.ConnectionString;
+            DataProviderRepository.Current.Register("NWind", "Northwind", nwind);
+            Assert.Contains(client.GetTables("NWind"), t => t.Name == "Order Details");
+            Assert.Contains(client.GetViews("NWind"), t => t.Name == "Invoices");
+            TableInfo categories = client.GetTables("NWind").Single(t => t.Name == "Categories");
+            Assert.Equal(new[] { "CategoryID", "CategoryName", "Description", "Picture" }, client.GetColumns("NWind", categories).Select(c => c.Name));
+            Assert.Contains(client.GetListItemProperties("NWind", null), p => p.Name == "Categories");
+            Assert.Equal(new[] { "CategoryID", "CategoryName", "Description", "Picture" }, client.GetItemProperties("NWind", "Categories").Select(p => p.Name));
+        }
+
+        [Fact]
         public void RegisteredConnectionIsListed() {
             DataProviderRepository.Current.Register("Ledger", "Ledger database", "Server=127.0.0.1;Database=ledger;User Id=sa;Password=x");
             Assert.Equal("Ledger database", client.GetDataSourceDisplayName("Ledger", null));
