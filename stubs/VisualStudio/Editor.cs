@@ -1,7 +1,7 @@
 // Stand-in of the shell's editor services: the running document table over the open documents, the text manager
 // with the external marker types that the packages' registrations (*.pkgdef beside the host) list, the documents'
-// text buffers (IVsTextLines) with line markers that keep their span as the text changes and their undo stacks, and the
-// proffer service.
+// text buffers (IVsTextLines) with line markers that keep their span as the text changes and their undo stacks, the
+// linked undo over them, and the proffer service.
 using System;
 using System.Collections.Generic;
 using System.IO;
@@ -194,11 +194,30 @@ namespace VisualStudio {
 	}
 
 	/// <summary>
+	/// The linked undo (IVsLinkedUndoTransactionManager): the units added to the buffers' undo stacks between
+	/// OpenLinkedUndo and CloseLinkedUndo are one linked unit.
+	/// </summary>
+	public sealed class LinkedUndoTransactionManager : HostObject {
+		public LinkedUndoTransactionManager() : base(typeof(IVsLinkedUndoTransactionManager)) {
+		}
+		protected override bool Call(string name, object[] args, out object result) {
+			result = 0;
+			if (name != "OpenLinkedUndo" && name != "CloseLinkedUndo")
+				return false;
+			UndoManager.OpenLink = name == "OpenLinkedUndo" ? new List<KeyValuePair<UndoManager, IOleUndoUnit>>() : null;
+			return true;
+		}
+	}
+
+	/// <summary>
 	/// A buffer's undo stack (IOleUndoManager): the units that whoever edits the buffer adds. Undoing a unit does it,
-	/// and what it adds meanwhile is its redo; redoing does it again and it goes back on the undo stack.
+	/// and what it adds meanwhile is its redo; redoing does it again and it goes back on the undo stack. Undoing or
+	/// redoing a unit of a linked unit does the others too, in each buffer where nothing later stands above them.
 	/// </summary>
 	public sealed class UndoManager : HostObject {
 		readonly List<IOleUndoUnit> _Undo = new List<IOleUndoUnit>(), _Redo = new List<IOleUndoUnit>();
+		readonly Dictionary<IOleUndoUnit, List<KeyValuePair<UndoManager, IOleUndoUnit>>> _Links = new Dictionary<IOleUndoUnit, List<KeyValuePair<UndoManager, IOleUndoUnit>>>();
+		internal static List<KeyValuePair<UndoManager, IOleUndoUnit>> OpenLink;
 		bool _Undoing, _Redoing;
 
 		public UndoManager() : base(typeof(IOleUndoManager)) {
@@ -227,6 +246,13 @@ namespace VisualStudio {
 				finally {
 					_Undoing = _Redoing = false;
 				}
+				List<KeyValuePair<UndoManager, IOleUndoUnit>> link;
+				if (_Links.TryGetValue(unit, out link))
+					foreach (KeyValuePair<UndoManager, IOleUndoUnit> linked in link) {
+						List<IOleUndoUnit> other = undoing ? linked.Key._Undo : linked.Key._Redo;
+						if (other.Count > 0 && other[other.Count - 1] == linked.Value)
+							linked.Key.DoTo(other, linked.Value, undoing);
+					}
 			} while (last != null && unit != last);
 		}
 		protected override bool Call(string name, object[] args, out object result) {
@@ -236,9 +262,14 @@ namespace VisualStudio {
 					if (_Undoing)
 						_Redo.Add((IOleUndoUnit)args[0]);
 					else {
-						_Undo.Add((IOleUndoUnit)args[0]);
+						IOleUndoUnit unit = (IOleUndoUnit)args[0];
+						_Undo.Add(unit);
 						if (!_Redoing)
 							_Redo.Clear();
+						if (OpenLink != null) {
+							OpenLink.Add(new KeyValuePair<UndoManager, IOleUndoUnit>(this, unit));
+							_Links[unit] = OpenLink;
+						}
 					}
 					return true;
 				case "UndoTo": UndoTo((IOleUndoUnit)args[0]); return true;

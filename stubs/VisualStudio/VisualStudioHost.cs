@@ -66,6 +66,7 @@ namespace VisualStudio {
 			_DTE.TextManager = new TextManager(_Services, Path.GetDirectoryName(typeof(VisualStudioHost).Assembly.Location), _FontsAndColors);
 			_Services.Add(typeof(SVsTextManager), _DTE.TextManager.Proxy);
 			_Services.Add(typeof(SVsRunningDocumentTable), new RunningDocumentTable(_DTE).Proxy);
+			_Services.Add(typeof(SVsLinkedUndoTransactionManager), new LinkedUndoTransactionManager().Proxy);
 			_Services.Add(typeof(SProfferService), new ProfferService(_Services).Proxy);
 			// The shell's services are the global ones (ServiceProvider.GlobalProvider).
 			Microsoft.VisualStudio.Shell.ServiceProvider.CreateFromSetSite(_Services);

@@ -384,9 +384,9 @@ namespace DevExpress.SolriNex.Core {
 		public bool BlocksLinkedUndo(Guid id) {
 			return ParticipatesInLinkedUndo(id) && _Undo[_Undo.Count - 1].LinkedUndoId != id;
 		}
-		/// <summary>Undoes the actions above the transaction's and then the transaction's own.</summary>
+		/// <summary>Undoes the actions above the transaction's, so that the host's linked undo undoes the transaction here too.</summary>
 		public void UnblockLinkedUndo(Guid id) {
-			while (ParticipatesInLinkedUndo(id))
+			while (BlocksLinkedUndo(id))
 				Undo();
 		}
 	}
@@ -438,21 +438,29 @@ namespace DevExpress.SolriNex.Core {
 				buffer.OnDisposing();
 			}
 		}
+		/// <summary>The buffers' actions until Close are one linked unit of the host's linked undo, undone and redone in every buffer at once.</summary>
 		public ICompoundAction NewMultiFileCompoundAction(string description) {
 			_CompoundDescription = description ?? string.Empty;
 			SolriNex.UndoMonitor.LinkedUndoOpened();
-			return new CompoundAction(this);
+			Microsoft.VisualStudio.TextManager.Interop.IVsLinkedUndoTransactionManager linkedUndo = DevExpress.ZenmeRix.Interop.VisualStudioServices.Query<Microsoft.VisualStudio.TextManager.Interop.SVsLinkedUndoTransactionManager, Microsoft.VisualStudio.TextManager.Interop.IVsLinkedUndoTransactionManager>();
+			if (linkedUndo != null)
+				linkedUndo.OpenLinkedUndo((uint)Microsoft.VisualStudio.TextManager.Interop.LinkedTransactionFlags.mdtDefault, _CompoundDescription);
+			return new CompoundAction(this, linkedUndo);
 		}
 		class CompoundAction : ICompoundAction {
 			TextBufferServices _Owner;
-			public CompoundAction(TextBufferServices owner) {
+			readonly Microsoft.VisualStudio.TextManager.Interop.IVsLinkedUndoTransactionManager _LinkedUndo;
+			public CompoundAction(TextBufferServices owner, Microsoft.VisualStudio.TextManager.Interop.IVsLinkedUndoTransactionManager linkedUndo) {
 				_Owner = owner;
+				_LinkedUndo = linkedUndo;
 			}
 			public void Close() {
 				if (_Owner == null)
 					return;
 				foreach (TextBuffer buffer in _Owner._Compound)
 					buffer.UndoManager.CloseCompound();
+				if (_LinkedUndo != null)
+					_LinkedUndo.CloseLinkedUndo();
 				_Owner._Compound.Clear();
 				_Owner._CompoundDescription = null;
 				_Owner = null;
