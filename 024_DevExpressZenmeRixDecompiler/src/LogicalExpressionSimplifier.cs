@@ -271,6 +271,11 @@ namespace DevExpress.ZenmeRix.Decompiler {
 		Dictionary<string, Expression> _Mnemonics;
 		Dictionary<string, Expression> Mnemonics { get { return _Mnemonics ?? (_Mnemonics = new Dictionary<string, Expression>()); } }
 		Expression RegisterMnemonicIfNeed(Expression expression) {
+			// !!x is x: a double inversion would be hidden from the rules inside one symbol
+			LogicalInversion outer = OptimizeHelper.ExtractFromParens(expression) as LogicalInversion;
+			LogicalInversion inner = outer == null ? null : OptimizeHelper.ExtractFromParens(outer.Expression) as LogicalInversion;
+			if(inner != null)
+				return RegisterMnemonicIfNeed(inner.Expression);
 			string newName;
 			foreach(var pair in Mnemonics) {
 				// An existing symbol is reused for an equal condition, and its negation is reused

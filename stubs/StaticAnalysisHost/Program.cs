@@ -4,6 +4,7 @@ using System;
 using System.Collections.Generic;
 using System.IO;
 using DevExpress.SolriNex.Core;
+using DevExpress.SolriNex.StaticAnalysisTools;
 using DevExpress.SolriNex.StaticAnalysisTools.DuplicateCode;
 using DevExpress.SolriNex.StaticAnalysisTools.StandAlone;
 using DevExpress.SolriNex.StructuralParser;
@@ -50,6 +51,7 @@ namespace StaticAnalysisHost {
 			if (args.Length > 2)
 				new CodeIssuePlugInLoader(new ConsoleTaskProgress()).LoadPlugIns(args[2]);
 			HostEngine engine = new HostEngine(new ConsoleTaskProgressFactory(), null);
+			CodeIssuesDiskLog.Start();
 			engine.Start();
 			try {
 				engine.AnaliseSolution(solutionPath, optionsPath, new ConsoleTaskProgress());
@@ -57,6 +59,7 @@ namespace StaticAnalysisHost {
 			}
 			finally {
 				engine.Stop();
+				CodeIssuesDiskLog.Stop();
 			}
 			return 0;
 		}

@@ -1,5 +1,6 @@
 using System;
 using System.Collections.Generic;
+using System.Diagnostics;
 using System.IO;
 using System.Linq;
 using System.Threading;
@@ -78,6 +79,35 @@ namespace DevExpress.SolriNex.StaticAnalysis.Tests {
 					Assert.Contains("Invoices.cs", report);
 					Assert.Equal(2, report.Split(new[] { "RangeCode:" }, StringSplitOptions.None).Length - 1);
 					Assert.Contains("discount = discount + price / 10;", report);
+				}
+				finally {
+					engine.Stop();
+				}
+			}
+		}
+
+		[Fact]
+		public void AnalysisAfterAnEditTellsOfTheDuplicatesItRemoved() {
+			using (ToolSettings settings = new ToolSettings()) {
+				string folder = Path.Combine(settings.Folder, "Billing");
+				foreach (string file in Directory.GetFiles(Data("Billing"), "*", SearchOption.AllDirectories))
+					Directory.CreateDirectory(Path.GetDirectoryName(file.Replace(Data("Billing"), folder)));
+				foreach (string file in Directory.GetFiles(Data("Billing"), "*", SearchOption.AllDirectories))
+					File.Copy(file, file.Replace(Data("Billing"), folder));
+				HostEngine engine = new HostEngine(new ConsoleTaskProgressFactory(), null);
+				List<string> affected = new List<string>();
+				engine.DuplicateCodeEngine.DuplicateCodeItemsRemoved += (sender, e) => affected.AddRange(e.GetAffectedFiles());
+				engine.Start();
+				try {
+					engine.AnaliseSolution(Path.Combine(folder, "Billing.sln"), Path.Combine(settings.Folder, "CodeIssues.xml"), new ConsoleTaskProgress());
+					Assert.Equal(1, engine.DuplicateCodeSearchResult.ClusterCount);
+					Assert.Empty(affected);
+					string invoices = Path.Combine(folder, "Billing", "Invoices.cs");
+					File.WriteAllText(invoices, File.ReadAllText(invoices).Replace("discount = discount + price / 10;", "discount = discount + price / 10 + rate;"));
+					engine.AnaliseSolution(Path.Combine(folder, "Billing.sln"), Path.Combine(settings.Folder, "CodeIssues.xml"), new ConsoleTaskProgress());
+
+					Assert.Equal(0, engine.DuplicateCodeSearchResult.ClusterCount);
+					Assert.Equal(new[] { "invoices.cs", "orders.cs" }, affected.Select(Path.GetFileName).OrderBy(n => n));
 				}
 				finally {
 					engine.Stop();
@@ -189,13 +219,23 @@ namespace DevExpress.SolriNex.StaticAnalysis.Tests {
 		}
 
 		[Fact]
-		public void DiagnosticsLogWritesItsLines() {
-			CodeIssuesDiskLog.Start();
-			CodeIssuesDiskLog.SendLine("Checking {0}...", "Orders.cs");
-			CodeIssuesDiskLog.Stop();
+		public void ToolWritesTheCheckerLinesToItsDiagnosticsLog() {
+			using (ToolSettings settings = new ToolSettings()) {
+				string temp = Directory.CreateDirectory(Path.Combine(settings.Folder, "Temp")).FullName;
+				string tool = Path.Combine(Path.GetDirectoryName(typeof(HostEngine).Assembly.Location), "StaticAnalysisHost.exe");
+				ProcessStartInfo start = new ProcessStartInfo("mono", "\"" + tool + "\" \"" + Data("Billing/Billing.sln") + "\" \"" + Path.Combine(settings.Folder, "CodeIssues.xml") + "\"") {
+					UseShellExecute = false, RedirectStandardOutput = true
+				};
+				start.EnvironmentVariables["TMPDIR"] = temp;
+				using (Process process = Process.Start(start)) {
+					Assert.Contains("duplicate clusters: 1", process.StandardOutput.ReadToEnd());
+					process.WaitForExit();
+				}
 
-			string log = File.ReadAllText(Path.Combine(Path.GetTempPath(), "SolriNex Logs", "CodeIssuesDiagnosticsLog.log"));
-			Assert.Contains("Checking Orders.cs...", log);
+				string log = File.ReadAllText(Path.Combine(temp, "SolriNex Logs", "CodeIssuesDiagnosticsLog.log"));
+				Assert.Contains("Started code issues worker", log);
+				Assert.Contains("Orders.cs...", log);
+			}
 		}
 	}
 }

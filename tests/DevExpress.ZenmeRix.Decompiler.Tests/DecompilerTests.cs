@@ -124,6 +124,7 @@ namespace DevExpress.ZenmeRix.Decompiler.Tests {
 			Assert.Equal("a", Simplify("a && a"));
 			Assert.Equal("true", Simplify("a || !a"));
 			Assert.Equal("a", Simplify("a && true"));
+			Assert.Equal("b", Simplify("!!b"));
 		}
 
 		// job 6: metadata matched with elements, type names put in the language's words

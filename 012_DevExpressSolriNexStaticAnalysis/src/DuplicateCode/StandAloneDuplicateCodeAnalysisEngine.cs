@@ -9,7 +9,9 @@ using DevExpress.SolriNex.UserControls;
 using DevExpress.SolriNex.StructuralParser.CodeAnalysis.FindReferences;
 using DevExpress.SolriNex.Common;
 using System;
+using System.Collections.Generic;
 using System.IO;
+using System.Linq;
 using DevExpress.ZenmeRix.StandAlone;
 using DevExpress.ZenmeRix.Logging;
 using DevExpress.ZenmeRix.StandAlone.CodeAnalysis;
@@ -218,6 +220,7 @@ namespace DevExpress.SolriNex.StaticAnalysisTools.DuplicateCode
                     p.SourceModel.RemoveUnusedData(false);
                 }
                 AssemblyReferenceManager.Instance.RemoveUnusedData(false);
+                DropRemovedDuplicates(result);
                 callback(result);
             };
             return _Engine.SearchForDuplicateCodeAsync(progress, callback1);
@@ -476,6 +479,32 @@ namespace DevExpress.SolriNex.StaticAnalysisTools.DuplicateCode
         {
             if (AnalysisStopped != null)
                 AnalysisStopped(this, EventArgs.Empty);
+        }
+
+        /// <summary>
+        /// The new result takes the place of the last one; the copies of the last one that it no longer
+        /// has are dropped, whole clusters or items of a cluster that goes on, and listeners are told.
+        /// </summary>
+        void DropRemovedDuplicates(DuplicateCodeSearchTaskResult result)
+        {
+            DuplicateCodeSearchTaskResult last = _CurrentResult;
+            _CurrentResult = result;
+            if (last == null)
+                return;
+            List<DuplicateCodeItem> found = result == null ? new List<DuplicateCodeItem>() : result.Clusters.SelectMany(c => c.Duplicates).ToList();
+            DuplicateCodeItemsRemovedEventArgs args = new DuplicateCodeItemsRemovedEventArgs();
+            foreach (DuplicateCodeCluster cluster in last.Clusters)
+            {
+                List<DuplicateCodeItem> removed = cluster.Duplicates.Where(item => !found.Any(f => string.Equals(f.FilePath, item.FilePath, StringComparison.OrdinalIgnoreCase)
+                    && f.Range.Start == item.Range.Start && f.Range.End == item.Range.End)).ToList();
+                if (removed.Count == cluster.DuplicatesCount)
+                    args.RegisterRemovedCluster(cluster);
+                else
+                    foreach (DuplicateCodeItem item in removed)
+                        args.RegisterRemovedItem(new RemovedDuplicateCodeItem { Cluster = cluster, Item = item });
+            }
+            if (args.RemovedClusters.Any() || args.RemovedItems.Any())
+                OnDuplicateCodeItemsRemoved(args);
         }
 
         protected virtual void OnDuplicateCodeItemsRemoved(DuplicateCodeItemsRemovedEventArgs args)
