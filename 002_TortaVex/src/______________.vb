@@ -44,6 +44,9 @@ Public Class ΛισταΑπογραφών
         ' Commits the new row so the list and HasChanges include it.
         Me.ΑπογραφέςΕιδώνΕπικεφBindingSource.EndEdit()
     End Sub
+    Private Sub GridView2_InitNewRow(sender As Object, e As DevExpress.XtraGrid.Views.Grid.InitNewRowEventArgs) Handles GridView2.InitNewRow
+        GridView2.SetFocusedRowCellValue("id", Guid.NewGuid())
+    End Sub
 #Region "Toolbar_Navigator2"
     Private Sub ΕξοδοςToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ΕξοδοςToolStripButton.Click
         Me.Close()

@@ -10,8 +10,7 @@ Public Class ΑπογραφέςΕιδών
     <Fact>
     Public Sub ΝέαΑπογραφήΜεΜετρήσειςΑποθηκεύεται()
         Dim είδος As Guid = Γραμμή("Είδη", "Κωδικός", "ΑΠ" & Αριθμός)
-        Dim μέτρηση As Guid = Guid.NewGuid()
-        ΣβήσεΣτοΤέλος("ΑπογραφέςΕιδώνΛεπτ", "id", μέτρηση)
+        ΣβήσεΣτοΤέλος("ΑπογραφέςΕιδώνΛεπτ", "ΕίδουςGUID", είδος)
         ΣβήσεΣτοΤέλος("ΑπογραφέςΕιδώνΕπικεφ", "Περιγραφή", "Απογραφή " & Αριθμός)
 
         Using φόρμα As New ΛισταΑπογραφών(Σύνδεση)
@@ -21,14 +20,15 @@ Public Class ΑπογραφέςΕιδών
             Dim πλέγμα = Στοιχείο(Of GridControl)(φόρμα, "ΑπογραφέςΕιδώνΛεπτGridControl")
             Dim μετρήσεις = DirectCast(πλέγμα.MainView, GridView)
             μετρήσεις.AddNewRow()
-            μετρήσεις.SetFocusedRowCellValue("id", μέτρηση)
             μετρήσεις.SetFocusedRowCellValue("ΕίδουςGUID", είδος)
             μετρήσεις.SetFocusedRowCellValue("Ποσότητα", 7)
+            μετρήσεις.SetFocusedRowCellValue("Τιμή", 2.5)
             Assert.True(μετρήσεις.UpdateCurrentRow())
             Κουμπί(φόρμα, "ΑποθήκευσηToolStripButton").PerformClick()
         End Using
 
-        Dim επικεφαλίδα = Εκτέλεσε("SELECT ΕπικεφGUID FROM ΑπογραφέςΕιδώνΛεπτ WHERE id = @p0 AND ΕίδουςGUID = @p1 AND Ποσότητα = 7", μέτρηση, είδος)
+        ' The line the user added got its own key and was saved with its item, quantity and price.
+        Dim επικεφαλίδα = Εκτέλεσε("SELECT ΕπικεφGUID FROM ΑπογραφέςΕιδώνΛεπτ WHERE ΕίδουςGUID = @p0 AND Ποσότητα = 7 AND Τιμή = 2.5", είδος)
         Assert.Equal("Απογραφή " & Αριθμός, Εκτέλεσε("SELECT Περιγραφή FROM ΑπογραφέςΕιδώνΕπικεφ WHERE id = @p0", επικεφαλίδα))
         Assert.Equal("Φ.Α.", Εκτέλεσε("SELECT Παραστατικό FROM ΑπογραφέςΕιδώνΕπικεφ WHERE id = @p0", επικεφαλίδα))
     End Sub
