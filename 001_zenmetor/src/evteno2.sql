@@ -572,6 +572,11 @@ CREATE TABLE [dbo].[AppParams] (
 )
 GO
 
+-- The one row of the application's parameters: codes typed with "?" numbered to 5 digits, two decimals.
+INSERT INTO [dbo].[AppParams] ([ΜήκοςΨηφίωνΑυτόματηςΑρίθμησηςΕιδών], [ΜήκοςΨηφίωνΑυτόματηςΑρίθμησηςΣυναλ], [ΔεκαδικάΠοσοτήτων], [ΔεκαδικάΤιμών], [ΔεκαδικάΑξιών], [ΔεκαδικάΠοσοστών])
+VALUES (5, 5, 2, 2, 2, 2)
+GO
+
 CREATE TABLE [dbo].[Συναλλασσόμενοι] (
 	[Ανενεργός] bit NULL,
 	[ΔΟΥGUID] uniqueidentifier NULL,

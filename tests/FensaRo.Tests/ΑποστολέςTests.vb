@@ -21,7 +21,6 @@ Public Class ΑποστολέςTests
 
     ''' <summary>The mail settings of AppParams point at the SMTP sink on this machine.</summary>
     Friend Shared Sub ΡυθμίσειςEmail()
-        If CInt(Sql("SELECT COUNT(*) FROM AppParams")) = 0 Then Sql("INSERT INTO AppParams (id) VALUES (@p0)", Guid.NewGuid)
         Sql("UPDATE AppParams SET email_serverSMTP = '127.0.0.1', email_user = 'grafeio@example.org', email_password = 'kodikos', email_enableSSL = 0")
     End Sub
 

@@ -66,7 +66,6 @@ Public MustInherit Class Βάση
                 End While
             End Using
         End Using
-        If παλιά.Count = 0 Then Γραμμή("AppParams", "ΜήκοςΨηφίωνΑυτόματηςΑρίθμησηςΣυναλ", μήκος)
         Εκτέλεσε("UPDATE AppParams SET ΜήκοςΨηφίωνΑυτόματηςΑρίθμησηςΣυναλ = @p0", μήκος)
         ΣτοΤέλος(Sub() παλιά.ForEach(Sub(π) Εκτέλεσε("UPDATE AppParams SET ΜήκοςΨηφίωνΑυτόματηςΑρίθμησηςΣυναλ = @p1 WHERE id = @p0", π(0), π(1))))
     End Sub

@@ -24,7 +24,6 @@ Partial Public MustInherit Class Βάση
 
     ''' <summary>Sets a column of the application's parameters while the test runs.</summary>
     Protected Sub ΠαράμετροςΕφαρμογής(στήλη As String, τιμή As Object)
-        If CInt(Εκτέλεσε("SELECT COUNT(*) FROM AppParams")) = 0 Then Γραμμή("AppParams", "Τίτλος1", "Εταιρεία")
         Dim παλιές As New List(Of Object())
         Using cn As New System.Data.SqlClient.SqlConnection(Σύνδεση), cmd As New System.Data.SqlClient.SqlCommand(String.Format("SELECT id, {0} FROM AppParams", στήλη), cn)
             cn.Open()

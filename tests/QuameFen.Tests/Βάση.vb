@@ -42,7 +42,6 @@ Public MustInherit Class Βάση
 
     ''' <summary>Sets a column of the application's parameters while the test runs (a row is made when there is none).</summary>
     Protected Sub ΠαράμετροςΕφαρμογής(στήλη As String, τιμή As Object)
-        If CInt(Εκτέλεσε("SELECT COUNT(*) FROM AppParams")) = 0 Then Γραμμή("AppParams", "Τίτλος1", "Εταιρεία")
         Dim παλιές As New List(Of Object())
         Using cn As New SqlConnection(Σύνδεση), cmd As New SqlCommand(String.Format("SELECT id, {0} FROM AppParams", στήλη), cn)
             cn.Open()

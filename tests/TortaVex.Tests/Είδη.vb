@@ -41,7 +41,6 @@ Public Class ΚαρτέλαΕίδους
                 End While
             End Using
         End Using
-        If παλιά.Count = 0 Then Γραμμή("AppParams", "ΜήκοςΨηφίωνΑυτόματηςΑρίθμησηςΕιδών", μήκος)
         Εκτέλεσε("UPDATE AppParams SET ΜήκοςΨηφίωνΑυτόματηςΑρίθμησηςΕιδών = @p0", μήκος)
         ΣτοΤέλος(Sub() παλιά.ForEach(Sub(π) Εκτέλεσε("UPDATE AppParams SET ΜήκοςΨηφίωνΑυτόματηςΑρίθμησηςΕιδών = @p1 WHERE id = @p0", π(0), π(1))))
     End Sub
@@ -81,6 +80,25 @@ Public Class ΚαρτέλαΕίδους
         End Using
 
         Assert.Equal(πρόθεμα & "0042", Εκτέλεσε("SELECT Κωδικός FROM Είδη WHERE id = @p0", νέο))
+    End Sub
+
+    ''' <summary>With the parameters' row as the schema ships it (no length set here), two new items typed "Ι?" get successive codes.</summary>
+    <Fact>
+    Public Sub ΔεύτεροΕίδοςΜεΕρωτηματικόΠαίρνειΤονΕπόμενοΚωδικό()
+        Dim Νέο = Function() As String
+                      Dim id As Guid = Guid.NewGuid()
+                      ΣβήσεΣτοΤέλος("Είδη", "id", id)
+                      Using φόρμα As New Eidos(Σύνδεση, id, True)
+                          φόρμα.Show()
+                          Γράψε(φόρμα, "ΚωδικόςTextEdit", "Ι?")
+                          Κουμπί(φόρμα, "ΑποθήκευσηToolStripButton").PerformClick()
+                          Assert.Equal(DialogResult.OK, φόρμα.DialogResult)
+                      End Using
+                      Return CStr(Εκτέλεσε("SELECT Κωδικός FROM Είδη WHERE id = @p0", id))
+                  End Function
+        Dim πρώτος As String = Νέο()
+        Assert.Matches("^Ι[0-9]{4}$", πρώτος)
+        Assert.Equal("Ι" & (CInt(πρώτος.Substring(1)) + 1).ToString("0000"), Νέο())
     End Sub
 
 End Class
