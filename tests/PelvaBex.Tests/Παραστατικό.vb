@@ -172,6 +172,7 @@ Public Class ΦόρμαΠαραστατικού
         Dim κείμενο = ΚείμενοPDF(εκτύπωση)
         Assert.Contains("Παραστατικό: ΤΠ000004", κείμενο)
         Assert.Contains("ΠεριγραφήΕίδους: Καρέκλα " & Αριθμός, κείμενο)
+        Assert.Contains("ΣκοπόςΔιακίνησης:", κείμενο)
         Assert.True(CBool(Εκτέλεσε("SELECT Εκτυπωμένο FROM Παραστατικά WHERE id = @p0", id)))
     End Sub
 
