@@ -166,6 +166,15 @@ Partial Public Class Parast
 
     End Sub
 
+    ''' <summary>
+    ''' A document of the group whose ΠαραστατικάΟμάδα.Περιγραφή is LIKE the pattern (e.g. "30%", "315.01%"), as the form
+    ''' takes it from a loaded document.
+    ''' </summary>
+    Sub New(ByVal EvtenoConnStr As String, ByVal ΠαραστατικόGUID As Guid, ByVal ΝέοTrue_ΜεταβFalse As Boolean, ByVal ΟμαδαΠαραστατικώνΠεριγραφή_Like As String)
+        Me.New(EvtenoConnStr, ΠαραστατικόGUID, ΝέοTrue_ΜεταβFalse)
+        ΟμαδαΠαραστατικων_Like = ΟμαδαΠαραστατικώνΠεριγραφή_Like
+    End Sub
+
     Sub New(ByVal EvtenoConnStr As String, ByVal ΠαραστατικόGUID As Guid, ByVal ειναιΝεαΜεταβοληΠροβολη As νεαΜεταβοληΠροβολη, _
                 Optional ByVal ΒρεςΤο_ΕίδουςGUID_στο_GridView As Guid = Nothing)
         InitializeComponent()

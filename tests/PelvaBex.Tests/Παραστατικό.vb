@@ -215,4 +215,20 @@ Public Class ΦόρμαΠαραστατικού
         Assert.Empty(Μηνύματα)
     End Sub
 
+    ''' <summary>A new document opened with its group's pattern, as a caller opens one: its line is priced by the group.</summary>
+    <Fact>
+    Public Sub ΝέοΠαραστατικόΤηςΟμάδαςΤιμολογείΤηΓραμμή()
+        Dim τύπος = ΤύποςΠαραστατικού("30.01 Πωλήσεις", "ΤΠ", -1, 1, 0)
+        ΕίδοςΜε("ΚΔ" & Αριθμός, "Βίδα " & Αριθμός, 12D)
+        Using φόρμα As New Parast(Σύνδεση, Guid.NewGuid(), True, "30%")
+            φόρμα.Show()
+            Γράψε(φόρμα, "ΚωδικόςΠαραστατικούGUIDLookUpEdit", τύπος)
+            Dim γραμμές = ΦόρμαΠαραστατικού.Γραμμές(φόρμα)
+            γραμμές.AddNewRow()
+            Κελί(γραμμές, "ΚωδικόςΕίδους", "ΚΔ" & Αριθμός)
+            Assert.Equal(12D, CDec(γραμμές.GetFocusedRowCellValue("Τιμή")))
+        End Using
+        Assert.Empty(Μηνύματα)
+    End Sub
+
 End Class
