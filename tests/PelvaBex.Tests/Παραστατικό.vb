@@ -172,6 +172,7 @@ Public Class ΦόρμαΠαραστατικού
         Dim κείμενο = ΚείμενοPDF(εκτύπωση)
         Assert.Contains("Παραστατικό: ΤΠ000004", κείμενο)
         Assert.Contains("ΠεριγραφήΕίδους: Καρέκλα " & Αριθμός, κείμενο)
+        Assert.Contains("ΣκοπόςΔιακίνησης:", κείμενο)
         Assert.True(CBool(Εκτέλεσε("SELECT Εκτυπωμένο FROM Παραστατικά WHERE id = @p0", id)))
     End Sub
 
@@ -211,6 +212,22 @@ Public Class ΦόρμαΠαραστατικού
         Dim αγορά = Γραμμή_(ΠαραστατικόΜε(αγορές, 2, προμηθευτής, άλλο, 1D), "ΚωδικόςΕίδους", "ΠΧ" & Αριθμός)
         Assert.Equal(7.5D, CDec(αγορά.GetFocusedRowCellValue("Τιμή")))
         Assert.Equal(2D, CDec(αγορά.GetFocusedRowCellValue("ΠοσοστόΕκπτωσης")))
+        Assert.Empty(Μηνύματα)
+    End Sub
+
+    ''' <summary>A new document opened with its group's pattern, as a caller opens one: its line is priced by the group.</summary>
+    <Fact>
+    Public Sub ΝέοΠαραστατικόΤηςΟμάδαςΤιμολογείΤηΓραμμή()
+        Dim τύπος = ΤύποςΠαραστατικού("30.01 Πωλήσεις", "ΤΠ", -1, 1, 0)
+        ΕίδοςΜε("ΚΔ" & Αριθμός, "Βίδα " & Αριθμός, 12D)
+        Using φόρμα As New Parast(Σύνδεση, Guid.NewGuid(), True, "30%")
+            φόρμα.Show()
+            Γράψε(φόρμα, "ΚωδικόςΠαραστατικούGUIDLookUpEdit", τύπος)
+            Dim γραμμές = ΦόρμαΠαραστατικού.Γραμμές(φόρμα)
+            γραμμές.AddNewRow()
+            Κελί(γραμμές, "ΚωδικόςΕίδους", "ΚΔ" & Αριθμός)
+            Assert.Equal(12D, CDec(γραμμές.GetFocusedRowCellValue("Τιμή")))
+        End Using
         Assert.Empty(Μηνύματα)
     End Sub
 
