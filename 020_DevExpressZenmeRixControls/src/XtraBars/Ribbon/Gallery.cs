@@ -65,7 +65,7 @@ namespace DevExpress.ZenmeRix.Controls.XtraBars.Ribbon {
 		protected override BaseStylvalteVelViewInfo CreateViewInfo() { return new GalleryControlViewInfo(this); }
 		void ISupportInitialize.BeginInit() { }
 		void ISupportInitialize.EndInit() { LayoutChanged(); }
-		public virtual void LayoutChanged() { Gallery.ViewInfo.IsReady = false; Invalidate(); }
+		public virtual void LayoutChanged() { Gallery.ViewInfo.IsReady = false; Invalidate(true); }
 		protected override void CheckViewInfoCore() { Gallery.ViewInfo.Calc(ClientRectangle); }
 		protected internal virtual void OnMouseWheelCore(MouseEventArgs e) {
 			CheckViewInfo();
@@ -74,9 +74,7 @@ namespace DevExpress.ZenmeRix.Controls.XtraBars.Ribbon {
 		}
 		protected override void OnMouseUp(MouseEventArgs e) {
 			base.OnMouseUp(e);
-			CheckViewInfo();
-			GalleryItemViewInfo info = Gallery.ViewInfo.GetItemInfo(e.Location);
-			if(info != null) Gallery.RaiseItemClickEvent(null, Gallery, info.Item);
+			Handler.OnMouseUp(e);
 		}
 		protected override void OnResize(EventArgs e) { base.OnResize(e); LayoutChanged(); }
 		protected override void OnPaint(PaintEventArgs e) {
@@ -84,18 +82,30 @@ namespace DevExpress.ZenmeRix.Controls.XtraBars.Ribbon {
 			using(GraphicsCache cache = new GraphicsCache(e.Graphics)) Gallery.Painter.Draw(cache, Gallery.ViewInfo);
 		}
 	}
-	// Scrolls the gallery's rows with the wheel.
+	// Scrolls the gallery's rows with the wheel; a click on an item clicks it.
 	public class GalleryControlHandler {
 		readonly GalleryControl owner;
 		public GalleryControlHandler(GalleryControl owner) { this.owner = owner; }
+		public void OnMouseUp(MouseEventArgs e) {
+			owner.CheckViewInfo();
+			GalleryItemViewInfo info = owner.Gallery.ViewInfo.GetItemInfo(e.Location);
+			if(info != null) owner.Gallery.RaiseItemClickEvent(null, owner.Gallery, info.Item);
+		}
 		public void OnMouseWheel(MouseEventArgs e) {
 			StandaloneGalleryViewInfo info = owner.Gallery.ViewInfo;
 			info.ScrollYPosition = Math.Max(0, Math.Min(info.ScrollYPosition - Math.Sign(e.Delta) * info.RowHeight, Math.Max(0, info.ContentHeight - owner.ClientSize.Height)));
 			owner.LayoutChanged();
 		}
 	}
+	// The gallery's drawing and clicking surface: it fills the gallery control, which paints on it and takes its clicks.
 	public class GalleryControlClient : Control {
+		public GalleryControlClient() { Dock = DockStyle.Fill; }
 		public GalleryControl GalleryControl { get; set; }
+		protected override void OnPaint(PaintEventArgs e) { InvokePaint(GalleryControl, e); }
+		protected override void OnMouseUp(MouseEventArgs e) {
+			base.OnMouseUp(e);
+			GalleryControl.Handler.OnMouseUp(e);
+		}
 	}
 	public class GalleryControlViewInfo : BaseStylvalteVelViewInfo {
 		public GalleryControlViewInfo(BaseStylvalteVel owner) : base(owner) { }
