@@ -34,10 +34,12 @@ namespace DevExpress.ZenmeRix.Controls.XtraBars.Docking2010.Views {
 		public BaseDocument this[int index] { get { return documents[index]; } }
 		public void Add(BaseDocument document) {
 			documents.Add(document);
+			if(documents.Count == 1) Application.AddMessageFilter(this);
 			OnElementAdded(document);
 		}
 		public bool Remove(BaseDocument document) {
 			if(!documents.Remove(document)) return false;
+			if(documents.Count == 0) Application.RemoveMessageFilter(this);
 			OnElementRemoved(document);
 			return true;
 		}
