@@ -160,8 +160,18 @@ namespace DevExpress.ZenmeRix.Controls.XtraEditors {
 			}
 		}
 	}
+	// A text box the user types into; the typed text becomes the edit value.
 	public class TextEdit : BaseEdit {
+		readonly TextBox box = new TextBox { Dock = DockStyle.Fill, BorderStyle = BorderStyle.None };
+		public TextEdit() {
+			Controls.Add(box);
+			box.TextChanged += (s, e) => { if(box.Text != Text) EditValue = box.Text; };
+		}
 		public override string EditorTypeName { get { return "TextEdit"; } }
+		protected override void OnTextChanged(EventArgs e) {
+			box.Text = Text;
+			base.OnTextChanged(e);
+		}
 	}
 	public class ButtonEdit : TextEdit {
 		public override string EditorTypeName { get { return "ButtonEdit"; } }

@@ -1,0 +1,46 @@
+using System.Data;
+using System.Diagnostics;
+using System.Drawing;
+using System.Threading;
+using System.Windows.Forms;
+using DevExpress.ZenmeRix.Controls.XtraTreeList;
+using Xunit;
+
+public class InPlaceEditorTypingTests {
+	// Runs xdotool (real X input) while the form's messages are pumped.
+	static void Xdo(string args) {
+		Process p = Process.Start(new ProcessStartInfo("xdotool", args) { UseShellExecute = false });
+		while(!p.HasExited) { Application.DoEvents(); Thread.Sleep(10); }
+		for(int i = 0; i < 30; i++) { Application.DoEvents(); Thread.Sleep(10); }
+	}
+	static void Click(Control control, Point point) {
+		Point at = control.PointToScreen(point);
+		Xdo("mousemove " + at.X + " " + at.Y + " click 1");
+	}
+
+	[Fact]
+	public void TextTypedIntoACellsEditorBecomesTheNodesValue() {
+		DataTable table = new DataTable();
+		table.Columns.Add("ID", typeof(int));
+		table.Columns.Add("ParentID", typeof(int));
+		table.Columns.Add("Name", typeof(string));
+		table.Rows.Add(1, 0, "src");
+		table.Rows.Add(2, 0, "docs");
+		Form form = new Form { StartPosition = FormStartPosition.Manual, Location = Point.Empty, ClientSize = new Size(300, 200) };
+		TreeList tree = new TreeList { Dock = DockStyle.Fill, DataSource = table };
+		form.Controls.Add(tree);
+		form.Show();
+		tree.ViewInfo.Calc(tree.ClientRectangle);
+		var cell = tree.ViewInfo.RowsInfo[tree.Nodes[0]][tree.Columns["Name"]];
+		Click(tree, new Point(cell.Bounds.X + 5, cell.Bounds.Y + 5));
+		tree.ShowEditor();
+		Control editor = (Control)tree.ActiveEditor;
+		Click(editor, new Point(editor.Width - 3, editor.Height / 2));
+		Xdo("type x1");
+		var other = tree.ViewInfo.RowsInfo[tree.Nodes[1]][tree.Columns["Name"]];
+		Click(tree, new Point(other.Bounds.X + 5, other.Bounds.Y + 5));
+		form.Close();
+		Assert.Null(tree.ActiveEditor);
+		Assert.Equal("srcx1", table.Rows[0]["Name"]);
+	}
+}
