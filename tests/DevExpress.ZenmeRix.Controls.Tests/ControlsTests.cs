@@ -243,6 +243,7 @@ public class ControlsTests {
 		Assert.IsType<BarStaticItemLink>(link);
 		status.CalcSpringWidths(300);
 		Assert.Equal(110, ((ISpringLink)link).SpringWidth);
+		Assert.Equal(110, link.Width);
 		Assert.True(((ISpringLink)link).SpringAllow);
 		Assert.False(((ISpringLink)new Bar().AddItem(new BarStaticItem { AutoSize = BarStaticItemSize.Spring })).SpringAllow);
 		PopupMenu menu = new PopupMenu();

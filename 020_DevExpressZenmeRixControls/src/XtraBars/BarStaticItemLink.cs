@@ -58,7 +58,7 @@ namespace DevExpress.ZenmeRix.Controls.XtraBars {
         }
         int ISpringLink.SpringWidth {
             get { return springWidth; }
-            set { springWidth = value; }
+            set { springWidth = width = value; }
         }
         int ISpringLink.SpringMinWidth {
             // Lower bound this link reports to the spring layout.
