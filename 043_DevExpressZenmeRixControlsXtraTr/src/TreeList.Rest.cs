@@ -36,7 +36,8 @@ namespace DevExpress.ZenmeRix.Controls.XtraTreeList {
 			filterNode = new object(), dragObjectDrop = new object(), dragObjectStart = new object(), dragObjectOver = new object(), customFilterDisplayText = new object(),
 			filterEditorCreated = new object(), columnFilterChanged = new object(), showFilterPopupListBox = new object(), showFilterPopupDate = new object(),
 			showFilterPopupCheckedListBox = new object(), focusedNodeChanged = new object(), focusedColumnChanged = new object(), beforeExpand = new object(),
-			beforeCollapse = new object(), afterExpand = new object(), afterCollapse = new object(), columnChanged = new object(), columnWidthChanged = new object();
+			beforeCollapse = new object(), afterExpand = new object(), afterCollapse = new object(), columnChanged = new object(), columnWidthChanged = new object(),
+			calcNodeHeight = new object(), getStateImage = new object();
 		readonly LicenseHelper licHelper = new LicenseHelper(typeof(TreeList), ProductKind.DXperienceEnterprise);
 		TreeListAppearanceCollection appearance;
 		UserLookAndFeel lookAndFeel, elementsLookAndFeel;
@@ -217,6 +218,8 @@ namespace DevExpress.ZenmeRix.Controls.XtraTreeList {
 		public event NodeEventHandler AfterCollapse { add { Events.AddHandler(afterCollapse, value); } remove { Events.RemoveHandler(afterCollapse, value); } }
 		public event ColumnChangedEventHandler ColumnChanged { add { Events.AddHandler(columnChanged, value); } remove { Events.RemoveHandler(columnChanged, value); } }
 		public event ColumnChangedEventHandler ColumnWidthChanged { add { Events.AddHandler(columnWidthChanged, value); } remove { Events.RemoveHandler(columnWidthChanged, value); } }
+		public event CalcNodeHeightEventHandler CalcNodeHeight { add { Events.AddHandler(calcNodeHeight, value); } remove { Events.RemoveHandler(calcNodeHeight, value); } }
+		public event GetStateImageEventHandler GetStateImage { add { Events.AddHandler(getStateImage, value); } remove { Events.RemoveHandler(getStateImage, value); } }
 		void RaiseEvent(object key, EventArgs e) {
 			Delegate handler = Events[key];
 			if(handler != null) handler.DynamicInvoke(this, e);
@@ -237,6 +240,11 @@ namespace DevExpress.ZenmeRix.Controls.XtraTreeList {
 		protected virtual void RaiseAfterCollapse(TreeListNode node) { RaiseEvent(afterCollapse, new NodeEventArgs(node)); }
 		protected virtual void RaiseColumnChanged(TreeListColumn column) { RaiseEvent(columnChanged, new ColumnChangedEventArgs(column)); }
 		protected virtual void RaiseColumnWidthChanged(TreeListColumn column) { RaiseEvent(columnWidthChanged, new ColumnChangedEventArgs(column)); }
+		protected internal virtual int RaiseCalcNodeHeight(TreeListNode node, int height) {
+			CalcNodeHeightEventArgs e = new CalcNodeHeightEventArgs(node, height);
+			RaiseEvent(calcNodeHeight, e);
+			return e.NodeHeight;
+		}
 		protected virtual void RaiseFilterNodeEvent(FilterNodeEventArgs e) { RaiseEvent(filterNode, e); }
 		protected virtual void RaiseLeftCoordChanged() { RaiseEvent(leftCoordChanged, EventArgs.Empty); }
 		protected virtual void RaiseShowingEditor(ref bool cancel) {
@@ -455,9 +463,19 @@ namespace DevExpress.ZenmeRix.Controls.XtraTreeList {
 				e.Graphics.DrawRectangle(SystemPens.ControlDark, column.Bounds);
 				appearance.HeaderPanel.DrawString(e.Graphics, column.Column.Caption, column.Bounds);
 			}
+			// A row's state image stands left of its cells; a cell a CustomDrawNodeCell handler drew is not drawn again.
 			foreach(RowInfo row in viewInfo.RowsInfo) {
-				if(row.Node == focusedNode) e.Graphics.FillRectangle(SystemBrushes.Highlight, row.DataBounds);
-				foreach(CellInfo cell in row.Cells) appearance.Row.DrawString(e.Graphics, Convert.ToString(cell.Value), cell.Bounds);
+				bool focused = row.Node == focusedNode;
+				if(focused) e.Graphics.FillRectangle(SystemBrushes.Highlight, row.DataBounds);
+				GetStateImageEventArgs state = new GetStateImageEventArgs(row.Node);
+				RaiseEvent(getStateImage, state);
+				Image image = ImageCollectionBase.GetImageListImage(stateImageList, state.NodeImageIndex);
+				if(image != null) e.Graphics.DrawImage(image, row.DataBounds.X - image.Width, row.Bounds.Y, image.Width, image.Height);
+				foreach(CellInfo cell in row.Cells) {
+					CustomDrawNodeCellEventArgs args = new CustomDrawNodeCellEventArgs(e.Graphics, cell.Bounds, focused ? appearance.FocusedRow : appearance.Row, row.Node, focused);
+					RaiseEvent(customDrawNodeCell, args);
+					if(!args.Handled) appearance.Row.DrawString(e.Graphics, Convert.ToString(cell.Value), cell.Bounds);
+				}
 			}
 		}
 		protected override bool IsInputKey(Keys keyData) { return keyData == Keys.Up || keyData == Keys.Down || base.IsInputKey(keyData); }

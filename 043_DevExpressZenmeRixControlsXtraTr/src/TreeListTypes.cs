@@ -22,7 +22,9 @@ namespace DevExpress.ZenmeRix.Controls.XtraTreeList {
 	public delegate void CustomDrawNodeIndicatorEventHandler(object sender, EventArgs e);
 	public delegate void CustomDrawColumnHeaderEventHandler(object sender, EventArgs e);
 	public delegate void CustomDrawNodePreviewEventHandler(object sender, EventArgs e);
-	public delegate void CustomDrawNodeCellEventHandler(object sender, EventArgs e);
+	public delegate void CustomDrawNodeCellEventHandler(object sender, CustomDrawNodeCellEventArgs e);
+	public delegate void CalcNodeHeightEventHandler(object sender, CalcNodeHeightEventArgs e);
+	public delegate void GetStateImageEventHandler(object sender, GetStateImageEventArgs e);
 	public delegate void CustomDrawFooterEventHandler(object sender, EventArgs e);
 	public delegate void CustomDrawRowFooterEventHandler(object sender, EventArgs e);
 	public delegate void CustomDrawNodeIndentEventHandler(object sender, EventArgs e);

@@ -57,7 +57,7 @@ namespace DevExpress.ZenmeRix.Controls.XtraTreeList.ViewInfo {
 		public void Clear() { columns.Clear(); }
 		public IEnumerator GetEnumerator() { return columns.GetEnumerator(); }
 	}
-	// Lays the tree out: column panel on top, footer at the bottom, rows of the visible nodes between, each column a cell.
+	// Lays the tree out: column panel on top, footer at the bottom, rows of the visible nodes between (each as high as CalcNodeHeight says), each column a cell.
 	public class TreeListViewInfo : IDisposable {
 		readonly TreeList treeList;
 		public TreeListViewInfo(TreeList treeList) {
@@ -128,13 +128,17 @@ namespace DevExpress.ZenmeRix.Controls.XtraTreeList.ViewInfo {
 			}
 			RowsInfo.Clear();
 			int y = top;
-			for(int index = treeList.TopVisibleNodeIndex; index < treeList.RowCount && y < bottom; index++, y += RowHeight)
-				RowsInfo.Add(CreateRowInfo(treeList.GetNodeByVisibleIndex(index), y));
+			for(int index = treeList.TopVisibleNodeIndex; index < treeList.RowCount && y < bottom; index++) {
+				TreeListNode node = treeList.GetNodeByVisibleIndex(index);
+				int height = treeList.RaiseCalcNodeHeight(node, RowHeight);
+				RowsInfo.Add(CreateRowInfo(node, y, height));
+				y += height;
+			}
 			IsValid = true;
 		}
-		RowInfo CreateRowInfo(TreeListNode node, int y) {
+		RowInfo CreateRowInfo(TreeListNode node, int y, int height) {
 			int dataLeft = GetDataBoundsLeftLocation(node);
-			RowInfo row = new RowInfo(node, new Rectangle(ViewRects.Rows.X, y, ViewRects.Rows.Width, RowHeight), Rectangle.FromLTRB(dataLeft, y, ViewRects.Rows.Right, y + RowHeight));
+			RowInfo row = new RowInfo(node, new Rectangle(ViewRects.Rows.X, y, ViewRects.Rows.Width, height), Rectangle.FromLTRB(dataLeft, y, ViewRects.Rows.Right, y + height));
 			UpdateRowInfo(row);
 			return row;
 		}
