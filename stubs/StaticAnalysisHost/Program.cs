@@ -49,7 +49,7 @@ namespace StaticAnalysisHost {
 			string optionsPath = args.Length > 1 ? args[1] : Path.Combine(Path.GetTempPath(), "CodeIssues.xml");
 			if (args.Length > 2)
 				new CodeIssuePlugInLoader(new ConsoleTaskProgress()).LoadPlugIns(args[2]);
-			HostEngine engine = new HostEngine(new ConsoleTaskProgressFactory(), null);
+			HostEngine engine = new HostEngine(new ConsoleTaskProgressFactory(), CodeIssueProviderList.Providers);
 			engine.Start();
 			try {
 				engine.AnaliseSolution(solutionPath, optionsPath, new ConsoleTaskProgress());

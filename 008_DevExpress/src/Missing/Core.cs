@@ -585,6 +585,10 @@ namespace DevExpress.SolriNex.Core {
 		protected CodeIssueProvider() { }
 		protected CodeIssueProvider(IContainer container) : base(container) { }
 		protected internal override string ExtensionCategory { get { return STR_Category; } }
+		/// <summary>Without the add-in (a stand-alone tool's plug-in) the provider joins the list the tool takes its providers from.</summary>
+		protected override void InitializeExtension() {
+			CodeIssueProviderList.Add(this);
+		}
 		public override bool IsLanguageSupported(string languageID) {
 			return true;
 		}
