@@ -44,6 +44,8 @@ namespace VisualStudio {
 		/// <summary>A host that reports the version given: "9.0" (2008), "10.0" (2010) or "11.0" (2012).</summary>
 		public VisualStudioHost(string solutionFolder, string version) {
 			SynchronizationContext.SetSynchronizationContext(_UIThread);
+			// The UI thread keeps the host's context: Mono's Windows Forms would put its own in place as the first window is made.
+			System.Windows.Forms.WindowsFormsSynchronizationContext.AutoInstall = false;
 			_DTE = new Automation.Dte(version, solutionFolder, _Services);
 			_SolutionBuildManager.Events = _DTE.HostEvents.Build;
 			_Debugger.Events = _DTE.HostEvents.Debugger;
