@@ -48,6 +48,7 @@ namespace VisualStudio {
 			System.Windows.Forms.WindowsFormsSynchronizationContext.AutoInstall = false;
 			_DTE = new Automation.Dte(version, solutionFolder, _Services);
 			_SolutionBuildManager.Events = _DTE.HostEvents.Build;
+			_DTE.SolutionBuildManager = _SolutionBuildManager;
 			_Debugger.Events = _DTE.HostEvents.Debugger;
 			_Services.Add(typeof(SVsShell), _Shell);
 			_Services.Add(typeof(SVsShellMonitorSelection), _MonitorSelection);

@@ -124,7 +124,6 @@ namespace VisualStudio.Automation {
 		global::EnvDTE.AddIns global::EnvDTE._Solution.AddIns { get { throw new NotImplementedException(); } }
 		object global::EnvDTE._Solution.ExtenderNames { get { throw new NotImplementedException(); } }
 		string global::EnvDTE._Solution.ExtenderCATID { get { throw new NotImplementedException(); } }
-		global::EnvDTE.SolutionBuild global::EnvDTE._Solution.SolutionBuild { get { throw new NotImplementedException(); } }
 		void global::EnvDTE._Solution.SaveAs(string FileName) { throw new NotImplementedException(); }
 		global::EnvDTE.Project global::EnvDTE._Solution.AddFromTemplate(string FileName, string Destination, string ProjectName, bool Exclusive) { throw new NotImplementedException(); }
 		global::EnvDTE.Project global::EnvDTE._Solution.AddFromFile(string FileName, bool Exclusive) { throw new NotImplementedException(); }
