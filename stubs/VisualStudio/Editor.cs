@@ -43,14 +43,16 @@ namespace VisualStudio {
 	}
 
 	/// <summary>
-	/// The text manager: ids of the external marker types, and each type's look from its provider's service; it
-	/// provides the defaults of the editor's Fonts and Colors.
+	/// The text manager: ids of the external marker types, and each type's look from its provider's service; the
+	/// active view (the active document's editor window); it provides the defaults of the editor's Fonts and Colors.
 	/// </summary>
 	public sealed class TextManager : HostObject {
 		const int E_FAIL = unchecked((int)0x80004005);
 		readonly ServiceProvider _Services;
 		readonly FontsAndColors _FontsAndColors;
 		readonly List<KeyValuePair<Guid, Guid>> _MarkerTypes = new List<KeyValuePair<Guid, Guid>>();
+		/// <summary>The host whose active document's editor window is the active view.</summary>
+		internal Dte DTE;
 
 		public TextManager(ServiceProvider services, string registrationFolder, FontsAndColors fontsAndColors) : base(typeof(IVsTextManager), typeof(IVsFontAndColorDefaultsProvider)) {
 			_Services = services;
@@ -100,6 +102,11 @@ namespace VisualStudio {
 				case "GetMarkerTypeInterface":
 					args[1] = GetMarkerType((int)args[0]);
 					result = args[1] == null ? E_FAIL : 0;
+					return true;
+				case "GetActiveView":
+					OpenDocument active = DTE.DocumentList.Active;
+					args[2] = active == null ? null : ((DocumentWindow)active.ActiveWindow).TextView;
+					result = active == null ? E_FAIL : 0;
 					return true;
 				case "GetObject":
 					args[1] = _FontsAndColors.GetDefaults((Guid)args[0]);

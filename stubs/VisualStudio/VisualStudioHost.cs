@@ -63,7 +63,7 @@ namespace VisualStudio {
 			// The editor: its marker types are those the registrations beside the host list; its Fonts and Colors.
 			_FontsAndColors = new FontsAndColors(version);
 			_Services.Add(typeof(SVsFontAndColorStorage), _FontsAndColors.Proxy);
-			_DTE.TextManager = new TextManager(_Services, Path.GetDirectoryName(typeof(VisualStudioHost).Assembly.Location), _FontsAndColors);
+			_DTE.TextManager = new TextManager(_Services, Path.GetDirectoryName(typeof(VisualStudioHost).Assembly.Location), _FontsAndColors) { DTE = _DTE };
 			_Services.Add(typeof(SVsTextManager), _DTE.TextManager.Proxy);
 			_Services.Add(typeof(SVsRunningDocumentTable), new RunningDocumentTable(_DTE).Proxy);
 			_Services.Add(typeof(SProfferService), new ProfferService(_Services).Proxy);

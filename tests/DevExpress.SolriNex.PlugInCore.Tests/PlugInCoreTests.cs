@@ -76,7 +76,7 @@ namespace DevExpress.SolriNex.PlugInCore.Tests {
 	}
 	public class OutlineWindow : ToolWindowPlugIn { }
 
-	/// <summary>The host stand-in with the add-in started over a folder with one code file; no plug-ins are loaded.</summary>
+	/// <summary>The host stand-in (2008's, whose editor windows the classic editor's views paint) with the add-in started over a folder with one code file; no plug-ins are loaded.</summary>
 	public sealed class AddIn : IDisposable {
 		const string RegistryRoot = @"SOFTWARE\Developer Express\SolriNex for VS";
 		static readonly Guid PackageGuid = new Guid("BD359A86-BF88-4c4e-A7D2-6CDDA36C3B79");
@@ -90,7 +90,7 @@ namespace DevExpress.SolriNex.PlugInCore.Tests {
 				key.SetValue("PlugInsPath", Path.Combine(Folder, "PlugIns"));
 				key.SetValue("SettingsPath", Path.Combine(Folder, "Settings"));
 			}
-			Host = new VisualStudioHost(Folder);
+			Host = new VisualStudioHost(Folder, "9.0");
 			Host.CreatePackage(typeof(DevExpress.ZenmeRix.Shell.Package).Assembly.Location, PackageGuid);
 			Host.StartupComplete();
 			Host.DTE.Documents.Open(Path.Combine(Folder, "Orders.cs"), "Auto", false);
@@ -145,6 +145,14 @@ namespace DevExpress.SolriNex.PlugInCore.Tests {
 				// the old text is struck through and an arrow points from the new text's hint to it
 				Assert.Contains(view.Adornments, a => a is StrikeThrough && ((StrikeThrough)a).Range == call);
 				Assert.Contains(view.Adornments, a => a is ChangeSelectorArrowAdornment);
+				// in the editor window the host opened the file in, from the add-in's start
+				Control pane = ((VisualStudio.Automation.DocumentWindow)addIn.Host.DTE.ActiveDocument.ActiveWindow).Editor.TextPane;
+				Assert.Equal(pane.Handle, view.Handle);
+				using (Bitmap bitmap = new Bitmap(pane.Width, pane.Height)) {
+					pane.DrawToBitmap(bitmap, new Rectangle(Point.Empty, pane.Size));
+					Point struck = view.GetPoint(new SourcePoint(2, 34));
+					Assert.NotEqual(bitmap.GetPixel(struck.X, struck.Y + 1).ToArgb(), bitmap.GetPixel(struck.X, struck.Y + view.LineHeight / 2).ToArgb());
+				}
 				TextChangvalteVelPanel panel = Application.OpenForms.OfType<TextChangvalteVelPanel>().Single(p => p.Visible);
 				Assert.Equal(1, panel.Number);
 				Assert.Equal(3, panel.Count);

@@ -15,10 +15,11 @@ namespace DevExpress.SolriNex.VSCore90.Tests {
 				File.WriteAllText(path, "class Orders {\n\tint Total() { return 3; }\n}\n");
 				DocumentWindow window = (DocumentWindow)addIn.Host.DTE.Documents.Open(path, "Auto", false).ActiveWindow;
 
-				// the host's part: the view of the editor window it made for the document is handed to the add-in
-				TextView view = Facade.TextViews.CreateNewTextView(window.TextView);
+				// the editor window the host made and activated for the document has the add-in's view, made once
+				TextView view = Facade.Documents.ActiveTextView;
 
 				Assert.IsType<GdiTextView>(view);
+				Assert.Same(view, Facade.TextViews.CreateNewTextView(window.TextView));
 				Assert.Equal(path, view.TextDocument.FullName);
 				Assert.Equal(window.Editor.TextPane.Handle, view.Handle);
 				// its lines and points are the window's: a tab is four columns of the editor font

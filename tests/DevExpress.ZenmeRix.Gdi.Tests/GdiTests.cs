@@ -40,7 +40,7 @@ namespace DevExpress.ZenmeRix.Gdi.Tests {
 	public class GdiTests {
 		const string Code = "class A {\n    int x = 1;\n}\n";
 
-		static bool IsRed(Color color) {
+		internal static bool IsRed(Color color) {
 			return color.R > 150 && color.G < 90 && color.B < 90;
 		}
 		[Fact]
