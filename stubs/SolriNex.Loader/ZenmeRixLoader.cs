@@ -1,6 +1,7 @@
 // Stand-in of the add-in's loader: loading hands the host (DTE) and the loader engine to the core, starts its
 // services and event hub, registers the content engine and creates the plug-ins found in the plug-ins folder;
-// unloading finalizes them and the core. Connect raises the events around both.
+// unloading finalizes them and the core. A plug-in that is a tool window gets its frame from the host as it is created,
+// and the frame closes as the add-in unloads. Connect raises the events around both.
 using System;
 using System.Collections.Generic;
 using System.IO;
@@ -16,6 +17,7 @@ using Facade = DevExpress.SolriNex.Core.SolriNex;
 namespace DevExpress.ZenmeRix.Loader {
 	public static class ZenmeRixLoader {
 		static readonly List<IPlugIn> _PlugIns = new List<IPlugIn>();
+		static readonly List<IVsWindowFrame> _Frames = new List<IVsWindowFrame>();
 		static readonly LoaderEngine _Engine = new LoaderEngine();
 		/// <summary>The engine of the add-in's own that stands in for its content plug-in (code previews).</summary>
 		static readonly ContentEngine _Content = new ContentEngine();
@@ -49,6 +51,8 @@ namespace DevExpress.ZenmeRix.Loader {
 			foreach (Type type in GetPlugInTypes(ZenmeRixPaths.GetInstance().PlugInsPath)) {
 				try {
 					IPlugIn plugIn = (IPlugIn)Activator.CreateInstance(type);
+					if (plugIn is IToolWindowPlugIn)
+						CreateToolWindow((IToolWindowPlugIn)plugIn);
 					plugIn.InitializePlugIn();
 					_PlugIns.Add(plugIn);
 					Log.SendMsg(ImageTypeClass.Success, "Plug-in '{0}' created", type.FullName);
@@ -78,6 +82,9 @@ namespace DevExpress.ZenmeRix.Loader {
 				}
 			}
 			_PlugIns.Clear();
+			foreach (IVsWindowFrame frame in _Frames)
+				frame.CloseFrame(0);
+			_Frames.Clear();
 			if (Facade.Initialized) {
 				Facade.Interfaces.UnregisterContentEngine();
 				_Content.Close();
@@ -89,6 +96,18 @@ namespace DevExpress.ZenmeRix.Loader {
 			Connect.OnUnloaded(SolriNexStateCause.Host);
 		}
 
+		/// <summary>The host makes a plug-in's tool window (its frame holds the plug-in's control), which the core shows and hides.</summary>
+		static void CreateToolWindow(IToolWindowPlugIn plugIn) {
+			IVsUIShell shell = VisualStudioServices.Query<SVsUIShell, IVsUIShell>();
+			Guid persistenceSlot = plugIn.GetType().GUID, none = Guid.Empty;
+			IVsWindowFrame frame;
+			object window;
+			if (shell == null || shell.CreateToolWindow(0, 0, plugIn.PlugInControl, ref none, ref persistenceSlot, ref none, null, plugIn.Title ?? plugIn.GetType().Name, null, out frame) != 0)
+				return;
+			frame.GetProperty((int)__VSFPROPID.VSFPROPID_ExtWindowObject, out window);
+			_Frames.Add(frame);
+			Facade.ToolWindows.Register(plugIn, (EnvDTE.Window)window, frame);
+		}
 		static List<Type> GetPlugInTypes(string folder) {
 			List<Type> result = new List<Type>();
 			if (string.IsNullOrEmpty(folder) || !Directory.Exists(folder))

@@ -50,6 +50,7 @@ namespace VisualStudio {
 			_Services.Add(typeof(SVsShell), _Shell);
 			_Services.Add(typeof(SVsShellMonitorSelection), _MonitorSelection);
 			_Services.Add(typeof(SDTE), _DTE);
+			_Services.Add(typeof(SVsUIShell), new UIShell(_DTE).Proxy);
 			_Services.Add(typeof(IToolboxService), _Toolbox);
 			_Services.Add(typeof(SVsSolutionBuildManager), _SolutionBuildManager.Proxy);
 			_Services.Add(typeof(SVsShellDebugger), _Debugger.Proxy);

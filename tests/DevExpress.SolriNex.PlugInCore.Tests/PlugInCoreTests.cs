@@ -13,70 +13,13 @@ using VisualStudio;
 using Xunit;
 using Facade = DevExpress.SolriNex.Core.SolriNex;
 
+[assembly: DevExpress.SolriNex.Common.ZenmeRixAssembly(DevExpress.SolriNex.Common.ZenmeRixAssemblyType.PlugIn)]
+
 namespace DevExpress.SolriNex.PlugInCore.Tests {
-	/// <summary>The host's tool window that a plug-in's control is shown in (only its caption and auto-hide are read).</summary>
-	public class ToolWindow : EnvDTE.Window {
-		public string Caption;
-		public bool AutoHides;
-		global::EnvDTE.Windows global::EnvDTE.Window.Collection { get { throw new NotImplementedException(); } }
-		bool global::EnvDTE.Window.Visible { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
-		int global::EnvDTE.Window.Left { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
-		int global::EnvDTE.Window.Top { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
-		int global::EnvDTE.Window.Width { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
-		int global::EnvDTE.Window.Height { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
-		global::EnvDTE.vsWindowState global::EnvDTE.Window.WindowState { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
-		global::EnvDTE.LinkedWindows global::EnvDTE.Window.LinkedWindows { get { throw new NotImplementedException(); } }
-		global::EnvDTE.Window global::EnvDTE.Window.LinkedWindowFrame { get { throw new NotImplementedException(); } }
-		string global::EnvDTE.Window.Kind { get { throw new NotImplementedException(); } }
-		string global::EnvDTE.Window.ObjectKind { get { throw new NotImplementedException(); } }
-		object global::EnvDTE.Window.Object { get { throw new NotImplementedException(); } }
-		global::EnvDTE.ProjectItem global::EnvDTE.Window.ProjectItem { get { throw new NotImplementedException(); } }
-		global::EnvDTE.Project global::EnvDTE.Window.Project { get { throw new NotImplementedException(); } }
-		object global::EnvDTE.Window.Selection { get { throw new NotImplementedException(); } }
-		bool global::EnvDTE.Window.Linkable { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
-		string global::EnvDTE.Window.Caption { get { return Caption; } set { Caption = value; } }
-		bool global::EnvDTE.Window.IsFloating { get { throw new NotImplementedException(); } set { throw new NotImplementedException(); } }
-		bool global::EnvDTE.Window.AutoHides { get { return AutoHides; } set { AutoHides = value; } }
-		global::EnvDTE.ContextAttributes global::EnvDTE.Window.ContextAttributes { get { throw new NotImplementedException(); } }
-		void global::EnvDTE.Window.SetFocus() { throw new NotImplementedException(); }
-		void global::EnvDTE.Window.SetKind(global::EnvDTE.vsWindowType eKind) { throw new NotImplementedException(); }
-		void global::EnvDTE.Window.Detach() { throw new NotImplementedException(); }
-		void global::EnvDTE.Window.Attach(IntPtr lWindowHandle) { throw new NotImplementedException(); }
-		object global::EnvDTE.Window.get_DocumentData(string bstrWhichData) { throw new NotImplementedException(); }
-		void global::EnvDTE.Window.Activate() { throw new NotImplementedException(); }
-		void global::EnvDTE.Window.Close(global::EnvDTE.vsSaveChanges SaveChanges) { throw new NotImplementedException(); }
-		void global::EnvDTE.Window.SetSelectionContainer(ref object[] Objects) { throw new NotImplementedException(); }
-		void global::EnvDTE.Window.SetTabPicture(object Picture) { throw new NotImplementedException(); }
-		IntPtr global::EnvDTE.Window.HWnd { get { throw new NotImplementedException(); } }
-		global::EnvDTE.vsWindowType global::EnvDTE.Window.Type { get { return global::EnvDTE.vsWindowType.vsWindowTypeToolWindow; } }
-		global::EnvDTE.DTE global::EnvDTE.Window.DTE { get { throw new NotImplementedException(); } }
-		global::EnvDTE.Document global::EnvDTE.Window.Document { get { return null; } }
-	}
-	/// <summary>The host's frame of a tool window: showing, hiding and closing it tell the frame's view helper, as the shell does.</summary>
-	public class Frame : IVsWindowFrame {
-		object _ViewHelper;
-		IVsWindowFrameNotify Notify { get { return (IVsWindowFrameNotify)_ViewHelper; } }
-		public int SetProperty(int propid, object var) {
-			if (propid == (int)__VSFPROPID.VSFPROPID_ViewHelper)
-				_ViewHelper = var;
-			return 0;
-		}
-		public int GetProperty(int propid, out object pvar) { pvar = propid == (int)__VSFPROPID.VSFPROPID_ViewHelper ? _ViewHelper : null; return 0; }
-		public int Show() { return Notify.OnShow((int)__FRAMESHOW.FRAMESHOW_WinShown); }
-		public int ShowNoActivate() { return Show(); }
-		public int Hide() { return Notify.OnShow((int)__FRAMESHOW.FRAMESHOW_WinHidden); }
-		public int CloseFrame(uint grfSaveOptions) { return ((IVsWindowFrameNotify2)_ViewHelper).OnClose(ref grfSaveOptions); }
-		public int SetFramePos(VSSETFRAMEPOS dwSFP, ref Guid rguidRelativeTo, int x, int y, int cx, int cy) { return 0; }
-		public int GetFramePos(VSSETFRAMEPOS[] pdwSFP, out Guid pguidRelativeTo, out int px, out int py, out int pcx, out int pcy) { pguidRelativeTo = Guid.Empty; px = py = 0; pcx = 200; pcy = 100; return 0; }
-		public int GetGuidProperty(int propid, out Guid pguid) { pguid = Guid.Empty; return 0; }
-		public int SetGuidProperty(int propid, ref Guid rguid) { return 0; }
-		public int QueryViewInterface(ref Guid riid, out IntPtr ppv) { ppv = IntPtr.Zero; return -1; }
-		public int IsOnScreen(out int pfOnScreen) { pfOnScreen = 1; return 0; }
-		public int IsVisible() { return 0; }
-	}
+	/// <summary>A plug-in's tool window, which the loader creates from this assembly.</summary>
 	public class OutlineWindow : ToolWindowPlugIn { }
 
-	/// <summary>The host stand-in (2008's, whose editor windows the classic editor's views paint) with the add-in started over a folder with one code file; no plug-ins are loaded.</summary>
+	/// <summary>The host stand-in (2008's, whose editor windows the classic editor's views paint) with the add-in started over a folder with one code file; this assembly is its plug-in.</summary>
 	public sealed class AddIn : IDisposable {
 		const string RegistryRoot = @"SOFTWARE\Developer Express\SolriNex for VS";
 		static readonly Guid PackageGuid = new Guid("BD359A86-BF88-4c4e-A7D2-6CDDA36C3B79");
@@ -84,10 +27,10 @@ namespace DevExpress.SolriNex.PlugInCore.Tests {
 		public readonly VisualStudioHost Host;
 		public AddIn(string code) {
 			Registry.CurrentUser.DeleteSubKeyTree(RegistryRoot, false);
-			Directory.CreateDirectory(Path.Combine(Folder, "PlugIns"));
+			Directory.CreateDirectory(Folder);
 			File.WriteAllText(Path.Combine(Folder, "Orders.cs"), code);
 			using (RegistryKey key = Registry.CurrentUser.CreateSubKey(RegistryRoot)) {
-				key.SetValue("PlugInsPath", Path.Combine(Folder, "PlugIns"));
+				key.SetValue("PlugInsPath", Path.GetDirectoryName(typeof(AddIn).Assembly.Location));
 				key.SetValue("SettingsPath", Path.Combine(Folder, "Settings"));
 			}
 			Host = new VisualStudioHost(Folder, "9.0");
@@ -104,27 +47,29 @@ namespace DevExpress.SolriNex.PlugInCore.Tests {
 
 	public class PlugInCoreTests {
 		[Fact]
-		public void ToolWindowRaisesShowHideAndCloseOnlyOnChange() {
-			OutlineWindow window = new OutlineWindow();
+		public void APlugInsToolWindowIsAFrameOfTheHostsMainWindowThatItShowsAndHidesRaisingEachChangeOnce() {
 			List<string> events = new List<string>();
-			window.WindowShow += delegate { events.Add("show"); };
-			window.WindowHide += delegate { events.Add("hide"); };
-			window.WindowClose += delegate { events.Add("close"); };
-			ToolWindow hostWindow = new ToolWindow { Caption = "Outline" };
-			Frame frame = new Frame();
-			Facade.ToolWindows.Register(window, hostWindow, frame);
+			using (AddIn addIn = new AddIn("class Orders { }\n")) {
+				OutlineWindow window = Assert.IsType<OutlineWindow>(Facade.ToolWindows[typeof(OutlineWindow)]);
+				Control frame = window.Parent;
+				Assert.Same(addIn.Host.DTE.HostMainWindow.Form, frame.Parent);
+				Assert.False(frame.Visible);
+				window.WindowShow += delegate { events.Add("show"); };
+				window.WindowHide += delegate { events.Add("hide"); };
+				window.WindowClose += delegate { events.Add("close"); };
 
-			window.Show();
-			window.Show();
-			window.Hide();
-			window.Hide();
-			window.Show();
-			frame.CloseFrame(0);
-
+				window.Show();
+				window.Show();
+				Assert.True(frame.Visible);
+				window.Hide();
+				window.Hide();
+				Assert.False(frame.Visible);
+				window.Show();
+				window.Title = "Members";
+				Assert.Equal("Members", window.Window.Caption);
+			}
+			// the frame closes as the add-in unloads
 			Assert.Equal(new[] { "show", "hide", "show", "close" }, events);
-			Assert.Same(window, frame.GetProperty((int)__VSFPROPID.VSFPROPID_ViewHelper, out object helper) == 0 ? Facade.ToolWindows[typeof(OutlineWindow)] : null);
-			window.Title = "Members";
-			Assert.Equal("Members", hostWindow.Caption);
 		}
 
 		[Fact]

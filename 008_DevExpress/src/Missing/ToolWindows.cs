@@ -7,9 +7,13 @@ using System.Windows.Forms;
 using Microsoft.VisualStudio.Shell.Interop;
 
 namespace DevExpress.SolriNex.Core {
-	/// <summary>The base of a plug-in's window: a user control with an image.</summary>
-	public class WindowPlugin : UserControl {
+	/// <summary>The base of a plug-in's window: a user control with an image, a plug-in the loader creates.</summary>
+	public class WindowPlugin : UserControl, IPlugIn {
 		protected Bitmap _Image;
+		public virtual void InitializePlugIn() {
+		}
+		public virtual void FinalizePlugIn() {
+		}
 		protected virtual void SetImage(Bitmap value) {
 			_Image = value;
 		}
