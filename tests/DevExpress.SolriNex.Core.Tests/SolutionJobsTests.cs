@@ -87,20 +87,13 @@ namespace DevExpress.SolriNex.Core.Tests {
 	
 		[Fact]
 		public void TheStandardPlugInWizardIsTheOneAmongTheHostsCSharpItemTemplates() {
-			string templates = Path.Combine(Path.GetDirectoryName(typeof(VisualStudio.VisualStudioHost).Assembly.Location), "CSharpProjectItems");
-			Directory.CreateDirectory(templates);
-			File.WriteAllText(Path.Combine(templates, "CR.StandardPlugInItemWizard.vsz"), "VSWIZARD 7.0\nWizard=DevExpress.SolriNex.Core.Tests.ClassItemWizard\n");
-			try {
-				using (AddIn addIn = TwoProjects()) {
-					EnvDTE.Project demo = Facade.Solution.FindEnvDTEProject("Demo");
+			using (AddIn addIn = TwoProjects()) {
+				EnvDTE.Project demo = Facade.Solution.FindEnvDTEProject("Demo");
 
-					Facade.Wizards.LaunchStandardPlugInWizard(demo, addIn.PathOf("Demo/PlugIn1.cs"), "PlugIn1", new object[] { "PlugIn1", 1 });
+				Facade.Wizards.LaunchStandardPlugInWizard(demo, addIn.PathOf("Demo/PlugIn1.cs"), "PlugIn1");
 
-					Assert.Equal("class PlugIn1 {\n\tint Count = 1;\n}\n", File.ReadAllText(addIn.PathOf("Demo/PlugIn1.cs")));
-				}
-			}
-			finally {
-				Directory.Delete(templates, true);
+				Assert.StartsWith("namespace Demo {\n\tpublic class PlugIn1 : DevExpress.SolriNex.Core.IPlugIn {", File.ReadAllText(addIn.PathOf("Demo/PlugIn1.cs")));
+				Assert.NotNull(Facade.Solution.FindProjectItemByPath(demo, addIn.PathOf("Demo/PlugIn1.cs")));
 			}
 		}
 

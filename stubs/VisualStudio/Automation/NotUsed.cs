@@ -127,7 +127,6 @@ namespace VisualStudio.Automation {
 		global::EnvDTE.SolutionBuild global::EnvDTE._Solution.SolutionBuild { get { throw new NotImplementedException(); } }
 		void global::EnvDTE._Solution.SaveAs(string FileName) { throw new NotImplementedException(); }
 		global::EnvDTE.Project global::EnvDTE._Solution.AddFromTemplate(string FileName, string Destination, string ProjectName, bool Exclusive) { throw new NotImplementedException(); }
-		global::EnvDTE.Project global::EnvDTE._Solution.AddFromFile(string FileName, bool Exclusive) { throw new NotImplementedException(); }
 		void global::EnvDTE._Solution.Remove(global::EnvDTE.Project proj) { throw new NotImplementedException(); }
 		object global::EnvDTE._Solution.get_Extender(string ExtenderName) { throw new NotImplementedException(); }
 		void global::EnvDTE._Solution.Create(string Destination, string Name) { throw new NotImplementedException(); }

@@ -70,6 +70,12 @@ namespace VisualStudio.Automation {
 			_IsOpen = false;
 			_DTE.HostEvents.Solution.OnAfterClosing();
 		}
+		/// <summary>Adds a project file to the open solution, as a new project's wizard does.</summary>
+		public Project AddFromFile(string FileName, bool Exclusive) {
+			ProjectFile project = new ProjectFile(this, Path.GetFullPath(FileName));
+			_Projects.Add(project);
+			return project;
+		}
 		/// <summary>The folder of the host's templates of a language's project items (C# or Visual Basic, the languages it has).</summary>
 		public string ProjectItemsTemplatePath(string ProjectKind) {
 			return TemplateFolder(ProjectKind, "ProjectItems");

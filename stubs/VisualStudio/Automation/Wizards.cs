@@ -32,8 +32,22 @@ namespace VisualStudio.Automation {
 			wizard.Execute(this, IntPtr.Zero, ref ContextParams, ref custom, ref result);
 			return result;
 		}
+		/// <summary>The class of the ProgID in the process, else in the assemblies beside the host (where COM finds an installed add-in's).</summary>
 		static Type FindClass(string progID) {
-			foreach (Assembly assembly in AppDomain.CurrentDomain.GetAssemblies()) {
+			return FindClass(progID, AppDomain.CurrentDomain.GetAssemblies()) ?? FindClass(progID, Array.ConvertAll(Directory.GetFiles(Path.GetDirectoryName(typeof(Dte).Assembly.Location), "*.dll"), LoadAssembly));
+		}
+		static Assembly LoadAssembly(string file) {
+			try {
+				return Assembly.LoadFrom(file);
+			}
+			catch (BadImageFormatException) {
+				return null;
+			}
+		}
+		static Type FindClass(string progID, Assembly[] assemblies) {
+			foreach (Assembly assembly in assemblies) {
+				if (assembly == null)
+					continue;
 				Type[] types;
 				try {
 					types = assembly.GetTypes();
@@ -44,7 +58,14 @@ namespace VisualStudio.Automation {
 				foreach (Type type in types) {
 					if (type == null || !type.IsClass || type.IsAbstract)
 						continue;
-					ProgIdAttribute attribute = (ProgIdAttribute)Attribute.GetCustomAttribute(type, typeof(ProgIdAttribute));
+					ProgIdAttribute attribute;
+					try {
+						attribute = (ProgIdAttribute)Attribute.GetCustomAttribute(type, typeof(ProgIdAttribute));
+					}
+					catch (TypeLoadException) {
+						// an attribute of the class is of an assembly not to be had here (WPF's)
+						continue;
+					}
 					if (attribute != null ? attribute.Value == progID : type.FullName == progID)
 						return type;
 				}

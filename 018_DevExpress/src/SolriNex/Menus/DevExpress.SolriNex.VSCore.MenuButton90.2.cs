@@ -3,6 +3,29 @@ namespace DevExpress.SolriNex.Menus
     public partial class MenuButton90
     {
         /// <summary>
+        /// The host's move makes a new control, which has no handler: the click is hooked on it again.
+        /// </summary>
+        public override void MoveTo(MenuBar bar, int index)
+        {
+            Microsoft.VisualStudio.CommandBars.CommandBarControl old = Control;
+            base.MoveTo(bar, index);
+            HookMovedClick(old);
+        }
+
+        public override void MoveToEnd()
+        {
+            Microsoft.VisualStudio.CommandBars.CommandBarControl old = Control;
+            base.MoveToEnd();
+            HookMovedClick(old);
+        }
+
+        private void HookMovedClick(Microsoft.VisualStudio.CommandBars.CommandBarControl old)
+        {
+            if (_ClickHooked && Control != old)
+                Button.Click += ehClick;
+        }
+
+        /// <summary>
         /// The host's click event is subscribed once, when the first handler comes.
         /// </summary>
         private void HookClickIfNeeded()
