@@ -7,7 +7,6 @@ using System.Windows.Forms;
 using DevExpress.SolriNex.Core;
 using DevExpress.SolriNex.PlugInCore;
 using DevExpress.SolriNex.StructuralParser;
-using Microsoft.VisualStudio.Shell.Interop;
 using Microsoft.Win32;
 using VisualStudio;
 using Xunit;
