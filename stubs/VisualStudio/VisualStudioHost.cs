@@ -53,6 +53,7 @@ namespace VisualStudio {
 			_Services.Add(typeof(SVsShell), _Shell);
 			_Services.Add(typeof(SVsShellMonitorSelection), _MonitorSelection);
 			_Services.Add(typeof(SDTE), _DTE);
+			_Services.Add(typeof(SVsUIShell), new UIShell(_DTE).Proxy);
 			_Services.Add(typeof(IToolboxService), _Toolbox);
 			_Services.Add(typeof(SVsSolutionBuildManager), _SolutionBuildManager.Proxy);
 			_Services.Add(typeof(SVsShellDebugger), _Debugger.Proxy);
@@ -66,7 +67,7 @@ namespace VisualStudio {
 			// The editor: its marker types are those the registrations beside the host list; its Fonts and Colors.
 			_FontsAndColors = new FontsAndColors(version);
 			_Services.Add(typeof(SVsFontAndColorStorage), _FontsAndColors.Proxy);
-			_DTE.TextManager = new TextManager(_Services, Path.GetDirectoryName(typeof(VisualStudioHost).Assembly.Location), _FontsAndColors);
+			_DTE.TextManager = new TextManager(_Services, Path.GetDirectoryName(typeof(VisualStudioHost).Assembly.Location), _FontsAndColors) { DTE = _DTE };
 			_Services.Add(typeof(SVsTextManager), _DTE.TextManager.Proxy);
 			_Services.Add(typeof(SVsRunningDocumentTable), new RunningDocumentTable(_DTE).Proxy);
 			_Services.Add(typeof(SVsLinkedUndoTransactionManager), new LinkedUndoTransactionManager().Proxy);
