@@ -36,14 +36,22 @@ namespace DevExpress.SolriNex.StructuralParser {
 			return builder.BuildType(SyntaxFactory.ParseTypeName(text ?? string.Empty));
 		}
 
-		SourceRange RangeOf(SyntaxNode node) { return RangeOf(node.GetLocation().GetLineSpan()); }
-		SourceRange RangeOf(SyntaxToken token) { return RangeOf(token.GetLocation().GetLineSpan()); }
+		// the helpers below are the shapes the Basic builder makes too (Roslyn's nodes and tokens of either language)
+		internal static SourceRange RangeOf(SyntaxNode node) { return RangeOf(node.GetLocation().GetLineSpan()); }
+		internal static SourceRange RangeOf(SyntaxToken token) { return RangeOf(token.GetLocation().GetLineSpan()); }
 		static SourceRange RangeOf(FileLinePositionSpan span) {
 			return new SourceRange(span.StartLinePosition.Line + 1, span.StartLinePosition.Character + 1,
 				span.EndLinePosition.Line + 1, span.EndLinePosition.Character + 1);
 		}
-		T Place<T>(T element, SyntaxNode node) where T : LanguageElement {
+		internal static T Place<T>(T element, SyntaxNode node) where T : LanguageElement {
 			element.SetRange(RangeOf(node));
+			return element;
+		}
+		/// <summary>The element with the given detail nodes (those that are null left out).</summary>
+		internal static T With<T>(T element, params LanguageElement[] details) where T : LanguageElement {
+			foreach (LanguageElement detail in details)
+				if (detail != null)
+					element.AddDetailNode(detail);
 			return element;
 		}
 
@@ -347,34 +355,40 @@ namespace DevExpress.SolriNex.StructuralParser {
 		void AddStatement(LanguageElement parent, StatementSyntax statement) {
 			LocalDeclarationStatementSyntax local = statement as LocalDeclarationStatementSyntax;
 			if (local != null) {
-				Variable previous = null;
-				foreach (VariableDeclaratorSyntax variable in local.Declaration.Variables) {
-					Variable current = BuildLocal(local.Declaration.Type, variable, local.IsConst);
-					if (previous != null) {
-						previous.SetNextVariable(current);
-						current.SetPreviousVariable(previous);
-					}
-					parent.AddNode(current);
-					previous = current;
-				}
+				AddLocals(parent, local.Declaration.Variables.Select(variable => BuildLocal(local.Declaration.Type, variable, local.IsConst)));
 				return;
 			}
 			LanguageElement element = BuildStatement(statement);
 			if (element != null)
 				parent.AddNode(element);
 		}
+		/// <summary>Locals declared together, chained to each other.</summary>
+		internal static void AddLocals(LanguageElement parent, IEnumerable<Variable> variables) {
+			Variable previous = null;
+			foreach (Variable current in variables) {
+				if (previous != null) {
+					previous.SetNextVariable(current);
+					current.SetPreviousVariable(previous);
+				}
+				parent.AddNode(current);
+				previous = current;
+			}
+		}
 		Variable BuildLocal(TypeSyntax type, VariableDeclaratorSyntax variable, bool isConst) {
-			Variable result = variable.Initializer == null ? new Variable(variable.Identifier.Text) : type.IsVar ? new ImplicitVariable() { Name = variable.Identifier.Text } : new InitializedVariable(variable.Identifier.Text);
-			Place(result, variable);
-			result.SetNameRange(RangeOf(variable.Identifier));
+			return Local(variable.Identifier, variable, type.IsVar ? null : BuildType(type), variable.Initializer == null ? null : BuildExpression(variable.Initializer.Value), isConst);
+		}
+		/// <summary>A local of the type (implicitly typed without one) with its initial value (or none).</summary>
+		internal static Variable Local(SyntaxToken identifier, SyntaxNode node, TypeReferenceExpression type, Expression initializer, bool isConst) {
+			Variable result = initializer == null ? new Variable(identifier.Text) : type == null ? new ImplicitVariable() { Name = identifier.Text } : new InitializedVariable(identifier.Text);
+			Place(result, node);
+			result.SetNameRange(RangeOf(identifier));
 			result.IsConst = isConst;
-			result.IsImplicitlyTyped = type.IsVar;
+			result.IsImplicitlyTyped = type == null;
 			// a local is private to its block
 			result.Visibility = MemberVisibility.Private;
-			if (!type.IsVar)
-				result.MemberTypeReference = BuildType(type);
-			if (variable.Initializer != null)
-				result.SetExpression(BuildExpression(variable.Initializer.Value));
+			result.MemberTypeReference = type;
+			if (initializer != null)
+				result.SetExpression(initializer);
 			return result;
 		}
 		void AddEmbedded(Statement owner, StatementSyntax body) {
@@ -394,6 +408,14 @@ namespace DevExpress.SolriNex.StructuralParser {
 			return Place(new Statement(type, name), node);
 		}
 
+		/// <summary>The statement of an expression: a call statement of a call, else an expression statement.</summary>
+		internal static Statement ExpressionStatement(Expression built, SyntaxNode statement) {
+			Statement call = built is MethodCallExpression && !(built is ObjectCreationExpression) ? Place(new MethodCall((MethodCallExpression)built), statement) : Place(new Statement(LanguageElementType.ExpressionStatement, string.Empty), statement);
+			if (call.DetailNodeCount == 0)
+				call.AddDetailNode(built);
+			return call;
+		}
+
 		LanguageElement BuildStatement(StatementSyntax statement) {
 			switch (statement.Kind()) {
 				case SyntaxKind.Block: {
@@ -409,11 +431,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 						result.AssignmentOperator = AssignmentOperatorOf(assignment.Kind());
 						return result;
 					}
-					Expression built = BuildExpression(expression);
-					Statement call = built is MethodCallExpression && !(built is ObjectCreationExpression) ? Place(new MethodCall((MethodCallExpression)built), statement) : NewStatement(LanguageElementType.ExpressionStatement, string.Empty, statement);
-					if (call.DetailNodeCount == 0)
-						call.AddDetailNode(built);
-					return call;
+					return ExpressionStatement(BuildExpression(expression), statement);
 				}
 				case SyntaxKind.IfStatement: {
 					IfStatementSyntax ifStatement = (IfStatementSyntax)statement;
@@ -619,13 +637,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 		}
 		Expression BuildExpressionCore(ExpressionSyntax expression) {
 			switch (expression) {
-				case LiteralExpressionSyntax literal: {
-					PrimitiveExpression result = new PrimitiveExpression(literal.Token.Text);
-					result.PrimitiveValue = literal.Token.Value;
-					result.PrimitiveType = PrimitiveTypeOf(literal);
-					result.IsVerbatimString = literal.Token.Text.StartsWith("@");
-					return result;
-				}
+				case LiteralExpressionSyntax literal:
+					return Primitive(literal.Token, literal.IsKind(SyntaxKind.NullLiteralExpression));
 				case IdentifierNameSyntax identifier:
 					return new ElementReferenceExpression(identifier.Identifier.Text);
 				case GenericNameSyntax generic: {
@@ -646,20 +659,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 					return result;
 				}
 				case InvocationExpressionSyntax invocation: {
-					MethodCallExpression result = new MethodCallExpression();
-					Expression target = BuildExpression(invocation.Expression);
-					MethodReferenceExpression reference = new MethodReferenceExpression(target.Name);
-					reference.SetRange(target.Range);
-					ReferenceExpressionBase qualified = target as ReferenceExpressionBase;
-					if (qualified != null) {
-						if (qualified.Qualifier != null)
-							reference.Qualifier = (Expression)qualified.Qualifier.Clone();
-						foreach (TypeReferenceExpression argument in qualified.TypeArguments)
-							reference.AddTypeArgument((TypeReferenceExpression)argument.Clone());
-						result.Qualifier = reference;
-					} else
-						result.Qualifier = target;
-					result.Name = target.Name;
+					MethodCallExpression result = Call(BuildExpression(invocation.Expression));
 					foreach (ArgumentSyntax argument in invocation.ArgumentList.Arguments)
 						result.AddArgument(BuildArgument(argument));
 					return result;
@@ -701,10 +701,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 					return BuildBinary(binary);
 				case AssignmentExpressionSyntax assignment:
 					return new AssignmentExpression(BuildExpression(assignment.Left), AssignmentOperatorOf(assignment.Kind()), BuildExpression(assignment.Right));
-				case PrefixUnaryExpressionSyntax prefix when prefix.IsKind(SyntaxKind.LogicalNotExpression):
-					return new LogicalInversion(BuildExpression(prefix.Operand));
 				case PrefixUnaryExpressionSyntax prefix:
-					return new UnaryOperatorExpression(LanguageElementType.PrefixUnaryOperatorExpression, UnaryOperatorOf(prefix.Kind()), BuildExpression(prefix.Operand)) { Name = prefix.OperatorToken.Text };
+					return Prefix(UnaryOperatorOf(prefix.Kind()), BuildExpression(prefix.Operand), prefix.OperatorToken.Text);
 				case PostfixUnaryExpressionSyntax postfix:
 					return new UnaryOperatorExpression(LanguageElementType.PostfixUnaryOperatorExpression, UnaryOperatorOf(postfix.Kind()), BuildExpression(postfix.Operand)) { Name = postfix.OperatorToken.Text };
 				case ConditionalExpressionSyntax conditional: {
@@ -769,6 +767,23 @@ namespace DevExpress.SolriNex.StructuralParser {
 			}
 			return new Expression(LanguageElementType.SimpleExpression, expression.ToString());
 		}
+		/// <summary>A call of target (its arguments still to add): a reference to the method, qualified as target is.</summary>
+		internal static MethodCallExpression Call(Expression target) {
+			MethodCallExpression result = new MethodCallExpression();
+			MethodReferenceExpression reference = new MethodReferenceExpression(target.Name);
+			reference.SetRange(target.Range);
+			ReferenceExpressionBase qualified = target as ReferenceExpressionBase;
+			if (qualified != null) {
+				if (qualified.Qualifier != null)
+					reference.Qualifier = (Expression)qualified.Qualifier.Clone();
+				foreach (TypeReferenceExpression argument in qualified.TypeArguments)
+					reference.AddTypeArgument((TypeReferenceExpression)argument.Clone());
+				result.Qualifier = reference;
+			} else
+				result.Qualifier = target;
+			result.Name = target.Name;
+			return result;
+		}
 		Expression BuildArgument(ArgumentSyntax argument) {
 			Expression value = BuildExpression(argument.Expression);
 			if (argument.RefKindKeyword.IsKind(SyntaxKind.None))
@@ -785,27 +800,44 @@ namespace DevExpress.SolriNex.StructuralParser {
 		Expression BuildBinary(BinaryExpressionSyntax binary) {
 			Expression left = BuildExpression(binary.Left);
 			Expression right = BuildExpression(binary.Right);
-			switch (binary.Kind()) {
-				case SyntaxKind.EqualsExpression: return new RelationalOperation(left, RelationalOperator.EqualityCheck, right) { BinaryOperator = BinaryOperatorType.Equality, Name = "==" };
-				case SyntaxKind.NotEqualsExpression: return new RelationalOperation(left, RelationalOperator.InequalityCheck, right) { BinaryOperator = BinaryOperatorType.Inequality, Name = "!=" };
-				case SyntaxKind.LessThanExpression: return new RelationalOperation(left, RelationalOperator.LessThan, right) { BinaryOperator = BinaryOperatorType.LessThan, Name = "<" };
-				case SyntaxKind.LessThanOrEqualExpression: return new RelationalOperation(left, RelationalOperator.LessOrEqual, right) { BinaryOperator = BinaryOperatorType.LessOrEqual, Name = "<=" };
-				case SyntaxKind.GreaterThanExpression: return new RelationalOperation(left, RelationalOperator.GreaterThan, right) { BinaryOperator = BinaryOperatorType.Greater, Name = ">" };
-				case SyntaxKind.GreaterThanOrEqualExpression: return new RelationalOperation(left, RelationalOperator.GreaterOrEqual, right) { BinaryOperator = BinaryOperatorType.GreaterOrEqual, Name = ">=" };
-				case SyntaxKind.LogicalAndExpression: return new LogicalOperation(left, BinaryOperatorType.BooleanAnd, right) { Name = "&&" };
-				case SyntaxKind.LogicalOrExpression: return new LogicalOperation(left, BinaryOperatorType.BooleanOr, right) { Name = "||" };
-				case SyntaxKind.IsExpression:
-				case SyntaxKind.AsExpression: {
-					Expression result = new Expression(LanguageElementType.TypeOfExpression, binary.OperatorToken.Text);
-					result.AddDetailNode(left);
-					result.AddDetailNode(right);
-					return result;
-				}
+			if (binary.IsKind(SyntaxKind.IsExpression) || binary.IsKind(SyntaxKind.AsExpression))
+				return TypeTest(left, right, binary.OperatorToken.Text);
+			return Binary(left, BinaryOperatorOf(binary.Kind()), right, binary.OperatorToken.Text);
+		}
+		/// <summary>A type test or conversion (is, as): the value and the type.</summary>
+		internal static Expression TypeTest(Expression value, Expression type, string name) {
+			return With(new Expression(LanguageElementType.TypeOfExpression, name), value, type);
+		}
+		/// <summary>A comparison, a logical operation (and, or) or another binary operation.</summary>
+		internal static Expression Binary(Expression left, BinaryOperatorType binaryOperator, Expression right, string name) {
+			switch (binaryOperator) {
+				case BinaryOperatorType.Equality: return new RelationalOperation(left, RelationalOperator.EqualityCheck, right) { BinaryOperator = binaryOperator, Name = name };
+				case BinaryOperatorType.Inequality: return new RelationalOperation(left, RelationalOperator.InequalityCheck, right) { BinaryOperator = binaryOperator, Name = name };
+				case BinaryOperatorType.LessThan: return new RelationalOperation(left, RelationalOperator.LessThan, right) { BinaryOperator = binaryOperator, Name = name };
+				case BinaryOperatorType.LessOrEqual: return new RelationalOperation(left, RelationalOperator.LessOrEqual, right) { BinaryOperator = binaryOperator, Name = name };
+				case BinaryOperatorType.Greater: return new RelationalOperation(left, RelationalOperator.GreaterThan, right) { BinaryOperator = binaryOperator, Name = name };
+				case BinaryOperatorType.GreaterOrEqual: return new RelationalOperation(left, RelationalOperator.GreaterOrEqual, right) { BinaryOperator = binaryOperator, Name = name };
+				case BinaryOperatorType.BooleanAnd:
+				case BinaryOperatorType.BooleanOr: return new LogicalOperation(left, binaryOperator, right) { Name = name };
 			}
-			return new BinaryOperatorExpression(left, BinaryOperatorOf(binary.Kind()), right) { Name = binary.OperatorToken.Text };
+			return new BinaryOperatorExpression(left, binaryOperator, right) { Name = name };
+		}
+		/// <summary>A prefix operation; a logical not is a logical inversion.</summary>
+		internal static Expression Prefix(UnaryOperatorType unaryOperator, Expression operand, string name) {
+			if (unaryOperator == UnaryOperatorType.LogicalNot)
+				return new LogicalInversion(operand);
+			return new UnaryOperatorExpression(LanguageElementType.PrefixUnaryOperatorExpression, unaryOperator, operand) { Name = name };
 		}
 		static BinaryOperatorType BinaryOperatorOf(SyntaxKind kind) {
 			switch (kind) {
+				case SyntaxKind.EqualsExpression: return BinaryOperatorType.Equality;
+				case SyntaxKind.NotEqualsExpression: return BinaryOperatorType.Inequality;
+				case SyntaxKind.LessThanExpression: return BinaryOperatorType.LessThan;
+				case SyntaxKind.LessThanOrEqualExpression: return BinaryOperatorType.LessOrEqual;
+				case SyntaxKind.GreaterThanExpression: return BinaryOperatorType.Greater;
+				case SyntaxKind.GreaterThanOrEqualExpression: return BinaryOperatorType.GreaterOrEqual;
+				case SyntaxKind.LogicalAndExpression: return BinaryOperatorType.BooleanAnd;
+				case SyntaxKind.LogicalOrExpression: return BinaryOperatorType.BooleanOr;
 				case SyntaxKind.AddExpression: return BinaryOperatorType.Add;
 				case SyntaxKind.SubtractExpression: return BinaryOperatorType.Subtract;
 				case SyntaxKind.MultiplyExpression: return BinaryOperatorType.Multiply;
@@ -835,9 +867,16 @@ namespace DevExpress.SolriNex.StructuralParser {
 			}
 			return UnaryOperatorType.None;
 		}
-		static PrimitiveType PrimitiveTypeOf(LiteralExpressionSyntax literal) {
-			object value = literal.Token.Value;
-			if (literal.IsKind(SyntaxKind.NullLiteralExpression)) return PrimitiveType.Null;
+		/// <summary>A literal: its text, value and type.</summary>
+		internal static PrimitiveExpression Primitive(SyntaxToken token, bool isNull) {
+			PrimitiveExpression result = new PrimitiveExpression(token.Text);
+			result.PrimitiveValue = token.Value;
+			result.PrimitiveType = PrimitiveTypeOf(token.Value, isNull);
+			result.IsVerbatimString = token.Text.StartsWith("@");
+			return result;
+		}
+		static PrimitiveType PrimitiveTypeOf(object value, bool isNull) {
+			if (isNull) return PrimitiveType.Null;
 			if (value is bool) return PrimitiveType.Bool;
 			if (value is string) return PrimitiveType.String;
 			if (value is char) return PrimitiveType.Char;
@@ -848,6 +887,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 			if (value is float) return PrimitiveType.Float;
 			if (value is double) return PrimitiveType.Double;
 			if (value is decimal) return PrimitiveType.Decimal;
+			if (value is DateTime) return PrimitiveType.DateTime;
 			return PrimitiveType.Undefined;
 		}
 	}

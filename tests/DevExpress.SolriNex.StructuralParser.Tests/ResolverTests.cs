@@ -86,10 +86,14 @@ Class Sheet
 		Return TWICE(4)
 	End Function
 End Class");
-			// the Basic tree keeps statements as text: the name is looked up where the statement stands
+			// a name is looked up where the statement stands
 			LanguageElement statement = file.AllDescendants().OfType<Method>().Single(m => m.Name == "Cell").Nodes.Cast<LanguageElement>().Single();
 			Assert.Equal("Tools.Twice", ParserServices.SourceModelService.GetDeclaration(statement, "TWICE").FullName);
 			Assert.Null(ParserServices.SourceModelService.GetDeclaration(statement, "Thrice"));
+			// the call and the parameter's reference in the statements resolve
+			SourceTreeResolver resolver = new SourceTreeResolver();
+			Assert.Equal("Tools.Twice", resolver.GetDeclaration(file.AllDescendants().OfType<MethodCallExpression>().Single()).FullName);
+			Assert.IsType<Param>(resolver.GetDeclaration(Reference(file, "x")));
 		}
 
 		[Fact]
