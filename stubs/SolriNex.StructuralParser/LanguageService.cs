@@ -47,6 +47,12 @@ namespace DevExpress.SolriNex.StructuralParser {
 			foreach (Microsoft.CodeAnalysis.CSharp.SyntaxKind kind in Microsoft.CodeAnalysis.CSharp.SyntaxFacts.GetKeywordKinds())
 				yield return Microsoft.CodeAnalysis.CSharp.SyntaxFacts.GetText(kind);
 		}
+		/// <summary>Basic's keywords, in any case.</summary>
+		static readonly HashSet<string> _BasicKeywords = new HashSet<string>(GetBasicKeywords(), StringComparer.OrdinalIgnoreCase);
+		static IEnumerable<string> GetBasicKeywords() {
+			foreach (Microsoft.CodeAnalysis.VisualBasic.SyntaxKind kind in Microsoft.CodeAnalysis.VisualBasic.SyntaxFacts.GetKeywordKinds())
+				yield return Microsoft.CodeAnalysis.VisualBasic.SyntaxFacts.GetText(kind);
+		}
 
 		public string Language { get; set; } = CSharp;
 
@@ -93,7 +99,8 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public bool IsBuiltInType(string fullTypeName) {
 			return fullTypeName != null && (_SimpleTypeNames.ContainsKey(fullTypeName) || _SimpleTypeNames.ContainsValue(fullTypeName));
 		}
-		public bool IsKeyword(string name) { return name != null && _Keywords.Contains(name); }
+		/// <summary>A keyword of the active language.</summary>
+		public bool IsKeyword(string name) { return name != null && (Language == Basic ? _BasicKeywords : _Keywords).Contains(name); }
 		public bool IsTrailingIdentifierChar(char c) { return char.IsLetterOrDigit(c) || c == '_'; }
 		/// <summary>The file extensions of the language, separated by ';'.</summary>
 		public string GetSupportedFileExtensions(string language) {
