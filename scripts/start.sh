@@ -7,7 +7,8 @@ cd "$(dirname "$0")/.."
 exe=001_zenmetor/src/bin/Debug/net48/zenmetor.exe
 [ -f "$exe" ] || dotnet build 001_zenmetor/src/zenmetor.vbproj -nologo -v q -clp:ErrorsOnly || exit 1
 . scripts/services.sh
-export MONO_IOMAP=all
+# The program is Greek and runs in its users' culture (Debian locales-all has el_GR.UTF-8).
+export MONO_IOMAP=all LC_ALL=el_GR.UTF-8
 # The program's myDATA addresses (its configuration's settings myDATAUrl, myDATAUrlTest) are the stand-in's.
 sed -i -e "s#<value>https://mydatapi.aade.gr/myDATA/</value>#<value>$MYDATA_URL</value>#" \
   -e "s#<value>https://mydataapidev.aade.gr/</value>#<value>$MYDATA_TEST_URL</value>#" "$exe.config"

@@ -18,6 +18,8 @@ for proj in tests/*/*.csproj tests/*/*.vbproj; do
   name=$(basename "${proj%.*}")
   dll="$(dirname "$proj")/bin/Debug/net48/$name.dll"
   out=$(mktemp)
+  # The tests of the Visual Basic parts (001-007), which come last, run in the program's culture (see scripts/start.sh).
+  case $proj in *.vbproj) export LC_ALL=el_GR.UTF-8;; esac
   timeout 1200 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" "$dll" -noappdomain -parallel none 2>&1 | tee "$out"
   line=$(grep -E "^ +$name +Total: " "$out" | tail -1)
   if [ -z "$line" ]; then

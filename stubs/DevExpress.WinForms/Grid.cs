@@ -25,7 +25,7 @@ namespace DevExpress.XtraGrid
     public enum ColumnFilterMode { Value, DisplayText }
     public enum ColumnSortMode { Default, Value, DisplayText, Custom }
 
-    // Holds one view (MainView) and shows the rows of DataSource in a DataGridView.
+    // Holds one view (MainView, a default GridView where none is set) and shows the rows of DataSource in a DataGridView.
     public class GridControl : UserControl, ISupportInitialize
     {
         public const int InvalidRowHandle = int.MinValue;
@@ -84,6 +84,8 @@ namespace DevExpress.XtraGrid
         internal void Rebind()
         {
             if (InitCount > 0) return;
+            // A grid made in code binds through its default view until one is set.
+            if (mainView == null) { MainView = new GridView(); return; }
             var v = mainView as ColumnView;
             if (v != null) v.Bind(dataSource, dataMember);
         }

@@ -81,7 +81,7 @@ Public Class ΜενούΓραμμής
         End Using
 
         Assert.Equal("Προσοχή το παραστατικό προέρχεται από μετασχηματισμό.", Μηνύματα(0))
-        Assert.StartsWith("Η μέγιστη ποσότητα: 10", Μηνύματα(1))
+        Assert.StartsWith("Η μέγιστη ποσότητα: 10,00" & vbNewLine, Μηνύματα(1))
         Assert.Equal(10D, CDec(Εκτέλεσε("SELECT Ποσότητα FROM ΚινήσειςΕιδώνΜετασχηματισμοί WHERE ΝέουΠαραστατικούGUID = @p0", id)))
         ' The order is carried out in full, so it is no longer pending.
         Assert.False(CBool(Εκτέλεσε("SELECT ΣεΕκκρεμότητα FROM Παραστατικά WHERE id = @p0", παραγγελία)))

@@ -12,7 +12,11 @@ Public Class DailyInvoicesReportTests
     Public Sub Σημειώνει_τα_ΜΑΡΚ_που_δεν_διαβιβάστηκαν()
         Ξεκίνα()
         ' The report's first MARK was sent from here (its document and its log), the second not.
-        Dim παραστατικό = Γραμμή("Παραστατικά", "ΗμερομηνίαΠαραστατικού, Παραστατικό", New Date(2026, 12, 1), "ΔΙ-" & Αριθμός)
+        ' It is document 101 of a series sent to myDATA, as the report's first row says (0/101 of 01/12/2026).
+        Dim σειρά = Γραμμή("ΠαραστατικάΠαράμετροι", "Κωδικός, Περιγραφή, ΑΑΔΕΕνέργεια", "ΔΙ" & Αριθμός, "Τιμολόγιο " & Αριθμός, "Διαβίβαση")
+        Dim πελάτης = Γραμμή("Συναλλασσόμενοι", "Κωδικός, Επωνυμία, ΑΦΜ", "ΔΙ" & Αριθμός, "Πελάτης " & Αριθμός, "999999999")
+        Dim παραστατικό = Γραμμή("Παραστατικά", "ΗμερομηνίαΠαραστατικού, Παραστατικό, ΚωδικόςΠαραστατικούGUID, ΣυναλλασσόμενοςGUID, Αριθμός",
+                                 New Date(2026, 12, 1), "ΔΙ-" & Αριθμός, σειρά, πελάτης, 101)
         Γραμμή("ΑΑΔΕ_SendInvoicesLogs", "ΠαραστατικόGUID, StatusCode, InvoiceMark", παραστατικό, "Success", "400000000000101")
         Dim αρχείο = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(DailyInvoicesReportTests).Assembly.Location), "Data", "DailyInvoicesReport.xls")
 
@@ -32,7 +36,12 @@ Public Class DailyInvoicesReportTests
                 Assert.Equal(2, καρτέλες.Count)
                 Assert.Equal("Εκδοθέντα$", καρτέλες(0).Text)
                 Assert.Equal("Σύνολα$", καρτέλες(1).Text)
+                ' The second sheet's rows show in the grid made for its tab.
+                Assert.Equal(1, DirectCast(καρτέλες(1).Controls.OfType(Of GridControl)().Single().MainView, GridView).RowCount)
             End Sub)
+        ' "Έλεγχος2" finds the document of the report's date (its text in the users' culture) and number.
+        Πάτα(φόρμα, "ελεγχος2SimpleButton")
+        Assert.Contains("ευρηκα", Απάντησε(DialogResult.OK))
     End Sub
 
 End Class

@@ -24,6 +24,12 @@ Public Class ΠίνακεςΑΑΔΕTests
                 Assert.True(γραμμές.UpdateCurrentRow())
             End Sub)
         Assert.Equal("Κανονικός " & Αριθμός, CStr(Εκτέλεσε("SELECT ΠεριπτώσειςΠοσοστούΦΠΑ FROM ΑΑΔΕΚατηγορίαΦΠΑ WHERE Κωδικός = '1'")))
+
+        ' The check of the database (as at each start) adds the rows that are missing and leaves the edit as it is.
+        Κλικ("Ελεγχος βάσης")
+        Assert.Contains("έλεγχος της βάσης", Απάντησε(DialogResult.Yes))
+        Assert.Contains("ολοκληρώθηκε", Απάντησε(DialogResult.OK, 120))
+        Assert.Equal("Κανονικός " & Αριθμός, CStr(Εκτέλεσε("SELECT ΠεριπτώσειςΠοσοστούΦΠΑ FROM ΑΑΔΕΚατηγορίαΦΠΑ WHERE Κωδικός = '1'")))
     End Sub
 
 End Class
