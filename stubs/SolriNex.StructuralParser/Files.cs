@@ -164,6 +164,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 					if (!string.IsNullOrEmpty(path) && File.Exists(path) && SourceFileParser.GetLanguage(path) != ParserLanguageID.None) {
 						SourceFile file = new SourceFile(path);
 						file.SetProject(this);
+						file.BuildAction = GetBuildAction(path);
 						AddNode(file);
 					}
 				}
@@ -228,9 +229,23 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public SourceFile AddFile(string path) {
 			SourceFile file = new SourceFile(path);
 			file.SetProject(this);
+			file.BuildAction = GetBuildAction(path);
 			AddNode(file);
 			file.LoadCache();
 			return file;
+		}
+		/// <summary>The build action of the file as the project file names its item (None, Compile, Content ...); Build where no item names it.</summary>
+		public SourceFileBuildAction GetBuildAction(string path) {
+			if (!File.Exists(FilePath))
+				return SourceFileBuildAction.Build;
+			System.Xml.XmlDocument document = new System.Xml.XmlDocument();
+			document.Load(FilePath);
+			foreach (System.Xml.XmlElement item in document.SelectNodes("//*[local-name()='ItemGroup']/*[@Include]"))
+				if (string.Equals(Path.GetFullPath(Path.Combine(Path.GetDirectoryName(FilePath), item.GetAttribute("Include").Replace('\\', Path.DirectorySeparatorChar))), Path.GetFullPath(path), StringComparison.OrdinalIgnoreCase)) {
+					SourceFileBuildAction action;
+					return Enum.TryParse(item.LocalName, true, out action) ? action : SourceFileBuildAction.None;
+				}
+			return SourceFileBuildAction.Build;
 		}
 		public IEnumerable<SourceFile> AllFiles {
 			get {
