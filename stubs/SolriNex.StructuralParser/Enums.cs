@@ -211,7 +211,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		Unknown, None, Private, Protected, Internal, ProtectedInternal, ProtectedOrInternal = ProtectedInternal, ProtectedAssembly,
 		ProtectedPublic, Public, Local
 	}
-	public enum ArgumentDirection { None, Normal = None, In, Out, Ref, InOut, ParamArray, Params = ParamArray }
+	public enum ArgumentDirection { None, Normal = None, In, Out, Ref, InOut = Ref, ParamArray, Params = ParamArray }
 	public enum AttributeTargetType { Unspecified, Assembly, Module, Type, Method, Field, Property, Event, Param, Return }
 	public enum TypeReferenceType { None, Normal = None, Array, Pointer, Nullable }
 	public enum TypeParameterDirection { None, In, Out, Contravariant = In, Covariant = Out }
