@@ -238,10 +238,14 @@ namespace DevExpress.SolriNex.StructuralParser {
 				return element;
 			}
 		}
+		/// <summary>The nearest ancestor of the kind within the element's type: the search ends at a type of another kind (a method in a class has no namespace parent, the class has).</summary>
 		public LanguageElement GetParent(LanguageElementType type) {
-			for (LanguageElement element = _Parent; element != null; element = element._Parent)
+			for (LanguageElement element = _Parent; element != null; element = element._Parent) {
 				if (LanguageElementTypes.SameKind(element.ElementType, type))
 					return element;
+				if (element is TypeDeclaration)
+					return null;
+			}
 			return null;
 		}
 		/// <summary>The nearest ancestor of the first kind or of one of the others (statement kinds match their loop kinds: For is ForStatement ...).</summary>

@@ -1,0 +1,25 @@
+using System.Collections.Generic;
+using DevExpress.SolriNex.StructuralParser;
+using Xunit;
+using Facade = DevExpress.SolriNex.Core.SolriNex;
+
+namespace DevExpress.SolriNex.Core.Tests {
+	public class DeadCodeInNamespaceTests {
+		[Fact]
+		public void AnUnusedLocalAndParameterAreFoundInAClassOfANamespace() {
+			const string Calc = "namespace Demo {\n\tclass Calc {\n\t\tpublic int Add(int a, int b) {\n\t\t\tint temp = 0;\n\t\t\treturn a + Twice(b, 1);\n\t\t}\n\t\tint Twice(int x, int y) { return x * 2; }\n\t}\n}\n";
+			using (AddIn addIn = new AddIn("Demo.csproj", "<Project Sdk=\"Microsoft.NET.Sdk\" />\n", "Calc.cs", Calc)) {
+				CodeIssueProvider provider = (CodeIssueProvider)Assert.Single(Facade.PlugInExtensions.Find("CodeIssue", "Dead Code"));
+				SourceFile file = Facade.Source.ActiveSolution.FindSourceFile(addIn.PathOf("Calc.cs"));
+				Facade.Source.ActiveSolution.CompleteElementIfNeeded(file);
+				CheckCodeIssuesEventArgs ea = new CheckCodeIssuesEventArgs(provider, file);
+
+				provider.RaiseCheckCodeIssues(ea);
+
+				string[] lines = Calc.Split('\n');
+				List<string> found = ea.Issues.ConvertAll(issue => issue.Message + ": " + lines[issue.Range.Start.Line - 1].Substring(issue.Range.Start.Offset - 1, issue.Range.End.Offset - issue.Range.Start.Offset));
+				Assert.Equal(new[] { "Unused declaration: temp", "Unused parameter: y" }, found.ToArray());
+			}
+		}
+	}
+}
