@@ -47,6 +47,8 @@ namespace DevExpress.ZenmeRix.Wpf.TextViews {
             IVsEditorAdaptersFactoryService service = GetComponentModelService<IVsEditorAdaptersFactoryService>();
             _VsWpfTextView = service.GetWpfTextView(VsTextView);
             if (_VsWpfTextView != null) {
+                // the WPF drawing back-end, as the GDI view starts the GDI one
+                DevExpress.ZenmeRix.Platform.PlatformEngine.Initialize(typeof(DevExpress.ZenmeRix.Platform.Wpf.Drawing.WpfRectConverter).Assembly);
                 _VsWpfTextView.Closed += ehClosed;
                 _VsWpfTextView.LayoutChanged += ehLayoutChanged;
                 _VsWpfTextView.MouseHover += ehMouseHover;
