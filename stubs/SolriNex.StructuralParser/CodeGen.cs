@@ -430,6 +430,28 @@ namespace DevExpress.SolriNex.StructuralParser {
 			return "<" + string.Join(", ", result) + ">";
 		}
 
+		// C#'s binary operators from the loosest to the tightest
+		static readonly string[] _BinaryLevels = { "??", "||", "&&", "|", "^", "&", "== !=", "< > <= >= is as", "<< >>", "+ -", "* / %" };
+		/// <summary>How tightly the expression binds: 1 an assignment or lambda, 2 ?:, 3 to 13 the binary operators, 14 a prefix operator or cast, 15 a primary expression.</summary>
+		int Precedence(Expression expression) {
+			if (expression is AssignmentExpression || expression.ElementType == LanguageElementType.LambdaExpression || expression.ElementType == LanguageElementType.AnonymousMethodExpression)
+				return 1;
+			if (expression.ElementType == LanguageElementType.ConditionalExpression)
+				return 2;
+			string text = expression is BinaryOperatorExpression ? BinaryOperator((BinaryOperatorExpression)expression) : expression.ElementType == LanguageElementType.TypeOfExpression && expression.Name != "typeof" ? expression.Name : null;
+			for (int level = 0; text != null && level < _BinaryLevels.Length; level++)
+				if (Array.IndexOf(_BinaryLevels[level].Split(' '), text) >= 0)
+					return 3 + level;
+			if (expression is UnaryOperatorExpression && expression.ElementType != LanguageElementType.PostfixUnaryOperatorExpression || expression.ElementType == LanguageElementType.CastExpression || expression.ElementType == LanguageElementType.AwaitExpression ||
+				expression is PrimitiveExpression && (expression.Name ?? string.Empty).StartsWith("-"))
+				return 14;
+			return 15;
+		}
+		/// <summary>The operand in parentheses where it binds less tightly than its place needs.</summary>
+		string Operand(Expression expression, int precedence) {
+			return expression != null && Precedence(expression) < precedence ? "(" + Expr(expression) + ")" : Expr(expression);
+		}
+
 		public string Expr(Expression expression) {
 			if (expression == null) return string.Empty;
 			switch (expression) {
@@ -438,7 +460,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 					// a null made without its text (the decompiler's ldnull)
 					return primitive.IsNullLiteral && string.IsNullOrEmpty(primitive.Name) ? (_Basic ? "Nothing" : "null") : primitive.Name;
 				case ReferenceExpressionBase reference:
-					return (reference.Qualifier != null ? Expr(reference.Qualifier) + "." : string.Empty) + reference.Name + TypeArguments(reference);
+					return (reference.Qualifier != null ? Operand(reference.Qualifier, 15) + "." : string.Empty) + reference.Name + TypeArguments(reference);
 				case ObjectCreationExpression creation: {
 					string text = "new " + Expr(creation.Qualifier) + "(" + Arguments(creation.Arguments) + ")";
 					// the members the decompiler sets as the object is made: { Name = value, ... }
@@ -451,13 +473,16 @@ namespace DevExpress.SolriNex.StructuralParser {
 					return text;
 				}
 				case MethodCallExpression call:
-					return Expr(call.Qualifier) + "(" + Arguments(call.Arguments) + ")";
+					return Operand(call.Qualifier, 15) + "(" + Arguments(call.Arguments) + ")";
 				case AssignmentExpression assignment:
 					return Expr(assignment.LeftSide) + " " + AssignmentOperator(assignment.AssignmentOperator) + " " + Expr(assignment.RightSide);
-				case BinaryOperatorExpression binary:
-					return Expr(binary.LeftSide) + " " + BinaryOperator(binary) + " " + Expr(binary.RightSide);
+				case BinaryOperatorExpression binary: {
+					// ?? groups from the right, the others from the left
+					int precedence = Precedence(binary), fromRight = binary.BinaryOperator == BinaryOperatorType.Coalescing ? 1 : 0;
+					return Operand(binary.LeftSide, precedence + fromRight) + " " + BinaryOperator(binary) + " " + Operand(binary.RightSide, precedence + 1 - fromRight);
+				}
 				case UnaryOperatorExpression unary:
-					return unary.ElementType == LanguageElementType.PostfixUnaryOperatorExpression ? Expr(unary.Expression) + unary.Name : unary.Name + Expr(unary.Expression);
+					return unary.ElementType == LanguageElementType.PostfixUnaryOperatorExpression ? Operand(unary.Expression, 15) + unary.Name : unary.Name + Operand(unary.Expression, 14);
 				case ParenthesizedExpression parenthesized:
 					return "(" + Expr(parenthesized.Expression) + ")";
 				case ThisReferenceExpression _: return _Basic ? "Me" : "this";
@@ -465,16 +490,16 @@ namespace DevExpress.SolriNex.StructuralParser {
 			}
 			switch (expression.ElementType) {
 				case LanguageElementType.ConditionalExpression:
-					return Expr(Detail(expression, 0)) + " ? " + Expr(Detail(expression, 1)) + " : " + Expr(Detail(expression, 2));
+					return Operand(Detail(expression, 0), 3) + " ? " + Expr(Detail(expression, 1)) + " : " + Expr(Detail(expression, 2));
 				case LanguageElementType.IndexerExpression: {
 					List<Expression> indexes = new List<Expression>();
 					for (int i = 1; i < expression.DetailNodeCount; i++) indexes.Add(Detail(expression, i));
-					return Expr(Detail(expression, 0)) + "[" + Arguments(indexes) + "]";
+					return Operand(Detail(expression, 0), 15) + "[" + Arguments(indexes) + "]";
 				}
-				case LanguageElementType.CastExpression: return "(" + Expr(Detail(expression, 0)) + ")" + Expr(Detail(expression, 1));
+				case LanguageElementType.CastExpression: return "(" + Expr(Detail(expression, 0)) + ")" + Operand(Detail(expression, 1), 14);
 				case LanguageElementType.TypeOfExpression:
-					return expression.Name == "typeof" ? "typeof(" + Expr(Detail(expression, 0)) + ")" : Expr(Detail(expression, 0)) + " " + expression.Name + " " + Expr(Detail(expression, 1));
-				case LanguageElementType.AwaitExpression: return "await " + Expr(Detail(expression, 0));
+					return expression.Name == "typeof" ? "typeof(" + Expr(Detail(expression, 0)) + ")" : Operand(Detail(expression, 0), 10) + " " + expression.Name + " " + Expr(Detail(expression, 1));
+				case LanguageElementType.AwaitExpression: return "await " + Operand(Detail(expression, 0), 14);
 				case LanguageElementType.MethodArgument: return expression.Name + " " + Expr(Detail(expression, 0));
 				case LanguageElementType.ArrayInitializationListExpression: {
 					List<Expression> items = new List<Expression>();

@@ -1,0 +1,8 @@
+namespace DecompilerSample {
+	public class Labels {
+		public int Late(int total, string n) {
+			string label = "n" + n;
+			return total + label.Length;
+		}
+	}
+}
