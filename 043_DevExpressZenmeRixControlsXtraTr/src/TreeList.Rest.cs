@@ -333,10 +333,14 @@ namespace DevExpress.ZenmeRix.Controls.XtraTreeList {
 			ContainerHelper.DeactivateEditor(false);
 		}
 		public virtual void ShowEditor() {
+			Message key = lastKeyboardMessage;
+			lastKeyboardMessage = new Message();
 			if(!CanShowEditor) return;
 			if(!viewInfo.IsValid) viewInfo.Calc(ClientRectangle);
 			CellInfo cell = FocusedRow == null ? null : FocusedRow[FocusedColumn];
 			ContainerHelper.ActivateEditor(GetNodeCellRepositoryItem(FocusedColumn), cell == null ? Rectangle.Empty : cell.Bounds, focusedNode.GetValue(FocusedColumn));
+			// The character that called for the editor goes into it.
+			if(XtraEditors.Senders.BaseSender.RequireShowEditor(ref key)) ActiveEditor.SendKey(key);
 		}
 		internal void SetNodeValue(TreeListNode node, TreeListColumn column, object value) {
 			RaiseEvent(cellValueChanging, new CellValueChangedEventArgs(column, node, value));

@@ -176,7 +176,8 @@ namespace DevExpress.ZenmeRix.Controls.XtraEditors.Senders {
 		public static Message SaveMessage(ref Message m, Message lastMessage) {
 			return m.Msg == WM_KEYDOWN || m.Msg == WM_CHAR ? m : lastMessage;
 		}
-		public static bool RequireShowEditor(ref Message m) { return m.Msg == WM_IME_CHAR; }
+		// A typed character (not a control key) calls for the editor.
+		public static bool RequireShowEditor(ref Message m) { return m.Msg == WM_IME_CHAR || m.Msg == WM_CHAR && !char.IsControl((char)m.WParam.ToInt64()); }
 	}
 }
 namespace DevExpress.ZenmeRix.Controls.Utils.About {

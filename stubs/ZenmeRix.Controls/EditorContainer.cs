@@ -37,6 +37,7 @@ namespace DevExpress.ZenmeRix.Controls.XtraEditors.Container {
 			ActiveEditor.Bounds = bounds;
 			ActiveEditor.EditValue = value;
 			if(owner != null) owner.Controls.Add(ActiveEditor);
+			ActiveEditor.Focus();
 		}
 		public virtual void DeactivateEditor(bool canThrow) {
 			if(ActiveEditor == null) return;

@@ -159,15 +159,20 @@ namespace DevExpress.ZenmeRix.Controls.XtraEditors {
 				if(EditValueChanged != null) EditValueChanged(this, EventArgs.Empty);
 			}
 		}
+		// Takes a keyboard message its container got, as if it had been sent here.
+		public virtual void SendKey(Message m) { m.HWnd = Handle; WndProc(ref m); }
 	}
 	// A text box the user types into; the typed text becomes the edit value.
 	public class TextEdit : BaseEdit {
-		readonly TextBox box = new TextBox { Dock = DockStyle.Fill, BorderStyle = BorderStyle.None };
+		class Box : TextBox { public void SendKey(Message m) { m.HWnd = Handle; WndProc(ref m); } }
+		readonly Box box = new Box { Dock = DockStyle.Fill, BorderStyle = BorderStyle.None };
 		public TextEdit() {
 			Controls.Add(box);
 			box.TextChanged += (s, e) => { if(box.Text != Text) EditValue = box.Text; };
 		}
 		public override string EditorTypeName { get { return "TextEdit"; } }
+		public override void SendKey(Message m) { box.SendKey(m); }
+		protected override void OnGotFocus(EventArgs e) { base.OnGotFocus(e); box.Focus(); }
 		protected override void OnTextChanged(EventArgs e) {
 			box.Text = Text;
 			base.OnTextChanged(e);

@@ -43,4 +43,26 @@ public class InPlaceEditorTypingTests {
 		Assert.Null(tree.ActiveEditor);
 		Assert.Equal("srcx1", table.Rows[0]["Name"]);
 	}
+
+	[Fact]
+	public void ACharacterTypedOnAFocusedCellOpensItsEditorAndGoesIntoIt() {
+		DataTable table = new DataTable();
+		table.Columns.Add("ID", typeof(int));
+		table.Columns.Add("ParentID", typeof(int));
+		table.Columns.Add("Count", typeof(int));
+		table.Rows.Add(1, 0, 3);
+		table.Rows.Add(2, 0, 4);
+		Form form = new Form { StartPosition = FormStartPosition.Manual, Location = Point.Empty, ClientSize = new Size(300, 200) };
+		TreeList tree = new TreeList { Dock = DockStyle.Fill, DataSource = table };
+		form.Controls.Add(tree);
+		form.Show();
+		tree.ViewInfo.Calc(tree.ClientRectangle);
+		var cell = tree.ViewInfo.RowsInfo[tree.Nodes[0]][tree.Columns["Count"]];
+		Click(tree, new Point(cell.Bounds.X + 5, cell.Bounds.Y + 5));
+		Xdo("type 57");
+		var other = tree.ViewInfo.RowsInfo[tree.Nodes[1]][tree.Columns["Count"]];
+		Click(tree, new Point(other.Bounds.X + 5, other.Bounds.Y + 5));
+		form.Close();
+		Assert.Equal(57, table.Rows[0]["Count"]);
+	}
 }
