@@ -83,6 +83,20 @@ namespace DevExpress.ZenmeRix.Tests {
 		}
 
 		[Fact]
+		public void ReloadUnloadsTheAddInAndLoadsItAgainThroughTheHostsNamedLoadCommand() {
+			_Start.Start();
+			VisualStudio.Automation.HostCommandBar menuBar = _Start.Host.DTE.HostCommandBars.Find("MenuBar");
+
+			menuBar.FindControl("&Reload").Execute();
+			_Start.Host.UIThread.DoEvents();
+
+			Assert.True(Facade.IsLoaded);
+			Assert.Equal(new[] { 2, 1 }, new[] { CountingPlugIn.Initialized, CountingPlugIn.Finalized });
+			Assert.Single(ZenmeRixLoader.PlugIns);
+			Assert.True(menuBar.FindControl("&Unload").Visible);
+		}
+
+		[Fact]
 		public void SchemeCommandsListAndSwitchTheOptionSchemes() {
 			Directory.CreateDirectory(Path.Combine(_Start.Folder, "Settings", "Light"));
 			Directory.CreateDirectory(Path.Combine(_Start.Folder, "Settings", "Dark"));

@@ -1,5 +1,6 @@
 // Stand-in of the host's commands (EnvDTE.Commands, Command): the named commands add-ins add, each run through
-// its add-in (IDTCommandTarget: the host asks for its status, then has it execute), with its key bindings.
+// its add-in (IDTCommandTarget: the host asks for its status, then has it execute), with its key bindings, and
+// those of a package's command table, which the package runs.
 using System;
 using System.Collections;
 using System.Collections.Generic;
@@ -54,6 +55,12 @@ namespace VisualStudio.Automation {
 			_Commands.Add(command);
 			return command;
 		}
+		/// <summary>A command of a package's command table, under the name the host gives it; the package runs it.</summary>
+		public HostCommand AddPackageCommand(string name, Guid group, int id, Microsoft.VisualStudio.OLE.Interop.IOleCommandTarget package) {
+			HostCommand command = AddBuiltIn(name, id, delegate { package.Exec(ref group, (uint)id, 0, IntPtr.Zero, IntPtr.Zero); });
+			command.Group = group.ToString("B").ToUpperInvariant();
+			return command;
+		}
 		public DTE DTE { get { return _DTE; } }
 		public DTE Parent { get { return _DTE; } }
 		public int Count { get { return _Commands.Count; } }
@@ -102,6 +109,8 @@ namespace VisualStudio.Automation {
 		readonly int _ID;
 		object[] _Bindings = new object[0];
 		readonly System.Action _Run;
+		/// <summary>The command group of a package's command; else the shell's or the add-ins' group.</summary>
+		internal string Group;
 		/// <summary>The shell's standard command group, of its own commands.</summary>
 		const string StandardGroup = "{5EFC7975-14BC-11CF-9B2B-00AA00573819}";
 
@@ -123,7 +132,7 @@ namespace VisualStudio.Automation {
 		internal IDTCommandTarget Target { get { return _Target; } }
 		public string Name { get { return _Name; } }
 		public string LocalizedName { get { return _ButtonText; } }
-		public string Guid { get { return _Target == null ? StandardGroup : "{1E58696E-C90F-11D2-AAB2-00C04F688DDE}"; } }
+		public string Guid { get { return Group ?? (_Target == null ? StandardGroup : "{1E58696E-C90F-11D2-AAB2-00C04F688DDE}"); } }
 		public int ID { get { return _ID; } }
 		public DTE DTE { get { return _Commands.DTE; } }
 		public Commands Collection { get { return _Commands; } }
