@@ -23,5 +23,18 @@ namespace DevExpress.SolriNex.VSCore10.Tests {
 				Assert.Same(view, Facade.TextViews.CreateNewTextView(window.TextView));
 			}
 		}
+		[Fact]
+		public void TheEditorWindowTheHostActivatesGetsTheWpfEditorsView() {
+			using (AddIn addIn = new AddIn("A.cs", "class A { }\n", "B.cs", "class B { }\n")) {
+				EnvDTE.Document a = addIn.Open("A.cs");
+				addIn.Open("B.cs");
+				a.Activate();
+
+				// the host's window events made the add-in's view of the window brought to the front
+				WpfTextView view = Assert.IsType<WpfTextView>(Facade.Documents.ActiveTextView);
+				Assert.Same(((DocumentWindow)a.ActiveWindow).TextView, view.VsTextView);
+				Assert.Equal(addIn.PathOf("A.cs"), view.TextDocument.FullName);
+			}
+		}
 	}
 }

@@ -603,15 +603,31 @@ namespace DevExpress.SolriNex.Core {
 		}
 		/// <summary>Called as the core starts: the host version's editor starts making views (its window hooks).</summary>
 		internal void Start() {
-			if (Manager != null)
-				Manager.Start();
+			if (Manager == null)
+				return;
+			Manager.Start();
+			EventNexus.WindowActivated += ehWindowActivated;
 		}
 		internal void Stop() {
+			EventNexus.WindowActivated -= ehWindowActivated;
 			foreach (TextView view in _Views.ToArray())
 				Remove(view);
 			if (_Manager != null)
 				_Manager.Stop();
 			_Manager = null;
+		}
+		/// <summary>
+		/// A document's editor window the host brings to the front (also as it opens it) gets its view, made once,
+		/// from the host's active view, under each host version: no hook sees its panes made here.
+		/// </summary>
+		void ehWindowActivated(EnvDTE.Window gotFocus, EnvDTE.Window lostFocus) {
+			IVsTextManager textManager = DevExpress.ZenmeRix.Interop.VisualStudioServices.Query<SVsTextManager, IVsTextManager>();
+			IVsTextView vsTextView;
+			if (gotFocus == null || gotFocus.Document == null || textManager == null || textManager.GetActiveView(0, null, out vsTextView) != 0)
+				return;
+			TextView view = CreateNewTextView(vsTextView);
+			if (view != null)
+				view.Activate();
 		}
 		/// <summary>The active document's active view.</summary>
 		public TextView Active { get { return SolriNex.Documents.ActiveTextView; } }

@@ -4,8 +4,6 @@ using DevExpress.SolriNex.Core;
 using DevExpress.SolriNex.Win32;
 using DevExpress.ZenmeRix.Adornments;
 using DevExpress.ZenmeRix.Gdi.Adornments;
-using DevExpress.ZenmeRix.Interop;
-using Microsoft.VisualStudio.TextManager.Interop;
 
 namespace DevExpress.ZenmeRix.Gdi.TextViews {
 	using SolriNex = DevExpress.SolriNex.Core.SolriNex;
@@ -28,7 +26,6 @@ namespace DevExpress.ZenmeRix.Gdi.TextViews {
 			SolriNex.Adornments.Engine = _Engine;
 			SolriNex.Documents.CollapsibleRegionsProvider = new VSIPCollapsibleRegionsProvider();
 			EventNexus.HookWindowCreate += new HookWindowEventHandler(ehHookWindowCreate);
-			EventNexus.WindowActivated += new WindowActivatedHandler(ehWindowActivated);
 			_IsStarted = true;
 		}
 		public static void Stop() {
@@ -41,7 +38,6 @@ namespace DevExpress.ZenmeRix.Gdi.TextViews {
 			// Removing a new delegate instance works because delegate equality compares target and
 			// method.
 			EventNexus.HookWindowCreate -= new HookWindowEventHandler(ehHookWindowCreate);
-			EventNexus.WindowActivated -= new WindowActivatedHandler(ehWindowActivated);
 			_IsStarted = false;
 		}
 		/// <summary>
@@ -78,19 +74,6 @@ namespace DevExpress.ZenmeRix.Gdi.TextViews {
 		private static void ehHookWindowCreate(HookWindowEventArgs ea) {
 			if (ea.ClassName == CLS_VsTextEditPane || ea.ClassName == CLS_VsEditPane)
 				GetSubClass((IntPtr)ea.Handle);
-		}
-		/// <summary>
-		/// A document's editor window the host brings to the front (also as it opens it) gets its view, made once,
-		/// from the host's active view: no hook sees its panes made where subclassing (user32) is not to be had.
-		/// </summary>
-		private static void ehWindowActivated(EnvDTE.Window gotFocus, EnvDTE.Window lostFocus) {
-			IVsTextManager textManager = VisualStudioServices.Query<SVsTextManager, IVsTextManager>();
-			IVsTextView vsTextView;
-			if (gotFocus == null || gotFocus.Document == null || textManager == null || textManager.GetActiveView(0, null, out vsTextView) != 0)
-				return;
-			TextView view = SolriNex.TextViews.CreateNewTextView(vsTextView);
-			if (view != null)
-				view.Activate();
 		}
 
 		private static object g_Lock = new object();
