@@ -38,6 +38,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 						type is InterfaceBlockSyntax ? new Interface(type.BlockStatement.Identifier.Text) : (TypeDeclaration)new Class(type.BlockStatement.Identifier.Text);
 					if (type is ModuleBlockSyntax)
 						result.SetElementType(LanguageElementType.Module);
+					result.Visibility = VisibilityOf(type.BlockStatement.Modifiers, parent is TypeDeclaration ? MemberVisibility.Public : MemberVisibility.Internal);
 					foreach (InheritsStatementSyntax inherits in type.Inherits)
 						foreach (TypeSyntax baseType in inherits.Types)
 							result.SetPrimaryAncestor(new TypeReferenceExpression(baseType.ToString()));
@@ -51,10 +52,11 @@ namespace DevExpress.SolriNex.StructuralParser {
 				}
 				case EnumBlockSyntax enumBlock: {
 					Enumeration result = new Enumeration(enumBlock.EnumStatement.Identifier.Text);
+					result.Visibility = VisibilityOf(enumBlock.EnumStatement.Modifiers, parent is TypeDeclaration ? MemberVisibility.Public : MemberVisibility.Internal);
 					foreach (StatementSyntax child in enumBlock.Members) {
 						EnumMemberDeclarationSyntax enumMember = child as EnumMemberDeclarationSyntax;
 						if (enumMember != null) {
-							Field field = new Field(enumMember.Identifier.Text);
+							Field field = new Field(enumMember.Identifier.Text) { Visibility = MemberVisibility.Public };
 							field.SetRange(RangeOf(enumMember));
 							result.AddNode(field);
 						}
@@ -66,7 +68,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 					MethodBaseSyntax statement = method.BlockStatement;
 					string name = statement is MethodStatementSyntax ? ((MethodStatementSyntax)statement).Identifier.Text :
 						statement is SubNewStatementSyntax ? "New" : statement.ToString();
-					Method result = new Method(name);
+					Method result = new Method(name) { Visibility = VisibilityOf(statement.Modifiers, MemberVisibility.Public) };
 					if (statement is SubNewStatementSyntax)
 						result.MethodType = MethodTypeEnum.Constructor;
 					else if (statement.IsKind(SyntaxKind.FunctionStatement))
@@ -77,16 +79,30 @@ namespace DevExpress.SolriNex.StructuralParser {
 					element = AddStatements(result, method.Statements);
 					break;
 				}
-				case PropertyBlockSyntax property:
-					element = new Property(property.PropertyStatement.Identifier.Text);
+				case PropertyBlockSyntax property: {
+					// Get and Set as the C# builder makes get and set: their own visibility or the property's, their parameters and statements
+					Property result = new Property(property.PropertyStatement.Identifier.Text) { Visibility = VisibilityOf(property.PropertyStatement.Modifiers, MemberVisibility.Public) };
+					foreach (AccessorBlockSyntax accessor in property.Accessors) {
+						Method method = Place(accessor.IsKind(SyntaxKind.GetAccessorBlock) ? (Method)new Get() : new Set(), accessor);
+						method.Visibility = VisibilityOf(accessor.AccessorStatement.Modifiers, result.Visibility);
+						if (accessor.AccessorStatement.ParameterList != null)
+							foreach (ParameterSyntax parameter in accessor.AccessorStatement.ParameterList.Parameters)
+								method.AddParameter(BuildParameter(parameter));
+						result.AddNode(AddStatements(method, accessor.Statements));
+						if (method is Get) result.Getter = (Get)method;
+						else result.Setter = (Set)method;
+					}
+					element = result;
 					break;
+				}
 				case PropertyStatementSyntax property:
-					element = new Property(property.Identifier.Text);
+					element = new Property(property.Identifier.Text) { Visibility = VisibilityOf(property.Modifiers, MemberVisibility.Public) };
 					break;
 				case FieldDeclarationSyntax field:
 					foreach (VariableDeclaratorSyntax declarator in field.Declarators)
 						foreach (ModifiedIdentifierSyntax name in declarator.Names) {
-							Field result = new Field(name.Identifier.Text);
+							// a Dim field is private, but public in a structure
+							Field result = new Field(name.Identifier.Text) { Visibility = VisibilityOf(field.Modifiers, parent is Struct ? MemberVisibility.Public : MemberVisibility.Private) };
 							result.SetRange(RangeOf(name));
 							if (declarator.AsClause != null)
 								result.MemberType = declarator.AsClause.Type().ToString();
@@ -98,6 +114,12 @@ namespace DevExpress.SolriNex.StructuralParser {
 				return;
 			element.SetRange(RangeOf(member));
 			parent.AddNode(element);
+		}
+		/// <summary>The visibility the modifiers name, else the default given.</summary>
+		static MemberVisibility VisibilityOf(SyntaxTokenList modifiers, MemberVisibility byDefault) {
+			bool isProtected = modifiers.Any(SyntaxKind.ProtectedKeyword), isFriend = modifiers.Any(SyntaxKind.FriendKeyword);
+			return modifiers.Any(SyntaxKind.PublicKeyword) ? MemberVisibility.Public : isProtected && isFriend ? MemberVisibility.ProtectedInternal : isProtected ? MemberVisibility.Protected :
+				isFriend ? MemberVisibility.Internal : modifiers.Any(SyntaxKind.PrivateKeyword) ? MemberVisibility.Private : byDefault;
 		}
 		static Param BuildParameter(ParameterSyntax parameter) {
 			Param param = Place(new Param(parameter.Identifier.Identifier.Text), parameter);

@@ -21,5 +21,22 @@ namespace DevExpress.SolriNex.Core.Tests {
 				Assert.Equal(new[] { "Unused declaration: temp", "Unused parameter: y" }, found.ToArray());
 			}
 		}
+
+		[Fact]
+		public void BasicAccessorsUseTheirFieldAndFunctionAndPrivatesAreFound() {
+			const string Store = "Namespace Demo\n\tClass Store\n\t\tDim count As Integer\n\t\tPrivate spare As Integer\n\t\tProperty Total As Integer\n\t\t\tGet\n\t\t\t\tDim temp As Integer = 0\n\t\t\t\tReturn count\n\t\t\tEnd Get\n\t\t\tSet(value As Integer)\n\t\t\t\tSave(value)\n\t\t\tEnd Set\n\t\tEnd Property\n\t\tPrivate Function Save(amount As Integer) As Integer\n\t\t\tReturn amount\n\t\tEnd Function\n\t\tPrivate Sub Unused()\n\t\tEnd Sub\n\tEnd Class\nEnd Namespace\n";
+			using (AddIn addIn = new AddIn("Demo.vbproj", "<Project Sdk=\"Microsoft.NET.Sdk\" />\n", "Store.vb", Store)) {
+				CodeIssueProvider provider = (CodeIssueProvider)Assert.Single(Facade.PlugInExtensions.Find("CodeIssue", "Dead Code"));
+				SourceFile file = Facade.Source.ActiveSolution.FindSourceFile(addIn.PathOf("Store.vb"));
+				Facade.Source.ActiveSolution.CompleteElementIfNeeded(file);
+				CheckCodeIssuesEventArgs ea = new CheckCodeIssuesEventArgs(provider, file);
+
+				provider.RaiseCheckCodeIssues(ea);
+
+				string[] lines = Store.Split('\n');
+				List<string> found = ea.Issues.ConvertAll(issue => issue.Message + ": " + lines[issue.Range.Start.Line - 1].Trim());
+				Assert.Equal(new[] { "Unused declaration: Private spare As Integer", "Unused declaration: Dim temp As Integer = 0", "Unused member: Private Sub Unused()" }, found.ToArray());
+			}
+		}
 	}
 }
