@@ -9,10 +9,10 @@ using Microsoft.VisualStudio.Shell.Interop;
 namespace VisualStudio {
 	static class Program {
 		// What the package's registration and command table tell the shell.
-		static readonly Guid PackageGuid = new Guid("BD359A86-BF88-4c4e-A7D2-6CDDA36C3B79");
+		internal static readonly Guid PackageGuid = new Guid("BD359A86-BF88-4c4e-A7D2-6CDDA36C3B79");
 		const string PackageAssembly = "DevExpress.ZenmeRix.dll";
-		static readonly Guid CommandGroup = new Guid("8A876EF1-D6CA-45f1-9F2A-8E26153BDB37");
-		const uint cmdidLoad = 0x105, cmdidSchemesComboBox = 0x107, cmdidSchemesComboBoxGetItems = 0x108;
+		internal static readonly Guid CommandGroup = new Guid("8A876EF1-D6CA-45f1-9F2A-8E26153BDB37");
+		internal const uint cmdidLoad = 0x105, cmdidSchemesComboBox = 0x107, cmdidSchemesComboBoxGetItems = 0x108;
 
 		static int Main(string[] args) {
 			if (args.Length == 0) {

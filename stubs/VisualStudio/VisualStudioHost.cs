@@ -118,8 +118,8 @@ namespace VisualStudio {
 				IVsPackage package = (IVsPackage)Activator.CreateInstance(type);
 				_Packages.Add(package);
 				// The add-in's command table names its Load command (0x105 of its group) Tools.LoadZenmeRix.
-				if (packageGuid == new Guid("BD359A86-BF88-4c4e-A7D2-6CDDA36C3B79"))
-					((Automation.HostCommands)_DTE.Commands).AddPackageCommand("Tools.LoadZenmeRix", new Guid("8A876EF1-D6CA-45f1-9F2A-8E26153BDB37"), 0x105, (IOleCommandTarget)package);
+				if (packageGuid == Program.PackageGuid)
+					((Automation.HostCommands)_DTE.Commands).AddPackageCommand("Tools.LoadZenmeRix", Program.CommandGroup, (int)Program.cmdidLoad, (IOleCommandTarget)package);
 				return package.SetSite(_Services);
 			}
 			throw new TypeLoadException(string.Format("No package {0:B} in {1}", packageGuid, assemblyPath));
