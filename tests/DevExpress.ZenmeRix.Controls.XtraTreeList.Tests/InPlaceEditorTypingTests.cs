@@ -17,6 +17,19 @@ public class InPlaceEditorTypingTests {
 		Point at = control.PointToScreen(point);
 		Xdo("mousemove " + at.X + " " + at.Y + " click 1");
 	}
+	// A tree over the table on a form of its own, shown and laid out.
+	static TreeList ShowTree(DataTable table) {
+		Form form = new Form { StartPosition = FormStartPosition.Manual, Location = Point.Empty, ClientSize = new Size(300, 200) };
+		TreeList tree = new TreeList { Dock = DockStyle.Fill, DataSource = table };
+		form.Controls.Add(tree);
+		form.Show();
+		tree.ViewInfo.Calc(tree.ClientRectangle);
+		return tree;
+	}
+	static void ClickCell(TreeList tree, int node, string column) {
+		var cell = tree.ViewInfo.RowsInfo[tree.Nodes[node]][tree.Columns[column]];
+		Click(tree, new Point(cell.Bounds.X + 5, cell.Bounds.Y + 5));
+	}
 
 	[Fact]
 	public void TextTypedIntoACellsEditorBecomesTheNodesValue() {
@@ -26,20 +39,14 @@ public class InPlaceEditorTypingTests {
 		table.Columns.Add("Name", typeof(string));
 		table.Rows.Add(1, 0, "src");
 		table.Rows.Add(2, 0, "docs");
-		Form form = new Form { StartPosition = FormStartPosition.Manual, Location = Point.Empty, ClientSize = new Size(300, 200) };
-		TreeList tree = new TreeList { Dock = DockStyle.Fill, DataSource = table };
-		form.Controls.Add(tree);
-		form.Show();
-		tree.ViewInfo.Calc(tree.ClientRectangle);
-		var cell = tree.ViewInfo.RowsInfo[tree.Nodes[0]][tree.Columns["Name"]];
-		Click(tree, new Point(cell.Bounds.X + 5, cell.Bounds.Y + 5));
+		TreeList tree = ShowTree(table);
+		ClickCell(tree, 0, "Name");
 		tree.ShowEditor();
 		Control editor = (Control)tree.ActiveEditor;
 		Click(editor, new Point(editor.Width - 3, editor.Height / 2));
 		Xdo("type x1");
-		var other = tree.ViewInfo.RowsInfo[tree.Nodes[1]][tree.Columns["Name"]];
-		Click(tree, new Point(other.Bounds.X + 5, other.Bounds.Y + 5));
-		form.Close();
+		ClickCell(tree, 1, "Name");
+		tree.FindForm().Close();
 		Assert.Null(tree.ActiveEditor);
 		Assert.Equal("srcx1", table.Rows[0]["Name"]);
 	}
@@ -52,17 +59,11 @@ public class InPlaceEditorTypingTests {
 		table.Columns.Add("Count", typeof(int));
 		table.Rows.Add(1, 0, 3);
 		table.Rows.Add(2, 0, 4);
-		Form form = new Form { StartPosition = FormStartPosition.Manual, Location = Point.Empty, ClientSize = new Size(300, 200) };
-		TreeList tree = new TreeList { Dock = DockStyle.Fill, DataSource = table };
-		form.Controls.Add(tree);
-		form.Show();
-		tree.ViewInfo.Calc(tree.ClientRectangle);
-		var cell = tree.ViewInfo.RowsInfo[tree.Nodes[0]][tree.Columns["Count"]];
-		Click(tree, new Point(cell.Bounds.X + 5, cell.Bounds.Y + 5));
+		TreeList tree = ShowTree(table);
+		ClickCell(tree, 0, "Count");
 		Xdo("type 57");
-		var other = tree.ViewInfo.RowsInfo[tree.Nodes[1]][tree.Columns["Count"]];
-		Click(tree, new Point(other.Bounds.X + 5, other.Bounds.Y + 5));
-		form.Close();
+		ClickCell(tree, 1, "Count");
+		tree.FindForm().Close();
 		Assert.Equal(57, table.Rows[0]["Count"]);
 	}
 }
