@@ -73,6 +73,8 @@ namespace GsisStandIn
 						new XElement(Env + "Reason", new XElement(Env + "Text", ex.Message))))));
 			}
 			byte[] bytes = Encoding.UTF8.GetBytes(answer.Declaration + answer.ToString(SaveOptions.DisableFormatting));
+			// Each answer closes its connection: a client's idle kept-alive connection would meet the listener's idle timeout.
+			context.Response.KeepAlive = false;
 			context.Response.StatusCode = status;
 			context.Response.ContentType = "application/soap+xml; charset=utf-8";
 			context.Response.ContentLength64 = bytes.Length;

@@ -103,6 +103,8 @@ namespace MyDataStandIn
 				text = ex.Message;
 			}
 			byte[] bytes = Encoding.UTF8.GetBytes(text);
+			// Each answer closes its connection: a client's idle kept-alive connection would meet the listener's idle timeout.
+			context.Response.KeepAlive = false;
 			context.Response.StatusCode = status;
 			context.Response.ContentType = status == 200 ? "application/xml; charset=utf-8" : "text/plain; charset=utf-8";
 			context.Response.ContentLength64 = bytes.Length;
