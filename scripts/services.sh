@@ -1,6 +1,9 @@
 # Sourced by scripts/test.sh and scripts/start.sh: starts, on 127.0.0.1, the servers the programs and
 # tests need, each once. Every block below belongs to one stand-in (README, "Stand-ins").
 export MONO_IOMAP=all
+# Mono compiles an XmlSerializer in the background once a type has been used often; that build can stall a thread
+# that deserializes meanwhile (001's received-documents fetch hung so): the serializers stay the interpreted ones.
+export MONO_XMLSERIALIZER_THS=no
 
 # --- SQL Server stand-in (stubs/SqlServer): TDS on 127.0.0.1:1433 over the local PostgreSQL; database evteno2
 # with the schema 001_zenmetor/src/evteno2.sql, loaded through the stand-in when the database is empty.
