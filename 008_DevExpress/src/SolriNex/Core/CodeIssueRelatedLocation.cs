@@ -12,7 +12,7 @@ namespace DevExpress.SolriNex.Core
     /// A file location tied to a code issue: the project, the file path and the source range.
     /// </summary>
     [Serializable()]
-  public class CodeIssueRelatedLocation {
+  public class CodeIssueRelatedLocation : ISerializable {
     string _ProjectFullName;
     string _FilePath;
     SourceRange _Range;
