@@ -34,7 +34,8 @@ namespace DevExpress.SolriNex.Core {
             {
                 if (fileNode.HasData(STR_CodeIssues))
                 {
-                    return fileNode.GetData<List<CodeIssue>>(STR_CodeIssues);
+                    List<CodeIssue> cached = fileNode.GetData<List<CodeIssue>>(STR_CodeIssues);
+                    return cached == null ? null : new List<CodeIssue>(cached);
                 }
             }
 
