@@ -163,6 +163,27 @@ namespace DevExpress.SolriNex.Core.Tests {
 		}
 
 		[Fact]
+		public void CachedIssuesOfTheFilesAfterAChangedOneAreStillReadBack() {
+			using (AddIn addIn = new AddIn("A.cs", "class A { } // TODO\n", "B.cs", "class B { } // TODO\n")) {
+				CodeIssueProvider provider = CodeIssueProviderList.Providers[0];
+				Dictionary<string, List<CodeIssue>> found = new Dictionary<string, List<CodeIssue>>();
+				foreach (string file in new string[] { "A.cs", "B.cs" }) {
+					CheckCodeIssuesEventArgs ea = new CheckCodeIssuesEventArgs(provider, new SourceFile(addIn.PathOf(file)));
+					provider.RaiseCheckCodeIssues(ea);
+					found[addIn.PathOf(file)] = ea.Issues;
+				}
+				CodeIssuesCacheManager manager = new CodeIssuesCacheManager();
+				manager.SerializeCache(found, addIn.Folder, addIn.PathOf("Cache"));
+				File.AppendAllText(addIn.PathOf("A.cs"), "// changed\n");
+
+				Dictionary<string, List<CodeIssue>> read = manager.DeserializeCache(addIn.Folder, addIn.PathOf("Cache"));
+
+				Assert.False(read.ContainsKey(addIn.PathOf("A.cs")));
+				Assert.Equal(found[addIn.PathOf("B.cs")][0].Range, read[addIn.PathOf("B.cs")][0].Range);
+			}
+		}
+
+		[Fact]
 		public void EveryAssemblyResolverAddsItsFolderToTheSharedSearch() {
 			string first = Path.Combine(Path.GetTempPath(), "resolver-" + Guid.NewGuid().ToString("N"));
 			string second = Path.Combine(Path.GetTempPath(), "resolver-" + Guid.NewGuid().ToString("N"));

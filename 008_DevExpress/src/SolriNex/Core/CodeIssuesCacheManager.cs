@@ -63,7 +63,7 @@ namespace DevExpress.SolriNex.Core {
       FileSignature storedFileSignature = FileSignature.Read(reader);
       FileSignature currentFileSignature = new FileSignature(fullFileName);
       if (!currentFileSignature.Match(storedFileSignature))
-        return new CodeIssueFileSignature(fullFileName, 0) { IsValid = false };
+        return new CodeIssueFileSignature(fullFileName, issueCount) { IsValid = false };
       return new CodeIssueFileSignature(fullFileName, issueCount);
     }
 
@@ -71,8 +71,11 @@ namespace DevExpress.SolriNex.Core {
       CodeIssueFileSignature codeIssueFileSignature = ReadCodeIssueFileSignature(solutionRoot, issuesStream, formatter);
       fileName = codeIssueFileSignature.FileName;
       issues = new List<CodeIssue>();
-      if (!codeIssueFileSignature.IsValid)
+      if (!codeIssueFileSignature.IsValid) {
+        for (int item = 0; item < codeIssueFileSignature.IssueCount; item++)
+          formatter.Deserialize(issuesStream);
         return false;
+      }
       for (int item = 0; item < codeIssueFileSignature.IssueCount; item++) {
         CodeIssue issue = formatter.Deserialize(issuesStream) as CodeIssue;
         issues.Add(issue);
