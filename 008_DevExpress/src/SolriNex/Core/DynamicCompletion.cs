@@ -486,9 +486,9 @@ namespace DevExpress.SolriNex.Core
                     LogBase<DevExpress.SolriNex.Diagnostics.General.Log>.Send("Duplicate dynamic list");
                     continue;
                 }
-                // Removed lists are skipped whatever loadRemovedLists says, though they still
+                // Removed lists are skipped unless loadRemovedLists is set, though they still
                 // count for the duplicate check only once added.
-                if (!dynamicList.IsRemoved)
+                if (loadRemovedLists || !dynamicList.IsRemoved)
                     Add(dynamicList);
             }
 
