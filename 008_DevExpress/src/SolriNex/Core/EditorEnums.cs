@@ -136,10 +136,9 @@ namespace DevExpress.SolriNex.Core
     Loading = 1,
     Loaded = 2,
     /// <summary>
-    /// Unloading shares the value 1 with Loading, so the two compare equal and a switch cannot tell
-    /// them apart.
+    /// Unloading has its own value, so it is distinct from Loading.
     /// </summary>
-    Unloading = 1
+    Unloading = 3
   }
 	public enum AliasReplaceOption
 	{
