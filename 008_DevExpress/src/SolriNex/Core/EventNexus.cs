@@ -660,8 +660,10 @@ namespace DevExpress.SolriNex.Core
 
                 private void ehQueryCloseSolution(ref bool cancel)
                 {
-                    // cancel is passed to the handlers as a plain value.
-                    FireHandler(EventKey.SolutionQueryClose, cancel);
+                    // cancel is passed to the handlers in an argument array and read back afterwards.
+                    object[] args = new object[] { cancel };
+                    FireHandler(EventKey.SolutionQueryClose, args);
+                    cancel = (bool)args[0];
                 }
 
                 private void ehRenamed(string OldName)
