@@ -170,7 +170,11 @@ namespace DevExpress.SolriNex.Core
     {
       PlugInExtension extension = FindFirst(value.Name);
       if (extension != null)
+      {
         List.Remove(extension);
+        if (this.extensionCache != null && extension._Name != null)
+          this.extensionCache.Remove(extension._Name);
+      }
     }
     public PlugInExtension[] ToArray()
     {
@@ -238,13 +242,12 @@ namespace DevExpress.SolriNex.Core
           {
             bool removeOnFail;
             PlugInExtension realExtension = ext.GetRealExtension(out removeOnFail);
-            if (realExtension == null && removeOnFail)
+            if (realExtension == null)
             {
-              RemoveAt(index);
+              if (removeOnFail)
+                RemoveAt(index);
               continue;
             }
-            // If the real extension is null and removeOnFail is false, this stores null, which
-            // OnValidate rejects with an exception.
             List[index] = realExtension;
           }
           result.AddInternal(this[index]);
@@ -270,7 +273,7 @@ namespace DevExpress.SolriNex.Core
             PlugInExtension realExtension = ext.GetRealExtension(out removeOnFail);
             if (realExtension == null && removeOnFail)
               RemoveAt(index);
-            else
+            else if (realExtension != null)
               List[index] = realExtension;
             return realExtension;
           }
