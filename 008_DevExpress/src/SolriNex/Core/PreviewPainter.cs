@@ -79,6 +79,8 @@ namespace DevExpress.SolriNex.Core {
 			SourceRange range;
 			Rectangle rectangle;
 			foreach (PreviewItem item in _PreviewItems) {
+				if (item == null)
+					continue;
 				range = item.Range;
 				rectangle = gdiView.GetRectangleFromRange(range);
 				rectangle.Inflate(borderWidth, borderHeight);
@@ -105,6 +107,8 @@ namespace DevExpress.SolriNex.Core {
 			if (_PreviewItems == null || _PreviewItems.Count == 0)
 				return;
 			foreach (PreviewItem item in _PreviewItems) {
+				if (item == null)
+					continue;
 				ITextViewAdornment adornment = item.CreatePreviewAdornment();
 				if (adornment != null)
 					AddPreviewAdornment(adornment);
@@ -340,6 +344,8 @@ namespace DevExpress.SolriNex.Core {
 				// painter in that case.
 				IGdiTextView gdiView = ea.TextView as IGdiTextView;
 
+				if (item == null)
+					continue;
 				GdiPathPainter painter = item.CreateGdiPainter(ea.TextView) as GdiPathPainter;
 				if (painter != null && gdiView != null) {
 					painter.Paint(gdiView.Graphics);
