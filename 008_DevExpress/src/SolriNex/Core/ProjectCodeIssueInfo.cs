@@ -30,7 +30,10 @@ namespace DevExpress.SolriNex.Core
 			// Read the name before ReadStartElement, which moves the reader past this element's
 			// attributes.
 			Name = reader.GetAttribute(STR_Name);
+			bool isEmpty = reader.IsEmptyElement;
 			reader.ReadStartElement(STR_Project);
+			if (isEmpty)
+				return;
 			// Each SourceFileCodeIssueInfo.ReadFromXml call must consume its own element, or this
 			// loop never ends.
 			while (reader.IsStartElement(STR_SourceFile))
