@@ -145,7 +145,7 @@ namespace DevExpress.SolriNex.Core.Replacement
 
 		private void FormatCode(SourceRange range)
 		{
-			if (range == SourceRange.Empty)
+			if ((range == SourceRange.Empty) || (_Document == null))
 				return;
 
 			_Document.Format(range);
