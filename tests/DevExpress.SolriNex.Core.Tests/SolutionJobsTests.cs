@@ -70,6 +70,17 @@ namespace DevExpress.SolriNex.Core.Tests {
 		}
 	
 		[Fact]
+		public void UndoingTheRemovalOfAFolderOfTheProjectPutsItBack() {
+			using (AddIn addIn = TwoProjects()) {
+				Directory.CreateDirectory(addIn.PathOf("Demo/Sub"));
+
+				new RemovedProjectDirUndoUnit("Demo", addIn.PathOf("Demo/Sub")).Do();
+
+				Assert.True(Facade.Solution.ProjectDirectoryIsExist("Demo", addIn.PathOf("Demo/Sub")));
+			}
+		}
+
+		[Fact]
 		public void AnAddItemWizardRunsWithTheItemsContextAndTheParametersAddedToACopyOfItsFile() {
 			using (AddIn addIn = TwoProjects()) {
 				string vsz = addIn.PathOf("ClassItem.vsz");

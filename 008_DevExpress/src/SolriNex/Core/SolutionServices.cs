@@ -248,10 +248,15 @@ namespace DevExpress.SolriNex.Core
 			ProjectItem projectItem = SolriNex.Solution.FindProjectItemByPath(project, directoryName.AddDirSeparatorIfNeed());
 			if(projectItem == null)
 			{
-				// Assumes the parent folder is already in the project; parentItem is dereferenced
-				// without a null check.
+				// When the parent folder is not found as a project item (the project root or a
+				// folder not yet in the project), the whole path goes through AddFromDirectory.
 				string parentPath = Path.GetDirectoryName(directoryName).AddDirSeparatorIfNeed();
 				ProjectItem parentItem = SolriNex.Solution.FindProjectItemByPath(project, parentPath);
+				if(parentItem == null)
+				{
+					AddItemToProject(projectName, directoryName, AddItemType.Directory);
+					return;
+				}
 				parentItem.ProjectItems.AddFolder(desirableFolderName, EnvDTE.Constants.vsProjectItemKindPhysicalFolder);
 			}
 		}
