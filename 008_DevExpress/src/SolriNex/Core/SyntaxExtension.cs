@@ -33,8 +33,10 @@ namespace DevExpress.SolriNex.Core {
             if(fileName == null)
                 throw new ArgumentNullException("fileName");
             _FileName = fileName;
-            FileIOPermission ioPermission = new FileIOPermission(FileIOPermissionAccess.Read, _FileName);
-            ioPermission.Demand();
+            if (_FileName.Length != 0) {
+                FileIOPermission ioPermission = new FileIOPermission(FileIOPermissionAccess.Read, _FileName);
+                ioPermission.Demand();
+            }
             // A file that does not exist is not an error; the extension just stays inactive.
             if (File.Exists(_FileName)) {
                 SyntaxLoader loader = new SyntaxLoader();
