@@ -465,10 +465,14 @@ namespace DevExpress.SolriNex.Core
 			// Non-Multi-File templates come before Multi-File templates
 			if (!_IsMultiFile && other._IsMultiFile)
 				return -1;
+			else if (_IsMultiFile && !other._IsMultiFile)
+				return 1;
 
 			// Non-Suppress Formatting templates come before Suppress Formatting templates
 			if (!_SuppressFormatting && other._SuppressFormatting)
 				return -1;
+			else if (_SuppressFormatting && !other._SuppressFormatting)
+				return 1;
 
 			// Sort by name
 			if (string.Compare(_Name, other._Name, true) == 0)
