@@ -24,7 +24,7 @@ namespace DevExpress.SolriNex.Core.Testing {
 			_SolutionData = solutionData;
 			_AssemblyLocation = AssemblySearcher.FindByProjectName(projectName);
 			string xapName = GetXapFileName(projectName);
-			if(!string.IsNullOrEmpty(xapName)) {
+			if(!string.IsNullOrEmpty(xapName) && !string.IsNullOrEmpty(_AssemblyLocation)) {
 				_XapFileName = Path.Combine(Path.GetDirectoryName(_AssemblyLocation), xapName);
 			}
 			SetFramework(projectName);
