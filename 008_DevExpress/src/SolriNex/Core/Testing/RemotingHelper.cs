@@ -2,6 +2,7 @@ using System;
 using System.Collections;
 using System.Runtime.Remoting.Channels;
 using System.Runtime.Remoting;
+using System.Security.Principal;
 
 namespace DevExpress.SolriNex.Core.Testing {
 	public class RemotingHelper {
@@ -15,6 +16,7 @@ namespace DevExpress.SolriNex.Core.Testing {
 				properties.Add("name", name);
 				properties.Add("portName", name);
 				properties.Add("typeFilterLevel", "Full");
+				properties.Add("authorizedGroup", WindowsIdentity.GetCurrent().Name);
 				channel = new System.Runtime.Remoting.Channels.Ipc.IpcChannel(properties, 
 					new System.Runtime.Remoting.Channels.BinaryClientFormatterSinkProvider(properties, null),
 					new System.Runtime.Remoting.Channels.BinaryServerFormatterSinkProvider(properties, null));
