@@ -324,11 +324,13 @@ namespace DevExpress.SolriNex.Core {
 
                     UpdateVisibility(_Visible);
                 } else {
-                    // Hides the bar before deleting it. Bar still refers to the deleted object
-                    // afterwards, so a later re-enable does not re-create it.
+                    // Hides the bar before deleting it. The reference is dropped afterwards, so a
+                    // later re-enable re-creates it.
                     UpdateVisibility(false);
-                    if (Bar != null)
+                    if (Bar != null) {
                         Bar.Delete();
+                        _Bar = null;
+                    }
                 }
             }
         }
