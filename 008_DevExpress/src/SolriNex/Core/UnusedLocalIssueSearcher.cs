@@ -130,11 +130,11 @@ namespace DevExpress.SolriNex.Core
             if (member is IEventElement)
                 return false;
 
-            // Parameters of abstract or extern members, or of members nested under a namespace,
+            // Parameters of abstract or extern members, or of members declared in an interface,
             // are not checked.
             if (withParameters != null && member != null)
             {
-                if(member.IsAbstract || member.IsExtern || member.GetParent(LanguageElementType.Namespace) != null)
+                if(member.IsAbstract || member.IsExtern || member.GetParent(LanguageElementType.Interface) != null)
                     return false;
             }
 
