@@ -164,11 +164,14 @@ namespace DevExpress.SolriNex.Core
         }
 
         /// <summary>
-        /// Array.Copy downcasts each element, and throws if one is not a T. A null array throws
-        /// here, because GetElementsEligibleForChange returns null when nothing is eligible.
+        /// Array.Copy downcasts each element, and throws if one is not a T. A null array gives
+        /// null, because GetElementsEligibleForChange returns null when nothing is eligible.
         /// </summary>
         private T[] Cast<T>(DelimiterCapableBlock[] elements)
         {
+            if (elements == null)
+                return null;
+
             T[] result = new T[elements.Length];
             Array.Copy(elements, result, elements.Length);
             return result;
