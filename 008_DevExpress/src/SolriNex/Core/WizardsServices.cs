@@ -297,10 +297,9 @@ namespace DevExpress.SolriNex.Core
 			if(vszFileName == null) throw new ArgumentNullException("vszFileName");
 			if(!File.Exists(vszFileName)) throw new FileNotFoundException("File not found", vszFileName);
 			
-			// This overload passes the add-item GUID used by LaunchAddItemWizard, not the
-			// new-project GUID used in the overload above.
+			// This overload passes the same new-project GUID as the overload above.
 			object[] arrayOfParams = new object[7]{
-													   "{0F90E1D1-4999-11D1-B6D1-00A0C90F2744}",
+													   "{0F90E1D0-4999-11D1-B6D1-00A0C90F2744}",
 													   projectName,
 													   localDirectory,
 													   installationDirectory,
