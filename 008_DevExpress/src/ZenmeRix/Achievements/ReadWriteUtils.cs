@@ -59,7 +59,7 @@ namespace DevExpress.ZenmeRix.Achievements
                 case TypeCode.Double:
                     {
                         double val;
-                        if (double.TryParse(value, NumberStyles.Number, new NumberFormatInfo(), out val))
+                        if (double.TryParse(value, NumberStyles.Number | NumberStyles.AllowExponent, new NumberFormatInfo(), out val))
                             result = val;
                         break;
                     }
