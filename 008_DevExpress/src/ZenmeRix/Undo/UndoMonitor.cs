@@ -291,6 +291,8 @@ namespace DevExpress.ZenmeRix.Undo {
                     } else {
                         // The user declined, so the command is cancelled and the other files keep
                         // their changes.
+                        m_ExecutingActionStack.Pop();
+                        m_ExecutingActionStack.Push(new ExecutingAction(actions[actions.Length - 1].Description, true));
                         return true;
                     }
                 }
