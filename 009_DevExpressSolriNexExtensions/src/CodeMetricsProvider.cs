@@ -107,7 +107,8 @@ namespace DevExpress.SolriNex.Extensions {
       if (element == null)
         throw new ArgumentNullException("element");
       ValidMetricEventArgs args = new ValidMetricEventArgs(element);
-      IsValidMetric(this, args);
+      if (IsValidMetric != null)
+        IsValidMetric(this, args);
       return args.IsValid;
     }
     int ICodeMetricProvider.GetValue(LanguageElement element) {

@@ -112,6 +112,13 @@ namespace DevExpress.SolriNex.Extensions.Tests {
 		}
 
 		[Fact]
+		public void AMetricWithoutAValidityHandlerFindsNoElementValid() {
+			ICodeMetricProvider metric = new CodeMetricProvider();
+
+			Assert.False(metric.IsValidMetric(SourceFile.Parse(Code, "CSharp")));
+		}
+
+		[Fact]
 		public void DuplicateLineAndCaretContextReadTheActiveDocument() {
 			using (new AddIn("A.cs", Code)) {
 				DuplicateLineExtension extension = new DuplicateLineExtension();
