@@ -199,8 +199,8 @@ namespace DevExpress.SolriNex.Shell {
 			}
 
 			IntPtr pUnwk = Marshal.GetIUnknownForObject( this );
-			Marshal.QueryInterface( pUnwk, ref riid, out ppvObject );
-			return HResult.S_OK;
+			int hr = Marshal.QueryInterface( pUnwk, ref riid, out ppvObject );
+			return hr;
 		}
 		#endregion
 
