@@ -1784,8 +1784,8 @@ namespace DevExpress.SolriNex.PlugInCore
 		}
 		private void SaveCursorPos()
 		{
-			// With no panel, the offsets are zero, and RestoreCursorPos then does nothing until a
-			// panel exists.
+			// With no panel, the offsets are zero, and UpdateUI then does not call
+			// RestoreCursorPos.
 			if (!TextChangePanelIsValid())
             {
 				_CursorXOffset = 0;
@@ -1908,6 +1908,7 @@ namespace DevExpress.SolriNex.PlugInCore
 		{
 			// SaveCursorPos must run before HideSelector closes the panel; afterwards the offsets
 			// would fall back to zero. If Init fails, the UI stays hidden and false is returned.
+			bool restoreCursor = TextChangePanelIsValid();
 			SaveCursorPos();
 			HideSelector();
 			HideArrowAndSign();
@@ -1916,7 +1917,10 @@ namespace DevExpress.SolriNex.PlugInCore
 				return false;
 			}
 			ShowSelector();
-			RestoreCursorPos();
+			if (restoreCursor)
+			{
+				RestoreCursorPos();
+			}
 			ShowArrowAndSign();
 			return true;
 		}
