@@ -115,6 +115,29 @@ namespace DevExpress.SolriNex.StaticAnalysis.Tests {
 			}
 		}
 
+		[Fact]
+		public void AForcedAnalysisKeepsTheSolutionItsResultsComeFrom() {
+			using (ToolSettings settings = new ToolSettings()) {
+				SolutionElement solution = new DevExpress.ZenmeRix.StandAlone.FileSolutionInfo(Data("Billing/Billing.sln")).Load(null);
+				SourceFile orders = solution.AllFiles.Cast<SourceFile>().Single(f => f.Name.EndsWith("Orders.cs"));
+				StandAloneDuplicateCodeAnalysisEngine engine = new StandAloneDuplicateCodeAnalysisEngine();
+				ManualResetEvent stopped = new ManualResetEvent(false);
+				engine.AnalysisStopped += delegate { stopped.Set(); };
+				engine.Start();
+				try {
+					engine.ForceAnalysis(null, solution);
+					Assert.True(stopped.WaitOne(30000));
+
+					Assert.Equal(1, engine.GetCurrentResults().ClusterCount);
+					Assert.Same(solution, engine.GetCurrentResultsSolution());
+					Assert.Same(orders, engine.FindSourceFile(orders.Name));
+				}
+				finally {
+					engine.Stop();
+				}
+			}
+		}
+
 		class Providers : ICodeIssueProvidersLoader {
 			public IEnumerable<CodeIssueProvider> GetCodeIssueProviders() { return new CodeIssueProvider[] { new MethodIssueProvider() }; }
 		}

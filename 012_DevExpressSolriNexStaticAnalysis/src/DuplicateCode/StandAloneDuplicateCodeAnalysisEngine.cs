@@ -362,6 +362,7 @@ namespace DevExpress.SolriNex.StaticAnalysisTools.DuplicateCode
 
             if(_Engine != null)
                 _Engine.CloseSolution();
+            engine.EndSolutionAnalysis();
 
             OnAnalysisStarted(); 
             // Runs when the search finishes, and also with a null result after a failure in the
@@ -369,10 +370,10 @@ namespace DevExpress.SolriNex.StaticAnalysisTools.DuplicateCode
             // has run.
             Action<DuplicateCodeSearchTaskResult> callback = delegate(DuplicateCodeSearchTaskResult result)
             {
+                engine.EndSolutionAnalysis();
                 _CurrentSolution = solution;
                 _CurrentResult = result;
                 NewResultsFound(result);
-                engine.EndSolutionAnalysis();
                 OnAnalysisStopped();
             };
             // Loading and starting the search run as a queued engine task, not on the calling
@@ -411,14 +412,15 @@ namespace DevExpress.SolriNex.StaticAnalysisTools.DuplicateCode
 
             if(_Engine != null)
                 _Engine.CloseSolution();
+            engine.EndSolutionAnalysis();
 
             OnAnalysisStarted(); 
             Action<DuplicateCodeSearchTaskResult> callback = delegate(DuplicateCodeSearchTaskResult result)
             {
+                engine.EndSolutionAnalysis();
                 _CurrentSolution = solution;
                 _CurrentResult = result;
                 NewResultsFound(result);
-                engine.EndSolutionAnalysis();
                 OnAnalysisStopped();
             };
             SimpleAction action = new SimpleAction(delegate
