@@ -228,6 +228,8 @@ namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication{
 					for (int j = 0; j < expression.Count; j++) {
 						TypeReferenceExpression[] blockTypes = new TypeReferenceExpression[expressionsTypes.Count];
 						blockTypes[0] = expression[j];
+						for (int k = 1; k < i; k++)
+							blockTypes[k] = expression[j];
 						List<TypeReferenceExpression> newList = new List<TypeReferenceExpression>(blockTypes);
 						listOfListDifferences.Add(newList);
 					}
@@ -235,7 +237,7 @@ namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication{
 					listOfListDifferences[j][i] = otherExpression[j];
 				// When this block's type has no differing parts, slot i of the first row gets the
 				// base part, so every block still has an entry in that row.
-				if (otherExpression.Count == 0)
+				if (otherExpression.Count == 0 && listOfListDifferences.Count > 0)
 					listOfListDifferences[0][i] = listOfListDifferences[0][0];
 			}
 			return listOfListDifferences;
@@ -336,7 +338,8 @@ namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication{
 			IElementCollection blockDependencies;
 			if (!Dependencies.TryGetValue(duplicateBlock, out blockDependencies))
 				return;
-			foreach(IElement currDependency in blockDependencies){
+			for (int d = blockDependencies.Count - 1; d >= 0; d--) {
+				IElement currDependency = blockDependencies[d];
 				foreach (Expression expression in expressions) {
 					if (currDependency.Name == expression.Name) {
 						IMemberElement currDependentMember = currDependency as IMemberElement;
@@ -703,14 +706,14 @@ namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication{
 											for (int j = 0; j < blocksList.Count; j++) {
 												DuplicateCodeBlock block = blocksList[j];
 												Expression equalExpr = GetEqualExpression(expr, currBlock.NormalizedBlockMethod.CodeChildren, block.NormalizedBlockMethod.CodeChildren);
-												if (block == _SelectedBlock)
-													selectedBlockExpressions.Add(equalExpr);
 												// Adds the per-block collection on first use, so
 												// that listExpressions[j] always belongs to
 												// blocksList[j].
 												if (listExpressions.Count <= j)
 													listExpressions.Add(new ExpressionCollection());
 												listExpressions[j].Add(equalExpr);
+												if (block == _SelectedBlock)
+													selectedBlockExpressions = listExpressions[j];
 											}
 										}
 									}
