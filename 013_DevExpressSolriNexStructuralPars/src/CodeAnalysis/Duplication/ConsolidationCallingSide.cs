@@ -129,7 +129,7 @@ namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication {
             if (smallArguments.Count > bigArguments.Count)
                 AddMissingArgumentsAndOutParameterDeclarations(smallArguments, bigArguments, callingSide.Reference, Reference, this);
             else if (smallArguments.Count < bigArguments.Count)
-                AddMissingArgumentsAndOutParameterDeclarations(bigArguments, smallArguments, Reference, smallCallingSideFullQualifier, callingSide);
+                AddMissingArgumentsAndOutParameterDeclarations(bigArguments, smallArguments, Reference, callingSide.Reference, callingSide);
 
             // Both collections are live argument lists, so their counts already include anything
             // just appended. A mismatch that survives the padding (for example, one side had no
@@ -392,7 +392,7 @@ namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication {
             // the result declaration. Otherwise the parent is a top-level node of Reference, or
             // Reference itself, and is replaced at the same position.
             if (methodCall != null && resultVariable != null) {
-                LanguageElement parentCsIsVariable = methodCall.Parent;
+                LanguageElement parentCsIsVariable = methodCall.Parent ?? methodCall;
                 if (parentCsIsVariable.Parent != null) {
                     LanguageElement.ReplaceChildElement(methodCall.Parent, resultVariable);
                     return;
