@@ -211,7 +211,7 @@ namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication
             // when lambda wrapping was asked for but the expression is assigned to and needs ref.
             // Otherwise it is replaced by a Func delegate call that receives the block's input
             // parameters.
-            if (inputParameters.Count == 0 || (wrapReferencesIntoLambda && (!needRefDirection)))
+            if (inputParameters.Count == 0 || (wrapReferencesIntoLambda && needRefDirection))
             {
                 #region Sethings extracted into a method
 
@@ -798,7 +798,7 @@ namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication
                         qualifier = new QualifiedElementReference(wrapper, qualifier.Name, SourceRange.Empty);
                 }
             }
-            else if (Position == ConsolidatedDeclarationPosition.ExistingClass)
+            else if (Position == ConsolidatedDeclarationPosition.ExistingClass && !string.IsNullOrEmpty(typeName))
             {
                 qualifier = new ElementReferenceExpression(typeName);
                 if (Position != ConsolidatedDeclarationPosition.NewAncestorClass && !string.IsNullOrEmpty(namespaceName))
