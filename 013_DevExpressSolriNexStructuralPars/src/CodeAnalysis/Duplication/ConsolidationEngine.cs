@@ -479,7 +479,7 @@ namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication {
 
 		void InitializeResult(ConsolidationResult result, DuplicateCodeBlock selectedBlock) {
 			result.OriginalBlockMethod = selectedBlock.OriginalBlockMethod;
-			result.CreateCodeDifferences(selectedBlock, _Options);
+			result.CreateCodeDifferences(selectedBlock, Options);
 			result.CanApply = true;
 		}
 
@@ -1216,7 +1216,7 @@ namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication {
 			foreach (IMemberElement element in notConsolidatedDependencies) {
 				// A dependency is passed on as a dependency when the options say MethodOnly or
 				// when the member is a void method. Type parameters are collected in every case.
-				if (_Options.DependencyMembersConsolidation == DependencyMembersConsolidation.MethodOnly || Helper.IsVoidMethod(element as IMethodElement))
+				if (Options.DependencyMembersConsolidation == DependencyMembersConsolidation.MethodOnly || Helper.IsVoidMethod(element as IMethodElement))
 					codeDifferences.AddDependency(block, element);
 				codeDifferences.AddTypeParametersFromMember(block, element);
 			}
@@ -1534,15 +1534,19 @@ namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication {
 				// Each calling side widens the access the existing method needs: a side in the
 				// same type needs private, a side in the same project internal, a derived type
 				// protected, and other types public. Only the widest need is kept.
-				if (sidesAreTheSameType && maxVisibility < MemberVisibility.Private)
-					maxVisibility = MemberVisibility.Private;
+				if (sidesAreTheSameType) {
+					if (maxVisibility < MemberVisibility.Private)
+						maxVisibility = MemberVisibility.Private;
+				}
 				else {
 					bool sidesAreFromTheSameRoot = containerProject.Name == existingProject.Name;
 					if (sidesAreFromTheSameRoot && maxVisibility < MemberVisibility.Internal)
 						maxVisibility = MemberVisibility.Internal;
-					if (TypeComparer.TypeIsDerivedFrom(resolver, typeElement, existingMemberType) && maxVisibility < MemberVisibility.Protected)
-						maxVisibility = MemberVisibility.Protected;
-					else
+					if (TypeComparer.TypeIsDerivedFrom(resolver, typeElement, existingMemberType)) {
+						if (maxVisibility < MemberVisibility.Protected)
+							maxVisibility = MemberVisibility.Protected;
+					}
+					else if (!sidesAreFromTheSameRoot)
 						maxVisibility = MemberVisibility.Public;
 				}
 			}
