@@ -103,7 +103,7 @@ namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication {
         case LanguageElementType.ForEachStatement: return 16;
         case LanguageElementType.ForStatement: return 17;
         case LanguageElementType.FromClause: return 18;
-        case LanguageElementType.IfElseIfStatement: return 29;
+        case LanguageElementType.IfElseIfStatement: return 19;
         case LanguageElementType.IfElseStatement: return 20;
         case LanguageElementType.IfStatement: return 21;
         case LanguageElementType.JoinClause: return 22;
