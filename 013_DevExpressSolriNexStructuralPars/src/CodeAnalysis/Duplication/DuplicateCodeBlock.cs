@@ -186,7 +186,7 @@ namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication {
             // rename.
             if (!(argument is ElementReferenceExpression)) return;
 
-            IParameterElement paramInBlockMethod = FindParameter(blockMethod, paramInBlockVariableName);
+            IParameterElement paramInBlockMethod = FindParameter(blockMethod, paramInBlockVariable != null ? paramInBlockVariable.Name : string.Empty);
             if (paramInBlockMethod == null) return;
 
             ArgumentDirectionExpression argumentParent = argument.Parent as ArgumentDirectionExpression;
