@@ -183,13 +183,15 @@ namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication {
         }
 
         /// <summary>
-        /// Mismatched counts or a null list count as matching, so only equal-length lists are
-        /// checked. Each first name must pair with a distinct second name in any order: (a, b)
+        /// A null list counts as matching and mismatched counts do not, so only equal-length lists
+        /// are checked. Each first name must pair with a distinct second name in any order: (a, b)
         /// against (b, a) matches, (a, a) against (a, b) does not.
         /// </summary>
         internal static bool CheckInputParametersMatch(IElementCollection firstInputParameters, IElementCollection secondInputParameters) {
-            if (firstInputParameters == null || secondInputParameters == null || firstInputParameters.Count != secondInputParameters.Count)
+            if (firstInputParameters == null || secondInputParameters == null)
                 return true;
+            if (firstInputParameters.Count != secondInputParameters.Count)
+                return false;
             IElementCollection secondParameters = new IElementCollection();
             secondParameters.AddRange(secondInputParameters);
             int paramsCount = firstInputParameters.Count;
