@@ -65,6 +65,17 @@ namespace DevExpress.SolriNex.StructuralParser.Tests {
 		}
 
 		[Fact]
+		public void SearchBeforeASolutionIsOpenEnds() {
+			DuplicateCodeEngine engine = new DuplicateCodeEngine();
+			engine.Start();
+			try {
+				Assert.True(engine.SearchForDuplicateCodeAsync(new Progress(), found => { }).WaitOne(10000));
+			} finally {
+				engine.Stop();
+			}
+		}
+
+		[Fact]
 		public void ReportIsSavedAndLoaded() {
 			UseFreshCache();
 			DuplicateCodeSearchTaskResult result = new DuplicateCodeSearcher().FindDuplicateCodeInsideSolution(TreeTests.ShopSolution(), null);

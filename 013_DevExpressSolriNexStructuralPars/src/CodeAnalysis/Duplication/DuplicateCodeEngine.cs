@@ -145,8 +145,10 @@ namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication {
             Action<int> act = (int a) => {
                 // Checked when the action runs, not when it is queued, so a solution closed in
                 // between makes this throw on the worker thread.
-                if(_Solution == null || _SolutionCache == null)
+                if(_Solution == null || _SolutionCache == null) {
+                    EnqueueTask(syncTask);
                     throw new InvalidOperationException("No solution opened");
+                }
                 DuplicateCodeSearchTask searchTask = new DuplicateCodeSearchTask(_Solution, _SolutionCache, taskProgress);
                 searchTask.Completed += (object s, EventArgs args) => {
                     if(completeAction != null)
