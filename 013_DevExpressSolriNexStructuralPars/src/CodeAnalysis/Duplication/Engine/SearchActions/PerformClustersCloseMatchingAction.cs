@@ -20,9 +20,10 @@ namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication.Engine.S
                 DuplicateCodeCluster currentChild = PerformCloseMatchingStep(sourceTreeResolver, currentCluster);
                 // Matching repeats while two or more items are left. The step takes out the last
                 // item plus everything that matches it.
-                while (currentChild != null && currentCluster.DuplicatesCount > 1)
+                while (currentCluster != null && currentCluster.DuplicatesCount > 1)
                 {
-                    allClusters.Add(currentChild);
+                    if (currentChild != null)
+                        allClusters.Add(currentChild);
                     currentChild = PerformCloseMatchingStep(sourceTreeResolver, currentCluster);
                 }
                 // The last sub-cluster found, when the loop stops because one item or none is
