@@ -367,13 +367,15 @@ namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication {
         public static void FindDifferencesInTypes(TypeReferenceExpression firstType, TypeReferenceExpression secondType, List<TypeReferenceExpression> firstTypeDifferences, List<TypeReferenceExpression> secondTypeDifferences) {
             if(firstType == null) return;
             if(secondType == null) return;
-            // After the array or nullable recursion there is no return, so the code falls through
-            // and the outer pair is recorded as well.
+            // After the array or nullable recursion the method returns, so only the inner pair
+            // is recorded.
             if(firstType.IsArrayType && secondType.IsArrayType && firstType.Rank == secondType.Rank) {
                 FindDifferencesInTypes(firstType.BaseType, secondType.BaseType, firstTypeDifferences, secondTypeDifferences);
+                return;
             }
             if(firstType.IsNullable && secondType.IsNullable) {
                 FindDifferencesInTypes(firstType.BaseType, secondType.BaseType, firstTypeDifferences, secondTypeDifferences);
+                return;
             }
 
             if(firstType.IsGeneric && secondType.IsGeneric) {
