@@ -324,6 +324,8 @@ namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication.Normaliz
             // expression statement, variable declaration or method argument.
             while (topElement != null) {
                 topElement = topElement.NextSibling;
+                if (topElement == null)
+                    return false;
                 if (topElement == referenceParent)
                     return true;
                 if (topElement.ElementType != LanguageElementType.ExpressionStatement &&
