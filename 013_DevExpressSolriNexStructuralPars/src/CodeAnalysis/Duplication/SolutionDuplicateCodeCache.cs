@@ -114,19 +114,21 @@ namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication
             if (String.IsNullOrEmpty(storageBasePath))
                 return null;
 
-            // The lookup and the later Add are separate locks, so two callers racing for a new
-            // project can both reach Add, and the second one throws.
+            // The lookup is repeated under the lock before Add, so two callers racing for a new
+            // project share one store.
             ProjectDuplicateCodeDataCache projectCache = GetProjectData(project);
             if (projectCache == null)
             {
-                projectCache = new ProjectDuplicateCodeDataCache(this._FileService, storageBasePath);
-
-                projectCache.CacheItemUpdated += new EventHandler<FileCacheUpdatedEventArgs>(ehProjectCacheItemUpdated);
                 lock (this._ProjectsData)
                 {
+                    if (this._ProjectsData.TryGetValue(project, out projectCache))
+                        return projectCache;
+                    projectCache = new ProjectDuplicateCodeDataCache(this._FileService, storageBasePath);
+
+                    projectCache.CacheItemUpdated += new EventHandler<FileCacheUpdatedEventArgs>(ehProjectCacheItemUpdated);
                     this._ProjectsData.Add(project, projectCache);
+                    SubscribeProjectEvents(project);
                 }
-                SubscribeProjectEvents(project);
             }
             return projectCache;
         }
