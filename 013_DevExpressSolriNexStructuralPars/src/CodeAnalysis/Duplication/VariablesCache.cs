@@ -136,6 +136,8 @@ namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication {
 				if(firstUsageX == null && firstUsageY == null)
 					return 0;
 				bool isEmpty = range.IsEmpty;
+				if((firstUsageX == null || (isEmpty && (firstUsageX is IParameterElement))) && (firstUsageY == null || (isEmpty && (firstUsageY is IParameterElement))))
+					return 0;
 				// A null first usage or a parameter (in the empty-range case) always sorts after
 				// the other variable.
 				if(firstUsageX == null || (isEmpty && (firstUsageX is IParameterElement)))
@@ -319,8 +321,10 @@ namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication {
 				if(originalDeclaration == null)
 					continue;
 				// Pairing is positional: the i-th reference in the original tree maps to the i-th
-				// reference in the new tree, or to null when the new tree has fewer.
+				// reference in the new tree, and is skipped when the new tree has fewer.
 				IElementReferenceExpression elementReference = i < expressionAllElements.Count ? expressionAllElements[i] : null;
+				if(elementReference == null)
+					continue;
 				List<IElement> originalReferences = _ReferencesMap[originalDeclaration];
 				if(originalReferences != null && !originalReferences.Contains(elementReference))
 					_ReferencesMap[originalDeclaration].Add(elementReference);
