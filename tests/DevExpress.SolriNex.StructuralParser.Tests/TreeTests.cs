@@ -103,6 +103,14 @@ namespace DevExpress.SolriNex.StructuralParser.Tests {
 			Assert.False(check.IsAvailable(needed[1]));
 		}
 
+		[Fact]
+		public void ParensOfAUnaryOperandOfAMemberStay() {
+			SourceFile file = new SourceFile("x.cs");
+			file.Parse("class C { int F(int a) { return (-a).GetHashCode(); } }");
+			// without them the minus would apply to the call's result
+			Assert.False(new RedundantParensCheck().IsAvailable(Parens(file).Single()));
+		}
+
 		class RenameRule : ISourceTreeModificationRule {
 			public bool Supports(LanguageElement element) { return element is ElementReferenceExpression && element.Name == "sum"; }
 			public LanguageElement Execute(LanguageElement element) { return new ElementReferenceExpression("total"); }

@@ -93,7 +93,7 @@ namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis {
 			BinaryOperatorType parensOpType = binaryOp.BinaryOperator;
 			// Same operator: a * (b * c) is fine, but a / (b / c) and a - (b - c) are not.
 			if(op == parensOpType) {
-				if(parensOpType == BinaryOperatorType.Divide || parensOpType == BinaryOperatorType.Subtract)
+				if(parensOpType == BinaryOperatorType.Divide || parensOpType == BinaryOperatorType.Subtract || parensOpType == BinaryOperatorType.Modulus)
 					return false;
 				else
 					return true;
@@ -118,14 +118,12 @@ namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis {
 		bool CanRemoveParensFromUnaryOperator(UnaryOperatorExpression unaryOp) {
 			if(unaryOp == null)
 				return false;
-			// A dereference used as the target of a member reference needs parentheses, e.g.
-			// (*p).x, unless it sits in a detail node.
-			if(unaryOp.UnaryOperator == UnaryOperatorType.Dereference) {
-				LanguageElement parent = ((LanguageElement)unaryOp).Parent;
-				IReferenceExpression rpar = parent.Parent as IReferenceExpression;
-				if(rpar != null && !parent.IsDetailNode)
-					return false;
-			}
+			// A unary operation used as the target of a member reference needs parentheses, e.g.
+			// (*p).x or (-a).y: as the reference's qualifier, or outside a detail node.
+			LanguageElement parent = ((LanguageElement)unaryOp).Parent;
+			IReferenceExpression rpar = parent.Parent as IReferenceExpression;
+			if(rpar != null && (!parent.IsDetailNode || rpar.Source == parent))
+				return false;
 			return true;
 		}
 		public bool IsAvailable(LanguageElement element) {
