@@ -971,7 +971,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 			if(parentType != null) {
 				LanguageElement clonedNode = nuggetsTree.Clone() as LanguageElement;
 				if(clonedNode != null)
-					parentType.AddNode(nuggetsTree);
+					parentType.AddNode(clonedNode);
 			}
 			else
 				list.Add(nuggetsTree);
