@@ -191,9 +191,9 @@ namespace DevExpress.SolriNex.StructuralParser.Helpers
 
             if (arg != null)
             {
-              // A nullable argument is unwrapped so its type parameter can be found; the flag then
+              // A nullable type-parameter argument is unwrapped so its type parameter can be found; the flag then
               // puts nullability back on the mapped argument.
-              if (arg.IsNullable)
+              if (arg.IsNullable && arg.BaseType.GetDeclaration() is ITypeParameter)
               {
                 isNullable = true;
                 arg = arg.BaseType;
