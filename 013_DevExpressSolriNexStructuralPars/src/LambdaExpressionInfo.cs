@@ -49,6 +49,10 @@ namespace DevExpress.SolriNex.StructuralParser
             }
 
             int count = currentParameters.Count;
+            if (parameterTypes == null)
+            {
+                return count == 0;
+            }
             if (count != parameterTypes.Count)
             {
                 return false;
