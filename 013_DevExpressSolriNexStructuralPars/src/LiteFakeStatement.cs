@@ -15,7 +15,7 @@ namespace DevExpress.SolriNex.StructuralParser
     {
         private IElementCollection _ChildList;
         /// <summary>
-        /// The list is created on the first AddChild and stays null until then.
+        /// The list is created on the first AddChild or InsertChild and stays null until then.
         /// </summary>
         private IElementCollection ChildList
         {
@@ -37,18 +37,15 @@ namespace DevExpress.SolriNex.StructuralParser
 
         /// <summary>
         /// Children that are not LiteElement are ignored. Before any child has been added there is
-        /// no list, and nothing is inserted.
+        /// no list, and one is created.
         /// </summary>
         protected override void InsertChild(int index, IElement child)
         {
             LiteElement childLite = child as LiteElement;
             if(childLite == null)
                 return;
-            if (_ChildList != null)
-            {
-                _ChildList.Insert(index, childLite);
-                childLite.SetParent(this);
-            }
+            ChildList.Insert(index, childLite);
+            childLite.SetParent(this);
         }
 
         protected override IEnumerable<IElement> GetAllChildren()
