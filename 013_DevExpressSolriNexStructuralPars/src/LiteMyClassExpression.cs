@@ -12,10 +12,11 @@ namespace DevExpress.SolriNex.StructuralParser
 		}
 
 		/// <summary>
-		/// Overrides the base copy with a no-op, so clones never carry the name over.
+		/// Copies the base data from the source element, so clones carry the name over.
 		/// </summary>
 		protected override void CloneDataFrom(LiteElement source, ElementCloneOptions options)
 		{
+			base.CloneDataFrom(source, options);
 			if (source == null)
 				return;
 		}
