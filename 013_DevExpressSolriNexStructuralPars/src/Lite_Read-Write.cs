@@ -53,9 +53,9 @@ namespace DevExpress.SolriNex.StructuralParser
         private ISourceFile GetSourceFileByFileName(string path)
         {
             ISourceFile result = null;
-            // _FirstFile is only returned here once _FileTable holds exactly one entry; until then
-            // a single-file reader still goes to FindDiskFile.
-            if (_FileTable.Count == 1 && _FirstFile != null)
+            // _FirstFile is returned here only when the path matches its name; other paths
+            // go through _FileTable and FindDiskFile.
+            if (_FirstFile != null && _FirstFile.Name == path)
                 return _FirstFile;
             if (_FileTable.ContainsKey(path))
                 return _FileTable[path];
