@@ -554,10 +554,13 @@ namespace DevExpress.SolriNex.StructuralParser
             FileSourceRange lambdaKey = new FileSourceRange(expression.FirstFile as SourceFile, range);
 
             IElement type = null;
-            // Unlike the other lookups this table is read and written without a lock.
-            if (!_LambdaReturnTypeCache.TryGetValue(lambdaKey, out type))
+            // Like the other lookups this table is guarded by locking the table itself.
+            lock (_LambdaReturnTypeCache)
             {
-                return null;
+                if (!_LambdaReturnTypeCache.TryGetValue(lambdaKey, out type))
+                {
+                    return null;
+                }
             }
             return type;
         }
@@ -576,9 +579,12 @@ namespace DevExpress.SolriNex.StructuralParser
             }
             FileSourceRange lambdaKey = new FileSourceRange(expression.FirstFile as SourceFile, range);
             // The first return type stored for a position is kept; later values are ignored.
-            if (!_LambdaReturnTypeCache.ContainsKey(lambdaKey))
+            lock (_LambdaReturnTypeCache)
             {
-                _LambdaReturnTypeCache.Add(lambdaKey, returnType);
+                if (!_LambdaReturnTypeCache.ContainsKey(lambdaKey))
+                {
+                    _LambdaReturnTypeCache.Add(lambdaKey, returnType);
+                }
             }
         }
 
