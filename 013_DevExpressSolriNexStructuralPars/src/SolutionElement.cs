@@ -68,7 +68,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 				/// until it is found once.
 				/// </summary>
 				void FindAspClassFullDeclaration(ProjectElement proj) {
-						if (proj == null)
+						if (proj == null || proj.SourceModel == null)
 								return;
 						if (_AspClasses == null || _AspClasses.Count == 0)
 								return;
@@ -173,7 +173,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 						object[] projectsList = ProjectElements.ToArray();
 						for (int i = projectsList.Length, j = 0; j < i; j++) {
 								ProjectElement proj = projectsList[j] as ProjectElement;
-								if (proj != null) {
+								if (proj != null && proj.SourceModel != null) {
 										proj.SourceModel.DisableSymbolsSync();
 								}
 						}
@@ -184,7 +184,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 						object[] projectsList = ProjectElements.ToArray();
 						for (int i = projectsList.Length, j = 0; j < i; j++) {
 								ProjectElement proj = projectsList[j] as ProjectElement;
-								if (proj != null) {
+								if (proj != null && proj.SourceModel != null) {
 										proj.SourceModel.EnableSymbolsSync();
 								}
 						}
