@@ -65,7 +65,7 @@ namespace DevExpress.SolriNex.UserControls
         public CodeView()
         {
             _IsEmphasized = new EmphasisCallback(GetEmphasis);
-            _TabbedFormat = TextViewer._StringFormat;
+            _TabbedFormat = (StringFormat)TextViewer._StringFormat.Clone();
             _TabbedFormat.FormatFlags |= StringFormatFlags.MeasureTrailingSpaces;
             _UseEditorFont = true;
             _EmphasisData = new List<EmphasisData>();
@@ -1142,6 +1142,7 @@ namespace DevExpress.SolriNex.UserControls
                 _NeedToUpdateEmphasisRange = false;
                 data.EmphasisRange = value;
                 CalculateAdjustedEmphasisRanges();
+                CalculateEmphasisMargins();
                 Invalidate(true);
             }
         }
