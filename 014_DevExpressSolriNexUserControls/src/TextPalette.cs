@@ -49,7 +49,7 @@ namespace DevExpress.SolriNex.UserControls
             // Palettes with the default background all share one static brush, so disposing one
             // palette's back brush would affect the others.
             if (_UsesBackgroundColor)
-                _BackBrush = DefaultBackBrush;
+                _BackBrush = null;
             else
                 _BackBrush = new CodeBrush(_BackgroundColor);
         }
@@ -79,7 +79,7 @@ namespace DevExpress.SolriNex.UserControls
         /// Lazily falls back to the shared brush, which also covers a default-constructed struct
         /// whose brush is null.
         /// </summary>
-        public CodeBrush BackBrush { get { if (_BackBrush == null) _BackBrush = DefaultBackBrush; return _BackBrush; } }
+        public CodeBrush BackBrush { get { if (_BackBrush == null) return DefaultBackBrush; return _BackBrush; } }
         public bool IsBold { get { return _IsBold; } }
         public CodeBrush TextBrush { get { return _TextBrush; } }
         public bool UsesBackgroundColor { get { return _UsesBackgroundColor;  } }
