@@ -243,9 +243,10 @@ namespace DevExpress.SolriNex.VSCore {
             AssemblyName assemblyName;
             string typeName;
             Manager.GetVersionedAssemblyAndTypeNames("DevExpress.ZenmeRix.Projects.ProjectManager", out assemblyName, out typeName);
-            // No null check here: if loading failed, the Initialize call below throws
-            // NullReferenceException after the dialog has already been shown.
+            // If loading failed, null is returned after the dialog has already been shown.
             ZenmeRix.Projects.ProjectManager projectManager = (ZenmeRix.Projects.ProjectManager)Manager.LoadAndCreateObject(assemblyName, typeName);
+            if(projectManager == null)
+                return null;
             projectManager.Initialize(g_ApplicationObject);
             return projectManager;
         }
@@ -253,7 +254,7 @@ namespace DevExpress.SolriNex.VSCore {
             AssemblyName assemblyName;
             string typeName;
             Manager.GetVersionedAssemblyAndTypeNames("DevExpress.ZenmeRix.Solution.SolutionManager", out assemblyName, out typeName);
-            // Same null-reference risk as the project manager. This runs inside Initialize, where
+            // Throws NullReferenceException if loading failed. This runs inside Initialize, where
             // such an exception returns the state to Uninitialized.
             ZenmeRix.Solution.SolutionManager solutionManager = (ZenmeRix.Solution.SolutionManager)Manager.LoadAndCreateObject(assemblyName, typeName);
             solutionManager.Initialize(g_ApplicationObject);
@@ -264,6 +265,8 @@ namespace DevExpress.SolriNex.VSCore {
             string typeName;
             Manager.GetVersionedAssemblyAndTypeNames("DevExpress.ZenmeRix.VCProjectInfo.VCProjectManager", out assemblyName, out typeName);
             ZenmeRix.VCProjectInfo.VCProjectManager vcProjectManager = (ZenmeRix.VCProjectInfo.VCProjectManager)Manager.LoadAndCreateObject(assemblyName, typeName);
+            if(vcProjectManager == null)
+                return null;
             vcProjectManager.Initialize(g_ApplicationObject);
             return vcProjectManager;
         }
