@@ -231,8 +231,7 @@ namespace DevExpress.SolriNex.Common {
 				}
 				catch (Exception e) {
 					LogBase<Log>.SendException(e);
-					// Returns null on failure, which ListContains treats as not found;
-					// GetExtension would throw enumerating it.
+					// Returns null on failure, which ListContains treats as not found.
 					return null;
 				}
 			}
