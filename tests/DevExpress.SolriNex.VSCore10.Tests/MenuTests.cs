@@ -39,5 +39,27 @@ namespace DevExpress.SolriNex.VSCore10.Tests {
 				Assert.Empty(addIn.Host.DTE.HostCommandBars.Find("Standard").Controls.List);
 			}
 		}
+
+		[Fact]
+		public void ButtonsOfOneCaptionKeepTheirOwnClicksWhenTheirPopupMoves() {
+			using (AddIn addIn = new AddIn()) {
+				IMenuPopup popup = Manager.Menus.Bars["Standard"].AddPopup();
+				popup.Caption = "&Sort";
+				string clicked = "";
+				IMenuButton[] buttons = { popup.AddButton(), popup.AddButton(), popup.AddPopup().AddButton(), popup.AddPopup().AddButton() };
+				for (int i = 0; i < buttons.Length; i++) {
+					buttons[i].Caption = "&Again";
+					string name = i.ToString();
+					buttons[i].Click += delegate { clicked += name; };
+				}
+
+				popup.MoveTo(Manager.Menus.Bars["Code Window"], 0);
+				HostCommandBar moved = addIn.Host.DTE.HostCommandBars.Find("Code Window").FindControl("&Sort").Bar;
+				foreach (HostControl control in moved.Controls.List)
+					(control.Bar == null ? control : control.Bar.Controls.List[0]).Execute();
+
+				Assert.Equal("0123", clicked);
+			}
+		}
 	}
 }

@@ -10,7 +10,7 @@ using DevExpress.SolriNex.Diagnostics.Core;
 namespace DevExpress.SolriNex.Menus {
 	/// <summary>
 	/// Popup control whose child controls are reached through its CommandBar, wrapped as a MenuBar.
-	/// Moving it saves and reapplies button click handlers, which are keyed by caption.
+	/// Moving it saves and reapplies button click handlers, which are keyed by index and caption.
 	/// </summary>
 	public class MenuPopup10 : MenuControl10, IMenuPopup {
 		internal MenuPopup10(CommandBarPopup popup)
@@ -143,6 +143,22 @@ namespace DevExpress.SolriNex.Menus {
 
 		private Dictionary<string, ClickWrapper> popupHandlers;
 
+		private static Dictionary<string, ClickWrapper> PrefixKeys(Dictionary<string, ClickWrapper> handlers, int index) {
+			Dictionary<string, ClickWrapper> result = new Dictionary<string, ClickWrapper>();
+			foreach (KeyValuePair<string, ClickWrapper> pair in handlers)
+				result.Add(index + "\n" + pair.Key, pair.Value);
+			return result;
+		}
+
+		private static Dictionary<string, ClickWrapper> SelectHandlers(Dictionary<string, ClickWrapper> handlers, int index) {
+			string prefix = index + "\n";
+			Dictionary<string, ClickWrapper> result = new Dictionary<string, ClickWrapper>();
+			foreach (KeyValuePair<string, ClickWrapper> pair in handlers)
+				if (pair.Key.StartsWith(prefix, StringComparison.Ordinal))
+					result.Add(pair.Key.Substring(prefix.Length), pair.Value);
+			return result;
+		}
+
 		private Dictionary<string, ClickWrapper> SavvalteVelsState() {
 			Hashtable controlsState = new Hashtable();
 			return SavvalteVelsState(controlsState);
@@ -150,6 +166,7 @@ namespace DevExpress.SolriNex.Menus {
 
 		private Dictionary<string, ClickWrapper> SavvalteVelsState(Hashtable controls) {
 			Dictionary<string, ClickWrapper> handlers = new Dictionary<string, ClickWrapper>();
+			this.popupHandlers = null;
 			// Walks only this popup's direct children; nested popups recurse with the same table,
 			// so a control reached twice is saved once.
 			for (int i = 0; i < Bar.Count; i++) {
@@ -158,9 +175,9 @@ namespace DevExpress.SolriNex.Menus {
 					controls.Add(control, control);
 					MenuPopup10 popup = control as MenuPopup10;
 					if (popup != null) {
-						// Nested results are merged into this.popupHandlers, not returned. On a
-						// duplicate caption the first one found wins.
-						Dictionary<string, ClickWrapper> popupHandlers = popup.SavvalteVelsState(controls);
+						// Nested results are merged into this.popupHandlers, not returned, keyed by
+						// the nested popup's index and the caption.
+						Dictionary<string, ClickWrapper> popupHandlers = PrefixKeys(popup.SavvalteVelsState(controls), i);
 						if (this.popupHandlers == null)
 							this.popupHandlers = popupHandlers;
 						else {
@@ -177,9 +194,9 @@ namespace DevExpress.SolriNex.Menus {
 					MenuButton10 button = control as MenuButton10;
 					if (button != null && !string.IsNullOrEmpty(button.Caption)) {
 						ClickWrapper wrapper = new ClickWrapper(button);
-						// Captions are keys: two direct buttons with the same caption make Add
-						// throw and abort the save.
-						handlers.Add(button.Caption, wrapper);
+						// Keyed by the button's index and caption, so buttons with the same
+						// caption keep their own handlers.
+						handlers.Add(i + "\n" + button.Caption, wrapper);
 						((MenuManager10)Manager.Menus).RemoveTheObject(button);
 						continue;
 					}
@@ -202,7 +219,7 @@ namespace DevExpress.SolriNex.Menus {
 					// Nested popups are restored from the merged popupHandlers, not from the
 					// dictionary passed in, and are skipped entirely if none were collected.
 					if (popup != null && this.popupHandlers != null) {
-						popup.RestorvalteVelsState(this.popupHandlers, processedControls);
+						popup.RestorvalteVelsState(SelectHandlers(this.popupHandlers, i), processedControls);
 						// A disabled nested popup is re-enabled whenever it is restored, so its
 						// enabled state is not preserved across the move.
 						if (!popup.Enabled)
@@ -210,8 +227,8 @@ namespace DevExpress.SolriNex.Menus {
 						continue;
 					}
 					MenuButton10 button = control as MenuButton10;
-					if (button != null && !string.IsNullOrEmpty(button.Caption) && storedHandlers.ContainsKey(button.Caption)) {
-						ClickWrapper wrapper = storedHandlers[button.Caption];
+					if (button != null && !string.IsNullOrEmpty(button.Caption) && storedHandlers.ContainsKey(i + "\n" + button.Caption)) {
+						ClickWrapper wrapper = storedHandlers[i + "\n" + button.Caption];
 						if (wrapper != null)
 							wrapper.RestoreButton(button);
 						continue;
@@ -222,7 +239,7 @@ namespace DevExpress.SolriNex.Menus {
 
 		/// <summary>
 		/// Handlers must be captured before the base move and reattached after it. Restore matches
-		/// buttons by caption, so a renamed button loses its handlers.
+		/// buttons by index and caption, so a renamed button loses its handlers.
 		/// </summary>
 		public override void MoveTo(MenuBar bar, int index) {
 			Dictionary<string, ClickWrapper> handlers = this.SavvalteVelsState();
