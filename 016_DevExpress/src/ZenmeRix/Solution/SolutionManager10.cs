@@ -55,7 +55,7 @@ namespace DevExpress.ZenmeRix.Solution {
 			}
 
 			// Get the VsSolutionBuildManager service used to hook UpdateSolution events.
-			this._SolutionBuildManager = this.QueryService(typeof(SVsSolutionBuildManager), typeof(SVsSolutionBuildManager)) as IVsSolutionBuildManager;
+			this._SolutionBuildManager = this.QueryService(typeof(SVsSolutionBuildManager), typeof(IVsSolutionBuildManager)) as IVsSolutionBuildManager;
 			if (this._SolutionBuildManager == null) {
 				Log.SendErrorWithStackTrace("Could not query IVsSolutionBuildManager service.");
 				return;

@@ -57,7 +57,7 @@ namespace DevExpress.ZenmeRix.Solution
                 DevExpress.SolriNex.Diagnostics.Core.Log.SendErrorWithStackTrace("Could not QI IOleServiceProvider from DTE.");
                 return;
             }
-            _SolutionBuildManager = QueryService(typeof(SVsSolutionBuildManager), typeof(SVsSolutionBuildManager)) as IVsSolutionBuildManager;
+            _SolutionBuildManager = QueryService(typeof(SVsSolutionBuildManager), typeof(IVsSolutionBuildManager)) as IVsSolutionBuildManager;
             if (_SolutionBuildManager == null)
             {
                 DevExpress.SolriNex.Diagnostics.Core.Log.SendErrorWithStackTrace("Could not query IVsSolutionBuildManager service.");
