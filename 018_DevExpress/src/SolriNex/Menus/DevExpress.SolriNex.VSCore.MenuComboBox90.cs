@@ -74,7 +74,7 @@ namespace DevExpress.SolriNex.Menus
         public int Count { get { return ComboBox.ListCount; } }
 
         /// <summary>
-        /// The width and lines setters only apply when BuiltIn is true and the type is dropdown or
+        /// The width and lines setters only apply when BuiltIn is false and the type is dropdown or
         /// combo box; otherwise the value is dropped silently.
         /// </summary>
         public int DropDownLines
@@ -85,7 +85,7 @@ namespace DevExpress.SolriNex.Menus
             }
             set
             {
-                if (BuiltIn)
+                if (!BuiltIn)
                 {
                     if ((Type == ControlType.msoControlDropdown) || (Type == ControlType.msoControlComboBox))
                     {
@@ -103,7 +103,7 @@ namespace DevExpress.SolriNex.Menus
             }
             set
             {
-                if (BuiltIn)
+                if (!BuiltIn)
                 {
                     if ((Type == ControlType.msoControlDropdown) || (Type == ControlType.msoControlComboBox))
                     {
