@@ -274,9 +274,9 @@ namespace DevExpress.ZenmeRix.Controls.XtraEditors {
                 case TileItemImageScaleMode.ZoomInside:
                 case TileItemImageScaleMode.ZoomOutside:
                 case TileItemImageScaleMode.Squeeze:
-                    // In the zoom and squeeze modes an image smaller than the area in both
+                    // In squeeze mode an image smaller than the area in both
                     // dimensions is never enlarged.
-                    if(imageSize.Width < size.Width && imageSize.Height < size.Height)
+                    if(scaleMode == TileItemImageScaleMode.Squeeze && imageSize.Width < size.Width && imageSize.Height < size.Height)
                         return imageSize;
                     // An image with zero width or height gives an infinite or NaN ratio here, and
                     // the integer cast of that value is undefined.
