@@ -271,6 +271,7 @@ namespace DevExpress.ZenmeRix.Controls.XtraEditors {
                 if(info.IsLarge ||
                     Group.Groups.Owner.Properties.Orientation == Orientation.Vertical ||
                     lastRowElemCount > 0) {
+                    if(info.IsLarge && lastRowElemCount > 0) res++;
                     lastRowElemCount = 0;
                     res += info.RowCount;
                     continue;
