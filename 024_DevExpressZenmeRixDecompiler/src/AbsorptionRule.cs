@@ -115,7 +115,7 @@ namespace DevExpress.ZenmeRix.Decompiler {
         }
         /// <summary>
         /// With chain operator |, left terms x, y and leftover right terms r1, r2 this yields x
-        /// &amp; (y | r1 | r2); with no leftovers only x is kept.
+        /// &amp; (y | (r1 &amp; r2)); with no leftovers only x is kept.
         /// </summary>
         private Expression BuildExpressionForReplace(Expression left1, Expression left2, List<Expression> remainingRightExpressions, BinaryOperatorType rootOpType) {
             if (remainingRightExpressions.Count == 0) {
@@ -123,7 +123,7 @@ namespace DevExpress.ZenmeRix.Decompiler {
             }
             Expression right = Clone(remainingRightExpressions[0]);
             for (int i = 1; i < remainingRightExpressions.Count; i++) {
-                right = OptimizeHelper.CreateLogicalOperation(right, rootOpType, Clone(remainingRightExpressions[i]));
+                right = OptimizeHelper.CreateLogicalOperation(right, Simplifier.GetReversed(rootOpType), Clone(remainingRightExpressions[i]));
             }
 
             left2 = OptimizeHelper.CreateLogicalOperation(Clone(left2), rootOpType, right);
@@ -189,10 +189,13 @@ namespace DevExpress.ZenmeRix.Decompiler {
                     }
                     Expression newExpression = BuildExpressionForReplace(left1, left2, rightExpressions, rootOpType);
 
-                    // The whole chain expression is replaced by the rebuilt one; a failed replace
-                    // throws rather than returning false.
-                    if (Simplifier.Replace(expression.Parent, expression, newExpression))
+                    // The right term is replaced by the rebuilt one and the left term is dropped;
+                    // a failed replace throws rather than returning false.
+                    if (Simplifier.Replace(right.Parent, right, newExpression)) {
+                        if (!ExcludeExpression(left))
+                            LogicalExpressionSimplifier.ThrowAboutExclude();
                         return true;
+                    }
                     LogicalExpressionSimplifier.ThrowAboutReplace();
                 }
             }

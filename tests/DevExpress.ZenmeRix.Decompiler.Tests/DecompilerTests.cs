@@ -127,6 +127,12 @@ namespace DevExpress.ZenmeRix.Decompiler.Tests {
 			Assert.Equal("b", Simplify("!!b"));
 		}
 
+		[Fact]
+		public void AbsorptionKeepsTheChainsOtherTerms() {
+			Assert.Equal("d || (a && (b || c))", Simplify("d || a && b || a && !b && c"));
+			Assert.Equal("b && (a || (c && d))", Simplify("a && b || !a && b && c && d"));
+		}
+
 		// job 6: metadata matched with elements, type names put in the language's words
 		[Fact]
 		public void MetaDataMatchesElementsAndTypeNamesAreSimplified() {
