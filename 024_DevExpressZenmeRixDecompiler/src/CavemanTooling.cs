@@ -169,15 +169,18 @@ namespace DevExpress.ZenmeRix.Decompiler
                 // The removal comes only after the anchor is corrected. Removing first could take
                 // away the previous sibling that CorrectNearStatement may return.
                 currentParentReference = CorrectNearStatement(currentParentReference, ref parent);
-                NormalizationUtils.RemoveChildElement(declaration);
                 codeChildren = parent.CodeChildren;
-                // The declaration has already been detached at this point. If the anchor is not a
-                // code child of parent, returning here leaves the declaration out of the tree.
-                if (codeChildren == null || !codeChildren.Contains(currentParentReference)) {
+                // The declaration is still in place at this point. If the anchor is not a
+                // code child of parent, returning here leaves the declaration where it was.
+                if (codeChildren == null || !codeChildren.Contains(currentParentReference) || currentParentReference == declaration) {
                     return;
                 }
                 IElementModifier modifier = parent as IElementModifier;
                 {
+                    if (modifier == null)
+                        return;
+                    NormalizationUtils.RemoveChildElement(declaration);
+                    codeChildren = parent.CodeChildren;
                     int position = codeChildren.IndexOf(currentParentReference);
                     if (modifier == null || position < 0) {
                         return;
