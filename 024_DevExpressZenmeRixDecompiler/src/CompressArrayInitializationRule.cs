@@ -102,6 +102,10 @@ namespace DevExpress.ZenmeRix.Decompiler
                 if (assignments == null || assignments.Count == 0)
                     continue;
 
+                object sizeValue = primitiveDimension.PrimitiveValue;
+                if (!(sizeValue is int) || (int)sizeValue != assignments.Count)
+                    continue;
+
                 IntroduceArrayInitializer(varDecl, arrayCreateExpression, assignments);
                 UpdateReferences(assignments, varDecl, variablesCache);
             }
