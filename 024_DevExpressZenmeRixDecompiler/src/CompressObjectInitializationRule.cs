@@ -25,12 +25,23 @@ namespace DevExpress.ZenmeRix.Decompiler {
                     break;
                 IAssignmentStatement assignmentStatement = qualifiedReference.Parent as IAssignmentStatement;
                 if (assignmentStatement == null || assignmentStatement.LeftSide != qualifiedReference ||
-                    previousStatement.NextSibling != assignmentStatement)
+                    previousStatement.NextSibling != assignmentStatement ||
+                    ContainsOtherReference(assignmentStatement as IElement, referencesList, referencesList[i]))
                     break;
                 previousStatement = assignmentStatement;
                 result.Add(assignmentStatement);
             }
             return result;
+        }
+        private static bool ContainsOtherReference(IElement container, List<IElement> referencesList, IElement skip) {
+            foreach (IElement reference in referencesList) {
+                if (reference == skip)
+                    continue;
+                for (IElement parent = reference.Parent; parent != null; parent = parent.Parent)
+                    if (parent == container)
+                        return true;
+            }
+            return false;
         }
         private void IntroduceConstructorInitializer(IObjectCreationExpression objectCreate, List<IAssignmentStatement> constructorInitializerAssignments) {
             ExpressionCollection propertyInitializers = new ExpressionCollection();
