@@ -75,7 +75,7 @@ namespace DevExpress.ZenmeRix.Decompiler {
 							if(referenceResolved != null && referenceResolved.IsTypeParameter) {
 								string name = referenceResolved.Name;
 								if(cache.ContainsKey(name)) {
-									var referenceWithModifier = referenceResolved as IElementModifier;
+									var referenceWithModifier = typeReference.Parent as IElementModifier;
 									if(referenceWithModifier != null) {
 										referenceWithModifier.ReplaceChild(typeReference, cache[name]);
 									}
