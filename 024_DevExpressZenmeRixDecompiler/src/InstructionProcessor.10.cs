@@ -175,7 +175,7 @@ namespace DevExpress.ZenmeRix.Decompiler {
                     indexEnd = Math.Max(indexEnd, crossedFInfo.Root.Nodes.IndexOf(crossedFInfo.End));
                     // The merged body is the intersection of the bodies: the latest start and the
                     // earliest end, while the removed range is the union of the spans.
-                    nodesStartOffset = Math.Max(nodesStartOffset, indexStart + crossedFInfo.NodesStartOffset);
+                    nodesStartOffset = Math.Max(nodesStartOffset, crossedFInfo.Root.Nodes.IndexOf(crossedFInfo.Start) + crossedFInfo.NodesStartOffset);
                     nodesEndOffset = Math.Min(nodesEndOffset, crossedFInfo.Root.Nodes.IndexOf(crossedFInfo.End) - GetEndNodesCorrection(crossedFInfo));
                     RemoveZeroAssignment(crossedFInfo);
                 }
