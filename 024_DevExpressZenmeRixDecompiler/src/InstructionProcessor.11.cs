@@ -255,6 +255,8 @@ namespace DevExpress.ZenmeRix.Decompiler {
 			// right after the label.
 			if(gotoStatement.Parent == null) {
 				targetNext = OptimizeLeaveSequenceIfNeed(targetNext, nodes);
+				if(targetNext == null)
+					return null;
 			}
 			// A jump straight to the method end becomes a return carrying the label name.
 			if(targetNext.Name == "EndOfMethod") {
