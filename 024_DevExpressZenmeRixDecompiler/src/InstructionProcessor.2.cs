@@ -311,13 +311,13 @@ namespace DevExpress.ZenmeRix.Decompiler {
 		}
 		/// <summary>
 		/// A lone value being branched on is compared with 0 when it is a value type and with null
-		/// otherwise. An operand of unknown type is returned as the condition unchanged.
+		/// otherwise. An operand of unknown type is used as the condition itself, reversed for Equal.
 		/// </summary>
 		Expression GetIfConditionExpression(RelationalOperator relationalOperator) {
 			Expression rightSide;
 			Expression leftSide = PopExpression(null);
 			ITypeInfo referenceType = GetExpressionTypeInfo(leftSide);
-			if (referenceType == null) return leftSide;
+			if (referenceType == null) return relationalOperator == RelationalOperator.Equal ? OptimizeHelper.ReverseConditionUnsimplified(leftSide) : leftSide;
 			if (IsValueType(referenceType)) {
 				rightSide = GetPrimitiveExpression(0, PrimitiveType.Int);
 			} else {
