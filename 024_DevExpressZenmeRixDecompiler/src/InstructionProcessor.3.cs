@@ -391,7 +391,8 @@ namespace DevExpress.ZenmeRix.Decompiler {
                         return null;
                     ArrayInitializerExpression initializer = createArray.Initializer;
                     if(initializer != null)
-                        args = initializer.Initializers;
+                        for(int i = initializer.Initializers.Count - 1; i >= 0; i--)
+                            args.Add(initializer.Initializers[i]);
                 }
                 _Result.Remove(assignment);
             }
@@ -415,7 +416,10 @@ namespace DevExpress.ZenmeRix.Decompiler {
         }
         void InlineTempVariablesFromResult(ExpressionCollection arguments) {
             LanguageElementCollection tempVariables = new LanguageElementCollection();
-            foreach(LanguageElement element in _Result) {
+            LanguageElementCollection statements = new LanguageElementCollection();
+            foreach(LanguageElement element in _Result)
+                statements.Add(element);
+            foreach(LanguageElement element in statements) {
                 Assignment assignment = element as Assignment;
                 if(assignment != null) {
                     ElementReferenceExpression varReference = assignment.LeftSide as ElementReferenceExpression;

@@ -60,6 +60,10 @@ namespace DevExpress.ZenmeRix.Decompiler.Tests {
 			Assert.Contains("return value >= low && value <= high;", Flat(Decompile("Between")));
 		}
 		[Fact]
+		public void ConcatenatedPartsKeepTheirOrder() {
+			Assert.Contains("return a + (\"-\" + b);", Flat(Decompile("Joined")));
+		}
+		[Fact]
 		public void PropertiesAndEventsAreDecompiledWithTheirAccessors() {
 			string level = Flat(Code(new InstructionProcessor().GetProperty(Gauge.Properties.Single(p => p.Name == "Level"), ParserLanguageID.CSharp, SamplePath)));
 			Assert.Equal("public System.Int32 Level { get { return this._Level; } set { this._Level = value; if (this.Changed == null) { return; } this.Changed(this, System.EventArgs.Empty); } }", level);

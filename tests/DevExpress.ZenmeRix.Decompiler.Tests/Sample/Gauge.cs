@@ -108,5 +108,12 @@ namespace DecompilerSample {
 		public long Widen(object value) {
 			return (long)(int)value;
 		}
+		public string Joined(string a, string b) {
+			string[] parts = new string[3];
+			parts[0] = a;
+			parts[1] = "-";
+			parts[2] = b;
+			return string.Concat(parts);
+		}
 	}
 }
