@@ -480,8 +480,8 @@ namespace DevExpress.ZenmeRix.Decompiler {
       IndexerExpression indexerExpression = new IndexerExpression(arr);
       indexerExpression.AddArgument(index);
       ITypeInfo arrayTypeInfo = GetExpressionTypeInfo(arr);
-      if(arrayTypeInfo != null) {
-        AddExpressionTypeInfo(indexerExpression, arrayTypeInfo);
+      if(arrayTypeInfo != null && arrayTypeInfo.IsArray && arrayTypeInfo.HasElementType) {
+        AddExpressionTypeInfo(indexerExpression, arrayTypeInfo.ElementType);
       }
       _DataFlowStack.Push(indexerExpression);
     }
