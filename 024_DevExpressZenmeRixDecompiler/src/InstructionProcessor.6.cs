@@ -610,6 +610,7 @@ namespace DevExpress.ZenmeRix.Decompiler
 			else
 			{
 				labelInfo = new LabelInfo(CreateNewLabel(), isSwitch);
+				labelInfo.IsSwitchDefault = isSwitchDefault;
 				_InstructionLabels.Add(gotoTarget, labelInfo);
 			}
 			if (_BranchLabels.ContainsKey(branchInstruction))
