@@ -43,11 +43,25 @@ namespace DevExpress.ZenmeRix.Decompiler
                 // The leave is swapped in place for a plain goto, and the label for a plain label,
                 // with the same name. Each is inserted at the index recorded in args.
                 this.SafeRemoveNode(args.LeaveParent, args.LeaveGoto, args.LeaveParentNodes);
-                args.LeaveParent.InsertNode(args.LeaveIndex, lastElement);
+                if (args.LeaveParent != null)
+                {
+                    args.LeaveParent.InsertNode(args.LeaveIndex, lastElement);
+                }
+                else
+                {
+                    args.LeaveParentNodes.Insert(args.LeaveIndex, lastElement);
+                }
                 CorrectLabel correctLabel = new CorrectLabel();
                 correctLabel.Name = args.LeaveTarget.Name;
                 this.SafeRemoveNode(args.TargetParent, args.LeaveTarget, args.TargetParentNodes);
-                args.TargetParent.InsertNode(args.TargetIndex, correctLabel);
+                if (args.TargetParent != null)
+                {
+                    args.TargetParent.InsertNode(args.TargetIndex, correctLabel);
+                }
+                else
+                {
+                    args.TargetParentNodes.Insert(args.TargetIndex, correctLabel);
+                }
                 shouldReturn = true;
                 canRemove = true;
             }
