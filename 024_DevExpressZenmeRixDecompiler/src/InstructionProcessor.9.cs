@@ -49,19 +49,17 @@ namespace DevExpress.ZenmeRix.Decompiler {
       }
       LanguageElementCollection elseBlock2 = OptimizeIfElseBlocks(elseStatement.Nodes);
       // When the else block is the last node and the if block ends in a flow break, code after the
-      // if can stand outside it: the else can go if it also breaks, otherwise the condition is
-      // reversed and the if body follows the new if unguarded.
+      // if can stand outside it: the else can go if it also breaks, otherwise the else wrapper is
+      // dropped and the else body follows the if unguarded.
       if(elseIsLastNode && OptimizeHelper.IsFlowBreakNode(ifBlock[ifBlock.Count - 1])) {
         if(OptimizeHelper.IsFlowBreakNode(elseBlock2[elseBlock2.Count - 1]))
           return RemoveElseBlock(ifStatement, elseStatement);
         else {
-          If replacementIf = new If();
-          replacementIf.Condition = (LanguageElement)OptimizeHelper.ReverseCondition(ifStatement.Condition as Expression, OptimizeHelper.Processor);
+          ifStatement.RemoveAllNodes();
+          ifStatement.AddNodes(ifBlock);
+          nodes.Add(ifStatement);
           foreach(LanguageElement newElseNode in elseBlock2)
-            replacementIf.AddNode(newElseNode);
-          nodes.Add(replacementIf);
-          foreach(LanguageElement newIfNode in ifBlock)
-            nodes.Add(newIfNode);
+            nodes.Add(newElseNode);
           return nodes;
         }
       }
