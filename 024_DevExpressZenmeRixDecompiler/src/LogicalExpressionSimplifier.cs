@@ -164,10 +164,10 @@ namespace DevExpress.ZenmeRix.Decompiler {
 				return false;
 			if(srcOpType == destOpType)
 				return IsEqual(srcLeft, destLeft) && IsEqual(srcRight, destRight);
-			// Operators that are reverses of each other count as equal only with their sides
-			// swapped. Note that GetReversed pairs LessThan with GreaterThanOrEqual, not with
+			// Mirrored operators, such as LessThan and GreaterThan, count as equal only with their
+			// sides swapped. Note that GetReversed pairs LessThan with GreaterThanOrEqual, not with
 			// GreaterThan.
-			return IsReversedTo(srcOpType, destOpType) && (IsEqual(srcLeft, destRight) && IsEqual(srcRight, destLeft));
+			return srcOpType == GetSwapped(destOpType) && (IsEqual(srcLeft, destRight) && IsEqual(srcRight, destLeft));
 		}
 		internal bool IsEqual(Expression src, Expression dest) {
 			src = OptimizeHelper.ExtractFromParens(src) as Expression;
@@ -207,6 +207,17 @@ namespace DevExpress.ZenmeRix.Decompiler {
 				default: return BinaryOperatorType.None;
 			}
 		}
+		static BinaryOperatorType GetSwapped(BinaryOperatorType src) {
+			switch(src) {
+				case BinaryOperatorType.LessThan: return BinaryOperatorType.GreaterThan;
+				case BinaryOperatorType.GreaterThan: return BinaryOperatorType.LessThan;
+				case BinaryOperatorType.LessThanOrEqual: return BinaryOperatorType.GreaterThanOrEqual;
+				case BinaryOperatorType.GreaterThanOrEqual: return BinaryOperatorType.LessThanOrEqual;
+				case BinaryOperatorType.Equal: return BinaryOperatorType.Equal;
+				case BinaryOperatorType.NotEqual: return BinaryOperatorType.NotEqual;
+				default: return BinaryOperatorType.None;
+			}
+		}
 		bool IsReversedTo(BinaryOperatorType srcOpType, BinaryOperatorType destOpType) {
 			return GetReversed(srcOpType) == destOpType || srcOpType == GetReversed(destOpType);
 		}
@@ -234,8 +245,8 @@ namespace DevExpress.ZenmeRix.Decompiler {
 			PrepareBinaryOperator(dest, out destOpType, out destLeft, out destRight, out destInParens);
 			if(srcOpType == BinaryOperatorType.None || destOpType == BinaryOperatorType.None)
 				return false;
-			if(srcOpType == destOpType)
-				return IsEqual(srcLeft, destRight) && IsEqual(srcRight, destLeft);
+			if(srcOpType == GetSwapped(GetReversed(destOpType)) && IsEqual(srcLeft, destRight) && IsEqual(srcRight, destLeft))
+				return true;
 			return IsReversedTo(srcOpType, destOpType) && (IsEqual(srcLeft, destLeft) && IsEqual(srcRight, destRight));
 		}
 		void CollectExpressions(NodeList nodes, List<Expression> result) {

@@ -64,6 +64,10 @@ namespace DevExpress.ZenmeRix.Decompiler.Tests {
 			Assert.Contains("return a + (\"-\" + b);", Flat(Decompile("Joined")));
 		}
 		[Fact]
+		public void ForLoopInitializersKeepTheirOrder() {
+			Assert.Contains("for (i = 0, i2 = i + 3; i < n; i++, i2++)", Flat(Decompile("Pairs")));
+		}
+		[Fact]
 		public void PropertiesAndEventsAreDecompiledWithTheirAccessors() {
 			string level = Flat(Code(new InstructionProcessor().GetProperty(Gauge.Properties.Single(p => p.Name == "Level"), ParserLanguageID.CSharp, SamplePath)));
 			Assert.Equal("public System.Int32 Level { get { return this._Level; } set { this._Level = value; if (this.Changed == null) { return; } this.Changed(this, System.EventArgs.Empty); } }", level);
@@ -131,6 +135,10 @@ namespace DevExpress.ZenmeRix.Decompiler.Tests {
 			Assert.Equal("b", Simplify("!!b"));
 		}
 
+		[Fact]
+		public void ComparisonsWithSwappedSidesAreNotNegations() {
+			Assert.Equal("a < b || b < a", Simplify("a < b || b < a"));
+		}
 		[Fact]
 		public void AbsorptionKeepsTheChainsOtherTerms() {
 			Assert.Equal("d || (a && (b || c))", Simplify("d || a && b || a && !b && c"));
