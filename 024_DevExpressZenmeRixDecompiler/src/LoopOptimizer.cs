@@ -411,7 +411,7 @@ namespace DevExpress.ZenmeRix.Decompiler {
 		}
 		private For GetForLoop(Dictionary<Statement, Statement> details, Expression loopCondition, LanguageElementCollection loopBody, LanguageElementCollection nodes, int firstElementAfterForIndex, LanguageElement lastInitalizer) {
 			For loop = new For() { Condition = loopCondition };
-			foreach(KeyValuePair<Statement, Statement> inits in details) {
+			foreach(KeyValuePair<Statement, Statement> inits in details.Reverse()) {
 				nodes.Remove(inits.Key);
 				loopBody.Remove(inits.Value);
 				loop.AddInitializer(inits.Key.SourceExpression);

@@ -115,5 +115,11 @@ namespace DecompilerSample {
 			parts[2] = b;
 			return string.Concat(parts);
 		}
+		public int Pairs(int n) {
+			int sum = 0;
+			for (int i = 0, j = i + 3; i < n; i++, j++)
+				sum += j;
+			return sum;
+		}
 	}
 }
