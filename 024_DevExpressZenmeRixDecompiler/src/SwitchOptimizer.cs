@@ -187,7 +187,7 @@ namespace DevExpress.ZenmeRix.Decompiler {
                             return false;
                         }
 
-                        if (posibleBreakTarget != null) {
+                        if (posibleBreakTarget != null && labelTargetIndex >= 0) {
                             object tmpDecl = switchVarDecl;
                             // Scanning resumes after the inequality target on a copy of the
                             // declaration, so a failed attempt does not fix the switch variable.
@@ -219,7 +219,7 @@ namespace DevExpress.ZenmeRix.Decompiler {
                         ref gtCount, ref caseDefaultGotoCount);
                     // The jump path is scanned only when the fall-through path was accepted.
                     // Otherwise defaultBranch stays null and the test fails.
-                    if (isMainBranchSwitchCase)
+                    if (isMainBranchSwitchCase && targetIndex >= 0)
                         IsSwitchCase(targetIndex + 1, ref switchVarDecl, nodes, switchIfBlocks, ref posibleBreakTarget, out defaultBranch,
                             ref gtCount, ref caseDefaultGotoCount);
                     if (caseBranch == null || defaultBranch == null)
