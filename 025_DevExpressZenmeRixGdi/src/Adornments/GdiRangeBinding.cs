@@ -179,7 +179,7 @@ namespace DevExpress.ZenmeRix.Gdi.Adornments {
         }
         public virtual bool NeedChecksInView {
             get { return _NeedChecksInView; }
-            set { _NeedChecksInView = true; }
+            set { _NeedChecksInView = value; }
         }
         #endregion
         #region IViewElementFrame Members
