@@ -53,6 +53,8 @@ namespace DevExpress.ZenmeRix.Gdi.TextViews {
         return;
 
       IAdornmentsHolder holder = Holder;
+      if (holder == null)
+        return;
       IEnumerable<TextViewAdornment> adornments = holder.GetAllAdornments();
       AddAdornments(adornments);
     }
