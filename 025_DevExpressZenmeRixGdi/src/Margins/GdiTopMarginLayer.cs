@@ -27,6 +27,7 @@ namespace DevExpress.ZenmeRix.Gdi.Margins
         #endregion
 
         private int _LayerSize = INT_Heght;
+        private Graphics _Graphics;
     
         #region Constructors and Destructors
         public GdiTopMarginLayer(TextView textView) : base(textView) 
@@ -76,9 +77,12 @@ namespace DevExpress.ZenmeRix.Gdi.Margins
 
         protected override GdiDrawingSurfaceContext CreateDrawingContext(EditorPaintEventArgs e)
         {
-            // Draws on the outer edit pane, because the strip lies above the moved text pane.
-            Graphics graphics = Graphics.FromHwnd((IntPtr)VsEditPane);
-            return new GdiDrawingSurfaceContext(graphics, null);
+            // Draws on the outer edit pane, because the strip lies above the moved text pane. The
+            // previous paint's graphics is disposed first.
+            if (_Graphics != null)
+                _Graphics.Dispose();
+            _Graphics = Graphics.FromHwnd((IntPtr)VsEditPane);
+            return new GdiDrawingSurfaceContext(_Graphics, null);
         }
 
         protected override void HandlePostWMSize()

@@ -35,7 +35,11 @@ namespace DevExpress.ZenmeRix.Gdi.TextViews
         {
             const int INT_LAYER_WIDTH = 17;
             const int INT_LAYER_HEIGHT = 17;
-            // Bitmap and Graphics are replaced on every paint and are never disposed here.
+            // Bitmap and Graphics are replaced on every paint; the previous ones are disposed first.
+            if (_Graphics != null)
+                _Graphics.Dispose();
+            if (_MemoryBitmap != null)
+                _MemoryBitmap.Dispose();
             _MemoryBitmap = new Bitmap(INT_LAYER_WIDTH, INT_LAYER_HEIGHT);
             _Graphics = Graphics.FromImage(_MemoryBitmap);
             System.Drawing.Color backgroundColour = DevExpress.SolriNex.Core.SolriNex.VSSettings.IndicatorMargin.BackgroundColor;
@@ -64,9 +68,11 @@ namespace DevExpress.ZenmeRix.Gdi.TextViews
             if (rectLayer.IsEmpty)
                 return;
 
-            Graphics g = Graphics.FromHwnd((IntPtr)VsEditPane);
-            // Copies the whole 17x17 bitmap into the corner rectangle on the edit pane.
-            g.DrawImage(_MemoryBitmap, rectLayer, 0, 0, INT_LAYER_WIDTH, INT_LAYER_HEIGHT,GraphicsUnit.Pixel);
+            using (Graphics g = Graphics.FromHwnd((IntPtr)VsEditPane))
+            {
+                // Copies the whole 17x17 bitmap into the corner rectangle on the edit pane.
+                g.DrawImage(_MemoryBitmap, rectLayer, 0, 0, INT_LAYER_WIDTH, INT_LAYER_HEIGHT,GraphicsUnit.Pixel);
+            }
         }
 
         protected override DevExpress.ZenmeRix.Platform.Drawing.Rect GetPaintingBounds(EditorPaintEventArgs e)
