@@ -134,11 +134,11 @@ namespace DevExpress.ZenmeRix.MetaData.Internal.Info {
 
     ///Inherited <code source="Implementation.cs" region="InterfaceInherited">
     public ICustomAttributeInfo[] GetCustomAttributes(bool inherited) {
-      return Method.GetCustomAttributes(inherited);
+      return Method == null ? null : Method.GetCustomAttributes(inherited);
     }
 
     public bool IsDefined(string attribute, bool inherited) {
-      return Method.IsDefined(attribute, inherited);
+      return Method == null ? false : Method.IsDefined(attribute, inherited);
     }
     ///</code>
     public override void BuildDisplayText(StringBuilder builder, DisplayTextOptions options) {
@@ -308,8 +308,9 @@ namespace DevExpress.ZenmeRix.MetaData.Internal.Info {
 
     public ITypeInfo ParentType {
       get {
-        // This reads the fields directly instead of the Method property, so it returns null until
-        // something else has triggered LoadMethod.
+        // The method is loaded first if needed, then the fields are read directly.
+        if (m_Method == null)
+          LoadMethod();
         if (m_MethodRef != null)
           return m_MethodRef.Parent as ITypeInfo;
         if (m_Method != null)
