@@ -702,8 +702,8 @@ namespace DevExpress.ZenmeRix.MetaData.Internal.Signatures {
 				// Value Type boxed into object
 				if (Identifer == CorToken.SERIALIZATION_TYPE_TAGGED_OBJECT) {
 
-					uint ElementType = BitConverter.ToUInt32(m_Data, m_Position);
-					m_Position += sizeof(uint);
+					uint ElementType = m_Data[m_Position];
+					m_Position += sizeof(byte);
 
 					return ReadPrimitiveValue(ElementType);
 				}
