@@ -734,12 +734,12 @@ namespace DevExpress.ZenmeRix.MetaData.Internal.Signatures {
 			return this.RealType != null ? this.RealType.Interfaces : base.Interfaces;
 		}
 		public override bool	    IsSubclassOf(string typeName) {
-			// There is no null guard here or in IsDefined, unlike the other members, so a null
-			// RealType throws NullReferenceException.
-			return this.RealType.IsSubclassOf(typeName);
+			// Like the other members, a null RealType falls back to the base default here and in
+			// IsDefined.
+			return this.RealType != null ? this.RealType.IsSubclassOf(typeName) : base.IsSubclassOf(typeName);
 		}
 		public override bool		IsDefined(string attribute, bool inherited) {
-			return this.RealType.IsDefined(attribute, inherited);
+			return this.RealType != null ? this.RealType.IsDefined(attribute, inherited) : base.IsDefined(attribute, inherited);
 		}
 
 		public ITypeInfo GetGenericParameter(int index) {
