@@ -22,6 +22,7 @@ namespace DevExpress.ZenmeRix.Platform.Gdi.Drawing.Actions {
 			if(c == null)
 				return;
 			c.Clear(color);
+			c.Dispose();
 		}
 	}
 }
