@@ -42,11 +42,8 @@ namespace DevExpress.ZenmeRix.Platform.Gdi.Drawing.Actions {
 			g.DrawImage(image, _Rect, _SrcRect, GraphicsUnit.Pixel);
 		}
 		public override Rect GetBounds(Size size) {
-			// With a source rect, the reported area is the source rect rather than the
-			// destination.
-			if(_SrcRect.IsEmpty)
-				return Rect.ConvertFrom(_Rect);
-			return Rect.ConvertFrom(_SrcRect);
+			// With or without a source rect, the reported area is the destination rect.
+			return Rect.ConvertFrom(_Rect);
 		}
 		/// <summary>
 		/// Caches one faded copy per opacity value. A change of opacity rebuilds it.
