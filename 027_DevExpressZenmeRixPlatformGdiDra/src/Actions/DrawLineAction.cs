@@ -56,13 +56,14 @@ namespace DevExpress.ZenmeRix.Platform.Gdi.Drawing.Actions {
 			}
 		}
 		/// <summary>
-		/// The extent is measured point to point plus one, then scaled by the thickness. For
-		/// example, (0,0) to (9,0) with thickness 2 gives width 20 and height 2.
+		/// The extent is measured point to point plus one, then padded by the thickness, half on
+		/// each side. For example, (0,0) to (9,0) with thickness 2 gives origin (-1,-1), width 12 and height 3.
 		/// </summary>
 		public override Rect GetBounds(Size size) {
-			return new Rect(Math.Min((double)_Start.X, (double)_End.X), Math.Min((double)_Start.Y, (double)_End.Y),
-				(Math.Abs((double)_Start.X - (double)_End.X) + 1) * GetPenThickness(),
-				(Math.Abs((double)_Start.Y - (double)_End.Y) + 1) * GetPenThickness());
+			double thickness = GetPenThickness();
+			return new Rect(Math.Min((double)_Start.X, (double)_End.X) - thickness / 2, Math.Min((double)_Start.Y, (double)_End.Y) - thickness / 2,
+				Math.Abs((double)_Start.X - (double)_End.X) + 1 + thickness,
+				Math.Abs((double)_Start.Y - (double)_End.Y) + 1 + thickness);
 		}
 	}
 }
