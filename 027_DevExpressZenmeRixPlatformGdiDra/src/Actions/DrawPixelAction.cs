@@ -21,7 +21,8 @@ namespace DevExpress.ZenmeRix.Platform.Gdi.Drawing.Actions {
 			// A null color gives a null pen.
 			Pen pen = _Color != null ? GdiUtils.CreateGdiPen(_Color, _Opacity, 1) : null;
 			using (pen) {
-				g.DrawRectangle(pen, (float)_Point.X, (float)_Point.Y, .1f, .1f);
+				if (pen != null)
+					g.DrawRectangle(pen, (float)_Point.X, (float)_Point.Y, .1f, .1f);
 			}
 		}
 		public override Rect GetBounds(Size size) {
