@@ -213,8 +213,11 @@ namespace DevExpress.ZenmeRix.Platform.Wpf.Drawing {
             DrawPixel(penColor, p, null);
         }
         public void DrawPixel(ColorProperty penColor, Point p, DoubleProperty penOpacity) {
-            // A pixel is a zero-length line from p to p, drawn with the default 1-unit pen.
-            DrawLine(penColor, p, p, penOpacity);
+            // A pixel is a zero-length line from p to p, drawn with a square-capped 1-unit pen.
+            Pen pen = CreateWpfPen(penColor, penOpacity, null);
+            pen.StartLineCap = PenLineCap.Square;
+            pen.EndLineCap = PenLineCap.Square;
+            DrawLine(_Context, pen, WpfUtils.ToWpfPoint(p), WpfUtils.ToWpfPoint(p));
         }
         public void DrawLine(ColorProperty penColor, Point p0, Point p1) {
             DrawLine(penColor, p0, p1, LineStyle.Solid);
@@ -509,14 +512,14 @@ namespace DevExpress.ZenmeRix.Platform.Wpf.Drawing {
             double dpi = 96;
             int width = wpfImage.PixelWidth;
             int height = wpfImage.PixelHeight;
-            // The stride is computed with integer division, so it assumes each row takes a whole
-            // number of bytes. For example, width 10 at 32 bpp gives 40 bytes.
-            int stride = width * wpfImage.Format.BitsPerPixel / 8;
+            // The stride is rounded up to whole bytes, so rows that end inside a byte still fit.
+            // For example, width 10 at 32 bpp gives 40 bytes.
+            int stride = (width * wpfImage.Format.BitsPerPixel + 7) / 8;
             byte[] data = new byte[stride * height];
             wpfImage.CopyPixels(data, stride, 0);
 
             BitmapSource inImage = BitmapSource.Create(
-               width, height, dpi, dpi, wpfImage.Format, null, data, stride);
+               width, height, dpi, dpi, wpfImage.Format, wpfImage.Palette, data, stride);
 
 
 
