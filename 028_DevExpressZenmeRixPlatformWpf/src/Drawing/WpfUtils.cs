@@ -104,6 +104,7 @@ namespace DevExpress.ZenmeRix.Platform.Wpf.Drawing {
 			// The PNG round trip keeps the alpha channel; the stream stays open because the
 			// decoder reads it through the default cache option.
 			image.Save(stream, System.Drawing.Imaging.ImageFormat.Png);
+			stream.Position = 0;
 			PngBitmapDecoder decoder = new PngBitmapDecoder(stream, BitmapCreateOptions.PreservePixelFormat, BitmapCacheOption.Default);
 			if(decoder != null && decoder.Frames.Count > 0)
 				return decoder.Frames[0];
@@ -126,6 +127,7 @@ namespace DevExpress.ZenmeRix.Platform.Wpf.Drawing {
 			var encoder = new PngBitmapEncoder();			
 			encoder.Frames.Add(BitmapFrame.Create(wpfImage));			
 			encoder.Save(stream);
+			stream.Position = 0;
 			// Image.FromStream needs its stream kept open for the image's lifetime, so the stream
 			// is neither disposed nor reused.
 			gdiImage = System.Drawing.Image.FromStream(stream);			
