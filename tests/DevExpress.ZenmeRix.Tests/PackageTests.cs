@@ -64,6 +64,26 @@ namespace DevExpress.ZenmeRix.Tests {
 		}
 
 		[Fact]
+		public void StartupInCommandLineModeLeavesTheAddInUnloaded() {
+			_Start.Site();
+			_Start.Host.Shell.SetProperty((int)__VSSPROPID.VSSPROPID_IsInCommandLineMode, true);
+
+			_Start.Host.StartupComplete();
+
+			Assert.True(Facade.IsUnloaded);
+		}
+
+		[Fact]
+		public void TheSchemeComboIsEnabledOnceTheAddInIsLoaded() {
+			_Start.Start();
+			uint flags;
+
+			Assert.Equal(S_OK, _Start.Host.QueryStatus(AddInStart.CommandGroup, AddInStart.cmdidSchemesComboBox, out flags));
+
+			Assert.Equal((uint)(Microsoft.VisualStudio.OLE.Interop.OLECMDF.OLECMDF_SUPPORTED | Microsoft.VisualStudio.OLE.Interop.OLECMDF.OLECMDF_ENABLED), flags);
+		}
+
+		[Fact]
 		public void TheLoadCommandLoadsTheAddInWhenItLoadsManually() {
 			_Start.SetValue("LoadManually", 1);
 			_Start.Start();

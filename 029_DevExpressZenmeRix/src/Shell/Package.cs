@@ -423,10 +423,8 @@ namespace DevExpress.ZenmeRix.Shell {
 			ZenmeRixLoader.Unload();
 		}
 		private void LoadOnStartUpIfNeeded() {
-			// The result is discarded. The call only queries the shell and does not change whether
-			// loading happens.
-			InCommandLineMode();
-			if (!ZenmeRixPaths.GetInstance().LoadManually) {
+			// Loading happens only in normal IDE mode. Command-line mode or a failed query skips it.
+			if (InCommandLineMode() == CommandLineModeResult.False && !ZenmeRixPaths.GetInstance().LoadManually) {
 				LoadZenmeRixOnPost();
 			}
 		}
@@ -626,10 +624,13 @@ namespace DevExpress.ZenmeRix.Shell {
 				// Only a single-command query for SchemaName in the group is answered. Any other
 				// query gets S_OK without filling in prgCmds.
 				if (cCmds == 1 && prgCmds[0].cmdID == (uint)Constants.CommandId.SchemaName && pguidCmdGroup == Constants.CommandGroup) {
-					if (m_LoadedContextCookie == 1) {
-						return (int)OLECMDF.OLECMDF_ENABLED;
+					int active;
+					if (m_HasLoadedContext && HResult.Succeeded(VisualStudioServices.VsShellMonitorSelection.IsCmdUIContextActive(m_LoadedContextCookie, out active)) && active == 1) {
+						prgCmds[0].cmdf = (uint)(OLECMDF.OLECMDF_SUPPORTED | OLECMDF.OLECMDF_ENABLED);
+						return HResult.S_OK;
 					}
-					return (int)OLECMDF.OLECMDF_INVISIBLE;
+					prgCmds[0].cmdf = (uint)(OLECMDF.OLECMDF_SUPPORTED | OLECMDF.OLECMDF_INVISIBLE);
+					return HResult.S_OK;
 				}
 				return HResult.S_OK;
 			}
