@@ -56,7 +56,7 @@ namespace DevExpress.ZenmeRix.Shell.Updater {
             try {
                 updaterCopy = CreateUpdaterCopy();
 
-                ProcessStartInfo startInfo = new ProcessStartInfo(_UpdaterPath, arguments);
+                ProcessStartInfo startInfo = new ProcessStartInfo(updaterCopy, arguments);
                 startInfo.CreateNoWindow = true;
                 startInfo.UseShellExecute = false;
                 Process process = Process.Start(startInfo);
