@@ -254,13 +254,15 @@ namespace DevExpress.ZenmeRix.Wpf
 
           public static SnapshotPoint GetSnapshotPoint(ITextSnapshot snapshot, SourcePoint point)
           {
-               // An empty point maps to position -1 on the given snapshot instead of throwing for
+               // An empty point maps to a default point with no snapshot instead of throwing for
                // a missing point. Note that GetPosition returns -1 for lines outside the snapshot
-               // too.
+               // too, which maps the same way.
                if (point.IsEmpty)
-                    return new SnapshotPoint(snapshot, -1);
+                    return default(SnapshotPoint);
 
                int posision = GetPosition(snapshot, point);
+               if (posision < 0)
+                    return default(SnapshotPoint);
                return new SnapshotPoint(snapshot, posision);
           }
 
@@ -307,6 +309,8 @@ namespace DevExpress.ZenmeRix.Wpf
                // bound non-negative so Span.FromBounds does not throw.
                if (end < 0)
                     end = 0;
+               if (end < start)
+                    end = start;
 
                return new SnapshotSpan(snapshot, Span.FromBounds(start, end));
           }

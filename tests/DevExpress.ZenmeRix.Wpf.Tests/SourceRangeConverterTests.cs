@@ -45,6 +45,13 @@ public class SourceRangeConverterTests {
 	}
 
 	[Fact]
+	public void ARangeFromTheEndOfTheTextPastItAndAPointPastTheLastLineDoNotThrow() {
+		SourceRange range = new SourceRange(new SourcePoint(4, 3), new SourcePoint(9, 1));
+		Assert.Equal(new Span(13, 0), SourceRangeConverter.GetSnapshotSpan(Snapshot, range).Span);
+		Assert.Null(SourceRangeConverter.GetSnapshotPoint(Snapshot, new SourcePoint(5, 1)).Snapshot);
+	}
+
+	[Fact]
 	public void GdiPointsRoundOutwardAndWpfPointsSitOnPixelCentres() {
 		Assert.Equal(new System.Drawing.Point(3, -3), WpfDrawingHelper.ToGdiPoint(new System.Windows.Point(2.3, -2.3)));
 		Assert.Equal(new System.Drawing.Point(2, 0), WpfDrawingHelper.ToGdiPoint(new System.Windows.Point(2.0, 0.005)));
