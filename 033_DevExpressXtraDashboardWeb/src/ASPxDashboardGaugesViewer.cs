@@ -91,8 +91,10 @@ namespace DevExpress.XtraDashboard.Web {
 			if(range_d > 0) {
 				double majorTick_d = range_d / 5;
 				majorTick_d = (Math.Round(majorTick_d / 100, 2)) * 100;
-				values["scale.majorTick.tickInterval"] = majorTick_d;
-				values["scale.majorTick.useTicksAutoArrangement"] = false;
+				if(majorTick_d > 0) {
+					values["scale.majorTick.tickInterval"] = majorTick_d;
+					values["scale.majorTick.useTicksAutoArrangement"] = false;
+				}
 			}
 			// Every gauge gets the same shared static format instance.
 			values["scale.label.format"] = JSClientNumericFormat.DefaultJSClientNumericFormat;
