@@ -49,7 +49,8 @@ namespace DevExpress.XtraDashboard.Web{
 		internal const string ControlItemPrefixName = "dashboardItem_";
 		static void ClearItemControls(Dictionary<string, Control> itemControls) {
 			foreach(Control control in itemControls.Values)
-				control.Dispose();
+				if(control != null)
+					control.Dispose();
 			itemControls.Clear();
 		}
 		readonly Dictionary<string, Control> itemControls = new Dictionary<string, Control>();
