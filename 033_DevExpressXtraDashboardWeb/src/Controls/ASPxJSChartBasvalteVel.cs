@@ -93,6 +93,8 @@ namespace DevExpress.XtraDashboard.Web.Controls {
 			// SeriesInfo must not be null here, though the base returns null; derived controls
 			// must override it.
 			foreach (JSChartSeriesInfo info in SeriesInfo) {
+				if (info.DataMembers == null)
+					continue;
 				foreach (string dataMember in info.DataMembers) {
 					if (!dataMembers.Contains(dataMember))
 						dataMembers.Add(dataMember);
