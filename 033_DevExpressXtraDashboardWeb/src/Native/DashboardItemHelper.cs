@@ -29,7 +29,7 @@ namespace DevExpress.XtraDashboard.Web.Native {
             ContentDescriptionViewModel contentDescriptionItem = GetContentDescriptionViewModel(item);
             if (contentDescriptionItem == null || !contentDescriptionItem.ElementSelectionEnabled)
                 return ButtonState.None;
-            return ButtonState.Visible;
+            return ButtonState.Enabled;
         }
 
         /// <summary>
