@@ -188,13 +188,13 @@ namespace DevExpress.XtraDashboard.Web.Rendering {
 			};
 		}
 		/// <summary>
-		/// Client selection is replayed before the base script runs. It reads data unguarded, so
-		/// data must already be set, as InitControl does when the viewer returns data.
+		/// Client selection is replayed before the base script runs. Nothing is replayed when the
+		/// viewer returned no data in InitControl.
 		/// </summary>
 		protected override string OnAfterInitializationScript() {
 			StringBuilder script = new StringBuilder();
 			string[] selectionDataMembers = viewModel.SelectionDataMembers;
-			object[] selectedValues = data.SelectedValues;
+			object[] selectedValues = data != null ? data.SelectedValues : null;
 			List<JSValues> values = new List<JSValues>();
 			if (selectionDataMembers != null && selectedValues != null && selectedValues.Length > 0 && selectedValues.Length == selectionDataMembers.Length) {
 				int length = selectedValues.Length;
