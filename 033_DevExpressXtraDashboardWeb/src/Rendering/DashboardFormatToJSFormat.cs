@@ -95,7 +95,7 @@ namespace DevExpress.XtraDashboard.Web.Rendering {
 				case NumericFormatType.Currency:
 					return "currency";
 				case NumericFormatType.Scientific:
-					return "fixedPoint";
+					return "exponential";
 				case NumericFormatType.Percent:
 					return "percent";
 				default:
