@@ -27,7 +27,7 @@ namespace DevExpress.Xpf.DemoBase.Web.Services {
         }
         static string FindSourceFile(HttpContext context, string directoryName, string demoName, string fileName) {
             try {
-                if (!IsRelativeName(directoryName) || !IsRelativeName(demoName) || !IsRelativeName(fileName))
+                if (!IsRelativeName(directoryName) || !IsRelativeName(demoName) || !IsRelativeName(fileName) || !IsSourceFileName(fileName))
                     return null;
                 string directoryPath = FindDirectory(context, directoryName);
                 string[] demoDirs = Directory.GetDirectories(directoryPath, demoName + "*", SearchOption.TopDirectoryOnly);
@@ -41,6 +41,12 @@ namespace DevExpress.Xpf.DemoBase.Web.Services {
             catch {
                 return null;
             }
+        }
+        static bool IsSourceFileName(string name) {
+            if (string.IsNullOrEmpty(name))
+                return false;
+            string ext = Path.GetExtension(name).ToLowerInvariant();
+            return ext == ".cs" || ext == ".vb" || ext == ".xaml";
         }
         static bool IsRelativeName(string name) {
             if (string.IsNullOrEmpty(name))
