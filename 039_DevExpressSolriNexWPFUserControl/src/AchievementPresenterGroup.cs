@@ -62,6 +62,8 @@ namespace DevExpress.SolriNex.WPFUserControls {
         /// </summary>
         public AchievementPresenter GetNearestClosed() {
             AchievementPresenter last = GetLastOpened();
+            if(last == null)
+                return _Achievements.FirstOrDefault();
             return GetNext(last);
         }
         public IEnumerable<AchievementPresenter> Achievements {
