@@ -111,7 +111,7 @@ namespace DevExpress.SolriNex.WPFUserControls {
         public void SetActiveCategory(string text) {
             for(int i = 0; i < Items.Count; i++) {
                 var item = Items[i] as CategoryItem;
-                if(item.Text != text)
+                if(item == null || item.Text != text)
                     continue;
                 SelectedIndex = i;
                 return;
