@@ -48,6 +48,7 @@ namespace DevExpress.SolriNex.WPFUserControls
          // from attaching it again.
          Loaded -= Progress_Loaded;
          SizeChanged += ehSizeChanged;
+         UpdateUI(ProgressPercent);
       }
 
       void ehSizeChanged(object sender, SizeChangedEventArgs e)
