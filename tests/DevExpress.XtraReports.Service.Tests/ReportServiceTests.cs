@@ -180,6 +180,17 @@ namespace DevExpress.XtraReports.Service.Tests {
         }
 
         [Fact]
+        public void APictureFieldDroppedFromTheListBecomesAPictureBox() {
+            ReportDesignerPage page = client.StartDesign(Orders, XamlCompatibility.WPF);
+            string markup = client.InvokeReportEditing(page.ReportSessionId, new EditActionBase[] {
+                new DropFieldAction { ControlName = "", ParentName = "Detail", Left = 480, Top = 0,
+                    FieldInfo = new FieldInfo { Specifics = DevExpress.Data.Browsing.Design.TypeSpecifics.Picture } }
+            });
+            Assert.Contains("Tag=\"XRPictureBox:xrPictureBox1\" Canvas.Left=\"480\"", markup);
+            client.ClearReport(page.ReportSessionId);
+        }
+
+        [Fact]
         public void WizardBrowsesTheSchemaAndItsNewReportBuildsFromTheStoredLayout() {
             Assert.Contains(client.GetDataSources(), s => s.Name == "Shop" && s.DisplayName == "Shop database");
             TableInfo products = client.GetTables("Shop").Single();

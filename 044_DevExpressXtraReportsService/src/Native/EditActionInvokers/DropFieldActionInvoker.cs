@@ -38,6 +38,8 @@ namespace DevExpress.XtraReports.Service.Native.EditActionInvokers {
         void DropTable(XtraReport report, XRControl parent, DropFieldAction dropFieldAction) {
             // The table always spans the full parent width and starts at the left edge, so the
             // horizontal drop position is ignored.
+            if(parent == null)
+                return;
             float parentWidth = parent.RightF - parent.LeftF;
             XRTable table = new XRTable();
             table.WidthF = parentWidth;
@@ -108,10 +110,10 @@ namespace DevExpress.XtraReports.Service.Native.EditActionInvokers {
                 case TypeSpecifics.Unknown:
                     ctrl = new XRLabel();
                     break;
-                case TypeSpecifics.Picture:
                 case TypeSpecifics.NullableBool:
                     ctrl = new XRCheckBox();
                     break;
+                case TypeSpecifics.Picture:
                 case TypeSpecifics.Image:
                     ctrl = new XRPictureBox();
                     break;
