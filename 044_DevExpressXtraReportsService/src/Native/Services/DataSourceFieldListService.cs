@@ -1,6 +1,7 @@
 namespace DevExpress.XtraReports.Service.Native.Services {
     using System;
     using System.Collections.Concurrent;
+    using System.Collections.Generic;
     using System.Linq;
     using System.ServiceModel;
     using DevExpress.Data.Browsing;
@@ -174,6 +175,7 @@ namespace DevExpress.XtraReports.Service.Native.Services {
                 ReportDataSourceInfo tmpInfo;
                 dataSources.TryRemove(reportDataSource.DataSourceId, out tmpDataSource);
                 infoByDataSourceId.TryRemove(reportDataSource.DataSourceId, out tmpInfo);
+                ((ICollection<KeyValuePair<object, DataSourceId>>)idByDataSource).Remove(new KeyValuePair<object, DataSourceId>(reportDataSource.DataSource, reportDataSource.DataSourceId));
 
                 if(reportDataSource.DataSource is IDisposable)
                     ((IDisposable)reportDataSource.DataSource).Dispose();
