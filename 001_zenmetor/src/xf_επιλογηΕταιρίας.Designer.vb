@@ -178,7 +178,7 @@ Partial Class xf_επιλογηΕταιρίας
         Me.PrinoniaPathButtonEdit.Name = "PrinoniaPathButtonEdit"
         Me.PrinoniaPathButtonEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
         Me.PrinoniaPathButtonEdit.Size = New System.Drawing.Size(154, 20)
-        Me.PrinoniaPathButtonEdit.StylvalteVeller = Me.LayoutControl1
+        Me.PrinoniaPathButtonEdit.StyleController = Me.LayoutControl1
         Me.PrinoniaPathButtonEdit.TabIndex = 11
         '
         'αποθηκευσηSimpleButton
@@ -186,7 +186,7 @@ Partial Class xf_επιλογηΕταιρίας
         Me.αποθηκευσηSimpleButton.Location = New System.Drawing.Point(172, 272)
         Me.αποθηκευσηSimpleButton.Name = "αποθηκευσηSimpleButton"
         Me.αποθηκευσηSimpleButton.Size = New System.Drawing.Size(81, 71)
-        Me.αποθηκευσηSimpleButton.StylvalteVeller = Me.LayoutControl1
+        Me.αποθηκευσηSimpleButton.StyleController = Me.LayoutControl1
         Me.αποθηκευσηSimpleButton.TabIndex = 5
         Me.αποθηκευσηSimpleButton.Text = "ΟΚ"
         '
@@ -197,7 +197,7 @@ Partial Class xf_επιλογηΕταιρίας
         Me._ανενεργηCheckEdit.Name = "_ανενεργηCheckEdit"
         Me._ανενεργηCheckEdit.Properties.Caption = "Ανενεργή"
         Me._ανενεργηCheckEdit.Size = New System.Drawing.Size(241, 19)
-        Me._ανενεργηCheckEdit.StylvalteVeller = Me.LayoutControl1
+        Me._ανενεργηCheckEdit.StyleController = Me.LayoutControl1
         Me._ανενεργηCheckEdit.TabIndex = 5
         '
         '_idTextEdit
@@ -206,7 +206,7 @@ Partial Class xf_επιλογηΕταιρίας
         Me._idTextEdit.Location = New System.Drawing.Point(99, 208)
         Me._idTextEdit.Name = "_idTextEdit"
         Me._idTextEdit.Size = New System.Drawing.Size(154, 20)
-        Me._idTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me._idTextEdit.StyleController = Me.LayoutControl1
         Me._idTextEdit.TabIndex = 4
         '
         '_conStrMemoEdit
@@ -215,7 +215,7 @@ Partial Class xf_επιλογηΕταιρίας
         Me._conStrMemoEdit.Location = New System.Drawing.Point(12, 99)
         Me._conStrMemoEdit.Name = "_conStrMemoEdit"
         Me._conStrMemoEdit.Size = New System.Drawing.Size(241, 105)
-        Me._conStrMemoEdit.StylvalteVeller = Me.LayoutControl1
+        Me._conStrMemoEdit.StyleController = Me.LayoutControl1
         Me._conStrMemoEdit.TabIndex = 0
         '
         '_τιτλοςButtonEdit
@@ -225,7 +225,7 @@ Partial Class xf_επιλογηΕταιρίας
         Me._τιτλοςButtonEdit.Name = "_τιτλοςButtonEdit"
         Me._τιτλοςButtonEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
         Me._τιτλοςButtonEdit.Size = New System.Drawing.Size(154, 20)
-        Me._τιτλοςButtonEdit.StylvalteVeller = Me.LayoutControl1
+        Me._τιτλοςButtonEdit.StyleController = Me.LayoutControl1
         Me._τιτλοςButtonEdit.TabIndex = 2
         '
         'LayoutControlGroup1

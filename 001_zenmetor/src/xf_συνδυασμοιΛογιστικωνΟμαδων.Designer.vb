@@ -909,7 +909,7 @@ Partial Class xf_συνδυασμοιΛογιστικωνΟμαδων
         Me.idTextEdit.Location = New System.Drawing.Point(242, 12)
         Me.idTextEdit.Name = "idTextEdit"
         Me.idTextEdit.Size = New System.Drawing.Size(1000, 20)
-        Me.idTextEdit.StylvalteVeller = Me.DataLayoutControl1
+        Me.idTextEdit.StyleController = Me.DataLayoutControl1
         Me.idTextEdit.TabIndex = 4
         '
         'LastUpdateDateEdit
@@ -921,7 +921,7 @@ Partial Class xf_συνδυασμοιΛογιστικωνΟμαδων
         Me.LastUpdateDateEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
         Me.LastUpdateDateEdit.Properties.VistaTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton})
         Me.LastUpdateDateEdit.Size = New System.Drawing.Size(1000, 20)
-        Me.LastUpdateDateEdit.StylvalteVeller = Me.DataLayoutControl1
+        Me.LastUpdateDateEdit.StyleController = Me.DataLayoutControl1
         Me.LastUpdateDateEdit.TabIndex = 5
         '
         'ΕιδώνΛογιστικήΟμάδαGUIDLookUpEdit
@@ -937,7 +937,7 @@ Partial Class xf_συνδυασμοιΛογιστικωνΟμαδων
         Me.ΕιδώνΛογιστικήΟμάδαGUIDLookUpEdit.Properties.NullText = ""
         Me.ΕιδώνΛογιστικήΟμάδαGUIDLookUpEdit.Properties.ValueMember = "id"
         Me.ΕιδώνΛογιστικήΟμάδαGUIDLookUpEdit.Size = New System.Drawing.Size(594, 20)
-        Me.ΕιδώνΛογιστικήΟμάδαGUIDLookUpEdit.StylvalteVeller = Me.DataLayoutControl1
+        Me.ΕιδώνΛογιστικήΟμάδαGUIDLookUpEdit.StyleController = Me.DataLayoutControl1
         Me.ΕιδώνΛογιστικήΟμάδαGUIDLookUpEdit.TabIndex = 6
         '
         'ΚατηγορίαΦορολογίαςGUIDLookUpEdit
@@ -953,7 +953,7 @@ Partial Class xf_συνδυασμοιΛογιστικωνΟμαδων
         Me.ΚατηγορίαΦορολογίαςGUIDLookUpEdit.Properties.NullText = ""
         Me.ΚατηγορίαΦορολογίαςGUIDLookUpEdit.Properties.ValueMember = "id"
         Me.ΚατηγορίαΦορολογίαςGUIDLookUpEdit.Size = New System.Drawing.Size(594, 20)
-        Me.ΚατηγορίαΦορολογίαςGUIDLookUpEdit.StylvalteVeller = Me.DataLayoutControl1
+        Me.ΚατηγορίαΦορολογίαςGUIDLookUpEdit.StyleController = Me.DataLayoutControl1
         Me.ΚατηγορίαΦορολογίαςGUIDLookUpEdit.TabIndex = 7
         '
         'ΜοντέλοΣύνδεσηςΓΛGUIDLookUpEdit
@@ -969,7 +969,7 @@ Partial Class xf_συνδυασμοιΛογιστικωνΟμαδων
         Me.ΜοντέλοΣύνδεσηςΓΛGUIDLookUpEdit.Properties.NullText = ""
         Me.ΜοντέλοΣύνδεσηςΓΛGUIDLookUpEdit.Properties.ValueMember = "id"
         Me.ΜοντέλοΣύνδεσηςΓΛGUIDLookUpEdit.Size = New System.Drawing.Size(594, 20)
-        Me.ΜοντέλοΣύνδεσηςΓΛGUIDLookUpEdit.StylvalteVeller = Me.DataLayoutControl1
+        Me.ΜοντέλοΣύνδεσηςΓΛGUIDLookUpEdit.StyleController = Me.DataLayoutControl1
         Me.ΜοντέλοΣύνδεσηςΓΛGUIDLookUpEdit.TabIndex = 8
         '
         'ΑΑΔΕκωδικόςΠαραστατικούLookUpEdit
@@ -986,7 +986,7 @@ Partial Class xf_συνδυασμοιΛογιστικωνΟμαδων
         Me.ΑΑΔΕκωδικόςΠαραστατικούLookUpEdit.Properties.NullText = ""
         Me.ΑΑΔΕκωδικόςΠαραστατικούLookUpEdit.Properties.ValueMember = "Κωδικός"
         Me.ΑΑΔΕκωδικόςΠαραστατικούLookUpEdit.Size = New System.Drawing.Size(594, 20)
-        Me.ΑΑΔΕκωδικόςΠαραστατικούLookUpEdit.StylvalteVeller = Me.DataLayoutControl1
+        Me.ΑΑΔΕκωδικόςΠαραστατικούLookUpEdit.StyleController = Me.DataLayoutControl1
         Me.ΑΑΔΕκωδικόςΠαραστατικούLookUpEdit.TabIndex = 9
         '
         'ΑΑΔΕΚατηγορίαΕσόδωνΕξόδωνLookUpEdit
@@ -1002,7 +1002,7 @@ Partial Class xf_συνδυασμοιΛογιστικωνΟμαδων
         Me.ΑΑΔΕΚατηγορίαΕσόδωνΕξόδωνLookUpEdit.Properties.NullText = ""
         Me.ΑΑΔΕΚατηγορίαΕσόδωνΕξόδωνLookUpEdit.Properties.ValueMember = "Κωδικός"
         Me.ΑΑΔΕΚατηγορίαΕσόδωνΕξόδωνLookUpEdit.Size = New System.Drawing.Size(594, 20)
-        Me.ΑΑΔΕΚατηγορίαΕσόδωνΕξόδωνLookUpEdit.StylvalteVeller = Me.DataLayoutControl1
+        Me.ΑΑΔΕΚατηγορίαΕσόδωνΕξόδωνLookUpEdit.StyleController = Me.DataLayoutControl1
         Me.ΑΑΔΕΚατηγορίαΕσόδωνΕξόδωνLookUpEdit.TabIndex = 10
         '
         'ΑΑΔΕΧαρακτηρισμόςLookUpEdit
@@ -1018,7 +1018,7 @@ Partial Class xf_συνδυασμοιΛογιστικωνΟμαδων
         Me.ΑΑΔΕΧαρακτηρισμόςLookUpEdit.Properties.NullText = ""
         Me.ΑΑΔΕΧαρακτηρισμόςLookUpEdit.Properties.ValueMember = "Κωδικός"
         Me.ΑΑΔΕΧαρακτηρισμόςLookUpEdit.Size = New System.Drawing.Size(594, 20)
-        Me.ΑΑΔΕΧαρακτηρισμόςLookUpEdit.StylvalteVeller = Me.DataLayoutControl1
+        Me.ΑΑΔΕΧαρακτηρισμόςLookUpEdit.StyleController = Me.DataLayoutControl1
         Me.ΑΑΔΕΧαρακτηρισμόςLookUpEdit.TabIndex = 11
         '
         'ΑΑΔΕΚωδικόςΑιτίαςΕξαίρεσηςΦΠΑLookUpEdit
@@ -1034,7 +1034,7 @@ Partial Class xf_συνδυασμοιΛογιστικωνΟμαδων
         Me.ΑΑΔΕΚωδικόςΑιτίαςΕξαίρεσηςΦΠΑLookUpEdit.Properties.NullText = ""
         Me.ΑΑΔΕΚωδικόςΑιτίαςΕξαίρεσηςΦΠΑLookUpEdit.Properties.ValueMember = "Κωδικός"
         Me.ΑΑΔΕΚωδικόςΑιτίαςΕξαίρεσηςΦΠΑLookUpEdit.Size = New System.Drawing.Size(594, 20)
-        Me.ΑΑΔΕΚωδικόςΑιτίαςΕξαίρεσηςΦΠΑLookUpEdit.StylvalteVeller = Me.DataLayoutControl1
+        Me.ΑΑΔΕΚωδικόςΑιτίαςΕξαίρεσηςΦΠΑLookUpEdit.StyleController = Me.DataLayoutControl1
         Me.ΑΑΔΕΚωδικόςΑιτίαςΕξαίρεσηςΦΠΑLookUpEdit.TabIndex = 12
         '
         'ΑΑΔΕΚρατήσειςLookUpEdit
@@ -1050,7 +1050,7 @@ Partial Class xf_συνδυασμοιΛογιστικωνΟμαδων
         Me.ΑΑΔΕΚρατήσειςLookUpEdit.Properties.NullText = ""
         Me.ΑΑΔΕΚρατήσειςLookUpEdit.Properties.ValueMember = "Κωδικός"
         Me.ΑΑΔΕΚρατήσειςLookUpEdit.Size = New System.Drawing.Size(594, 20)
-        Me.ΑΑΔΕΚρατήσειςLookUpEdit.StylvalteVeller = Me.DataLayoutControl1
+        Me.ΑΑΔΕΚρατήσειςLookUpEdit.StyleController = Me.DataLayoutControl1
         Me.ΑΑΔΕΚρατήσειςLookUpEdit.TabIndex = 13
         '
         'ΑΑΔΕΕπιβαρύνσειςLookUpEdit
@@ -1066,7 +1066,7 @@ Partial Class xf_συνδυασμοιΛογιστικωνΟμαδων
         Me.ΑΑΔΕΕπιβαρύνσειςLookUpEdit.Properties.NullText = ""
         Me.ΑΑΔΕΕπιβαρύνσειςLookUpEdit.Properties.ValueMember = "Κωδικός"
         Me.ΑΑΔΕΕπιβαρύνσειςLookUpEdit.Size = New System.Drawing.Size(594, 20)
-        Me.ΑΑΔΕΕπιβαρύνσειςLookUpEdit.StylvalteVeller = Me.DataLayoutControl1
+        Me.ΑΑΔΕΕπιβαρύνσειςLookUpEdit.StyleController = Me.DataLayoutControl1
         Me.ΑΑΔΕΕπιβαρύνσειςLookUpEdit.TabIndex = 14
         '
         'ΑΑΔΕΧαρτόσημοLookUpEdit
@@ -1082,7 +1082,7 @@ Partial Class xf_συνδυασμοιΛογιστικωνΟμαδων
         Me.ΑΑΔΕΧαρτόσημοLookUpEdit.Properties.NullText = ""
         Me.ΑΑΔΕΧαρτόσημοLookUpEdit.Properties.ValueMember = "Κωδικός"
         Me.ΑΑΔΕΧαρτόσημοLookUpEdit.Size = New System.Drawing.Size(594, 20)
-        Me.ΑΑΔΕΧαρτόσημοLookUpEdit.StylvalteVeller = Me.DataLayoutControl1
+        Me.ΑΑΔΕΧαρτόσημοLookUpEdit.StyleController = Me.DataLayoutControl1
         Me.ΑΑΔΕΧαρτόσημοLookUpEdit.TabIndex = 15
         '
         'ΑΑΔΕΤέλοςLookUpEdit
@@ -1098,7 +1098,7 @@ Partial Class xf_συνδυασμοιΛογιστικωνΟμαδων
         Me.ΑΑΔΕΤέλοςLookUpEdit.Properties.NullText = ""
         Me.ΑΑΔΕΤέλοςLookUpEdit.Properties.ValueMember = "Κωδικός"
         Me.ΑΑΔΕΤέλοςLookUpEdit.Size = New System.Drawing.Size(594, 20)
-        Me.ΑΑΔΕΤέλοςLookUpEdit.StylvalteVeller = Me.DataLayoutControl1
+        Me.ΑΑΔΕΤέλοςLookUpEdit.StyleController = Me.DataLayoutControl1
         Me.ΑΑΔΕΤέλοςLookUpEdit.TabIndex = 16
         '
         'ΑΑΔΕΤύποςΧαρακτηρισμόςΕσόδωνΕξόδων2LookUpEdit
@@ -1113,7 +1113,7 @@ Partial Class xf_συνδυασμοιΛογιστικωνΟμαδων
         Me.ΑΑΔΕΤύποςΧαρακτηρισμόςΕσόδωνΕξόδων2LookUpEdit.Properties.NullText = ""
         Me.ΑΑΔΕΤύποςΧαρακτηρισμόςΕσόδωνΕξόδων2LookUpEdit.Properties.ValueMember = "Κωδικός"
         Me.ΑΑΔΕΤύποςΧαρακτηρισμόςΕσόδωνΕξόδων2LookUpEdit.Size = New System.Drawing.Size(594, 20)
-        Me.ΑΑΔΕΤύποςΧαρακτηρισμόςΕσόδωνΕξόδων2LookUpEdit.StylvalteVeller = Me.DataLayoutControl1
+        Me.ΑΑΔΕΤύποςΧαρακτηρισμόςΕσόδωνΕξόδων2LookUpEdit.StyleController = Me.DataLayoutControl1
         Me.ΑΑΔΕΤύποςΧαρακτηρισμόςΕσόδωνΕξόδων2LookUpEdit.TabIndex = 17
         '
         'ΑΑΔΕτύποςΓραμμήςLookUpEdit
@@ -1124,7 +1124,7 @@ Partial Class xf_συνδυασμοιΛογιστικωνΟμαδων
         Me.ΑΑΔΕτύποςΓραμμήςLookUpEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
         Me.ΑΑΔΕτύποςΓραμμήςLookUpEdit.Properties.NullText = ""
         Me.ΑΑΔΕτύποςΓραμμήςLookUpEdit.Size = New System.Drawing.Size(594, 20)
-        Me.ΑΑΔΕτύποςΓραμμήςLookUpEdit.StylvalteVeller = Me.DataLayoutControl1
+        Me.ΑΑΔΕτύποςΓραμμήςLookUpEdit.StyleController = Me.DataLayoutControl1
         Me.ΑΑΔΕτύποςΓραμμήςLookUpEdit.TabIndex = 18
         '
         'ItemForid

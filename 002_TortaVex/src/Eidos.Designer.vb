@@ -259,7 +259,7 @@ Partial Class Eidos
         Me.ΚωδικόςTextEdit.Location = New System.Drawing.Point(120, 2)
         Me.ΚωδικόςTextEdit.Name = "ΚωδικόςTextEdit"
         Me.ΚωδικόςTextEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΚωδικόςTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΚωδικόςTextEdit.StyleController = Me.LayoutControl1
         Me.ΚωδικόςTextEdit.TabIndex = 1
         '
         'ΕναλλακτικόςΚωδικόςTextEdit
@@ -268,7 +268,7 @@ Partial Class Eidos
         Me.ΕναλλακτικόςΚωδικόςTextEdit.Location = New System.Drawing.Point(500, 2)
         Me.ΕναλλακτικόςΚωδικόςTextEdit.Name = "ΕναλλακτικόςΚωδικόςTextEdit"
         Me.ΕναλλακτικόςΚωδικόςTextEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΕναλλακτικόςΚωδικόςTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΕναλλακτικόςΚωδικόςTextEdit.StyleController = Me.LayoutControl1
         Me.ΕναλλακτικόςΚωδικόςTextEdit.TabIndex = 2
         '
         'ΠεριγραφήTextEdit
@@ -277,7 +277,7 @@ Partial Class Eidos
         Me.ΠεριγραφήTextEdit.Location = New System.Drawing.Point(120, 26)
         Me.ΠεριγραφήTextEdit.Name = "ΠεριγραφήTextEdit"
         Me.ΠεριγραφήTextEdit.Size = New System.Drawing.Size(636, 20)
-        Me.ΠεριγραφήTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΠεριγραφήTextEdit.StyleController = Me.LayoutControl1
         Me.ΠεριγραφήTextEdit.TabIndex = 3
         '
         'ΑλληΠεριγραφήTextEdit
@@ -286,7 +286,7 @@ Partial Class Eidos
         Me.ΑλληΠεριγραφήTextEdit.Location = New System.Drawing.Point(120, 50)
         Me.ΑλληΠεριγραφήTextEdit.Name = "ΑλληΠεριγραφήTextEdit"
         Me.ΑλληΠεριγραφήTextEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΑλληΠεριγραφήTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΑλληΠεριγραφήTextEdit.StyleController = Me.LayoutControl1
         Me.ΑλληΠεριγραφήTextEdit.TabIndex = 4
         '
         'ΠεριγραφήΞενηTextEdit
@@ -295,7 +295,7 @@ Partial Class Eidos
         Me.ΠεριγραφήΞενηTextEdit.Location = New System.Drawing.Point(500, 50)
         Me.ΠεριγραφήΞενηTextEdit.Name = "ΠεριγραφήΞενηTextEdit"
         Me.ΠεριγραφήΞενηTextEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΠεριγραφήΞενηTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΠεριγραφήΞενηTextEdit.StyleController = Me.LayoutControl1
         Me.ΠεριγραφήΞενηTextEdit.TabIndex = 5
         '
         'ΚατηγορίαGUIDLookUpEdit
@@ -310,7 +310,7 @@ Partial Class Eidos
         Me.ΚατηγορίαGUIDLookUpEdit.Properties.NullText = ""
         Me.ΚατηγορίαGUIDLookUpEdit.Properties.ValueMember = "id"
         Me.ΚατηγορίαGUIDLookUpEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΚατηγορίαGUIDLookUpEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΚατηγορίαGUIDLookUpEdit.StyleController = Me.LayoutControl1
         Me.ΚατηγορίαGUIDLookUpEdit.TabIndex = 6
         '
         'ΘέσηTextEdit
@@ -319,7 +319,7 @@ Partial Class Eidos
         Me.ΘέσηTextEdit.Location = New System.Drawing.Point(500, 74)
         Me.ΘέσηTextEdit.Name = "ΘέσηTextEdit"
         Me.ΘέσηTextEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΘέσηTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΘέσηTextEdit.StyleController = Me.LayoutControl1
         Me.ΘέσηTextEdit.TabIndex = 7
         '
         'ΜονάδαΜέτρησηςGUIDLookUpEdit
@@ -334,7 +334,7 @@ Partial Class Eidos
         Me.ΜονάδαΜέτρησηςGUIDLookUpEdit.Properties.NullText = ""
         Me.ΜονάδαΜέτρησηςGUIDLookUpEdit.Properties.ValueMember = "id"
         Me.ΜονάδαΜέτρησηςGUIDLookUpEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΜονάδαΜέτρησηςGUIDLookUpEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΜονάδαΜέτρησηςGUIDLookUpEdit.StyleController = Me.LayoutControl1
         Me.ΜονάδαΜέτρησηςGUIDLookUpEdit.TabIndex = 8
         '
         'ΚλάσηΦΠΑGUIDLookUpEdit
@@ -349,7 +349,7 @@ Partial Class Eidos
         Me.ΚλάσηΦΠΑGUIDLookUpEdit.Properties.NullText = ""
         Me.ΚλάσηΦΠΑGUIDLookUpEdit.Properties.ValueMember = "id"
         Me.ΚλάσηΦΠΑGUIDLookUpEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΚλάσηΦΠΑGUIDLookUpEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΚλάσηΦΠΑGUIDLookUpEdit.StyleController = Me.LayoutControl1
         Me.ΚλάσηΦΠΑGUIDLookUpEdit.TabIndex = 9
         '
         'ΤιμήΑγοράςΧρήστηCalcEdit
@@ -360,7 +360,7 @@ Partial Class Eidos
         Me.ΤιμήΑγοράςΧρήστηCalcEdit.Properties.DisplayFormat.FormatString = "n2"
         Me.ΤιμήΑγοράςΧρήστηCalcEdit.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.ΤιμήΑγοράςΧρήστηCalcEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΤιμήΑγοράςΧρήστηCalcEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΤιμήΑγοράςΧρήστηCalcEdit.StyleController = Me.LayoutControl1
         Me.ΤιμήΑγοράςΧρήστηCalcEdit.TabIndex = 10
         '
         'ΠοσοστόΦΠΑTextEdit
@@ -371,7 +371,7 @@ Partial Class Eidos
         Me.ΠοσοστόΦΠΑTextEdit.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.ΠοσοστόΦΠΑTextEdit.Properties.ReadOnly = True
         Me.ΠοσοστόΦΠΑTextEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΠοσοστόΦΠΑTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΠοσοστόΦΠΑTextEdit.StyleController = Me.LayoutControl1
         Me.ΠοσοστόΦΠΑTextEdit.TabIndex = 11
         '
         'ΤιμήΠώλησηςΧCalcEdit
@@ -382,7 +382,7 @@ Partial Class Eidos
         Me.ΤιμήΠώλησηςΧCalcEdit.Properties.DisplayFormat.FormatString = "n2"
         Me.ΤιμήΠώλησηςΧCalcEdit.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.ΤιμήΠώλησηςΧCalcEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΤιμήΠώλησηςΧCalcEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΤιμήΠώλησηςΧCalcEdit.StyleController = Me.LayoutControl1
         Me.ΤιμήΠώλησηςΧCalcEdit.TabIndex = 12
         '
         'ΤιμήΠώλησηςΛCalcEdit
@@ -393,7 +393,7 @@ Partial Class Eidos
         Me.ΤιμήΠώλησηςΛCalcEdit.Properties.DisplayFormat.FormatString = "n2"
         Me.ΤιμήΠώλησηςΛCalcEdit.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.ΤιμήΠώλησηςΛCalcEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΤιμήΠώλησηςΛCalcEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΤιμήΠώλησηςΛCalcEdit.StyleController = Me.LayoutControl1
         Me.ΤιμήΠώλησηςΛCalcEdit.TabIndex = 13
         '
         'ΜαρκάπCalcEdit
@@ -404,7 +404,7 @@ Partial Class Eidos
         Me.ΜαρκάπCalcEdit.Properties.DisplayFormat.FormatString = "n2"
         Me.ΜαρκάπCalcEdit.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.ΜαρκάπCalcEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΜαρκάπCalcEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΜαρκάπCalcEdit.StyleController = Me.LayoutControl1
         Me.ΜαρκάπCalcEdit.TabIndex = 14
         '
         'ΑνενεργόCheckEdit
@@ -414,7 +414,7 @@ Partial Class Eidos
         Me.ΑνενεργόCheckEdit.Name = "ΑνενεργόCheckEdit"
         Me.ΑνενεργόCheckEdit.Properties.Caption = ""
         Me.ΑνενεργόCheckEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΑνενεργόCheckEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΑνενεργόCheckEdit.StyleController = Me.LayoutControl1
         Me.ΑνενεργόCheckEdit.TabIndex = 15
         '
         'ΕλάχιστηΠοσότηταCalcEdit
@@ -425,7 +425,7 @@ Partial Class Eidos
         Me.ΕλάχιστηΠοσότηταCalcEdit.Properties.DisplayFormat.FormatString = "n2"
         Me.ΕλάχιστηΠοσότηταCalcEdit.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.ΕλάχιστηΠοσότηταCalcEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΕλάχιστηΠοσότηταCalcEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΕλάχιστηΠοσότηταCalcEdit.StyleController = Me.LayoutControl1
         Me.ΕλάχιστηΠοσότηταCalcEdit.TabIndex = 16
         '
         'ΕπιθυμητήΠοσότηταCalcEdit
@@ -436,7 +436,7 @@ Partial Class Eidos
         Me.ΕπιθυμητήΠοσότηταCalcEdit.Properties.DisplayFormat.FormatString = "n2"
         Me.ΕπιθυμητήΠοσότηταCalcEdit.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.ΕπιθυμητήΠοσότηταCalcEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΕπιθυμητήΠοσότηταCalcEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΕπιθυμητήΠοσότηταCalcEdit.StyleController = Me.LayoutControl1
         Me.ΕπιθυμητήΠοσότηταCalcEdit.TabIndex = 17
         '
         'ΥπόλοιποTextEdit
@@ -447,7 +447,7 @@ Partial Class Eidos
         Me.ΥπόλοιποTextEdit.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.ΥπόλοιποTextEdit.Properties.ReadOnly = True
         Me.ΥπόλοιποTextEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΥπόλοιποTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΥπόλοιποTextEdit.StyleController = Me.LayoutControl1
         Me.ΥπόλοιποTextEdit.TabIndex = 18
         '
         'ΔιαθέσιμοTextEdit
@@ -458,7 +458,7 @@ Partial Class Eidos
         Me.ΔιαθέσιμοTextEdit.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.ΔιαθέσιμοTextEdit.Properties.ReadOnly = True
         Me.ΔιαθέσιμοTextEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΔιαθέσιμοTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΔιαθέσιμοTextEdit.StyleController = Me.LayoutControl1
         Me.ΔιαθέσιμοTextEdit.TabIndex = 19
         '
         'ΔεσμευμένοTextEdit
@@ -469,7 +469,7 @@ Partial Class Eidos
         Me.ΔεσμευμένοTextEdit.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.ΔεσμευμένοTextEdit.Properties.ReadOnly = True
         Me.ΔεσμευμένοTextEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΔεσμευμένοTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΔεσμευμένοTextEdit.StyleController = Me.LayoutControl1
         Me.ΔεσμευμένοTextEdit.TabIndex = 20
         '
         'ΑναμενόμενοTextEdit
@@ -480,7 +480,7 @@ Partial Class Eidos
         Me.ΑναμενόμενοTextEdit.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.ΑναμενόμενοTextEdit.Properties.ReadOnly = True
         Me.ΑναμενόμενοTextEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΑναμενόμενοTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΑναμενόμενοTextEdit.StyleController = Me.LayoutControl1
         Me.ΑναμενόμενοTextEdit.TabIndex = 21
         '
         'ΣχόλιοMemoEdit
@@ -489,7 +489,7 @@ Partial Class Eidos
         Me.ΣχόλιοMemoEdit.Location = New System.Drawing.Point(120, 266)
         Me.ΣχόλιοMemoEdit.Name = "ΣχόλιοMemoEdit"
         Me.ΣχόλιοMemoEdit.Size = New System.Drawing.Size(636, 76)
-        Me.ΣχόλιοMemoEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΣχόλιοMemoEdit.StyleController = Me.LayoutControl1
         Me.ΣχόλιοMemoEdit.TabIndex = 22
         '
         'LayoutControlGroup1

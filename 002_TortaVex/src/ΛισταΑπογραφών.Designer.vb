@@ -265,7 +265,7 @@ Partial Class ΛισταΑπογραφών
         Me.IdTextEdit.Location = New System.Drawing.Point(81, 12)
         Me.IdTextEdit.Name = "IdTextEdit"
         Me.IdTextEdit.Size = New System.Drawing.Size(792, 20)
-        Me.IdTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.IdTextEdit.StyleController = Me.LayoutControl1
         Me.IdTextEdit.TabIndex = 5
         '
         'LayoutControlItem2
@@ -540,7 +540,7 @@ Partial Class ΛισταΑπογραφών
         Me.ΛογιστικήΑπογραφήCheckEdit.Name = "ΛογιστικήΑπογραφήCheckEdit"
         Me.ΛογιστικήΑπογραφήCheckEdit.Properties.Caption = ""
         Me.ΛογιστικήΑπογραφήCheckEdit.Size = New System.Drawing.Size(191, 19)
-        Me.ΛογιστικήΑπογραφήCheckEdit.StylvalteVeller = Me.LayoutControl3
+        Me.ΛογιστικήΑπογραφήCheckEdit.StyleController = Me.LayoutControl3
         Me.ΛογιστικήΑπογραφήCheckEdit.TabIndex = 11
         '
         'ΑποτίμησηΒάσειLookUpEdit
@@ -550,7 +550,7 @@ Partial Class ΛισταΑπογραφών
         Me.ΑποτίμησηΒάσειLookUpEdit.Name = "ΑποτίμησηΒάσειLookUpEdit"
         Me.ΑποτίμησηΒάσειLookUpEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
         Me.ΑποτίμησηΒάσειLookUpEdit.Size = New System.Drawing.Size(359, 20)
-        Me.ΑποτίμησηΒάσειLookUpEdit.StylvalteVeller = Me.LayoutControl3
+        Me.ΑποτίμησηΒάσειLookUpEdit.StyleController = Me.LayoutControl3
         Me.ΑποτίμησηΒάσειLookUpEdit.TabIndex = 10
         '
         'ΠεριγραφήTextEdit
@@ -559,7 +559,7 @@ Partial Class ΛισταΑπογραφών
         Me.ΠεριγραφήTextEdit.Location = New System.Drawing.Point(121, 135)
         Me.ΠεριγραφήTextEdit.Name = "ΠεριγραφήTextEdit"
         Me.ΠεριγραφήTextEdit.Size = New System.Drawing.Size(359, 20)
-        Me.ΠεριγραφήTextEdit.StylvalteVeller = Me.LayoutControl3
+        Me.ΠεριγραφήTextEdit.StyleController = Me.LayoutControl3
         Me.ΠεριγραφήTextEdit.TabIndex = 9
         '
         'ΠαραστατικόTextEdit
@@ -568,7 +568,7 @@ Partial Class ΛισταΑπογραφών
         Me.ΠαραστατικόTextEdit.Location = New System.Drawing.Point(353, 111)
         Me.ΠαραστατικόTextEdit.Name = "ΠαραστατικόTextEdit"
         Me.ΠαραστατικόTextEdit.Size = New System.Drawing.Size(127, 20)
-        Me.ΠαραστατικόTextEdit.StylvalteVeller = Me.LayoutControl3
+        Me.ΠαραστατικόTextEdit.StyleController = Me.LayoutControl3
         Me.ΠαραστατικόTextEdit.TabIndex = 8
         '
         'ΗμερομηνίαDateEdit
@@ -580,7 +580,7 @@ Partial Class ΛισταΑπογραφών
         Me.ΗμερομηνίαDateEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
         Me.ΗμερομηνίαDateEdit.Properties.VistaTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
         Me.ΗμερομηνίαDateEdit.Size = New System.Drawing.Size(143, 20)
-        Me.ΗμερομηνίαDateEdit.StylvalteVeller = Me.LayoutControl3
+        Me.ΗμερομηνίαDateEdit.StyleController = Me.LayoutControl3
         Me.ΗμερομηνίαDateEdit.TabIndex = 6
         '
         'LayoutControlGroup6

@@ -60,7 +60,7 @@ Partial Class Parast
         Me.ΥπόλοιποTextEdit.Properties.Mask.UseMaskAsDisplayFormat = True
         Me.ΥπόλοιποTextEdit.Properties.ReadOnly = True
         Me.ΥπόλοιποTextEdit.Size = New System.Drawing.Size(140, 20)
-        Me.ΥπόλοιποTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΥπόλοιποTextEdit.StyleController = Me.LayoutControl1
         Me.ΥπόλοιποTextEdit.TabIndex = 17
         Me.ΥπόλοιποTextEdit.TabStop = False
         '
@@ -71,7 +71,7 @@ Partial Class Parast
         Me.Flag3CheckEdit.Name = "Flag3CheckEdit"
         Me.Flag3CheckEdit.Properties.Caption = "Μηδενισμός ποσοτήτων ειδών που δεν μετρήθηκαν"
         Me.Flag3CheckEdit.Size = New System.Drawing.Size(472, 19)
-        Me.Flag3CheckEdit.StylvalteVeller = Me.LayoutControl1
+        Me.Flag3CheckEdit.StyleController = Me.LayoutControl1
         Me.Flag3CheckEdit.TabIndex = 78
         '
         'ΠαραστατικάBindingSource
@@ -90,7 +90,7 @@ Partial Class Parast
         Me.ΣχόλιαMemoEdit.Name = "ΣχόλιαMemoEdit"
         Me.ΣχόλιαMemoEdit.Properties.ReadOnly = True
         Me.ΣχόλιαMemoEdit.Size = New System.Drawing.Size(192, 116)
-        Me.ΣχόλιαMemoEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΣχόλιαMemoEdit.StyleController = Me.LayoutControl1
         ToolTipTitleItem9.Text = "Σχόλια:"
         ToolTipItem9.LeftIndent = 6
         ToolTipItem9.Text = "Σχόλια από τα γενικά στοιχεία του συναλλασσόμενου"
@@ -108,7 +108,7 @@ Partial Class Parast
         Me.ΟικονομικάΣτοιχείαPictureEdit.Name = "ΟικονομικάΣτοιχείαPictureEdit"
         Me.ΟικονομικάΣτοιχείαPictureEdit.Properties.SizeMode = DevExpress.XtraEditors.Controls.PictureSizeMode.Zoom
         Me.ΟικονομικάΣτοιχείαPictureEdit.Size = New System.Drawing.Size(20, 20)
-        Me.ΟικονομικάΣτοιχείαPictureEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΟικονομικάΣτοιχείαPictureEdit.StyleController = Me.LayoutControl1
         ToolTipItem10.Text = "Αναλυτική κίνηση, οικονομικά στοιχεία"
         SuperToolTip2.Items.Add(ToolTipItem10)
         Me.ΟικονομικάΣτοιχείαPictureEdit.SuperTip = SuperToolTip2
@@ -122,7 +122,7 @@ Partial Class Parast
         Me.ΓενικάΣτοιχείαPictureEdit.Name = "ΓενικάΣτοιχείαPictureEdit"
         Me.ΓενικάΣτοιχείαPictureEdit.Properties.SizeMode = DevExpress.XtraEditors.Controls.PictureSizeMode.Zoom
         Me.ΓενικάΣτοιχείαPictureEdit.Size = New System.Drawing.Size(20, 20)
-        Me.ΓενικάΣτοιχείαPictureEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΓενικάΣτοιχείαPictureEdit.StyleController = Me.LayoutControl1
         ToolTipItem11.Text = "Γενικά στοιχεία"
         SuperToolTip3.Items.Add(ToolTipItem11)
         Me.ΓενικάΣτοιχείαPictureEdit.SuperTip = SuperToolTip3
@@ -140,7 +140,7 @@ Partial Class Parast
         Me.ΤρόποςΠληρωμήςGUIDLookUpEdit.Properties.NullText = ""
         Me.ΤρόποςΠληρωμήςGUIDLookUpEdit.Properties.ValueMember = "id"
         Me.ΤρόποςΠληρωμήςGUIDLookUpEdit.Size = New System.Drawing.Size(125, 20)
-        Me.ΤρόποςΠληρωμήςGUIDLookUpEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΤρόποςΠληρωμήςGUIDLookUpEdit.StyleController = Me.LayoutControl1
         Me.ΤρόποςΠληρωμήςGUIDLookUpEdit.TabIndex = 21
         Me.ΤρόποςΠληρωμήςGUIDLookUpEdit.TabStop = False
         '
@@ -158,7 +158,7 @@ Partial Class Parast
         Me.ΕπωνυμιαButtonEdit.Properties.Appearance.Options.UseFont = True
         Me.ΕπωνυμιαButtonEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Ellipsis, "", -1, True, True, False, DevExpress.XtraEditors.ImageLocation.MiddleCenter, Nothing, New DevExpress.Utils.KeyShortcut(System.Windows.Forms.Keys.None), SerializableAppearanceObject1, "Αναζήτηση", Nothing, Nothing, True), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Plus, "", -1, True, True, False, DevExpress.XtraEditors.ImageLocation.MiddleCenter, Nothing, New DevExpress.Utils.KeyShortcut(System.Windows.Forms.Keys.None), SerializableAppearanceObject2, "Νέος", Nothing, Nothing, True)})
         Me.ΕπωνυμιαButtonEdit.Size = New System.Drawing.Size(103, 20)
-        Me.ΕπωνυμιαButtonEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΕπωνυμιαButtonEdit.StyleController = Me.LayoutControl1
         Me.ΕπωνυμιαButtonEdit.TabIndex = 8
         '
         'ΑιτιολογίαTextEdit
@@ -167,7 +167,7 @@ Partial Class Parast
         Me.ΑιτιολογίαTextEdit.Location = New System.Drawing.Point(141, 221)
         Me.ΑιτιολογίαTextEdit.Name = "ΑιτιολογίαTextEdit"
         Me.ΑιτιολογίαTextEdit.Size = New System.Drawing.Size(355, 20)
-        Me.ΑιτιολογίαTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΑιτιολογίαTextEdit.StyleController = Me.LayoutControl1
         Me.ΑιτιολογίαTextEdit.TabIndex = 23
         '
         'διευθυνσηΠαραδButtonEdit
@@ -177,7 +177,7 @@ Partial Class Parast
         Me.διευθυνσηΠαραδButtonEdit.Name = "διευθυνσηΠαραδButtonEdit"
         Me.διευθυνσηΠαραδButtonEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Ellipsis, "", -1, True, False, False, DevExpress.XtraEditors.ImageLocation.MiddleCenter, Nothing, New DevExpress.Utils.KeyShortcut(System.Windows.Forms.Keys.None), SerializableAppearanceObject3, "", Nothing, Nothing, True)})
         Me.διευθυνσηΠαραδButtonEdit.Size = New System.Drawing.Size(355, 20)
-        Me.διευθυνσηΠαραδButtonEdit.StylvalteVeller = Me.LayoutControl1
+        Me.διευθυνσηΠαραδButtonEdit.StyleController = Me.LayoutControl1
         Me.διευθυνσηΠαραδButtonEdit.TabIndex = 22
         '
         'ΤιμοκατάλογοςGUIDLookUpEdit
@@ -193,7 +193,7 @@ Partial Class Parast
         Me.ΤιμοκατάλογοςGUIDLookUpEdit.Properties.NullText = ""
         Me.ΤιμοκατάλογοςGUIDLookUpEdit.Properties.ValueMember = "id"
         Me.ΤιμοκατάλογοςGUIDLookUpEdit.Size = New System.Drawing.Size(423, 20)
-        Me.ΤιμοκατάλογοςGUIDLookUpEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΤιμοκατάλογοςGUIDLookUpEdit.StyleController = Me.LayoutControl1
         Me.ΤιμοκατάλογοςGUIDLookUpEdit.TabIndex = 67
         '
         'ΣυναλλΕίδηΤιμοκΕπικBindingSource
@@ -208,7 +208,7 @@ Partial Class Parast
         Me.ΣυσκευασίαPickingTextEdit.Location = New System.Drawing.Point(629, 388)
         Me.ΣυσκευασίαPickingTextEdit.Name = "ΣυσκευασίαPickingTextEdit"
         Me.ΣυσκευασίαPickingTextEdit.Size = New System.Drawing.Size(115, 20)
-        Me.ΣυσκευασίαPickingTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΣυσκευασίαPickingTextEdit.StyleController = Me.LayoutControl1
         Me.ΣυσκευασίαPickingTextEdit.TabIndex = 63
         '
         'ΣυσκευασίαΠεριεχόμενοTextEdit
@@ -218,7 +218,7 @@ Partial Class Parast
         Me.ΣυσκευασίαΠεριεχόμενοTextEdit.Location = New System.Drawing.Point(629, 363)
         Me.ΣυσκευασίαΠεριεχόμενοTextEdit.Name = "ΣυσκευασίαΠεριεχόμενοTextEdit"
         Me.ΣυσκευασίαΠεριεχόμενοTextEdit.Size = New System.Drawing.Size(115, 20)
-        Me.ΣυσκευασίαΠεριεχόμενοTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΣυσκευασίαΠεριεχόμενοTextEdit.StyleController = Me.LayoutControl1
         Me.ΣυσκευασίαΠεριεχόμενοTextEdit.TabIndex = 62
         '
         'ΣυσκευασίαΕίδοςTextEdit
@@ -228,7 +228,7 @@ Partial Class Parast
         Me.ΣυσκευασίαΕίδοςTextEdit.Location = New System.Drawing.Point(629, 336)
         Me.ΣυσκευασίαΕίδοςTextEdit.Name = "ΣυσκευασίαΕίδοςTextEdit"
         Me.ΣυσκευασίαΕίδοςTextEdit.Size = New System.Drawing.Size(115, 20)
-        Me.ΣυσκευασίαΕίδοςTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΣυσκευασίαΕίδοςTextEdit.StyleController = Me.LayoutControl1
         Me.ΣυσκευασίαΕίδοςTextEdit.TabIndex = 61
         '
         'ΣυσκευασίαKόλαTextEdit
@@ -238,7 +238,7 @@ Partial Class Parast
         Me.ΣυσκευασίαKόλαTextEdit.Location = New System.Drawing.Point(629, 309)
         Me.ΣυσκευασίαKόλαTextEdit.Name = "ΣυσκευασίαKόλαTextEdit"
         Me.ΣυσκευασίαKόλαTextEdit.Size = New System.Drawing.Size(115, 20)
-        Me.ΣυσκευασίαKόλαTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΣυσκευασίαKόλαTextEdit.StyleController = Me.LayoutControl1
         Me.ΣυσκευασίαKόλαTextEdit.TabIndex = 60
         '
         'ΣχετικάTextEdit
@@ -247,7 +247,7 @@ Partial Class Parast
         Me.ΣχετικάTextEdit.Location = New System.Drawing.Point(629, 218)
         Me.ΣχετικάTextEdit.Name = "ΣχετικάTextEdit"
         Me.ΣχετικάTextEdit.Size = New System.Drawing.Size(423, 20)
-        Me.ΣχετικάTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΣχετικάTextEdit.StyleController = Me.LayoutControl1
         Me.ΣχετικάTextEdit.TabIndex = 59
         '
         'ΑυτοκίνητοIDLookUpEdit
@@ -262,7 +262,7 @@ Partial Class Parast
         Me.ΑυτοκίνητοIDLookUpEdit.Properties.NullText = ""
         Me.ΑυτοκίνητοIDLookUpEdit.Properties.ValueMember = "id"
         Me.ΑυτοκίνητοIDLookUpEdit.Size = New System.Drawing.Size(355, 20)
-        Me.ΑυτοκίνητοIDLookUpEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΑυτοκίνητοIDLookUpEdit.StyleController = Me.LayoutControl1
         Me.ΑυτοκίνητοIDLookUpEdit.TabIndex = 58
         '
         'ΑυτοκίνηταBindingSource
@@ -283,7 +283,7 @@ Partial Class Parast
         Me.ΠωλητήςIDLookUpEdit.Properties.NullText = ""
         Me.ΠωλητήςIDLookUpEdit.Properties.ValueMember = "id"
         Me.ΠωλητήςIDLookUpEdit.Size = New System.Drawing.Size(423, 20)
-        Me.ΠωλητήςIDLookUpEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΠωλητήςIDLookUpEdit.StyleController = Me.LayoutControl1
         Me.ΠωλητήςIDLookUpEdit.TabIndex = 57
         '
         'ΠωλητέςBindingSource
@@ -303,7 +303,7 @@ Partial Class Parast
         Me.ΑΠΧ_GUIDLookUpEdit.Properties.NullText = ""
         Me.ΑΠΧ_GUIDLookUpEdit.Properties.ValueMember = "id"
         Me.ΑΠΧ_GUIDLookUpEdit.Size = New System.Drawing.Size(355, 20)
-        Me.ΑΠΧ_GUIDLookUpEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΑΠΧ_GUIDLookUpEdit.StyleController = Me.LayoutControl1
         Me.ΑΠΧ_GUIDLookUpEdit.TabIndex = 56
         '
         'ΕίδηΑποθήκεςBindingSource
@@ -321,7 +321,7 @@ Partial Class Parast
         Me.ΗμερομηνίαΕξόφλησηςDateEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
         Me.ΗμερομηνίαΕξόφλησηςDateEdit.Properties.VistaTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
         Me.ΗμερομηνίαΕξόφλησηςDateEdit.Size = New System.Drawing.Size(423, 20)
-        Me.ΗμερομηνίαΕξόφλησηςDateEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΗμερομηνίαΕξόφλησηςDateEdit.StyleController = Me.LayoutControl1
         Me.ΗμερομηνίαΕξόφλησηςDateEdit.TabIndex = 52
         '
         'ΩραΑποστολήςDateEdit
@@ -334,7 +334,7 @@ Partial Class Parast
         Me.ΩραΑποστολήςDateEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
         Me.ΩραΑποστολήςDateEdit.Properties.VistaTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
         Me.ΩραΑποστολήςDateEdit.Size = New System.Drawing.Size(136, 20)
-        Me.ΩραΑποστολήςDateEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΩραΑποστολήςDateEdit.StyleController = Me.LayoutControl1
         Me.ΩραΑποστολήςDateEdit.TabIndex = 25
         '
         'ΗμερομηνίαΕναρξηςΑποστολήςDateEdit
@@ -347,7 +347,7 @@ Partial Class Parast
         Me.ΗμερομηνίαΕναρξηςΑποστολήςDateEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
         Me.ΗμερομηνίαΕναρξηςΑποστολήςDateEdit.Properties.VistaTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
         Me.ΗμερομηνίαΕναρξηςΑποστολήςDateEdit.Size = New System.Drawing.Size(110, 20)
-        Me.ΗμερομηνίαΕναρξηςΑποστολήςDateEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΗμερομηνίαΕναρξηςΑποστολήςDateEdit.StyleController = Me.LayoutControl1
         Me.ΗμερομηνίαΕναρξηςΑποστολήςDateEdit.TabIndex = 24
         '
         'ΑριθμόςSpinEdit
@@ -359,7 +359,7 @@ Partial Class Parast
         Me.ΑριθμόςSpinEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Ellipsis, "", -1, True, False, False, DevExpress.XtraEditors.ImageLocation.MiddleCenter, Nothing, New DevExpress.Utils.KeyShortcut(System.Windows.Forms.Keys.None), SerializableAppearanceObject4, "", Nothing, Nothing, True)})
         Me.ΑριθμόςSpinEdit.Properties.Increment = New Decimal(New Integer() {0, 0, 0, 0})
         Me.ΑριθμόςSpinEdit.Size = New System.Drawing.Size(89, 20)
-        Me.ΑριθμόςSpinEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΑριθμόςSpinEdit.StyleController = Me.LayoutControl1
         Me.ΑριθμόςSpinEdit.TabIndex = 77
         '
         'ΠεριγραφήΕίδουςTextEdit
@@ -371,7 +371,7 @@ Partial Class Parast
         Me.ΠεριγραφήΕίδουςTextEdit.Properties.Appearance.Options.UseFont = True
         Me.ΠεριγραφήΕίδουςTextEdit.Properties.ReadOnly = True
         Me.ΠεριγραφήΕίδουςTextEdit.Size = New System.Drawing.Size(678, 20)
-        Me.ΠεριγραφήΕίδουςTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΠεριγραφήΕίδουςTextEdit.StyleController = Me.LayoutControl1
         Me.ΠεριγραφήΕίδουςTextEdit.TabIndex = 76
         '
         'ΚινήσειςΕιδώνBindingSource
@@ -388,7 +388,7 @@ Partial Class Parast
         Me.ΚωδικόςΕίδουςTextEdit.Properties.Appearance.Options.UseFont = True
         Me.ΚωδικόςΕίδουςTextEdit.Properties.ReadOnly = True
         Me.ΚωδικόςΕίδουςTextEdit.Size = New System.Drawing.Size(124, 20)
-        Me.ΚωδικόςΕίδουςTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΚωδικόςΕίδουςTextEdit.StyleController = Me.LayoutControl1
         Me.ΚωδικόςΕίδουςTextEdit.TabIndex = 75
         '
         'ΣχόλιοMemoEdit
@@ -397,7 +397,7 @@ Partial Class Parast
         Me.ΣχόλιοMemoEdit.Location = New System.Drawing.Point(856, 207)
         Me.ΣχόλιοMemoEdit.Name = "ΣχόλιοMemoEdit"
         Me.ΣχόλιοMemoEdit.Size = New System.Drawing.Size(184, 141)
-        Me.ΣχόλιοMemoEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΣχόλιοMemoEdit.StyleController = Me.LayoutControl1
         Me.ΣχόλιοMemoEdit.TabIndex = 73
         '
         'ΑκυρωτικόΠαραστατικόTextEdit
@@ -406,7 +406,7 @@ Partial Class Parast
         Me.ΑκυρωτικόΠαραστατικόTextEdit.Location = New System.Drawing.Point(363, 360)
         Me.ΑκυρωτικόΠαραστατικόTextEdit.Name = "ΑκυρωτικόΠαραστατικόTextEdit"
         Me.ΑκυρωτικόΠαραστατικόTextEdit.Size = New System.Drawing.Size(123, 20)
-        Me.ΑκυρωτικόΠαραστατικόTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΑκυρωτικόΠαραστατικόTextEdit.StyleController = Me.LayoutControl1
         Me.ΑκυρωτικόΠαραστατικόTextEdit.TabIndex = 55
         '
         'ΗμερομηνίαΑκυρωτικούDateEdit
@@ -418,7 +418,7 @@ Partial Class Parast
         Me.ΗμερομηνίαΑκυρωτικούDateEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
         Me.ΗμερομηνίαΑκυρωτικούDateEdit.Properties.VistaTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
         Me.ΗμερομηνίαΑκυρωτικούDateEdit.Size = New System.Drawing.Size(123, 20)
-        Me.ΗμερομηνίαΑκυρωτικούDateEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΗμερομηνίαΑκυρωτικούDateEdit.StyleController = Me.LayoutControl1
         Me.ΗμερομηνίαΑκυρωτικούDateEdit.TabIndex = 54
         '
         'ΑριθμόςΑκυρωτικούSpinEdit
@@ -429,7 +429,7 @@ Partial Class Parast
         Me.ΑριθμόςΑκυρωτικούSpinEdit.Name = "ΑριθμόςΑκυρωτικούSpinEdit"
         Me.ΑριθμόςΑκυρωτικούSpinEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Ellipsis, "", -1, True, False, False, DevExpress.XtraEditors.ImageLocation.MiddleCenter, Nothing, New DevExpress.Utils.KeyShortcut(System.Windows.Forms.Keys.None), SerializableAppearanceObject5, "", Nothing, Nothing, True)})
         Me.ΑριθμόςΑκυρωτικούSpinEdit.Size = New System.Drawing.Size(123, 20)
-        Me.ΑριθμόςΑκυρωτικούSpinEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΑριθμόςΑκυρωτικούSpinEdit.StyleController = Me.LayoutControl1
         Me.ΑριθμόςΑκυρωτικούSpinEdit.TabIndex = 53
         '
         'ΠεριγραφήΜονΜέτρησηςButtonEdit
@@ -440,7 +440,7 @@ Partial Class Parast
         Me.ΠεριγραφήΜονΜέτρησηςButtonEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
         Me.ΠεριγραφήΜονΜέτρησηςButtonEdit.Properties.ReadOnly = True
         Me.ΠεριγραφήΜονΜέτρησηςButtonEdit.Size = New System.Drawing.Size(139, 20)
-        Me.ΠεριγραφήΜονΜέτρησηςButtonEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΠεριγραφήΜονΜέτρησηςButtonEdit.StyleController = Me.LayoutControl1
         Me.ΠεριγραφήΜονΜέτρησηςButtonEdit.TabIndex = 51
         '
         'ΕιδικήΑξία3TextEdit
@@ -450,7 +450,7 @@ Partial Class Parast
         Me.ΕιδικήΑξία3TextEdit.Name = "ΕιδικήΑξία3TextEdit"
         Me.ΕιδικήΑξία3TextEdit.Properties.ReadOnly = True
         Me.ΕιδικήΑξία3TextEdit.Size = New System.Drawing.Size(97, 20)
-        Me.ΕιδικήΑξία3TextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΕιδικήΑξία3TextEdit.StyleController = Me.LayoutControl1
         Me.ΕιδικήΑξία3TextEdit.TabIndex = 50
         '
         'ΣυνΜικτόΒάροςΚιβωτίουTextEdit

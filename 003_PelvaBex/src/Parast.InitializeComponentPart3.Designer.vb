@@ -14,7 +14,7 @@ Partial Class Parast
         '
         Me.ΣυνΜικτόΒάροςΚιβωτίουTextEdit.Properties.ReadOnly = True
         Me.ΣυνΜικτόΒάροςΚιβωτίουTextEdit.Size = New System.Drawing.Size(139, 20)
-        Me.ΣυνΜικτόΒάροςΚιβωτίουTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΣυνΜικτόΒάροςΚιβωτίουTextEdit.StyleController = Me.LayoutControl1
         Me.ΣυνΜικτόΒάροςΚιβωτίουTextEdit.TabIndex = 49
         '
         'ΣυνΚαθαρόΒάροςΚιβωτίουTextEdit
@@ -28,7 +28,7 @@ Partial Class Parast
         Me.ΣυνΚαθαρόΒάροςΚιβωτίουTextEdit.Properties.Mask.UseMaskAsDisplayFormat = True
         Me.ΣυνΚαθαρόΒάροςΚιβωτίουTextEdit.Properties.ReadOnly = True
         Me.ΣυνΚαθαρόΒάροςΚιβωτίουTextEdit.Size = New System.Drawing.Size(139, 20)
-        Me.ΣυνΚαθαρόΒάροςΚιβωτίουTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΣυνΚαθαρόΒάροςΚιβωτίουTextEdit.StyleController = Me.LayoutControl1
         Me.ΣυνΚαθαρόΒάροςΚιβωτίουTextEdit.TabIndex = 48
         '
         'ΑναλογίαΜονΜέτρησηςTextEdit
@@ -42,7 +42,7 @@ Partial Class Parast
         Me.ΑναλογίαΜονΜέτρησηςTextEdit.Properties.Mask.UseMaskAsDisplayFormat = True
         Me.ΑναλογίαΜονΜέτρησηςTextEdit.Properties.ReadOnly = True
         Me.ΑναλογίαΜονΜέτρησηςTextEdit.Size = New System.Drawing.Size(139, 20)
-        Me.ΑναλογίαΜονΜέτρησηςTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΑναλογίαΜονΜέτρησηςTextEdit.StyleController = Me.LayoutControl1
         Me.ΑναλογίαΜονΜέτρησηςTextEdit.TabIndex = 47
         '
         'ΣυνΜικτόΒάροςTextEdit
@@ -56,7 +56,7 @@ Partial Class Parast
         Me.ΣυνΜικτόΒάροςTextEdit.Properties.Mask.UseMaskAsDisplayFormat = True
         Me.ΣυνΜικτόΒάροςTextEdit.Properties.ReadOnly = True
         Me.ΣυνΜικτόΒάροςTextEdit.Size = New System.Drawing.Size(139, 20)
-        Me.ΣυνΜικτόΒάροςTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΣυνΜικτόΒάροςTextEdit.StyleController = Me.LayoutControl1
         Me.ΣυνΜικτόΒάροςTextEdit.TabIndex = 46
         '
         'ΣυνΚαθαρόΒάροςTextEdit
@@ -70,7 +70,7 @@ Partial Class Parast
         Me.ΣυνΚαθαρόΒάροςTextEdit.Properties.Mask.UseMaskAsDisplayFormat = True
         Me.ΣυνΚαθαρόΒάροςTextEdit.Properties.ReadOnly = True
         Me.ΣυνΚαθαρόΒάροςTextEdit.Size = New System.Drawing.Size(139, 20)
-        Me.ΣυνΚαθαρόΒάροςTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΣυνΚαθαρόΒάροςTextEdit.StyleController = Me.LayoutControl1
         Me.ΣυνΚαθαρόΒάροςTextEdit.TabIndex = 45
         '
         'Αριθμός4TextEdit
@@ -80,7 +80,7 @@ Partial Class Parast
         Me.Αριθμός4TextEdit.Name = "Αριθμός4TextEdit"
         Me.Αριθμός4TextEdit.Properties.ReadOnly = True
         Me.Αριθμός4TextEdit.Size = New System.Drawing.Size(97, 20)
-        Me.Αριθμός4TextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.Αριθμός4TextEdit.StyleController = Me.LayoutControl1
         Me.Αριθμός4TextEdit.TabIndex = 44
         '
         'Αριθμός3TextEdit
@@ -90,7 +90,7 @@ Partial Class Parast
         Me.Αριθμός3TextEdit.Name = "Αριθμός3TextEdit"
         Me.Αριθμός3TextEdit.Properties.ReadOnly = True
         Me.Αριθμός3TextEdit.Size = New System.Drawing.Size(97, 20)
-        Me.Αριθμός3TextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.Αριθμός3TextEdit.StyleController = Me.LayoutControl1
         Me.Αριθμός3TextEdit.TabIndex = 43
         '
         'Αριθμός2TextEdit
@@ -100,7 +100,7 @@ Partial Class Parast
         Me.Αριθμός2TextEdit.Name = "Αριθμός2TextEdit"
         Me.Αριθμός2TextEdit.Properties.ReadOnly = True
         Me.Αριθμός2TextEdit.Size = New System.Drawing.Size(97, 20)
-        Me.Αριθμός2TextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.Αριθμός2TextEdit.StyleController = Me.LayoutControl1
         Me.Αριθμός2TextEdit.TabIndex = 42
         '
         'Αριθμός1TextEdit
@@ -110,7 +110,7 @@ Partial Class Parast
         Me.Αριθμός1TextEdit.Name = "Αριθμός1TextEdit"
         Me.Αριθμός1TextEdit.Properties.ReadOnly = True
         Me.Αριθμός1TextEdit.Size = New System.Drawing.Size(97, 20)
-        Me.Αριθμός1TextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.Αριθμός1TextEdit.StyleController = Me.LayoutControl1
         Me.Αριθμός1TextEdit.TabIndex = 41
         '
         'ΤιμήΜονΜέτρησηςTextEdit
@@ -124,7 +124,7 @@ Partial Class Parast
         Me.ΤιμήΜονΜέτρησηςTextEdit.Properties.Mask.UseMaskAsDisplayFormat = True
         Me.ΤιμήΜονΜέτρησηςTextEdit.Properties.ReadOnly = True
         Me.ΤιμήΜονΜέτρησηςTextEdit.Size = New System.Drawing.Size(134, 20)
-        Me.ΤιμήΜονΜέτρησηςTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΤιμήΜονΜέτρησηςTextEdit.StyleController = Me.LayoutControl1
         Me.ΤιμήΜονΜέτρησηςTextEdit.TabIndex = 40
         '
         'ΕιδικήΑξία2TextEdit
@@ -134,7 +134,7 @@ Partial Class Parast
         Me.ΕιδικήΑξία2TextEdit.Name = "ΕιδικήΑξία2TextEdit"
         Me.ΕιδικήΑξία2TextEdit.Properties.ReadOnly = True
         Me.ΕιδικήΑξία2TextEdit.Size = New System.Drawing.Size(97, 20)
-        Me.ΕιδικήΑξία2TextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΕιδικήΑξία2TextEdit.StyleController = Me.LayoutControl1
         Me.ΕιδικήΑξία2TextEdit.TabIndex = 39
         '
         'ΕιδικήΑξία1TextEdit
@@ -144,7 +144,7 @@ Partial Class Parast
         Me.ΕιδικήΑξία1TextEdit.Name = "ΕιδικήΑξία1TextEdit"
         Me.ΕιδικήΑξία1TextEdit.Properties.ReadOnly = True
         Me.ΕιδικήΑξία1TextEdit.Size = New System.Drawing.Size(97, 20)
-        Me.ΕιδικήΑξία1TextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΕιδικήΑξία1TextEdit.StyleController = Me.LayoutControl1
         Me.ΕιδικήΑξία1TextEdit.TabIndex = 38
         '
         'ΠοσοστόΕκπτ1TextEdit
@@ -158,7 +158,7 @@ Partial Class Parast
         Me.ΠοσοστόΕκπτ1TextEdit.Properties.Mask.UseMaskAsDisplayFormat = True
         Me.ΠοσοστόΕκπτ1TextEdit.Properties.ReadOnly = True
         Me.ΠοσοστόΕκπτ1TextEdit.Size = New System.Drawing.Size(134, 20)
-        Me.ΠοσοστόΕκπτ1TextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΠοσοστόΕκπτ1TextEdit.StyleController = Me.LayoutControl1
         Me.ΠοσοστόΕκπτ1TextEdit.TabIndex = 34
         '
         'ΠοσότηταΜονάδαΜέτρησηςTextEdit
@@ -172,7 +172,7 @@ Partial Class Parast
         Me.ΠοσότηταΜονάδαΜέτρησηςTextEdit.Properties.Mask.UseMaskAsDisplayFormat = True
         Me.ΠοσότηταΜονάδαΜέτρησηςTextEdit.Properties.ReadOnly = True
         Me.ΠοσότηταΜονάδαΜέτρησηςTextEdit.Size = New System.Drawing.Size(139, 20)
-        Me.ΠοσότηταΜονάδαΜέτρησηςTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΠοσότηταΜονάδαΜέτρησηςTextEdit.StyleController = Me.LayoutControl1
         Me.ΠοσότηταΜονάδαΜέτρησηςTextEdit.TabIndex = 33
         '
         'ΕκτυπωμένοCheckEdit
@@ -182,7 +182,7 @@ Partial Class Parast
         Me.ΕκτυπωμένοCheckEdit.Name = "ΕκτυπωμένοCheckEdit"
         Me.ΕκτυπωμένοCheckEdit.Properties.Caption = ""
         Me.ΕκτυπωμένοCheckEdit.Size = New System.Drawing.Size(89, 19)
-        Me.ΕκτυπωμένοCheckEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΕκτυπωμένοCheckEdit.StyleController = Me.LayoutControl1
         Me.ΕκτυπωμένοCheckEdit.TabIndex = 20
         '
         'ΚωδικόςΠαραστατικούGUIDLookUpEdit
@@ -201,7 +201,7 @@ Partial Class Parast
         Me.ΚωδικόςΠαραστατικούGUIDLookUpEdit.Properties.PopupWidth = 1000
         Me.ΚωδικόςΠαραστατικούGUIDLookUpEdit.Properties.ValueMember = "id"
         Me.ΚωδικόςΠαραστατικούGUIDLookUpEdit.Size = New System.Drawing.Size(363, 20)
-        Me.ΚωδικόςΠαραστατικούGUIDLookUpEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΚωδικόςΠαραστατικούGUIDLookUpEdit.StyleController = Me.LayoutControl1
         Me.ΚωδικόςΠαραστατικούGUIDLookUpEdit.TabIndex = 0
         '
         'ΚατηγορίαΦΠΑGUIDLookUpEdit
@@ -216,7 +216,7 @@ Partial Class Parast
         Me.ΚατηγορίαΦΠΑGUIDLookUpEdit.Properties.NullText = ""
         Me.ΚατηγορίαΦΠΑGUIDLookUpEdit.Properties.ValueMember = "id"
         Me.ΚατηγορίαΦΠΑGUIDLookUpEdit.Size = New System.Drawing.Size(423, 20)
-        Me.ΚατηγορίαΦΠΑGUIDLookUpEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΚατηγορίαΦΠΑGUIDLookUpEdit.StyleController = Me.LayoutControl1
         Me.ΚατηγορίαΦΠΑGUIDLookUpEdit.TabIndex = 8
         '
         'ΣυναλΚατΦΠΑBindingSource
@@ -231,7 +231,7 @@ Partial Class Parast
         Me.ΣκοπόςΔιακίνησηςButtonEdit.Name = "ΣκοπόςΔιακίνησηςButtonEdit"
         Me.ΣκοπόςΔιακίνησηςButtonEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Ellipsis, "", -1, True, False, False, DevExpress.XtraEditors.ImageLocation.MiddleCenter, Nothing, New DevExpress.Utils.KeyShortcut(System.Windows.Forms.Keys.None), SerializableAppearanceObject1, "", Nothing, Nothing, True)})
         Me.ΣκοπόςΔιακίνησηςButtonEdit.Size = New System.Drawing.Size(355, 20)
-        Me.ΣκοπόςΔιακίνησηςButtonEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΣκοπόςΔιακίνησηςButtonEdit.StyleController = Me.LayoutControl1
         Me.ΣκοπόςΔιακίνησηςButtonEdit.TabIndex = 8
         '
         'ΣεΕκκρεμότηταCheckEdit
@@ -241,7 +241,7 @@ Partial Class Parast
         Me.ΣεΕκκρεμότηταCheckEdit.Name = "ΣεΕκκρεμότηταCheckEdit"
         Me.ΣεΕκκρεμότηταCheckEdit.Properties.Caption = ""
         Me.ΣεΕκκρεμότηταCheckEdit.Size = New System.Drawing.Size(89, 19)
-        Me.ΣεΕκκρεμότηταCheckEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΣεΕκκρεμότηταCheckEdit.StyleController = Me.LayoutControl1
         Me.ΣεΕκκρεμότηταCheckEdit.TabIndex = 15
         '
         'ΑριθμημένοCheckEdit
@@ -251,7 +251,7 @@ Partial Class Parast
         Me.ΑριθμημένοCheckEdit.Name = "ΑριθμημένοCheckEdit"
         Me.ΑριθμημένοCheckEdit.Properties.Caption = ""
         Me.ΑριθμημένοCheckEdit.Size = New System.Drawing.Size(89, 19)
-        Me.ΑριθμημένοCheckEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΑριθμημένοCheckEdit.StyleController = Me.LayoutControl1
         Me.ΑριθμημένοCheckEdit.TabIndex = 8
         '
         'ΕίναιΑκυρωμένοCheckEdit
@@ -261,7 +261,7 @@ Partial Class Parast
         Me.ΕίναιΑκυρωμένοCheckEdit.Name = "ΕίναιΑκυρωμένοCheckEdit"
         Me.ΕίναιΑκυρωμένοCheckEdit.Properties.Caption = ""
         Me.ΕίναιΑκυρωμένοCheckEdit.Size = New System.Drawing.Size(133, 19)
-        Me.ΕίναιΑκυρωμένοCheckEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΕίναιΑκυρωμένοCheckEdit.StyleController = Me.LayoutControl1
         Me.ΕίναιΑκυρωμένοCheckEdit.TabIndex = 8
         '
         'ΚλειδωμένοCheckEdit
@@ -271,7 +271,7 @@ Partial Class Parast
         Me.ΚλειδωμένοCheckEdit.Name = "ΚλειδωμένοCheckEdit"
         Me.ΚλειδωμένοCheckEdit.Properties.Caption = ""
         Me.ΚλειδωμένοCheckEdit.Size = New System.Drawing.Size(89, 19)
-        Me.ΚλειδωμένοCheckEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΚλειδωμένοCheckEdit.StyleController = Me.LayoutControl1
         Me.ΚλειδωμένοCheckEdit.TabIndex = 8
         '
         'ΚινήσειςΕιδώνGridControl

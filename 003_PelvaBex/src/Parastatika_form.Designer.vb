@@ -176,7 +176,7 @@ Partial Class Parast
         Me.ΗμερομηνίαΠαραστατικούDateEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
         Me.ΗμερομηνίαΠαραστατικούDateEdit.Properties.VistaTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
         Me.ΗμερομηνίαΠαραστατικούDateEdit.Size = New System.Drawing.Size(127, 20)
-        Me.ΗμερομηνίαΠαραστατικούDateEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΗμερομηνίαΠαραστατικούDateEdit.StyleController = Me.LayoutControl1
         Me.ΗμερομηνίαΠαραστατικούDateEdit.TabIndex = 7
         '
         'ΠαραστατικόTextEdit
@@ -186,7 +186,7 @@ Partial Class Parast
         Me.ΠαραστατικόTextEdit.Location = New System.Drawing.Point(141, 82)
         Me.ΠαραστατικόTextEdit.Name = "ΠαραστατικόTextEdit"
         Me.ΠαραστατικόTextEdit.Size = New System.Drawing.Size(127, 20)
-        Me.ΠαραστατικόTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΠαραστατικόTextEdit.StyleController = Me.LayoutControl1
         Me.ΠαραστατικόTextEdit.TabIndex = 6
         '
         'ΠαραλαβώνTextEdit
@@ -197,7 +197,7 @@ Partial Class Parast
         Me.ΠαραλαβώνTextEdit.Name = "ΠαραλαβώνTextEdit"
         Me.ΠαραλαβώνTextEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
         Me.ΠαραλαβώνTextEdit.Size = New System.Drawing.Size(355, 20)
-        Me.ΠαραλαβώνTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΠαραλαβώνTextEdit.StyleController = Me.LayoutControl1
         Me.ΠαραλαβώνTextEdit.TabIndex = 64
         '
         'ΕκδότηςTextEdit
@@ -208,7 +208,7 @@ Partial Class Parast
         Me.ΕκδότηςTextEdit.Name = "ΕκδότηςTextEdit"
         Me.ΕκδότηςTextEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
         Me.ΕκδότηςTextEdit.Size = New System.Drawing.Size(355, 20)
-        Me.ΕκδότηςTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΕκδότηςTextEdit.StyleController = Me.LayoutControl1
         Me.ΕκδότηςTextEdit.TabIndex = 65
         '
         'ΑρΚυκλΣυναλλTextEdit
@@ -219,7 +219,7 @@ Partial Class Parast
         Me.ΑρΚυκλΣυναλλTextEdit.Name = "ΑρΚυκλΣυναλλTextEdit"
         Me.ΑρΚυκλΣυναλλTextEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
         Me.ΑρΚυκλΣυναλλTextEdit.Size = New System.Drawing.Size(355, 20)
-        Me.ΑρΚυκλΣυναλλTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΑρΚυκλΣυναλλTextEdit.StyleController = Me.LayoutControl1
         Me.ΑρΚυκλΣυναλλTextEdit.TabIndex = 66
         '
         'ΠαρατήρησηTextEdit
@@ -228,7 +228,7 @@ Partial Class Parast
         Me.ΠαρατήρησηTextEdit.Location = New System.Drawing.Point(629, 77)
         Me.ΠαρατήρησηTextEdit.Name = "ΠαρατήρησηTextEdit"
         Me.ΠαρατήρησηTextEdit.Size = New System.Drawing.Size(423, 65)
-        Me.ΠαρατήρησηTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΠαρατήρησηTextEdit.StyleController = Me.LayoutControl1
         Me.ΠαρατήρησηTextEdit.TabIndex = 8
         '
         'ΠοσότηταTextEdit
@@ -245,7 +245,7 @@ Partial Class Parast
         Me.ΠοσότηταTextEdit.Properties.Mask.UseMaskAsDisplayFormat = True
         Me.ΠοσότηταTextEdit.Properties.ReadOnly = True
         Me.ΠοσότηταTextEdit.Size = New System.Drawing.Size(139, 20)
-        Me.ΠοσότηταTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΠοσότηταTextEdit.StyleController = Me.LayoutControl1
         Me.ΠοσότηταTextEdit.TabIndex = 26
         '
         'ΤιμήTextEdit
@@ -262,7 +262,7 @@ Partial Class Parast
         Me.ΤιμήTextEdit.Properties.Mask.UseMaskAsDisplayFormat = True
         Me.ΤιμήTextEdit.Properties.ReadOnly = True
         Me.ΤιμήTextEdit.Size = New System.Drawing.Size(134, 20)
-        Me.ΤιμήTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΤιμήTextEdit.StyleController = Me.LayoutControl1
         Me.ΤιμήTextEdit.TabIndex = 27
         '
         'ΠοσοστόΕκπτωσηςTextEdit
@@ -279,7 +279,7 @@ Partial Class Parast
         Me.ΠοσοστόΕκπτωσηςTextEdit.Properties.Mask.UseMaskAsDisplayFormat = True
         Me.ΠοσοστόΕκπτωσηςTextEdit.Properties.ReadOnly = True
         Me.ΠοσοστόΕκπτωσηςTextEdit.Size = New System.Drawing.Size(134, 20)
-        Me.ΠοσοστόΕκπτωσηςTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΠοσοστόΕκπτωσηςTextEdit.StyleController = Me.LayoutControl1
         Me.ΠοσοστόΕκπτωσηςTextEdit.TabIndex = 28
         '
         'ΑξίαΕκπτωσηςTextEdit
@@ -296,7 +296,7 @@ Partial Class Parast
         Me.ΑξίαΕκπτωσηςTextEdit.Properties.Mask.UseMaskAsDisplayFormat = True
         Me.ΑξίαΕκπτωσηςTextEdit.Properties.ReadOnly = True
         Me.ΑξίαΕκπτωσηςTextEdit.Size = New System.Drawing.Size(134, 20)
-        Me.ΑξίαΕκπτωσηςTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΑξίαΕκπτωσηςTextEdit.StyleController = Me.LayoutControl1
         Me.ΑξίαΕκπτωσηςTextEdit.TabIndex = 29
         '
         'ΑξίαTextEdit
@@ -315,7 +315,7 @@ Partial Class Parast
         Me.ΑξίαTextEdit.Properties.Mask.UseMaskAsDisplayFormat = True
         Me.ΑξίαTextEdit.Properties.ReadOnly = True
         Me.ΑξίαTextEdit.Size = New System.Drawing.Size(136, 20)
-        Me.ΑξίαTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΑξίαTextEdit.StyleController = Me.LayoutControl1
         Me.ΑξίαTextEdit.TabIndex = 30
         '
         'ΑξίαΦΠΑTextEdit
@@ -334,7 +334,7 @@ Partial Class Parast
         Me.ΑξίαΦΠΑTextEdit.Properties.Mask.UseMaskAsDisplayFormat = True
         Me.ΑξίαΦΠΑTextEdit.Properties.ReadOnly = True
         Me.ΑξίαΦΠΑTextEdit.Size = New System.Drawing.Size(136, 20)
-        Me.ΑξίαΦΠΑTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΑξίαΦΠΑTextEdit.StyleController = Me.LayoutControl1
         Me.ΑξίαΦΠΑTextEdit.TabIndex = 31
         '
         'ΤελικήΑξίαTextEdit
@@ -353,7 +353,7 @@ Partial Class Parast
         Me.ΤελικήΑξίαTextEdit.Properties.Mask.UseMaskAsDisplayFormat = True
         Me.ΤελικήΑξίαTextEdit.Properties.ReadOnly = True
         Me.ΤελικήΑξίαTextEdit.Size = New System.Drawing.Size(136, 20)
-        Me.ΤελικήΑξίαTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΤελικήΑξίαTextEdit.StyleController = Me.LayoutControl1
         Me.ΤελικήΑξίαTextEdit.TabIndex = 32
         '
         'ΥπόλοιποLayoutControlGroup

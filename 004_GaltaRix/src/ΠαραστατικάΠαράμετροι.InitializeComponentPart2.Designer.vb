@@ -31,7 +31,7 @@ Partial Class ΠαραστατικάΠαράμετροι
         Me.ΦόρμαΧρηματοοικονομικώνLookUpEdit.Name = "ΦόρμαΧρηματοοικονομικώνLookUpEdit"
         Me.ΦόρμαΧρηματοοικονομικώνLookUpEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
         Me.ΦόρμαΧρηματοοικονομικώνLookUpEdit.Size = New System.Drawing.Size(183, 20)
-        Me.ΦόρμαΧρηματοοικονομικώνLookUpEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΦόρμαΧρηματοοικονομικώνLookUpEdit.StyleController = Me.LayoutControl1
         Me.ΦόρμαΧρηματοοικονομικώνLookUpEdit.TabIndex = 22
         '
         'ΠαραστατικάΠαράμετροιGUIDTextEdit
@@ -40,7 +40,7 @@ Partial Class ΠαραστατικάΠαράμετροι
         Me.ΠαραστατικάΠαράμετροιGUIDTextEdit.Location = New System.Drawing.Point(153, 398)
         Me.ΠαραστατικάΠαράμετροιGUIDTextEdit.Name = "ΠαραστατικάΠαράμετροιGUIDTextEdit"
         Me.ΠαραστατικάΠαράμετροιGUIDTextEdit.Size = New System.Drawing.Size(161, 20)
-        Me.ΠαραστατικάΠαράμετροιGUIDTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΠαραστατικάΠαράμετροιGUIDTextEdit.StyleController = Me.LayoutControl1
         Me.ΠαραστατικάΠαράμετροιGUIDTextEdit.TabIndex = 36
         '
         'ΠαραστατικάΠαράμετροιΛεπτΕκτBindingSource
@@ -57,7 +57,7 @@ Partial Class ΠαραστατικάΠαράμετροι
         Me.LastUpdateDateEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
         Me.LastUpdateDateEdit.Properties.VistaTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
         Me.LastUpdateDateEdit.Size = New System.Drawing.Size(161, 20)
-        Me.LastUpdateDateEdit.StylvalteVeller = Me.LayoutControl1
+        Me.LastUpdateDateEdit.StyleController = Me.LayoutControl1
         Me.LastUpdateDateEdit.TabIndex = 26
         '
         'IdTextEdit1
@@ -66,7 +66,7 @@ Partial Class ΠαραστατικάΠαράμετροι
         Me.IdTextEdit1.Location = New System.Drawing.Point(153, 398)
         Me.IdTextEdit1.Name = "IdTextEdit1"
         Me.IdTextEdit1.Size = New System.Drawing.Size(161, 20)
-        Me.IdTextEdit1.StylvalteVeller = Me.LayoutControl1
+        Me.IdTextEdit1.StyleController = Me.LayoutControl1
         Me.IdTextEdit1.TabIndex = 25
         '
         'ΧρήματαΚαταστάσειςLookUpEdit
@@ -80,7 +80,7 @@ Partial Class ΠαραστατικάΠαράμετροι
         Me.ΧρήματαΚαταστάσειςLookUpEdit.Properties.DisplayMember = "Περιγραφή"
         Me.ΧρήματαΚαταστάσειςLookUpEdit.Properties.ValueMember = "id"
         Me.ΧρήματαΚαταστάσειςLookUpEdit.Size = New System.Drawing.Size(215, 20)
-        Me.ΧρήματαΚαταστάσειςLookUpEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΧρήματαΚαταστάσειςLookUpEdit.StyleController = Me.LayoutControl1
         Me.ΧρήματαΚαταστάσειςLookUpEdit.TabIndex = 46
         '
         'ΧρήματαΚαταστάσειςBindingSource
@@ -100,7 +100,7 @@ Partial Class ΠαραστατικάΠαράμετροι
         Me.ΑΠΧ_GUIDLookUpEdit.Properties.NullText = ""
         Me.ΑΠΧ_GUIDLookUpEdit.Properties.ValueMember = "id"
         Me.ΑΠΧ_GUIDLookUpEdit.Size = New System.Drawing.Size(299, 20)
-        Me.ΑΠΧ_GUIDLookUpEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΑΠΧ_GUIDLookUpEdit.StyleController = Me.LayoutControl1
         Me.ΑΠΧ_GUIDLookUpEdit.TabIndex = 45
         '
         'ΕίδηΑποθήκεςBindingSource
@@ -125,7 +125,7 @@ Partial Class ΠαραστατικάΠαράμετροι
         Me.ΟμάδαΠαραστατικώνGUIDLookUpEdit.Properties.NullText = ""
         Me.ΟμάδαΠαραστατικώνGUIDLookUpEdit.Properties.ValueMember = "id"
         Me.ΟμάδαΠαραστατικώνGUIDLookUpEdit.Size = New System.Drawing.Size(296, 20)
-        Me.ΟμάδαΠαραστατικώνGUIDLookUpEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΟμάδαΠαραστατικώνGUIDLookUpEdit.StyleController = Me.LayoutControl1
         Me.ΟμάδαΠαραστατικώνGUIDLookUpEdit.TabIndex = 44
         '
         'ΠαραστατικάΟμάδαBindingSource
@@ -140,7 +140,7 @@ Partial Class ΠαραστατικάΠαράμετροι
         Me.Pdf_ΦάκελοςButtonEdit.Name = "Pdf_ΦάκελοςButtonEdit"
         Me.Pdf_ΦάκελοςButtonEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
         Me.Pdf_ΦάκελοςButtonEdit.Size = New System.Drawing.Size(197, 20)
-        Me.Pdf_ΦάκελοςButtonEdit.StylvalteVeller = Me.LayoutControl1
+        Me.Pdf_ΦάκελοςButtonEdit.StyleController = Me.LayoutControl1
         Me.Pdf_ΦάκελοςButtonEdit.TabIndex = 43
         '
         'ΠεριγραφήΕντύπουTextEdit
@@ -154,7 +154,7 @@ Partial Class ΠαραστατικάΠαράμετροι
         Me.ΠεριγραφήΕντύπουTextEdit.Properties.AppearanceReadOnly.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
         Me.ΠεριγραφήΕντύπουTextEdit.Properties.ReadOnly = True
         Me.ΠεριγραφήΕντύπουTextEdit.Size = New System.Drawing.Size(566, 20)
-        Me.ΠεριγραφήΕντύπουTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΠεριγραφήΕντύπουTextEdit.StyleController = Me.LayoutControl1
         Me.ΠεριγραφήΕντύπουTextEdit.TabIndex = 42
         '
         'ΝαΕκτυπωθείCheckEdit
@@ -164,7 +164,7 @@ Partial Class ΠαραστατικάΠαράμετροι
         Me.ΝαΕκτυπωθείCheckEdit.Name = "ΝαΕκτυπωθείCheckEdit"
         Me.ΝαΕκτυπωθείCheckEdit.Properties.Caption = ""
         Me.ΝαΕκτυπωθείCheckEdit.Size = New System.Drawing.Size(42, 19)
-        Me.ΝαΕκτυπωθείCheckEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΝαΕκτυπωθείCheckEdit.StyleController = Me.LayoutControl1
         Me.ΝαΕκτυπωθείCheckEdit.TabIndex = 41
         '
         'ΕκτυπωτήςComboBoxEdit
@@ -175,7 +175,7 @@ Partial Class ΠαραστατικάΠαράμετροι
         Me.ΕκτυπωτήςComboBoxEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
         Me.ΕκτυπωτήςComboBoxEdit.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.HideTextEditor
         Me.ΕκτυπωτήςComboBoxEdit.Size = New System.Drawing.Size(197, 20)
-        Me.ΕκτυπωτήςComboBoxEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΕκτυπωτήςComboBoxEdit.StyleController = Me.LayoutControl1
         Me.ΕκτυπωτήςComboBoxEdit.TabIndex = 40
         '
         'ΦόρμαΕκτύπωσηςComboBoxEdit
@@ -186,7 +186,7 @@ Partial Class ΠαραστατικάΠαράμετροι
         Me.ΦόρμαΕκτύπωσηςComboBoxEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
         Me.ΦόρμαΕκτύπωσηςComboBoxEdit.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.HideTextEditor
         Me.ΦόρμαΕκτύπωσηςComboBoxEdit.Size = New System.Drawing.Size(197, 20)
-        Me.ΦόρμαΕκτύπωσηςComboBoxEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΦόρμαΕκτύπωσηςComboBoxEdit.StyleController = Me.LayoutControl1
         Me.ΦόρμαΕκτύπωσηςComboBoxEdit.TabIndex = 39
         '
         'ΣειράSpinEdit
@@ -197,7 +197,7 @@ Partial Class ΠαραστατικάΠαράμετροι
         Me.ΣειράSpinEdit.Name = "ΣειράSpinEdit"
         Me.ΣειράSpinEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
         Me.ΣειράSpinEdit.Size = New System.Drawing.Size(197, 20)
-        Me.ΣειράSpinEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΣειράSpinEdit.StyleController = Me.LayoutControl1
         Me.ΣειράSpinEdit.TabIndex = 35
         '
         'ΑντίγραφοΛεκτικόTextEdit
@@ -206,7 +206,7 @@ Partial Class ΠαραστατικάΠαράμετροι
         Me.ΑντίγραφοΛεκτικόTextEdit.Location = New System.Drawing.Point(153, 281)
         Me.ΑντίγραφοΛεκτικόTextEdit.Name = "ΑντίγραφοΛεκτικόTextEdit"
         Me.ΑντίγραφοΛεκτικόTextEdit.Size = New System.Drawing.Size(197, 20)
-        Me.ΑντίγραφοΛεκτικόTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΑντίγραφοΛεκτικόTextEdit.StyleController = Me.LayoutControl1
         Me.ΑντίγραφοΛεκτικόTextEdit.TabIndex = 28
         '
         'ΤίτλοςΑντιγράφουTextEdit
@@ -215,7 +215,7 @@ Partial Class ΠαραστατικάΠαράμετροι
         Me.ΤίτλοςΑντιγράφουTextEdit.Location = New System.Drawing.Point(153, 257)
         Me.ΤίτλοςΑντιγράφουTextEdit.Name = "ΤίτλοςΑντιγράφουTextEdit"
         Me.ΤίτλοςΑντιγράφουTextEdit.Size = New System.Drawing.Size(449, 20)
-        Me.ΤίτλοςΑντιγράφουTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΤίτλοςΑντιγράφουTextEdit.StyleController = Me.LayoutControl1
         Me.ΤίτλοςΑντιγράφουTextEdit.TabIndex = 27
         Me.ΤίτλοςΑντιγράφουTextEdit.TabStop = False
         '
@@ -228,7 +228,7 @@ Partial Class ΠαραστατικάΠαράμετροι
         Me.ΚωδικόςΑριθμητήΑκυρωτικούGUIDLookUpEdit.Properties.NullText = ""
         Me.ΚωδικόςΑριθμητήΑκυρωτικούGUIDLookUpEdit.Properties.ReadOnly = True
         Me.ΚωδικόςΑριθμητήΑκυρωτικούGUIDLookUpEdit.Size = New System.Drawing.Size(135, 20)
-        Me.ΚωδικόςΑριθμητήΑκυρωτικούGUIDLookUpEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΚωδικόςΑριθμητήΑκυρωτικούGUIDLookUpEdit.StyleController = Me.LayoutControl1
         Me.ΚωδικόςΑριθμητήΑκυρωτικούGUIDLookUpEdit.TabIndex = 24
         '
         'ΚωδικόςΑριθμητήGUIDLookUpEdit
@@ -239,7 +239,7 @@ Partial Class ΠαραστατικάΠαράμετροι
         Me.ΚωδικόςΑριθμητήGUIDLookUpEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo, "", -1, True, False, False, DevExpress.XtraEditors.ImageLocation.MiddleCenter, Nothing, New DevExpress.Utils.KeyShortcut(System.Windows.Forms.Keys.None), SerializableAppearanceObject1, "", Nothing, Nothing, True), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Ellipsis, "", -1, True, True, False, DevExpress.XtraEditors.ImageLocation.MiddleCenter, Nothing, New DevExpress.Utils.KeyShortcut(System.Windows.Forms.Keys.None), SerializableAppearanceObject2, "Επιλογή αριθμητή", Nothing, Nothing, True)})
         Me.ΚωδικόςΑριθμητήGUIDLookUpEdit.Properties.NullText = ""
         Me.ΚωδικόςΑριθμητήGUIDLookUpEdit.Size = New System.Drawing.Size(135, 20)
-        Me.ΚωδικόςΑριθμητήGUIDLookUpEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΚωδικόςΑριθμητήGUIDLookUpEdit.StyleController = Me.LayoutControl1
         Me.ΚωδικόςΑριθμητήGUIDLookUpEdit.TabIndex = 23
         '
         'ΧρΛογαριασμόςGUIDLookUpEdit
@@ -250,7 +250,7 @@ Partial Class ΠαραστατικάΠαράμετροι
         Me.ΧρΛογαριασμόςGUIDLookUpEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo, "", -1, True, False, False, DevExpress.XtraEditors.ImageLocation.MiddleCenter, Nothing, New DevExpress.Utils.KeyShortcut(System.Windows.Forms.Keys.None), SerializableAppearanceObject3, "", Nothing, Nothing, True), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Ellipsis, "", -1, True, True, False, DevExpress.XtraEditors.ImageLocation.MiddleCenter, Nothing, New DevExpress.Utils.KeyShortcut(System.Windows.Forms.Keys.None), SerializableAppearanceObject4, "Επιλογή χρηματικού λογαριασμού", Nothing, Nothing, True), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Delete, "", -1, True, True, False, DevExpress.XtraEditors.ImageLocation.MiddleCenter, Nothing, New DevExpress.Utils.KeyShortcut(System.Windows.Forms.Keys.None), SerializableAppearanceObject5, "Αδειασμα πεδίου", Nothing, Nothing, True)})
         Me.ΧρΛογαριασμόςGUIDLookUpEdit.Properties.NullText = ""
         Me.ΧρΛογαριασμόςGUIDLookUpEdit.Size = New System.Drawing.Size(212, 20)
-        Me.ΧρΛογαριασμόςGUIDLookUpEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΧρΛογαριασμόςGUIDLookUpEdit.StyleController = Me.LayoutControl1
         Me.ΧρΛογαριασμόςGUIDLookUpEdit.TabIndex = 21
         '
         'ΠαραστατικάΠαράμετροιΛεπτΕκτGridControl
@@ -406,7 +406,7 @@ Partial Class ΠαραστατικάΠαράμετροι
         Me.ΕκτύπωσηCheckEdit.Name = "ΕκτύπωσηCheckEdit"
         Me.ΕκτύπωσηCheckEdit.Properties.Caption = ""
         Me.ΕκτύπωσηCheckEdit.Size = New System.Drawing.Size(449, 19)
-        Me.ΕκτύπωσηCheckEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΕκτύπωσηCheckEdit.StyleController = Me.LayoutControl1
         Me.ΕκτύπωσηCheckEdit.TabIndex = 19
         '
         'ΧρησημοποιείΤιμήΛιανικήςCheckEdit
@@ -416,7 +416,7 @@ Partial Class ΠαραστατικάΠαράμετροι
         Me.ΧρησημοποιείΤιμήΛιανικήςCheckEdit.Name = "ΧρησημοποιείΤιμήΛιανικήςCheckEdit"
         Me.ΧρησημοποιείΤιμήΛιανικήςCheckEdit.Properties.Caption = ""
         Me.ΧρησημοποιείΤιμήΛιανικήςCheckEdit.Size = New System.Drawing.Size(449, 19)
-        Me.ΧρησημοποιείΤιμήΛιανικήςCheckEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΧρησημοποιείΤιμήΛιανικήςCheckEdit.StyleController = Me.LayoutControl1
         Me.ΧρησημοποιείΤιμήΛιανικήςCheckEdit.TabIndex = 18
         '
         'ΠελάτηςΛιανικήςGUIDLookUpEdit
@@ -427,7 +427,7 @@ Partial Class ΠαραστατικάΠαράμετροι
         Me.ΠελάτηςΛιανικήςGUIDLookUpEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo, "", -1, True, False, False, DevExpress.XtraEditors.ImageLocation.MiddleCenter, Nothing, New DevExpress.Utils.KeyShortcut(System.Windows.Forms.Keys.None), SerializableAppearanceObject6, "", Nothing, Nothing, True), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Ellipsis, "", -1, True, True, False, DevExpress.XtraEditors.ImageLocation.MiddleCenter, Nothing, New DevExpress.Utils.KeyShortcut(System.Windows.Forms.Keys.None), SerializableAppearanceObject7, "Επιλογή συναλλασσόμενου", Nothing, Nothing, True), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Delete, "", -1, True, True, False, DevExpress.XtraEditors.ImageLocation.MiddleCenter, Nothing, New DevExpress.Utils.KeyShortcut(System.Windows.Forms.Keys.None), SerializableAppearanceObject8, "Άδειασμα περιεχομένου", Nothing, Nothing, True)})
         Me.ΠελάτηςΛιανικήςGUIDLookUpEdit.Properties.NullText = ""
         Me.ΠελάτηςΛιανικήςGUIDLookUpEdit.Size = New System.Drawing.Size(299, 20)
-        Me.ΠελάτηςΛιανικήςGUIDLookUpEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΠελάτηςΛιανικήςGUIDLookUpEdit.StyleController = Me.LayoutControl1
         Me.ΠελάτηςΛιανικήςGUIDLookUpEdit.TabIndex = 17
         '
         'ΑυτόματηΑρίθμησηCheckEdit
@@ -437,7 +437,7 @@ Partial Class ΠαραστατικάΠαράμετροι
         Me.ΑυτόματηΑρίθμησηCheckEdit.Name = "ΑυτόματηΑρίθμησηCheckEdit"
         Me.ΑυτόματηΑρίθμησηCheckEdit.Properties.Caption = ""
         Me.ΑυτόματηΑρίθμησηCheckEdit.Size = New System.Drawing.Size(135, 19)
-        Me.ΑυτόματηΑρίθμησηCheckEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΑυτόματηΑρίθμησηCheckEdit.StyleController = Me.LayoutControl1
         Me.ΑυτόματηΑρίθμησηCheckEdit.TabIndex = 15
         '
         'ΣκοπόςΔιακίνησηςTextEdit
@@ -446,7 +446,7 @@ Partial Class ΠαραστατικάΠαράμετροι
         Me.ΣκοπόςΔιακίνησηςTextEdit.Location = New System.Drawing.Point(379, 288)
         Me.ΣκοπόςΔιακίνησηςTextEdit.Name = "ΣκοπόςΔιακίνησηςTextEdit"
         Me.ΣκοπόςΔιακίνησηςTextEdit.Size = New System.Drawing.Size(103, 20)
-        Me.ΣκοπόςΔιακίνησηςTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΣκοπόςΔιακίνησηςTextEdit.StyleController = Me.LayoutControl1
         Me.ΣκοπόςΔιακίνησηςTextEdit.TabIndex = 13
         '
         'ΕκκρεμότηταCheckEdit
@@ -456,7 +456,7 @@ Partial Class ΠαραστατικάΠαράμετροι
         Me.ΕκκρεμότηταCheckEdit.Name = "ΕκκρεμότηταCheckEdit"
         Me.ΕκκρεμότηταCheckEdit.Properties.Caption = ""
         Me.ΕκκρεμότηταCheckEdit.Size = New System.Drawing.Size(105, 19)
-        Me.ΕκκρεμότηταCheckEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΕκκρεμότηταCheckEdit.StyleController = Me.LayoutControl1
         Me.ΕκκρεμότηταCheckEdit.TabIndex = 12
         '
         'ΕπιρεάζειGUIDLookUpEdit
@@ -471,7 +471,7 @@ Partial Class ΠαραστατικάΠαράμετροι
         Me.ΕπιρεάζειGUIDLookUpEdit.Properties.NullText = ""
         Me.ΕπιρεάζειGUIDLookUpEdit.Properties.ValueMember = "id"
         Me.ΕπιρεάζειGUIDLookUpEdit.Size = New System.Drawing.Size(299, 20)
-        Me.ΕπιρεάζειGUIDLookUpEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΕπιρεάζειGUIDLookUpEdit.StyleController = Me.LayoutControl1
         Me.ΕπιρεάζειGUIDLookUpEdit.TabIndex = 11
         '
         'ΠαραστατικάΠαράμετροιΕπιρεάζουνBindingSource
@@ -485,7 +485,7 @@ Partial Class ΠαραστατικάΠαράμετροι
         Me.ΓΓΠΣΚωδικόςTextEdit.Location = New System.Drawing.Point(153, 312)
         Me.ΓΓΠΣΚωδικόςTextEdit.Name = "ΓΓΠΣΚωδικόςTextEdit"
         Me.ΓΓΠΣΚωδικόςTextEdit.Size = New System.Drawing.Size(103, 20)
-        Me.ΓΓΠΣΚωδικόςTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΓΓΠΣΚωδικόςTextEdit.StyleController = Me.LayoutControl1
         Me.ΓΓΠΣΚωδικόςTextEdit.TabIndex = 10
         '
         'BindingNavigator3

@@ -33,7 +33,7 @@ Partial Class ΠαραστατικάΠαράμετροι
         Me.ΕναλΠεριγραφήTextEdit.Location = New System.Drawing.Point(129, 60)
         Me.ΕναλΠεριγραφήTextEdit.Name = "ΕναλΠεριγραφήTextEdit"
         Me.ΕναλΠεριγραφήTextEdit.Size = New System.Drawing.Size(370, 20)
-        Me.ΕναλΠεριγραφήTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΕναλΠεριγραφήTextEdit.StyleController = Me.LayoutControl1
         Me.ΕναλΠεριγραφήTextEdit.TabIndex = 9
         '
         'ΑνενεργόCheckEdit
@@ -43,7 +43,7 @@ Partial Class ΠαραστατικάΠαράμετροι
         Me.ΑνενεργόCheckEdit.Name = "ΑνενεργόCheckEdit"
         Me.ΑνενεργόCheckEdit.Properties.Caption = ""
         Me.ΑνενεργόCheckEdit.Size = New System.Drawing.Size(252, 19)
-        Me.ΑνενεργόCheckEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΑνενεργόCheckEdit.StyleController = Me.LayoutControl1
         Me.ΑνενεργόCheckEdit.TabIndex = 8
         '
         'ΠεριγραφήTextEdit
@@ -52,7 +52,7 @@ Partial Class ΠαραστατικάΠαράμετροι
         Me.ΠεριγραφήTextEdit.Location = New System.Drawing.Point(129, 36)
         Me.ΠεριγραφήTextEdit.Name = "ΠεριγραφήTextEdit"
         Me.ΠεριγραφήTextEdit.Size = New System.Drawing.Size(370, 20)
-        Me.ΠεριγραφήTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΠεριγραφήTextEdit.StyleController = Me.LayoutControl1
         Me.ΠεριγραφήTextEdit.TabIndex = 7
         '
         'ΚωδικόςTextEdit
@@ -61,7 +61,7 @@ Partial Class ΠαραστατικάΠαράμετροι
         Me.ΚωδικόςTextEdit.Location = New System.Drawing.Point(129, 12)
         Me.ΚωδικόςTextEdit.Name = "ΚωδικόςTextEdit"
         Me.ΚωδικόςTextEdit.Size = New System.Drawing.Size(124, 20)
-        Me.ΚωδικόςTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΚωδικόςTextEdit.StyleController = Me.LayoutControl1
         Me.ΚωδικόςTextEdit.TabIndex = 6
         '
         'IdTextEdit
@@ -70,7 +70,7 @@ Partial Class ΠαραστατικάΠαράμετροι
         Me.IdTextEdit.Location = New System.Drawing.Point(141, 46)
         Me.IdTextEdit.Name = "IdTextEdit"
         Me.IdTextEdit.Size = New System.Drawing.Size(346, 20)
-        Me.IdTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.IdTextEdit.StyleController = Me.LayoutControl1
         Me.IdTextEdit.TabIndex = 5
         '
         'LayoutControlItem1

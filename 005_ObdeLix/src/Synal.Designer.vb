@@ -270,7 +270,7 @@ Partial Class Synal
         Me.ΚωδικόςTextEdit.Location = New System.Drawing.Point(120, 2)
         Me.ΚωδικόςTextEdit.Name = "ΚωδικόςTextEdit"
         Me.ΚωδικόςTextEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΚωδικόςTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΚωδικόςTextEdit.StyleController = Me.LayoutControl1
         Me.ΚωδικόςTextEdit.TabIndex = 2
         '
         'ΕναλΚωδικόςTextEdit
@@ -279,7 +279,7 @@ Partial Class Synal
         Me.ΕναλΚωδικόςTextEdit.Location = New System.Drawing.Point(500, 2)
         Me.ΕναλΚωδικόςTextEdit.Name = "ΕναλΚωδικόςTextEdit"
         Me.ΕναλΚωδικόςTextEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΕναλΚωδικόςTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΕναλΚωδικόςTextEdit.StyleController = Me.LayoutControl1
         Me.ΕναλΚωδικόςTextEdit.TabIndex = 3
         '
         'ΕπωνυμίαTextEdit
@@ -288,7 +288,7 @@ Partial Class Synal
         Me.ΕπωνυμίαTextEdit.Location = New System.Drawing.Point(120, 26)
         Me.ΕπωνυμίαTextEdit.Name = "ΕπωνυμίαTextEdit"
         Me.ΕπωνυμίαTextEdit.Size = New System.Drawing.Size(636, 20)
-        Me.ΕπωνυμίαTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΕπωνυμίαTextEdit.StyleController = Me.LayoutControl1
         Me.ΕπωνυμίαTextEdit.TabIndex = 4
         '
         'ΕπάγγελμαTextEdit
@@ -297,7 +297,7 @@ Partial Class Synal
         Me.ΕπάγγελμαTextEdit.Location = New System.Drawing.Point(120, 50)
         Me.ΕπάγγελμαTextEdit.Name = "ΕπάγγελμαTextEdit"
         Me.ΕπάγγελμαTextEdit.Size = New System.Drawing.Size(636, 20)
-        Me.ΕπάγγελμαTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΕπάγγελμαTextEdit.StyleController = Me.LayoutControl1
         Me.ΕπάγγελμαTextEdit.TabIndex = 5
         '
         'ΑΦΜButtonEdit
@@ -307,7 +307,7 @@ Partial Class Synal
         Me.ΑΦΜButtonEdit.Name = "ΑΦΜButtonEdit"
         Me.ΑΦΜButtonEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Ellipsis)})
         Me.ΑΦΜButtonEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΑΦΜButtonEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΑΦΜButtonEdit.StyleController = Me.LayoutControl1
         Me.ΑΦΜButtonEdit.TabIndex = 6
         '
         'ΔΟΥTextEdit
@@ -316,7 +316,7 @@ Partial Class Synal
         Me.ΔΟΥTextEdit.Location = New System.Drawing.Point(500, 74)
         Me.ΔΟΥTextEdit.Name = "ΔΟΥTextEdit"
         Me.ΔΟΥTextEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΔΟΥTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΔΟΥTextEdit.StyleController = Me.LayoutControl1
         Me.ΔΟΥTextEdit.TabIndex = 7
         '
         'ΔιεύθυνσηTextEdit
@@ -325,7 +325,7 @@ Partial Class Synal
         Me.ΔιεύθυνσηTextEdit.Location = New System.Drawing.Point(120, 98)
         Me.ΔιεύθυνσηTextEdit.Name = "ΔιεύθυνσηTextEdit"
         Me.ΔιεύθυνσηTextEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΔιεύθυνσηTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΔιεύθυνσηTextEdit.StyleController = Me.LayoutControl1
         Me.ΔιεύθυνσηTextEdit.TabIndex = 8
         '
         'ΠόληTextEdit
@@ -334,7 +334,7 @@ Partial Class Synal
         Me.ΠόληTextEdit.Location = New System.Drawing.Point(500, 98)
         Me.ΠόληTextEdit.Name = "ΠόληTextEdit"
         Me.ΠόληTextEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΠόληTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΠόληTextEdit.StyleController = Me.LayoutControl1
         Me.ΠόληTextEdit.TabIndex = 9
         '
         'ΤΚTextEdit
@@ -343,7 +343,7 @@ Partial Class Synal
         Me.ΤΚTextEdit.Location = New System.Drawing.Point(120, 122)
         Me.ΤΚTextEdit.Name = "ΤΚTextEdit"
         Me.ΤΚTextEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΤΚTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΤΚTextEdit.StyleController = Me.LayoutControl1
         Me.ΤΚTextEdit.TabIndex = 10
         '
         'ΝομόςTextEdit
@@ -352,7 +352,7 @@ Partial Class Synal
         Me.ΝομόςTextEdit.Location = New System.Drawing.Point(500, 122)
         Me.ΝομόςTextEdit.Name = "ΝομόςTextEdit"
         Me.ΝομόςTextEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΝομόςTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΝομόςTextEdit.StyleController = Me.LayoutControl1
         Me.ΝομόςTextEdit.TabIndex = 11
         '
         'ΧώραTextEdit
@@ -361,7 +361,7 @@ Partial Class Synal
         Me.ΧώραTextEdit.Location = New System.Drawing.Point(120, 146)
         Me.ΧώραTextEdit.Name = "ΧώραTextEdit"
         Me.ΧώραTextEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΧώραTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΧώραTextEdit.StyleController = Me.LayoutControl1
         Me.ΧώραTextEdit.TabIndex = 12
         '
         'ΤηλέφωνοTextEdit
@@ -370,7 +370,7 @@ Partial Class Synal
         Me.ΤηλέφωνοTextEdit.Location = New System.Drawing.Point(500, 146)
         Me.ΤηλέφωνοTextEdit.Name = "ΤηλέφωνοTextEdit"
         Me.ΤηλέφωνοTextEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΤηλέφωνοTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΤηλέφωνοTextEdit.StyleController = Me.LayoutControl1
         Me.ΤηλέφωνοTextEdit.TabIndex = 13
         '
         'ΤηλέφωναTextEdit
@@ -379,7 +379,7 @@ Partial Class Synal
         Me.ΤηλέφωναTextEdit.Location = New System.Drawing.Point(120, 170)
         Me.ΤηλέφωναTextEdit.Name = "ΤηλέφωναTextEdit"
         Me.ΤηλέφωναTextEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΤηλέφωναTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΤηλέφωναTextEdit.StyleController = Me.LayoutControl1
         Me.ΤηλέφωναTextEdit.TabIndex = 14
         '
         'ΚινητόΤηλTextEdit
@@ -388,7 +388,7 @@ Partial Class Synal
         Me.ΚινητόΤηλTextEdit.Location = New System.Drawing.Point(500, 170)
         Me.ΚινητόΤηλTextEdit.Name = "ΚινητόΤηλTextEdit"
         Me.ΚινητόΤηλTextEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΚινητόΤηλTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΚινητόΤηλTextEdit.StyleController = Me.LayoutControl1
         Me.ΚινητόΤηλTextEdit.TabIndex = 15
         '
         'FaxTextEdit
@@ -397,7 +397,7 @@ Partial Class Synal
         Me.FaxTextEdit.Location = New System.Drawing.Point(120, 194)
         Me.FaxTextEdit.Name = "FaxTextEdit"
         Me.FaxTextEdit.Size = New System.Drawing.Size(256, 20)
-        Me.FaxTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.FaxTextEdit.StyleController = Me.LayoutControl1
         Me.FaxTextEdit.TabIndex = 16
         '
         'emailTextEdit
@@ -406,7 +406,7 @@ Partial Class Synal
         Me.emailTextEdit.Location = New System.Drawing.Point(500, 194)
         Me.emailTextEdit.Name = "emailTextEdit"
         Me.emailTextEdit.Size = New System.Drawing.Size(256, 20)
-        Me.emailTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.emailTextEdit.StyleController = Me.LayoutControl1
         Me.emailTextEdit.TabIndex = 17
         '
         'WebSiteTextEdit
@@ -415,7 +415,7 @@ Partial Class Synal
         Me.WebSiteTextEdit.Location = New System.Drawing.Point(120, 218)
         Me.WebSiteTextEdit.Name = "WebSiteTextEdit"
         Me.WebSiteTextEdit.Size = New System.Drawing.Size(256, 20)
-        Me.WebSiteTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.WebSiteTextEdit.StyleController = Me.LayoutControl1
         Me.WebSiteTextEdit.TabIndex = 18
         '
         'ΥπεύθυνοςTextEdit
@@ -424,7 +424,7 @@ Partial Class Synal
         Me.ΥπεύθυνοςTextEdit.Location = New System.Drawing.Point(500, 218)
         Me.ΥπεύθυνοςTextEdit.Name = "ΥπεύθυνοςTextEdit"
         Me.ΥπεύθυνοςTextEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΥπεύθυνοςTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΥπεύθυνοςTextEdit.StyleController = Me.LayoutControl1
         Me.ΥπεύθυνοςTextEdit.TabIndex = 19
         '
         'ΚατηγορίαGUIDLookUpEdit
@@ -439,7 +439,7 @@ Partial Class Synal
         Me.ΚατηγορίαGUIDLookUpEdit.Properties.NullText = ""
         Me.ΚατηγορίαGUIDLookUpEdit.Properties.ValueMember = "id"
         Me.ΚατηγορίαGUIDLookUpEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΚατηγορίαGUIDLookUpEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΚατηγορίαGUIDLookUpEdit.StyleController = Me.LayoutControl1
         Me.ΚατηγορίαGUIDLookUpEdit.TabIndex = 20
         '
         'ΣυναλλΟμάδαGUIDLookUpEdit
@@ -454,7 +454,7 @@ Partial Class Synal
         Me.ΣυναλλΟμάδαGUIDLookUpEdit.Properties.NullText = ""
         Me.ΣυναλλΟμάδαGUIDLookUpEdit.Properties.ValueMember = "id"
         Me.ΣυναλλΟμάδαGUIDLookUpEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΣυναλλΟμάδαGUIDLookUpEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΣυναλλΟμάδαGUIDLookUpEdit.StyleController = Me.LayoutControl1
         Me.ΣυναλλΟμάδαGUIDLookUpEdit.TabIndex = 21
         '
         'ΚατηγορίαΦΠΑGUIDLookUpEdit
@@ -469,7 +469,7 @@ Partial Class Synal
         Me.ΚατηγορίαΦΠΑGUIDLookUpEdit.Properties.NullText = ""
         Me.ΚατηγορίαΦΠΑGUIDLookUpEdit.Properties.ValueMember = "id"
         Me.ΚατηγορίαΦΠΑGUIDLookUpEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΚατηγορίαΦΠΑGUIDLookUpEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΚατηγορίαΦΠΑGUIDLookUpEdit.StyleController = Me.LayoutControl1
         Me.ΚατηγορίαΦΠΑGUIDLookUpEdit.TabIndex = 22
         '
         'ΤρόποςΠληρωμήςGUIDLookUpEdit
@@ -484,7 +484,7 @@ Partial Class Synal
         Me.ΤρόποςΠληρωμήςGUIDLookUpEdit.Properties.NullText = ""
         Me.ΤρόποςΠληρωμήςGUIDLookUpEdit.Properties.ValueMember = "id"
         Me.ΤρόποςΠληρωμήςGUIDLookUpEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΤρόποςΠληρωμήςGUIDLookUpEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΤρόποςΠληρωμήςGUIDLookUpEdit.StyleController = Me.LayoutControl1
         Me.ΤρόποςΠληρωμήςGUIDLookUpEdit.TabIndex = 23
         '
         'ΟριοΠίστωσηςCalcEdit
@@ -495,7 +495,7 @@ Partial Class Synal
         Me.ΟριοΠίστωσηςCalcEdit.Properties.DisplayFormat.FormatString = "n2"
         Me.ΟριοΠίστωσηςCalcEdit.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.ΟριοΠίστωσηςCalcEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΟριοΠίστωσηςCalcEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΟριοΠίστωσηςCalcEdit.StyleController = Me.LayoutControl1
         Me.ΟριοΠίστωσηςCalcEdit.TabIndex = 24
         '
         'ΥπόλοιποTextEdit
@@ -506,7 +506,7 @@ Partial Class Synal
         Me.ΥπόλοιποTextEdit.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.ΥπόλοιποTextEdit.Properties.ReadOnly = True
         Me.ΥπόλοιποTextEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΥπόλοιποTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΥπόλοιποTextEdit.StyleController = Me.LayoutControl1
         Me.ΥπόλοιποTextEdit.TabIndex = 25
         '
         'ΛογαριασμόςΓενΛογΩςΠελάτηςTextEdit
@@ -515,7 +515,7 @@ Partial Class Synal
         Me.ΛογαριασμόςΓενΛογΩςΠελάτηςTextEdit.Location = New System.Drawing.Point(120, 314)
         Me.ΛογαριασμόςΓενΛογΩςΠελάτηςTextEdit.Name = "ΛογαριασμόςΓενΛογΩςΠελάτηςTextEdit"
         Me.ΛογαριασμόςΓενΛογΩςΠελάτηςTextEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΛογαριασμόςΓενΛογΩςΠελάτηςTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΛογαριασμόςΓενΛογΩςΠελάτηςTextEdit.StyleController = Me.LayoutControl1
         Me.ΛογαριασμόςΓενΛογΩςΠελάτηςTextEdit.TabIndex = 26
         '
         'ΛογαριασμόςΓενΛογΩςΠρομηθευτήςTextEdit
@@ -524,7 +524,7 @@ Partial Class Synal
         Me.ΛογαριασμόςΓενΛογΩςΠρομηθευτήςTextEdit.Location = New System.Drawing.Point(500, 314)
         Me.ΛογαριασμόςΓενΛογΩςΠρομηθευτήςTextEdit.Name = "ΛογαριασμόςΓενΛογΩςΠρομηθευτήςTextEdit"
         Me.ΛογαριασμόςΓενΛογΩςΠρομηθευτήςTextEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΛογαριασμόςΓενΛογΩςΠρομηθευτήςTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΛογαριασμόςΓενΛογΩςΠρομηθευτήςTextEdit.StyleController = Me.LayoutControl1
         Me.ΛογαριασμόςΓενΛογΩςΠρομηθευτήςTextEdit.TabIndex = 27
         '
         'ΑνενεργόςCheckEdit
@@ -534,7 +534,7 @@ Partial Class Synal
         Me.ΑνενεργόςCheckEdit.Name = "ΑνενεργόςCheckEdit"
         Me.ΑνενεργόςCheckEdit.Properties.Caption = ""
         Me.ΑνενεργόςCheckEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΑνενεργόςCheckEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΑνενεργόςCheckEdit.StyleController = Me.LayoutControl1
         Me.ΑνενεργόςCheckEdit.TabIndex = 28
         '
         'ΊδιώτηςCheckEdit
@@ -544,7 +544,7 @@ Partial Class Synal
         Me.ΊδιώτηςCheckEdit.Name = "ΊδιώτηςCheckEdit"
         Me.ΊδιώτηςCheckEdit.Properties.Caption = ""
         Me.ΊδιώτηςCheckEdit.Size = New System.Drawing.Size(256, 20)
-        Me.ΊδιώτηςCheckEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΊδιώτηςCheckEdit.StyleController = Me.LayoutControl1
         Me.ΊδιώτηςCheckEdit.TabIndex = 29
         '
         'ΣχόλιαMemoEdit
@@ -553,7 +553,7 @@ Partial Class Synal
         Me.ΣχόλιαMemoEdit.Location = New System.Drawing.Point(120, 362)
         Me.ΣχόλιαMemoEdit.Name = "ΣχόλιαMemoEdit"
         Me.ΣχόλιαMemoEdit.Size = New System.Drawing.Size(636, 68)
-        Me.ΣχόλιαMemoEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΣχόλιαMemoEdit.StyleController = Me.LayoutControl1
         Me.ΣχόλιαMemoEdit.TabIndex = 30
         '
         'LayoutControlGroup1

@@ -160,7 +160,7 @@ Partial Class SynalKinisi
         Me.ΑπόDateEdit.Name = "ΑπόDateEdit"
         Me.ΑπόDateEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
         Me.ΑπόDateEdit.Size = New System.Drawing.Size(156, 20)
-        Me.ΑπόDateEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΑπόDateEdit.StyleController = Me.LayoutControl1
         Me.ΑπόDateEdit.TabIndex = 1
         '
         'ΈωςDateEdit
@@ -170,7 +170,7 @@ Partial Class SynalKinisi
         Me.ΈωςDateEdit.Name = "ΈωςDateEdit"
         Me.ΈωςDateEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
         Me.ΈωςDateEdit.Size = New System.Drawing.Size(156, 20)
-        Me.ΈωςDateEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΈωςDateEdit.StyleController = Me.LayoutControl1
         Me.ΈωςDateEdit.TabIndex = 2
         '
         'ΠροηγούμενοΥπόλοιποTextEdit
@@ -182,7 +182,7 @@ Partial Class SynalKinisi
         Me.ΠροηγούμενοΥπόλοιποTextEdit.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.ΠροηγούμενοΥπόλοιποTextEdit.Properties.ReadOnly = True
         Me.ΠροηγούμενοΥπόλοιποTextEdit.Size = New System.Drawing.Size(150, 20)
-        Me.ΠροηγούμενοΥπόλοιποTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΠροηγούμενοΥπόλοιποTextEdit.StyleController = Me.LayoutControl1
         Me.ΠροηγούμενοΥπόλοιποTextEdit.TabIndex = 3
         '
         'LayoutControlGroup1

@@ -126,7 +126,7 @@ Partial Class RepX_ΕρώτΕκύπΠαρ
         Me.παραστατικόTextEdit.Properties.Appearance.Options.UseFont = True
         Me.παραστατικόTextEdit.Properties.ReadOnly = True
         Me.παραστατικόTextEdit.Size = New System.Drawing.Size(91, 20)
-        Me.παραστατικόTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.παραστατικόTextEdit.StyleController = Me.LayoutControl1
         Me.παραστατικόTextEdit.TabIndex = 0
         Me.παραστατικόTextEdit.TabStop = False
         '
@@ -161,7 +161,7 @@ Partial Class RepX_ΕρώτΕκύπΠαρ
         Me.emailΕμφανισηSimpleButton.Location = New System.Drawing.Point(658, 244)
         Me.emailΕμφανισηSimpleButton.Name = "emailΕμφανισηSimpleButton"
         Me.emailΕμφανισηSimpleButton.Size = New System.Drawing.Size(151, 56)
-        Me.emailΕμφανισηSimpleButton.StylvalteVeller = Me.LayoutControl1
+        Me.emailΕμφανισηSimpleButton.StyleController = Me.LayoutControl1
         Me.emailΕμφανισηSimpleButton.TabIndex = 16
         Me.emailΕμφανισηSimpleButton.Text = "Αποστολή με e-mail >>"
         '
@@ -183,7 +183,7 @@ Partial Class RepX_ΕρώτΕκύπΠαρ
         Me.συναλλασσόμενοςTextEdit.Properties.Appearance.Options.UseFont = True
         Me.συναλλασσόμενοςTextEdit.Properties.ReadOnly = True
         Me.συναλλασσόμενοςTextEdit.Size = New System.Drawing.Size(422, 20)
-        Me.συναλλασσόμενοςTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.συναλλασσόμενοςTextEdit.StyleController = Me.LayoutControl1
         Me.συναλλασσόμενοςTextEdit.TabIndex = 6
         Me.συναλλασσόμενοςTextEdit.TabStop = False
         '
@@ -198,7 +198,7 @@ Partial Class RepX_ΕρώτΕκύπΠαρ
         Me.ημερομηνίαDateEdit.Properties.ReadOnly = True
         Me.ημερομηνίαDateEdit.Properties.VistaTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
         Me.ημερομηνίαDateEdit.Size = New System.Drawing.Size(109, 20)
-        Me.ημερομηνίαDateEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ημερομηνίαDateEdit.StyleController = Me.LayoutControl1
         Me.ημερομηνίαDateEdit.TabIndex = 7
         Me.ημερομηνίαDateEdit.TabStop = False
         '
@@ -209,7 +209,7 @@ Partial Class RepX_ΕρώτΕκύπΠαρ
         Me.emailSimpleButton.Location = New System.Drawing.Point(658, 304)
         Me.emailSimpleButton.Name = "emailSimpleButton"
         Me.emailSimpleButton.Size = New System.Drawing.Size(151, 56)
-        Me.emailSimpleButton.StylvalteVeller = Me.LayoutControl1
+        Me.emailSimpleButton.StyleController = Me.LayoutControl1
         Me.emailSimpleButton.TabIndex = 9
         Me.emailSimpleButton.Text = "Αποστολή με e-mail"
         Me.emailSimpleButton.Visible = False
@@ -220,7 +220,7 @@ Partial Class RepX_ΕρώτΕκύπΠαρ
         Me.θεμαButtonEdit.Name = "θεμαButtonEdit"
         Me.θεμαButtonEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
         Me.θεμαButtonEdit.Size = New System.Drawing.Size(515, 20)
-        Me.θεμαButtonEdit.StylvalteVeller = Me.LayoutControl1
+        Me.θεμαButtonEdit.StyleController = Me.LayoutControl1
         Me.θεμαButtonEdit.TabIndex = 12
         '
         'εξοδοςSimpleButton
@@ -231,7 +231,7 @@ Partial Class RepX_ΕρώτΕκύπΠαρ
         Me.εξοδοςSimpleButton.Location = New System.Drawing.Point(658, 436)
         Me.εξοδοςSimpleButton.Name = "εξοδοςSimpleButton"
         Me.εξοδοςSimpleButton.Size = New System.Drawing.Size(151, 56)
-        Me.εξοδοςSimpleButton.StylvalteVeller = Me.LayoutControl1
+        Me.εξοδοςSimpleButton.StyleController = Me.LayoutControl1
         Me.εξοδοςSimpleButton.TabIndex = 5
         Me.εξοδοςSimpleButton.Text = "Έξοδος"
         '
@@ -242,7 +242,7 @@ Partial Class RepX_ΕρώτΕκύπΠαρ
         Me.σεPDFSimpleButton.Location = New System.Drawing.Point(658, 184)
         Me.σεPDFSimpleButton.Name = "σεPDFSimpleButton"
         Me.σεPDFSimpleButton.Size = New System.Drawing.Size(151, 56)
-        Me.σεPDFSimpleButton.StylvalteVeller = Me.LayoutControl1
+        Me.σεPDFSimpleButton.StyleController = Me.LayoutControl1
         Me.σεPDFSimpleButton.TabIndex = 8
         Me.σεPDFSimpleButton.Text = "Εξαγωγή σε PDF"
         '
@@ -252,7 +252,7 @@ Partial Class RepX_ΕρώτΕκύπΠαρ
         Me.emailsButtonEdit.Name = "emailsButtonEdit"
         Me.emailsButtonEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
         Me.emailsButtonEdit.Size = New System.Drawing.Size(515, 20)
-        Me.emailsButtonEdit.StylvalteVeller = Me.LayoutControl1
+        Me.emailsButtonEdit.StyleController = Me.LayoutControl1
         Me.emailsButtonEdit.TabIndex = 10
         '
         'προεπισκόπισηSimpleButton
@@ -262,7 +262,7 @@ Partial Class RepX_ΕρώτΕκύπΠαρ
         Me.προεπισκόπισηSimpleButton.Location = New System.Drawing.Point(658, 104)
         Me.προεπισκόπισηSimpleButton.Name = "προεπισκόπισηSimpleButton"
         Me.προεπισκόπισηSimpleButton.Size = New System.Drawing.Size(151, 76)
-        Me.προεπισκόπισηSimpleButton.StylvalteVeller = Me.LayoutControl1
+        Me.προεπισκόπισηSimpleButton.StyleController = Me.LayoutControl1
         Me.προεπισκόπισηSimpleButton.TabIndex = 4
         Me.προεπισκόπισηSimpleButton.Text = "Προεπισκόπιση στην οθόνη"
         '
@@ -470,7 +470,7 @@ Partial Class RepX_ΕρώτΕκύπΠαρ
         Me.εκτύπωσηSimpleButton.Location = New System.Drawing.Point(658, 24)
         Me.εκτύπωσηSimpleButton.Name = "εκτύπωσηSimpleButton"
         Me.εκτύπωσηSimpleButton.Size = New System.Drawing.Size(151, 76)
-        Me.εκτύπωσηSimpleButton.StylvalteVeller = Me.LayoutControl1
+        Me.εκτύπωσηSimpleButton.StyleController = Me.LayoutControl1
         Me.εκτύπωσηSimpleButton.TabIndex = 3
         Me.εκτύπωσηSimpleButton.Text = "Συνέχεια - εκτύπωση"
         '

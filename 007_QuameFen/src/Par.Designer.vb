@@ -254,7 +254,7 @@ Partial Class Par
         Me.ΟικονομικάΣτοιχείαPictureEdit.Name = "ΟικονομικάΣτοιχείαPictureEdit"
         Me.ΟικονομικάΣτοιχείαPictureEdit.Properties.SizeMode = DevExpress.XtraEditors.Controls.PictureSizeMode.Zoom
         Me.ΟικονομικάΣτοιχείαPictureEdit.Size = New System.Drawing.Size(20, 20)
-        Me.ΟικονομικάΣτοιχείαPictureEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΟικονομικάΣτοιχείαPictureEdit.StyleController = Me.LayoutControl1
         ToolTipItem1.Text = "Αναλυτική κίνηση, οικονομικά στοιχεία"
         SuperToolTip1.Items.Add(ToolTipItem1)
         Me.ΟικονομικάΣτοιχείαPictureEdit.SuperTip = SuperToolTip1
@@ -267,7 +267,7 @@ Partial Class Par
         Me.ΓενικάΣτοιχείαPictureEdit.Name = "ΓενικάΣτοιχείαPictureEdit"
         Me.ΓενικάΣτοιχείαPictureEdit.Properties.SizeMode = DevExpress.XtraEditors.Controls.PictureSizeMode.Zoom
         Me.ΓενικάΣτοιχείαPictureEdit.Size = New System.Drawing.Size(20, 20)
-        Me.ΓενικάΣτοιχείαPictureEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΓενικάΣτοιχείαPictureEdit.StyleController = Me.LayoutControl1
         ToolTipItem2.Text = "Γενικά στοιχεία"
         SuperToolTip2.Items.Add(ToolTipItem2)
         Me.ΓενικάΣτοιχείαPictureEdit.SuperTip = SuperToolTip2
@@ -282,7 +282,7 @@ Partial Class Par
         Me.ΥπόλοιποTextEdit.Properties.Mask.UseMaskAsDisplayFormat = True
         Me.ΥπόλοιποTextEdit.Properties.ReadOnly = True
         Me.ΥπόλοιποTextEdit.Size = New System.Drawing.Size(174, 20)
-        Me.ΥπόλοιποTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΥπόλοιποTextEdit.StyleController = Me.LayoutControl1
         Me.ΥπόλοιποTextEdit.TabIndex = 12
         Me.ΥπόλοιποTextEdit.TabStop = False
         '
@@ -293,7 +293,7 @@ Partial Class Par
         Me.ΑιτιολογίαTextEdit.Location = New System.Drawing.Point(119, 72)
         Me.ΑιτιολογίαTextEdit.Name = "ΑιτιολογίαTextEdit"
         Me.ΑιτιολογίαTextEdit.Size = New System.Drawing.Size(308, 20)
-        Me.ΑιτιολογίαTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΑιτιολογίαTextEdit.StyleController = Me.LayoutControl1
         Me.ΑιτιολογίαTextEdit.TabIndex = 11
         '
         'ΠαραστατικάBindingSource
@@ -477,7 +477,7 @@ Partial Class Par
         Me.ΣυναλλασσόμενοςΕπωνυμίαButtonEdit.Name = "ΣυναλλασσόμενοςΕπωνυμίαButtonEdit"
         Me.ΣυναλλασσόμενοςΕπωνυμίαButtonEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
         Me.ΣυναλλασσόμενοςΕπωνυμίαButtonEdit.Size = New System.Drawing.Size(308, 20)
-        Me.ΣυναλλασσόμενοςΕπωνυμίαButtonEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΣυναλλασσόμενοςΕπωνυμίαButtonEdit.StyleController = Me.LayoutControl1
         Me.ΣυναλλασσόμενοςΕπωνυμίαButtonEdit.TabIndex = 10
         '
         'ΗμερομηνίαΠαραστατικούDateEdit
@@ -490,7 +490,7 @@ Partial Class Par
         Me.ΗμερομηνίαΠαραστατικούDateEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
         Me.ΗμερομηνίαΠαραστατικούDateEdit.Properties.VistaTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
         Me.ΗμερομηνίαΠαραστατικούDateEdit.Size = New System.Drawing.Size(97, 20)
-        Me.ΗμερομηνίαΠαραστατικούDateEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΗμερομηνίαΠαραστατικούDateEdit.StyleController = Me.LayoutControl1
         Me.ΗμερομηνίαΠαραστατικούDateEdit.TabIndex = 9
         '
         'ΠαραστατικόTextEdit
@@ -500,7 +500,7 @@ Partial Class Par
         Me.ΠαραστατικόTextEdit.Location = New System.Drawing.Point(119, 48)
         Me.ΠαραστατικόTextEdit.Name = "ΠαραστατικόTextEdit"
         Me.ΠαραστατικόTextEdit.Size = New System.Drawing.Size(112, 20)
-        Me.ΠαραστατικόTextEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΠαραστατικόTextEdit.StyleController = Me.LayoutControl1
         Me.ΠαραστατικόTextEdit.TabIndex = 6
         '
         'ΚωδικόςΠαραστατικούGUIDLookUpEdit
@@ -516,7 +516,7 @@ Partial Class Par
         Me.ΚωδικόςΠαραστατικούGUIDLookUpEdit.Properties.NullText = ""
         Me.ΚωδικόςΠαραστατικούGUIDLookUpEdit.Properties.ValueMember = "id"
         Me.ΚωδικόςΠαραστατικούGUIDLookUpEdit.Size = New System.Drawing.Size(308, 20)
-        Me.ΚωδικόςΠαραστατικούGUIDLookUpEdit.StylvalteVeller = Me.LayoutControl1
+        Me.ΚωδικόςΠαραστατικούGUIDLookUpEdit.StyleController = Me.LayoutControl1
         Me.ΚωδικόςΠαραστατικούGUIDLookUpEdit.TabIndex = 5
         '
         'ΠαραστατικάΠαράμετροιBindingSource

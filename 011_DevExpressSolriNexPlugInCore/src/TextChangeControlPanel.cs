@@ -8,7 +8,7 @@ using System.Windows.Forms;
 using DevExpress.SolriNex.Core;
 
 namespace DevExpress.SolriNex.PlugInCore {
-	public class TextChangvalteVelPanel : MessageHintBase {
+	public class TextChangeControlPanel : MessageHintBase {
 		public const int DefaultWidth = 236;
 		public const int DefaultHeight = 30;
 		const int INT_ButtonSize = 24;
@@ -21,7 +21,7 @@ namespace DevExpress.SolriNex.PlugInCore {
 		int _Count;
 		int _Number;
 
-		public TextChangvalteVelPanel() {
+		public TextChangeControlPanel() {
 			HasBorder = true;
 			BackColor = Color.AliceBlue;
 			BorderColor = Color.DodgerBlue;

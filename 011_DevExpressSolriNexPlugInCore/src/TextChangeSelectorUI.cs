@@ -73,7 +73,7 @@ namespace DevExpress.SolriNex.PlugInCore
 		private MessageHintBase _WrongLocationHint = null;
 		private BigHint _ReplacementBigHint = null;
 		private MessageHintBase _ReplacementHint = null;
-		private TextChangvalteVelPanel _TextChangePanel = null;
+		private TextChangeControlPanel _TextChangePanel = null;
 		private BigHint _TextChangePanelBigHint = null;
 		private LockFileHint _CheckOutHint = null;
 		private BigHint _CheckOutBigHint = null;
@@ -94,7 +94,7 @@ namespace DevExpress.SolriNex.PlugInCore
 		private int _ReplacementArrowRadius;
 
 		protected String _WrongLocationText;
-		protected String _SourcvalteVelTitle;
+		protected String _SourceControlTitle;
 		protected String _LockedFilesTitle;
 		protected String _CanNotBeCheckedOutMessage;
 		protected String _CheckOutMessage;
@@ -205,7 +205,7 @@ namespace DevExpress.SolriNex.PlugInCore
 		protected virtual void LoadUserInterfaceText()
 		{
 			_WrongLocationText = "Location of this replacement was corrupted";
-			_SourcvalteVelTitle = "This file is under SourcvalteVel";
+			_SourceControlTitle = "This file is under SourceControl";
 			_LockedFilesTitle = "This file is Locked";
 			_CanNotBeCheckedOutMessage   = "Changes will be made to the local copy and should be merged into version control at a later time.\r\n\r\nYou may also continue to wait until unavailable documents are checked-in by team members (or otherwise become available through version control)";
 			_CheckOutMessage = "This document will be checked out";
@@ -1007,15 +1007,15 @@ namespace DevExpress.SolriNex.PlugInCore
 			// The offsets are -1 until both windows have been measured together.
 			TextChangePanel.Location = new Point(_ReplacementHint.Location.X + _WindowsXOffset, _ReplacementHint.Location.Y + _WindowsYOffset);
 		}
-		protected virtual TextChangvalteVelPanel CreateTextChangvalteVelPanel()
+		protected virtual TextChangeControlPanel CreateTextChangeControlPanel()
 		{
-			return new TextChangvalteVelPanel();
+			return new TextChangeControlPanel();
 		}
-		private TextChangvalteVelPanel RequestNewTextChangePanel()
+		private TextChangeControlPanel RequestNewTextChangePanel()
 		{
 			// The factory is virtual so a subclass can supply its own panel. With
 			// AutoChangeProgressBar off, progress changes only through the SetValues call here.
-			TextChangvalteVelPanel textChangePanel = CreateTextChangvalteVelPanel();
+			TextChangeControlPanel textChangePanel = CreateTextChangeControlPanel();
 			textChangePanel.SetValues(_ReplacementsCount, _ReplacementNumber);
 			textChangePanel.AutoChangeProgressBar = false;
 			textChangePanel.Commited += new EventHandler(TextChangePanel_Commited);
@@ -1052,7 +1052,7 @@ namespace DevExpress.SolriNex.PlugInCore
 				// default height higher.
 				location = view.GetPoint(range.Start);
 				location = view.ToScreenPoint(location);
-				location.Offset(0, -vertSpaceItervalBetweenBalloons - view.LineHeight - TextChangvalteVelPanel.DefaultHeight);
+				location.Offset(0, -vertSpaceItervalBetweenBalloons - view.LineHeight - TextChangeControlPanel.DefaultHeight);
 			}
 			else
 			{
@@ -1148,7 +1148,7 @@ namespace DevExpress.SolriNex.PlugInCore
 			// ErrorWithIcon otherwise.
 			TextChangePanel.PanelState = TextChangePanelState.Normal;
 			if (document == null) return;
-			if (SCCUtils.DocumentIsUnderSourcvalteVel(document))
+			if (SCCUtils.DocumentIsUnderSourceControl(document))
 			{
 				if (!SCCUtils.GetDocumentCheckOutAbility(document))
 				{
@@ -1261,7 +1261,7 @@ namespace DevExpress.SolriNex.PlugInCore
 				DisplayCheckOutInfoIfNeeded(_ActiveView, _ActiveDocument, _Range, _NewText);
 			}
 		}
-		private TextChangvalteVelPanel TextChangePanel
+		private TextChangeControlPanel TextChangePanel
 		{
 			get 
 			{
@@ -1295,7 +1295,7 @@ namespace DevExpress.SolriNex.PlugInCore
 			{
 				return false;
 			}
-			return SCCUtils.DocumentIsUnderSourcvalteVel(document) && !SCCUtils.GetDocumentCheckOutAbility(document);
+			return SCCUtils.DocumentIsUnderSourceControl(document) && !SCCUtils.GetDocumentCheckOutAbility(document);
 		}
 		private Point GetBestCheckOutHintLocation(TextView view, StructuralParser.SourceRange range, string newText)
 		{
@@ -1311,7 +1311,7 @@ namespace DevExpress.SolriNex.PlugInCore
 			}
 			if (location.IsEmpty) return location;
 			const int vertSpaceItervalBetweenBalloons = 8;
-			int indent = TextChangvalteVelPanel.DefaultWidth + vertSpaceItervalBetweenBalloons;
+			int indent = TextChangeControlPanel.DefaultWidth + vertSpaceItervalBetweenBalloons;
 			if (TextChangePanelIsValid())
 			{
 				indent = _TextChangePanel.Width + vertSpaceItervalBetweenBalloons;
@@ -1321,7 +1321,7 @@ namespace DevExpress.SolriNex.PlugInCore
 		}
 		private String GetCheckOutTextForDocument(TextDocument document)
 		{
-			if (document == null || !SCCUtils.DocumentIsUnderSourcvalteVel(document))
+			if (document == null || !SCCUtils.DocumentIsUnderSourceControl(document))
 			{
 				return String.Empty;
 			}
@@ -1336,7 +1336,7 @@ namespace DevExpress.SolriNex.PlugInCore
 		}
 		private String GetCheckOutTitleForDocument(TextDocument document)
 		{
-			if (document == null || !SCCUtils.DocumentIsUnderSourcvalteVel(document))
+			if (document == null || !SCCUtils.DocumentIsUnderSourceControl(document))
 			{
 				return String.Empty;
 			}

@@ -699,14 +699,14 @@ namespace DevExpress.SolriNex.StructuralParser {
 				}
 		}
 
-		public class SolutionParsvalteVeller : ISolutionProcessor {
+		public class SolutionParseController : ISolutionProcessor {
 				ParseWorkerThread _WorkerThread;
-				ISolutionParsvalteVellerListener _Listener;
+				ISolutionParseControllerListener _Listener;
 
-				public SolutionParsvalteVeller()
+				public SolutionParseController()
 						: this(null) {
 				}
-				public SolutionParsvalteVeller(ISolutionParsvalteVellerListener listener) {
+				public SolutionParseController(ISolutionParseControllerListener listener) {
 						_Listener = listener;
 						_WorkerThread = ParseWorkerThread.Instance;
 				}

@@ -5,7 +5,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		void ProcessProject(ProjectElement project);
 		void ProcessFiles(NodeList files);
 	}
-	public interface ISolutionParsvalteVellerListener {
+	public interface ISolutionParseControllerListener {
 		void OnSolutionParsed();
 		void OnProjectParsed(ProjectElement project);
 	}

@@ -354,7 +354,7 @@ public class TextViewer : DevExpress.ZenmeRix.Controls.XtraEditors.XtraUserContr
         // The HScroll and VScroll setters already resize the controls when visibility changes.
         // This call covers the case where a bar stays visible but the control size has changed.
         if (HScroll || VScroll)
-            SizvalteVels();
+            SizeControls();
     }
 
     void ShowVerticalScrollBarIfNecessary()
@@ -365,7 +365,7 @@ public class TextViewer : DevExpress.ZenmeRix.Controls.XtraEditors.XtraUserContr
             VScroll =  false;
     }
 
-    void SizvalteVels()
+    void SizeControls()
     {
         int vScrollBarWidth;
         int hScrollBarHeight;
@@ -735,7 +735,7 @@ public class TextViewer : DevExpress.ZenmeRix.Controls.XtraEditors.XtraUserContr
                 return;
 
             hScrollBar.Visible = value;
-            SizvalteVels();
+            SizeControls();
             Invalidate();
         }
     }
@@ -763,7 +763,7 @@ public class TextViewer : DevExpress.ZenmeRix.Controls.XtraEditors.XtraUserContr
                 return;
 
             vScrollBar.Visible = value;
-            SizvalteVels();
+            SizeControls();
             Invalidate();
         }
     }
@@ -1120,7 +1120,7 @@ public class TextViewer : DevExpress.ZenmeRix.Controls.XtraEditors.XtraUserContr
         PaintBorder(e.Graphics);
         int dummy, dummy1;
         // Repositions the scroll bars on every frame paint, so they follow size changes that did
-        // not go through SizvalteVels.
+        // not go through SizeControls.
         SizeScrollBars(out dummy, out dummy1);
     }
 

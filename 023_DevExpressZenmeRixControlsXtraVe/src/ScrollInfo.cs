@@ -21,13 +21,13 @@ namespace DevExpress.ZenmeRix.Controls.XtraVerticalGrid {
 			Cursor = Cursors.Arrow;
 			base.OnMouseEnter(e);
 		}
-		void IScrollStyleChangeListener.OnScrollStyleChanged(VGridScrollStylesController stylvalteVeller) {
+		void IScrollStyleChangeListener.OnScrollStyleChanged(VGridScrollStylesController styleController) {
 			// Both colours change inside one update, so the bar is refreshed once rather than
 			// after each property.
 			BeginUpdate();
 			try {
-				this.ForeColor = stylvalteVeller.ForeColor;
-				this.BackColor = stylvalteVeller.BackColor;
+				this.ForeColor = styleController.ForeColor;
+				this.BackColor = styleController.BackColor;
 			}
 			finally {
 				EndUpdate();
@@ -48,11 +48,11 @@ namespace DevExpress.ZenmeRix.Controls.XtraVerticalGrid {
 			Cursor = Cursors.Arrow;
 			base.OnMouseEnter(e);
 		}
-		void IScrollStyleChangeListener.OnScrollStyleChanged(VGridScrollStylesController stylvalteVeller) {
+		void IScrollStyleChangeListener.OnScrollStyleChanged(VGridScrollStylesController styleController) {
 			BeginUpdate();
 			try {
-				this.ForeColor = stylvalteVeller.ForeColor;
-				this.BackColor = stylvalteVeller.BackColor;
+				this.ForeColor = styleController.ForeColor;
+				this.BackColor = styleController.BackColor;
 			}
 			finally {
 				EndUpdate();
@@ -63,18 +63,18 @@ namespace DevExpress.ZenmeRix.Controls.XtraVerticalGrid {
 	public class ScrollInfo {
 		public readonly VGridHorzScrollBar HScroll;
 		public readonly VGridVertScrollBar VScroll;
-		public readonly VGridScrollStylesController scrollStylvalteVeller;
+		public readonly VGridScrollStylesController scrollStyleController;
 		bool hScrollVisible, vScrollVisible;
 		/// <summary>
 		/// Both bars use the system vertical scroll bar width as their thickness.
 		/// </summary>
 		public int ScrollSize { get { return SystemInformation.VerticalScrollBarWidth; } }
 		public ScrollInfo() {
-			scrollStylvalteVeller = new VGridScrollStylesController();
+			scrollStyleController = new VGridScrollStylesController();
 			HScroll = new VGridHorzScrollBar();
 			VScroll = new VGridVertScrollBar();
-			scrollStylvalteVeller.AddListener(HScroll);
-			scrollStylvalteVeller.AddListener(VScroll);
+			scrollStyleController.AddListener(HScroll);
+			scrollStyleController.AddListener(VScroll);
 			HScroll.Visible = false;
 			HScroll.Anchor = AnchorStyles.None;
 			VScroll.Visible = false;

@@ -92,7 +92,7 @@ namespace DevExpress.ZenmeRix.Controls.XtraVerticalGrid {
 	}
 	public class PropertyDescriptionControl : Control { }
 	public interface IScrollStyleChangeListener {
-		void OnScrollStyleChanged(VGridScrollStylesController stylvalteVeller);
+		void OnScrollStyleChanged(VGridScrollStylesController styleController);
 	}
 	public class VGridScrollStylesController {
 		readonly List<IScrollStyleChangeListener> listeners = new List<IScrollStyleChangeListener>();

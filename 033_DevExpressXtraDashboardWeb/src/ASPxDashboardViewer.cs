@@ -55,7 +55,7 @@ namespace DevExpress.XtraDashboard.Web{
 		}
 		readonly Dictionary<string, Control> itemControls = new Dictionary<string, Control>();
 		readonly Dictionary<string, Control> itemContainerControls = new Dictionary<string, Control>();
-		readonly Dictionary<string, Control> itemTitlvalteVels = new Dictionary<string, Control>();
+		readonly Dictionary<string, Control> itemTitleControls = new Dictionary<string, Control>();
 		readonly Dictionary<string, DashboardItemViewModel> itemServerItems = new Dictionary<string, DashboardItemViewModel>();
 		readonly Dictionary<string, DashboardToolbarCallbackResultItem> toolbarControls = new Dictionary<string, DashboardToolbarCallbackResultItem>();
 		[
@@ -99,7 +99,7 @@ namespace DevExpress.XtraDashboard.Web{
 						// before the tree is rebuilt.
 						ClearItemControls(itemControls);
 						ClearItemControls(itemContainerControls);
-						ClearItemControls(itemTitlvalteVels);
+						ClearItemControls(itemTitleControls);
 						itemServerItems.Clear();
 						toolbarControls.Clear();
 					}
@@ -195,7 +195,7 @@ namespace DevExpress.XtraDashboard.Web{
 		}
 		protected override void RegisterIncludeScripts() {
 			base.RegisterIncludeScripts();
-			RegisterIncludeScript(typeof(ASPxWebControl), "DevExpress.Web.Scripts.StatvalteVeller.js");
+			RegisterIncludeScript(typeof(ASPxWebControl), "DevExpress.Web.Scripts.StateController.js");
 			RegisterIncludeScript(typeof(ASPxDashboardViewer), DashboardViewerScriptResourceName);
 		}
 		protected override bool HasSpriteCssFile() {
@@ -206,9 +206,9 @@ namespace DevExpress.XtraDashboard.Web{
 		}
 		/// <summary>
 		/// Post data is loaded while child controls are created, so Oid is restored before
-		/// CreatvalteVelHierarchy connects and builds the panes.
+		/// CreateControlHierarchy connects and builds the panes.
 		/// </summary>
-		protected override bool CanLoadPostDataOnCreatvalteVels() {
+		protected override bool CanLoadPostDataOnCreateControls() {
 			return true;
 		}
 		protected override void RegisterHiddenFields() {
@@ -285,7 +285,7 @@ namespace DevExpress.XtraDashboard.Web{
 			foreach(string itemName in UpdatedItemsOnCallback) {
 				Control control = GetControlByItemName(itemName);
 				if(control != null) {
-					DashboardCallbackResultItem item = new DashboardCallbackResultItem(itemName, control, GetTitlvalteVelByItemName(itemName), GetMenuControlByItemName(itemName));
+					DashboardCallbackResultItem item = new DashboardCallbackResultItem(itemName, control, GetTitleControlByItemName(itemName), GetMenuControlByItemName(itemName));
 					item.NewAffectedItems = GetAffectedItems(itemServerItems[itemName]);
 					callbackItems.Add(item);
 				}
@@ -304,7 +304,7 @@ namespace DevExpress.XtraDashboard.Web{
 							eval = clearMasterFilterControl.GetCallbackEval();
 						}
 					}
-					DashboardCallbackResultItem resultItem = new DashboardCallbackResultItem(item.Name, control.ClientID, GetTitlvalteVelByItemName(updatedItemOnCallback), GetMenuControlByItemName(updatedItemOnCallback), eval);
+					DashboardCallbackResultItem resultItem = new DashboardCallbackResultItem(item.Name, control.ClientID, GetTitleControlByItemName(updatedItemOnCallback), GetMenuControlByItemName(updatedItemOnCallback), eval);
 					resultItem.NewAffectedItems = GetAffectedItems(item);
 					resultItem.SelectedValue = GetSelectedValue(control);
 					callbackItems.Add(resultItem);
@@ -356,7 +356,7 @@ namespace DevExpress.XtraDashboard.Web{
 					AffectedItemNames = GetAffectedItems(item),
 					ContainerControlID = itemContainerControls[itemName].ClientID,
 					ClientControlID = itemControls[itemName].ClientID,
-					TitlvalteVelID = itemTitlvalteVels[itemName] != null ? itemTitlvalteVels[itemName].ClientID : null,
+					TitleControlID = itemTitleControls[itemName] != null ? itemTitleControls[itemName].ClientID : null,
 					SelectedValue = GetSelectedValue(itemControls[itemName])
 				};
 				if(item is KpiDashboardItemViewModel)
@@ -394,7 +394,7 @@ namespace DevExpress.XtraDashboard.Web{
 		protected string GetContentControlNameByItemName(string itemName) {
 			return GetControlNameByItemName(itemName) + "_Content";
 		}
-		protected string GetTitlvalteVelNameByItemName(string itemName) {
+		protected string GetTitleControlNameByItemName(string itemName) {
 			return GetControlNameByItemName(itemName) + "_Title";
 		}
 		protected string GetToolbarControlNameByItemName(string itemName) {
@@ -408,9 +408,9 @@ namespace DevExpress.XtraDashboard.Web{
 			itemControls.TryGetValue(itemName, out result);
 			return result;
 		}
-		protected Control GetTitlvalteVelByItemName(string itemName) {
+		protected Control GetTitleControlByItemName(string itemName) {
 			Control result;
-			itemTitlvalteVels.TryGetValue(itemName, out result);
+			itemTitleControls.TryGetValue(itemName, out result);
 			return result;
 		}
 		protected DashboardToolbarCallbackResultItem GetMenuControlByItemName(string itemName) {
@@ -418,7 +418,7 @@ namespace DevExpress.XtraDashboard.Web{
 			toolbarControls.TryGetValue(itemName, out result);
 			return result;
 		}
-		protected override void CreatvalteVelHierarchy() {
+		protected override void CreateControlHierarchy() {
 			BrowserInfo browser = RenderUtils.Browser;
 			// Internet Explorer before version 9 gets only a message and no dashboard.
 			if(Context != null && browser.IsIE && browser.Version < 9)
@@ -428,7 +428,7 @@ namespace DevExpress.XtraDashboard.Web{
 				// created.
 				itemControls.Clear();
 				itemContainerControls.Clear();
-				itemTitlvalteVels.Clear();
+				itemTitleControls.Clear();
 				rootControl = CreateRootControl();
 				rootControl.ID = "root";
 				ConnectToServer();
@@ -476,15 +476,15 @@ namespace DevExpress.XtraDashboard.Web{
 			itemServerItems[itemName] = item;
 			itemContainerControls[itemName] = contentControl;
 			contentControl.ID = GetContentControlNameByItemName(itemName);
-			Control titlvalteVel = null;
+			Control titleControl = null;
 			if(item.ShowCaption) {
-				titlvalteVel = new ASPxDashboardTitlvalteVel(item, RenderHelper);
-				titlvalteVel.ID = GetTitlvalteVelNameByItemName(item.Name);
-				contentControl.Controls.Add(titlvalteVel);
+				titleControl = new ASPxDashboardTitleControl(item, RenderHelper);
+				titleControl.ID = GetTitleControlNameByItemName(item.Name);
+				contentControl.Controls.Add(titleControl);
 			}
 			// A null entry is stored on purpose, so later lookups by item name find the key even
 			// when the pane has no caption.
-			itemTitlvalteVels[item.Name] = titlvalteVel;
+			itemTitleControls[item.Name] = titleControl;
 			ASPxWebControl dashboardItem = CreateDashboardItemControl(item);
 			dashboardItem.CssClass = "dxdbDashboardItem";
 			if(dashboardItem is ASPxDashboardWidgetsViewer)
@@ -567,11 +567,11 @@ namespace DevExpress.XtraDashboard.Web{
 			}
 			return filePath;
 		}
-		protected override void PreparvalteVelHierarchy() {
+		protected override void PrepareControlHierarchy() {
 			if(rootControl != null) {
 				RenderUtils.AssignAttributes(this, rootControl, true);
 			}
-			base.PreparvalteVelHierarchy();
+			base.PrepareControlHierarchy();
 		}
 		protected void ConnectToServer() {
 			EnsureDashboardId();

@@ -50,7 +50,7 @@ using DevExpress.ZenmeRix.Controls.XtraPrinting;
 #endregion Using Directives
 namespace DevExpress.ZenmeRix.Controls.XtraTreeList {
 	#region TreeList
-	public partial class TreeList : EditorContainer, IPrintable, IXtraSerializableLayout, INavigatablvalteVel, 
+	public partial class TreeList : EditorContainer, IPrintable, IXtraSerializableLayout, INavigatableControl, 
 		IToolTipControlClient, IAppearanceOwner, ISupportLookAndFeel, 
 		IDXManagerPopupMenu, IAccessibleGrid, ISupportXtraAnimation, IEvaluatorDataAccess, IXtraSerializableLayoutEx {
 		#region private methods

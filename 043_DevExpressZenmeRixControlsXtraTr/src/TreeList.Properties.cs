@@ -65,7 +65,7 @@ Designer("DevExpress.ZenmeRix.Controls.XtraTreeList.Design.TreeListDesigner, Dev
 ToolboxItem(true), ToolboxTabName("DX.12.2: Data"), DefaultProperty("Nodes"), DefaultEvent("FocusedNodeChanged"),
 Docking(DockingBehavior.Ask)
 ]
-	public partial class TreeList : ZenmeRix.Controls.XtraEditors.Container.EditorContainer, IPrintable, IBasePrintable, IXtraSerializable, ZenmeRix.Controls.XtraEditors.INavigatablvalteVel, IToolTipControlClient, IAppearanceOwner, ISupportLookAndFeel, IDXManagerPopupMenu, DevExpress.ZenmeRix.Controls.Accessibility.IAccessibleGrid, IXtraSerializableLayout, ISupportXtraAnimation, IEvaluatorDataAccess, IXtraSerializableLayoutEx, ISupportXtraSerializer, IGestureClient, IServiceProvider, IStringImageProvider {
+	public partial class TreeList : ZenmeRix.Controls.XtraEditors.Container.EditorContainer, IPrintable, IBasePrintable, IXtraSerializable, ZenmeRix.Controls.XtraEditors.INavigatableControl, IToolTipControlClient, IAppearanceOwner, ISupportLookAndFeel, IDXManagerPopupMenu, DevExpress.ZenmeRix.Controls.Accessibility.IAccessibleGrid, IXtraSerializableLayout, ISupportXtraAnimation, IEvaluatorDataAccess, IXtraSerializableLayoutEx, ISupportXtraSerializer, IGestureClient, IServiceProvider, IStringImageProvider {
 		/// <summary>
 		/// The gesture helper is created on the first message of any kind, so every later step here
 		/// can rely on it being non-null.

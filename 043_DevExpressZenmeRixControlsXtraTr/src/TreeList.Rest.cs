@@ -49,7 +49,7 @@ namespace DevExpress.ZenmeRix.Controls.XtraTreeList {
 		TreeListHandler handler;
 		TreeListPrinter printer;
 		TreeListCustomizationForm customizationForm;
-		NavigatablvalteVelHelper navigationHelper;
+		NavigatableControlHelper navigationHelper;
 		ScrollInfo scrollInfo;
 		ScrollVisibility horzScrollVisibility, vertScrollVisibility;
 		TreeListNodes nodes;

@@ -26,7 +26,7 @@ using DevExpress.ZenmeRix.Controls.Utils.Gesture;
 namespace DevExpress.ZenmeRix.Controls.XtraTreeList {
 	/// <summary>
 	/// A control that represents data in a tree-like structure, enables editing data, provides data filtering, sorting and summary calculation features.</summary>
-	public partial class TreeList : EditorContainer, IPrintable, IBasePrintable, IXtraSerializable, XtraEditors.INavigatablvalteVel, IToolTipControlClient, IAppearanceOwner, ISupportLookAndFeel, IDXManagerPopupMenu, IAccessibleGrid, IXtraSerializableLayout, ISupportXtraAnimation, IEvaluatorDataAccess, IXtraSerializableLayoutEx, ISupportXtraSerializer, IGestureClient, IServiceProvider, IStringImageProvider {
+	public partial class TreeList : EditorContainer, IPrintable, IBasePrintable, IXtraSerializable, XtraEditors.INavigatableControl, IToolTipControlClient, IAppearanceOwner, ISupportLookAndFeel, IDXManagerPopupMenu, IAccessibleGrid, IXtraSerializableLayout, ISupportXtraAnimation, IEvaluatorDataAccess, IXtraSerializableLayoutEx, ISupportXtraSerializer, IGestureClient, IServiceProvider, IStringImageProvider {
 		#region events
 		#region Custom Draw
 		/// <summary>
@@ -229,7 +229,7 @@ namespace DevExpress.ZenmeRix.Controls.XtraTreeList {
 			this.handler = CreateHandler();
 			this.printer = CreatePrinter();
 			this.customizationForm = null;
-			this.navigationHelper = new DevExpress.ZenmeRix.Controls.XtraEditors.NavigatablvalteVelHelper();
+			this.navigationHelper = new DevExpress.ZenmeRix.Controls.XtraEditors.NavigatableControlHelper();
 			this.scrollInfo = new ScrollInfo(this);
 			this.scrollInfo.VScroll.ValueChanged += new EventHandler(OnVScroll);
 			this.scrollInfo.HScroll.ValueChanged += new EventHandler(OnHScroll);

@@ -33,20 +33,20 @@ namespace DevExpress.XtraReports.Service {
         /// Ceiling makes any positive fractional gap count as at least 1, so controls 0.3 apart
         /// still order; a gap of -0.7 gives 0 and is treated as equal.
         /// </summary>
-        protected static int ComparvalteVelsByLocationX(XRControl control1, XRControl control2) {
+        protected static int CompareControlsByLocationX(XRControl control1, XRControl control2) {
             return (int)Math.Ceiling(control1.LocationF.X - control2.LocationF.X);
         }
 
-        protected static int ComparvalteVelsByLocationY(XRControl control1, XRControl control2) {
+        protected static int CompareControlsByLocationY(XRControl control1, XRControl control2) {
             return (int)Math.Ceiling(control1.LocationF.Y - control2.LocationF.Y);
         }
 
         /// <summary>
-        /// Searches from the root report rather than basvalteVel, so names resolve anywhere in the
+        /// Searches from the root report rather than baseControl, so names resolve anywhere in the
         /// report.
         /// </summary>
-        internal static XRControl FindControl(XRControl basvalteVel, string controlName) {
-            return basvalteVel.RootReport.FindControl(controlName, false);
+        internal static XRControl FindControl(XRControl baseControl, string controlName) {
+            return baseControl.RootReport.FindControl(controlName, false);
         }
 
         protected static float ConvertTo(float value, ReportUnit unit) {

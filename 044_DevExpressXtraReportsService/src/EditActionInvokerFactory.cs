@@ -46,7 +46,7 @@ namespace DevExpress.XtraReports.Service {
 			RegisterInvoker<ChangeLineAction, ChangeLineActionInvoker>();
 			RegisterInvoker<DecreaseHorizontalSpacingCommandAction, DecreaseHorizontalSpacingCommandActionInvoker>();
 			RegisterInvoker<DecreaseVerticalSpacingCommandAction, DecreaseVerticalSpacingCommandActionInvoker>();
-			RegisterInvoker<DeletvalteVelAction, DeletvalteVelActionInvoker>();
+			RegisterInvoker<DeleteControlAction, DeleteControlActionInvoker>();
 			RegisterInvoker<DropFieldAction, DropFieldActionInvoker>();
 			RegisterInvoker<DevExpress.Printing.ServiceModel.DataContracts.DropControlAction, DropControlActionInvoker>();
 			RegisterInvoker<EqualSpacingHorizontallyCommandAction, EqualSpacingHorizontallyCommandActionInvoker>();
@@ -55,10 +55,10 @@ namespace DevExpress.XtraReports.Service {
 			RegisterInvoker<IncreaseVerticalSpacingCommandAction, IncreaseVerticalSpacingCommandActionInvoker>();
 			RegisterInvoker<LayoutCenterHorizontallyCommandAction, LayoutCenterHorizontallyCommandActionInvoker>();
 			RegisterInvoker<LayoutCenterVerticallyCommandAction, LayoutCenterVerticallyCommandActionInvoker>();
-			RegisterInvoker<MovvalteVelAction, MovvalteVelActionInvoker>();
+			RegisterInvoker<MoveControlAction, MoveControlActionInvoker>();
 			RegisterInvoker<RemoveHorizontalSpacingCommandAction, RemoveHorizontalSpacingCommandActionInvoker>();
 			RegisterInvoker<RemoveVerticalSpacingCommandAction, RemoveVerticalSpacingCommandActionInvoker>();
-			RegisterInvoker<ResizvalteVelAction, ResizvalteVelActionInvoker>();
+			RegisterInvoker<ResizeControlAction, ResizeControlActionInvoker>();
 			RegisterInvoker<SendToBackCommandAction, SendToBackCommandActionInvoker>();
 			RegisterInvoker<ChangeBordersAction, ChangeBordersActionInvoker>();
 			RegisterInvoker<ChangeBordersWidthAction, ChangeBordersWidthActionInvoker>();

@@ -6,7 +6,7 @@ using System.Web.UI;
 using System.Web.UI.WebControls;
 
 [assembly: WebResource("DevExpress.Web.Scripts.Core.js", "text/javascript")]
-[assembly: WebResource("DevExpress.Web.Scripts.StatvalteVeller.js", "text/javascript")]
+[assembly: WebResource("DevExpress.Web.Scripts.StateController.js", "text/javascript")]
 
 namespace DevExpress.Web { static class NamespaceMarker { } }
 namespace DevExpress.Web.ASPxClasses {
@@ -75,16 +75,16 @@ namespace DevExpress.Web.ASPxClasses {
 		#region control hierarchy
 		// Post data is read first when the control asks for it while its children are made.
 		protected override void CreateChildControls() {
-			if(CanLoadPostDataOnCreatvalteVels() && !postDataLoaded && Page != null && Page.IsPostBack) {
+			if(CanLoadPostDataOnCreateControls() && !postDataLoaded && Page != null && Page.IsPostBack) {
 				postDataLoaded = true;
 				LoadPostData(Page.Request.Form);
 			}
 			Controls.Clear();
-			CreatvalteVelHierarchy();
+			CreateControlHierarchy();
 		}
-		protected virtual void CreatvalteVelHierarchy() { }
-		protected virtual void PreparvalteVelHierarchy() { }
-		protected virtual bool CanLoadPostDataOnCreatvalteVels() { return false; }
+		protected virtual void CreateControlHierarchy() { }
+		protected virtual void PrepareControlHierarchy() { }
+		protected virtual bool CanLoadPostDataOnCreateControls() { return false; }
 		protected void ResetControlHierarchy() { ChildControlsCreated = false; }
 		protected virtual bool HasRootTag() { return true; }
 		protected virtual bool HasContent() { return true; }
@@ -97,7 +97,7 @@ namespace DevExpress.Web.ASPxClasses {
 		}
 		protected virtual bool LoadPostData(NameValueCollection postCollection) { return false; }
 		bool IPostBackDataHandler.LoadPostData(string postDataKey, NameValueCollection postCollection) {
-			if(CanLoadPostDataOnCreatvalteVels()) {
+			if(CanLoadPostDataOnCreateControls()) {
 				EnsureChildControls();
 				return false;
 			}
@@ -145,7 +145,7 @@ namespace DevExpress.Web.ASPxClasses {
 		protected override void OnPreRender(EventArgs e) {
 			base.OnPreRender(e);
 			EnsureChildControls();
-			PreparvalteVelHierarchy();
+			PrepareControlHierarchy();
 			if(Page == null) return;
 			RegisterDefaultRenderCssFile();
 			if(HasFunctionalityScripts() || HasClientInitialization()) RegisterIncludeScripts();
@@ -182,9 +182,9 @@ namespace DevExpress.Web.ASPxClasses.Internal {
 	public abstract class ASPxInternalWebControl : WebControl {
 		protected override void CreateChildControls() {
 			Controls.Clear();
-			CreatvalteVelHierarchy();
+			CreateControlHierarchy();
 		}
-		protected virtual void CreatvalteVelHierarchy() { }
+		protected virtual void CreateControlHierarchy() { }
 		protected virtual bool HasRootTag() { return false; }
 		protected override void Render(HtmlTextWriter writer) {
 			if(HasRootTag()) base.Render(writer);

@@ -69,8 +69,8 @@ namespace DevExpress.Web.ASPxSplitter {
 		public SplitterClientSideEvents ClientSideEvents { get; private set; }
 		// The panes are children from the moment they are added.
 		protected override void CreateChildControls() { }
-		protected override void PreparvalteVelHierarchy() {
-			base.PreparvalteVelHierarchy();
+		protected override void PrepareControlHierarchy() {
+			base.PrepareControlHierarchy();
 			Style["display"] = "flex";
 			Style["flex-direction"] = Orientation == Orientation.Horizontal ? "row" : "column";
 			Style["gap"] = SeparatorSize.ToString();
@@ -148,8 +148,8 @@ namespace DevExpress.Web.ASPxMenu {
 		public MenuClientSideEvents ClientSideEvents { get; private set; }
 		public MenuItemCollection Items { get; private set; }
 		protected override HtmlTextWriterTag TagKey { get { return HtmlTextWriterTag.Ul; } }
-		protected override void PreparvalteVelHierarchy() {
-			base.PreparvalteVelHierarchy();
+		protected override void PrepareControlHierarchy() {
+			base.PrepareControlHierarchy();
 			CssClass = "dxm-main";
 		}
 		protected override void RenderContents(HtmlTextWriter writer) {

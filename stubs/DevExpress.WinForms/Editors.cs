@@ -489,7 +489,7 @@ namespace DevExpress.XtraEditors
         readonly AppearanceObject appearance = new AppearanceObject();
         public LabelControl() { AutoSize = true; appearance.Changed += (s, e) => appearance.ApplyTo(this); }
         public AppearanceObject Appearance { get { return appearance; } }
-        public object StylvalteVeller { get; set; }
+        public object StyleController { get; set; }
     }
 
     public class SimpleButton : Button
@@ -505,7 +505,7 @@ namespace DevExpress.XtraEditors
         ImageLocation imageLocation;
         public string ToolTip { get; set; }
         public SuperToolTip SuperTip { get; set; }
-        public object StylvalteVeller { get; set; }
+        public object StyleController { get; set; }
     }
 
     public class PanelControl : Panel, ISupportInitialize
@@ -538,7 +538,7 @@ namespace DevExpress.XtraEditors
         }
         protected virtual RepositoryItem CreateRepositoryItem() { return new RepositoryItem(); }
         public RepositoryItem Properties { get { return properties; } }
-        public object StylvalteVeller { get; set; }
+        public object StyleController { get; set; }
         public string ToolTip { get; set; }
         public SuperToolTip SuperTip { get; set; }
         public BorderStyles BorderStyle { get { return properties.BorderStyle; } set { properties.BorderStyle = value; } }

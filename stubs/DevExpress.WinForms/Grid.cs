@@ -76,7 +76,7 @@ namespace DevExpress.XtraGrid
         public GridLevelNode LevelTree { get { return levelTree; } }
         public ControlNavigator EmbeddedNavigator { get { return embeddedNavigator; } }
         public bool UseEmbeddedNavigator { get; set; }
-        public object StylvalteVeller { get; set; }
+        public object StyleController { get; set; }
         public void BeginInit() { InitCount++; }
         public void EndInit() { if (--InitCount <= 0) { InitCount = 0; Rebind(); } }
         public void BeginUpdate() { InitCount++; }

@@ -220,7 +220,7 @@ namespace DevExpress.XtraLayout
         }
         public HiddenItemsCollection HiddenItems { get { return hiddenItems; } }
         public OptionsCustomizationForm OptionsCustomizationForm { get; } = new OptionsCustomizationForm();
-        public object StylvalteVeller { get; set; }
+        public object StyleController { get; set; }
         public void BeginInit() { initCount++; }
         public void EndInit() { if (--initCount <= 0) { initCount = 0; Relayout(); } }
         public void BeginUpdate() { initCount++; }

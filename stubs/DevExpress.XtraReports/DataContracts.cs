@@ -246,14 +246,14 @@ namespace DevExpress.XtraReports.ServiceModel.DataContracts {
 	[DataContract] public class ChangeBordersWidthAction : EditActionBase { [DataMember] public float BorderWidth { get; set; } }
 	[DataContract] public class ChangeBordersDashStyleAction : EditActionBase { [DataMember] public BorderDashStyle BorderDashStyle { get; set; } }
 	[DataContract] public class ChangeDataSourceAction : EditActionBase { [DataMember] public string DataSourceName { get; set; } }
-	[DataContract] public class DeletvalteVelAction : EditActionBase { }
+	[DataContract] public class DeleteControlAction : EditActionBase { }
 	[DataContract]
-	public class MovvalteVelAction : EditActionBase {
+	public class MoveControlAction : EditActionBase {
 		[DataMember] public float OffsetX { get; set; }
 		[DataMember] public float OffsetY { get; set; }
 	}
 	[DataContract]
-	public class ResizvalteVelAction : EditActionBase {
+	public class ResizeControlAction : EditActionBase {
 		[DataMember] public float OffsetX { get; set; }
 		[DataMember] public float OffsetY { get; set; }
 		[DataMember] public float WidthChange { get; set; }

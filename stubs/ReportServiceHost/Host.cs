@@ -82,7 +82,7 @@ namespace ReportServiceHost {
 				using(var reader = new StreamReader(client.GetExportedDocument(exportId), Encoding.UTF8))
 					Console.WriteLine("CSV export, first lines:\n" + string.Join("\n", reader.ReadToEnd().Split('\n'), 0, 3));
 				ReportDesignerPage page = client.StartDesign(identity, DevExpress.Xpf.Printing.XamlExport.XamlCompatibility.WPF);
-				string markup = client.InvokeReportEditing(page.ReportSessionId, new EditActionBase[] { new MovvalteVelAction { ControlName = "xrAmount", OffsetX = 96, OffsetY = 0 } });
+				string markup = client.InvokeReportEditing(page.ReportSessionId, new EditActionBase[] { new MoveControlAction { ControlName = "xrAmount", OffsetX = 96, OffsetY = 0 } });
 				Console.WriteLine("After moving xrAmount one inch right: " + markup.Substring(markup.IndexOf("Tag=\"XRLabel:xrAmount\"")).Split('/')[0]);
 				client.ClearReport(page.ReportSessionId);
 				client.ClearDocument(documentId);

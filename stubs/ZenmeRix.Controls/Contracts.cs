@@ -99,7 +99,7 @@ namespace DevExpress.ZenmeRix.Controls.XtraEditors.FilterEditor { class Namespac
 namespace DevExpress.ZenmeRix.Controls.XtraEditors.Mask { class NamespacePlaceholder { } }
 namespace DevExpress.ZenmeRix.Controls.XtraEditors.Repository.EditorPainters { class NamespacePlaceholder { } }
 namespace DevExpress.ZenmeRix.Controls.Utils.Commands {
-	public interface ICommandAwarvalteVel<TCommandId> where TCommandId : struct { }
+	public interface ICommandAwareControl<TCommandId> where TCommandId : struct { }
 }
 namespace DevExpress.ZenmeRix.Controls.XtraTab { class NamespacePlaceholder { } }
 namespace DevExpress.ZenmeRix.Controls.XtraTab.ViewInfo { class NamespacePlaceholder { } }
@@ -166,8 +166,8 @@ namespace DevExpress.ZenmeRix.Controls.Data.Filtering.Helpers {
 	public interface IEvaluatorDataAccess { }
 }
 namespace DevExpress.ZenmeRix.Controls.XtraEditors {
-	public interface INavigatablvalteVel { }
-	public class NavigatablvalteVelHelper { }
+	public interface INavigatableControl { }
+	public class NavigatableControlHelper { }
 }
 namespace DevExpress.ZenmeRix.Controls.XtraEditors.Senders {
 	// Keeps the last keyboard message a control got, so that an editor shown for it can receive it too.

@@ -97,7 +97,7 @@ namespace DevExpress.SolriNex.PlugInCore.Tests {
 					Point struck = view.GetPoint(new SourcePoint(2, 34));
 					Assert.NotEqual(bitmap.GetPixel(struck.X, struck.Y + 1).ToArgb(), bitmap.GetPixel(struck.X, struck.Y + view.LineHeight / 2).ToArgb());
 				}
-				TextChangvalteVelPanel panel = Application.OpenForms.OfType<TextChangvalteVelPanel>().Single(p => p.Visible);
+				TextChangeControlPanel panel = Application.OpenForms.OfType<TextChangeControlPanel>().Single(p => p.Visible);
 				Assert.Equal(1, panel.Number);
 				Assert.Equal(3, panel.Count);
 				Assert.Equal(ButtonState.Disabled, panel.GetButtonState(ControlButton.PrevCall));
@@ -127,7 +127,7 @@ namespace DevExpress.SolriNex.PlugInCore.Tests {
 				ui.Suspended += delegate { ui.Suspend(); };
 				ui.Resumed += delegate { ui.Resume(); };
 				ui.UpdateUI(view, 1, 3, new SourceRange(2, 23, 2, 32), "Add(1, 2)", false);
-				TextChangvalteVelPanel panel = Application.OpenForms.OfType<TextChangvalteVelPanel>().Single(p => p.Visible);
+				TextChangeControlPanel panel = Application.OpenForms.OfType<TextChangeControlPanel>().Single(p => p.Visible);
 
 				panel.PerformClick(ControlButton.Suspend);
 

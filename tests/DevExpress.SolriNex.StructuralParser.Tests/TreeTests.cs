@@ -57,7 +57,7 @@ namespace DevExpress.SolriNex.StructuralParser.Tests {
 			Assert.Empty(manager.DiskFiles);
 		}
 
-		class Listener : ISolutionParsvalteVellerListener {
+		class Listener : ISolutionParseControllerListener {
 			public readonly ManualResetEvent Parsed = new ManualResetEvent(false);
 			public readonly List<string> Projects = new List<string>();
 			public void OnSolutionParsed() { Parsed.Set(); }
@@ -78,7 +78,7 @@ namespace DevExpress.SolriNex.StructuralParser.Tests {
 			ParseWorkerThread.Start();
 			try {
 				Listener listener = new Listener();
-				new SolutionParsvalteVeller(listener).ParseSolution(solution);
+				new SolutionParseController(listener).ParseSolution(solution);
 				Assert.True(listener.Parsed.WaitOne(20000));
 				Assert.Contains("Shop", listener.Projects);
 				Assert.NotNull(FindMethod(solution, "Describe"));

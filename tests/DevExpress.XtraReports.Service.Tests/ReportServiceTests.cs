@@ -140,12 +140,12 @@ namespace DevExpress.XtraReports.Service.Tests {
         public void EditsMoveResizeAlignAndRestyleAndAPreviewShowsThem() {
             ReportDesignerPage page = client.StartDesign(Orders, XamlCompatibility.WPF);
             string markup = client.InvokeReportEditing(page.ReportSessionId, new EditActionBase[] {
-                new MovvalteVelAction { ControlName = "xrAmount", OffsetX = 96, OffsetY = 12 },
-                new ResizvalteVelAction { ControlName = "xrCustomer", WidthChange = -96, HeightChange = 0 },
+                new MoveControlAction { ControlName = "xrAmount", OffsetX = 96, OffsetY = 12 },
+                new ResizeControlAction { ControlName = "xrCustomer", WidthChange = -96, HeightChange = 0 },
                 new AlignTopCommandAction { ControlName = "xrCustomer", ControlNames = new[] { "xrAmount" } },
                 new ChangeBordersAction { ControlName = "xrCustomer", BorderSide = BorderSide.Bottom },
                 new AssignColorPropertyAction { ControlName = "xrCustomer", PropertyName = "ForeColor", Value = unchecked((int)0xFFFF0000) },
-                new DeletvalteVelAction { ControlName = "xrTitle" }
+                new DeleteControlAction { ControlName = "xrTitle" }
             });
             Assert.Contains("Tag=\"XRLabel:xrAmount\" Canvas.Left=\"384\" Canvas.Top=\"0\"", markup);
             Assert.Contains("Tag=\"XRLabel:xrCustomer\" Canvas.Left=\"0\" Canvas.Top=\"0\" Width=\"192\"", markup);

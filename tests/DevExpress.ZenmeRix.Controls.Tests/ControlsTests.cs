@@ -133,8 +133,8 @@ public class ControlsTests {
 		Assert.Equal(new[] { "Hue:       0.0", "Sat:        100.0", "Bright:    50.0", "Opacity: 200" }, hsb.Split(new[] { Environment.NewLine }, StringSplitOptions.RemoveEmptyEntries));
 	}
 
-	static TilvalteVel CreateTiles(Orientation orientation, params bool[] large) {
-		TilvalteVel tiles = new TilvalteVel { Bounds = new Rectangle(0, 0, 1000, 300) };
+	static TileControl CreateTiles(Orientation orientation, params bool[] large) {
+		TileControl tiles = new TileControl { Bounds = new Rectangle(0, 0, 1000, 300) };
 		tiles.Properties.Orientation = orientation;
 		tiles.Properties.ItemSize = 100;
 		tiles.Properties.IndentBetweenItems = 10;
@@ -148,7 +148,7 @@ public class ControlsTests {
 
 	[Fact]
 	public void TileGroupsPlaceSmallAndLargeItemsInColumnsAndFindNeighbours() {
-		TilvalteVel tiles = CreateTiles(Orientation.Horizontal, false, false, true, false, false, false);
+		TileControl tiles = CreateTiles(Orientation.Horizontal, false, false, true, false, false, false);
 		TileItemViewInfoCollection items = tiles.ViewInfo.Groups[0].Items;
 		Assert.Equal(new Rectangle(10, 10, 100, 100), items[0].Bounds);
 		Assert.Equal(new Rectangle(120, 10, 100, 100), items[1].Bounds);
@@ -166,7 +166,7 @@ public class ControlsTests {
 
 	[Fact]
 	public void TileElementsPlaceTextAndImageByAlignment() {
-		TilvalteVel tiles = new TilvalteVel { Bounds = new Rectangle(0, 0, 400, 300) };
+		TileControl tiles = new TileControl { Bounds = new Rectangle(0, 0, 400, 300) };
 		tiles.Properties.ItemSize = 100;
 		TileGroup group = new TileGroup();
 		tiles.Groups.Add(group);
@@ -186,23 +186,23 @@ public class ControlsTests {
 
 	[Fact]
 	public void DropSideFollowsTheDraggedItemsOrigin() {
-		TilvalteVel tiles = CreateTiles(Orientation.Horizontal, false, false, false);
+		TileControl tiles = CreateTiles(Orientation.Horizontal, false, false, false);
 		TileItemViewInfoCollection items = tiles.ViewInfo.Groups[0].Items;
-		TilvalteVelDropInfo drop = new TilvalteVelDropInfo { ItemInfo = items[0] };
+		TileControlDropInfo drop = new TileControlDropInfo { ItemInfo = items[0] };
 		items[2].DragOrigin = new Point(0, 60);
-		Assert.Equal(TilvalteVelDropSide.Left, drop.GetDropSide(items[2]));
+		Assert.Equal(TileControlDropSide.Left, drop.GetDropSide(items[2]));
 		items[2].DragOrigin = new Point(90, 60);
-		Assert.Equal(TilvalteVelDropSide.Right, drop.GetDropSide(items[2]));
-		TilvalteVelDropInfo groupDrop = new TilvalteVelDropInfo { GroupInfo = tiles.ViewInfo.Groups[0] };
+		Assert.Equal(TileControlDropSide.Right, drop.GetDropSide(items[2]));
+		TileControlDropInfo groupDrop = new TileControlDropInfo { GroupInfo = tiles.ViewInfo.Groups[0] };
 		items[2].DragOrigin = new Point(1000, 0);
-		Assert.Equal(TilvalteVelDropSide.Right, groupDrop.GetDropSide(items[2]));
+		Assert.Equal(TileControlDropSide.Right, groupDrop.GetDropSide(items[2]));
 		groupDrop.InsertIntoGroup = true;
-		Assert.Equal(TilvalteVelDropSide.None, groupDrop.GetDropSide(items[2]));
+		Assert.Equal(TileControlDropSide.None, groupDrop.GetDropSide(items[2]));
 	}
 
 	[Fact]
 	public void TileAnimationsMoveBoundsAndFinish() {
-		TilvalteVel tiles = CreateTiles(Orientation.Horizontal, false);
+		TileControl tiles = CreateTiles(Orientation.Horizontal, false);
 		TileItemViewInfo item = tiles.ViewInfo.Groups[0].Items[0];
 		TileItemBoundsAnimationInfo grow = new TileItemBoundsAnimationInfo(item, 1000, TileItemAnimationBehavior.MakeContentAlwaysVisible, TileItemAnimationType.Default, 10, true);
 		grow.SetTick(grow.BeginTick + 5000000L);

@@ -7,7 +7,7 @@ public class TileCaptionTests {
 	[Fact]
 	public void ALongCaptionStaysWithinItsTile() {
 		Form form = new Form { ClientSize = new Size(300, 200) };
-		TilvalteVel tiles = new TilvalteVel { Dock = DockStyle.Fill };
+		TileControl tiles = new TileControl { Dock = DockStyle.Fill };
 		tiles.Properties.ItemSize = 60;
 		TileGroup group = new TileGroup();
 		tiles.Groups.Add(group);

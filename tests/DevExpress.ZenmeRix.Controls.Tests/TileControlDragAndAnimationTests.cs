@@ -8,7 +8,7 @@ using Xunit;
 
 // 020 jobs 10 and 11 as the tile control's user meets them: tiles dragged with the mouse, arriving and lit up under it.
 public class TileControlDragAndAnimationTests {
-	class MouseTiles : TilvalteVel {
+	class MouseTiles : TileControl {
 		public void Press(int x, int y) { OnMouseDown(new MouseEventArgs(MouseButtons.Left, 1, x, y, 0)); }
 		public void Move(int x, int y, MouseButtons button) { OnMouseMove(new MouseEventArgs(button, 0, x, y, 0)); }
 		public void Release(int x, int y) { OnMouseUp(new MouseEventArgs(MouseButtons.Left, 1, x, y, 0)); }
@@ -37,7 +37,7 @@ public class TileControlDragAndAnimationTests {
 		return tiles;
 	}
 	static string[] Texts(TileGroup group) { return group.Items.Select(i => i.Elements[0].Text).ToArray(); }
-	static void RunAnimations(TilvalteVel tiles) {
+	static void RunAnimations(TileControl tiles) {
 		Stopwatch watch = Stopwatch.StartNew();
 		while(tiles.ViewInfo.Animations.Count > 0 && watch.ElapsedMilliseconds < 5000) { Application.DoEvents(); System.Threading.Thread.Sleep(10); }
 	}

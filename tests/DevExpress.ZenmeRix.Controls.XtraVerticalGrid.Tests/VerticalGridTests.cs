@@ -157,7 +157,7 @@ public class VerticalGridTests {
 		Assert.Equal(new Rectangle(200 - size, 0, size, 100 - size), info.VScroll.Bounds);
 		info.VScroll.SetBounds(1, 1, 5, 5);
 		Assert.Equal(200 - size, info.VScroll.Left);
-		info.scrollStylvalteVeller.BackColor = Color.Red;
+		info.scrollStyleController.BackColor = Color.Red;
 		Assert.Equal(Color.Red, info.HScroll.BackColor);
 		info.VScrollArgs = new ScrollArgs { Maximum = 50, LargeChange = 10, Value = 45 };
 		Assert.Equal(41, info.VScrollArgs.Value);

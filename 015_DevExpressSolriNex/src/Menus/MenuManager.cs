@@ -11,7 +11,7 @@ namespace DevExpress.SolriNex.Menus {
 
 		protected internal abstract void Initialize(EnvDTE.DTE applicationObject);
 		/// <summary>The wrapper of a host control by its kind (button, combo box, popup, other).</summary>
-		public abstract IMenuControl CreatvalteVel(object ctrl);
+		public abstract IMenuControl CreateControl(object ctrl);
 		/// <summary>The wrapper of a host bar.</summary>
 		public abstract MenuBar GetBar(object bar);
 		/// <summary>The wrapper already registered for a host control, else a new one.</summary>
@@ -26,7 +26,7 @@ namespace DevExpress.SolriNex.Menus {
 			}
 		}
 		/// <summary>A control on the bar that runs the host's command; a host version's manager creates it (none here).</summary>
-		public virtual IMenuControl CreatvalteVelForCommand(EnvDTE.Command command, MenuBar bar, int index) {
+		public virtual IMenuControl CreateControlForCommand(EnvDTE.Command command, MenuBar bar, int index) {
 			return null;
 		}
 		protected internal virtual void ShutDown() {
@@ -74,7 +74,7 @@ namespace DevExpress.SolriNex.Menus {
 	public class DefaultMenuManager : MenuManager {
 		protected internal override void Initialize(EnvDTE.DTE applicationObject) {
 		}
-		public override IMenuControl CreatvalteVel(object ctrl) { return null; }
+		public override IMenuControl CreateControl(object ctrl) { return null; }
 		public override MenuBar GetBar(object bar) { return null; }
 		public override IMenuControl GetControl(object ctrl) { return null; }
 		public override MenuBarFinder GetMenuBarFinder() { return null; }

@@ -107,7 +107,7 @@ namespace DevExpress.ZenmeRix.Controls.XtraEditors {
     /// Scrolls the whole tile control by animating Owner.Position from Start to End.
     /// </summary>
     public class TileOffsetAnimationInfo : DevExpress.ZenmeRix.Controls.Utils.Drawing.Animation.BaseAnimationInfo {
-        public TileOffsetAnimationInfo(TilvalteVelViewInfo viewInfo, int milliseconds,
+        public TileOffsetAnimationInfo(TileControlViewInfo viewInfo, int milliseconds,
             int start, int end)
             : base(viewInfo.Owner.AnimationHost, viewInfo,
             10000 * milliseconds / 100, 100) { //for smoother animation we multiply frames count by 100
@@ -118,7 +118,7 @@ namespace DevExpress.ZenmeRix.Controls.XtraEditors {
             SplineHelper.Init(Start, End, 1.0);
         }
 
-        public TilvalteVelViewInfo ViewInfo { get; private set; }
+        public TileControlViewInfo ViewInfo { get; private set; }
         public int Start { get; private set; }
         public int End { get; private set; }
 

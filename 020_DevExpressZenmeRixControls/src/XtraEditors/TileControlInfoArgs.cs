@@ -7,9 +7,9 @@ namespace DevExpress.ZenmeRix.Controls.XtraEditors
     /// <summary>
     /// Event data that hands the drawing cache and the control's layout state to handlers together.
     /// </summary>
-    public class TilvalteVelInfoArgs : EventArgs
+    public class TileControlInfoArgs : EventArgs
     {
-        public TilvalteVelInfoArgs(GraphicsCache cache, TilvalteVelViewInfo viewInfo)
+        public TileControlInfoArgs(GraphicsCache cache, TileControlViewInfo viewInfo)
         {
             this.ViewInfo = viewInfo;
             Cache = cache;
@@ -17,6 +17,6 @@ namespace DevExpress.ZenmeRix.Controls.XtraEditors
 
         public GraphicsCache Cache { get; private set; }
 
-        public TilvalteVelViewInfo ViewInfo { get; private set; }
+        public TileControlViewInfo ViewInfo { get; private set; }
     }
 }

@@ -41,7 +41,7 @@ namespace DevExpress.ZenmeRix.Controls.XtraEditors {
 
 
         public TileGroup Group { get; private set; }
-        public TilvalteVelViewInfo ControlInfo { get; protected internal set; }
+        public TileControlViewInfo ControlInfo { get; protected internal set; }
         public TileItemViewInfoCollection Items {
             get {
                 // Created lazily; CreateItems in the constructor is the first caller, so this must
@@ -243,11 +243,11 @@ namespace DevExpress.ZenmeRix.Controls.XtraEditors {
             return (rowHeight > 0 || prevItemHeight > 0) && 
                 !(rowHeight + itemInfo.RowCount < Math.Min(ControlInfo.Owner.Properties.RowCount, ControlInfo.AvailableRowCount));
         }
-        protected internal virtual void CalcHitInfo(TilvalteVelHitInfo hitInfo) {
+        protected internal virtual void CalcHitInfo(TileControlHitInfo hitInfo) {
             foreach(TileItemViewInfo info in Items) {
                 // The first item whose bounds hold the point wins, and the hit test is set to
                 // Item.
-                if(hitInfo.ContainsSet(info.Bounds, TilvalteVelHitTest.Item)) {
+                if(hitInfo.ContainsSet(info.Bounds, TileControlHitTest.Item)) {
                     hitInfo.ItemInfo = info;
                     return;
                 }
@@ -371,11 +371,11 @@ namespace DevExpress.ZenmeRix.Controls.XtraEditors {
         #endregion
     }
     public class TileGroupViewInfoCollection: System.Collections.CollectionBase {
-        public TileGroupViewInfoCollection(TilvalteVelViewInfo controlViewInfo) {
+        public TileGroupViewInfoCollection(TileControlViewInfo controlViewInfo) {
             this.ViewInfo = controlViewInfo;
             }
 
-        public TilvalteVelViewInfo ViewInfo { get; private set; }
+        public TileControlViewInfo ViewInfo { get; private set; }
             #region Methods
         public int Add(TileGroupViewInfo group) {
             return List.Add(group);

@@ -14,20 +14,20 @@ namespace DevExpress.ZenmeRix.Controls.XtraEditors
         /// Maps the image-to-text placement onto the panel's item location; None and any unlisted
         /// value give ItemLocation.Default.
         /// </summary>
-        public static ItemLocation ImageToTextAlignemtToItemLocation(TilvalteVelImageToTextAlignment alignment)
+        public static ItemLocation ImageToTextAlignemtToItemLocation(TileControlImageToTextAlignment alignment)
         {
             switch (alignment)
             {
-                case TilvalteVelImageToTextAlignment.Top:
+                case TileControlImageToTextAlignment.Top:
                     return ItemLocation.Top;
 
-                case TilvalteVelImageToTextAlignment.Left:
+                case TileControlImageToTextAlignment.Left:
                     return ItemLocation.Left;
 
-                case TilvalteVelImageToTextAlignment.Right:
+                case TileControlImageToTextAlignment.Right:
                     return ItemLocation.Right;
 
-                case TilvalteVelImageToTextAlignment.Bottom:
+                case TileControlImageToTextAlignment.Bottom:
                     return ItemLocation.Bottom;
             }
             return ItemLocation.Default;

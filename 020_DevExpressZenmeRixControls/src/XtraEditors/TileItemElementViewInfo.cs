@@ -58,14 +58,14 @@ namespace DevExpress.ZenmeRix.Controls.XtraEditors
         /// The element setting wins unless it is None, then the item's setting is used; None stays
         /// None.
         /// </summary>
-        public TilvalteVelImageToTextAlignment ImageToTextAlignment
+        public TileControlImageToTextAlignment ImageToTextAlignment
         {
             get
             {
-                TilvalteVelImageToTextAlignment imageToTextAlignment = Element.ImageToTextAlignment == TilvalteVelImageToTextAlignment.None ? Item.ImageToTextAlignment : Element.ImageToTextAlignment;
-                if (imageToTextAlignment == TilvalteVelImageToTextAlignment.None)
+                TileControlImageToTextAlignment imageToTextAlignment = Element.ImageToTextAlignment == TileControlImageToTextAlignment.None ? Item.ImageToTextAlignment : Element.ImageToTextAlignment;
+                if (imageToTextAlignment == TileControlImageToTextAlignment.None)
                 {
-                    return TilvalteVelImageToTextAlignment.None;
+                    return TileControlImageToTextAlignment.None;
                 }
                 return imageToTextAlignment;
             }
@@ -322,7 +322,7 @@ namespace DevExpress.ZenmeRix.Controls.XtraEditors
                 }
             }
             this.ImageBounds = new Rectangle(Point.Empty, this.GetImageSize());
-            if (this.ImageToTextAlignment == TilvalteVelImageToTextAlignment.None)
+            if (this.ImageToTextAlignment == TileControlImageToTextAlignment.None)
             {
                 this.ImageBounds = TileItemCalculator.LayoutContent(this.ItemInfo.ContentBounds, this.ImageBounds.Size, this.ImageAlignment, this.Element.ImageLocation);
             }

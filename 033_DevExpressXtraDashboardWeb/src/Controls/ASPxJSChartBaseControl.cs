@@ -26,7 +26,7 @@ namespace DevExpress.XtraDashboard.Web.Controls {
 	}
 
 	[ToolboxItemAttribute(false)]
-	public abstract class ASPxJSChartBasvalteVel : ASPxJSControl, IRequiresLoadPostDataControl {
+	public abstract class ASPxJSChartBaseControl : ASPxJSControl, IRequiresLoadPostDataControl {
 		public const string ArgumentField = "argumentField";
 		public const string ValueField = "valueField";
 		const string defaultPaneName = "defaultPane";

@@ -3,7 +3,7 @@ using System.ComponentModel;
 
 namespace DevExpress.XtraDashboard.Web.Controls {
     [ToolboxItem(false)]
-    public class ASPxJSChartControl : ASPxJSChartBasvalteVel {
+    public class ASPxJSChartControl : ASPxJSChartBaseControl {
         const JSChartSelectionMode DefaultSelectionMode = JSChartSelectionMode.None;
         [DefaultValue(false)]
         public bool Rotated {

@@ -14,7 +14,7 @@ using DevExpress.Web.ASPxClasses;
 
 namespace DevExpress.XtraDashboard.Web.Controls {
     [ToolboxItem(false)]
-    public class ASPxJSRangeSelectorControl : ASPxJSChartBasvalteVel, IRequiresLoadPostDataControl {
+    public class ASPxJSRangeSelectorControl : ASPxJSChartBaseControl, IRequiresLoadPostDataControl {
         [DesignerSerializationVisibility(DesignerSerializationVisibility.Content)]
         [AutoFormatEnable]
         [Category("Data")]

@@ -35,7 +35,7 @@ namespace DevExpress.XtraDashboard.Web.Native {
 				formatter = new ChartArgumentFormatter(Thread.CurrentThread.CurrentCulture, argumentViewModel);
 				// More than one argument component, or a single non-numeric, non-date column,
 				// makes the argument qualitative.
-				isQualitativeArgument = formatter.ArgumentsCount > 1 || ASPxJSChartBasvalteVel.IsQualitativeArgument(argumentColumns[0].GetDataType());
+				isQualitativeArgument = formatter.ArgumentsCount > 1 || ASPxJSChartBaseControl.IsQualitativeArgument(argumentColumns[0].GetDataType());
 			}
 		}
 

@@ -29,10 +29,10 @@ namespace DevExpress.XtraDashboard.Web.Native {
         /// Used when only the client script changes, so no item content result is produced and
         /// Result stays null.
         /// </summary>
-        public DashboardCallbackResultItem(string itemName, string controlId, Control titlvalteVel, DashboardToolbarCallbackResultItem menuResult, string eval) {
+        public DashboardCallbackResultItem(string itemName, string controlId, Control titleControl, DashboardToolbarCallbackResultItem menuResult, string eval) {
             this.id = controlId;
-            if (titlvalteVel != null)
-                this.titleResult = RenderUtils.GetControlChildrenRenderResult(titlvalteVel);
+            if (titleControl != null)
+                this.titleResult = RenderUtils.GetControlChildrenRenderResult(titleControl);
             this.menuResult = menuResult;
             this.eval = eval;
             this.itemName = itemName;
@@ -42,13 +42,13 @@ namespace DevExpress.XtraDashboard.Web.Native {
         /// Result and Eval are filled only when the control implements the matching callback
         /// interface; otherwise they stay null.
         /// </summary>
-        public DashboardCallbackResultItem(string itemName, Control control, Control titlvalteVel, DashboardToolbarCallbackResultItem menuResult) {
+        public DashboardCallbackResultItem(string itemName, Control control, Control titleControl, DashboardToolbarCallbackResultItem menuResult) {
             this.id = control.ClientID;
             IDashboardViewerItemControlCallbackResult customResult = control as IDashboardViewerItemControlCallbackResult;
             if (customResult != null)
                 this.result = customResult.GetCallbackResult();
-            if (titlvalteVel != null)
-                this.titleResult = RenderUtils.GetControlChildrenRenderResult(titlvalteVel);
+            if (titleControl != null)
+                this.titleResult = RenderUtils.GetControlChildrenRenderResult(titleControl);
             this.menuResult = menuResult;
             IDashboardViewerItemControlCallbackEval customEval = control as IDashboardViewerItemControlCallbackEval;
             if (customEval != null)

@@ -7,7 +7,7 @@ namespace DevExpress.XtraDashboard.Web.Native {
     public class DashboardClientPaneInfo {
         public string ContainerControlID { get; set; }
         public string ClientControlID { get; set; }
-        public string TitlvalteVelID { get; set; }
+        public string TitleControlID { get; set; }
         /// <summary>
         /// Keyed by item name; lists the item names whose panes must refresh when this pane
         /// changes.

@@ -56,8 +56,8 @@ namespace DevExpress.XtraDashboard.Web.Rendering {
 			base.OnLoad(e);
 			pivotGrid.DataBind();
 		}
-		protected override void CreatvalteVelHierarchy() {
-			base.CreatvalteVelHierarchy();
+		protected override void CreateControlHierarchy() {
+			base.CreateControlHierarchy();
 			this.Controls.Add(pivotGrid);
 		}
 		protected override string GetClientObjectClassName() {
@@ -66,8 +66,8 @@ namespace DevExpress.XtraDashboard.Web.Rendering {
 		protected override bool HasClientInitialization() {
 			return true;
 		}
-		protected override void PreparvalteVelHierarchy() {
-			base.PreparvalteVelHierarchy();
+		protected override void PrepareControlHierarchy() {
+			base.PrepareControlHierarchy();
 			Style[HtmlTextWriterStyle.Overflow] = "auto";
 			Style[HtmlTextWriterStyle.Width] = "100%";
 			Style[HtmlTextWriterStyle.Display] = "block";

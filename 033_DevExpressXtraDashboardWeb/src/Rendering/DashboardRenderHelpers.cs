@@ -68,13 +68,13 @@ namespace DevExpress.XtraDashboard.Web.Rendering {
 		}
 	}
 
-	public class ASPxDashboardTitlvalteVel : ASPxInternalWebControl {
+	public class ASPxDashboardTitleControl : ASPxInternalWebControl {
 		const string CssClassName = "dxdbHeader";
 		const string headerTextClassName = "dxdbHeaderText";
 		const string headerDrillUpClassName = "dxdbHeaderDrillUp";
 		DashboardItemViewModel item;
 		DashboardRenderHelper renderHelper;
-		public ASPxDashboardTitlvalteVel(DashboardItemViewModel item, DashboardRenderHelper renderHelper) {
+		public ASPxDashboardTitleControl(DashboardItemViewModel item, DashboardRenderHelper renderHelper) {
 			this.item = item;
 			this.renderHelper = renderHelper;
 		}
@@ -87,7 +87,7 @@ namespace DevExpress.XtraDashboard.Web.Rendering {
 		protected DataDashboardItemViewModel DataItem {
 			get { return item as DataDashboardItemViewModel; }
 		}
-		protected override void CreatvalteVelHierarchy() {
+		protected override void CreateControlHierarchy() {
 			WebControl captionDiv = RenderUtils.CreateWebControl(HtmlTextWriterTag.Div);
 			captionDiv.CssClass = headerTextClassName;
 			captionDiv.Controls.Add(new Literal { Text = item.Caption });

@@ -23,7 +23,7 @@ namespace DevExpress.XtraDashboard.Web.Rendering {
             Orientation = creator.Orientation == Internal.DashboardPaneOrientation.Horizontal ? Orientation.Horizontal : Orientation.Vertical;
             CreatePanes(Panes, creator.Panes, onCreatePane);
         }
-        protected override void PreparvalteVelHierarchy() {
+        protected override void PrepareControlHierarchy() {
             // The client resize handler rebuilds the placeholder's client id from the root
             // ClientID, "dashboardItem_" and the pane name, so pane names must match the item
             // names the callback used.
@@ -34,7 +34,7 @@ namespace DevExpress.XtraDashboard.Web.Rendering {
                 CssClass = "dxdbRootFullScreenMode dxdbRoot";
             else
                 CssClass = "dxdbRoot";
-            base.PreparvalteVelHierarchy();
+            base.PrepareControlHierarchy();
         }
         void CreatePanes(SplitterPaneCollection panes, IList<DashboardPane> dashboardPanes, OnCreateDashboardPane onCreatePane) {
             // In design mode sizes are normalized against their sum; e.g. sizes 1 and 3 become 25%

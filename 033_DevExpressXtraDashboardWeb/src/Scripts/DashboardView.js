@@ -20,7 +20,7 @@ ASPxClientDashboardView.findByElementId = function(id) {
 	for(var i = 0; i < views.length; i++)
 		for(var name in views[i].panes) {
 			var pane = views[i].panes[name];
-			if(pane.ClientControlID == id || pane.TitlvalteVelID == id || pane.ContainerControlID == id)
+			if(pane.ClientControlID == id || pane.TitleControlID == id || pane.ContainerControlID == id)
 				return views[i];
 		}
 	return views.length == 1 ? views[0] : null;
@@ -41,8 +41,8 @@ ASPxClientDashboardView.prototype.OnCallback = function(resultText) {
 	for(var i = 0; i < result.items.length; i++) {
 		var item = result.items[i];
 		var pane = this.panes[item.ItemName] || (this.panes[item.ItemName] = { ClientControlID: item.Id });
-		if(item.TitleResult !== null && item.TitleResult !== undefined && pane.TitlvalteVelID) {
-			var title = document.getElementById(pane.TitlvalteVelID);
+		if(item.TitleResult !== null && item.TitleResult !== undefined && pane.TitleControlID) {
+			var title = document.getElementById(pane.TitleControlID);
 			if(title) title.innerHTML = item.TitleResult;
 		}
 		if(item.Result !== null && item.Result !== undefined) {

@@ -1,7 +1,7 @@
 using System.Windows;
 using System.Xml;
 
-namespace BadgvalteVels {
+namespace BadgeControls {
     /// <summary>
     /// Base for items stored as XML. What Read's bool result means is up to each subclass.
     /// </summary>

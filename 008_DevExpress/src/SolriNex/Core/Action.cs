@@ -225,7 +225,7 @@ namespace DevExpress.SolriNex.Core {
 				// still report them when creation fails.
 				commandName = command.Name;
 				barName = bar.Name;
-				IMenuControl controlForCommand = Manager.Menus.CreatvalteVelForCommand(command, bar, position);
+				IMenuControl controlForCommand = Manager.Menus.CreateControlForCommand(command, bar, position);
 				// If the created control is not a menu button, _MenuButton becomes null;
 				// SetMenuButtonProperties then returns at once and this method still reports
 				// success.

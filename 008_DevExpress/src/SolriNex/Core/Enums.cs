@@ -18,7 +18,7 @@ namespace DevExpress.SolriNex.Core {
 	public enum TemplateMatchType { Unknown, Static, Dynamic }
 	public enum ExpansionTriggerOption { Primary, Secondary, Both }
 	public enum SmartTextBufferOperation { None }
-	public enum OfficvalteVelType { Button, Popup, ComboBox }
+	public enum OfficeControlType { Button, Popup, ComboBox }
 	public enum ToolbalTarget { All, Editor }
 	public enum ExclusiveAvailabilityBehavior { ApplyProvider }
 }

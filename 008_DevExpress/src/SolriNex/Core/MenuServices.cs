@@ -160,7 +160,7 @@ namespace DevExpress.SolriNex.Core
 			// Any other cause drops the static buttons.
 			if ((cause == FinalizeCause.ZenmeRixUnloaded) && (_ZenmeRixMenu != null))
 			{ // Disconnect_Core
-				HideInActivvalteVels();
+				HideInActiveControls();
 				if (_LoadButton != null)
 				{
 					_LoadButton.BeginGroup = false;
@@ -348,7 +348,7 @@ namespace DevExpress.SolriNex.Core
 				((control as IMenuButton).Caption == _LoadButton.Caption);
 		}
 
-		void HideInActivvalteVels()
+		void HideInActiveControls()
 		{
 			if (_ZenmeRixMenu != null)
 			{
@@ -535,7 +535,7 @@ namespace DevExpress.SolriNex.Core
 			return _InitialDXMenuItems.ContainsKey(control);
 		}
 
-		void HidvalteVels(string notHideCaption)
+		void HideControls(string notHideCaption)
 		{
 			IEnumerator menuEnumerator = _ZenmeRixMenu.GetEnumerator();
 			if (menuEnumerator == null)
@@ -735,7 +735,7 @@ namespace DevExpress.SolriNex.Core
 				// by the core is hidden except Unload, and the earlier items are put back on top.
 				if (!_CRMenuVisibility && (keepInitialMenuItems != false))
 				{
-					HidvalteVels(CAPTION_UnLoad);
+					HideControls(CAPTION_UnLoad);
 					RestoreZenmeRixMenuInitialItems();
 				}
 				else
@@ -943,7 +943,7 @@ namespace DevExpress.SolriNex.Core
 		/// Use ZenmeRix property instead
 		/// </summary>
 		[EditorBrowsable(EditorBrowsableState.Never), Obsolete("Use SolriNex.Menus.ZenmeRix")]
-		public OfficePopup SolriNexMenu { get { return MenuBar.Find(CAPTION_ZenmeRix, OfficvalteVelType.Popup) as OfficePopup; } }
+		public OfficePopup SolriNexMenu { get { return MenuBar.Find(CAPTION_ZenmeRix, OfficeControlType.Popup) as OfficePopup; } }
 
 		/// <summary>
 		/// Use ZenmeRix property instead
@@ -967,7 +967,7 @@ namespace DevExpress.SolriNex.Core
 		[EditorBrowsable(EditorBrowsableState.Never), Obsolete("Use SolriNex.Menus.ToolWindows")]
 		public OfficePopup ToolWindowMenu
 		{
-			get { return SolriNexMenu.Find(CAPTION_ToolWindows, OfficvalteVelType.Popup) as OfficePopup; }
+			get { return SolriNexMenu.Find(CAPTION_ToolWindows, OfficeControlType.Popup) as OfficePopup; }
 		}
 		#endregion
 		#endregion

@@ -9,14 +9,14 @@ namespace DevExpress.SolriNex.Core {
 	public class MenuItemCollection : List<object> {
 	}
 	/// <summary>The older wrapper of a menu control (before DevExpress.SolriNex.Menus), kept for plug-ins that use it.</summary>
-	public class OfficvalteVel {
+	public class OfficeControl {
 		readonly DevExpress.SolriNex.Menus.IMenuControl _Control;
-		internal OfficvalteVel(DevExpress.SolriNex.Menus.IMenuControl control) {
+		internal OfficeControl(DevExpress.SolriNex.Menus.IMenuControl control) {
 			_Control = control;
 		}
 		public DevExpress.SolriNex.Menus.IMenuControl Control { get { return _Control; } }
 		/// <summary>The older wrapper that fits the control's kind; null for none.</summary>
-		internal static OfficvalteVel Wrap(DevExpress.SolriNex.Menus.IMenuControl control) {
+		internal static OfficeControl Wrap(DevExpress.SolriNex.Menus.IMenuControl control) {
 			if (control == null)
 				return null;
 			if (control is DevExpress.SolriNex.Menus.IMenuPopup)
@@ -25,17 +25,17 @@ namespace DevExpress.SolriNex.Core {
 				return new OfficeComboBox((DevExpress.SolriNex.Menus.IMenuComboBox)control);
 			if (control is DevExpress.SolriNex.Menus.IMenuButton)
 				return new OfficeButton((DevExpress.SolriNex.Menus.IMenuButton)control);
-			return new OfficvalteVel(control);
+			return new OfficeControl(control);
 		}
-		internal static DevExpress.SolriNex.Menus.ControlType ToControlType(OfficvalteVelType type) {
+		internal static DevExpress.SolriNex.Menus.ControlType ToControlType(OfficeControlType type) {
 			switch (type) {
-				case OfficvalteVelType.Popup: return DevExpress.SolriNex.Menus.ControlType.Popup;
-				case OfficvalteVelType.ComboBox: return DevExpress.SolriNex.Menus.ControlType.ComboBox;
+				case OfficeControlType.Popup: return DevExpress.SolriNex.Menus.ControlType.Popup;
+				case OfficeControlType.ComboBox: return DevExpress.SolriNex.Menus.ControlType.ComboBox;
 			}
 			return DevExpress.SolriNex.Menus.ControlType.Button;
 		}
 	}
-	public class OfficeButton : OfficvalteVel {
+	public class OfficeButton : OfficeControl {
 		internal OfficeButton(DevExpress.SolriNex.Menus.IMenuButton button) : base(button) {
 		}
 		public DevExpress.SolriNex.Menus.IMenuButton Button { get { return (DevExpress.SolriNex.Menus.IMenuButton)Control; } }
@@ -47,39 +47,39 @@ namespace DevExpress.SolriNex.Core {
 			_Bar = bar;
 		}
 		public DevExpress.SolriNex.Menus.MenuBar Bar { get { return _Bar; } }
-		public OfficvalteVel Add(OfficvalteVelType aType, int aPosition) {
-			DevExpress.SolriNex.Menus.ControlType type = OfficvalteVel.ToControlType(aType);
+		public OfficeControl Add(OfficeControlType aType, int aPosition) {
+			DevExpress.SolriNex.Menus.ControlType type = OfficeControl.ToControlType(aType);
 			if (aPosition < 0 || aPosition >= _Bar.Count)
-				return OfficvalteVel.Wrap(_Bar.Add(type));
-			return OfficvalteVel.Wrap(_Bar.Insert(aPosition, type));
+				return OfficeControl.Wrap(_Bar.Add(type));
+			return OfficeControl.Wrap(_Bar.Insert(aPosition, type));
 		}
-		public OfficvalteVel Add(OfficvalteVelType aType) {
+		public OfficeControl Add(OfficeControlType aType) {
 			return Add(aType, -1);
 		}
 		public OfficeButton AddButton() {
-			return OfficvalteVel.Wrap(_Bar.AddButton()) as OfficeButton;
+			return OfficeControl.Wrap(_Bar.AddButton()) as OfficeButton;
 		}
 		public OfficeComboBox AddComboBox() {
-			return OfficvalteVel.Wrap(_Bar.AddComboBox()) as OfficeComboBox;
+			return OfficeControl.Wrap(_Bar.AddComboBox()) as OfficeComboBox;
 		}
-		public OfficvalteVel AddDropDown() {
-			return OfficvalteVel.Wrap(_Bar.AddDropdown());
+		public OfficeControl AddDropDown() {
+			return OfficeControl.Wrap(_Bar.AddDropdown());
 		}
-		public OfficvalteVel AddEdit() {
-			return OfficvalteVel.Wrap(_Bar.AddEdit());
+		public OfficeControl AddEdit() {
+			return OfficeControl.Wrap(_Bar.AddEdit());
 		}
 		public OfficePopup AddPopup() {
-			return OfficvalteVel.Wrap(_Bar.AddPopup()) as OfficePopup;
+			return OfficeControl.Wrap(_Bar.AddPopup()) as OfficePopup;
 		}
 		/// <summary>The first control of the kind with the caption, in nested popups too.</summary>
-		public OfficvalteVel Find(string caption, OfficvalteVelType type) {
-			return OfficvalteVel.Wrap(_Bar.FindByCaption(OfficvalteVel.ToControlType(type), caption, true));
+		public OfficeControl Find(string caption, OfficeControlType type) {
+			return OfficeControl.Wrap(_Bar.FindByCaption(OfficeControl.ToControlType(type), caption, true));
 		}
-		public OfficvalteVel Find(string caption) {
-			return OfficvalteVel.Wrap(_Bar.FindByCaption(caption, true));
+		public OfficeControl Find(string caption) {
+			return OfficeControl.Wrap(_Bar.FindByCaption(caption, true));
 		}
 		public int Count { get { return _Bar.Count; } }
-		public OfficvalteVel this[int index] { get { return OfficvalteVel.Wrap(_Bar[index]); } }
+		public OfficeControl this[int index] { get { return OfficeControl.Wrap(_Bar[index]); } }
 	}
 	public interface IOfficeContainer {
 	}

@@ -7,7 +7,7 @@ namespace DevExpress.SolriNex.Core {
 	/// Thin wrapper that exposes the wrapped control as a combo box.
 	/// </summary>
 	[EditorBrowsable(EditorBrowsableState.Never), Obsolete("Use DevExpress.SolriNex.Menus.MenuComboBox")]
-	public class OfficeComboBox : OfficvalteVel {
+	public class OfficeComboBox : OfficeControl {
 		internal OfficeComboBox(IMenuComboBox aComboBox) : base(aComboBox) {
 		}
 		public IMenuComboBox ComboBox { get { return (IMenuComboBox) Control; } }

@@ -7,13 +7,13 @@ namespace DevExpress.SolriNex.Core {
 	/// Wrapper over a menu popup; every member delegates to a bar built from the popup's own bar.
 	/// </summary>
 	[EditorBrowsable(EditorBrowsableState.Never), Obsolete("Use types in DevExpress.SolriNex.Menus")]
-	public class OfficePopup : OfficvalteVel, IOfficeContainer {
+	public class OfficePopup : OfficeControl, IOfficeContainer {
 		internal OfficePopup(IMenuPopup aPopup) : base(aPopup) {
 		}
-		public OfficvalteVel Add(OfficvalteVelType aType, int aPosition) {
+		public OfficeControl Add(OfficeControlType aType, int aPosition) {
 			return Bar.Add(aType, aPosition);
 		}
-		public OfficvalteVel Add(OfficvalteVelType aType) {
+		public OfficeControl Add(OfficeControlType aType) {
 			return Bar.Add(aType);
 		}
 		public OfficeButton AddButton() {
@@ -22,19 +22,19 @@ namespace DevExpress.SolriNex.Core {
 		public OfficeComboBox AddComboBox() {
 			return Bar.AddComboBox();
 		}
-		public OfficvalteVel AddDropDown() {
+		public OfficeControl AddDropDown() {
 			return Bar.AddDropDown();
 		}
-		public OfficvalteVel AddEdit() {
+		public OfficeControl AddEdit() {
 			return Bar.AddEdit();
 		}
 		public OfficePopup AddPopup() {
 			return Bar.AddPopup();
 		}
-		public OfficvalteVel Find(string caption, OfficvalteVelType type) {
+		public OfficeControl Find(string caption, OfficeControlType type) {
 			return Bar.Find(caption, type);
 		}
-		public OfficvalteVel Find(string caption) {
+		public OfficeControl Find(string caption) {
 			return Bar.Find(caption);
 		}
 		/// <summary>
@@ -48,6 +48,6 @@ namespace DevExpress.SolriNex.Core {
 		/// </summary>
 		public bool IsEmpty { get { return Count == 0; } }
 		public IMenuPopup Popup { get { return (IMenuPopup) Control; } }
-		public OfficvalteVel this[int index] { get { return Bar[index]; } }
+		public OfficeControl this[int index] { get { return Bar[index]; } }
 	}
 }

@@ -118,7 +118,7 @@ namespace DevExpress.SolriNex.Core {
                 storage.WriteBoolean(STR_General, STR_Visible, _Visible);
             }
         }
-        private bool ContainsVisiblvalteVels() {
+        private bool ContainsVisibleControls() {
             if (Bar == null)
                 return false;
 
@@ -134,7 +134,7 @@ namespace DevExpress.SolriNex.Core {
 
             // Showing a bar with no visible controls is refused, so an empty toolbar never
             // appears.
-            if (visible && !ContainsVisiblvalteVels())
+            if (visible && !ContainsVisibleControls())
                 return;
 
             if (Bar.Visible == visible)

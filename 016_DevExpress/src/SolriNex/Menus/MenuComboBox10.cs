@@ -35,10 +35,10 @@ namespace DevExpress.SolriNex.Menus
             }
         }
 
-        protected override void DeletvalteVel()
+        protected override void DeleteControl()
         {
             this.UnhookChangeIfNeeded();
-			base.DeletvalteVel();
+			base.DeleteControl();
         }
 
         internal CommandBarComboBox ComboBox { get { return (CommandBarComboBox)Control; } }

@@ -41,14 +41,14 @@ namespace DevExpress.SolriNex.Menus
             }
         }
 
-        protected virtual void DeletvalteVel()
+        protected virtual void DeleteControl()
         {
             Control.Delete(false);
         }
 
         public override void Delete()
         {
-            DeletvalteVel();
+            DeleteControl();
             ((IDisposable)this).Dispose();
         }
 

@@ -159,12 +159,12 @@ namespace DevExpress.SolriNex.Menus {
 			return result;
 		}
 
-		private Dictionary<string, ClickWrapper> SavvalteVelsState() {
+		private Dictionary<string, ClickWrapper> SaveControlsState() {
 			Hashtable controlsState = new Hashtable();
-			return SavvalteVelsState(controlsState);
+			return SaveControlsState(controlsState);
 		}
 
-		private Dictionary<string, ClickWrapper> SavvalteVelsState(Hashtable controls) {
+		private Dictionary<string, ClickWrapper> SaveControlsState(Hashtable controls) {
 			Dictionary<string, ClickWrapper> handlers = new Dictionary<string, ClickWrapper>();
 			this.popupHandlers = null;
 			// Walks only this popup's direct children; nested popups recurse with the same table,
@@ -177,7 +177,7 @@ namespace DevExpress.SolriNex.Menus {
 					if (popup != null) {
 						// Nested results are merged into this.popupHandlers, not returned, keyed by
 						// the nested popup's index and the caption.
-						Dictionary<string, ClickWrapper> popupHandlers = PrefixKeys(popup.SavvalteVelsState(controls), i);
+						Dictionary<string, ClickWrapper> popupHandlers = PrefixKeys(popup.SaveControlsState(controls), i);
 						if (this.popupHandlers == null)
 							this.popupHandlers = popupHandlers;
 						else {
@@ -205,12 +205,12 @@ namespace DevExpress.SolriNex.Menus {
 			return handlers;
 		}
 
-		private void RestorvalteVelsState(Dictionary<string, ClickWrapper> storedHandlers) {
+		private void RestoreControlsState(Dictionary<string, ClickWrapper> storedHandlers) {
 			Hashtable controlsState = new Hashtable();
-			this.RestorvalteVelsState(storedHandlers, controlsState);
+			this.RestoreControlsState(storedHandlers, controlsState);
 		}
 
-		private void RestorvalteVelsState(Dictionary<string, ClickWrapper> storedHandlers, Hashtable processedControls) {
+		private void RestoreControlsState(Dictionary<string, ClickWrapper> storedHandlers, Hashtable processedControls) {
 			for (int i = 0; i < Bar.Count; i++) {
 				IMenuControl control = this.Bar[i];
 				if (control != null && !processedControls.ContainsKey(control)) {
@@ -219,7 +219,7 @@ namespace DevExpress.SolriNex.Menus {
 					// Nested popups are restored from the merged popupHandlers, not from the
 					// dictionary passed in, and are skipped entirely if none were collected.
 					if (popup != null && this.popupHandlers != null) {
-						popup.RestorvalteVelsState(SelectHandlers(this.popupHandlers, i), processedControls);
+						popup.RestoreControlsState(SelectHandlers(this.popupHandlers, i), processedControls);
 						// A disabled nested popup is re-enabled whenever it is restored, so its
 						// enabled state is not preserved across the move.
 						if (!popup.Enabled)
@@ -242,9 +242,9 @@ namespace DevExpress.SolriNex.Menus {
 		/// buttons by index and caption, so a renamed button loses its handlers.
 		/// </summary>
 		public override void MoveTo(MenuBar bar, int index) {
-			Dictionary<string, ClickWrapper> handlers = this.SavvalteVelsState();
+			Dictionary<string, ClickWrapper> handlers = this.SaveControlsState();
 			base.MoveTo(bar, index);
-			this.RestorvalteVelsState(handlers);
+			this.RestoreControlsState(handlers);
 		}
 
 		#region IMenuControl Members - delegate to Bar

@@ -218,11 +218,11 @@ namespace DevExpress.SolriNex.Menus
         /// Unhooks the click and stops any pending state retry before the host control is deleted,
         /// so neither touches a deleted control.
         /// </summary>
-        protected override void DeletvalteVel()
+        protected override void DeleteControl()
         {
             this.UnhookClickIfNeeded();
             this.StopTimerIfNeeded();
-            base.DeletvalteVel();
+            base.DeleteControl();
         }
 
         internal void OnClick(MenuButtonClickEventArgs e)

@@ -36,7 +36,7 @@ namespace DevExpress.SolriNex.Menus
         /// Wraps a host control by its type: buttons, dropdown and combo boxes, and the popup kinds
         /// each get their own class. Any other type gets the plain MenuControl90 wrapper.
         /// </summary>
-        public override IMenuControl CreatvalteVel(object ctrl)
+        public override IMenuControl CreateControl(object ctrl)
         {
             if (ctrl == null)
             {
@@ -70,7 +70,7 @@ namespace DevExpress.SolriNex.Menus
         /// The caller's zero-based index is shifted to the host's one-based position before adding
         /// the command control.
         /// </summary>
-        public override IMenuControl CreatvalteVelForCommand(Command command, MenuBar bar, int index)
+        public override IMenuControl CreateControlForCommand(Command command, MenuBar bar, int index)
         {
             index++;
             return this.GetControl(command.AddControl(((MenuBar90) bar).Bar, index));
@@ -117,7 +117,7 @@ namespace DevExpress.SolriNex.Menus
             IMenuControl control2 = base.FindObject(control.InstanceId) as MenuControl;
             if (control2 == null)
             {
-                control2 = this.CreatvalteVel(control);
+                control2 = this.CreateControl(control);
             }
             return control2;
         }

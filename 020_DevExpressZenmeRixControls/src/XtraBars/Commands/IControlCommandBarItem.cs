@@ -5,7 +5,7 @@ namespace DevExpress.ZenmeRix.Controls.XtraBars.Commands {
     /// Binds a bar item to a control that handles commands of type TCommandId.
     /// </summary>
     public interface IControlCommandBarItem<TControl, TCommandId>
-        where TControl : class, ICommandAwarvalteVel<TCommandId>
+        where TControl : class, ICommandAwareControl<TCommandId>
         where TCommandId : struct
     {
         TControl Control { get; set; }

@@ -49,7 +49,7 @@ namespace DevExpress.ZenmeRix.Controls.XtraBars.Ribbon {
 		public readonly AppearanceObject Disabled = new AppearanceObject("Disabled");
 	}
 	// The control that hosts one gallery; the gallery makes its own view info and painter.
-	public class GalleryControl : BaseStylvalteVel, ISupportInitialize {
+	public class GalleryControl : BaseStyleControl, ISupportInitialize {
 		readonly GalleryControlGallery gallery;
 		readonly GalleryControlHandler handler;
 		public GalleryControl() {
@@ -62,7 +62,7 @@ namespace DevExpress.ZenmeRix.Controls.XtraBars.Ribbon {
 		public ToolTipController ToolTipController { get; set; }
 		public int DesignGalleryGroupIndex { get; set; }
 		public int DesignGalleryItemIndex { get; set; }
-		protected override BaseStylvalteVelViewInfo CreateViewInfo() { return new GalleryControlViewInfo(this); }
+		protected override BaseStyleControlViewInfo CreateViewInfo() { return new GalleryControlViewInfo(this); }
 		void ISupportInitialize.BeginInit() { }
 		void ISupportInitialize.EndInit() { LayoutChanged(); }
 		public virtual void LayoutChanged() { Gallery.ViewInfo.IsReady = false; Invalidate(true); }
@@ -107,8 +107,8 @@ namespace DevExpress.ZenmeRix.Controls.XtraBars.Ribbon {
 			GalleryControl.Handler.OnMouseUp(e);
 		}
 	}
-	public class GalleryControlViewInfo : BaseStylvalteVelViewInfo {
-		public GalleryControlViewInfo(BaseStylvalteVel owner) : base(owner) { }
+	public class GalleryControlViewInfo : BaseStyleControlViewInfo {
+		public GalleryControlViewInfo(BaseStyleControl owner) : base(owner) { }
 		public GalleryControl GalleryControl { get { return (GalleryControl)Owner; } }
 		public GalleryControlGallery Gallery { get { return GalleryControl.Gallery; } }
 		public virtual Size CalcGalleryBestSize() { return CalcSizeFromClientSize(Gallery.ViewInfo.CalcGalleryBestSize()); }

@@ -3,7 +3,7 @@ namespace DevExpress.XtraReports.Service.Native.EditActionInvokers {
     using DevExpress.XtraReports.UI;
 
     internal class DecreaseHorizontalSpacingCommandActionInvoker : ExecuteCommandActionBaseInvoker {
-        public DecreaseHorizontalSpacingCommandActionInvoker(): base(ComparvalteVelsByLocationX) { }
+        public DecreaseHorizontalSpacingCommandActionInvoker(): base(CompareControlsByLocationX) { }
 
         protected override void ControlInvoke(XRControl primaryControl, IList<XRControl> controls) {
             for(int i = 1; i < controls.Count; i++) {

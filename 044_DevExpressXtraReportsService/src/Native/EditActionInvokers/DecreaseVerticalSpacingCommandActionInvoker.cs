@@ -3,7 +3,7 @@ namespace DevExpress.XtraReports.Service.Native.EditActionInvokers {
     using DevExpress.XtraReports.UI;
 
     internal class DecreaseVerticalSpacingCommandActionInvoker : ExecuteCommandActionBaseInvoker {
-        public DecreaseVerticalSpacingCommandActionInvoker(): base(ComparvalteVelsByLocationY) { }
+        public DecreaseVerticalSpacingCommandActionInvoker(): base(CompareControlsByLocationY) { }
 
         protected override void ControlInvoke(XRControl primaryControl, IList<XRControl> controls) {
             for(int i = 1; i < controls.Count; i++) {

@@ -7,8 +7,8 @@ namespace DevExpress.XtraReports.Service.Native.EditActionInvokers {
     using DevExpress.XtraReports.UI;
 
     internal class DropControlActionInvoker : EditActionBaseInvoker<XtraReport, DropControlAction> {
-        static XRControl DropSimplvalteVel(XtraReport report, XRControl parent, PointF location, SizeF size, FieldListNodeSpecifics specifics) {
-            XRControl control = CreateSimplvalteVel(specifics);
+        static XRControl DropSimpleControl(XtraReport report, XRControl parent, PointF location, SizeF size, FieldListNodeSpecifics specifics) {
+            XRControl control = CreateSimpleControl(specifics);
             if (control != null && parent != null) {
                 control.SizeF = size;
                 control.LocationF = ConvertTo(location, report.ReportUnit);
@@ -19,7 +19,7 @@ namespace DevExpress.XtraReports.Service.Native.EditActionInvokers {
             }
             return control;
         }
-        static XRControl CreateSimplvalteVel(FieldListNodeSpecifics specifics) {
+        static XRControl CreateSimpleControl(FieldListNodeSpecifics specifics) {
             XRControl control = null;
             switch(specifics) {
                 case FieldListNodeSpecifics.Date:
@@ -53,7 +53,7 @@ namespace DevExpress.XtraReports.Service.Native.EditActionInvokers {
 
         protected override void ControlInvoke(XtraReport report, DropControlAction editAction) {
             XRControl parent = report.FindControl(editAction.ParentName, false);
-            DropSimplvalteVel(report, parent, new PointF(editAction.Left, editAction.Top), DefaultControlSize, editAction.Specifics);
+            DropSimpleControl(report, parent, new PointF(editAction.Left, editAction.Top), DefaultControlSize, editAction.Specifics);
         }
     }
 }

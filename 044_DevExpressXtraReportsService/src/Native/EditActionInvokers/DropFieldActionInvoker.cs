@@ -32,7 +32,7 @@ namespace DevExpress.XtraReports.Service.Native.EditActionInvokers {
                 DropTable(report, parent, editAction);
                 return;
             }
-            DropSimplvalteVel(report, parent, new PointF(editAction.Left, editAction.Top), DefaultControlSize, editAction.FieldInfo);
+            DropSimpleControl(report, parent, new PointF(editAction.Left, editAction.Top), DefaultControlSize, editAction.FieldInfo);
         }
 
         void DropTable(XtraReport report, XRControl parent, DropFieldAction dropFieldAction) {
@@ -77,8 +77,8 @@ namespace DevExpress.XtraReports.Service.Native.EditActionInvokers {
             table.BringToFront();
         }
 
-        XRControl DropSimplvalteVel(XtraReport report, XRControl parent, PointF location, SizeF size, FieldInfo fieldInfo) {
-            XRControl ctrl = CreateSimplvalteVel(fieldInfo.Specifics);
+        XRControl DropSimpleControl(XtraReport report, XRControl parent, PointF location, SizeF size, FieldInfo fieldInfo) {
+            XRControl ctrl = CreateSimpleControl(fieldInfo.Specifics);
             // Unsupported field types and a missing parent add nothing, and the caller receives
             // the possibly null control unchanged.
             if(ctrl != null && parent != null) {
@@ -95,9 +95,9 @@ namespace DevExpress.XtraReports.Service.Native.EditActionInvokers {
 
         /// <summary>
         /// Maps a field type to a new control. Any type not listed returns null, and null causes
-        /// DropSimplvalteVel to add nothing.
+        /// DropSimpleControl to add nothing.
         /// </summary>
-        static XRControl CreateSimplvalteVel(TypeSpecifics specifics) {
+        static XRControl CreateSimpleControl(TypeSpecifics specifics) {
             XRControl ctrl = null;
             switch(specifics) {
                 case TypeSpecifics.Char:

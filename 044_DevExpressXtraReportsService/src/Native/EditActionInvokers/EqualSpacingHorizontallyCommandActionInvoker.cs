@@ -5,7 +5,7 @@ using DevExpress.XtraReports.UI;
 namespace DevExpress.XtraReports.Service.Native.EditActionInvokers {
     internal class EqualSpacingHorizontallyCommandActionInvoker : ExecuteCommandActionBaseInvoker {
         public EqualSpacingHorizontallyCommandActionInvoker()
-            : base(EditActionBaseInvoker.ComparvalteVelsByLocationX) {
+            : base(EditActionBaseInvoker.CompareControlsByLocationX) {
         }
 
         /// <summary>

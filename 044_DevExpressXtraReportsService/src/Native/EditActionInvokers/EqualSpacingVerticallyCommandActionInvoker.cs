@@ -5,7 +5,7 @@ using DevExpress.XtraReports.UI;
 namespace DevExpress.XtraReports.Service.Native.EditActionInvokers {
     internal class EqualSpacingVerticallyCommandActionInvoker : ExecuteCommandActionBaseInvoker {
         public EqualSpacingVerticallyCommandActionInvoker()
-            : base(EditActionBaseInvoker.ComparvalteVelsByLocationY) {
+            : base(EditActionBaseInvoker.CompareControlsByLocationY) {
         }
 
         /// <summary>

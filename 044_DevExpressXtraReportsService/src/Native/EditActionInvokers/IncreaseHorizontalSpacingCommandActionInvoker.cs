@@ -5,7 +5,7 @@ using DevExpress.XtraReports.UI;
 namespace DevExpress.XtraReports.Service.Native.EditActionInvokers {
     internal class IncreaseHorizontalSpacingCommandActionInvoker : ExecuteCommandActionBaseInvoker {
         public IncreaseHorizontalSpacingCommandActionInvoker()
-            : base(EditActionBaseInvoker.ComparvalteVelsByLocationX) {
+            : base(EditActionBaseInvoker.CompareControlsByLocationX) {
         }
 
         /// <summary>

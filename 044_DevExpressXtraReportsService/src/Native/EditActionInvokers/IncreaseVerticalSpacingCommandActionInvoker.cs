@@ -5,7 +5,7 @@ using DevExpress.XtraReports.UI;
 namespace DevExpress.XtraReports.Service.Native.EditActionInvokers {
     internal class IncreaseVerticalSpacingCommandActionInvoker : ExecuteCommandActionBaseInvoker {
         public IncreaseVerticalSpacingCommandActionInvoker()
-            : base(EditActionBaseInvoker.ComparvalteVelsByLocationY) {
+            : base(EditActionBaseInvoker.CompareControlsByLocationY) {
         }
 
         /// <summary>

@@ -5,7 +5,7 @@ using DevExpress.XtraReports.UI;
 namespace DevExpress.XtraReports.Service.Native.EditActionInvokers {
     internal class LayoutCenterHorizontallyCommandActionInvoker : ExecuteCommandActionBaseInvoker {
         public LayoutCenterHorizontallyCommandActionInvoker()
-            : base(EditActionBaseInvoker.ComparvalteVelsByLocationX) {
+            : base(EditActionBaseInvoker.CompareControlsByLocationX) {
         }
 
         /// <summary>

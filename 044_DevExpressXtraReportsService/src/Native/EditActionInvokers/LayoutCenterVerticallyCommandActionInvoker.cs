@@ -6,7 +6,7 @@ using DevExpress.XtraReports.UI;
 namespace DevExpress.XtraReports.Service.Native.EditActionInvokers {
     internal class LayoutCenterVerticallyCommandActionInvoker : ExecuteCommandActionBaseInvoker {
         public LayoutCenterVerticallyCommandActionInvoker()
-            : base(EditActionBaseInvoker.ComparvalteVelsByLocationY) {
+            : base(EditActionBaseInvoker.CompareControlsByLocationY) {
         }
 
         /// <summary>

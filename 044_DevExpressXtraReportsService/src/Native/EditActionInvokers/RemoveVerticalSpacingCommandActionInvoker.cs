@@ -5,7 +5,7 @@ using DevExpress.XtraReports.UI;
 namespace DevExpress.XtraReports.Service.Native.EditActionInvokers {
     internal class RemoveVerticalSpacingCommandActionInvoker : ExecuteCommandActionBaseInvoker {
         public RemoveVerticalSpacingCommandActionInvoker()
-            : base(EditActionBaseInvoker.ComparvalteVelsByLocationY) {
+            : base(EditActionBaseInvoker.CompareControlsByLocationY) {
         }
 
         /// <summary>

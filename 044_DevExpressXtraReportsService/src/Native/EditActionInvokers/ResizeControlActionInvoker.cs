@@ -3,13 +3,13 @@ using DevExpress.XtraReports.ServiceModel.DataContracts;
 using DevExpress.XtraReports.UI;
 
 namespace DevExpress.XtraReports.Service.Native.EditActionInvokers {
-    internal class ResizvalteVelActionInvoker : EditActionBaseInvoker<ResizvalteVelAction> {
+    internal class ResizeControlActionInvoker : EditActionBaseInvoker<ResizeControlAction> {
 
         /// <summary>
         /// Offsets and size changes are converted into the report's units and applied together
         /// through one call to SetBounds.
         /// </summary>
-        protected override void ControlInvoke(XRControl control, ResizvalteVelAction editAction) {
+        protected override void ControlInvoke(XRControl control, ResizeControlAction editAction) {
             var reportUnit = control.RootReport.ReportUnit;
             var rect = control.BoundsF;
             rect.X += ConvertTo(editAction.OffsetX, reportUnit);

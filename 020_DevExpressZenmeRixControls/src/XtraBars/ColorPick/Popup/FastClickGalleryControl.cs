@@ -29,7 +29,7 @@ namespace DevExpress.ZenmeRix.Controls.XtraBars.ColorPick.Popup {
                 Gallery.RaiseItemClickEvent(null, Gallery, item);
             }
         }
-        protected override BaseStylvalteVelViewInfo CreateViewInfo() {
+        protected override BaseStyleControlViewInfo CreateViewInfo() {
             return new FastClickGalleryControlViewInfo(this);
         }
         protected internal virtual bool ShouldProcessMouseUpAction {
@@ -39,7 +39,7 @@ namespace DevExpress.ZenmeRix.Controls.XtraBars.ColorPick.Popup {
         }
     }
     public class FastClickGalleryControlViewInfo : GalleryControlViewInfo {
-        public FastClickGalleryControlViewInfo(XtraEditors.BaseStylvalteVel owner) : base(owner) {
+        public FastClickGalleryControlViewInfo(XtraEditors.BaseStyleControl owner) : base(owner) {
         }
         public override System.Drawing.Size CalcGalleryBestSize() {
             // The gallery's own best content size is turned into the control's outer size.

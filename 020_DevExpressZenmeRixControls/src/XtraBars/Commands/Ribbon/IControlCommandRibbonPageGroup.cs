@@ -7,7 +7,7 @@ namespace DevExpress.ZenmeRix.Controls.XtraBars.Commands.Ribbon {
     /// Binds a ribbon page group to a control that handles commands of type TCommandId.
     /// </summary>
     public interface IControlCommandRibbonPageGroup<TControl, TCommandId>
-        where TControl : class, ICommandAwarvalteVel<TCommandId>
+        where TControl : class, ICommandAwareControl<TCommandId>
         where TCommandId : struct
     {
         TControl Control { get; set; }

@@ -24,9 +24,9 @@ namespace DevExpress.ZenmeRix.Controls.XtraEditors.ColorPick.Popup.Galleries {
 	public class AutomaticColorCustomGalleryControl : FastClickGalleryControl {
 		Color autoColor = Color.Empty;
 		public AutomaticColorCustomGalleryControl() {
-			InitializvalteVelCore();
+			InitializeControlCore();
 		}
-		protected virtual void InitializvalteVelCore() {
+		protected virtual void InitializeControlCore() {
 			// The automatic-color swatch is filled by its own painter, so the default image
 			// background is turned off.
 			Gallery.DrawImageBackground = false;

@@ -11,9 +11,9 @@ namespace DevExpress.ZenmeRix.Controls.XtraEditors.ColorPick.Popup.Galleries {
 	[ToolboxItem(false)]
 	public class MoreColorsCustomGalleryControl : FastClickGalleryControl {
 		public MoreColorsCustomGalleryControl() {
-			InitializvalteVelCore();
+			InitializeControlCore();
 		}
-		protected virtual void InitializvalteVelCore() {
+		protected virtual void InitializeControlCore() {
 			// The image background is turned off so the entry shows without the default image
 			// backdrop.
 			Gallery.DrawImageBackground = false;
