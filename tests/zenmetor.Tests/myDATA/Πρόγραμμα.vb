@@ -24,9 +24,16 @@ Public Class ΠρόγραμμαΣεΛειτουργία
         νήμα.SetApartmentState(ApartmentState.STA)
         νήμα.IsBackground = True
         νήμα.Start()
-        Κύρια = Περίμενε(Function() Application.OpenForms.Cast(Of Form)().OfType(Of zenmetor.xf_main)().FirstOrDefault(
-                             Function(f) f.IsHandleCreated AndAlso CBool(f.Invoke(Function() f.Visible AndAlso
-                                 CStr(Στοιχείο(Of DevExpress.XtraEditors.ButtonEdit)(f, "εκδοσηButtonEdit").EditValue) Like "Ver.*"))), 180)
+        Κύρια = Περίμενε(Function()
+                             Try
+                                 Return Application.OpenForms.Cast(Of Form)().OfType(Of zenmetor.xf_main)().FirstOrDefault(
+                                     Function(f) f.IsHandleCreated AndAlso CBool(f.Invoke(Function() f.Visible AndAlso
+                                         CStr(Στοιχείο(Of DevExpress.XtraEditors.ButtonEdit)(f, "εκδοσηButtonEdit").EditValue) Like "Ver.*")))
+                             Catch ex As InvalidOperationException
+                                 ' The starting program changed its forms or their controls as they were looked at: look again.
+                                 Return Nothing
+                             End Try
+                         End Function, 180)
         ' Mono's WindowsFormsSynchronizationContext posts to one control of the first thread that used it; a run started
         ' again in this process gets a control of its own thread, as a process of its own would (its workers' ends post).
         Στο(Sub()
