@@ -6,7 +6,7 @@ using DevExpress.ZenmeRix.Controls.XtraTreeList.Nodes;
 using Xunit;
 
 namespace DevExpress.SolriNex.UserControls.Tests {
-	// 014 job 8: a tree list's nodes painted, sized and given state images by their tags, through the tree's events.
+	// A tree list's nodes painted, sized and given state images by their tags, through the tree's events.
 	public class TreeListNodeCustomDrawTests {
 		class TallTag : AbstractTreeListNodeTag {
 			public TallTag(TreeListNode node) : base(node) { }

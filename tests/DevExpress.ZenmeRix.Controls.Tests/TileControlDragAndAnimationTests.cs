@@ -6,7 +6,7 @@ using System.Windows.Forms;
 using DevExpress.ZenmeRix.Controls.XtraEditors;
 using Xunit;
 
-// 020 jobs 10 and 11 as the tile control's user meets them: tiles dragged with the mouse, arriving and lit up under it.
+// The tile control as its user meets it: tiles dragged with the mouse, arriving and lit up under it.
 public class TileControlDragAndAnimationTests {
 	class MouseTiles : TileControl {
 		public void Press(int x, int y) { OnMouseDown(new MouseEventArgs(MouseButtons.Left, 1, x, y, 0)); }

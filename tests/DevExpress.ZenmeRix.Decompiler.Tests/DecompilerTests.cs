@@ -23,7 +23,7 @@ namespace DevExpress.ZenmeRix.Decompiler.Tests {
 			return file;
 		}
 
-		// job 1: an element of a referenced assembly, as the resolver finds it, decompiled into a compact element
+		// An element of a referenced assembly, as the resolver finds it, decompiled into a compact element
 		[Fact]
 		public void AReferencedAssemblysMethodIsDecompiledFromItsElement() {
 			string folder = Path.Combine(Path.GetTempPath(), "decompiler-client");
@@ -45,7 +45,7 @@ namespace DevExpress.ZenmeRix.Decompiler.Tests {
 			Assert.Equal("public System.Int32 Count(System.Int32 limit) { System.Int32 result = 0; while (result < limit) { result = result + 2; } return result; }", Flat(Code(((LiteElement)decompiled).ToLanguageElement())));
 		}
 
-		// job 2: members read from metadata and decompiled into structured statements
+		// Members read from metadata and decompiled into structured statements
 		[Fact]
 		public void MethodsAreDecompiledIntoStructuredStatements() {
 			Assert.Equal("public System.Int32 Sum(System.Int32[] values) { System.Int32 result = 0; for (System.Int32 i = 0; i < values.Length; i++) { result = result + values[i]; } return result; }", Flat(Decompile("Sum")));
@@ -87,7 +87,7 @@ namespace DevExpress.ZenmeRix.Decompiler.Tests {
 			Assert.Contains("return false;", code);
 		}
 
-		// job 3: the instructions as flat statements, before they are structured
+		// The instructions as flat statements, before they are structured
 		[Fact]
 		public void InstructionsAreTranslatedIntoFlatStatements() {
 			InstructionProcessor processor = new InstructionProcessor();
@@ -105,7 +105,7 @@ namespace DevExpress.ZenmeRix.Decompiler.Tests {
 			Assert.Same(processor.Cache.GetDeclaration(reference), processor.Cache.GetDeclaration(copy));
 		}
 
-		// job 4: the references of a decompiled method mapped to metadata, and those of the same method parsed again
+		// The references of a decompiled method mapped to metadata, and those of the same method parsed again
 		[Fact]
 		public void ReferencesMapToMetaData() {
 			InstructionProcessor processor = new InstructionProcessor();
@@ -118,7 +118,7 @@ namespace DevExpress.ZenmeRix.Decompiler.Tests {
 			Assert.Contains(parsedCache, pair => pair.Key.Name == "Append" && pair.Key.IsParentedBy(parsed) && pair.Value is IMethodInfo);
 		}
 
-		// job 5: conditions simplified by the logical rules (the simplifier is internal: the decompiler's own use)
+		// Conditions simplified by the logical rules (the simplifier is internal: the decompiler's own use)
 		static string Simplify(string condition) {
 			Method method = Parse("class C { bool M(bool a, bool b, bool c) { return " + condition + "; } }").AllDescendants().OfType<Method>().Single();
 			Type simplifier = typeof(InstructionProcessor).Assembly.GetType("DevExpress.ZenmeRix.Decompiler.LogicalExpressionSimplifier");
@@ -145,7 +145,7 @@ namespace DevExpress.ZenmeRix.Decompiler.Tests {
 			Assert.Equal("b && (a || (c && d))", Simplify("a && b || !a && b && c && d"));
 		}
 
-		// job 6: metadata matched with elements, type names put in the language's words
+		// Metadata matched with elements, type names put in the language's words
 		[Fact]
 		public void MetaDataMatchesElementsAndTypeNamesAreSimplified() {
 			Method count = Parse("namespace DecompilerSample { public class Gauge { public int Count(int limit) { return 0; } public int Count(long limit) { return 0; } } }").AllDescendants().OfType<Method>().First();
@@ -164,7 +164,7 @@ namespace DevExpress.ZenmeRix.Decompiler.Tests {
 			Assert.StartsWith("public string Describe(int level)", Code(declaration));
 		}
 
-		// job 7: assemblies found for the metadata engine
+		// Assemblies found for the metadata engine
 		[Fact]
 		public void AssembliesAreResolved() {
 			List<string> resolved = new List<string>();
@@ -185,7 +185,7 @@ namespace DevExpress.ZenmeRix.Decompiler.Tests {
 			Assert.Equal(SamplePath, AssemblyResolver.Instance.GetLoadedAssemblyPath(sample.Assembly.FullName));
 		}
 
-		// job 8: local names from a symbol file, when one is asked for; without one the decompiler names its locals itself
+		// Local names from a symbol file, when one is asked for; without one the decompiler names its locals itself
 		[Fact]
 		public void WithoutASymbolFileLocalsAreNamedByTheDecompiler() {
 			Assert.False(File.Exists(Path.ChangeExtension(SamplePath, ".pdb")));
@@ -194,7 +194,7 @@ namespace DevExpress.ZenmeRix.Decompiler.Tests {
 			Assert.Contains("System.Int32 result = 0; for (System.Int32 i = 0;", Flat(Code(processor.GetMethod(Method("Sum"), ParserLanguageID.CSharp, SamplePath))));
 		}
 
-		// job 9: the normalization rules, on a method as written and on what the decompiler makes
+		// The normalization rules, on a method as written and on what the decompiler makes
 		[Fact]
 		public void NormalizationFoldsStatementsIntoDeclarations() {
 			SourceFile file = Parse(@"class C {

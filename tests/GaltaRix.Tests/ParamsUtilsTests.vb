@@ -1,7 +1,7 @@
 Imports FensaRo
 Imports GaltaRix
 
-' Job 4: ParamsUtils.επεξεργασιαΠινακα edits a table in the grid dialog and writes what the user confirms.
+' ParamsUtils.επεξεργασιαΠινακα edits a table in the grid dialog and writes what the user confirms.
 Public Class ParamsUtilsTests
 
     <Fact>

@@ -1,6 +1,6 @@
 Imports GaltaRix
 
-' Jobs 1-3: the parameter records load a row of their table and write it back, as 002, 003, 005 and 007 use them.
+' The parameter records load a row of their table and write it back, as 002, 003, 005 and 007 use them.
 Public Class ΕγγραφέςTests
 
     <Fact>

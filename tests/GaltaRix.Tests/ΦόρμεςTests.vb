@@ -1,6 +1,6 @@
 Imports GaltaRix
 
-' Jobs 5-7: the library's forms, opened as README's example opens them, edited through their grids and editors and
+' The library's forms, opened as README's example opens them, edited through their grids and editors and
 ' saved through their own buttons.
 Public Class ΦόρμεςTests
 

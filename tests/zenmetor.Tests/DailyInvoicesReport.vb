@@ -2,7 +2,7 @@ Imports DevExpress.XtraGrid
 Imports DevExpress.XtraGrid.Views.Grid
 
 ''' <summary>
-''' Job 14: AADE's Daily Invoices Report (.xls, Data/DailyInvoicesReport.xls) read into the comparison window, each sheet
+''' AADE's Daily Invoices Report (.xls, Data/DailyInvoicesReport.xls) read into the comparison window, each sheet
 ''' in its tab, and its MARKs not found among the transmissions marked.
 ''' </summary>
 Public Class DailyInvoicesReportTests

@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' Job 15: the program's publishing ("Upload έκδοσης", the debug menu) puts its files on the update site's FTP host, and
+''' The program's publishing ("Upload έκδοσης", the debug menu) puts its files on the update site's FTP host, and
 ''' "Λήψη νέας έκδοσης" fetches the updater when the site's list holds a newer program.
 ''' </summary>
 Public Class ΈκδοσηTests

@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' Job 1: started with the user's number 0 (no connection on the command line), the program asks for the company among
+''' Started with the user's number 0 (no connection on the command line), the program asks for the company among
 ''' the connections of syndeseis.xml, takes the chosen one's database, and places its window as _params.xml keeps it;
 ''' "Συνδέσεις βάσεων" asks again and restarts the program.
 ''' </summary>

@@ -1,7 +1,7 @@
 Imports DevExpress.XtraGrid
 Imports DevExpress.XtraGrid.Views.Grid
 
-''' <summary>Job 12: the gap check of the invoices to send lists the parameterisation errors of the range.</summary>
+''' <summary>The gap check of the invoices to send lists the parameterisation errors of the range.</summary>
 Public Class ΛάθηΠαραμετροποίησηςTests
     Inherits ΤοΠρόγραμμα
 

@@ -1,6 +1,6 @@
 Imports DevExpress.XtraGrid.Views.Grid
 
-''' <summary>Job 8: an AADE code table opened from "Πίνακες ΑΑΔΕ", edited in its window and kept in the database.</summary>
+''' <summary>An AADE code table opened from "Πίνακες ΑΑΔΕ", edited in its window and kept in the database.</summary>
 Public Class ΠίνακεςΑΑΔΕTests
     Inherits ΤοΠρόγραμμα
 

@@ -1,7 +1,7 @@
 Imports DevExpress.XtraGrid
 Imports DevExpress.XtraGrid.Views.Grid
 
-''' <summary>Job 9: the mappings of evteno2's tables to the AADE codes ("Συνδέσεις"), set in their windows and saved.</summary>
+''' <summary>The mappings of evteno2's tables to the AADE codes ("Συνδέσεις"), set in their windows and saved.</summary>
 Public Class ΣυνδέσειςTests
     Inherits ΤοΠρόγραμμα
 

@@ -3,7 +3,7 @@ Imports DevExpress.XtraGrid
 Imports DevExpress.XtraGrid.Views.Grid
 
 ''' <summary>
-''' The "Σύστημα" group: general parameters (job 10), the database check (job 11), the action log (job 16), the transmissions
+''' The "Σύστημα" group: general parameters, the database check, the action log, the transmissions
 ''' left without a MARK.
 ''' </summary>
 Public Class ΣύστημαTests

@@ -1,4 +1,4 @@
-''' <summary>Job 7: the check of the transmitted documents against myDATA ("Ελεγχος διαβιβασμένων").</summary>
+''' <summary>The check of the transmitted documents against myDATA ("Ελεγχος διαβιβασμένων").</summary>
 Public Class ΈλεγχοςTests
     Inherits Εταιρεία
 

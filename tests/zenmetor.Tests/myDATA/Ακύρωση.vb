@@ -1,6 +1,6 @@
 Imports DevExpress.XtraGrid.Views.Grid
 
-''' <summary>Job 6: cancelling a transmitted document by its MARK, from the sent list's menu and from the ERP's queue.</summary>
+''' <summary>Cancelling a transmitted document by its MARK, from the sent list's menu and from the ERP's queue.</summary>
 Public Class ΑκύρωσηTests
     Inherits Εταιρεία
 

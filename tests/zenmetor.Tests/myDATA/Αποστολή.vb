@@ -1,6 +1,6 @@
 Imports System.Xml.Linq
 
-''' <summary>Job 5: the InvoicesDoc a document is sent as, and the answer kept in ΑΑΔΕ_SendInvoicesLogs.</summary>
+''' <summary>The InvoicesDoc a document is sent as, and the answer kept in ΑΑΔΕ_SendInvoicesLogs.</summary>
 Public Class ΑποστολήTests
     Inherits Εταιρεία
 

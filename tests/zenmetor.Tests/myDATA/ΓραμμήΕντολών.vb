@@ -1,6 +1,6 @@
 Imports System.IO
 
-''' <summary>Job 3: the ERP starts the program with a document, the company's connection string and POST.</summary>
+''' <summary>The ERP starts the program with a document, the company's connection string and POST.</summary>
 Public Class ΓραμμήΕντολώνTests
     Inherits Εταιρεία
 

@@ -1,7 +1,7 @@
 Imports System.Net
 Imports System.Xml.Linq
 
-''' <summary>Job 13: the documents received through myDATA, fetched and matched to the company's own documents.</summary>
+''' <summary>The documents received through myDATA, fetched and matched to the company's own documents.</summary>
 Public Class ΛήψειςTests
     Inherits Εταιρεία
 

@@ -1,6 +1,6 @@
 Imports DevExpress.XtraGrid.Views.Grid
 
-''' <summary>Job 4: the lists of documents to send, rejected and sent, their gap check and "send selected".</summary>
+''' <summary>The lists of documents to send, rejected and sent, their gap check and "send selected".</summary>
 Public Class ΛίστεςTests
     Inherits Εταιρεία
 

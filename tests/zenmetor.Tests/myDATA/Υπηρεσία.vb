@@ -1,4 +1,4 @@
-''' <summary>Job 2: the background transmission service of the running program.</summary>
+''' <summary>The background transmission service of the running program.</summary>
 Public Class ΥπηρεσίαTests
     Inherits Εταιρεία
 
