@@ -34,13 +34,9 @@ namespace DevExpress.ZenmeRix.Decompiler {
             return result;
         }
         private static bool ContainsOtherReference(IElement container, List<IElement> referencesList, IElement skip) {
-            foreach (IElement reference in referencesList) {
-                if (reference == skip)
-                    continue;
-                for (IElement parent = reference.Parent; parent != null; parent = parent.Parent)
-                    if (parent == container)
-                        return true;
-            }
+            foreach (IElement reference in referencesList)
+                if (reference != skip && reference.IsParentedBy(container))
+                    return true;
             return false;
         }
         private void IntroduceConstructorInitializer(IObjectCreationExpression objectCreate, List<IAssignmentStatement> constructorInitializerAssignments) {
