@@ -143,15 +143,19 @@ namespace DevExpress.SolriNex.Menus {
 
 		private Dictionary<string, ClickWrapper> popupHandlers;
 
+		private static string HandlerKey(int index, string caption) {
+			return index + "\n" + caption;
+		}
+
 		private static Dictionary<string, ClickWrapper> PrefixKeys(Dictionary<string, ClickWrapper> handlers, int index) {
 			Dictionary<string, ClickWrapper> result = new Dictionary<string, ClickWrapper>();
 			foreach (KeyValuePair<string, ClickWrapper> pair in handlers)
-				result.Add(index + "\n" + pair.Key, pair.Value);
+				result.Add(HandlerKey(index, pair.Key), pair.Value);
 			return result;
 		}
 
 		private static Dictionary<string, ClickWrapper> SelectHandlers(Dictionary<string, ClickWrapper> handlers, int index) {
-			string prefix = index + "\n";
+			string prefix = HandlerKey(index, string.Empty);
 			Dictionary<string, ClickWrapper> result = new Dictionary<string, ClickWrapper>();
 			foreach (KeyValuePair<string, ClickWrapper> pair in handlers)
 				if (pair.Key.StartsWith(prefix, StringComparison.Ordinal))
@@ -196,7 +200,7 @@ namespace DevExpress.SolriNex.Menus {
 						ClickWrapper wrapper = new ClickWrapper(button);
 						// Keyed by the button's index and caption, so buttons with the same
 						// caption keep their own handlers.
-						handlers.Add(i + "\n" + button.Caption, wrapper);
+						handlers.Add(HandlerKey(i, button.Caption), wrapper);
 						((MenuManager10)Manager.Menus).RemoveTheObject(button);
 						continue;
 					}
@@ -227,8 +231,8 @@ namespace DevExpress.SolriNex.Menus {
 						continue;
 					}
 					MenuButton10 button = control as MenuButton10;
-					if (button != null && !string.IsNullOrEmpty(button.Caption) && storedHandlers.ContainsKey(i + "\n" + button.Caption)) {
-						ClickWrapper wrapper = storedHandlers[i + "\n" + button.Caption];
+					if (button != null && !string.IsNullOrEmpty(button.Caption) && storedHandlers.ContainsKey(HandlerKey(i, button.Caption))) {
+						ClickWrapper wrapper = storedHandlers[HandlerKey(i, button.Caption)];
 						if (wrapper != null)
 							wrapper.RestoreButton(button);
 						continue;
