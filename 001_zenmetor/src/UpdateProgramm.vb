@@ -70,9 +70,9 @@ Public Class UpdateProgramm
     Private Shared Function φερεΜεγεθος(ByVal f As String) As Integer    'KB file size
         Dim iFileSize As Integer
         Try
-            iFileSize = CInt(CInt(FileLen(f)) / 1024)
+            iFileSize = CInt(FileLen(f) / 1024)
         Catch ex As Exception
-            iFileSize = f
+            iFileSize = 0
         End Try
         Return iFileSize
     End Function
@@ -110,6 +110,7 @@ Public Class UpdateProgramm
                     dt.Rows.Add(dr)
                 End If
             Catch ex As Exception
+                MsgBox(ex.ToString)
 
             End Try
         Next
@@ -223,7 +224,7 @@ Public Class UpdateProgramm
         Dim local_FromFTP_xml = My.Application.Info.DirectoryPath & "\forDownload.xml.deploy"
         Try
             If System.IO.File.Exists(local_FromFTP_xml) Then
-                System.IO.File.Delete("forDownload.xml.deploy")
+                System.IO.File.Delete(local_FromFTP_xml)
             End If
         Catch ex As Exception
             MsgBox(ex.ToString)
@@ -299,7 +300,8 @@ Public Class UpdateProgramm
                 requestStream.Write(fileToUpload, 0, fileToUpload.Length)
             End Using
 
-            Dim response As FtpWebResponse = CType(request.GetResponse(), FtpWebResponse)
+            Using response As FtpWebResponse = CType(request.GetResponse(), FtpWebResponse)
+            End Using
             Return "uploaded"
         Catch ex As Exception
             MsgBox(ex.Message.ToString)
