@@ -14,8 +14,15 @@ Public Class xf_πανεΔεξια
     End Sub
     Private Sub xf_πανεΔεξια_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
 
-        System.Threading.Thread.Sleep(5000)
-        Me.DialogResult = Windows.Forms.DialogResult.OK
+        Dim t As New Windows.Forms.Timer With {.Interval = 5000}
+        AddHandler t.Tick, Sub(s As Object, a As System.EventArgs)
+                               t.Stop()
+                               t.Dispose()
+                               If Not Me.IsDisposed Then
+                                   Me.DialogResult = Windows.Forms.DialogResult.OK
+                               End If
+                           End Sub
+        t.Start()
     End Sub
     Public Property _κειμενο As String = ""
 End Class
