@@ -45,7 +45,7 @@ Public Class xf_συνδεσηΦΠΑ
                     Dim _ΠοσοστοΦΠΑ As Decimal = GridView1.GetRowCellValue(i, colΠοσοστό)
                     ' A rate of 24 gives where ΠοσοστόΦΠΑ = '24'; TOP 1 picks a single code when
                     ' several categories share a rate.
-                    Dim sSql As String = String.Format("SELECT TOP 1 Κωδικός FROM [ΑΑΔΕΚατηγορίαΦΠΑ] where ΠοσοστόΦΠΑ = '{0}'", _ΠοσοστοΦΠΑ)
+                    Dim sSql As String = String.Format("SELECT TOP 1 Κωδικός FROM [ΑΑΔΕΚατηγορίαΦΠΑ] where ΠοσοστόΦΠΑ = '{0}'", _ΠοσοστοΦΠΑ.ToString("0.############################", System.Globalization.CultureInfo.InvariantCulture))
 
                     Using SQLCnt As New FensaRo.MdlExecuteSQL(My.Settings.Evteno2ConnectionString)
                         _ΑΑΔΕΚατηγορίαΦΠΑ = SQLCnt.SQLExecuteFromStringReturnFirstValueOrError(sSql, False, "")
