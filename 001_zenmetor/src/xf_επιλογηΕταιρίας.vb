@@ -133,9 +133,9 @@ Public Class xf_επιλογηΕταιρίας
             Try
                 With fb
                     Try
-                        ' If the path can't be used as a root folder, the error is ignored and the
-                        ' dialog keeps its default root.
-                        .RootFolder = PrinoniaPathButtonEdit.EditValue
+                        ' If the path can't be used as the starting folder, the error is ignored and
+                        ' the dialog keeps its default selection.
+                        .SelectedPath = PrinoniaPathButtonEdit.EditValue
                     Catch ex As Exception
                     End Try
 
