@@ -170,7 +170,7 @@ Public Class xf_συγκρισηΜεΛηφθεν_DailyInvoicesReport
     End Sub
 
     Private Sub ονοματαΣτηλων_dtPRINONIA(dtPRINONIA As DataTable)
-        Dim str As String = "ονομαΠεδίου"
+        Dim str As String = "ονομαΠεδίου" & vbCrLf
         For Each col As DataColumn In dtPRINONIA.Columns
             str = str & col.ColumnName & vbCrLf
         Next
