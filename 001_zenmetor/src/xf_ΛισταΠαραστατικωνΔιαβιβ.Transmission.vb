@@ -201,12 +201,12 @@ Partial Public Class xf_ΛισταΠαραστατικωνΔιαβιβ
                 Case 0 ' Να αποσταλουν
                     Text = "Να αποσταλούν"
                     Me.ΛισταΠαραστατικωνTableAdapter.FillBy_όλα_και_notSuccess(Me.ΛισταΠαραστατικώνDataSet.ΛισταΠαραστατικων, DateEdit1.EditValue, _date2)
-                    αποστοληΕπιλεγμένωνSimpleButton.Enabled = True
+                    αποστοληΕπιλεγμένωνSimpleButton.Enabled = Not ελεγχοςΓιαΕλλειψειςSimpleButton.Enabled
 
                 Case 1 'Aπορριφθηκαν
                     Text = "Απορρίφθηκαν"
                     Me.ΛισταΠαραστατικωνTableAdapter.FillBy_αποριφθηκαν(Me.ΛισταΠαραστατικώνDataSet.ΛισταΠαραστατικων, DateEdit1.EditValue, _date2)
-                    αποστοληΕπιλεγμένωνSimpleButton.Enabled = True
+                    αποστοληΕπιλεγμένωνSimpleButton.Enabled = Not ελεγχοςΓιαΕλλειψειςSimpleButton.Enabled
                 Case 2 ' απεσταλμένα
                     Text = "Απεσταλμένα"
                     Me.ΛισταΠαραστατικωνTableAdapter.FillBy_Success(Me.ΛισταΠαραστατικώνDataSet.ΛισταΠαραστατικων, DateEdit1.EditValue, _date2)

@@ -74,4 +74,17 @@ Public Class ΛίστεςTests
         Assert.Contains("12345", CStr(Πρόγραμμα.Στο(Function() πλέγμα3.GetRowCellValue(απορριφθείσες(λάθοςΑΦΜ), "responseXML"))))
         Πρόγραμμα.Στο(Sub() απορρίφθηκαν.Close())
     End Sub
+
+    <Fact>
+    Public Sub Με_έλλειψη_στο_διάστημα_η_αποστολή_μένει_κλειστή()
+        Dim χωρίςΕίδος = Παραστατικό(Σειρά("ΧΩΡ", "", Πωλήσεις), 25, Πελάτης, Date.Today, (Εμπόρευμα, 1D, 1D))
+
+        Πρόγραμμα.ΠάτησεΣύνδεσμο("Προς αποστολή")
+        Dim λίστα = Πρόγραμμα.Παράθυρο("Να αποσταλούν")
+        ΠρόγραμμαΣεΛειτουργία.Περίμενε(Function() Θέσεις(λίστα, χωρίςΕίδος).Count = 1)
+        ' The check found the gap: "Έλεγχος" lists it, and sending waits until the check passes.
+        Dim αποστολή = ΠρόγραμμαΣεΛειτουργία.Πεδίο(Of DevExpress.XtraEditors.SimpleButton)(λίστα, "αποστοληΕπιλεγμένωνSimpleButton")
+        Assert.False(Πρόγραμμα.Στο(Function() αποστολή.Enabled))
+        Πρόγραμμα.Στο(Sub() λίστα.Close())
+    End Sub
 End Class
