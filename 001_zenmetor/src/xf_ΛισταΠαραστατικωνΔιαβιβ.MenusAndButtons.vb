@@ -99,7 +99,7 @@ Partial Public Class xf_ΛισταΠαραστατικωνΔιαβιβ
     End Sub
 
     Private Sub UIDToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UIDToolStripMenuItem.Click
-        My.Computer.Clipboard.SetText(GridView1.GetFocusedRowCellDisplayText(colInvoiceUid))
+        My.Computer.Clipboard.SetText(λισταΠαραστατικώνGridView.GetFocusedRowCellDisplayText(colInvoiceUid))
         MessageBox.Show("Αντιγράφτηκε.", "Αντιγραφή UID", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
@@ -175,7 +175,7 @@ Partial Public Class xf_ΛισταΠαραστατικωνΔιαβιβ
     Private Sub διαγραφηSimpleButton_Click(sender As Object, e As EventArgs) Handles διαγραφηSimpleButton.Click
 
 
-        Dim FORMQA As New xf_pass
+        Using FORMQA As New xf_pass
         FORMQA.ShowDialog()
         If FORMQA.DialogResult = Windows.Forms.DialogResult.OK Then
 
@@ -202,6 +202,7 @@ Partial Public Class xf_ΛισταΠαραστατικωνΔιαβιβ
                 End If
             End If
         End If
+        End Using
     End Sub
 
     Private Sub ΑλλαγήΜΑΡΚToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ΑλλαγήΜΑΡΚToolStripMenuItem.Click
@@ -271,7 +272,7 @@ Partial Public Class xf_ΛισταΠαραστατικωνΔιαβιβ
         Dim MARK_invoice As String = ""
         For i = 0 To λισταΠαραστατικώνGridView.RowCount - 1
 
-            MARK = λισταΠαραστατικώνGridView.GetRowCellValue(i, colInvoiceMark)
+            MARK = λισταΠαραστατικώνGridView.GetRowCellValue(λισταΠαραστατικώνGridView.GetVisibleRowHandle(i), colInvoiceMark)
 
             If i = 0 Then
                 λισταΠαραστατικώνGridView.MoveFirst()
@@ -287,7 +288,7 @@ Partial Public Class xf_ΛισταΠαραστατικωνΔιαβιβ
             Clipboard.SetText(MARK)
 
             MsgBox("δεν βρέθηκε " & MARK)
-            λισταΠαραστατικώνGridView.MoveNext()
+            λισταΠαραστατικώνGridView.FocusedRowHandle = λισταΠαραστατικώνGridView.GetVisibleRowHandle(i)
             Exit Sub
 επόμενηΓραμμή:
         Next

@@ -884,6 +884,8 @@ namespace DevExpress.XtraGrid.Views.Base
                 if (r >= 0) { try { g.CurrentCell = g.Rows[r].Cells[dc.Index]; } catch (InvalidOperationException) { } }
             }
         }
+        // Rows are listed in their shown order, so the handle of a shown row is its place.
+        public int GetVisibleRowHandle(int rowVisibleIndex) { return rowVisibleIndex >= 0 && rowVisibleIndex < List.Count ? HandleOfGridRow(rowVisibleIndex) : GridControl.InvalidRowHandle; }
         public object GetRow(int rowHandle) { int i = IndexOfHandle(rowHandle); return i < 0 ? null : List[i]; }
         public DataRow GetDataRow(int rowHandle) { var d = GetRow(rowHandle) as DataRowView; return d == null ? null : d.Row; }
         public object GetFocusedRow() { return GetRow(FocusedRowHandle); }
