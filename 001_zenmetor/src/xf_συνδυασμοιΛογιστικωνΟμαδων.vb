@@ -262,7 +262,7 @@ Partial Class xf_συνδυασμοιΛογιστικωνΟμαδων
         ' Opening the detail page recomputes which fields are editable from the row's stored line
         ' type. An unset type falls to Case Else.
         Try
-            πεδιαEnableDisable(ΑΑΔΕτύποςΓραμμήςLookUpEdit.EditValue)
+            πεδιαEnableDisable(Convert.ToString(ΑΑΔΕτύποςΓραμμήςLookUpEdit.EditValue))
         Catch ex As Exception
 
         End Try
