@@ -103,7 +103,7 @@ Partial Public Class xf_main
     ''' </summary>
     Public Sub ελεγχοςΔιαβιβασμενωνNavBarItem_LinkClickedExtracted(μεΜηνυματα As Boolean)
         Dim αντικαθιστάμενοsql As String = ""
-        Dim SQL As New MdlExecuteSQL(My.Settings.Evteno2ConnectionString)
+        Using SQL As New MdlExecuteSQL(My.Settings.Evteno2ConnectionString)
 
         ' Both views are recreated before anything reads them. ΕνημερωσηΤουMyDataLastMARK and the
         ' result grid depend on myDATA_allView.
@@ -129,11 +129,18 @@ Partial Public Class xf_main
             ' "0", so it does not start one.
             maxMark = InputBox("Από αριθμό ΜΑΡΚ:", "Έλεγχος διαβιβασμένων", maxMark)
         End If
+        Dim συνεχεια As Boolean = True
+        If μεΜηνυματα Then
+            If MessageBox.Show("Συνέχεια;", "Ελεγχος διαβιασμένων", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> Windows.Forms.DialogResult.Yes Then
+                συνεχεια = False
+            End If
+        End If
+
         Dim flAGGGGG = False
         ' A start mark of "0" means a full rebuild. It clears myDATALastMARK on every log row,
         ' drops myDATA_all, and then keeps requesting until the platform returns no more data. Any
         ' other mark makes one request only.
-        If maxMark = "0" Then
+        If maxMark = "0" AndAlso συνεχεια Then
             flAGGGGG = True
             Dim λ = <a>UPDATE ΑΑΔΕ_SendInvoicesLogs SET myDATALastMARK =''</a>
             αντικαθιστάμενοsql = λ
@@ -141,13 +148,6 @@ Partial Public Class xf_main
 
             αντικαθιστάμενοsql = " drop table myDATA_all "
             SQL.ExecuteNonQuery(αντικαθιστάμενοsql, False)
-        End If
-
-        Dim συνεχεια As Boolean = True
-        If μεΜηνυματα Then
-            If MessageBox.Show("Συνέχεια;", "Ελεγχος διαβιασμένων", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> Windows.Forms.DialogResult.Yes Then
-                συνεχεια = False
-            End If
         End If
         If συνεχεια Then
             Try
@@ -205,11 +205,11 @@ Partial Public Class xf_main
 			                                myDATA_invoiceSummary.totalGrossValue
 		                                FROM
 			                                myDATA_invoice
-		                                right outer join
+		                                left outer join
 			                                myDATA_invoiceHeader on myDATA_invoiceHeader.invoice_Id = myDATA_invoice.invoice_Id
-		                                right outer join
+		                                left outer join
 			                                myDATA_counterpart on myDATA_counterpart.invoice_Id = myDATA_invoice.invoice_Id
-		                                right outer join
+		                                left outer join
 			                                myDATA_invoiceSummary on myDATA_invoiceSummary.invoice_Id = myDATA_invoice.invoice_Id
 		                                ) as t0
 
@@ -285,8 +285,6 @@ Partial Public Class xf_main
                     MsgBox(ex.ToString)
                 End If
 
-            Finally
-                SQL.Dispose()
             End Try
         End If
 
@@ -299,6 +297,7 @@ Partial Public Class xf_main
                                             "Ελεγχος διαβιασμένων",
                                             MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
+        End Using
 
     End Sub
 
@@ -392,8 +391,8 @@ Partial Public Class xf_main
                 Dim batFilename As String = My.Application.Info.DirectoryPath & "\zenmetor.upd.bat"
                 Dim sCommandBat As String = vbNewLine
                 ' Only placeholder {1} is used. For example, the batch file holds a new line
-                ' followed by "start " and the full path of zenmetor.upd.exe.
-                sCommandBat &= "start {1}"
+                ' followed by "start", an empty title and the quoted full path of zenmetor.upd.exe.
+                sCommandBat &= "start """" ""{1}"""
                 sCommandBat = System.String.Format(sCommandBat, vbNewLine, nxe, batFilename)
 
                 My.Computer.FileSystem.WriteAllText(batFilename, sCommandBat, False)
