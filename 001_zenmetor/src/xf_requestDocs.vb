@@ -65,7 +65,8 @@ Public Class xf_requestDocs
 
         If dekadiko_apo_string <> 0 Then
             keraiomero = CDec(Microsoft.VisualBasic.Left(inv.InvoiceSummary.TotalGrossValue, dekadiko_apo_string - 1))
-            dekadiko_apo_decimal = CDec((CDbl(Microsoft.VisualBasic.Mid(inv.InvoiceSummary.TotalGrossValue, dekadiko_apo_string + 1, 2)) / 100))
+            dekadiko_apo_decimal = CDec((CDbl(Microsoft.VisualBasic.Left(Microsoft.VisualBasic.Mid(inv.InvoiceSummary.TotalGrossValue, dekadiko_apo_string + 1, 2) & "00", 2)) / 100))
+            If Microsoft.VisualBasic.Left(Trim(inv.InvoiceSummary.TotalGrossValue), 1) = "-" Then dekadiko_apo_decimal = -dekadiko_apo_decimal
         Else
             keraiomero = CDec(inv.InvoiceSummary.TotalGrossValue)
         End If
@@ -296,7 +297,7 @@ Public Class xf_requestDocs
                 Try
                     output = sr.Deserialize(s)
                 Catch ex As Exception
-
+                    MsgBox(ex.ToString)
                     output = Nothing
                 End Try
 
@@ -338,11 +339,12 @@ Public Class xf_requestDocs
 
     Private Sub BackgroundWorker_RequestDocs_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker_RequestDocs.RunWorkerCompleted
         If Not e.Error Is Nothing Then
+            MsgBox(e.Error.ToString)
         ElseIf e.Cancelled Then
         Else
         End If
-        ' The form closes whether the work failed, was cancelled or succeeded. Only the message
-        ' boxes inside the steps report problems.
+        ' The form closes whether the work failed, was cancelled or succeeded. A worker error is
+        ' shown in a message box before it closes.
         Me.Close()
 
 
@@ -355,6 +357,7 @@ Public Class xf_requestDocs
 
     Private Sub BackgroundWorker_requestTransmittedDocs_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker_requestTransmittedDocs.RunWorkerCompleted
         If Not e.Error Is Nothing Then
+            MsgBox(e.Error.ToString)
         ElseIf e.Cancelled Then
         Else
         End If

@@ -512,7 +512,7 @@ Module εντολεςΔιαβιβασης
 
             End Using
             MsgBox("1")
-        Catch ex As System.Net.HttpListenerException
+        Catch ex As System.Net.WebException
             MsgBox(ex.ToString)
         End Try
 
