@@ -65,6 +65,7 @@ Public Class xf_sendInvoices
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
 
         If e.Error IsNot Nothing Then
+            System.Windows.Forms.MessageBox.Show(Me, e.Error.Message, Me.Text, System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
         ElseIf e.Cancelled Then
         Else
             'work is already done on DoWork(...)
