@@ -32,7 +32,7 @@ Public Class EidKvdProm
     Private Function ΠέρασεΈλεγχοΓιαΒασικό() As Boolean
         ' A single row passes without looking at its Βασικός flag, so one supplier never needs to
         ' be marked.
-        If GridView1.RowCount = 1 Then Return True
+        If GridView1.RowCount <= 1 Then Return True
         Dim days As Integer
         days = 0
         Dim trueβασικός As Boolean
