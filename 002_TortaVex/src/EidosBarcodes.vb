@@ -39,7 +39,7 @@ Public Class EidosBarcodes
     End Sub
 
     Private Function Αποθηκευση() As Boolean
-        ' A count of primaries other than 1 blocks the save before anything is written.
+        ' When barcodes exist, a count of primaries other than 1 blocks the save before anything is written.
         If Not ΠέρασεΈλεγχοΓιαΒασικό() Then
             Return False
         End If
@@ -49,6 +49,7 @@ Public Class EidosBarcodes
             Me.ΕίδηBarCodesTableAdapter.Update(Me.Evteno2DataSet.ΕίδηBarCodes)
             Return True
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "Αποθήκευση", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return False
 
         End Try
@@ -57,7 +58,7 @@ Public Class EidosBarcodes
     Private Function ΠέρασεΈλεγχοΓιαΒασικό() As Boolean
 
         'aν δεν υπάρχει κανένα barcode τότε do nothing 
-        If Me.GridView1.RowCount() = 1 Then
+        If Me.GridView1.RowCount() = 0 Then
             Return True
         End If
 

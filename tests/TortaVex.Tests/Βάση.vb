@@ -69,9 +69,10 @@ Public MustInherit Class Βάση
     End Function
 
     ''' <summary>
-    ''' Answers the next message box the form shows (the user's click), while the box's own loop runs.
+    ''' Answers the next message box the form shows (the user's click), while the box's own loop runs; disposing
+    ''' the timer it returns stops it where no box came.
     ''' </summary>
-    Protected Shared Sub ΑπάντησεΣτοΜήνυμα(απάντηση As DialogResult)
+    Protected Shared Function ΑπάντησεΣτοΜήνυμα(απάντηση As DialogResult) As Timer
         Dim χρονόμετρο As New Timer With {.Interval = 100}
         AddHandler χρονόμετρο.Tick, Sub()
                                         For Each φόρμα As Form In Application.OpenForms.Cast(Of Form)().ToList()
@@ -82,6 +83,7 @@ Public MustInherit Class Βάση
                                         Next
                                     End Sub
         χρονόμετρο.Start()
-    End Sub
+        Return χρονόμετρο
+    End Function
 
 End Class

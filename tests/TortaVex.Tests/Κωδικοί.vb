@@ -44,6 +44,21 @@ Public Class BarcodesΕίδους
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ΔιαγραφήΤουΜόνουBarcodeΑποθηκεύεται()
+        Dim είδος As Guid = Γραμμή("Είδη", "Κωδικός", "BD" & Αριθμός)
+        Γραμμή("ΕίδηBarCodes", "BarCode, Βασικο, idΕίδους", "54" & Αριθμός, True, είδος)
+
+        ' A box the save shows is answered, so a refused save fails the test instead of waiting.
+        Using φόρμα As New EidosBarcodes(Σύνδεση, είδος), μήνυμα = ΑπάντησεΣτοΜήνυμα(DialogResult.OK)
+            φόρμα.Show()
+            Κουμπί(φόρμα, "ToolStripButton1").PerformClick()
+            Κουμπί(φόρμα, "ΑποθήκευσηToolStripButton").PerformClick()
+        End Using
+
+        Assert.Equal(0, CInt(Εκτέλεσε("SELECT COUNT(*) FROM ΕίδηBarCodes WHERE idΕίδους = @p0", είδος)))
+    End Sub
+
 End Class
 
 Public Class ΚωδικοποίησηΠρομηθευτών
