@@ -92,6 +92,7 @@ Public Class eidosClass
             Me.da.Fill(Me.ds)
         Catch ex As Exception
             ΛαθοςΣτοΦορτωμαDataset = ex.ToString
+            If Me.ds.Tables.Count = 0 Then Me.ds.Tables.Add(New DataTable)
         End Try
         Try
             If Me.cn.State = ConnectionState.Open Then
@@ -1306,7 +1307,7 @@ Public Class eidosClass
 
     Public Sub ΔιαγραφήΤρέχουσαςΕγγραφής()
         Try
-            Me.ds.Tables(0).Rows(0).Delete()
+            Me.dr.Delete()
         Catch ex As Exception
             MsgBox(ex.ToString)
         End Try

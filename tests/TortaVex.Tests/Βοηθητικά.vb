@@ -53,4 +53,23 @@ Public Class ΒοηθητικάΕιδών
         Assert.True(CBool(Εκτέλεσε("SELECT Ανενεργό FROM Είδη WHERE id = @p0", είδος)))
     End Sub
 
+    <Fact>
+    Public Sub ΔιαγραφήΝέαςΕγγραφήςΕίδουςΑφήνειΤηνΠρώτη()
+        Dim είδος As Guid = Γραμμή("Είδη", "Κωδικός", "ΕΠ" & Αριθμός)
+        Dim νέο As Guid = Guid.NewGuid()
+        ΣβήσεΣτοΤέλος("Είδη", "id", νέο)
+
+        Using εγγραφή As New eidosClass(Σύνδεση, είδος)
+            εγγραφή.ΝεαΕγγραφηΕναρξη()
+            εγγραφή.id = νέο
+            εγγραφή.Κωδικός = "ΕΝ" & Αριθμός
+            Assert.True(εγγραφή.ΝεαΕγγραφηΤελος())
+            εγγραφή.ΔιαγραφήΤρέχουσαςΕγγραφής()
+            Assert.True(εγγραφή.Αποθηκευση())
+        End Using
+
+        Assert.Equal(1, CInt(Εκτέλεσε("SELECT COUNT(*) FROM Είδη WHERE id = @p0", είδος)))
+        Assert.Equal(0, CInt(Εκτέλεσε("SELECT COUNT(*) FROM Είδη WHERE id = @p0", νέο)))
+    End Sub
+
 End Class
