@@ -41,19 +41,19 @@ Public Class KinEidClass
     Public Sub New(ConnectionString As String)
         cn = New SqlClient.SqlConnection(ConnectionString)
         Φερε_Dataset(String.Format("Select * from {0}", Πινακας))
-        If ds.Tables(0).Rows.Count > 0 Then dr = ds.Tables(0).Rows(0) Else dr = Nothing
+        If ds.Tables.Count > 0 AndAlso ds.Tables(0).Rows.Count > 0 Then dr = ds.Tables(0).Rows(0) Else dr = Nothing
     End Sub
 
     Public Sub New(ConnectionString As String, id As Object)
         cn = New SqlClient.SqlConnection(ConnectionString)
         Φερε_Dataset(String.Format("Select * from {0} where id = @id", Πινακας), id.ToString)
-        If ds.Tables(0).Rows.Count > 0 Then dr = ds.Tables(0).Rows(0) Else dr = Nothing
+        If ds.Tables.Count > 0 AndAlso ds.Tables(0).Rows.Count > 0 Then dr = ds.Tables(0).Rows(0) Else dr = Nothing
     End Sub
 
     Public Sub New(ConnectionString As String, Where As String)
         cn = New SqlClient.SqlConnection(ConnectionString)
         Φερε_Dataset(String.Format("Select * from {0} where {1}", Πινακας, Where))
-        If ds.Tables(0).Rows.Count > 0 Then dr = ds.Tables(0).Rows(0) Else dr = Nothing
+        If ds.Tables.Count > 0 AndAlso ds.Tables(0).Rows.Count > 0 Then dr = ds.Tables(0).Rows(0) Else dr = Nothing
     End Sub
 
     Private Sub Φερε_Dataset(sq As String, Optional ΤιμήId As String = Nothing)
@@ -919,7 +919,7 @@ Public Class KinEidClass
 
     Public Sub ΔιαγραφήΤρέχουσαςΕγγραφής()
         Try
-            ds.Tables(0).Rows(0).Delete()
+            dr.Delete()
         Catch ex As Exception
             MsgBox(ex.ToString)
         End Try
