@@ -149,7 +149,7 @@ Public Class KinEidClassUtils
 
             sql = String.Format(sql, _id.ToString)
 
-            επιστροφή = cl_mdlExecuteSQL.SQLExecuteFromStringReturnFirstNumericlValueOrZero(sql, False)
+            επιστροφή = cl_mdlExecuteSQL.SQLExecuteFromStringReturnFirstValueOrError(sql, False, "")
 
         Catch ex As Exception
             επιστροφή = 0
@@ -334,10 +334,10 @@ Public Class KinEidClassUtils
                             ' Display values use a comma as decimal separator, unlike the dot used
                             ' for the SQL update.
                             Dim ΑρχικήΠοσότηταΓραμμής As Decimal = cl_Vartypes.SQL_ToNum(.GridView1.GetFocusedRowCellValue("ΑρχικήΠοσότηταΓραμμής"),
-                                                                                          cl_appParams.ΔεκαδικάΠοσοστών, 10, ",")
+                                                                                          cl_appParams.ΔεκαδικάΠοσοτήτων, 10, ",")
 
                             Dim ΕπιτρέπεταιNum As Decimal = cl_Vartypes.SQL_ToNum(Topothetithike,
-                                                                                   cl_appParams.ΔεκαδικάΠοσοστών, 10, ",")
+                                                                                   cl_appParams.ΔεκαδικάΠοσοτήτων, 10, ",")
 
                             ' For example a ΣύνολοΜετασχηματισμένηςΠοσότητας of 30 with
                             ' Επιτρέπεται 12 shows 18.
@@ -357,7 +357,7 @@ Public Class KinEidClassUtils
 
                             msg += String.Format("Το σύνολο μετασχηματισμένης ποσότητας είναι: {0}{1}",
                                                   cl_Vartypes.SQL_ToNum(ΔΥΝΑΜΗΣΥΝΟΛΟΣ,
-                                                                       cl_appParams.ΔεκαδικάΠοσοστών, 10, ","),
+                                                                       cl_appParams.ΔεκαδικάΠοσοτήτων, 10, ","),
                                                   vbNewLine)
 
                             MessageBox.Show(msg,
@@ -393,9 +393,11 @@ Public Class KinEidClassUtils
                     ' Recalculates the summary so the last edited value is included.
                     .GridView1.UpdateSummary()
                     ΠοσότηταΠροσωρινή = .GridView1.Columns("ΠοσότηταΠροσωρινή").SummaryItem.SummaryValue
+                    frm.Dispose()
                     Return ΠοσότηταΠροσωρινή
 
                 Else
+                    frm.Dispose()
                     Return ΠοσοτηταΓραμμηςΠαραστατικου
                 End If 'If .DialogResult = DialogResult.OK Then
 
@@ -411,6 +413,8 @@ Public Class KinEidClassUtils
         End If 'If frm.GridView1.RowCount > 0 Then
 
         frm.Dispose()
+
+        Return ΠοσοτηταΓραμμηςΠαραστατικου
 
     End Function
 

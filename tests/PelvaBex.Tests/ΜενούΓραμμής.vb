@@ -81,10 +81,27 @@ Public Class ΜενούΓραμμής
         End Using
 
         Assert.Equal("Προσοχή το παραστατικό προέρχεται από μετασχηματισμό.", Μηνύματα(0))
-        Assert.StartsWith("Η μέγιστη ποσότητα: 10,00" & vbNewLine, Μηνύματα(1))
+        Assert.StartsWith("Η μέγιστη ποσότητα: 10,000" & vbNewLine, Μηνύματα(1))
         Assert.Equal(10D, CDec(Εκτέλεσε("SELECT Ποσότητα FROM ΚινήσειςΕιδώνΜετασχηματισμοί WHERE ΝέουΠαραστατικούGUID = @p0", id)))
         ' The order is carried out in full, so it is no longer pending.
         Assert.False(CBool(Εκτέλεσε("SELECT ΣεΕκκρεμότητα FROM Παραστατικά WHERE id = @p0", παραγγελία)))
+    End Sub
+
+    <Fact>
+    Public Sub ΑπόΧωρίςΜετασχηματισμόΑφήνειΤηνΠοσότητα()
+        Dim πωλήσεις = ΤύποςΠαραστατικού("30.01 Πωλήσεις", "ΤΠ", -1, 1, 0)
+        Dim id = ΠαραστατικόΜε(πωλήσεις, 1, ΣυναλλασσόμενοςΜε("Πελάτης " & Αριθμός), ΕίδοςΜε("ΚΔ" & Αριθμός, "Βίδα " & Αριθμός, 10D), 2D)
+
+        Using φόρμα As New Parast(Σύνδεση, id, Parast.νεαΜεταβοληΠροβολη.γιαΜεταβολη)
+            φόρμα.Show()
+            Dim γραμμές = ΜενούΓραμμής.Γραμμές(φόρμα)
+            γραμμές.FocusedRowHandle = 0
+            ' The line comes from no other document: nothing is found and its quantity stays.
+            Μενού(φόρμα, "ΚινήσειςΕιδώνGridControl", "ΑπόToolStripMenuItem")
+            Assert.Equal(2D, CDec(γραμμές.GetFocusedRowCellValue("Ποσότητα")))
+        End Using
+
+        Assert.Equal({"Δεν βρέθηκαν πληροφορίες"}, Μηνύματα)
     End Sub
 
     <Fact>
