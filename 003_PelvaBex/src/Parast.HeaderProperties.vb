@@ -362,7 +362,7 @@ Partial Public Class Parast
             Try
                 Return ΠαραστατικάBindingSource.Current("ΔιεύθυνσηΠαράδοσης")
             Catch ex As Exception
-                Return CStr(False)
+                Return String.Empty
             End Try
         End Get
         Set(value As String)
