@@ -75,7 +75,7 @@ Partial Class Parast
         '
         'Αριθμός4TextEdit
         '
-        Me.Αριθμός4TextEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.ΠαραστατικάBindingSource, "Αριθμός4", True))
+        Me.Αριθμός4TextEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.ΚινήσειςΕιδώνBindingSource, "Αριθμός4", True))
         Me.Αριθμός4TextEdit.Location = New System.Drawing.Point(153, 308)
         Me.Αριθμός4TextEdit.Name = "Αριθμός4TextEdit"
         Me.Αριθμός4TextEdit.Properties.ReadOnly = True
