@@ -337,6 +337,7 @@ Partial Public Class Parast
       CL_wait.Εμφανισε()
       Dim Frm_Synal As Synal = New Synal(My.Settings.evteno2ConnectionString.ToString, _ΣυναλλασσόμενοςGUID, False)
       Frm_Synal.ShowDialog()
+      Frm_Synal.Dispose()
       CL_wait.Κλεισε()
    End Sub
 
