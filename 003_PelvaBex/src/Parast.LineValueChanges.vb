@@ -206,8 +206,11 @@ Partial Public Class Parast
         ' Ενημέρωση Των Προϊόντων (Ονόματα Στηλών Όπως Στην Κυρίως Φόρμα!)
         ' Ενημέρωσε Στο Gridview
         GridView1.SetRowCellValue(eRowHandle, "ΑξίαΕκπτωσης", eΑξίαΕκπτωσης)               ' Εάν Δεν Βλέπει Τα Ονόματα Δες Το .Designer Ή Κάνε Μια Ανάγνωση Στο Properties Για Τα Είδώλα Του Gridview
-        ' Unlike the quantity handler, net value, VAT and total are written here without rounding
-        ' to ΔεκαδικάΑξιών.
+        ' As in the quantity handler, net value, VAT and total are written here rounded to
+        ' ΔεκαδικάΑξιών.
+        eΤελικήΑξία = Math.Round(eΤελικήΑξία, CL_appParams.ΔεκαδικάΑξιών, MidpointRounding.AwayFromZero)
+        eΑξία = Math.Round(eΑξία, CL_appParams.ΔεκαδικάΑξιών, MidpointRounding.AwayFromZero)
+        eΑξίαΦΠΑ = eΤελικήΑξία - eΑξία
         GridView1.SetRowCellValue(eRowHandle, "ΑξίαΕκπτ1", eΑξίαΕκπτ1)
         GridView1.SetRowCellValue(eRowHandle, "Αξία", eΑξία)
         GridView1.SetRowCellValue(eRowHandle, "ΑξίαΦΠΑ", eΑξίαΦΠΑ)
@@ -260,7 +263,10 @@ Partial Public Class Parast
         ' Ενημέρωση Των Προϊόντων (Ονόματα Στηλών Όπως Στην Κυρίως Φόρμα!)
         ' Ενημέρωσε Στο Gridview
         GridView1.SetRowCellValue(eRowHandle, "ΑξίαΕκπτωσης", eΑξίαΕκπτωσης)               ' Εάν Δεν Βλέπει Τα Ονόματα Δες Το .Designer Ή Κάνε Μια Ανάγνωση Στο Properties Για Τα Είδώλα Του Gridview
-        ' As in the price handler, these figures are written unrounded.
+        ' As in the price handler, these figures are written rounded.
+        eΤελικήΑξία = Math.Round(eΤελικήΑξία, CL_appParams.ΔεκαδικάΑξιών, MidpointRounding.AwayFromZero)
+        eΑξία = Math.Round(eΑξία, CL_appParams.ΔεκαδικάΑξιών, MidpointRounding.AwayFromZero)
+        eΑξίαΦΠΑ = eΤελικήΑξία - eΑξία
         GridView1.SetRowCellValue(eRowHandle, "ΑξίαΕκπτ1", eΑξίαΕκπτ1)
         GridView1.SetRowCellValue(eRowHandle, "Αξία", eΑξία)
         GridView1.SetRowCellValue(eRowHandle, "ΑξίαΦΠΑ", eΑξίαΦΠΑ)
@@ -311,6 +317,11 @@ Partial Public Class Parast
         Dim eΑναλογίαΜονΜέτρησης As Decimal : eΑναλογίαΜονΜέτρησης = ΦερεtΑναλογίαΜονΜέτρησης(eRowHandle)
         ΠοσότηταΜονάδαΜέτρησης = eΠοσότητα / eΑναλογίαΜονΜέτρησης
         ΤιμήΜονΜέτρησης = eΤιμή * eΑναλογίαΜονΜέτρησης
+
+        ' Σύνολο Τελικής Αξίας Στα Προς Εμφάνιση Δεκαδικά
+        eΤελικήΑξία = Math.Round(eΤελικήΑξία, CL_appParams.ΔεκαδικάΑξιών, MidpointRounding.AwayFromZero)
+        eΑξία = Math.Round(eΑξία, CL_appParams.ΔεκαδικάΑξιών, MidpointRounding.AwayFromZero)
+        eΑξίαΦΠΑ = eΤελικήΑξία - eΑξία
 
         ' Ενημέρωση Των Προϊόντων (Ονόματα Στηλών Όπως Στην Κυρίως Φόρμα!)
         ' Ενημέρωσε Στο Gridview
