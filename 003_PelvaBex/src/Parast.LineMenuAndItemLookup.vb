@@ -420,6 +420,7 @@ Partial Public Class Parast
         ' The wait indicator covers only building and showing the movements form, not the user's
         ' time in it.
         CL_wait.Εμφανισε()
+        Try
 
         Dim sConnectionString As String = My.Settings.evteno2ConnectionString.ToString
 
@@ -439,7 +440,9 @@ Partial Public Class Parast
         f = f_EidKvdProm
         f.Show()
 
-        CL_wait.Κλεισε()
+        Finally
+            CL_wait.Κλεισε()
+        End Try
 
     End Sub
 
@@ -467,9 +470,10 @@ Partial Public Class Parast
             Else
                 ΠαραστατικόTextEdit.Focus()
             End If
-            ΕίναιΣεΔιαδικασίαΥπολογισμούΓραμμών = False
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            ΕίναιΣεΔιαδικασίαΥπολογισμούΓραμμών = False
         End Try
 
 
