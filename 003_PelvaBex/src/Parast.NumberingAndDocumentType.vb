@@ -138,7 +138,7 @@ Partial Public Class Parast
       MsgBox(ex.Message)
     End Try
     Try
-      If Not IsNothing(CL_ParastParams) Then CL_ParastParamsEpir.Dispose()
+      If Not IsNothing(CL_ParastParamsEpir) Then CL_ParastParamsEpir.Dispose()
     Catch ex As Exception
       MsgBox(ex.Message)
     End Try
@@ -355,7 +355,7 @@ Partial Public Class Parast
     Dim Διαγραφή_Ημερολογίου_ΕπαφήςGUID_απόΠαραστατικό As Boolean = False
     Using K_Parast As New ParastClassUtils(My.Settings.evteno2ConnectionString)
       ' Any failure leaves the flag False, so the document stays finalized.
-      Try : Διαγραφή_Ημερολογίου_ΕπαφήςGUID_απόΠαραστατικό = K_Parast.ΔιαγραφηΠαραστατικου(ΠαραστατικάBindingSource.Current("ΣυνδεδεμένοΠαραστGUID")) : Catch ex As Exception : End Try
+      Try : Διαγραφή_Ημερολογίου_ΕπαφήςGUID_απόΠαραστατικό = K_Parast.ΔιαγραφηΠαραστατικου(ΠαραστατικάBindingSource.Current("ΣυνδεδεμένοΠαραστGUID")) : Catch ex As Exception : MsgBox(ex.ToString) : End Try
     End Using
     If Διαγραφή_Ημερολογίου_ΕπαφήςGUID_απόΠαραστατικό Then
       ' The count is marked pending again only after the linked document has been deleted. The
