@@ -81,6 +81,7 @@ Public Class ParastClass
             da.Fill(ds)
         Catch ex As Exception
             ΛαθοςΣτοΦορτωμαDataset = ex.ToString
+            If ds.Tables.Count = 0 Then ds.Tables.Add()
         End Try
 
         Try
@@ -1033,7 +1034,7 @@ Public Class ParastClass
 #Region "Διαγραφή Τρέχουσας Εγγραφής"
     Public Sub ΔιαγραφήΤρέχουσαςΕγγραφής()
         Try
-            ds.Tables(0).Rows(0).Delete()
+            dr.Delete()
         Catch ex As Exception
             MsgBox(ex.ToString)
         End Try
