@@ -55,6 +55,7 @@ Partial Public Class Parast
         End Using
 
         ΕίναιΣεΔιαδικασίαΥπολογισμούΓραμμών = True
+        Try
 
 
         Try
@@ -195,8 +196,10 @@ Partial Public Class Parast
         End If
 
 
-        'The Final CalL 
-        ΕίναιΣεΔιαδικασίαΥπολογισμούΓραμμών = False
+        Finally
+            'The Final CalL 
+            ΕίναιΣεΔιαδικασίαΥπολογισμούΓραμμών = False
+        End Try
         ' This must run after the flag is cleared, otherwise the quantity handler's own cell
         ' writes would not cascade.
         GridView1_ΟτανΑλλαζει_Ποσοτητα(GridView1.FocusedRowHandle, GridView1.GetFocusedRowCellValue(colΠοσότητα))
