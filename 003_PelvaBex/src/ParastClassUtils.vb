@@ -131,7 +131,7 @@ Public Class ParastClassUtils
             sStr1 += "        dbo.ΠαραστατικάΠαράμετροι ON dbo.Παραστατικά.ΚωδικόςΠαραστατικούGUID = dbo.ΠαραστατικάΠαράμετροι.id INNER JOIN"
             sStr1 += "        dbo.Αριθμητές ON dbo.ΠαραστατικάΠαράμετροι.ΚωδικόςΑριθμητήΑκυρωτικούGUID = dbo.Αριθμητές.id"
             sStr1 += " WHERE dbo.Παραστατικά.id = CAST('" & New Guid(IDΠαραστατικούGUID).ToString & "' AS uniqueidentifier)"
-            Dim MyΚωδικόςΑριθμητή As String = cl_mdlExecuteSQL.SQLExecuteFromStringReturnFirstValueOrError(My.Settings.evteno2ConnectionString.ToString, sStr1, False, "Error")
+            Dim MyΚωδικόςΑριθμητή As String = cl_mdlExecuteSQL.SQLExecuteFromStringReturnFirstValueOrError(My.Settings.evteno2ConnectionString.ToString, sStr1, False, "")
             Return MyΚωδικόςΑριθμητή
         Catch ex As Exception
             ' Failure yields Nothing, which the caller concatenates as an empty prefix.
@@ -589,10 +589,6 @@ Public Class ParastClassUtils
             ' below also removes its money lines.
             cl_mdlExecuteSQL.SQLExecuteFromString(myCon, String.Format("Delete from Παραστατικά where id = '{0}'", NewPArGUID), False)
 
-            '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
-            '' Χρημάτων ΚινήσειςΕιδών
-            '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
-            cl_mdlExecuteSQL.SQLExecuteFromString(myCon, "DELETE FROM ΧρήματαΚινήσεις FROM ΧρήματαΚινήσεις LEFT OUTER JOIN Παραστατικά ON ΧρήματαΚινήσεις.ΠαραστατικόGUID = Παραστατικά.id WHERE (Παραστατικά.id IS NULL)", False)
             ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
             '' Κίνησης Ειδών
             ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
@@ -605,6 +601,11 @@ Public Class ParastClassUtils
             ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
             tStr = String.Format("Delete from Παραστατικά Where id = '{0}'", gPar1.ToString)
             cl_mdlExecuteSQL.SQLExecuteFromString(myCon, tStr, True)
+
+            '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
+            '' Χρημάτων ΚινήσειςΕιδών
+            '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
+            cl_mdlExecuteSQL.SQLExecuteFromString(myCon, "DELETE FROM ΧρήματαΚινήσεις FROM ΧρήματαΚινήσεις LEFT OUTER JOIN Παραστατικά ON ΧρήματαΚινήσεις.ΠαραστατικόGUID = Παραστατικά.id WHERE (Παραστατικά.id IS NULL)", False)
 
             '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
             '' σύγχρονη διαγραφή απο τον Πίνακα ΚινήσειςΕιδώνΜετασχηματισμοί όσων 
