@@ -45,17 +45,17 @@ Public Class ParamsParastClass
     Sub New(ByVal ConnectionString As String)
         cn = New SqlConnection(ConnectionString)
         Φερε_Dataset(String.Format("Select * from {0}", Πινακας))
-        If ds.Tables(0).Rows.Count > 0 Then dr = ds.Tables(0).Rows(0) Else dr = Nothing
+        If ds.Tables.Count > 0 AndAlso ds.Tables(0).Rows.Count > 0 Then dr = ds.Tables(0).Rows(0) Else dr = Nothing
     End Sub
     Sub New(ByVal ConnectionString As String, ByVal id As Object)
         cn = New SqlConnection(ConnectionString)
         Φερε_Dataset(String.Format("Select * from {0} where id = @id", Πινακας), id.ToString)
-        If ds.Tables(0).Rows.Count > 0 Then dr = ds.Tables(0).Rows(0) Else dr = Nothing
+        If ds.Tables.Count > 0 AndAlso ds.Tables(0).Rows.Count > 0 Then dr = ds.Tables(0).Rows(0) Else dr = Nothing
     End Sub
     Sub New(ByVal ConnectionString As String, ByVal Where As String)
         cn = New SqlConnection(ConnectionString)
         Φερε_Dataset(String.Format("Select * from {0} where {1}", Πινακας, Where))
-        If ds.Tables(0).Rows.Count > 0 Then dr = ds.Tables(0).Rows(0) Else dr = Nothing
+        If ds.Tables.Count > 0 AndAlso ds.Tables(0).Rows.Count > 0 Then dr = ds.Tables(0).Rows(0) Else dr = Nothing
     End Sub
 
     Private Sub Φερε_Dataset(ByVal sq As String, Optional ByVal idValue As String = Nothing)
@@ -937,7 +937,7 @@ Public Class ParamsParastClass
     End Function
     Public Sub ΔιαγραφήΤρέχουσαςΕγγραφής()
         Try
-            ds.Tables(0).Rows(0).Delete()
+            dr.Delete()
         Catch ex As Exception
             MsgBox(ex.ToString)
         End Try

@@ -67,4 +67,25 @@ Public Class ΕγγραφέςTests
             Εκτέλεσε("DELETE FROM ΠαραστατικάΠαράμετροιΕπιρεάζουν WHERE id = @p0", επιρροή)
         End Try
     End Sub
+    ' A new row that is added and then deleted as the current one goes; the loaded row stays.
+    <Fact>
+    Public Sub ΠαράμετροιΠαραστατικού_ΔιαγραφήΤρέχουσαςΣβήνειΤηΝέαΕγγραφή()
+        Dim υπάρχον = Guid.NewGuid, νέο = Guid.NewGuid
+        Εκτέλεσε("INSERT INTO ΠαραστατικάΠαράμετροι (id, Κωδικός, Περιγραφή) VALUES (@p0, @p1, @p2)", υπάρχον, "ΤΔ-Υ", "Υπάρχον δοκιμής")
+        Try
+            Using χ As New Χρήστης, π As New ParamsParastClass(Σύνδεση, υπάρχον)
+                π.ΝεαΕγγραφηΕναρξη()
+                π.id = νέο
+                π.Κωδικός = "ΤΔ-Ν"
+                Assert.True(π.ΝεαΕγγραφηΤελος())
+                π.ΔιαγραφήΤρέχουσαςΕγγραφής()
+                Assert.True(π.Αποθηκευση())
+                Assert.Empty(χ.Μηνύματα)
+            End Using
+            Assert.Equal(1, CInt(Τιμή("SELECT COUNT(*) FROM ΠαραστατικάΠαράμετροι WHERE id = @p0", υπάρχον)))
+            Assert.Equal(0, CInt(Τιμή("SELECT COUNT(*) FROM ΠαραστατικάΠαράμετροι WHERE id = @p0", νέο)))
+        Finally
+            Εκτέλεσε("DELETE FROM ΠαραστατικάΠαράμετροι WHERE id IN (@p0, @p1)", υπάρχον, νέο)
+        End Try
+    End Sub
 End Class
