@@ -45,7 +45,7 @@ Public Class ParamsParastEpirClass
         cn = New Data.SqlClient.SqlConnection(ConnectionString)
         Φερε_Dataset(String.Format("Select * from {0}", Πινακας))
 
-        If ds.Tables(0).Rows.Count > 0 Then
+        If ds.Tables.Count > 0 AndAlso ds.Tables(0).Rows.Count > 0 Then
             dr = ds.Tables(0).Rows(0)
         Else
             dr = Nothing
@@ -56,7 +56,7 @@ Public Class ParamsParastEpirClass
         cn = New Data.SqlClient.SqlConnection(ConnectionString)
         Φερε_Dataset(String.Format("Select * from {0} where id = @id", Πινακας), id.ToString)
 
-        If ds.Tables(0).Rows.Count > 0 Then
+        If ds.Tables.Count > 0 AndAlso ds.Tables(0).Rows.Count > 0 Then
             dr = ds.Tables(0).Rows(0)
         Else
             dr = Nothing
@@ -67,7 +67,7 @@ Public Class ParamsParastEpirClass
         cn = New Data.SqlClient.SqlConnection(ConnectionString)
         Φερε_Dataset(String.Format("Select * from {0} where {1}", Πινακας, Where))
 
-        If ds.Tables(0).Rows.Count > 0 Then
+        If ds.Tables.Count > 0 AndAlso ds.Tables(0).Rows.Count > 0 Then
             dr = ds.Tables(0).Rows(0)
         Else
             dr = Nothing
