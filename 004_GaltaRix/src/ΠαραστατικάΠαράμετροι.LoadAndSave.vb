@@ -63,7 +63,7 @@ Partial Public Class ΠαραστατικάΠαράμετροι
     ''' read-only. This runs on load and on every position change.
     ''' </summary>
     Private Sub κλειδωσεΞεκλειδωσεΠεδια()
-        If ΕχειΚινησεις(ΠαραστατικάΠαράμετροιBindingSource.Current("id")) = True Then
+        If ΠαραστατικάΠαράμετροιBindingSource.Current IsNot Nothing AndAlso ΕχειΚινησεις(ΠαραστατικάΠαράμετροιBindingSource.Current("id")) = True Then
             ΕπιρεάζειGUIDLookUpEdit.Properties.ReadOnly = True
 
             ΕπιρεάζειGUIDLookUpEdit.ToolTip = "Έχει κινηθεί. Tο πεδίο αυτό δεν αλλάζει"
@@ -140,6 +140,8 @@ Partial Public Class ΠαραστατικάΠαράμετροι
                         Me.GridViewΠαραστΠαραμ.DeleteSelectedRows()
                         νεαΕγγραφη = False
                     End If
+                    Evteno2DataSet.ΠαραστατικάΠαράμετροι.RejectChanges()
+                    Evteno2DataSet.ΠαραστατικάΠαράμετροιΛεπτΕκτ.RejectChanges()
 
                     Return False
                 End If
@@ -257,11 +259,11 @@ Partial Public Class ΠαραστατικάΠαράμετροι
             ' date-sequence and delete checks on and the print check off. Quotes are doubled, so
             ' O'B is stored as O'B.
             sqlStr = String.Format("INSERT INTO Αριθμητές (id,Κωδικός,Αριθμός,ΕλεγχοςΗμερομηνιακήςΔιαδοχής,ΕλεγχοςΕκτύπωσης,ΕλεγχοςΔιαγραφής) VALUES ('{0}','{1}',0,1,0,1)", gu.ToString, Replace(ΚωδικόςTextEdit.Text, "'", "''"))
-            ' The ids are assigned only if the insert succeeded. This also replaces any
-            ' cancellation counter already chosen with the fixed id.
+            ' The ids are assigned only if the insert succeeded. The cancellation counter is set
+            ' to the fixed id only when none is chosen.
             If cl_mdlexecutesql.SQLExecuteFromString(My.Settings.evteno2ConnectionString, sqlStr, False) Then
                 ΠαραστατικάΠαράμετροιBindingSource.Current("ΚωδικόςΑριθμητήGUID") = gu
-                ΠαραστατικάΠαράμετροιBindingSource.Current("ΚωδικόςΑριθμητήΑκυρωτικούGUID") = New Guid("61591F64-BBBF-4923-B15B-43FDB8E81A69")
+                If ΚωδικόςΑριθμητήΑκυρωτικούGUIDLookUpEdit.Text = "" Then ΠαραστατικάΠαράμετροιBindingSource.Current("ΚωδικόςΑριθμητήΑκυρωτικούGUID") = New Guid("61591F64-BBBF-4923-B15B-43FDB8E81A69")
                 ΠαραστατικάΠαράμετροιBindingSource.EndEdit()
             End If
         Catch ex As Exception
@@ -301,7 +303,7 @@ Partial Public Class ΠαραστατικάΠαράμετροι
                 sqlStr = sqlStr & " FROM Συναλλασσόμενοι INNER JOIN ΣυναλΚατηγορίες ON Συναλλασσόμενοι.ΚατηγορίαGUID = ΣυναλΚατηγορίες.id"
                 sqlStr = sqlStr & " WHERE Συναλλασσόμενοι.Ανενεργός = 0 ORDER BY Συναλλασσόμενοι.Κωδικός"
 
-                Dim f As New FensaRo.f_GridViewDialog(My.Settings.evteno2ConnectionString, sqlStr, False, True, True)
+                Using f As New FensaRo.f_GridViewDialog(My.Settings.evteno2ConnectionString, sqlStr, False, True, True)
                 f.ShowDialog()
                 ' The picked value is the id of the row focused in the dialog grid when it closed.
                 If f.DialogResult = Windows.Forms.DialogResult.OK Then
@@ -309,6 +311,7 @@ Partial Public Class ΠαραστατικάΠαράμετροι
                     ΠαραστατικάΠαράμετροιBindingSource.EndEdit()
                     ΦερεΠελατηςΛιανικηςGUID()
                 End If
+                End Using
             ' Clearing stores Guid.Empty rather than DBNull, and ΦερεΠελατηςΛιανικηςGUID treats
             ' that as "no customer".
             Case 2
@@ -355,13 +358,14 @@ Partial Public Class ΠαραστατικάΠαράμετροι
 
                 sqlStr = sqlStr & " SELECT id, Κωδικός, Αριθμός, ΕλεγχοςΗμερομηνιακήςΔιαδοχής, ΕλεγχοςΕκτύπωσης, ΕλεγχοςΔιαγραφής FROM Αριθμητές order by Κωδικός"
 
-                Dim f As New FensaRo.f_GridViewDialog(My.Settings.evteno2ConnectionString, sqlStr, False, True, True)
+                Using f As New FensaRo.f_GridViewDialog(My.Settings.evteno2ConnectionString, sqlStr, False, True, True)
                 f.ShowDialog()
                 If f.DialogResult = Windows.Forms.DialogResult.OK Then
                     ΠαραστατικάΠαράμετροιBindingSource.Current("ΚωδικόςΑριθμητήGUID") = f.GridView1.GetFocusedRowCellValue("id")
                     ΠαραστατικάΠαράμετροιBindingSource.EndEdit()
                     ΦερεΚωδικόςΑριθμητήGUID()
                 End If
+                End Using
             Case 2
                 ΠαραστατικάΠαράμετροιBindingSource.Current("ΚωδικόςΑριθμητήGUID") = System.Guid.Empty
                 ΠαραστατικάΠαράμετροιBindingSource.EndEdit()

@@ -43,7 +43,7 @@ Partial Public Class ΠαραστατικάΠαράμετροι
             Case 1
                 Dim sqlst As String = ""
                 sqlst += " SELECT id , Περιγραφή FROM ΧρήματαΛογαριασμοί WHERE Ανενεργός = 0 ORDER BY Περιγραφή"
-                Dim f As New f_GridViewDialog(My.Settings.evteno2ConnectionString, sqlst, False, True, True)
+                Using f As New f_GridViewDialog(My.Settings.evteno2ConnectionString, sqlst, False, True, True)
                 f.ShowDialog()
                 ' EndEdit commits the chosen id before ΦερεΧρΛογαριασμόςGUID reads it back from
                 ' Current.
@@ -52,6 +52,7 @@ Partial Public Class ΠαραστατικάΠαράμετροι
                     ΠαραστατικάΠαράμετροιBindingSource.EndEdit()
                     ΦερεΧρΛογαριασμόςGUID()
                 End If
+                End Using
             ' After clearing, ΦερεΧρΛογαριασμόςGUID exits on the empty Guid, so the lookup's list
             ' is not reloaded.
             Case 2

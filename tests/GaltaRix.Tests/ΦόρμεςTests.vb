@@ -183,4 +183,80 @@ Public Class ΦόρμεςTests
             Εκτέλεσε("DELETE FROM ΠαραστατικάΟμάδα WHERE id = @p0", ομάδα)
         End Try
     End Sub
+
+    ' A group that has no types yet opens, and takes its first one.
+    <Fact>
+    Public Sub ΠαραστατικάΠαράμετροι_ΚενήΟμάδαΠαίρνειΤοΠρώτοΠαραστατικό()
+        Dim δ = Guid.NewGuid.ToString("N").Substring(0, 8)
+        Dim ομάδα = Guid.NewGuid, επιρροή = Guid.NewGuid
+        Dim όνομαΟμάδας = "Κενή δοκιμή " & δ, κωδικός = "Π" & δ
+        Εκτέλεσε("INSERT INTO ΠαραστατικάΟμάδα (id, Περιγραφή) VALUES (@p0, @p1)", ομάδα, όνομαΟμάδας)
+        Εκτέλεσε("INSERT INTO ΠαραστατικάΠαράμετροιΕπιρεάζουν (id, Περιγραφή) VALUES (@p0, @p1)", επιρροή, "Πώληση δοκιμή " & δ)
+        Try
+            Using χ As New Χρήστης
+                χ.Όταν(Of ΠαραστατικάΠαράμετροι)(
+                    Sub(f)
+                        Κουμπί(f, "ΝέαΕγγραφήToolStripButton").PerformClick()
+                        Γράψε(f, "ΚωδικόςTextEdit", κωδικός)
+                        Γράψε(f, "ΠεριγραφήTextEdit", "Πρώτο δοκιμή " & δ)
+                        Γράψε(f, "ΣκοπόςΔιακίνησηςTextEdit", "Πώληση")
+                        Διάλεξε(f, "ΟμάδαΠαραστατικώνGUIDLookUpEdit", όνομαΟμάδας)
+                        Γράψε(f, "ΕπιρεάζειGUIDLookUpEdit", επιρροή)
+                        Dim αποθήκευση = Βρες(Of Button)(f, "ΑποθήκευσηSimpleButton")
+                        αποθήκευση.Focus()
+                        αποθήκευση.PerformClick()
+                    End Sub)
+                Using f As New ΠαραστατικάΠαράμετροι(Σύνδεση, όνομαΟμάδας, FensaRo.RepX.ενοτηταΦορμων.Παραστατικά)
+                    Assert.Equal(DialogResult.OK, f.ShowDialog())
+                End Using
+            End Using
+            Assert.Equal("Πρώτο δοκιμή " & δ, Τιμή("SELECT Περιγραφή FROM ΠαραστατικάΠαράμετροι WHERE ΟμάδαΠαραστατικώνGUID = @p0", ομάδα))
+        Finally
+            Εκτέλεσε("DELETE FROM ΠαραστατικάΠαράμετροι WHERE ΟμάδαΠαραστατικώνGUID = @p0", ομάδα)
+            Εκτέλεσε("DELETE FROM Αριθμητές WHERE Κωδικός = @p0", κωδικός)
+            Εκτέλεσε("DELETE FROM ΠαραστατικάΠαράμετροιΕπιρεάζουν WHERE id = @p0", επιρροή)
+            Εκτέλεσε("DELETE FROM ΠαραστατικάΟμάδα WHERE id = @p0", ομάδα)
+        End Try
+    End Sub
+
+    ' An edit the user declines to save is not written with the next one that is saved.
+    <Fact>
+    Public Sub ΠαραστατικάΠαράμετροι_ΑλλαγήΠουΔενΑποθηκεύτηκεΔενΓράφεταιΑργότερα()
+        Dim δ = Guid.NewGuid.ToString("N").Substring(0, 8)
+        Dim ομάδα = Guid.NewGuid, επιρροή = Guid.NewGuid, α = Guid.NewGuid, β = Guid.NewGuid
+        Dim όνομαΟμάδας = "Δελτία δοκιμή " & δ
+        Εκτέλεσε("INSERT INTO ΠαραστατικάΟμάδα (id, Περιγραφή) VALUES (@p0, @p1)", ομάδα, όνομαΟμάδας)
+        Εκτέλεσε("INSERT INTO ΠαραστατικάΠαράμετροιΕπιρεάζουν (id, Περιγραφή) VALUES (@p0, @p1)", επιρροή, "Αποστολή δοκιμή " & δ)
+        Εκτέλεσε("INSERT INTO ΠαραστατικάΠαράμετροι (id, Κωδικός, Περιγραφή, ΣκοπόςΔιακίνησης, ΟμάδαΠαραστατικώνGUID, ΕπιρεάζειGUID) VALUES (@p0, @p1, @p2, 'Αποστολή', @p3, @p4), (@p5, @p6, @p7, 'Αποστολή', @p3, @p4)",
+                 α, "Α" & δ, "Α δοκιμή " & δ, ομάδα, επιρροή, β, "Β" & δ, "Β δοκιμή " & δ)
+        Try
+            Using χ As New Χρήστης
+                χ.Όταν(Of ΠαραστατικάΠαράμετροι)(
+                    Sub(f)
+                        Dim v = Όψη(f, "ΠαραστατικάΠαράμετροιGridControl")
+                        Dim αποθήκευση = Βρες(Of Button)(f, "ΑποθήκευσηSimpleButton")
+                        Πήγαινε(v, "Περιγραφή", "Α δοκιμή " & δ)
+                        Γράψε(f, "ΠεριγραφήTextEdit", "Α αλλαγή " & δ)
+                        χ.Απάντηση = DialogResult.No
+                        αποθήκευση.Focus()
+                        αποθήκευση.PerformClick()
+                        χ.Απάντηση = DialogResult.Yes
+                        Πήγαινε(v, "Περιγραφή", "Β δοκιμή " & δ)
+                        Γράψε(f, "ΠεριγραφήTextEdit", "Β αλλαγή " & δ)
+                        αποθήκευση.Focus()
+                        αποθήκευση.PerformClick()
+                    End Sub)
+                Using f As New ΠαραστατικάΠαράμετροι(Σύνδεση, όνομαΟμάδας, FensaRo.RepX.ενοτηταΦορμων.Παραστατικά)
+                    Assert.Equal(DialogResult.OK, f.ShowDialog())
+                End Using
+            End Using
+            Assert.Equal("Α δοκιμή " & δ, Τιμή("SELECT Περιγραφή FROM ΠαραστατικάΠαράμετροι WHERE id = @p0", α))
+            Assert.Equal("Β αλλαγή " & δ, Τιμή("SELECT Περιγραφή FROM ΠαραστατικάΠαράμετροι WHERE id = @p0", β))
+        Finally
+            Εκτέλεσε("DELETE FROM ΠαραστατικάΠαράμετροι WHERE ΟμάδαΠαραστατικώνGUID = @p0", ομάδα)
+            Εκτέλεσε("DELETE FROM Αριθμητές WHERE Κωδικός IN (@p0, @p1)", "Α" & δ, "Β" & δ)
+            Εκτέλεσε("DELETE FROM ΠαραστατικάΠαράμετροιΕπιρεάζουν WHERE id = @p0", επιρροή)
+            Εκτέλεσε("DELETE FROM ΠαραστατικάΟμάδα WHERE id = @p0", ομάδα)
+        End Try
+    End Sub
 End Class
