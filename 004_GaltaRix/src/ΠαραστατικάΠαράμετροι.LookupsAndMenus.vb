@@ -80,7 +80,10 @@ Partial Public Class ΠαραστατικάΠαράμετροι
         GridViewΕκτυπΕντυπων.DeleteSelectedRows()
     End Sub
 
+    Private νέοΑντίγραφο As DataRowView = Nothing
+
     Private Sub ΜεταβολήToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ΜεταβολήToolStripMenuItem.Click
+        νέοΑντίγραφο = Nothing
         ΕντυπαTabbedControlGroup.SelectedTabPageIndex = 1
     End Sub
 
@@ -107,6 +110,7 @@ Partial Public Class ΠαραστατικάΠαράμετροι
         ΠαραστατικάΠαράμετροιΛεπτΕκτBindingSource.Current("pdf_Φάκελος") = ""
         ΠαραστατικάΠαράμετροιΛεπτΕκτBindingSource.Current("ΝαΕκτυπωθεί") = True
         ΠαραστατικάΠαράμετροιΛεπτΕκτBindingSource.EndEdit()
+        νέοΑντίγραφο = ΠαραστατικάΠαράμετροιΛεπτΕκτBindingSource.Current
     End Sub
 
     ''' <summary>
@@ -114,6 +118,7 @@ Partial Public Class ΠαραστατικάΠαράμετροι
     ''' </summary>
     Private Sub ΑποθήκευσηΕκτΛεπτToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ΑποθήκευσηΕκτΛεπτToolStripButton.Click
         ΠαραστατικάΠαράμετροιΛεπτΕκτBindingSource.EndEdit()
+        νέοΑντίγραφο = Nothing
         ΕντυπαTabbedControlGroup.SelectedTabPageIndex = 0
     End Sub
 
@@ -122,6 +127,8 @@ Partial Public Class ΠαραστατικάΠαράμετροι
     ''' </summary>
     Private Sub ΑκύρωσηΚαταχωρησηςΕκτΛεπToolStripButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ΑκύρωσηΚαταχωρησηςΕκτΛεπToolStripButton.Click
         ΠαραστατικάΠαράμετροιΛεπτΕκτBindingSource.CancelEdit()
+        If νέοΑντίγραφο IsNot Nothing Then νέοΑντίγραφο.Delete()
+        νέοΑντίγραφο = Nothing
         ΕντυπαTabbedControlGroup.SelectedTabPageIndex = 0
     End Sub
 
@@ -177,8 +184,8 @@ Partial Public Class ΠαραστατικάΠαράμετροι
     End Sub
 
     ''' <summary>
-    ''' νεαΕγγραφη is set before the row exists. It is cleared here only if AddNew or setting the id
-    ''' throws. RowUpdated saves only while it is True.
+    ''' νεαΕγγραφη is set before the row exists. It is cleared here if AddNew, setting the id or
+    ''' setting the defaults throws. RowUpdated saves only while it is True.
     ''' </summary>
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ΝέαΕγγραφήToolStripButton.Click
         νεαΕγγραφη = True
@@ -188,8 +195,7 @@ Partial Public Class ΠαραστατικάΠαράμετροι
                 .Current("id") = System.Guid.NewGuid
                 Try
                     ' The new type copies ΕπιρεάζειγUID and Εκκρεμότητα from the first grid row.
-                    ' If that fails, the inner Try skips the remaining defaults, the EndEdit and
-                    ' the field locking.
+                    ' If that fails, the inner Try cancels the new row and clears νεαΕγγραφη.
                     .Current("ΕπιρεάζειGUID") = GridViewΠαραστΠαραμ.GetRowCellValue(0, colΕπιρεάζειGUID)
                     .Current("Εκκρεμότητα") = GridViewΠαραστΠαραμ.GetRowCellValue(0, colΕκκρεμότητα)
                     .Current("Ανενεργό") = False
@@ -199,6 +205,9 @@ Partial Public Class ΠαραστατικάΠαράμετροι
                     ΚωδικόςTextEdit.Focus()
                     κλειδωσεΞεκλειδωσεΠεδια()
                 Catch ex As Exception
+                    νεαΕγγραφη = False
+                    .CancelEdit()
+                    MessageBox.Show(ex.Message, "Πληροφορία", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
             End With
         Catch ex As Exception
@@ -252,6 +261,9 @@ Partial Public Class ΠαραστατικάΠαράμετροι
                 End If
             End If
         Catch ex As Exception
+            ΠαραστατικάΠαράμετροιBindingSource.CancelEdit()
+            ΠαραστατικάΠαράμετροιΛεπτΕκτBindingSource.CancelEdit()
+            MessageBox.Show(ex.Message, "Πληροφορία", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
