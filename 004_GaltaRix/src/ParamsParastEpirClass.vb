@@ -435,7 +435,7 @@ Public Class ParamsParastEpirClass
 #Region "Ρουτίνες"
     Private Function Φερε_ΤοΠεριεχόμενοΤουΠεδίου(ByVal Column As String, ByVal ΤυποςΔεδομενων As Τύπος) As Object
         Try
-            If dr.Table.Columns.Contains(Column) Then
+            If dr IsNot Nothing AndAlso dr.Table.Columns.Contains(Column) Then
                 Select Case ΤυποςΔεδομενων
                     Case Τύπος.booleanType
                         Try

@@ -57,7 +57,7 @@ Implements IDisposable
     Public Sub New(ByVal ConnectionString As String)
         cn = New SqlConnection(ConnectionString)
         Φερε_Dataset((String.Format("Select * from {0}", Πινακας)))
-        If ds.Tables(0).Rows.Count > 0 Then
+        If ds.Tables.Count > 0 AndAlso ds.Tables(0).Rows.Count > 0 Then
             dr = ds.Tables(0).Rows(0)
         Else
             dr = Nothing
@@ -67,7 +67,7 @@ Implements IDisposable
     Public Sub New(ByVal ConnectionString As String, ByVal id As Object)
         cn = New SqlConnection(ConnectionString)
         Φερε_Dataset((String.Format("Select * from {0} where id = @id", Πινακας)), id.ToString)
-        If ds.Tables(0).Rows.Count > 0 Then
+        If ds.Tables.Count > 0 AndAlso ds.Tables(0).Rows.Count > 0 Then
             dr = ds.Tables(0).Rows(0)
         Else
             dr = Nothing
@@ -77,7 +77,7 @@ Implements IDisposable
     Public Sub New(ByVal ConnectionString As String, ByVal Where As String)
         cn = New SqlConnection(ConnectionString)
         Φερε_Dataset((String.Format("Select * from {0} where {1}", Πινακας, Where)))
-        If ds.Tables(0).Rows.Count > 0 Then
+        If ds.Tables.Count > 0 AndAlso ds.Tables(0).Rows.Count > 0 Then
             dr = ds.Tables(0).Rows(0)
         Else
             dr = Nothing
@@ -824,7 +824,7 @@ Implements IDisposable
 
     Private Function Φερε_ΤοΠεριεχόμενοΤουΠεδίου(ByVal Column As String, ΤυποςΔεδομενων As appParamsClass.Τύπος) As Object
         Try
-            If dr.Table.Columns.Contains(Column) Then
+            If dr IsNot Nothing AndAlso dr.Table.Columns.Contains(Column) Then
                 Select Case ΤυποςΔεδομενων
                     Case appParamsClass.Τύπος.booleanType
                         Try
@@ -958,7 +958,7 @@ Implements IDisposable
 
     Public Sub ΔιαγραφήΤρέχουσαςΕγγραφής() 'Delete Row
         Try
-            ds.Tables(0).Rows(0).Delete()
+            dr.Delete()
         Catch ex As Exception
             MsgBox(ex.ToString)
         End Try
