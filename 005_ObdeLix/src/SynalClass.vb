@@ -81,6 +81,7 @@ Public Class SynalClass
             da.Fill(ds)
         Catch ex As Exception
             ΛαθοςΣτοΦορτωμαDataset = ex.ToString
+            If ds.Tables.Count = 0 Then ds.Tables.Add()
         End Try
         Try
             If cn.State = Data.ConnectionState.Open Then cn.Close()
