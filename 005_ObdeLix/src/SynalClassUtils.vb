@@ -278,13 +278,13 @@ Public Class SynalClassUtils
             stream = myReq.GetRequestStream() 'Send request and receive response
             stream.Write(byteArray, 0, byteArray.Length)
             stream.Close()
-            Dim reqResponse As Net.WebResponse
-            reqResponse = myReq.GetResponse()
-            stream = reqResponse.GetResponseStream()
-            Dim reqReader As IO.StreamReader
-            reqReader = New IO.StreamReader(stream)
-            Dim xmlString As String = reqReader.ReadToEnd()
-            reqResponse.Close() ' frees the connection (Mono keeps two to a host, each until its response closes)
+            Dim xmlString As String
+            Using reqResponse As Net.WebResponse = myReq.GetResponse()
+                stream = reqResponse.GetResponseStream()
+                Using reqReader As New IO.StreamReader(stream)
+                    xmlString = reqReader.ReadToEnd()
+                End Using
+            End Using
 
             Dim dir As String = String.Format("{0}\ggps", My.Application.Info.DirectoryPath)
             If Not IO.Directory.Exists(dir) Then
@@ -304,6 +304,7 @@ Public Class SynalClassUtils
                 MsgBox( ex.ToString())
             Else
                 Dim err As String = String.Format("{0}\ggps\_error.txt", My.Application.Info.DirectoryPath)
+                IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(err))
                 My.Computer.FileSystem.WriteAllText(err, ex.ToString(), False)
             End If
         End Try
