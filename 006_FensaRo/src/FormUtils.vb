@@ -101,7 +101,12 @@ Public Class FormUtils
         T = PixelRect.Top + (PixelRect.Height - f_child.Height) \ 2
 
         'set form position
-        f_child.StartPosition = FormStartPosition.CenterParent
+        f_child.StartPosition = FormStartPosition.Manual
+        If f_child.Parent IsNot Nothing Then
+            f_child.Location = f_child.Parent.PointToClient(New System.Drawing.Point(L, T))
+        Else
+            f_child.Location = New System.Drawing.Point(L, T)
+        End If
 
     End Sub
 End Class
