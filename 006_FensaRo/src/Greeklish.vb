@@ -36,8 +36,8 @@ Public Class Greeklish
 
             ' Reads line by line, so the output gets the writer's line endings and the
             ' StreamWriter default UTF-8 encoding.
-            Dim r As IO.StreamReader = My.Computer.FileSystem.OpenTextFileReader(OnomaArxeioy)
-            Dim w As New IO.StreamWriter(OnomaArxeioy & "_")
+            Using r As IO.StreamReader = My.Computer.FileSystem.OpenTextFileReader(OnomaArxeioy)
+            Using w As New IO.StreamWriter(OnomaArxeioy & "_")
             Dim γραμμή As String
             Do
                 γραμμή = r.ReadLine
@@ -49,13 +49,15 @@ Public Class Greeklish
             r.Close()
 
             w.Close()
+            End Using
+            End Using
         Catch ex As Exception
-
+            Exit Sub
         End Try
 
 
         Try
-            ' This runs even if the first block failed. With no temporary file, Copy throws and
+            ' This runs only if the first block succeeded. With no temporary file, Copy throws and
             ' the original is left as it was.
             IO.File.Copy(OnomaArxeioy & "_", OnomaArxeioy, True)
             IO.File.Delete(OnomaArxeioy & "_")

@@ -30,8 +30,8 @@ Module greeklish
             If IO.File.Exists(OnomaArxeioy & "_") Then
                 IO.File.Delete(OnomaArxeioy & "_")
             End If
-            Dim objReader As IO.StreamReader = My.Computer.FileSystem.OpenTextFileReader(OnomaArxeioy)
-            Dim sw As New IO.StreamWriter(OnomaArxeioy & "_")
+            Using objReader As IO.StreamReader = My.Computer.FileSystem.OpenTextFileReader(OnomaArxeioy)
+            Using sw As New IO.StreamWriter(OnomaArxeioy & "_")
 
             Do
                 line = objReader.ReadLine()
@@ -43,8 +43,10 @@ Module greeklish
 
             objReader.Close()
             sw.Close()
+            End Using
+            End Using
         Catch ex As Exception
-
+            Exit Sub
         End Try
         Try
             IO.File.Copy(OnomaArxeioy & "_", OnomaArxeioy, True)
