@@ -214,6 +214,11 @@ Public Class Grid
                 .AppearanceCell.Font = New Font(.AppearanceCell.Font.FontFamily, .AppearanceCell.Font.Size, FontStyle.Bold)
             End With
         End If
+        If ΕντονοΣυνολο Then
+            With GridViewOfDevEx.Columns(Στήλη)
+                .AppearanceFooter.Font = New Font(.AppearanceFooter.Font.FontFamily, .AppearanceFooter.Font.Size, FontStyle.Bold)
+            End With
+        End If
     End Sub
     Public Sub ΕμφάνισηΣτήληςΑριθμού_0_ΣανΑόρατο(ByVal MyNewConditionName As StyleFormatCondition, ByVal GridViewOfDevEx As DevExpress.XtraGrid.Views.Grid.GridView, ByVal Στήλη As String)
         ' The condition passed in is replaced at once, so the caller's object is never added or
@@ -340,12 +345,16 @@ Public Class Grid
                         End Try
                     Case False
                         Try
+                            Dim ΤελευταίαΟρατήΣτήλη As Integer = -1
+                            For Στήλη = 0 To StileNumberOfColumnsInGridView
+                                If gw.Columns(Στήλη).VisibleIndex > -1 Then ΤελευταίαΟρατήΣτήλη = Στήλη
+                            Next
                             For i = 0 To StileNumberOfRowsInGridView
                                 For Στήλη = 0 To StileNumberOfColumnsInGridView
                                     'αν η στήλη είναι κρυμένη δεν την παίρνει στο αρχείο
                                     If gw.Columns(Στήλη).VisibleIndex > -1 Then
                                         ΓραμμήΓιΕγγραφή = ΓραμμήΓιΕγγραφή & gw.GetRowCellDisplayText(i, gw.Columns(Στήλη))
-                                        If Στήλη < StileNumberOfColumnsInGridView Then ΓραμμήΓιΕγγραφή = ΓραμμήΓιΕγγραφή & ";"
+                                        If Στήλη < ΤελευταίαΟρατήΣτήλη Then ΓραμμήΓιΕγγραφή = ΓραμμήΓιΕγγραφή & ";"
                                     End If
                                 Next
                                 objWriter.WriteLine(ΓραμμήΓιΕγγραφή)
@@ -369,6 +378,9 @@ Public Class Grid
                 Return False
             End Try
         Catch ex As Exception
+            Windows.Forms.Cursor.Current = Cursors.Default
+            MsgBox(ex.ToString)
+            Return False
         End Try
         Windows.Forms.Cursor.Current = Cursors.Default
         Return True
@@ -410,6 +422,7 @@ Public Class Grid
         ' Create a link that will print the grid.
         Link.Component = GridControlDevEx
         ' Add an additional event handler for the CreateMarginalHeaderArea event.
+        RemoveHandler Link.CreateMarginalHeaderArea, AddressOf Link_CreateMarginalHeaderArea
         AddHandler Link.CreateMarginalHeaderArea, AddressOf Link_CreateMarginalHeaderArea
         ' Set the report "page size" that is used to calculate report page margins when previewing.
         Link.PaperKind = Drawing.Printing.PaperKind.A4

@@ -297,7 +297,7 @@ namespace DevExpress.XtraGrid.Columns
         readonly OptionsColumn optionsColumn = new OptionsColumn();
         readonly OptionsColumnFilter optionsFilter = new OptionsColumnFilter();
         readonly FormatInfo displayFormat = new FormatInfo();
-        readonly AppearanceObject appearanceCell = new AppearanceObject(), appearanceHeader = new AppearanceObject();
+        readonly AppearanceObject appearanceCell = new AppearanceObject(), appearanceHeader = new AppearanceObject(), appearanceFooter = new AppearanceObject();
         readonly GridColumnSummaryItemCollection summary;
         string caption, fieldName = "";
         bool visible;
@@ -309,6 +309,7 @@ namespace DevExpress.XtraGrid.Columns
             optionsColumn.Owner = this;
             summary = new GridColumnSummaryItemCollection(this);
             appearanceCell.Changed += (s, e) => Changed();
+            appearanceFooter.Changed += (s, e) => Changed();
         }
         public string Name { get; set; }
         public string Caption { get { return caption ?? fieldName; } set { caption = value; Changed(); } }
@@ -339,6 +340,7 @@ namespace DevExpress.XtraGrid.Columns
         public FormatInfo DisplayFormat { get { return displayFormat; } }
         public AppearanceObject AppearanceCell { get { return appearanceCell; } }
         public AppearanceObject AppearanceHeader { get { return appearanceHeader; } }
+        public AppearanceObject AppearanceFooter { get { return appearanceFooter; } }
         public RepositoryItem ColumnEdit { get { return columnEdit; } set { columnEdit = value; Changed(); } }
         public GridColumnSummaryItemCollection Summary { get { return summary; } }
         // The first summary of the column (created empty when asked).
@@ -1320,7 +1322,11 @@ namespace DevExpress.XtraGrid.Views.Grid
             foreach (var c in VisibleColumnsArray)
                 foreach (var s in c.Summary)
                     if (s.SummaryType != SummaryItemType.None)
-                        f.Controls.Add(new Label { AutoSize = true, Text = (string.IsNullOrEmpty(s.DisplayFormat) ? c.Caption + ": " : "") + s.GetDisplayText(s.SummaryValue, false), Tag = s });
+                    {
+                        var l = new Label { AutoSize = true, Text = (string.IsNullOrEmpty(s.DisplayFormat) ? c.Caption + ": " : "") + s.GetDisplayText(s.SummaryValue, false), Tag = s };
+                        c.AppearanceFooter.ApplyTo(l);
+                        f.Controls.Add(l);
+                    }
             f.ResumeLayout();
         }
     }

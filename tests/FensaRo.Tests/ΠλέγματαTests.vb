@@ -51,8 +51,12 @@ Public Class ΠλέγματαTests
 
             Dim csv = Path.Combine(ΝέοςΦάκελος(), "είδη.csv")
             Assert.True(gr.ΕξαγωγήΣεCSVFileStream(gv, False, csv))
-            Assert.Equal({κ & "1;" & (10D).ToString("n2") & ";", κ & "1;" & (0D).ToString("n2") & ";", κ & "2;" & (-5D).ToString("n2") & ";"},
+            Assert.Equal({κ & "1;" & (10D).ToString("n2"), κ & "1;" & (0D).ToString("n2"), κ & "2;" & (-5D).ToString("n2")},
                          File.ReadAllLines(csv, Text.Encoding.Default))
+            ' A file that cannot be written (its folder is missing) is reported as a failure.
+            Using μηνύματα As New ΜηνύματαΠουΕμφανίστηκαν
+                Assert.False(gr.ΕξαγωγήΣεCSVFileStream(gv, False, Path.Combine(Path.GetDirectoryName(csv), "όχι", "είδη.csv")))
+            End Using
         End Using
         φόρμα.Close()
     End Sub
