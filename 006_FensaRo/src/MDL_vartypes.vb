@@ -272,7 +272,7 @@ Public Class MDL_vartypes : Implements IDisposable
 
         Catch ex As Exception
             ' The fallback is a zero right-aligned in Μήκος characters.
-            Return (Strings.Space(Μήκος - 1) + "0")
+            Return (Strings.Space(Math.Max(Μήκος - 1, 0)) + "0")
         End Try
     End Function
 
