@@ -141,8 +141,11 @@ Public Class RepX
                             cl_wait.Εμφανισε()
                             cl_wait.Εμφανισε("Περιμένετε...", "ανάγνωση δείγματος", True)
                             Dim DS_Param_ds_lines As New DataSet
-                            DS_Param_ds_lines = cl_mdlExecuteSQL.SelectRows_ToDataset_ΜεΕνανΠίνακα(sql)
-                            cl_wait.Κλεισε()
+                            Try
+                                DS_Param_ds_lines = cl_mdlExecuteSQL.SelectRows_ToDataset_ΜεΕνανΠίνακα(sql)
+                            Finally
+                                cl_wait.Κλεισε()
+                            End Try
 
                             Εκτυπωση_Προεπισκοπιση_Σχεδίαση_PDF_Εντύπων(dsReport:=DS_Param_ds_lines, αρχειοΦορμας:=αρχείοΦορμας, τιτλοςΦορμας:=φόρμα, Ενεργεια:=ενεργειαRepX.Σχεδιαση)
 
@@ -674,17 +677,17 @@ Public Class RepX
                 emails = emails.Replace(" ", "")
             End While
 
-            ' The trailing ";" means the list always contains at least one delimiter before it is
-            ' parsed.
-            If Right(emails, 1) <> ";" Then
-                emails = emails & ";"
-            End If
-
             delimsimbolo = ";"
             If InStr(emails, ";") > 0 Then
                 delimsimbolo = ";"
             ElseIf InStr(emails, ",") > 0 Then
                 delimsimbolo = ","
+            End If
+
+            ' The trailing delimiter means the list always contains at least one delimiter before
+            ' it is parsed.
+            If Right(emails, 1) <> delimsimbolo Then
+                emails = emails & delimsimbolo
             End If
             path = My.Application.Info.DirectoryPath & "\_tmp.csv"
             My.Computer.FileSystem.WriteAllText(path, emails, False)
@@ -697,6 +700,7 @@ Public Class RepX
                 records = MyReader.ReadFields()
                 jdho = records.Length
                 For στηλη = 0 To jdho - 1
+                    If records(στηλη) = "" Then Continue For
                     Dim m As New e_mail(_connStr)
                     m._emailΠαραλήπτη = records(στηλη)
                     m._αρχειο = onomaArxeioy
@@ -704,8 +708,11 @@ Public Class RepX
                     m._θεμα = f.θεμαButtonEdit.Text
                     m._Μηνυμα = f.μηνυμαRichEditControl.HtmlText
                     With m
-                        .στειλεΤώρα()
-                        .Dispose()
+                        Try
+                            .στειλεΤώρα()
+                        Finally
+                            .Dispose()
+                        End Try
                     End With
                 Next
             End Using
