@@ -31,6 +31,8 @@ Public Class UpdateProgramm
         Dim dtFTP_forDownload_XML As New DataTable
         If (ΛήψηΑρχειου_forDownloadXML(dtFTP_forDownload_XML)) Then
             ενημέρωσηΣτηλών_status_dateModify(dtFTP_forDownload_XML)
+        Else
+            Exit Sub
         End If
         If Not σιωπηλό Then
             Using gvdialog As New f_GridViewDialog
@@ -171,7 +173,7 @@ Public Class UpdateProgramm
             dtFTP.AcceptChanges()
             res = True
         End If
-        Return True
+        Return res
     End Function
 
     Private Sub ενημέρωσηΣτηλών_status_dateModify(ByRef dtFTP As DataTable)
@@ -451,9 +453,9 @@ Public Class UpdateProgramm
 
     Private Shared Function φερεΜεγεθος(ByVal f As String) As Integer
         Try
-            Return CInt(FileLen(f)) / 1024
+            Return CInt(FileLen(f) / 1024)
         Catch ex As Exception
-            Return CInt(f)
+            Return 0
         End Try
     End Function
 
@@ -472,13 +474,13 @@ Public Class UpdateProgramm
 
             Dim FileContent() As Byte = IO.File.ReadAllBytes(FullLocalPathFile)
 
-            Dim StreamWr = request.GetRequestStream
+            Using StreamWr = request.GetRequestStream
 
             'Write the file data into the stream
             StreamWr.Write(FileContent, 0, FileContent.Length)
 
             StreamWr.Close()
-            StreamWr.Dispose()
+            End Using
             Return "uploaded"
         Catch ex As Exception
             MsgBox(ex.Message.ToString)

@@ -105,6 +105,12 @@ Public Class ΑποστολέςTests
             Assert.Equal("έκδοση 2", File.ReadAllText(αρχείο & ".deploy"))
             Assert.Equal(πότε, File.GetLastWriteTime(αρχείο & ".deploy"))
             Assert.False(File.Exists(Path.Combine(ΦάκελοςΠρογράμματος, "FensaRo.Tests.dll.deploy")))
+
+            ' A site with no list offers nothing.
+            Ρύθμιση("UpdatesHttpUrl", Περιβάλλον("UPDATES_HTTP_URL", "http://127.0.0.1:8808/") & "όχι/")
+            Using u As New UpdateProgramm
+                u.ληψηDeploys(False)
+            End Using
         Finally
             μηνύματα.Dispose()
             File.Delete(αρχείο)
