@@ -80,7 +80,7 @@ Public Class e_mail
             ' True.
             Return CBool(SQLString)
         Catch ex As Exception
-            Return CBool(String.Empty)
+            Return False
         End Try
 
     End Function
@@ -92,7 +92,7 @@ Public Class e_mail
     Public Function στειλεΤώρα() As Boolean
         Try
             Dim ΑποΦάκελο As String
-            Dim client As SmtpClient = New SmtpClient
+            Using client As SmtpClient = New SmtpClient
             Dim mail As New MailMessage
             client.UseDefaultCredentials = False
             client.Credentials = New System.Net.NetworkCredential(φερεΑποAppParams_String("email_user"), φερεΑποAppParams_String("email_password"))
@@ -100,7 +100,7 @@ Public Class e_mail
             client.EnableSsl = φερεΑποAppParams_Boolean("email_enableSSL")
             client.Host = φερεΑποAppParams_String("email_serverSMTP")
 
-            Dim message As New MailMessage
+            Using message As New MailMessage
             ' The login user from AppParams is also the sender address.
             message.From = New MailAddress(φερεΑποAppParams_String("email_user"))
 
@@ -118,6 +118,8 @@ Public Class e_mail
             message.Attachments.Add(New System.Net.Mail.Attachment(ΑποΦάκελο))
 
             client.Send(message)
+            End Using
+            End Using
 
             Return True
         Catch ex As Exception

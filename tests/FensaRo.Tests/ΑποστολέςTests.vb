@@ -47,6 +47,15 @@ Public Class ΑποστολέςTests
         Assert.Contains("To: pelatis@example.org", μήνυμα)
         Assert.Contains("text/html", μήνυμα)
         Assert.Contains(Convert.ToBase64String(Text.Encoding.UTF8.GetBytes("γραμμή " & σήμα)).Substring(0, 20), μήνυμα.Replace(vbCrLf, "").Replace(vbLf, ""))
+        ' The SSL setting left empty, as the schema ships it, sends without SSL.
+        Sql("UPDATE AppParams SET email_enableSSL = NULL")
+        Using m As New e_mail(ConnStr)
+            m._emailΠαραλήπτη = "pelatis@example.org"
+            m._θεμα = "Τιμολόγιο"
+            m._Μηνυμα = "<p>Καλημέρα σας</p>"
+            m._αρχειο = συνημμένο
+            Assert.True(m.στειλεΤώρα())
+        End Using
 
         Dim σήμα2 = Guid.NewGuid.ToString("N")
         Using e As New emailer
