@@ -27,7 +27,7 @@ Public Class emailer
             Dim toAddress As New MailAddress(toUser)
 
 
-            Dim message As New MailMessage(fromAddress, toAddress)
+            Using message As New MailMessage(fromAddress, toAddress)
 
             If subject <> String.Empty Then message.Subject = subject
             If body <> String.Empty Then message.Body = body
@@ -47,11 +47,12 @@ Public Class emailer
 
 
             ' myUser is both the login name and the sender address.
-            Dim client As New SmtpClient(serverSMTP) With {.Credentials = New System.Net.NetworkCredential(myUser, myPass), .Port = portNo, .EnableSsl = enableSSL}
+            Using client As New SmtpClient(serverSMTP) With {.Credentials = New System.Net.NetworkCredential(myUser, myPass), .Port = portNo, .EnableSsl = enableSSL}
             client.Send(message)
-            client.Dispose()
+            End Using
 
             Return True
+            End Using
 
         Catch ex As Exception
 
