@@ -141,7 +141,8 @@ Public Class f_GridViewDialog
                     If i > 0 Then
                         GridView1.MoveNext()
                     End If
-                    myValue = GridView1.GetRowCellValue(i, GridView1.Columns(0))
+                    Dim cellValue As Object = GridView1.GetRowCellValue(i, GridView1.Columns(0))
+                    myValue = If(IsDBNull(cellValue), Nothing, cellValue)
                     If myValue = _τιμηColumn_0_ΓιαFocus Then
                         Exit For
                     End If

@@ -52,4 +52,19 @@ Public Class ΔιάλογοιTests
         End Using
     End Sub
 
+    ''' <summary>The focus goes to the row of the given value also past a row whose first column is empty.</summary>
+    <Fact>
+    Public Sub ΔιάλογοςΓραμμών_ΕστίασηΠέραΑπόΚενήΤιμή()
+        Dim κ = "Δ" & Guid.NewGuid.ToString("N").Substring(0, 8)
+        Dim ids = {Guid.NewGuid, Guid.NewGuid}
+        Sql("INSERT INTO Συναλλασσόμενοι (id, Κωδικός) VALUES (@p0, @p1)", ids(0), κ & "0")
+        Sql("INSERT INTO Συναλλασσόμενοι (id, Κωδικός, Επωνυμία) VALUES (@p0, @p1, @p2)", ids(1), κ & "1", "Πελάτης 1")
+        Using f As New f_GridViewDialog(ConnStr, String.Format("SELECT Επωνυμία, id FROM Συναλλασσόμενοι WHERE Κωδικός LIKE '{0}%' ORDER BY Κωδικός", κ), True, True)
+            f._τιμηColumn_0_ΓιαFocus = "Πελάτης 1"
+            ΌτανΑνοίξει(Of f_GridViewDialog)(Sub(d) Πάτα(d, Keys.Enter))
+            Assert.Equal(DialogResult.OK, f.ShowDialog())
+            Assert.Equal(ids(1), f.id)
+        End Using
+    End Sub
+
 End Class
