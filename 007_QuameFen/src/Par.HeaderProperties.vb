@@ -221,7 +221,7 @@ Partial Public Class Par
             Try
                 Return Me.ΠαραστατικάBindingSource.Current("ΔιεύθυνσηΠαράδοσης")
             Catch ex As Exception
-                Return False
+                Return String.Empty
             End Try
 
         End Get
@@ -240,7 +240,7 @@ Partial Public Class Par
             Try
                 Return Me.ΠαραστατικάBindingSource.Current("Αιτιολογία")
             Catch ex As Exception
-                Return False
+                Return String.Empty
             End Try
 
         End Get
