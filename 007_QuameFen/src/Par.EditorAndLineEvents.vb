@@ -165,6 +165,7 @@ Partial Public Class Par
 
     With New ObdeLix.Synal(My.Settings.evteno2ConnectionString.ToString, _ΣυναλλασσόμενοςGUID, False)
       .ShowDialog()
+      .Dispose()
     End With
 
     CL_wait.Κλεισε()
@@ -283,6 +284,7 @@ Partial Public Class Par
             GridView1.UpdateCurrentRow()
             CL_wait.Κλεισε()
           Catch ex As Exception
+            CL_wait.Κλεισε()
             GridView1.SetFocusedRowCellValue(colΑξία, 0)
           End Try
         End If
