@@ -96,6 +96,7 @@ Public Class ΧρήματαΚινήσειςClass
             da.Fill(ds)
         Catch ex As Exception
             ΛαθοςΣτοΦορτωμαDataset = ex.ToString
+            If ds.Tables.Count = 0 Then ds.Tables.Add()
         End Try
         Try
             If cn.State = ConnectionState.Open Then cn.Close()
@@ -373,7 +374,7 @@ Public Class ΧρήματαΚινήσειςClass
 
     Public Sub ΔιαγραφήΤρέχουσαςΕγγραφής()
         Try
-            ds.Tables(0).Rows(0).Delete()
+            dr.Delete()
         Catch ex As Exception
             MsgBox(ex.ToString)
         End Try
