@@ -100,6 +100,7 @@ Public Class xrhmataClass
             da.Fill(ds)
         Catch ex As Exception
             ΛαθοςΣτοΦορτωμαDataset = ex.ToString
+            If ds.Tables.Count = 0 Then ds.Tables.Add(New DataTable)
         End Try
         Try
             If cn.State = ConnectionState.Open Then cn.Close()
@@ -284,7 +285,7 @@ Public Class xrhmataClass
 
     Public Sub ΔιαγραφήΤρέχουσαςΕγγραφής()
         Try
-            ds.Tables(0).Rows(0).Delete()
+            dr.Delete()
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.OkOnly)
         End Try

@@ -43,6 +43,26 @@ Public Class Εγγραφές
         Assert.Equal(0, CInt(Εκτέλεσε("SELECT COUNT(*) FROM Χρήματα WHERE id = @p0", id)))
     End Sub
 
+    ''' <summary>A cheque added to a loaded one and deleted before saving: the loaded cheque stays.</summary>
+    <Fact>
+    Public Sub ΔιαγραφήΝέουΑξιογράφουΑφήνειΤοΦορτωμένο()
+        Dim id As Guid = Γραμμή("Χρήματα", "Αριθμός, Αξία", "ΕΦ" & Αριθμός, 100D)
+        Dim νέο As Guid = Guid.NewGuid()
+        ΣβήσεΣτοΤέλος("Χρήματα", "id", νέο)
+
+        Using επιταγή As New xrhmataClass(Σύνδεση, id)
+            επιταγή.ΝεαΕγγραφηΕναρξη()
+            επιταγή.id = νέο
+            επιταγή.Αριθμός = "ΕΝ" & Αριθμός
+            Assert.True(επιταγή.ΝεαΕγγραφηΤελος())
+            επιταγή.ΔιαγραφήΤρέχουσαςΕγγραφής()
+            Assert.True(επιταγή.Αποθηκευση())
+        End Using
+
+        Assert.Equal(1, CInt(Εκτέλεσε("SELECT COUNT(*) FROM Χρήματα WHERE id = @p0", id)))
+        Assert.Equal(0, CInt(Εκτέλεσε("SELECT COUNT(*) FROM Χρήματα WHERE id = @p0", νέο)))
+    End Sub
+
     ''' <summary>A money movement through its record: a new line of a document with its unpaid value and comment.</summary>
     <Fact>
     Public Sub ΚίνησηΧρημάτωνΝέαΚαιΑνάγνωση()
