@@ -173,7 +173,7 @@ Partial Public Class Parast
             CL_wait.Εμφανισε("", waitstring, True)
 
             Dim newRow As DataRow = Me.evteno2DataSetΠαραστ.Tables("ΚινήσειςΕιδών").NewRow
-            newRow.ItemArray = similarΓραμμες(0).ItemArray.ToArray
+            If similarΓραμμες.Length > 0 Then newRow.ItemArray = similarΓραμμες(0).ItemArray.ToArray  'μια απογραφή χωρίς γραμμές δεν έχει γραμμή για πρότυπο
             newRow("id") = Guid.NewGuid
             newRow("ΠαραστατικόGUID") = newParGUID
             newRow("ΣυντΧρεώσηςΠοσότητας") = 1
