@@ -68,12 +68,12 @@ Public Class ΤρόποιΠληρωμής
 
     Private Sub ΟΚSimpleButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ΟΚSimpleButton.Click
         Try
+            ' Commits the cell still being edited into the row first. Without this, HasChanges
+            ' would not see the last edit and Update would miss it.
+            Me.Validate()
+            Me.ΤρόποιΠληρωμήςBindingSource.EndEdit()
             If Evteno2DataSet.HasChanges Then
                 If FensaRo.μηνυματα.ναΑποθηκευτουνΟιΑλλαγες("Να αποθηκευτούν οι αλλαγές;", "Αποθήκευση") Then
-                    ' Commits the cell still being edited into the row first. Without this, the
-                    ' last edit would be missed by Update.
-                    Me.Validate()
-                    Me.ΤρόποιΠληρωμήςBindingSource.EndEdit()
                     Me.ΤρόποιΠληρωμήςTableAdapter.Update(Me.Evteno2DataSet.ΤρόποιΠληρωμής)
                 End If
             End If

@@ -82,6 +82,32 @@ Public Class ΦόρμεςTests
         End Try
     End Sub
 
+    ' A cell still being edited when OK is pressed is saved with it.
+    <Fact>
+    Public Sub ΤρόποιΠληρωμής_ΑλλαγήΚελιούΧωρίςΑλλαγήΓραμμήςΑποθηκεύεται()
+        Dim δ = " δοκιμή " & Guid.NewGuid.ToString("N").Substring(0, 8)
+        Dim τρόπος = Guid.NewGuid
+        Εκτέλεσε("INSERT INTO ΤρόποιΠληρωμής (id, Περιγραφή, ΗμέρεςΕξόφλησης) VALUES (@p0, @p1, 30)", τρόπος, "Επιταγή" & δ)
+        Try
+            Using χ As New Χρήστης
+                χ.Όταν(Of ΤρόποιΠληρωμής)(
+                    Sub(f)
+                        Dim v = Όψη(f, "GridControl1")
+                        Πήγαινε(v, "Περιγραφή", "Επιταγή" & δ)
+                        v.SetFocusedRowCellValue("ΗμέρεςΕξόφλησης", 60)
+                        Βρες(Of Button)(f, "ΟΚSimpleButton").PerformClick()
+                    End Sub)
+                Using f As New ΤρόποιΠληρωμής(Σύνδεση)
+                    Assert.Equal(DialogResult.OK, f.ShowDialog())
+                End Using
+                Assert.Equal({"Να αποθηκευτούν οι αλλαγές;"}, χ.Μηνύματα)
+            End Using
+            Assert.Equal(60, CInt(Τιμή("SELECT ΗμέρεςΕξόφλησης FROM ΤρόποιΠληρωμής WHERE id = @p0", τρόπος)))
+        Finally
+            Εκτέλεσε("DELETE FROM ΤρόποιΠληρωμής WHERE id = @p0", τρόπος)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub ΠαραστατικάΠαράμετροι_ΝέοΠαραστατικόΜεΑριθμητήΚαιΈντυπο()
         Dim δ = Guid.NewGuid.ToString("N").Substring(0, 8)
