@@ -34,13 +34,13 @@ Public Class ΦΠΑΠοσοστά
     End Sub
     Private Sub SimpleButton1_Click(sender As Object, e As EventArgs) Handles SimpleButton1.Click
         Try
+            ' Validate and EndEdit commit the cell still being edited first, so HasChanges sees it
+            ' and UpdateAll also writes it.
+            Me.Validate()
+            Me.ΕίδηΚατΦΠΑBindingSource.EndEdit()
             ' With no changes, nothing is asked or saved.
             If Evteno2DataSet.HasChanges Then
                 If FensaRo.μηνυματα.ναΑποθηκευτουνΟιΑλλαγες("Να αποθηκευτούν οι αλλαγές;", "Αποθήκευση") Then
-                    ' Validate and EndEdit commit the cell still being edited, so UpdateAll also
-                    ' writes it.
-                    Me.Validate()
-                    Me.ΕίδηΚατΦΠΑBindingSource.EndEdit()
                     Me.TableAdapterManager.UpdateAll(Me.Evteno2DataSet)
                 End If
             End If

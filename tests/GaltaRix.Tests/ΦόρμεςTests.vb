@@ -108,6 +108,36 @@ Public Class ΦόρμεςTests
         End Try
     End Sub
 
+    ' A rate still being edited when OK is pressed is saved with it.
+    <Fact>
+    Public Sub ΦΠΑΠοσοστά_ΑλλαγήΚελιούΧωρίςΑλλαγήΓραμμήςΑποθηκεύεται()
+        Dim δ = " δοκιμή " & Guid.NewGuid.ToString("N").Substring(0, 8)
+        Dim κανονικό = Guid.NewGuid, κλάση = Guid.NewGuid, ποσοστό = Guid.NewGuid
+        Εκτέλεσε("INSERT INTO ΣυναλΚατΦΠΑ (id, Περιγραφή) VALUES (@p0, @p1)", κανονικό, "Κανονικό" & δ)
+        Εκτέλεσε("INSERT INTO ΕίδηΚλάσηΦΠΑ (id, Περιγραφή) VALUES (@p0, @p1)", κλάση, "Τρόφιμα" & δ)
+        Εκτέλεσε("INSERT INTO ΕίδηΚατΦΠΑ (id, ΣυναλΚατΦΠΑ, ΕίδηΚλάσηΦΠΑ, Ποσοστό) VALUES (@p0, @p1, @p2, 13)", ποσοστό, κανονικό, κλάση)
+        Try
+            Using χ As New Χρήστης
+                χ.Όταν(Of ΦΠΑΠοσοστά)(
+                    Sub(f)
+                        Dim v = Όψη(f, "ΕίδηΚατΦΠΑGridControl")
+                        Πήγαινε(v, "ΕίδηΚλάσηΦΠΑ", "Τρόφιμα" & δ)
+                        v.SetFocusedRowCellValue("Ποσοστό", 24)
+                        Βρες(Of Button)(f, "SimpleButton1").PerformClick()
+                    End Sub)
+                Using f As New ΦΠΑΠοσοστά(Σύνδεση)
+                    Assert.Equal(DialogResult.OK, f.ShowDialog())
+                End Using
+                Assert.Equal({"Να αποθηκευτούν οι αλλαγές;"}, χ.Μηνύματα)
+            End Using
+            Assert.Equal(24.0F, CSng(Τιμή("SELECT Ποσοστό FROM ΕίδηΚατΦΠΑ WHERE id = @p0", ποσοστό)))
+        Finally
+            Εκτέλεσε("DELETE FROM ΕίδηΚατΦΠΑ WHERE id = @p0", ποσοστό)
+            Εκτέλεσε("DELETE FROM ΕίδηΚλάσηΦΠΑ WHERE id = @p0", κλάση)
+            Εκτέλεσε("DELETE FROM ΣυναλΚατΦΠΑ WHERE id = @p0", κανονικό)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub ΠαραστατικάΠαράμετροι_ΝέοΠαραστατικόΜεΑριθμητήΚαιΈντυπο()
         Dim δ = Guid.NewGuid.ToString("N").Substring(0, 8)
