@@ -88,6 +88,9 @@ Public Class ParamsUtils
                     ' Nothing is written unless the dialog returns OK, the data has changes and
                     ' the user agrees to save.
                     Try
+                        ' The row still being edited in the dialog is committed first, so
+                        ' HasChanges sees it.
+                        fvwGridView.GridView1.UpdateCurrentRow()
                         'επιστρέφει true αν υπάρχουν αλλαγές
                         'ΑΠΟΘΗΚΕΥΣΗ
                         If prmDS.HasChanges AndAlso μηνυματα.ναΑποθηκευτουνΟιΑλλαγες("Να αποθηκευτούν οι αλλαγές;", "Αποθήκευση") Then
