@@ -163,6 +163,16 @@ namespace DevExpress.XtraReports.Service.Tests {
         }
 
         [Fact]
+        public void ACallMethodEditNamingNoMethodOfTheControlChangesNothing() {
+            ReportDesignerPage page = client.StartDesign(Orders, XamlCompatibility.WPF);
+            string markup = client.InvokeReportEditing(page.ReportSessionId, new EditActionBase[] {
+                new CallMethodAction { ControlName = "xrAmount", MethodName = "Refresh", Arguments = new object[0] }
+            });
+            Assert.Contains("Tag=\"XRLabel:xrAmount\"", markup);
+            client.ClearReport(page.ReportSessionId);
+        }
+
+        [Fact]
         public void FieldListShowsTheReportData() {
             ReportDesignerPage page = client.StartDesign(Orders, XamlCompatibility.WPF);
             DataSourceInformation[] sources = client.GetDataSourcesForFieldList(page.ReportSessionId);

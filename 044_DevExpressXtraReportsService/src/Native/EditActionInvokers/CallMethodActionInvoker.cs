@@ -6,7 +6,8 @@ namespace DevExpress.XtraReports.Service.Native.EditActionInvokers {
     internal class CallMethodActionInvoker : EditActionBaseInvoker<CallMethodAction> {
         protected override void ControlInvoke(XRControl control, CallMethodAction editAction) {
             MethodInfo method = control.GetType().GetMethod(editAction.MethodName);
-            method.Invoke(control, editAction.Arguments);
+            if (method != null)
+                method.Invoke(control, editAction.Arguments);
         }
     }
 }
