@@ -173,6 +173,16 @@ namespace DevExpress.XtraReports.Service.Tests {
         }
 
         [Fact]
+        public void AnAssignPropertyEditNamingNoPropertyOfTheControlChangesNothing() {
+            ReportDesignerPage page = client.StartDesign(Orders, XamlCompatibility.WPF);
+            string markup = client.InvokeReportEditing(page.ReportSessionId, new EditActionBase[] {
+                new AssignPropertyAction { ControlName = "xrAmount", PropertyName = "Caption", Value = "Amount" }
+            });
+            Assert.Contains("Tag=\"XRLabel:xrAmount\"", markup);
+            client.ClearReport(page.ReportSessionId);
+        }
+
+        [Fact]
         public void FieldListShowsTheReportData() {
             ReportDesignerPage page = client.StartDesign(Orders, XamlCompatibility.WPF);
             DataSourceInformation[] sources = client.GetDataSourcesForFieldList(page.ReportSessionId);

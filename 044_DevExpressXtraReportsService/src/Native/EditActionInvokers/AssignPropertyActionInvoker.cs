@@ -14,7 +14,8 @@ namespace DevExpress.XtraReports.Service.Native.EditActionInvokers {
 			var propertyDiscriptor = hashTable[editAction.PropertyName];
 			// Value is passed without any conversion here, so it must already suit the property's
 			// type.
-			propertyDiscriptor.SetValue(control, editAction.Value);
+			if(propertyDiscriptor != null)
+				propertyDiscriptor.SetValue(control, editAction.Value);
 		}
 	}
 }
