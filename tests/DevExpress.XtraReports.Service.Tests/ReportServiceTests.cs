@@ -183,6 +183,16 @@ namespace DevExpress.XtraReports.Service.Tests {
         }
 
         [Fact]
+        public void AColorEditNamingNoPropertyOfTheControlChangesNothing() {
+            ReportDesignerPage page = client.StartDesign(Orders, XamlCompatibility.WPF);
+            string markup = client.InvokeReportEditing(page.ReportSessionId, new EditActionBase[] {
+                new AssignColorPropertyAction { ControlName = "xrAmount", PropertyName = "FillColor", Value = unchecked((int)0xFFFF0000) }
+            });
+            Assert.Contains("Tag=\"XRLabel:xrAmount\"", markup);
+            client.ClearReport(page.ReportSessionId);
+        }
+
+        [Fact]
         public void FieldListShowsTheReportData() {
             ReportDesignerPage page = client.StartDesign(Orders, XamlCompatibility.WPF);
             DataSourceInformation[] sources = client.GetDataSourcesForFieldList(page.ReportSessionId);

@@ -10,6 +10,8 @@ namespace DevExpress.XtraReports.Service.Native.EditActionInvokers {
         protected override void ControlInvoke(XRControl control, AssignPropertyAction editAction) {
             AssignColorPropertyAction assignColorPropertyAction = (AssignColorPropertyAction)editAction;
             PropertyDescriptor property = TypeDescriptor.GetProperties(control)[editAction.PropertyName];
+            if (property == null)
+                return;
             int argb = (int)assignColorPropertyAction.Value;
             Color color = Color.FromArgb(argb);
             property.SetValue(control, color);
