@@ -80,6 +80,15 @@ public class FormatAndResourceTests {
 	}
 
 	[Fact]
+	public void CheckingOrRemovingAPathUnderAPlainValueKeepsIt() {
+		JSValues values = new JSValues();
+		values["a"] = 1;
+		Assert.False(values.HasValue("a.b"));
+		values.RemoveValue("a.c");
+		Assert.Equal("{\"a\":1}", values.ToJSON());
+	}
+
+	[Fact]
 	public void MessagesComeFromTheResourcesAndImagesFromTheImageList() {
 		Assert.Equal("The specified dashboard file is not valid.", DashboardViewerLocalizer.GetString(DashboardViewerStringId.InvalidXmlFile));
 		Assert.StartsWith("<b>Dashboard Viewer: The current browser version is not supported.", DashboardViewerLocalizer.GetString(DashboardViewerStringId.IncompatibleBrowser));

@@ -33,19 +33,19 @@ namespace DevExpress.XtraDashboard.Web.Controls {
             values.SetValueCore(GetLastPropertyName(propertyName), value);
         }
         /// <summary>
-        /// This passes true, so checking a path also creates its missing parent levels, which is
-        /// why the null check below never fires.
+        /// A missing parent level, or one that holds a plain value, means the path has no value;
+        /// nothing is created or replaced.
         /// </summary>
         public bool HasValue(string propertyName) {
-            JSValues values = GetJSValues(propertyName, true);
+            JSValues values = GetJSValues(propertyName, false);
             if(values == null) return false;
             return values.HasValueCore(GetLastPropertyName(propertyName));
         }
         /// <summary>
-        /// Like HasValue, this creates missing parent levels before removing the last key.
+        /// Like HasValue, this leaves missing or plain parent levels as they are.
         /// </summary>
         public void RemoveValue(string propertyName) {
-            JSValues values = GetJSValues(propertyName, true);
+            JSValues values = GetJSValues(propertyName, false);
             if(values != null)
                 values.RemoveValueCore(GetLastPropertyName(propertyName));
         }
