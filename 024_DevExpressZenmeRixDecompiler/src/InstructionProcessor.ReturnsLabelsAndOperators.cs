@@ -447,11 +447,11 @@ namespace DevExpress.ZenmeRix.Decompiler {
 				result = new ElementReferenceExpression(parameterInfo.Name);
 				AddExpressionTypeInfo(result, parameterInfo.Type);
 				_Cache.Add(result, parameterInfo);
-				// Taking the address of a value-type parameter yields the parameter itself; only
-				// reference types get an explicit address-of node.
+				// Taking the address of a parameter gets an address-of node, as for a local: a by-ref
+				// argument becomes ref or out, and a value type's own member call drops it again.
 				if (instruction.InstructionType == InstructionType.Ldarga || instruction.InstructionType == InstructionType.Ldarga_S) {
 					ITypeInfo type = _MethodInfo.Parameters[parameterIndex].Type;
-					if (type != null && !IsValueType(type)) result = new AddressOfExpression(result);
+					if (type != null) result = new AddressOfExpression(result);
 				}
 			}
 			return result;

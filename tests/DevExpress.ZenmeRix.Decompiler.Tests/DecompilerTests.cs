@@ -68,6 +68,11 @@ namespace DevExpress.ZenmeRix.Decompiler.Tests {
 			Assert.Contains("for (i = 0, i2 = i + 3; i < n; i++, i2++)", Flat(Decompile("Pairs")));
 		}
 		[Fact]
+		public void AValueTypeParametersAddressIsPassedAsRefOrOut() {
+			Assert.Contains("return System.Int32.TryParse(text, out value);", Flat(Decompile("Read")));
+			Assert.Contains("DecompilerSample.Gauge.Add(ref n);", Flat(Decompile("Bump")));
+		}
+		[Fact]
 		public void PropertiesAndEventsAreDecompiledWithTheirAccessors() {
 			string level = Flat(Code(new InstructionProcessor().GetProperty(Gauge.Properties.Single(p => p.Name == "Level"), ParserLanguageID.CSharp, SamplePath)));
 			Assert.Equal("public System.Int32 Level { get { return this._Level; } set { this._Level = value; if (this.Changed == null) { return; } this.Changed(this, System.EventArgs.Empty); } }", level);

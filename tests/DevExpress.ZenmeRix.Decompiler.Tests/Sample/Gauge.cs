@@ -121,5 +121,15 @@ namespace DecompilerSample {
 				sum += j;
 			return sum;
 		}
+		public bool Read(string text, int value) {
+			return int.TryParse(text, out value);
+		}
+		public int Bump(int n) {
+			Add(ref n);
+			return n;
+		}
+		static void Add(ref int value) {
+			value++;
+		}
 	}
 }
