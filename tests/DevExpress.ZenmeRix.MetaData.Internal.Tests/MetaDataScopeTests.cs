@@ -113,6 +113,14 @@ namespace DevExpress.ZenmeRix.MetaData.Internal.Tests {
 			Assert.Null(layout);
 		}
 		[Fact]
+		public void ACalledGenericMethodsInstantiationIsNoDefinition() {
+			IMethodInfo called = (IMethodInfo)Method(Shape, "FirstNumber").Instructions.Single(i => i.InstructionType == InstructionType.Call || i.InstructionType == InstructionType.Callvirt).Argument;
+			Assert.Equal("First", called.Name);
+			Assert.Equal(new[] { "System.Int32" }, called.GenericArguments.Select(t => t.FullName).ToArray());
+			Assert.True(called.IsGeneric);
+			Assert.False(called.IsGenericDefinition);
+		}
+		[Fact]
 		public void KeepsTheFriendAssemblies() {
 			IMetaDataScope scope = ScopeManager.FromFile(SamplePath, ScopeOptions.None);
 			Assert.Equal(new[] { "MetaDataSample.Friend" }, scope.FriendAssemblyNames);

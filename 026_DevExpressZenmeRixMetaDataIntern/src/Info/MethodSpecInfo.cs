@@ -283,7 +283,7 @@ namespace DevExpress.ZenmeRix.MetaData.Internal.Info {
     }
 
     public bool IsGenericDefinition {
-      get { return true; }
+      get { return false; }
     }
 
     public bool HasGenericParameters {

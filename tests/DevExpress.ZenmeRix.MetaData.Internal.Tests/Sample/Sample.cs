@@ -44,6 +44,9 @@ namespace MetaDataSample {
 		public T First<T>(IList<T> list) {
 			return list[0];
 		}
+		public int FirstNumber(IList<int> numbers) {
+			return First(numbers);
+		}
 		public class Inner {
 			public int X;
 		}
