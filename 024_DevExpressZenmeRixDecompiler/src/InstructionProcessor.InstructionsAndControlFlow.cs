@@ -476,7 +476,7 @@ namespace DevExpress.ZenmeRix.Decompiler
 		}
 		/// <summary>
 		/// For Ldind/Stind, the popped address becomes *address. An out parameter is returned bare
-		/// because C# assigns through it without a dereference.
+		/// because C# assigns through it without a dereference, and &amp;x gives x itself (this._Point.X++).
 		/// </summary>
 		private Expression GetPointerDereferenceIfNeeded(Instruction instruction)
 		{
@@ -484,6 +484,11 @@ namespace DevExpress.ZenmeRix.Decompiler
 			if (IsOutParameterReference(expression))
 			{
 				return expression;
+			}
+			AddressOfExpression address = expression as AddressOfExpression;
+			if (address != null)
+			{
+				return address.Expression;
 			}
 			Expression operand = expression;
 			// The operand is parenthesized so that an address such as p + 1 is read as *(p + 1)
