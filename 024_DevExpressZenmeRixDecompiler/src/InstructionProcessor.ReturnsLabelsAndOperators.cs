@@ -43,7 +43,11 @@ namespace DevExpress.ZenmeRix.Decompiler {
 		}
 		void ProcessFieldReference(Instruction instruction) {
 			ElementReferenceExpression result = GetFieldReference(instruction);
-			if(result != null) _DataFlowStack.Push(result);
+			if(result == null) return;
+			// Taking a field's address gets an address-of node, as for a local or a parameter: a by-ref
+			// argument becomes ref or out, and a value type's own member call drops it again.
+			bool isAddress = instruction.InstructionType == InstructionType.Ldflda || instruction.InstructionType == InstructionType.Ldsflda;
+			_DataFlowStack.Push(isAddress ? (Expression)new AddressOfExpression(result) : result);
 		}
 		void ProcessReturn(Instruction instruction) {
 			if (_MethodInfo.ReturnType == null || _MethodInfo.ReturnType.Name == "Void") {
@@ -526,7 +530,8 @@ namespace DevExpress.ZenmeRix.Decompiler {
 			AddressOfExpression addressOfExpression = expression as AddressOfExpression;
 			if (addressOfExpression == null || addressOfExpression.Expression == null) return false;
 			ITypeInfo type = GetExpressionTypeInfo(addressOfExpression.Expression);
-			return type != null && type.IsValueType;
+			// A type parameter's address is taken for a constrained call, as a value type's is.
+			return type != null && (type.IsValueType || type.IsGenericParameter);
 		}
 	}
 }

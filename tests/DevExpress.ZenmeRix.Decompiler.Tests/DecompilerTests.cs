@@ -73,6 +73,11 @@ namespace DevExpress.ZenmeRix.Decompiler.Tests {
 			Assert.Contains("DecompilerSample.Gauge.Add(ref n);", Flat(Decompile("Bump")));
 		}
 		[Fact]
+		public void AFieldsAddressIsPassedAsRefOrOut() {
+			Assert.Contains("return System.Int32.TryParse(text, out this._Level);", Flat(Decompile("ReadLevel")));
+			Assert.Contains("return item.ToString();", Flat(Decompile("Text")));
+		}
+		[Fact]
 		public void PropertiesAndEventsAreDecompiledWithTheirAccessors() {
 			string level = Flat(Code(new InstructionProcessor().GetProperty(Gauge.Properties.Single(p => p.Name == "Level"), ParserLanguageID.CSharp, SamplePath)));
 			Assert.Equal("public System.Int32 Level { get { return this._Level; } set { this._Level = value; if (this.Changed == null) { return; } this.Changed(this, System.EventArgs.Empty); } }", level);
@@ -81,7 +86,7 @@ namespace DevExpress.ZenmeRix.Decompiler.Tests {
 			Assert.Contains("System.Delegate.Combine(", changed);
 			Assert.Contains("remove {", changed);
 			Assert.Contains("System.Delegate.Remove(", changed);
-			Assert.Contains("System.Threading.Interlocked.CompareExchange<System.EventHandler>(this.Changed, ", changed);
+			Assert.Contains("System.Threading.Interlocked.CompareExchange<System.EventHandler>(ref this.Changed, ", changed);
 		}
 		[Fact]
 		public void AFrameworkMethodIsDecompiled() {

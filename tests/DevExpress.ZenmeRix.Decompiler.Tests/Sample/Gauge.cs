@@ -131,5 +131,11 @@ namespace DecompilerSample {
 		static void Add(ref int value) {
 			value++;
 		}
+		public bool ReadLevel(string text) {
+			return int.TryParse(text, out _Level);
+		}
+		public string Text<T>(T item) {
+			return item.ToString();
+		}
 	}
 }
