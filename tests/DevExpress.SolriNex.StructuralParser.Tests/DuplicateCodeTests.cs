@@ -110,5 +110,14 @@ namespace DevExpress.SolriNex.StructuralParser.Tests {
 			Assert.Equal(new[] { "get", "set", "get", "set", "Sum", "Discounted" }, chunks);
 			Assert.Empty(task.GetChunksRecursively(new ChunkingSettings { ChunkingFlags = ChunkingFlags.Type }, file));
 		}
+
+		[Fact]
+		public void AVectorWithAnExpressionNodeContainsExpressions() {
+			DuplicateCodeVector vector = new DefaultRelevantNodeTypes().CreateVectorSpace().CreateVector();
+			vector.AddNode(new LiteClassElement("Node"));
+			Assert.False(vector.ContainsExpressions());
+			vector.AddNode(new LiteThisReferenceExpression("this"));
+			Assert.True(vector.ContainsExpressions());
+		}
 	}
 }

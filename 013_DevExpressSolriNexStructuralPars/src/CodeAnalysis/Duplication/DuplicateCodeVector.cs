@@ -467,7 +467,7 @@ namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication
 
         #region For Testing
         /// <summary>
-        /// Returns true only when there are nodes and none of them is an expression.
+        /// Returns true when at least one of the nodes is an expression.
         /// </summary>
         public bool ContainsExpressions()
         {
@@ -477,10 +477,10 @@ namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication
             foreach (IElement element in Nodes)
             {
                 if (element is IExpression)
-                    return false;
+                    return true;
             }
 
-            return true;
+            return false;
         }
 
         public override string ToString()
