@@ -31,12 +31,9 @@ namespace DevExpress.SolriNex.StructuralParser
 		#region Back Store
 		string _Name;
 		#endregion
-		/// <summary>
-		/// Unlike other elements this does not call the base CloneDataFrom, so only the name is
-		/// copied.
-		/// </summary>
 		protected override void CloneDataFrom(LiteElement source, ElementCloneOptions options)
 		{
+			base.CloneDataFrom(source, options);
 			if (source == null)
 				return;
 			if (source is LiteThisReferenceExpression)

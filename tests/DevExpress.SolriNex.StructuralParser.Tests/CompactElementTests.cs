@@ -61,5 +61,14 @@ namespace DevExpress.SolriNex.StructuralParser.Tests {
 			((IElement)pair).Accept(visitor);
 			Assert.Equal(new[] { "TypeParameter:T", "ClassTypeParameterConstraint:", "TypeReferenceExpression:IComparable", "TypeReferenceExpression:T", "Class:Node" }, visitor.Names);
 		}
+
+		[Fact]
+		public void ACloneOfAThisReferenceKeepsItsRange() {
+			LiteThisReferenceExpression self = new LiteThisReferenceExpression("this");
+			self.AddLocation(new SourceFile("A.cs"), new SourceRange(3, 9, 3, 13), new SourceRange(3, 9, 3, 13));
+			IElement clone = self.Clone();
+			Assert.Equal("this", clone.Name);
+			Assert.Equal(new SourceRange(3, 9, 3, 13), (SourceRange)clone.FirstRange);
+		}
 	}
 }
