@@ -363,9 +363,8 @@ namespace DevExpress.SolriNex.StructuralParser.CodeAnalysis.Duplication {
 				int index = _Variables.IndexOf(originalElement);
 				if(index >= 0) {					
 					_Variables.RemoveAt(index);
+					_Variables.Insert(index, element);
 				}
-				// Index is -1 when the old declaration was not in _Variables.
-				_Variables.Insert(index, element);
 			}
 		}
 		public void ReplaceReferences(IExpression originalExpression, IExpression expression) {
