@@ -137,6 +137,33 @@ namespace DevExpress.SolriNex.Core.Tests {
 			}
 		}
 
+		/// <summary>Gives the same "Name" lists for every language: one plain, one only where the context "Never" is satisfied.</summary>
+		class NamesDynamicListProvider : TypesDynamicListProvider {
+			public NamesDynamicListProvider(System.ComponentModel.IContainer container) : base(container) { }
+			public override LanguageDynamicLists OnGetLanguageDynamicLists(string languageID) {
+				DynamicListVariable variable = new DynamicListVariable("Name");
+				variable.DynamicLists.Add(new DynamicList { TemplateVariable = "Name", DisplayName = "Names" });
+				variable.DynamicLists.Add(new DynamicList { TemplateVariable = "Name", DisplayName = "Hidden", Context = new ContextPickerData { Selected = "Never" } });
+				LanguageDynamicLists result = new LanguageDynamicLists(languageID);
+				result.Add(variable);
+				return result;
+			}
+		}
+
+		[Fact]
+		public void TheFirstProvidersListsOfAVariableAreCheckedForContextAndRepeats() {
+			using (AddIn addIn = new AddIn("A.cs", ClassA))
+			using (System.ComponentModel.Container components = new System.ComponentModel.Container()) {
+				NamesDynamicListProvider provider = new NamesDynamicListProvider(components) { ProviderName = "Names" };
+				((System.ComponentModel.ISupportInitialize)provider).BeginInit();
+				((System.ComponentModel.ISupportInitialize)provider).EndInit();
+
+				DynamicListCollection names = Facade.DynamicLists.GetLanguageDynamicLists("Names", "CSharp").GetByVariableName("Name");
+				Assert.Equal(1, names.Count);
+				Assert.Equal("Names", names[0].DisplayName);
+			}
+		}
+
 		[Fact]
 		public void FoundIssuesAreCachedAndReadBackWhileTheirFileIsUnchanged() {
 			using (AddIn addIn = new AddIn("A.cs", "class A {\n\t// TODO: name\n}\n", "B.cs", "class B { } // TODO\n")) {

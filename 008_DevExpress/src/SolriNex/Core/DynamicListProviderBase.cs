@@ -262,13 +262,13 @@ namespace DevExpress.SolriNex.Core
 
             DynamicListCollection resultDynamicLists = result.GetByVariableName(variableName);
             DynamicListCollection matchingLists = dynamicListVariable.DynamicLists;
-            // The first provider to supply a variable gets its whole collection added as is,
-            // unfiltered by context and without recording ids, so later lists identical to it are
-            // not caught as duplicates.
+            // The first provider to supply a variable gets a new entry of its own, filled below
+            // like any later one.
             if (resultDynamicLists == null)
             {
-                result.Add(dynamicListVariable);
-                return;
+                DynamicListVariable resultVariable = new DynamicListVariable(variableName);
+                result.Add(resultVariable);
+                resultDynamicLists = resultVariable.DynamicLists;
             }
             foreach (DynamicList dynamicList in matchingLists)
             {
