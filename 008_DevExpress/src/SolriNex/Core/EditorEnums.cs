@@ -311,11 +311,7 @@ namespace DevExpress.SolriNex.Core
 		Arrow180			= 0x0020,
 		CurvedCodeArrow		= 0x0040,
 		ReverseArrows		= 0x0080,
-		/// <summary>
-		/// Everything equals StrikeThrough | InsertSymbol only, so it does not include the later
-		/// items.
-		/// </summary>
-		Everything			= 0x0003
+		Everything			= 0x00FF
 	}
 	public enum ConnectionStyle
 	{
