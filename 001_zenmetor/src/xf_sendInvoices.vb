@@ -49,9 +49,11 @@ Public Class xf_sendInvoices
     End Sub
 
     Public mm As String
+    Public cl_response As ΑΑΔΕ.myDATA.ResponseClassesFromMyDATA.ResponseDoc
 
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
-        mm = zenmetor.ΑΑΔΕ.ΕΝΤΟΛΕΣ.διαβιβασης.εντολεςΔιαβιβασης.στειλεΠαραστατικο_χωριςΧρησηΠαραλληλουΝηματος(Me._idΠαραστατικουPropObj).response.statusCode
+        cl_response = zenmetor.ΑΑΔΕ.ΕΝΤΟΛΕΣ.διαβιβασης.εντολεςΔιαβιβασης.στειλεΠαραστατικο_χωριςΧρησηΠαραλληλουΝηματος(Me._idΠαραστατικουPropObj)
+        mm = cl_response.response.statusCode
         ' ReportProgress raises ProgressChanged on the UI thread, so the status code held in mm
         ' reaches the memo without touching the control from the worker thread.
         BackgroundWorker1.ReportProgress(0)
