@@ -56,4 +56,15 @@ Public Class ΑποστολήTests
                      Select(Function(c) Τιμή(c, Ecls + "classificationType") & " " & Τιμή(c, Ecls + "classificationCategory") & " " & Τιμή(c, Ecls + "amount")))
         Assert.Equal(2, έξοδα.Element(Inv + "invoiceSummary").Elements(Inv + "expensesClassification").Count())
     End Sub
+
+    <Fact>
+    Public Sub Στέλνει_με_παράλληλο_νήμα_και_δίνει_την_απάντηση()
+        Dim τιμολόγιο = Παραστατικό(ΣειράΤιμολογίων, 34, Πελάτης, Date.Today, (Εμπόρευμα, 1D, 10D))
+        Dim στείλε = GetType(zenmetor.xf_main).Assembly.GetType("zenmetor.ΑΑΔΕ.ΕΝΤΟΛΕΣ.διαβιβασης.εντολεςΔιαβιβασης").GetMethod("στειλεΠαραστατικο_μεΧρησηΠαραλληλουΝηματος")
+        Dim κλήση = Πρόγραμμα.Κύρια.BeginInvoke(New Func(Of Object)(Function() στείλε.Invoke(Nothing, {τιμολόγιο})))
+        Assert.True(κλήση.AsyncWaitHandle.WaitOne(TimeSpan.FromSeconds(60)))
+        Dim απάντηση = DirectCast(Πρόγραμμα.Κύρια.EndInvoke(κλήση), zenmetor.ΑΑΔΕ.myDATA.ResponseClassesFromMyDATA.ResponseDoc)
+        Assert.Equal("Success", απάντηση.response.statusCode)
+        Assert.Equal("Success", CStr(Εκτέλεσε("SELECT StatusCode FROM ΑΑΔΕ_SendInvoicesLogs WHERE ΠαραστατικόGUID = @p0", τιμολόγιο)))
+    End Sub
 End Class

@@ -129,7 +129,7 @@ Module εντολεςΔιαβιβασης
             f.WindowState = FormWindowState.Minimized
             f.ShowInTaskbar = False
             f.ShowDialog()
-            Return στειλεΠαραστατικο_μεΧρησηΠαραλληλουΝηματος(parastatikoGUID)
+            Return f.cl_response
 
         End Using
     End Function
