@@ -317,10 +317,11 @@ Partial Public Class xf_main
 
                         With cReceiptsData
 
+                            ' Μέσω της φόρμας: το κρυφό TESTTextEdit δεν έχει ακόμη handle, και η δική του Invoke θα το άλλαζε σ' αυτό το νήμα.
                             If ._POSTTest Then
-                                TESTTextEdit.Invoke(New Action(AddressOf OnMethod_POSTTest))
+                                Invoke(New Action(AddressOf OnMethod_POSTTest))
                             Else
-                                TESTTextEdit.Invoke(New Action(AddressOf OnMethod_GRAPHQL))
+                                Invoke(New Action(AddressOf OnMethod_GRAPHQL))
                             End If
 
                         End With
@@ -349,6 +350,7 @@ Partial Public Class xf_main
 
                                 Thread.Sleep(5000)
 
+                                If Not _εναρξηΔιαβιβασης Then Exit While
                                 Continue While
 
                             Else

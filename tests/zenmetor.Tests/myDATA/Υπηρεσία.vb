@@ -34,4 +34,27 @@ Public Class ΥπηρεσίαTests
             Πρόγραμμα.Στο(Sub() RemoveHandler καταγραφή.EditValueChanged, Κατέγραψε)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub Η_παύση_σταματά_και_όσο_διαβιβάζει_άλλος_υπολογιστής()
+        Dim κύρια = Πρόγραμμα.Κύρια
+        Dim καταγραφή = ΠρόγραμμαΣεΛειτουργία.Στοιχείο(Of DevExpress.XtraEditors.ButtonEdit)(κύρια, "καταγραφηSimpleButton")
+        Dim Μενού = Sub(όνομα As String) Πρόγραμμα.Στο(Sub() ΠρόγραμμαΣεΛειτουργία.Πεδίο(Of ToolStripMenuItem)(κύρια, όνομα).PerformClick())
+        Try
+            ' Another computer runs the service: this one waits and says who runs it.
+            Εκτέλεσε("INSERT INTO AppDataJobs (id, DateTimeIs, PCName, KindOfJob) VALUES (newid(), DATEADD(MINUTE, 5, getdate()), @p0, 'myDataΕκτελείται')", "ΑΛΛΟΣ" & Αριθμός)
+            ΣβήσεΣτοΤέλος("AppDataJobs", "PCName", "ΑΛΛΟΣ" & Αριθμός)
+            ΠρόγραμμαΣεΛειτουργία.Περίμενε(Function() Πρόγραμμα.Στο(Function() καταγραφή.Text) = "myDataΕκτελείται από ΑΛΛΟΣ" & Αριθμός)
+            ' Paused, it stops looking (within a round of 5 seconds).
+            Μενού("παυσηΔιαβίβασηςToolStripMenuItem")
+            Threading.Thread.Sleep(7000)
+            Πρόγραμμα.Στο(Sub() καταγραφή.Text = "")
+            Threading.Thread.Sleep(7000)
+            Assert.Equal("", Πρόγραμμα.Στο(Function() καταγραφή.Text))
+        Finally
+            ' Started again, it runs (and takes the service over).
+            Μενού("εναρξηΔιαβίβασηςToolStripMenuItem")
+        End Try
+        ΠρόγραμμαΣεΛειτουργία.Περίμενε(Function() Πρόγραμμα.Στο(Function() καταγραφή.Text) = "myDataΕκτελείται από ")
+    End Sub
 End Class
