@@ -163,32 +163,16 @@ namespace DevExpress.XtraReports.Service.Tests {
         }
 
         [Fact]
-        public void ACallMethodEditNamingNoMethodOfTheControlChangesNothing() {
+        public void AnEditNamingNoMemberOfTheControlChangesNothing() {
             ReportDesignerPage page = client.StartDesign(Orders, XamlCompatibility.WPF);
-            string markup = client.InvokeReportEditing(page.ReportSessionId, new EditActionBase[] {
-                new CallMethodAction { ControlName = "xrAmount", MethodName = "Refresh", Arguments = new object[0] }
-            });
-            Assert.Contains("Tag=\"XRLabel:xrAmount\"", markup);
-            client.ClearReport(page.ReportSessionId);
-        }
-
-        [Fact]
-        public void AnAssignPropertyEditNamingNoPropertyOfTheControlChangesNothing() {
-            ReportDesignerPage page = client.StartDesign(Orders, XamlCompatibility.WPF);
-            string markup = client.InvokeReportEditing(page.ReportSessionId, new EditActionBase[] {
-                new AssignPropertyAction { ControlName = "xrAmount", PropertyName = "Caption", Value = "Amount" }
-            });
-            Assert.Contains("Tag=\"XRLabel:xrAmount\"", markup);
-            client.ClearReport(page.ReportSessionId);
-        }
-
-        [Fact]
-        public void AColorEditNamingNoPropertyOfTheControlChangesNothing() {
-            ReportDesignerPage page = client.StartDesign(Orders, XamlCompatibility.WPF);
-            string markup = client.InvokeReportEditing(page.ReportSessionId, new EditActionBase[] {
+            foreach (EditActionBase action in new EditActionBase[] {
+                new CallMethodAction { ControlName = "xrAmount", MethodName = "Refresh", Arguments = new object[0] },
+                new AssignPropertyAction { ControlName = "xrAmount", PropertyName = "Caption", Value = "Amount" },
                 new AssignColorPropertyAction { ControlName = "xrAmount", PropertyName = "FillColor", Value = unchecked((int)0xFFFF0000) }
-            });
-            Assert.Contains("Tag=\"XRLabel:xrAmount\"", markup);
+            }) {
+                string markup = client.InvokeReportEditing(page.ReportSessionId, new[] { action });
+                Assert.Contains("Tag=\"XRLabel:xrAmount\"", markup);
+            }
             client.ClearReport(page.ReportSessionId);
         }
 
