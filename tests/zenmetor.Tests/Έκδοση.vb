@@ -51,7 +51,7 @@ Public Class ΈκδοσηTests
         Assert.True(Περίμενε(Function() File.Exists(ενημέρωση), 60))
         Assert.Equal("updater " & Αριθμός, File.ReadAllText(ενημέρωση))
         ' The window says so.
-        Dim μήνυμα = Στοιχείο(Of Control)(Κύρια, "ληψηΕκδοσηςTextEdit")
+        Dim μήνυμα = Στο(Function() Στοιχείο(Of Control)(Κύρια, "ληψηΕκδοσηςTextEdit"))
         Assert.True(Περίμενε(Function() Στο(Function() μήνυμα.Visible), 30))
         Assert.Contains("νέα έκδοση", Στο(Function() μήνυμα.Text))
     End Sub

@@ -39,10 +39,11 @@ Public MustInherit Class ΤοΠρόγραμμα
     End Sub
 
     Protected Sub ΠερίμενεΤηνΚύρια()
-        ' Load has chosen the company, checked the database and shown the program's version.
+        ' Load has chosen the company, checked the database and shown the program's version. Under Mono a form hands
+        ' another thread's Invoke to its own thread only once Load has ended (InvokeRequired); before, it runs beside Load.
         Κύρια = Περίμενε(Function()
                               Dim f = Application.OpenForms.Cast(Of Form)().OfType(Of zenmetor.xf_main)().FirstOrDefault()
-                              If f Is Nothing OrElse Not f.IsHandleCreated Then Return Nothing
+                              If f Is Nothing OrElse Not f.IsHandleCreated OrElse Not f.InvokeRequired Then Return Nothing
                               Return If(Στο(f, Function() f.Visible AndAlso CStr(Στοιχείο(Of DevExpress.XtraEditors.ButtonEdit)(f, "εκδοσηButtonEdit").EditValue) Like "Ver.*"), f, Nothing)
                           End Function, 180)
         Assert.NotNull(Κύρια)

@@ -24,10 +24,12 @@ Public Class ΠρόγραμμαΣεΛειτουργία
         νήμα.SetApartmentState(ApartmentState.STA)
         νήμα.IsBackground = True
         νήμα.Start()
+        ' Under Mono a form hands another thread's Invoke to its own thread only once Load has ended (InvokeRequired);
+        ' before that the call would run on this thread, beside Load.
         Κύρια = Περίμενε(Function()
                              Try
                                  Return Application.OpenForms.Cast(Of Form)().OfType(Of zenmetor.xf_main)().FirstOrDefault(
-                                     Function(f) f.IsHandleCreated AndAlso CBool(f.Invoke(Function() f.Visible AndAlso
+                                     Function(f) f.IsHandleCreated AndAlso f.InvokeRequired AndAlso CBool(f.Invoke(Function() f.Visible AndAlso
                                          CStr(Στοιχείο(Of DevExpress.XtraEditors.ButtonEdit)(f, "εκδοσηButtonEdit").EditValue) Like "Ver.*")))
                              Catch ex As InvalidOperationException
                                  ' The starting program changed its forms or their controls as they were looked at: look again.

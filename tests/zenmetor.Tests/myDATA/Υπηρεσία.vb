@@ -9,7 +9,7 @@ Public Class ΥπηρεσίαTests
     <Fact>
     Public Sub Στέλνει_την_εντολή_της_ουράς_και_δείχνει_τι_έστειλε()
         Dim κύρια = Πρόγραμμα.Κύρια
-        Dim καταγραφή = ΠρόγραμμαΣεΛειτουργία.Στοιχείο(Of DevExpress.XtraEditors.ButtonEdit)(κύρια, "καταγραφηSimpleButton")
+        Dim καταγραφή = Πρόγραμμα.Στο(Function() ΠρόγραμμαΣεΛειτουργία.Στοιχείο(Of DevExpress.XtraEditors.ButtonEdit)(κύρια, "καταγραφηSimpleButton"))
         Dim κείμενα As New Concurrent.ConcurrentQueue(Of String)
         Dim Κατέγραψε As EventHandler = Sub() κείμενα.Enqueue(καταγραφή.Text)
         Πρόγραμμα.Στο(Sub() AddHandler καταγραφή.EditValueChanged, Κατέγραψε)
@@ -23,7 +23,7 @@ Public Class ΥπηρεσίαTests
             ΠρόγραμμαΣεΛειτουργία.Περίμενε(Function() κείμενα.Contains($"ΑΑΔΕ_POST_Invoice: ΤΔΑ{Αριθμός} 15 / Πελάτης {Αριθμός}"))
             ' It says it runs here (the heartbeat other computers read), and that it sends to the test service.
             Assert.Equal(1, CInt(Εκτέλεσε("SELECT COUNT(*) FROM AppDataJobs WHERE KindOfJob = 'myDataΕκτελείται' AND PCName = @p0 AND DATEDIFF(SECOND, DateTimeIs, getdate()) < 15", Environment.MachineName)))
-            Dim δοκιμές = ΠρόγραμμαΣεΛειτουργία.Στοιχείο(Of DevExpress.XtraEditors.TextEdit)(κύρια, "TESTTextEdit")
+            Dim δοκιμές = Πρόγραμμα.Στο(Function() ΠρόγραμμαΣεΛειτουργία.Στοιχείο(Of DevExpress.XtraEditors.TextEdit)(κύρια, "TESTTextEdit"))
             Assert.True(Πρόγραμμα.Στο(Function() δοκιμές.Visible))
             Εκτέλεσε("UPDATE ΑΑΔΕ_ΓενικέςΠαράμετροι SET POSTTest = 0")
             ΠρόγραμμαΣεΛειτουργία.Περίμενε(Function() Not Πρόγραμμα.Στο(Function() δοκιμές.Visible))
@@ -38,7 +38,7 @@ Public Class ΥπηρεσίαTests
     <Fact>
     Public Sub Η_παύση_σταματά_και_όσο_διαβιβάζει_άλλος_υπολογιστής()
         Dim κύρια = Πρόγραμμα.Κύρια
-        Dim καταγραφή = ΠρόγραμμαΣεΛειτουργία.Στοιχείο(Of DevExpress.XtraEditors.ButtonEdit)(κύρια, "καταγραφηSimpleButton")
+        Dim καταγραφή = Πρόγραμμα.Στο(Function() ΠρόγραμμαΣεΛειτουργία.Στοιχείο(Of DevExpress.XtraEditors.ButtonEdit)(κύρια, "καταγραφηSimpleButton"))
         Dim Μενού = Sub(όνομα As String) Πρόγραμμα.Στο(Sub() ΠρόγραμμαΣεΛειτουργία.Πεδίο(Of ToolStripMenuItem)(κύρια, όνομα).PerformClick())
         Try
             ' Another computer runs the service: this one waits and says who runs it.
