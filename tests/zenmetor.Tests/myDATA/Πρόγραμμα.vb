@@ -32,7 +32,7 @@ Public Class ΠρόγραμμαΣεΛειτουργία
                                      Function(f) f.IsHandleCreated AndAlso f.InvokeRequired AndAlso CBool(f.Invoke(Function() f.Visible AndAlso
                                          CStr(Στοιχείο(Of DevExpress.XtraEditors.ButtonEdit)(f, "εκδοσηButtonEdit").EditValue) Like "Ver.*")))
                              Catch ex As InvalidOperationException
-                                 ' The starting program changed its forms or their controls as they were looked at: look again.
+                                 ' The starting program changed its forms as they were looked at: look again.
                                  Return Nothing
                              End Try
                          End Function, 180)
