@@ -68,6 +68,8 @@ namespace DevExpress.ZenmeRix.Controls.XtraSpellChecker {
 		public void EndUpdate() {
 			if(--lockUpdate == 0) {
 				SortDictionary();
+				Save();
+				FillAlphabet();
 			}
 		}
 		public bool IsLocked() {

@@ -48,6 +48,24 @@ public class SpellCheckerTests {
 	}
 
 	[Fact]
+	public void CustomDictionarySavesWordsAddedDuringAnUpdateWhenItEnds() {
+		string path = Path.GetTempFileName();
+		try {
+			File.WriteAllLines(path, new[] { "apple" });
+			SpellCheckerCustomDictionary dictionary = new SpellCheckerCustomDictionary(path, english);
+			dictionary.Load();
+			dictionary.BeginUpdate();
+			dictionary.AddWord("zebra");
+			dictionary.AddWord("Mango");
+			dictionary.EndUpdate();
+			Assert.Equal(new[] { "Mango", "apple", "zebra" }, File.ReadAllLines(path));
+			Assert.Contains('z', dictionary.Alphabet);
+		} finally {
+			File.Delete(path);
+		}
+	}
+
+	[Fact]
 	public void ISpellDictionaryExpandsAffixes() {
 		SpellCheckerISpellDictionary dictionary = new SpellCheckerISpellDictionary();
 		dictionary.Encoding = Encoding.UTF8;
