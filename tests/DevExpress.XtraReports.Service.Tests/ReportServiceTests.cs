@@ -205,6 +205,17 @@ namespace DevExpress.XtraReports.Service.Tests {
         }
 
         [Fact]
+        public void AnExpressionFieldDroppedOnTheReportBecomesALabel() {
+            ReportDesignerPage page = client.StartDesign(Orders, XamlCompatibility.WPF);
+            string markup = client.InvokeReportEditing(page.ReportSessionId, new EditActionBase[] {
+                new DevExpress.Printing.ServiceModel.DataContracts.DropControlAction { ControlName = "", ParentName = "Detail", Left = 480, Top = 0,
+                    Specifics = DevExpress.Printing.Core.FieldListNodeSpecifics.Expression }
+            });
+            Assert.Contains("Tag=\"XRLabel:xrLabel1\" Canvas.Left=\"480\"", markup);
+            client.ClearReport(page.ReportSessionId);
+        }
+
+        [Fact]
         public void WizardBrowsesTheSchemaAndItsNewReportBuildsFromTheStoredLayout() {
             Assert.Contains(client.GetDataSources(), s => s.Name == "Shop" && s.DisplayName == "Shop database");
             TableInfo products = client.GetTables("Shop").Single();

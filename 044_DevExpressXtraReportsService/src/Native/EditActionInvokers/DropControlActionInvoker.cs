@@ -24,6 +24,7 @@ namespace DevExpress.XtraReports.Service.Native.EditActionInvokers {
             switch(specifics) {
                 case FieldListNodeSpecifics.Date:
                 case FieldListNodeSpecifics.DateTime:
+                case FieldListNodeSpecifics.Expression:
                 case FieldListNodeSpecifics.Number:
                 case FieldListNodeSpecifics.NumericString:
                 case FieldListNodeSpecifics.Page:
@@ -34,7 +35,6 @@ namespace DevExpress.XtraReports.Service.Native.EditActionInvokers {
                     control = new XRLabel();
                     break;
                 case FieldListNodeSpecifics.Checkbox:
-                case FieldListNodeSpecifics.Expression:
                 case FieldListNodeSpecifics.CheckBox:
                     control = new XRCheckBox();
                     break;
