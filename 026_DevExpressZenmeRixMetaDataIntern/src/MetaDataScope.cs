@@ -139,8 +139,8 @@ namespace DevExpress.ZenmeRix.MetaData.Internal {
 			if (string.IsNullOrEmpty(xmlNamespaceName) || string.IsNullOrEmpty(namespaceName)) return;
 			_XmlNamespaces.Add(xmlNamespaceName, namespaceName, assemblyName);
 		}
-		public string[] FriendAssemblyNames { get { return _FriendAssembliesNames.ToArray(); } }
-		public XmlNamespaces XmlNamespaces { get { return _XmlNamespaces; } }
+		public string[] FriendAssemblyNames { get { DemandLoad(); return _FriendAssembliesNames.ToArray(); } }
+		public XmlNamespaces XmlNamespaces { get { DemandLoad(); return _XmlNamespaces; } }
 		/// <summary>
 		/// The rid is looked up as a key, while the string overload searches the values, a linear
 		/// scan.
@@ -187,7 +187,9 @@ namespace DevExpress.ZenmeRix.MetaData.Internal {
 		/// </summary>
 		void LoadRows(MetaDataTable table) {
 			if(LoadInternalMembers) {
-				if(LoadPrivateMembers)
+				if(table.ID == MetaDataTableConstants.GLOBALTABLE_TYPEREF)
+					TypeRefsLoad(table);
+				else if(LoadPrivateMembers)
 					FullRowsLoad(table);
 				else
 					LoadWithoutPrivates(table);
@@ -324,6 +326,7 @@ namespace DevExpress.ZenmeRix.MetaData.Internal {
 			for(int i=0; i<count; i++) {
 				MetaDataTableRow row = rows[i];
 				row.LoadData();
+				ProcessTypeDef(table.ID, row as IVisibilityRow);
 			}
 		}
 		/// <summary>

@@ -10,6 +10,7 @@ namespace DevExpress.ZenmeRix.MetaData.Internal.Tests {
 	public class MetaDataScopeTests {
 		static string SamplePath { get { return Path.Combine(Path.GetDirectoryName(typeof(MetaDataScopeTests).Assembly.Location), "MetaDataSample.dll"); } }
 		static string SystemPath { get { return Resolver.FindAssemblyInGac("System, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b77a5c561934e089"); } }
+		static string WindowsBasePath { get { return Resolver.FindAssemblyInGac("WindowsBase, Version=4.0.0.0, Culture=neutral, PublicKeyToken=31bf3856ad364e35"); } }
 		const ScopeOptions Full = ScopeOptions.LoadAssemblyReferences | ScopeOptions.LoadInternalElements | ScopeOptions.LoadPrivateElements;
 		static IMetaDataScope Sample { get { return ScopeManager.FromFile(SamplePath, Full); } }
 		static ITypeInfo Shape { get { return Sample.Module.GetType("MetaDataSample.Shape"); } }
@@ -125,6 +126,14 @@ namespace DevExpress.ZenmeRix.MetaData.Internal.Tests {
 			IMetaDataScope scope = ScopeManager.FromFile(SamplePath, ScopeOptions.None);
 			Assert.Equal(new[] { "MetaDataSample.Friend" }, scope.FriendAssemblyNames);
 			Assert.NotNull(scope.Module.GetType("MetaDataSample.Hidden", new TypeMatchOptions { Assembly = true }));
+		}
+		[Fact]
+		public void KeepsTheFriendAssembliesAndXmlNamespacesOfAScopeWithInternals() {
+			IMetaDataScope sample = ScopeManager.FromFile(SamplePath, Full);
+			Assert.Equal(new[] { "MetaDataSample.Friend" }, sample.FriendAssemblyNames);
+			IMetaDataScope windowsBase = ScopeManager.FromFile(WindowsBasePath, Full);
+			Assert.Contains("System.Windows", windowsBase.XmlNamespaces.GetNamespaces("http://schemas.microsoft.com/winfx/2006/xaml/presentation"));
+			Assert.Equal(new[] { "System.Windows.Markup" }, windowsBase.XmlNamespaces.GetNamespaces("http://schemas.microsoft.com/winfx/2006/xaml"));
 		}
 		[Fact]
 		public void ReloadsOnlyWhenTheFileChanged() {
