@@ -603,7 +603,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 		LiteTypeReferenceExpressionCollection _TypeArguments;
 		public LiteMetaDataTypeReferenceExpression() { }
 		public LiteMetaDataTypeReferenceExpression(string name) { Name = name; }
-		/// <summary>The assembly model the referenced type comes from (arrays of a referenced assembly's types).</summary>
+		/// <summary>The assembly model the referenced type comes from.</summary>
 		public int TypeAssemblyCookie { get; set; }
 		public virtual void AddTypeArgument(ITypeReferenceExpression argument) {
 			if (argument == null) return;

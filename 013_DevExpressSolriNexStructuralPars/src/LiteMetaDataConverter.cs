@@ -212,12 +212,11 @@ namespace DevExpress.SolriNex.StructuralParser {
 		}
 
 		/// <summary>
-		/// Only array references get an assembly cookie, because the cast is to the array class and
-		/// any other reference leaves here at once. A type with no assembly leaves the reference
-		/// unchanged.
+		/// Each type reference gets the cookie of the assembly its type comes from. A type with no
+		/// assembly leaves the reference unchanged.
 		/// </summary>
 		protected override void PostProcessTypeReferenceExpression(ITypeReferenceExpression typeReference, ITypeInfo typeInfo) {
-			LiteMetaDataTypeReferenceExpression reference = typeReference as LiteMetaDataArrayTypeReferenceExpression;
+			LiteMetaDataTypeReferenceExpression reference = typeReference as LiteMetaDataTypeReferenceExpression;
 			if(reference == null || typeInfo == null)
 				return;
 			IAssemblyInfo assembly = typeInfo.Assembly;

@@ -52,5 +52,14 @@ namespace DevExpress.SolriNex.StructuralParser.Tests {
 			Assert.Equal("System.Int32", method.Parameters[1].Type.FullSignature);
 			Assert.True(method.IsVirtual);
 		}
+
+		[Fact]
+		public void CompactTypeReferencesKnowTheAssemblyOfTheirType() {
+			ITypeInfo gauge = GaugeInfo();
+			IMethodElement compareTo = (IMethodElement)MetaDataHelper.BuildMember(gauge.FindMethod(m => m.Name == "CompareTo"));
+			LiteMetaDataTypeReferenceExpression other = (LiteMetaDataTypeReferenceExpression)compareTo.Parameters[0].Type;
+			Assert.Equal("DevExpress.SolriNex.StructuralParser.Tests.Gauge", other.FullSignature);
+			Assert.Equal(AssemblyReferenceManager.Instance.GetAssemblyModelCookie(gauge.Assembly.Name), other.TypeAssemblyCookie);
+		}
 	}
 }
