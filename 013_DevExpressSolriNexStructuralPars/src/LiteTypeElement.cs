@@ -45,7 +45,7 @@ namespace DevExpress.SolriNex.StructuralParser {
 			SourceTreeResolver sourceTreeResolver = resolver as SourceTreeResolver;
 			if (sourceTreeResolver != null)
 				start = sourceTreeResolver.GetParentOrCurrentType(start);
-			return DescendsFrom(sourceTreeResolver, start, type, fullTypeName, types);
+			return DescendsFrom(resolver, start, type, fullTypeName, types);
 		}
 		/// <summary>
 		/// Depth-first walk up the base types. types records every base already visited, so shared
@@ -495,12 +495,14 @@ namespace DevExpress.SolriNex.StructuralParser {
 		public void AddMember(LiteMemberElement member) {
 			if (member == null)
 				return;
-			// When members are released, a non-type member is dropped here. A nested type is still
-			// recorded so it stays visible, and it is merged into the list on the next load.
+			// When members are released, a nested type is only recorded so it stays visible, and it
+			// is merged into the list on the next load; any other member loads the members first,
+			// so that the load does not drop it.
 			if (ProjectSourceModelCache.LoadMembersOnDemand && _MembersAreReleased) {
-				if (member is ITypeElement)
+				if (member is ITypeElement) {
 					LiteElementHelper.AddElement(this, NestedTypeList, member);
-				return;
+					return;
+				}
 			}
 			LoadMembersIfNeeded();
 			if (member is ITypeElement)

@@ -1,3 +1,4 @@
+using System;
 using System.Collections.Generic;
 using System.IO;
 using System.Linq;
@@ -10,6 +11,32 @@ namespace DevExpress.SolriNex.StructuralParser.Tests {
 			public void Visit(IElement element) {
 				Names.Add(element.ElementType + ":" + element.Name);
 				element.Accept(this);
+			}
+		}
+
+		/// <summary>A resolver of the element tree's contract (not the parser's own) that knows each type's bases.</summary>
+		class BasesResolver : ISourceTreeResolver {
+			public readonly Dictionary<ITypeElement, ITypeElement[]> Bases = new Dictionary<ITypeElement, ITypeElement[]>();
+			public ITypeElement[] ResolveBaseTypes(ITypeElement type) { ITypeElement[] bases; return Bases.TryGetValue(type, out bases) ? bases : new ITypeElement[0]; }
+			public ITypeElement[] ResolveAllBaseTypes(ITypeElement type) { return ResolveBaseTypes(type); }
+			public IElement Resolve(IElement element) { return null; }
+			public IElement ResolveExpression(IExpression expression) { return null; }
+			public IElement ResolveType(IElement element) { return null; }
+			public IElement ResolveType(IElement start, string fullTypeName) { return null; }
+			public IElement ResolveCoreType(IElement start, string fullTypeName) { return null; }
+			public IElement ResolveElementType(IElement element) { return null; }
+			public IElement GetDeclaration(IElement element) { return null; }
+			public IElement FindFirstDeclaration(IElement element) { return null; }
+			public IElement FindLocalDeclaration(IElement reference) { return null; }
+			public IElement ResolveSystemDelegateType(IElement start) { return null; }
+			public IResolvingCache GetResolvingCache() { return null; }
+			public void BeginResolve() { }
+			public void EndResolve() { }
+		}
+		/// <summary>The file cache that gives a released type its stored members back.</summary>
+		class StoredMembers : IFileCacheProvider {
+			public IElementCollection LoadMembers(ICachedMemberType type) {
+				return new IElementCollection { new LiteVariableDeclarationStatement("Radius", null) };
 			}
 		}
 
@@ -60,6 +87,34 @@ namespace DevExpress.SolriNex.StructuralParser.Tests {
 			NameCollector visitor = new NameCollector();
 			((IElement)pair).Accept(visitor);
 			Assert.Equal(new[] { "TypeParameter:T", "ClassTypeParameterConstraint:", "TypeReferenceExpression:IComparable", "TypeReferenceExpression:T", "Class:Node" }, visitor.Names);
+		}
+
+		[Fact]
+		public void DescentByNameAsksTheGivenResolver() {
+			LiteClassElement shape = new LiteClassElement("Shape"), circle = new LiteClassElement("Circle");
+			BasesResolver resolver = new BasesResolver();
+			resolver.Bases[circle] = new ITypeElement[] { shape };
+			Assert.True(circle.DescendsFrom(resolver, "Shape"));
+			Assert.True(circle.Is(resolver, "Shape"));
+			Assert.False(circle.DescendsFrom(resolver, "Square"));
+		}
+
+		[Fact]
+		public void MembersAddedWhileMembersAreReleasedAreKept() {
+			LiteClassElement shape = new LiteClassElement("Shape");
+			shape.AddMember(new LiteVariableDeclarationStatement("Radius", null));
+			shape.RegisterManager(new TypeMembersManager(new StoredMembers()));
+			((ICachedMemberType)shape).ReleaseMembers();
+			bool onDemand = ProjectSourceModelCache.LoadMembersOnDemand;
+			ProjectSourceModelCache.LoadMembersOnDemand = true;
+			try {
+				shape.AddMember(new LiteClassElement("Corner"));
+				shape.AddMember(new LiteVariableDeclarationStatement("Area", null));
+				Assert.Equal(new[] { "Corner", "Radius", "Area" }, shape.Members.Cast<IMemberElement>().Select(m => m.Name));
+			}
+			finally {
+				ProjectSourceModelCache.LoadMembersOnDemand = onDemand;
+			}
 		}
 
 		[Fact]
