@@ -160,6 +160,8 @@ Partial Public Class Par
     End Sub
     Private Sub ΑποθήκευσηToolStripButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ΑποθήκευσηToolStripButton.Click
         ΑποθηκευσηΠατηθηκεΚουμπι()
+        ' Changes still there were declined or not saved: the user stays on this document.
+        If ΥπάρχουνΑλλαγές(ΠαραστατικάBindingSource) Or ΥπάρχουνΑλλαγές(ΧρήματαΚινήσειςBindingSource) Then Exit Sub
         If _νέοTrue_ΜεταβολήFalse Then
             Dim newPar As Par = New Par(My.Settings.evteno2ConnectionString.ToString, _
                                             System.Guid.NewGuid, True, _

@@ -51,6 +51,49 @@ Public Class ΕισπράξειςΠληρωμές
     End Sub
 
     ''' <summary>
+    ''' The user saves a new receipt but answers No to the question: the receipt stays on the screen with its line
+    ''' and no next one opens; saving again with Yes stores it and opens the next.
+    ''' </summary>
+    <Fact>
+    Public Sub ΝέαΕίσπραξηΜένειΌτανΔενΑποθηκεύεται()
+        ΠαράμετροςΕφαρμογής("ΔεκαδικάΠοσοτήτων", 2)
+        Dim τύπος As Guid = ΤύποςΠαραστατικού("310 Εισπράξεις " & Αριθμός, "ΑΠ" & Αριθμός, 1, Guid.Empty)
+        Πελάτης("Πελάτης " & Αριθμός)
+        Dim ταμείο As Guid = Γραμμή("ΧρήματαΛογαριασμοί", "Περιγραφή, Ανενεργός", "Ταμείο " & Αριθμός, False)
+        Dim id As Guid = Guid.NewGuid()
+        ΣβήσεΠαραστατικό(id)
+
+        Using κύρια As New Form With {.IsMdiContainer = True}
+            κύρια.Show()
+            Dim φόρμα As New Par(Σύνδεση, id, True, "310 Εισπράξεις " & Αριθμός & "%")
+            φόρμα.MdiParent = κύρια
+            φόρμα.Show()
+            Γράψε(φόρμα, "ΚωδικόςΠαραστατικούGUIDLookUpEdit", τύπος)
+            Dim πελάτηςΠεδίο = Στοιχείο(Of ButtonEdit)(φόρμα, "ΣυναλλασσόμενοςΕπωνυμίαButtonEdit")
+            Γράψε(φόρμα, πελάτηςΠεδίο.Name, "Πελάτης " & Αριθμός)
+            Πάτα(πελάτηςΠεδίο, Keys.Enter)
+            Dim γραμμές = DirectCast(Στοιχείο(Of GridControl)(φόρμα, "ΧρήματαΚινήσειςGridControl").MainView, GridView)
+            γραμμές.AddNewRow()
+            γραμμές.SetFocusedRowCellValue("ΧρΛογαριασμόςGUID", ταμείο)
+            γραμμές.SetFocusedRowCellValue("Αξία", 150D)
+            Assert.True(γραμμές.UpdateCurrentRow())
+            Χρήστης.Απάντηση = DialogResult.No
+            Κουμπί(φόρμα, "ΑποθήκευσηToolStripButton").PerformClick()
+
+            Assert.False(φόρμα.IsDisposed)
+            Assert.Same(φόρμα, κύρια.MdiChildren.OfType(Of Par)().Single())
+            Assert.Equal(150D, CDec(γραμμές.GetRowCellValue(0, "Αξία")))
+            Assert.Equal(0, CInt(Εκτέλεσε("SELECT COUNT(*) FROM Παραστατικά WHERE id = @p0", id)))
+
+            Χρήστης.Απάντηση = DialogResult.Yes
+            Κουμπί(φόρμα, "ΑποθήκευσηToolStripButton").PerformClick()
+            Assert.True(φόρμα.IsDisposed)
+            κύρια.MdiChildren.OfType(Of Par)().Single().Close()
+        End Using
+        Assert.Equal(150D, CDec(Εκτέλεσε("SELECT Αξία FROM ΧρήματαΚινήσεις WHERE ΠαραστατικόGUID = @p0 AND ΧρΛογαριασμόςGUID = @p1", id, ταμείο)))
+    End Sub
+
+    ''' <summary>
     ''' In a saved receipt the user opens the customer's card (a dialog, under the wait window) and then the
     ''' customer's statement in the same main window, which lists the receipt as a credit.
     ''' </summary>
@@ -109,6 +152,8 @@ Public Class ΕισπράξειςΠληρωμές
             γραμμές.SetFocusedRowCellValue("Αξία", 95D)
             Assert.True(γραμμές.UpdateCurrentRow())
             Κουμπί(φόρμα, "ΑποθήκευσηToolStripButton").PerformClick()
+            Assert.False(φόρμα.IsDisposed)
+            Assert.Equal(95D, CDec(γραμμές.GetRowCellValue(0, "Αξία")))
         End Using
 
         Assert.Contains(Χρήστης.Μηνύματα, Function(μ) μ.StartsWith("Δεν επιτρέπονται αλλαγές") AndAlso μ.Contains("ΤΔΑ" & Αριθμός))
