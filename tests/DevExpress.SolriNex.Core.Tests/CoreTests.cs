@@ -228,6 +228,33 @@ namespace DevExpress.SolriNex.Core.Tests {
 				Directory.Delete(second, true);
 			}
 		}
+
+		[Fact]
+		public void ALaterAssemblyResolverAddsAndRemovesFoldersOfTheSharedSearch() {
+			string first = Path.Combine(Path.GetTempPath(), "resolver-" + Guid.NewGuid().ToString("N"));
+			string second = Path.Combine(Path.GetTempPath(), "resolver-" + Guid.NewGuid().ToString("N"));
+			Directory.CreateDirectory(first);
+			Directory.CreateDirectory(second);
+			try {
+				File.Copy(typeof(CoreTests).Assembly.Location, Path.Combine(second, "Probe.dll"));
+				new UnitTestAssemblyResolver(first);
+				UnitTestAssemblyResolver later = new UnitTestAssemblyResolver();
+
+				// A folder the shared search holds already, and one it does not hold, leave it as it is.
+				later.AddDirectory(first);
+				later.RemoveDirectory(second);
+				Assert.Null(UnitTestAssemblyResolver.FindInDirectories("Probe"));
+
+				later.AddDirectory(second);
+				Assert.Equal(Path.Combine(second, "Probe.dll"), UnitTestAssemblyResolver.FindInDirectories("Probe"));
+				later.RemoveDirectory(second);
+				Assert.Null(UnitTestAssemblyResolver.FindInDirectories("Probe"));
+			}
+			finally {
+				Directory.Delete(first, true);
+				Directory.Delete(second, true);
+			}
+		}
 	
 		[Fact]
 		public void APlugInsTestProviderFindsTheTestsOfAParsedFileAndTellsWhetherItsFrameworkCanRunThem() {

@@ -176,8 +176,10 @@ namespace DevExpress.SolriNex.Core.Testing {
         public void RemoveDirectory(string path){
             if(!Directory.Exists(path))
                 return;
-            if(_Instance != null && _Instance._Dirs.Contains(path))
-                _Instance._Dirs.Remove(path);
+            if(_Instance != null) {
+                if(_Instance._Dirs.Contains(path))
+                    _Instance._Dirs.Remove(path);
+            }
             else if(_Dirs.Contains(path))
                 _Dirs.Remove(path);
         }
@@ -189,8 +191,10 @@ namespace DevExpress.SolriNex.Core.Testing {
         public void AddDirectory(string path){
             if(!Directory.Exists(path))
                 return;
-            if(_Instance != null && !_Instance._Dirs.Contains(path))
-                _Instance._Dirs.Add(path);
+            if(_Instance != null) {
+                if(!_Instance._Dirs.Contains(path))
+                    _Instance._Dirs.Add(path);
+            }
             else if(!_Dirs.Contains(path))
                 _Dirs.Add(path);
         }
