@@ -61,5 +61,24 @@ namespace DevExpress.SolriNex.VSCore10.Tests {
 				Assert.Equal("0123", clicked);
 			}
 		}
+
+		[Fact]
+		public void ACaptionSearchForAButtonFindsItOnTheBarAndInsideItsSubmenus() {
+			using (AddIn addIn = new AddIn()) {
+				MenuBar bar = Manager.Menus.Bars["Standard"];
+				bar.AddButton().Caption = "&Top";
+				IMenuPopup popup = bar.AddPopup();
+				popup.Caption = "&Sort";
+				IMenuPopup nested = popup.AddPopup();
+				nested.Caption = "&More";
+				nested.AddButton().Caption = "&Ascending";
+
+				Assert.Equal("&Top", bar.FindByCaption(ControlType.Button, "&Top", true).Caption);
+				Assert.Equal("&Ascending", bar.FindByCaption(ControlType.Button, "&Ascending", true).Caption);
+				Assert.Equal("&More", bar.FindByCaption(ControlType.Popup, "&More", true).Caption);
+				Assert.Null(bar.FindByCaption(ControlType.Button, "&Ascending", false));
+				Assert.Null(bar.FindByCaption(ControlType.Button, "&Sort", true));
+			}
+		}
 	}
 }
