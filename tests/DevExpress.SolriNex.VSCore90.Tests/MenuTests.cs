@@ -86,5 +86,20 @@ namespace DevExpress.SolriNex.VSCore90.Tests {
 				Assert.Throws<System.ArgumentOutOfRangeException>(() => comboBox[3]);
 			}
 		}
+
+		[Fact]
+		public void ACaptionSearchForAButtonFindsItInsideASubmenu() {
+			using (AddIn addIn = new AddIn()) {
+				MenuBar bar = Manager.Menus.Bars["Standard"];
+				IMenuPopup popup = bar.AddPopup();
+				popup.Caption = "&Sort";
+				IMenuPopup nested = popup.AddPopup();
+				nested.Caption = "&More";
+				nested.AddButton().Caption = "&Ascending";
+
+				Assert.Equal("&Ascending", bar.FindByCaption(ControlType.Button, "&Ascending", true).Caption);
+				Assert.Null(bar.FindByCaption(ControlType.Button, "&Sort", true));
+			}
+		}
 	}
 }

@@ -119,17 +119,15 @@ namespace DevExpress.SolriNex.Menus {
       CommandBarControls controls = bar.Controls;
       for(int i = 1; i <= controls.Count; i++) {
         CommandBarControl control = controls[i];
-        // Descending into a popup happens only when the popup itself passes the type filter, so a
-        // typed search reaches nested popups only with ControlType.All or a popup type.
-        if(type == ControlType.All || control.Type == EnumConverter.ToMsoControlType(type)) {
-          if(control.Caption == caption) {
-            result = Manager.Menus.GetControl(control);
+        // The type filter applies to the match only; a recursive search descends into every popup
+        // it does not return, so a typed search also finds matches inside nested popups.
+        if((type == ControlType.All || control.Type == EnumConverter.ToMsoControlType(type)) && control.Caption == caption) {
+          result = Manager.Menus.GetControl(control);
+          break;
+        } else if(recursive && control is CommandBarPopup) {
+          result = FindByCaption(((CommandBarPopup)control).CommandBar, type, caption, recursive);
+          if(result != null)
             break;
-          } else if(recursive && control is CommandBarPopup) {
-            result = FindByCaption(((CommandBarPopup)control).CommandBar, type, caption, recursive);
-            if(result != null)
-              break;
-          }
         }
       }
       return result;
