@@ -264,8 +264,11 @@ Partial Public Class Parast
 
 
     Private Sub υπόλοιποToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles υπόλοιποToolStripMenuItem.Click
+        ' A line with no item yet (or no line) has no balance to show.
+        Dim oΕίδους As Object = GridView1.GetFocusedRowCellValue(colΕίδουςGUID)
+        If IsNothing(oΕίδους) OrElse IsDBNull(oΕίδους) Then Exit Sub
         Dim sqlString As String = My.Resources.sqlΥπόλοιποΕίδους
-        sqlString = String.Format(sqlString, GridView1.GetFocusedRowCellValue(colΕίδουςGUID).ToString)
+        sqlString = String.Format(sqlString, oΕίδους.ToString)
 
         Using sqlForm As New f_GridViewDialog
             CL_GridView.ΓέμισεGridView(My.Settings.evteno2ConnectionString, sqlString, sqlForm.GridView1, False, False, False, True, False, True, False)

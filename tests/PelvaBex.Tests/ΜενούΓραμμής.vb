@@ -49,6 +49,23 @@ Public Class ΜενούΓραμμής
     End Sub
 
     <Fact>
+    Public Sub ΓραμμήΧωρίςΕίδοςΔενΑνοίγειΤοΥπόλοιπο()
+        Dim πωλήσεις = ΤύποςΠαραστατικού("30.01 Πωλήσεις", "ΤΠ", -1, 1, 0)
+        Dim id = ΠαραστατικόΜε(πωλήσεις, 1, ΣυναλλασσόμενοςΜε("Πελάτης " & Αριθμός), ΕίδοςΜε("ΚΔ" & Αριθμός, "Βίδα " & Αριθμός, 10D), 2D)
+
+        Using φόρμα As New Parast(Σύνδεση, id, Parast.νεαΜεταβοληΠροβολη.γιαΜεταβολη)
+            φόρμα.Show()
+            Dim γραμμές = ΜενούΓραμμής.Γραμμές(φόρμα)
+            ' A new line whose item is not chosen yet: the item's balance has nothing to show.
+            γραμμές.AddNewRow()
+            Μενού(φόρμα, "ΚινήσειςΕιδώνGridControl", "υπόλοιποToolStripMenuItem")
+            Assert.IsType(Of DBNull)(γραμμές.GetFocusedRowCellValue("ΕίδουςGUID"))
+        End Using
+
+        Assert.Empty(Μηνύματα)
+    End Sub
+
+    <Fact>
     Public Sub ΠοσότηταΑπόΜετασχηματισμόΜέχριΤοΕπιτρεπόμενο()
         Δεκαδικά()
         Dim παραγγελίες = ΤύποςΠαραστατικού("20.01 Παραγγελίες", "ΠΑ", 0, 0, 0)
