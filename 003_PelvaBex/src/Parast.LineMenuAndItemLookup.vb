@@ -210,6 +210,8 @@ Partial Public Class Parast
     Private Sub ΠροηγούμενεςΚινήσειςΤουΕίδουςToolStripMenuItem_Click(ByVal sender As System.Object, _
                                                                      ByVal e As System.EventArgs) _
                                                                      Handles προηγούμενεςΚινήσειςΤουΕίδουςToolStripMenuItem.Click
+        ' On a line with no item yet, the entries of the item (here and below) do nothing.
+        If IsDBNull(GridView1.GetFocusedRowCellValue(colΕίδουςGUID)) Then Exit Sub
         ΠροηγούμενεςΚινήσειςΕίδουςΕμφάνισε(GridView1.GetFocusedRowCellValue("ΕίδουςGUID"), _ΣυναλλασσόμενοςGUID)
     End Sub
 
@@ -345,6 +347,7 @@ Partial Public Class Parast
 
     ' ΓενικάΣτοιχείαΤουΕίδους
     Private Sub ΓενικάΣτοιχείαΤουΕίδους()
+        If IsDBNull(GridView1.GetFocusedRowCellValue(colΕίδουςGUID)) Then Exit Sub
 
         Dim sConnectionString As String = My.Settings.evteno2ConnectionString.ToString
 
@@ -373,6 +376,7 @@ Partial Public Class Parast
 
     ' ΦερεΕιδουςBarCode
     Private Sub ΦερεΕιδουςBarCode()
+        If IsDBNull(GridView1.GetFocusedRowCellValue(colΕίδουςGUID)) Then Exit Sub
 
         Dim sConnectionString As String = My.Settings.evteno2ConnectionString.ToString
 
@@ -391,6 +395,7 @@ Partial Public Class Parast
 
     ' ΦερεΚωδικοποιησηΠρομηθευτων
     Private Sub ΦερεΚωδικοποιησηΠρομηθευτων()
+        If IsDBNull(GridView1.GetFocusedRowCellValue(colΕίδουςGUID)) Then Exit Sub
 
         Dim sConnectionString As String = My.Settings.evteno2ConnectionString.ToString
 
@@ -417,6 +422,7 @@ Partial Public Class Parast
 
     ' κινησηΕιδουςToolStripMenuItem_Click
     Private Sub κινησηΕιδουςToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles κινησηΕιδουςToolStripMenuItem.Click
+        If IsDBNull(GridView1.GetFocusedRowCellValue(colΕίδουςGUID)) Then Exit Sub
         ' The wait indicator covers only building and showing the movements form, not the user's
         ' time in it.
         CL_wait.Εμφανισε()

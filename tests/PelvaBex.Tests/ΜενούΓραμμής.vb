@@ -49,16 +49,20 @@ Public Class ΜενούΓραμμής
     End Sub
 
     <Fact>
-    Public Sub ΓραμμήΧωρίςΕίδοςΔενΑνοίγειΤοΥπόλοιπο()
+    Public Sub ΓραμμήΧωρίςΕίδοςΔενΑνοίγειΤαΣτοιχείαΤουΕίδους()
         Dim πωλήσεις = ΤύποςΠαραστατικού("30.01 Πωλήσεις", "ΤΠ", -1, 1, 0)
         Dim id = ΠαραστατικόΜε(πωλήσεις, 1, ΣυναλλασσόμενοςΜε("Πελάτης " & Αριθμός), ΕίδοςΜε("ΚΔ" & Αριθμός, "Βίδα " & Αριθμός, 10D), 2D)
 
         Using φόρμα As New Parast(Σύνδεση, id, Parast.νεαΜεταβοληΠροβολη.γιαΜεταβολη)
             φόρμα.Show()
             Dim γραμμές = ΜενούΓραμμής.Γραμμές(φόρμα)
-            ' A new line whose item is not chosen yet: the item's balance has nothing to show.
+            ' A new line whose item is not chosen yet: the item's entries of the menu have nothing to show.
             γραμμές.AddNewRow()
-            Μενού(φόρμα, "ΚινήσειςΕιδώνGridControl", "υπόλοιποToolStripMenuItem")
+            For Each επιλογή In {"υπόλοιποToolStripMenuItem", "προηγούμενεςΚινήσειςΤουΕίδουςToolStripMenuItem", "κινησηΕιδουςToolStripMenuItem",
+                                 "ΓενικάΣτοιχείαToolStripMenuItem", "BarcodesToolStripMenuItem", "ΚωδικοποίησηΠρομηθευτώνToolStripMenuItem"}
+                Μενού(φόρμα, "ΚινήσειςΕιδώνGridControl", επιλογή)
+            Next
+            Assert.Equal({φόρμα}, Application.OpenForms.Cast(Of Form)())
             Assert.IsType(Of DBNull)(γραμμές.GetFocusedRowCellValue("ΕίδουςGUID"))
         End Using
 
