@@ -54,4 +54,59 @@ Public Class ΑκύρωσηTests
         ΠρόγραμμαΣεΛειτουργία.Περίμενε(Function() Not IsDBNull(Εκτέλεσε("SELECT cancellationMark FROM ΑΑΔΕ_SendInvoicesLogs WHERE ΠαραστατικόGUID = @p0", δεύτερο)))
         ΠρόγραμμαΣεΛειτουργία.Περίμενε(Function() CInt(Εκτέλεσε("SELECT COUNT(*) FROM AppDataJobs WHERE IDΠαραστατικό = @p0", δεύτερο)) = 0)
     End Sub
+
+    <Fact>
+    Public Sub Ακύρωση_που_δεν_στάλθηκε_ή_δεν_γράφτηκε_δεν_περνά_για_γραμμένη()
+        Dim πρώτο = Παραστατικό(ΣειράΤιμολογίων, 43, Πελάτης, Date.Today, (Εμπόρευμα, 1D, 30D))
+        Dim δεύτερο = Παραστατικό(ΣειράΤιμολογίων, 44, Πελάτης, Date.Today, (Εμπόρευμα, 1D, 40D))
+        Ουρά(πρώτο, "ΑΑΔΕ_POST_Invoice")
+        Ουρά(δεύτερο, "ΑΑΔΕ_POST_Invoice")
+        Dim ΜΑΡΚ = Function(έγγραφο As Guid) CStr(ΠρόγραμμαΣεΛειτουργία.Περίμενε(Function() Εκτέλεσε("SELECT InvoiceMark FROM ΑΑΔΕ_SendInvoicesLogs WHERE ΠαραστατικόGUID = @p0 AND StatusCode = 'Success'", έγγραφο)))
+        Dim ΜΑΡΚ1 = ΜΑΡΚ(πρώτο), ΜΑΡΚ2 = ΜΑΡΚ(δεύτερο)
+        Dim Ακυρωτικό = Function(έγγραφο As Guid) Εκτέλεσε("SELECT cancellationMark FROM ΑΑΔΕ_SendInvoicesLogs WHERE ΠαραστατικόGUID = @p0", έγγραφο)
+
+        Πρόγραμμα.ΠάτησεΣύνδεσμο("Απεσταλμένα")
+        Dim λίστα = Πρόγραμμα.Παράθυρο("Απεσταλμένα")
+        Dim πλέγμα = ΠρόγραμμαΣεΛειτουργία.Πεδίο(Of GridView)(λίστα, "λισταΠαραστατικώνGridView")
+        Dim ακύρωση = ΠρόγραμμαΣεΛειτουργία.Πεδίο(Of ToolStripMenuItem)(λίστα, "ΑποστολήΑκύρωσηςToolStripMenuItem")
+        Dim Ακύρωσε = Sub(μάρκ As String)
+                          Πρόγραμμα.Στο(Sub()
+                                            Dim θέση = Enumerable.Range(0, πλέγμα.RowCount).First(Function(i) CStr(πλέγμα.GetRowCellValue(i, "InvoiceMark")) = μάρκ)
+                                            πλέγμα.ClearSelection()
+                                            πλέγμα.FocusedRowHandle = θέση
+                                            πλέγμα.SelectRow(θέση)
+                                        End Sub)
+                          λίστα.BeginInvoke(New Action(Sub() ακύρωση.PerformClick()))
+                          Assert.Contains("Επιβεβαίωση ακύρωσης", Πρόγραμμα.Απάντησε(DialogResult.OK))
+                      End Sub
+        ' The first is cancelled; the service's answer stays in the program's folder.
+        Ακύρωσε(ΜΑΡΚ1)
+        Assert.Contains("ολοκληρώθηκε", Πρόγραμμα.Απάντησε(DialogResult.OK))
+        Dim ακυρωτικό1 = CStr(Ακυρωτικό(πρώτο))
+
+        ' The service cannot be reached: the user reads that the cancellation failed, and the second does not take
+        ' the first one's cancellation MARK from that answer.
+        ΠρόγραμμαΣεΛειτουργία.Ρύθμιση("myDATAUrlTest", "http://127.0.0.1:1/")
+        ΣτοΤέλος(Sub() ΠρόγραμμαΣεΛειτουργία.Ρύθμιση("myDATAUrlTest", If(Environment.GetEnvironmentVariable("MYDATA_TEST_URL"), "http://127.0.0.1:8097/")))
+        Ακύρωσε(ΜΑΡΚ2)
+        Assert.Contains("πρόβλημα στην εκτέλεση εντολής ακύρωσης", Πρόγραμμα.Απάντησε(DialogResult.OK))
+        Assert.Contains("ολοκληρώθηκε", Πρόγραμμα.Απάντησε(DialogResult.OK))
+        Assert.True(IsDBNull(Ακυρωτικό(δεύτερο)))
+        Assert.Equal(ακυρωτικό1, Ακυρωτικό(πρώτο))
+
+        ' The service cancels it but the database refuses the cancellation MARK: the user reads the database's
+        ' error, with the statement that holds the MARK.
+        ΠρόγραμμαΣεΛειτουργία.Ρύθμιση("myDATAUrlTest", If(Environment.GetEnvironmentVariable("MYDATA_TEST_URL"), "http://127.0.0.1:8097/"))
+        Dim σκανδάλη = "ΑΑΔΕ_SendInvoicesLogs_Άρνηση" & Αριθμός
+        Εκτέλεσε($"CREATE TRIGGER {σκανδάλη} ON ΑΑΔΕ_SendInvoicesLogs AFTER UPDATE AS " &
+                 $"IF EXISTS (SELECT * FROM inserted WHERE InvoiceMark = '{ΜΑΡΚ2}' AND cancellationMark IS NOT NULL) RAISERROR('Η βάση δεν δέχτηκε την αλλαγή.', 16, 1)")
+        ΣτοΤέλος(Sub() Εκτέλεσε($"DROP TRIGGER {σκανδάλη}"))
+        Ακύρωσε(ΜΑΡΚ2)
+        Dim λάθος = Πρόγραμμα.Απάντησε(DialogResult.OK)
+        Assert.Contains("Η βάση δεν δέχτηκε την αλλαγή.", λάθος)
+        Assert.Contains("cancellationMark", λάθος)
+        Assert.Contains("ολοκληρώθηκε", Πρόγραμμα.Απάντησε(DialogResult.OK))
+        Assert.True(IsDBNull(Ακυρωτικό(δεύτερο)))
+        Πρόγραμμα.Στο(Sub() λίστα.Close())
+    End Sub
 End Class

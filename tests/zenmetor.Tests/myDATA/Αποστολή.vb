@@ -67,4 +67,29 @@ Public Class ΑποστολήTests
         Assert.Equal("Success", απάντηση.response.statusCode)
         Assert.Equal("Success", CStr(Εκτέλεσε("SELECT StatusCode FROM ΑΑΔΕ_SendInvoicesLogs WHERE ΠαραστατικόGUID = @p0", τιμολόγιο)))
     End Sub
+
+    <Fact>
+    Public Sub Αποστολή_που_δεν_φτάνει_στην_υπηρεσία_δεν_γράφεται_ως_επιτυχής()
+        ' A cancellation leaves the service's answer in the program's folder.
+        Dim ακυρωμένο = Παραστατικό(ΣειράΤιμολογίων, 35, Πελάτης, Date.Today, (Εμπόρευμα, 1D, 15D))
+        Στάλθηκε(ακυρωμένο)
+        Εκτέλεσε("INSERT INTO AppDataJobs (id, ΟνομαMaster, IDRowOfMaster, DateTimeIs, IDΠαραστατικό, PCName, KindOfJob) " &
+                 "VALUES (newid(), 'Παραστατικά', @p0, getdate(), @p0, 'ERP', 'ΑΑΔΕ_POST_InvoiceCancel')", ακυρωμένο)
+        ΠρόγραμμαΣεΛειτουργία.Περίμενε(Function() CInt(Εκτέλεσε("SELECT COUNT(*) FROM AppDataJobs WHERE IDΠαραστατικό = @p0", ακυρωμένο)) = 0)
+
+        ' The service cannot be reached: the document's log tells of no success, and the job waits.
+        Dim υπηρεσία = If(Environment.GetEnvironmentVariable("MYDATA_TEST_URL"), "http://127.0.0.1:8097/")
+        ΠρόγραμμαΣεΛειτουργία.Ρύθμιση("myDATAUrlTest", "http://127.0.0.1:1/")
+        ΣτοΤέλος(Sub() ΠρόγραμμαΣεΛειτουργία.Ρύθμιση("myDATAUrlTest", υπηρεσία))
+        Dim τιμολόγιο = Παραστατικό(ΣειράΤιμολογίων, 36, Πελάτης, Date.Today, (Εμπόρευμα, 1D, 25D))
+        Εκτέλεσε("INSERT INTO AppDataJobs (id, ΟνομαMaster, IDRowOfMaster, DateTimeIs, IDΠαραστατικό, PCName, KindOfJob) " &
+                 "VALUES (newid(), 'Παραστατικά', @p0, getdate(), @p0, 'ERP', 'ΑΑΔΕ_POST_Invoice')", τιμολόγιο)
+        ΠρόγραμμαΣεΛειτουργία.Περίμενε(Function() CInt(Εκτέλεσε("SELECT COUNT(*) FROM ΑΑΔΕ_SendInvoicesLogs WHERE ΠαραστατικόGUID = @p0", τιμολόγιο)) > 0)
+        Assert.Equal(0, CInt(Εκτέλεσε("SELECT COUNT(*) FROM ΑΑΔΕ_SendInvoicesLogs WHERE ΠαραστατικόGUID = @p0 AND StatusCode = 'Success'", τιμολόγιο)))
+        Assert.Equal(1, CInt(Εκτέλεσε("SELECT COUNT(*) FROM AppDataJobs WHERE IDΠαραστατικό = @p0", τιμολόγιο)))
+
+        ' Reached again, it is sent and keeps its MARK.
+        ΠρόγραμμαΣεΛειτουργία.Ρύθμιση("myDATAUrlTest", υπηρεσία)
+        ΠρόγραμμαΣεΛειτουργία.Περίμενε(Function() CInt(Εκτέλεσε("SELECT COUNT(*) FROM ΑΑΔΕ_SendInvoicesLogs WHERE ΠαραστατικόGUID = @p0 AND StatusCode = 'Success' AND InvoiceMark <> ''", τιμολόγιο)) = 1)
+    End Sub
 End Class

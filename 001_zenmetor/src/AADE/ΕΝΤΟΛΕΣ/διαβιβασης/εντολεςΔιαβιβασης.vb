@@ -30,8 +30,10 @@ Module εντολεςΔιαβιβασης
                 sql = String.Format(sql, Replace(_mark, "'", "''"), Replace(cl_responseDOC.response.cancellationMark, "'", "''"))
 
                 Using f As New FensaRo.MdlExecuteSQL(My.Settings.Evteno2ConnectionString)
-                    If Not f.ExecuteNonQuery(sql, False) Then
+                    If Not f.ExecuteNonQuery(sql, Not σιωπηλο) Then
                         Dim filen = My.Application.Info.DirectoryPath & "\_tmp.txt"
+                        ακυρωθηκεΜεΕπιτυχια = False
+                        Return cl_responseDOC
                     End If
                 End Using
 
@@ -50,6 +52,7 @@ Module εντολεςΔιαβιβασης
             Return cl_responseDOC
         Catch ex As Exception
             MsgBox("πρόβλημα στην εκτέλεση εντολής ακύρωσης")
+            ακυρωθηκεΜεΕπιτυχια = False
             Return Nothing
         End Try
 
@@ -193,6 +196,8 @@ Module εντολεςΔιαβιβασης
                 γραψε(errors, True, True)
                 γραψε("", True, True)
             End If
+            ' No answer came: the one an earlier call left is not read as this one's.
+            System.IO.File.Delete(RESPONSE_fnXML)
         End Try
 
         Try
@@ -269,6 +274,7 @@ Module εντολεςΔιαβιβασης
 
 
             End If
+            Throw
         End Try
 
     End Sub
@@ -512,7 +518,7 @@ Module εντολεςΔιαβιβασης
 
             End Using
             MsgBox("1")
-        Catch ex As System.Net.WebException
+        Catch ex As Exception
             MsgBox(ex.ToString)
         End Try
 
