@@ -36,7 +36,7 @@ Module greeklish
             Do
                 line = objReader.ReadLine()
 
-                sw.WriteLine(ΣεGreeklish(line))
+                If line IsNot Nothing Then sw.WriteLine(ΣεGreeklish(line))
 
             Loop Until line Is Nothing
 
