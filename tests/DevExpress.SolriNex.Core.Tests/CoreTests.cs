@@ -222,33 +222,16 @@ namespace DevExpress.SolriNex.Core.Tests {
 				new UnitTestAssemblyResolver(second);
 
 				Assert.Equal(Path.Combine(second, "Probe.dll"), UnitTestAssemblyResolver.FindInDirectories("Probe"));
-			}
-			finally {
-				Directory.Delete(first, true);
-				Directory.Delete(second, true);
-			}
-		}
 
-		[Fact]
-		public void ALaterAssemblyResolverAddsAndRemovesFoldersOfTheSharedSearch() {
-			string first = Path.Combine(Path.GetTempPath(), "resolver-" + Guid.NewGuid().ToString("N"));
-			string second = Path.Combine(Path.GetTempPath(), "resolver-" + Guid.NewGuid().ToString("N"));
-			Directory.CreateDirectory(first);
-			Directory.CreateDirectory(second);
-			try {
-				File.Copy(typeof(CoreTests).Assembly.Location, Path.Combine(second, "Probe.dll"));
-				new UnitTestAssemblyResolver(first);
+				// A later instance adds and removes folders of the shared search; one it holds already, and one it
+				// does not hold, leave it as it is.
 				UnitTestAssemblyResolver later = new UnitTestAssemblyResolver();
-
-				// A folder the shared search holds already, and one it does not hold, leave it as it is.
-				later.AddDirectory(first);
 				later.RemoveDirectory(second);
 				Assert.Null(UnitTestAssemblyResolver.FindInDirectories("Probe"));
-
+				later.RemoveDirectory(second);
+				later.AddDirectory(first);
 				later.AddDirectory(second);
 				Assert.Equal(Path.Combine(second, "Probe.dll"), UnitTestAssemblyResolver.FindInDirectories("Probe"));
-				later.RemoveDirectory(second);
-				Assert.Null(UnitTestAssemblyResolver.FindInDirectories("Probe"));
 			}
 			finally {
 				Directory.Delete(first, true);

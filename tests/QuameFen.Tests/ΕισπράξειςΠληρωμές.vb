@@ -8,8 +8,8 @@ Public Class ΕισπράξειςΠληρωμές
 
     ''' <summary>
     ''' A new receipt: the user picks its type (its number and name follow), finds the customer by name, enters a
-    ''' line on a cash account and saves; the document and its line are stored, and the next new receipt of the type
-    ''' opens in the same main window with the next number.
+    ''' line on a cash account and saves; answered No, the receipt stays as it is; answered Yes, the document and its
+    ''' line are stored, and the next new receipt of the type opens in the same main window with the next number.
     ''' </summary>
     <Fact>
     Public Sub ΝέαΕίσπραξηΜεΓραμμήΛογαριασμούΑποθηκεύεται()
@@ -34,6 +34,13 @@ Public Class ΕισπράξειςΠληρωμές
             γραμμές.SetFocusedRowCellValue("ΧρΛογαριασμόςGUID", ταμείο)
             γραμμές.SetFocusedRowCellValue("Αξία", 150D)
             Assert.True(γραμμές.UpdateCurrentRow())
+            ' Answered No, the receipt stays on the screen with its line, unsaved, and no next one opens.
+            Χρήστης.Απάντηση = DialogResult.No
+            Κουμπί(φόρμα, "ΑποθήκευσηToolStripButton").PerformClick()
+            Assert.Same(φόρμα, κύρια.MdiChildren.OfType(Of Par)().Single())
+            Assert.Equal(150D, CDec(γραμμές.GetRowCellValue(0, "Αξία")))
+            Assert.Equal(0, CInt(Εκτέλεσε("SELECT COUNT(*) FROM Παραστατικά WHERE id = @p0", id)))
+            Χρήστης.Απάντηση = DialogResult.Yes
             Κουμπί(φόρμα, "ΑποθήκευσηToolStripButton").PerformClick()
 
             Assert.True(φόρμα.IsDisposed)
@@ -47,49 +54,6 @@ Public Class ΕισπράξειςΠληρωμές
         Assert.Equal(150D, CDec(Εκτέλεσε("SELECT Πληρωτέο FROM Παραστατικά WHERE id = @p0", id)))
         Assert.Equal(150D, CDec(Εκτέλεσε("SELECT ΑξίαΚίνησηςΧρηματ FROM Παραστατικά WHERE id = @p0", id)))
         Assert.Equal(1, CInt(Εκτέλεσε("SELECT ΣυντΠίστωσηςΣυναλ FROM Παραστατικά WHERE id = @p0", id)))
-        Assert.Equal(150D, CDec(Εκτέλεσε("SELECT Αξία FROM ΧρήματαΚινήσεις WHERE ΠαραστατικόGUID = @p0 AND ΧρΛογαριασμόςGUID = @p1", id, ταμείο)))
-    End Sub
-
-    ''' <summary>
-    ''' The user saves a new receipt but answers No to the question: the receipt stays on the screen with its line
-    ''' and no next one opens; saving again with Yes stores it and opens the next.
-    ''' </summary>
-    <Fact>
-    Public Sub ΝέαΕίσπραξηΜένειΌτανΔενΑποθηκεύεται()
-        ΠαράμετροςΕφαρμογής("ΔεκαδικάΠοσοτήτων", 2)
-        Dim τύπος As Guid = ΤύποςΠαραστατικού("310 Εισπράξεις " & Αριθμός, "ΑΠ" & Αριθμός, 1, Guid.Empty)
-        Πελάτης("Πελάτης " & Αριθμός)
-        Dim ταμείο As Guid = Γραμμή("ΧρήματαΛογαριασμοί", "Περιγραφή, Ανενεργός", "Ταμείο " & Αριθμός, False)
-        Dim id As Guid = Guid.NewGuid()
-        ΣβήσεΠαραστατικό(id)
-
-        Using κύρια As New Form With {.IsMdiContainer = True}
-            κύρια.Show()
-            Dim φόρμα As New Par(Σύνδεση, id, True, "310 Εισπράξεις " & Αριθμός & "%")
-            φόρμα.MdiParent = κύρια
-            φόρμα.Show()
-            Γράψε(φόρμα, "ΚωδικόςΠαραστατικούGUIDLookUpEdit", τύπος)
-            Dim πελάτηςΠεδίο = Στοιχείο(Of ButtonEdit)(φόρμα, "ΣυναλλασσόμενοςΕπωνυμίαButtonEdit")
-            Γράψε(φόρμα, πελάτηςΠεδίο.Name, "Πελάτης " & Αριθμός)
-            Πάτα(πελάτηςΠεδίο, Keys.Enter)
-            Dim γραμμές = DirectCast(Στοιχείο(Of GridControl)(φόρμα, "ΧρήματαΚινήσειςGridControl").MainView, GridView)
-            γραμμές.AddNewRow()
-            γραμμές.SetFocusedRowCellValue("ΧρΛογαριασμόςGUID", ταμείο)
-            γραμμές.SetFocusedRowCellValue("Αξία", 150D)
-            Assert.True(γραμμές.UpdateCurrentRow())
-            Χρήστης.Απάντηση = DialogResult.No
-            Κουμπί(φόρμα, "ΑποθήκευσηToolStripButton").PerformClick()
-
-            Assert.False(φόρμα.IsDisposed)
-            Assert.Same(φόρμα, κύρια.MdiChildren.OfType(Of Par)().Single())
-            Assert.Equal(150D, CDec(γραμμές.GetRowCellValue(0, "Αξία")))
-            Assert.Equal(0, CInt(Εκτέλεσε("SELECT COUNT(*) FROM Παραστατικά WHERE id = @p0", id)))
-
-            Χρήστης.Απάντηση = DialogResult.Yes
-            Κουμπί(φόρμα, "ΑποθήκευσηToolStripButton").PerformClick()
-            Assert.True(φόρμα.IsDisposed)
-            κύρια.MdiChildren.OfType(Of Par)().Single().Close()
-        End Using
         Assert.Equal(150D, CDec(Εκτέλεσε("SELECT Αξία FROM ΧρήματαΚινήσεις WHERE ΠαραστατικόGUID = @p0 AND ΧρΛογαριασμόςGUID = @p1", id, ταμείο)))
     End Sub
 
