@@ -90,9 +90,6 @@ namespace DevExpress.ZenmeRix.Controls.XtraSpellChecker {
 					AddWordCore(word);
 				}
 			} finally {
-				SortDictionary();
-				Save();
-				FillAlphabet();
 				EndUpdate();
 			}
 		}
