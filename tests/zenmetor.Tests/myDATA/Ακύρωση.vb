@@ -8,11 +8,6 @@ Public Class ΑκύρωσηTests
         MyBase.New(πρόγραμμα)
     End Sub
 
-    Private Sub Ουρά(έγγραφο As Guid, εντολή As String)
-        Εκτέλεσε("INSERT INTO AppDataJobs (id, ΟνομαMaster, IDRowOfMaster, DateTimeIs, IDΠαραστατικό, PCName, KindOfJob) " &
-                 "VALUES (newid(), 'Παραστατικά', @p0, getdate(), @p0, 'ERP', @p1)", έγγραφο, εντολή)
-    End Sub
-
     <Fact>
     Public Sub Ακυρώνει_με_το_ΜΑΡΚ_μία_φορά()
         Dim τιμολόγιο = Παραστατικό(ΣειράΤιμολογίων, 41, Πελάτης, Date.Today, (Εμπόρευμα, 1D, 70D))
@@ -87,7 +82,7 @@ Public Class ΑκύρωσηTests
         ' The service cannot be reached: the user reads that the cancellation failed, and the second does not take
         ' the first one's cancellation MARK from that answer.
         ΠρόγραμμαΣεΛειτουργία.Ρύθμιση("myDATAUrlTest", "http://127.0.0.1:1/")
-        ΣτοΤέλος(Sub() ΠρόγραμμαΣεΛειτουργία.Ρύθμιση("myDATAUrlTest", If(Environment.GetEnvironmentVariable("MYDATA_TEST_URL"), "http://127.0.0.1:8097/")))
+        ΣτοΤέλος(Sub() ΠρόγραμμαΣεΛειτουργία.Ρύθμιση("myDATAUrlTest", ΠρόγραμμαΣεΛειτουργία.ΥπηρεσίαTest))
         Ακύρωσε(ΜΑΡΚ2)
         Assert.Contains("πρόβλημα στην εκτέλεση εντολής ακύρωσης", Πρόγραμμα.Απάντησε(DialogResult.OK))
         Assert.Contains("ολοκληρώθηκε", Πρόγραμμα.Απάντησε(DialogResult.OK))
@@ -96,7 +91,7 @@ Public Class ΑκύρωσηTests
 
         ' The service cancels it but the database refuses the cancellation MARK: the user reads the database's
         ' error, with the statement that holds the MARK.
-        ΠρόγραμμαΣεΛειτουργία.Ρύθμιση("myDATAUrlTest", If(Environment.GetEnvironmentVariable("MYDATA_TEST_URL"), "http://127.0.0.1:8097/"))
+        ΠρόγραμμαΣεΛειτουργία.Ρύθμιση("myDATAUrlTest", ΠρόγραμμαΣεΛειτουργία.ΥπηρεσίαTest)
         Dim σκανδάλη = "ΑΑΔΕ_SendInvoicesLogs_Άρνηση" & Αριθμός
         Εκτέλεσε($"CREATE TRIGGER {σκανδάλη} ON ΑΑΔΕ_SendInvoicesLogs AFTER UPDATE AS " &
                  $"IF EXISTS (SELECT * FROM inserted WHERE InvoiceMark = '{ΜΑΡΚ2}' AND cancellationMark IS NOT NULL) RAISERROR('Η βάση δεν δέχτηκε την αλλαγή.', 16, 1)")

@@ -14,8 +14,7 @@ Public Class ΑποστολήTests
 
     ''' <summary>The ERP queues the document; the service sends it; its log's posted invoice.</summary>
     Private Function Στάλθηκε(έγγραφο As Guid) As XElement
-        Εκτέλεσε("INSERT INTO AppDataJobs (id, ΟνομαMaster, IDRowOfMaster, DateTimeIs, IDΠαραστατικό, PCName, KindOfJob) " &
-                 "VALUES (newid(), 'Παραστατικά', @p0, getdate(), @p0, 'ERP', 'ΑΑΔΕ_POST_Invoice')", έγγραφο)
+        Ουρά(έγγραφο, "ΑΑΔΕ_POST_Invoice")
         Assert.Equal("Success", ΠρόγραμμαΣεΛειτουργία.Περίμενε(Function() Εκτέλεσε("SELECT StatusCode FROM ΑΑΔΕ_SendInvoicesLogs WHERE ΠαραστατικόGUID = @p0", έγγραφο)))
         Return XElement.Parse(CStr(Εκτέλεσε("SELECT postXML FROM ΑΑΔΕ_SendInvoicesLogs WHERE ΠαραστατικόGUID = @p0", έγγραφο))).Element(Inv + "invoice")
     End Function
@@ -73,23 +72,20 @@ Public Class ΑποστολήTests
         ' A cancellation leaves the service's answer in the program's folder.
         Dim ακυρωμένο = Παραστατικό(ΣειράΤιμολογίων, 35, Πελάτης, Date.Today, (Εμπόρευμα, 1D, 15D))
         Στάλθηκε(ακυρωμένο)
-        Εκτέλεσε("INSERT INTO AppDataJobs (id, ΟνομαMaster, IDRowOfMaster, DateTimeIs, IDΠαραστατικό, PCName, KindOfJob) " &
-                 "VALUES (newid(), 'Παραστατικά', @p0, getdate(), @p0, 'ERP', 'ΑΑΔΕ_POST_InvoiceCancel')", ακυρωμένο)
+        Ουρά(ακυρωμένο, "ΑΑΔΕ_POST_InvoiceCancel")
         ΠρόγραμμαΣεΛειτουργία.Περίμενε(Function() CInt(Εκτέλεσε("SELECT COUNT(*) FROM AppDataJobs WHERE IDΠαραστατικό = @p0", ακυρωμένο)) = 0)
 
         ' The service cannot be reached: the document's log tells of no success, and the job waits.
-        Dim υπηρεσία = If(Environment.GetEnvironmentVariable("MYDATA_TEST_URL"), "http://127.0.0.1:8097/")
         ΠρόγραμμαΣεΛειτουργία.Ρύθμιση("myDATAUrlTest", "http://127.0.0.1:1/")
-        ΣτοΤέλος(Sub() ΠρόγραμμαΣεΛειτουργία.Ρύθμιση("myDATAUrlTest", υπηρεσία))
+        ΣτοΤέλος(Sub() ΠρόγραμμαΣεΛειτουργία.Ρύθμιση("myDATAUrlTest", ΠρόγραμμαΣεΛειτουργία.ΥπηρεσίαTest))
         Dim τιμολόγιο = Παραστατικό(ΣειράΤιμολογίων, 36, Πελάτης, Date.Today, (Εμπόρευμα, 1D, 25D))
-        Εκτέλεσε("INSERT INTO AppDataJobs (id, ΟνομαMaster, IDRowOfMaster, DateTimeIs, IDΠαραστατικό, PCName, KindOfJob) " &
-                 "VALUES (newid(), 'Παραστατικά', @p0, getdate(), @p0, 'ERP', 'ΑΑΔΕ_POST_Invoice')", τιμολόγιο)
+        Ουρά(τιμολόγιο, "ΑΑΔΕ_POST_Invoice")
         ΠρόγραμμαΣεΛειτουργία.Περίμενε(Function() CInt(Εκτέλεσε("SELECT COUNT(*) FROM ΑΑΔΕ_SendInvoicesLogs WHERE ΠαραστατικόGUID = @p0", τιμολόγιο)) > 0)
         Assert.Equal(0, CInt(Εκτέλεσε("SELECT COUNT(*) FROM ΑΑΔΕ_SendInvoicesLogs WHERE ΠαραστατικόGUID = @p0 AND StatusCode = 'Success'", τιμολόγιο)))
         Assert.Equal(1, CInt(Εκτέλεσε("SELECT COUNT(*) FROM AppDataJobs WHERE IDΠαραστατικό = @p0", τιμολόγιο)))
 
         ' Reached again, it is sent and keeps its MARK.
-        ΠρόγραμμαΣεΛειτουργία.Ρύθμιση("myDATAUrlTest", υπηρεσία)
+        ΠρόγραμμαΣεΛειτουργία.Ρύθμιση("myDATAUrlTest", ΠρόγραμμαΣεΛειτουργία.ΥπηρεσίαTest)
         ΠρόγραμμαΣεΛειτουργία.Περίμενε(Function() CInt(Εκτέλεσε("SELECT COUNT(*) FROM ΑΑΔΕ_SendInvoicesLogs WHERE ΠαραστατικόGUID = @p0 AND StatusCode = 'Success' AND InvoiceMark <> ''", τιμολόγιο)) = 1)
     End Sub
 End Class

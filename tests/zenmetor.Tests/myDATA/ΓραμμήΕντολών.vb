@@ -16,7 +16,7 @@ Public Class ΓραμμήΕντολώνTests
         Dim ρυθμίσεις = File.ReadAllText(exe & ".config")
         File.WriteAllText(exe & ".config", ρυθμίσεις.
             Replace("<value>https://mydatapi.aade.gr/myDATA/</value>", "<value>" & If(Environment.GetEnvironmentVariable("MYDATA_URL"), "http://127.0.0.1:8097/myDATA/") & "</value>").
-            Replace("<value>https://mydataapidev.aade.gr/</value>", "<value>" & If(Environment.GetEnvironmentVariable("MYDATA_TEST_URL"), "http://127.0.0.1:8097/") & "</value>"))
+            Replace("<value>https://mydataapidev.aade.gr/</value>", "<value>" & ΠρόγραμμαΣεΛειτουργία.ΥπηρεσίαTest & "</value>"))
         Dim εκκίνηση As New ProcessStartInfo("mono", String.Format("""{0}"" {1} ""{2}"" POST", exe, τιμολόγιο, Σύνδεση)) With {.UseShellExecute = False}
         εκκίνηση.EnvironmentVariables("MONO_IOMAP") = "all"
         ' The program is not running (a second instance would hand its command line to the first).

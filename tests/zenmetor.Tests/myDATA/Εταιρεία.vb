@@ -125,6 +125,12 @@ Public MustInherit Class Εταιρεία
         End Using
     End Function
 
+    ''' <summary>Queues a command (KindOfJob) for the document, as the ERP does.</summary>
+    Protected Sub Ουρά(έγγραφο As Guid, εντολή As String)
+        Εκτέλεσε("INSERT INTO AppDataJobs (id, ΟνομαMaster, IDRowOfMaster, DateTimeIs, IDΠαραστατικό, PCName, KindOfJob) " &
+                 "VALUES (newid(), 'Παραστατικά', @p0, getdate(), @p0, 'ERP', @p1)", έγγραφο, εντολή)
+    End Sub
+
     Protected Function Πίνακας(sql As String, ParamArray τιμές() As Object) As DataTable
         Using cn As New SqlConnection(Σύνδεση), cmd As New SqlCommand(sql, cn), da As New SqlDataAdapter(cmd)
             For i As Integer = 0 To τιμές.Length - 1

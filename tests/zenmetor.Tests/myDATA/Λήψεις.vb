@@ -30,7 +30,7 @@ Public Class ΛήψειςTests
         Using πελάτης As New WebClient With {.Encoding = Text.Encoding.UTF8}
             πελάτης.Headers.Add("aade-user-id", "supplier")
             πελάτης.Headers.Add("Ocp-Apim-Subscription-Key", "supplier-key")
-            Dim απάντηση = XElement.Parse(πελάτης.UploadString(If(Environment.GetEnvironmentVariable("MYDATA_TEST_URL"), "http://127.0.0.1:8097/") & "SendInvoices", έγγραφο.ToString()))
+            Dim απάντηση = XElement.Parse(πελάτης.UploadString(ΠρόγραμμαΣεΛειτουργία.ΥπηρεσίαTest & "SendInvoices", έγγραφο.ToString()))
             Assert.True(απάντηση.Element("response").Element("invoiceMark") IsNot Nothing, απάντηση.ToString())
             Dim ΜΑΡΚ = απάντηση.Element("response").Element("invoiceMark").Value
             ΣβήσεΣτοΤέλος("ΑΑΔΕ_RequestedDocs", "InvoiceMark", ΜΑΡΚ)

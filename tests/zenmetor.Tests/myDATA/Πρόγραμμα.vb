@@ -9,12 +9,14 @@ Public Class ΠρόγραμμαΣεΛειτουργία
 
     Public Shared ReadOnly Σύνδεση As String = If(Environment.GetEnvironmentVariable("EVTENO2_CONNECTION_STRING"),
         "Data Source=127.0.0.1,1433;Initial Catalog=evteno2;User ID=sa;Password=evteno2")
+    ''' <summary>The stand-in's address for the program's test myDATA setting (myDATAUrlTest).</summary>
+    Public Shared ReadOnly ΥπηρεσίαTest As String = If(Environment.GetEnvironmentVariable("MYDATA_TEST_URL"), "http://127.0.0.1:8097/")
     Public Property Κύρια As zenmetor.xf_main
     Private νήμα As Thread
 
     Public Sub New()
         Ρύθμιση("myDATAUrl", If(Environment.GetEnvironmentVariable("MYDATA_URL"), "http://127.0.0.1:8097/myDATA/"))
-        Ρύθμιση("myDATAUrlTest", If(Environment.GetEnvironmentVariable("MYDATA_TEST_URL"), "http://127.0.0.1:8097/"))
+        Ρύθμιση("myDATAUrlTest", ΥπηρεσίαTest)
         Ξεκίνα()
     End Sub
 
